@@ -1,0 +1,28 @@
+Namespace Enums
+
+    <Serializable>
+    <Runtime.Serialization.DataContract(Name:=NameOf(CoverageLimitType))>
+    Public Enum CoverageLimitType
+
+        <Runtime.Serialization.EnumMember(Value:=CInt(CoverageLimitType.Unassigned))>
+        Unassigned = -1
+
+        <Runtime.Serialization.EnumMember(Value:=CInt(CoverageLimitType.Manual_Included))>
+        Manual_Included = 1
+
+        <Runtime.Serialization.EnumMember(Value:=CInt(CoverageLimitType.Manual_Increased))>
+        Manual_Increased = 2
+
+        <Runtime.Serialization.EnumMember(Value:=CInt(CoverageLimitType.Manual_LimitAmount))>
+        Manual_LimitAmount = 4
+
+        ''' <summary>
+        ''' Manual_Total is declared after Manual_LimitAmount but has the smaller number.
+        ''' Enum.GetValues returns members sorted by value, not in declaration order.
+        ''' </summary>
+        <Runtime.Serialization.EnumMember(Value:=CInt(CoverageLimitType.Manual_Total))>
+        Manual_Total = 3
+
+    End Enum
+
+End Namespace

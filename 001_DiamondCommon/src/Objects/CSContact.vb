@@ -1,0 +1,4 @@
+Namespace Objects
+
+
+End Namespace

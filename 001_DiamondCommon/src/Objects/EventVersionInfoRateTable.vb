@@ -1,0 +1,3 @@
+Namespace Objects
+	
+End Namespace

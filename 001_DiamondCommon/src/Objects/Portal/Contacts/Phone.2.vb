@@ -1,0 +1,2 @@
+Namespace Objects.Portal.Contacts
+End Namespace

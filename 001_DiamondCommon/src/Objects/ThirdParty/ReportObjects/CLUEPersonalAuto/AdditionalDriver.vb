@@ -1,0 +1,29 @@
+#Region " Imports "
+
+Imports System
+Imports System.Runtime.Serialization
+
+#End Region
+
+Namespace Objects.ThirdParty.ReportObjects.CLUEPersonalAuto
+
+    <Serializable(),
+    DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0")>
+    Public Class AdditionalDriver
+        Inherits DataItem
+
+        Public Sub New()
+            MyBase.New()
+        End Sub
+
+        ''' <summary>
+        ''' Wraps one raw report line by assigning buffer to the inherited DataLine.
+        ''' </summary>
+        Public Sub New(ByVal buffer As String)
+            MyBase.New()
+            DataLine = buffer
+        End Sub
+
+    End Class
+
+End Namespace

@@ -1,0 +1,11 @@
+Imports System.ServiceModel
+
+Namespace BillingService.DeleteBillingAccount
+    ''' <summary>
+    ''' The wrapper element name is part of the wire contract that clients must match.
+    ''' </summary>
+    <ServiceModel.MessageContract(WrapperName:="DeleteBillingAccount.Request")>
+    Public Class Request
+        Inherits RequestBase(Of RequestData)
+    End Class
+End Namespace

@@ -1,0 +1,12 @@
+Imports System.ServiceModel
+
+Namespace BillingService.GetCompanyAssemblyNames
+    ''' <summary>
+    ''' The wrapper element name is part of the wire contract that clients must match.
+    ''' </summary>
+    <ServiceModel.MessageContract(WrapperName:="GetCompanyAssemblyNames.Request")>
+    Public Class Request
+        Inherits RequestBase(Of RequestData)
+
+    End Class
+End Namespace

@@ -1,0 +1,25 @@
+Imports System.Runtime.Serialization
+Imports Diamond.Common.Objects.Billing
+
+Namespace BillingService.ValidateApplyCash
+    ''' <summary>
+    ''' ApplyCash is declared as a known type so the serializer accepts it in this contract.
+    ''' </summary>
+    <DataContract(), KnownType(GetType(ApplyCash))>
+    Public Class RequestData : Inherits RequestDataBase
+
+        <DataMember(Name:="ApplyCash", EmitDefaultValue:=False)> Private m_ApplyCash As ApplyCash
+        Public Property ApplyCash As ApplyCash
+            Get
+                ' The getter never returns Nothing, and an empty ApplyCash it creates is sent with
+                ' the request.
+                If Me.m_ApplyCash Is Nothing Then Me.m_ApplyCash = New ApplyCash
+                Return Me.m_ApplyCash
+            End Get
+
+            Set(ByVal value As ApplyCash)
+                Me.m_ApplyCash = Value
+            End Set
+        End Property
+    End Class
+End Namespace

@@ -1,0 +1,12 @@
+Imports System.ServiceModel
+
+Namespace BillingService.ValidatePolicyImageBillTo
+    ''' <summary>
+    ''' Clients read replies by this wrapper element name, so keep it fixed.
+    ''' </summary>
+    <ServiceModel.MessageContract(WrapperName:="ValidatePolicyImageBillTo.Response")>
+    Public Class Response
+        Inherits ResponseBase(Of ResponseData)
+
+    End Class
+End Namespace

@@ -1,0 +1,26 @@
+Imports System.ServiceModel
+Namespace CheckService.ImportCheckDataXML
+
+
+    ''' <summary>
+    ''' WrapperName fixes the wrapper element on the wire, so client and service must use the same
+    ''' string.
+    ''' </summary>
+    <MessageContract(WrapperName:="ImportCheckDataXML.Request")> Public Class Request
+        Inherits RequestBase(Of RequestData)
+        Public Sub New()
+
+            MyBase.New()
+
+        End Sub
+    End Class
+    <MessageContract(WrapperName:="ImportCheckDataXML.Response")> Public Class Response
+        Inherits ResponseBase(Of ResponseData)
+        Public Sub New()
+
+            MyBase.New()
+
+        End Sub
+    End Class
+
+End Namespace

@@ -1,0 +1,12 @@
+Namespace ClaimsService.AddClaimControlVehicleAppraisalsWorkflow
+
+  ''' <summary>
+  ''' Changing WrapperName renames the message body element and breaks existing clients.
+  ''' </summary>
+  <MessageContract(WrapperName:="AddClaimControlVehicleAppraisalsWorkflow.Response")> _
+  Public Class Response
+    Inherits ResponseBase(Of ResponseData)
+
+  End Class
+
+End Namespace

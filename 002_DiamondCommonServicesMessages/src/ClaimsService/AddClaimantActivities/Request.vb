@@ -1,0 +1,14 @@
+Imports Diamond.Common.Objects.Messaging
+
+Namespace ClaimsService.AddClaimantActivities
+
+  ''' <summary>
+  ''' Changing WrapperName renames the message body element and breaks existing clients.
+  ''' </summary>
+  <MessageContract(WrapperName:="AddClaimantActivities.Request")> _
+  Public Class Request
+    Inherits RequestBase(Of RequestData)
+
+  End Class
+
+End Namespace

@@ -1,0 +1,18 @@
+Imports System.ServiceModel
+
+Namespace ClaimsService.CountClaimantLitigation
+
+  ''' <summary>
+  ''' WrapperName names the reply body wrapper; changing it changes what clients read.
+  ''' </summary>
+  <MessageContract(WrapperName:="CountClaimantLitigation.Response")>
+  Public Class Response
+    Inherits ResponseBase(Of ResponseData)
+
+#Region " Constructors "
+
+#End Region ' Constructors
+
+  End Class
+
+End Namespace

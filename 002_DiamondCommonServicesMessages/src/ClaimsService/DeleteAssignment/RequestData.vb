@@ -1,0 +1,32 @@
+Imports System.Runtime.Serialization
+
+Namespace ClaimsService.DeleteAssignment
+	<DataContract()> _
+	Public Class RequestData
+		Inherits RequestDataBase
+
+		#Region " Data Members "
+
+		''' <summary>
+		''' Zero is omitted from the message, and the service reads it as zero.
+		''' </summary>
+		<DataMember(Name := "ClaimAssignmentId", EmitDefaultValue := False)>
+		Private m_ClaimAssignmentId As Int32
+
+		#End Region ' Data Members
+
+		#Region " Data Properties "
+
+		Public Property ClaimAssignmentId() As Int32
+			Get
+				Return m_ClaimAssignmentId
+			End Get
+			Set(ByVal value As Int32)
+				m_ClaimAssignmentId = value
+			End Set
+		End Property
+
+		#End Region ' Data Properties
+
+    End Class
+End Namespace

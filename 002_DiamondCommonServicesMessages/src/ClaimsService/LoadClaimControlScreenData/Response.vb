@@ -1,0 +1,10 @@
+Imports System.ServiceModel
+Namespace ClaimsService.LoadClaimControlScreenData
+    ''' <summary>
+    ''' WrapperName sets the message's outer element name, and clients must match it.
+    ''' </summary>
+    <MessageContract(WrapperName:="LoadClaimControlScreenData.Response")> _
+    Public Class Response
+        Inherits ResponseBase(Of ResponseData)
+    End Class
+End Namespace

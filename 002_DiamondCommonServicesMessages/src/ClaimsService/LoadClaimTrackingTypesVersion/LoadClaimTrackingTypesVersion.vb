@@ -1,0 +1,24 @@
+Imports System.ServiceModel
+
+Namespace ClaimsService.LoadClaimTrackingTypesVersion
+
+	<MessageContract(WrapperName:="LoadClaimTrackingTypesVersion.Request")>
+	Public Class Request
+		Inherits RequestBase(Of RequestData)
+		Public Sub New()
+			MyBase.New()
+		End Sub
+	End Class
+
+	''' <summary>
+	''' The wrapper names are the wire element names. Renaming them breaks existing clients.
+	''' </summary>
+	<MessageContract(WrapperName:="LoadClaimTrackingTypesVersion.Response")>
+	Public Class Response
+		Inherits ResponseBase(Of ResponseData)
+		Public Sub New()
+			MyBase.New()
+		End Sub
+	End Class
+
+End Namespace

@@ -1,0 +1,19 @@
+Imports System.ServiceModel
+
+Namespace ClaimsService.LoadListedClaimantsAndDrivers
+
+  ''' <summary>
+  ''' WrapperName names the reply body wrapper; changing it changes what clients read.
+  ''' </summary>
+  <MessageContract(WrapperName:="LoadListedClaimantsAndDrivers.Response")>
+  Public Class Response
+    Inherits ResponseBase(Of ResponseData)
+
+#Region " Constructors "
+
+#End Region ' Constructors
+
+
+  End Class
+
+End Namespace

@@ -1,0 +1,11 @@
+Imports System.ServiceModel
+
+Namespace ClaimsService.LoadListedPerson
+    ''' <summary>
+    ''' WrapperName sets the message's outer element name, and clients must match it.
+    ''' </summary>
+    <MessageContract(WrapperName:="LoadListedPerson.Request")> _
+    Public Class Request
+        Inherits RequestBase(Of RequestData)
+    End Class
+End Namespace

@@ -1,0 +1,11 @@
+Imports System.ServiceModel
+
+Namespace ClaimsService.LoadListedPerson
+    ''' <summary>
+    ''' WrapperName sets the message's outer element name, and clients must match it.
+    ''' </summary>
+    <MessageContract(WrapperName:="LoadListedPerson.Response")> _
+    Public Class Response
+        Inherits ResponseBase(Of ResponseData)
+    End Class
+End Namespace

@@ -1,0 +1,18 @@
+Imports System.ServiceModel
+
+Namespace ClaimsService.LoadLitigation
+
+  ''' <summary>
+  ''' WrapperName names the request body wrapper; changing it changes what clients send.
+  ''' </summary>
+  <MessageContract(WrapperName:="LoadLitigation.Request")>
+  Public Class Request
+    Inherits RequestBase(Of RequestData)
+
+#Region " Constructors "
+
+#End Region ' Constructors
+
+  End Class
+
+End Namespace

@@ -1,0 +1,163 @@
+Option Strict On
+
+Imports System.Runtime.Serialization
+Imports System.ServiceModel
+Imports Diamond.Common.Objects
+
+
+Namespace ClaimsService.LoadLossNoticeVehicleAIs
+
+	''' <summary>
+	''' Request body keyed by loss-notice master id, image number and vehicle number. Each is
+	''' omitted when 0 and reads back as 0.
+	''' </summary>
+	<DataContract()>
+	Public Class RequestData
+		Inherits RequestDataBase
+
+
+		<DataMember(EmitDefaultValue:=False, Name:="ClaimLnMasterId")>
+		Private m_ClaimLnMasterId As Integer
+
+		''' <summary>
+		''' Claim LnMaster Id
+		''' </summary>
+		''' <value></value>
+		''' <remarks></remarks>
+		Public Property ClaimLnMasterId() As Integer
+			Get
+				Return Me.m_ClaimLnMasterId
+			End Get
+			Set(ByVal value As Integer)
+				Me.m_ClaimLnMasterId = value
+			End Set
+		End Property
+
+
+		<DataMember(EmitDefaultValue:=False, Name:="ClaimLnImageNum")>
+		Private m_ClaimLnImageNum As Integer
+
+		''' <summary>
+		''' Claim LnImage Num
+		''' </summary>
+		''' <value></value>
+		''' <remarks></remarks>
+		Public Property ClaimLnImageNum() As Integer
+			Get
+				Return Me.m_ClaimLnImageNum
+			End Get
+			Set(ByVal value As Integer)
+				Me.m_ClaimLnImageNum = value
+			End Set
+		End Property
+
+
+		<DataMember(EmitDefaultValue:=False, Name:="ClaimLnVehicleNum")>
+		Private m_ClaimLnVehicleNum As Integer
+
+		''' <summary>
+		''' Claim LnVehicle Num
+		''' </summary>
+		''' <value></value>
+		''' <remarks></remarks>
+		Public Property ClaimLnVehicleNum() As Integer
+			Get
+				Return Me.m_ClaimLnVehicleNum
+			End Get
+			Set(ByVal value As Integer)
+				Me.m_ClaimLnVehicleNum = value
+			End Set
+		End Property
+	End Class
+
+	''' <summary>
+	''' KnownType registers LnVehicleAI as the item type of LnVehicleAIs.
+	''' </summary>
+	<DataContract()>
+	<KnownType(GetType(Claims.LossNotice.LnVehicleAI))>
+	Public Class ResponseData
+		Inherits ResponseDataBase
+
+
+		<DataMember(EmitDefaultValue:=False, Name:="LnVehicleAIs")>
+		Private m_LnVehicleAIs As InsCollection(Of Claims.LossNotice.LnVehicleAI)
+
+		''' <summary>
+		''' LnVehicleAIs
+		''' </summary>
+		''' <value></value>
+		''' <remarks></remarks>
+		Public Property LnVehicleAIs() As InsCollection(Of Claims.LossNotice.LnVehicleAI)
+			Get
+				' Never returns Nothing. The DataContractSerializer does not run constructors, so
+				' an omitted collection leaves the field null until this first read. Reading it
+				' before serialization sends an empty collection instead of omitting it.
+				If m_LnVehicleAIs Is Nothing Then
+					m_LnVehicleAIs = New InsCollection(Of Claims.LossNotice.LnVehicleAI)
+				End If
+				Return Me.m_LnVehicleAIs
+			End Get
+			Set(ByVal value As InsCollection(Of Claims.LossNotice.LnVehicleAI))
+				' Assigning Nothing is allowed; the next read replaces it with a new empty
+				' collection.
+				Me.m_LnVehicleAIs = value
+			End Set
+		End Property
+
+		''' <summary>
+		''' Sent only when True; an absent element reads back as False.
+		''' </summary>
+		<DataMember(EmitDefaultValue:=False, Name:="Success")>
+		Private m_Success As Boolean
+
+		Public Property Success() As Boolean
+			Get
+				Return Me.m_Success
+			End Get
+			Set(ByVal value As Boolean)
+				Me.m_Success = value
+			End Set
+		End Property
+		''' <summary>
+		''' Called before object is serialized
+		''' </summary>
+		''' <param name="context"></param>
+		''' <remarks></remarks>
+		<OnSerializing()>
+		Friend Sub OnSerializingMethod(ByVal context As StreamingContext)
+
+		End Sub
+
+		''' <summary>
+		''' Called after objectserialization
+		''' </summary>
+		''' <param name="context"></param>
+		''' <remarks></remarks>
+		<OnSerialized()>
+		Friend Sub OnSerializedMethod(ByVal context As StreamingContext)
+
+		End Sub
+
+		''' <summary>
+		''' Called after deserialization
+		''' </summary>
+		''' <param name="context"></param>
+		''' <remarks></remarks>
+		<OnDeserialized()>
+		Friend Sub OnDeserializedMethod(ByVal context As StreamingContext)
+
+		End Sub
+	End Class
+
+	<MessageContract(WrapperName:="LoadLossNoticeVehicleAIs.Request")>
+	Public Class Request
+		Inherits RequestBase(Of RequestData)
+
+	End Class
+
+	<MessageContract(WrapperName:="LoadLossNoticeVehicleAIs.Response")>
+	Public Class Response
+		Inherits ResponseBase(Of ResponseData)
+
+	End Class
+End Namespace

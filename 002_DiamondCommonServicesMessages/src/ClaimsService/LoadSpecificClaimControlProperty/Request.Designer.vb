@@ -1,0 +1,10 @@
+Namespace ClaimsService.LoadSpecificClaimControlProperty
+
+  <System.ServiceModel.MessageContract(WrapperName:="LoadSpecificClaimControlProperty.Request")> _
+  Public Class Request
+    Inherits RequestBase(Of RequestData)
+
+
+  End Class
+
+End Namespace

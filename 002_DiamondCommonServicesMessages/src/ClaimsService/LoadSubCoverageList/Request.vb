@@ -1,0 +1,19 @@
+Imports System.ServiceModel
+
+Namespace ClaimsService.LoadSubCoverageList
+
+  ''' <summary>
+  ''' WrapperName names the request body wrapper; changing it changes what clients send.
+  ''' </summary>
+  <MessageContract(WrapperName:="LoadSubCoverageList.Request")>
+  Public Class Request
+    Inherits RequestBase(Of RequestData)
+
+#Region " Constructors "
+
+#End Region ' Constructors
+
+
+  End Class
+
+End Namespace

@@ -1,0 +1,11 @@
+Imports System.ServiceModel
+
+Namespace ClaimsService.LoadTransactionPayeeList
+''' <summary>
+''' WrapperName is the element name on the wire; clients must use the same.
+''' </summary>
+<MessageContract(WrapperName:="LoadTransactionPayeeList.Response")> 
+Public Class Response
+    Inherits ResponseBase(Of ResponseData)
+End Class
+End Namespace

@@ -1,0 +1,35 @@
+Imports System.Runtime.Serialization
+Imports System.ServiceModel
+
+Namespace ClaimsService.ProcessISOClaimSearchErrorFileStreamReader
+
+    <DataContract()> _
+    Public Class ResponseData
+        Inherits ResponseDataBase
+
+
+        ''' <summary>
+        ''' False is omitted from the message and reads back as False, so an absent value and False
+        ''' are indistinguishable.
+        ''' </summary>
+        <DataMember(Name:="Success", EmitDefaultValue:=False)> _
+        Private m_Success As Boolean = Nothing
+
+        Public Property Success() As Boolean
+            Get
+                Return m_Success
+            End Get
+            Set(ByVal value As Boolean)
+                m_Success = value
+            End Set
+        End Property
+
+    End Class
+
+    <MessageContract(WrapperName:="ProcessISOClaimSearchErrorFileStreamReader.Response")> _
+    Public Class Response
+        Inherits ResponseBase(Of ResponseData)
+
+    End Class
+
+End Namespace

@@ -1,0 +1,33 @@
+Imports System.Runtime.Serialization
+Imports System.ServiceModel
+
+Namespace ClaimsService.ProcessMedicareClaimFileResultsStreamReader
+	<DataContract()> _
+	Public Class ResponseData
+		Inherits ResponseDataBase
+
+		''' <summary>
+		''' False is omitted when sent and reads False on receipt, so an absent value and False look
+		''' the same.
+		''' </summary>
+		<DataMember(Name:="Success", EmitDefaultValue:=False)> _
+		Private m_Success As Boolean = Nothing
+
+		Public Property Success() As Boolean
+			Get
+				Return m_Success
+			End Get
+			Set(ByVal value As Boolean)
+				m_Success = value
+			End Set
+		End Property
+
+	End Class
+
+	<MessageContract(WrapperName:="ProcessMedicareClaimFileResultsStreamReader.Response")> _
+	Public Class Response
+		Inherits ResponseBase(Of ResponseData)
+
+	End Class
+
+End Namespace

@@ -1,0 +1,59 @@
+Imports System.IO
+Imports System.Runtime.Serialization
+Imports System.ServiceModel
+
+Namespace ClaimsService.ProcessSubroNotesStreamReader
+	<DataContract()> _
+	Public Class RequestData
+		Inherits RequestDataBase
+
+		''' <summary>
+		''' Sent under the name "FileName". Renaming either side alone breaks the contract.
+		''' </summary>
+		<DataMember(Name:="FileName", EmitDefaultValue:=False)> _
+		Private m_StreamReader As StreamReader = IO.StreamReader.Null
+
+		Public Property StreamReader() As StreamReader
+			Get
+				Return m_StreamReader
+			End Get
+			Set(ByVal value As StreamReader)
+				m_StreamReader = value
+			End Set
+		End Property
+
+		<OnSerializing()> _
+		Friend Sub OnSerializingMethod(ByVal context As StreamingContext)
+			' Called during serialization, before the object's field values are serialized. 
+			If m_StreamReader Is Nothing Then
+				m_StreamReader = IO.StreamReader.Null
+			End If
+		End Sub
+
+		<OnSerialized()> _
+		Friend Sub OnSerializedMethod(ByVal context As StreamingContext)
+			If m_StreamReader Is Nothing Then
+				m_StreamReader = IO.StreamReader.Null
+			End If
+		End Sub
+
+		''' <summary>
+		''' Deserialization skips the initializer above, so an absent member is replaced here with
+		''' StreamReader.Null.
+		''' </summary>
+		<OnDeserialized()> _
+		Friend Sub OnDeserializedMethod(ByVal context As StreamingContext)
+			If m_StreamReader Is Nothing Then
+				m_StreamReader = IO.StreamReader.Null
+			End If
+		End Sub
+
+	End Class
+
+	<MessageContract(WrapperName:="ProcessSubroNotesStreamReader.Request")> _
+	Public Class Request
+		Inherits RequestBase(Of RequestData)
+
+	End Class
+
+End Namespace

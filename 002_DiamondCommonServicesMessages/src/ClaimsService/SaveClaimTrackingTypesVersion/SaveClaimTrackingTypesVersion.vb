@@ -1,0 +1,24 @@
+Imports System.ServiceModel
+
+Namespace ClaimsService.SaveClaimTrackingTypesVersion
+
+	<MessageContract(WrapperName:="SaveClaimTrackingTypesVersion.Request")>
+	Public Class Request
+		Inherits RequestBase(Of RequestData)
+		Public Sub New()
+			MyBase.New()
+		End Sub
+	End Class
+
+	''' <summary>
+	''' The wrapper names fix the element names clients bind to.
+	''' </summary>
+	<MessageContract(WrapperName:="SaveClaimTrackingTypesVersion.Response")>
+	Public Class Response
+		Inherits ResponseBase(Of ResponseData)
+		Public Sub New()
+			MyBase.New()
+		End Sub
+	End Class
+
+End Namespace

@@ -1,0 +1,30 @@
+Imports System.Runtime.Serialization
+Imports System.ServiceModel
+
+Namespace ClaimsService.SaveLevy
+    ''' <summary>
+    ''' Reply body for SaveLevy. A False Success is not sent and reads as False on arrival.
+    ''' </summary>
+    <DataContract()> Public Class ResponseData
+        Inherits ResponseDataBase
+
+#Region "Constructors"
+        Public Sub New()
+        End Sub
+#End Region
+
+#Region "Properties"
+        <DataMember(Name:="Success", EmitDefaultValue:=False)> Dim m_Success As Boolean
+        Public Property Success As Boolean
+            Get
+                Return m_Success
+            End Get
+            Set(value As Boolean)
+                m_Success = value
+            End Set
+        End Property
+
+#End Region
+
+    End Class
+End Namespace

@@ -1,0 +1,12 @@
+Namespace ClaimsService.SaveSecondaryTransactionsAll
+
+ ''' <summary>
+ ''' Changing WrapperName renames the message body element and breaks existing clients.
+ ''' </summary>
+ <MessageContract(WrapperName:="SaveSecondaryTransactionsAll.Response")> _
+ Public Class Response
+  Inherits ResponseBase(Of ResponseData)
+
+ End Class
+
+End Namespace

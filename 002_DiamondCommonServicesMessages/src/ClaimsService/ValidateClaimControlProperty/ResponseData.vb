@@ -1,0 +1,32 @@
+Namespace ClaimsService.ValidateClaimControlProperty
+
+  <DataContract(Name:="ResponseData", [Namespace]:=InsConstants.Ralrolor)> _
+  Public Class ResponseData
+    Inherits ResponseDataBase
+
+#Region "Private Members"
+
+    ''' <summary>
+    ''' False is not written. A missing element deserializes as False, so it reads the same as an
+    ''' explicit False.
+    ''' </summary>
+    <DataMember(Name:="Success", EmitDefaultValue:=False)> _
+    Private m_Success As Boolean
+
+#End Region
+
+#Region "Public Properties"
+
+    Public Property Success() As Boolean
+      Get
+        Return Me.m_Success
+      End Get
+      Set(ByVal value As Boolean)
+        Me.m_Success = value
+      End Set
+    End Property
+#End Region
+
+  End Class
+
+End Namespace

@@ -1,0 +1,29 @@
+Imports System.Runtime.Serialization
+
+Namespace ClaimsService.ValidateLossNoticeVehicle
+
+    <DataContractAttribute()> _
+    Public Class ResponseData
+        Inherits ResponseDataBase
+
+        ''' <summary>
+        ''' Omitted when False, and a missing value reads as False.
+        ''' </summary>
+        <DataMemberAttribute(Name:="Success", EmitDefaultValue:=False)> _
+        Private m_Success As Boolean
+
+        Public Sub New()
+        End Sub
+
+        Public Property Success() As Boolean
+            Get
+                Return m_Success
+            End Get
+            Set(ByVal value As Boolean)
+                m_Success = value
+            End Set
+        End Property
+
+    End Class
+
+End Namespace

@@ -1,0 +1,11 @@
+Imports System.ServiceModel
+
+Namespace ClaimsService.ZeroFeatureReserves
+    ''' <summary>
+    ''' WrapperName sets the message's outer element name, and clients must match it.
+    ''' </summary>
+    <MessageContract(WrapperName:="ZeroFeatureReserves.Request")>
+    Public Class Request
+        Inherits RequestBase(Of RequestData)
+    End Class
+End Namespace

@@ -1,0 +1,90 @@
+Imports System.ServiceModel
+Imports Diamond.Common.Objects
+Imports System.Runtime.Serialization
+
+Namespace MerchandiseService.GetMerchandiseProductSizeListByProductId
+    <DataContract()>
+    Public Class RequestData
+        Inherits RequestDataBase
+
+#Region " Private data "
+		''' <summary>
+		''' A product id of 0 is not sent and reads as 0.
+		''' </summary>
+		<DataMember(Name:="MerchandiseProductId", EmitDefaultValue:=False)> Private m_MerchandiseProductId As Integer
+#End Region ' Private data
+
+#Region " Public methods -- Contract "
+        Public Property MerchandiseProductId As Integer
+			Get
+				Return m_MerchandiseProductId
+			End Get
+			Set(ByVal value As Integer)
+				m_MerchandiseProductId = value
+			End Set
+		End Property
+
+#End Region ' Public methods -- Contract
+    End Class
+	
+    <DataContract(), KnownType(GetType(MerchandiseProductSizeItem))>
+    Public Class ResponseData
+        Inherits ResponseDataBase
+
+#Region " Private data "
+		''' <summary>
+		''' The wire name MerchandiseProductSizeItem carries the whole list despite its singular
+		''' form; the property name plays no part on the wire.
+		''' </summary>
+		<DataMember(Name:="MerchandiseProductSizeItem", EmitDefaultValue:=False)> Private m_ItemList As InsCollection(Of MerchandiseProductSizeItem)
+#End Region ' Private data
+
+#Region " Public methods -- Contract "
+        ''' <summary>
+        ''' Reading this never yields Nothing. It creates an empty collection, which is then sent
+        ''' instead of omitted.
+        ''' </summary>
+        Public Property GetMerchandiseProductSizeListByProductId As InsCollection(Of MerchandiseProductSizeItem)
+			Get
+				If m_ItemList Is Nothing Then m_ItemList = New InsCollection(Of MerchandiseProductSizeItem)()
+				Return m_ItemList
+			End Get
+			Set(ByVal value As InsCollection(Of MerchandiseProductSizeItem))
+				m_ItemList = value
+			End Set
+		End Property
+#End Region ' Public methods -- Contract
+	
+#Region " Serialization Methods "
+        ''' <summary>
+        ''' These hooks are empty; each size item blanks its own Dscr during writing.
+        ''' </summary>
+        <OnSerializing()>
+		Friend Sub OnSerializingMethod(ByVal context As StreamingContext)
+		End Sub
+
+		<OnSerialized()>
+		Friend Sub OnSerializedMethod(ByVal context As StreamingContext)
+		End Sub
+
+		<OnDeserialized()>
+		Friend Sub OnDeserializedMethod(ByVal context As StreamingContext)
+		End Sub
+#End Region ' Serialization Methods
+    End Class
+	
+    ''' <summary>
+    ''' Wrapper names are what clients match on, so renaming them breaks callers.
+    ''' </summary>
+    <MessageContract(WrapperName:="GetMerchandiseProductSizeListByProductId.Request")>
+    Public Class Request
+        Inherits RequestBase(Of RequestData)
+
+    End Class
+
+    <MessageContract(WrapperName:="GetMerchandiseProductSizeListByProductId.Response")>
+    Public Class Response
+        Inherits ResponseBase(Of ResponseData)
+
+    End Class
+End Namespace

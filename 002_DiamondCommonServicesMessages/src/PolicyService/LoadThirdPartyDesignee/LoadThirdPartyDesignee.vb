@@ -1,0 +1,91 @@
+Imports System.Runtime.Serialization
+Imports System.ServiceModel
+Imports Diamond.Common.Objects
+Namespace PolicyService.LoadThirdPartyDesignee
+
+#Region " Message Data "
+	<DataContract()>
+	Public Class RequestData
+		Inherits RequestDataBase
+
+		#Region " Properties "
+
+		''' <summary>
+		''' A PolicyId or PolicyImageNum of 0 is omitted and read back as 0.
+		''' </summary>
+		<DataMember(Name:="PolicyId", EmitDefaultValue:=False)>
+		Private m_PolicyId As Integer
+
+		Public Property PolicyId As Integer
+			Get
+				Return m_PolicyId
+			End Get
+			Set(ByVal value As Integer)
+				m_PolicyId = value
+			End Set
+		End Property
+
+		<DataMember(Name:="PolicyImageNum", EmitDefaultValue:=False)>
+		Private m_PolicyImageNum As Integer
+
+		Public Property PolicyImageNum As Integer
+			Get
+				Return m_PolicyImageNum
+			End Get
+			Set(ByVal value As Integer)
+				m_PolicyImageNum = value
+			End Set
+		End Property
+
+		#End Region
+
+	End Class
+
+    <DataContract()>
+    Public Class ResponseData
+        Inherits ResponseDataBase
+
+        #Region " Properties "
+
+        ''' <summary>
+        ''' With no initializer and no lazy getter, TPDs can be Nothing when the sender had none.
+        ''' Check it before iterating.
+        ''' </summary>
+        <DataMember(Name:="TPDs", EmitDefaultValue:=False)>
+        Private m_TPDs As InsCollection(Of Common.Objects.Policy.ThirdPartyDesignee)
+
+        Public Property TPDs As InsCollection(Of Common.Objects.Policy.ThirdPartyDesignee)
+            Get
+                Return m_TPDs
+            End Get
+            Set(value As InsCollection(Of Common.Objects.Policy.ThirdPartyDesignee))
+                m_TPDs = value
+            End Set
+        End Property
+
+        #End Region
+
+    End Class
+
+	
+  
+#Region " Messages "
+
+	<MessageContract(WrapperName:="LoadThirdPartyDesignee.Request")>
+	Public Class Request
+		Inherits RequestBase(Of RequestData)
+
+	End Class
+
+	''' <summary>
+	''' Clients match on this wrapper name, so renaming it breaks existing callers.
+	''' </summary>
+	<MessageContract(WrapperName:="LoadThirdPartyDesignee.Response")>
+	Public Class Response
+		Inherits ResponseBase(Of ResponseData)
+
+	End Class
+
+#End Region
+#End Region
+End Namespace

@@ -1,0 +1,52 @@
+Imports System.Runtime.Serialization
+Imports System.ServiceModel
+Imports Diamond.Common.Objects.Portal.FrequentlyAskedQuestions
+
+Namespace PortalConfigurationService.FrequentlyAskedQuestionCategoryTypeUpdate
+
+
+    ''' <summary>
+    ''' Adds no members to UpdateRequestDataBase.
+    ''' </summary>
+    <DataContract()>
+    Public Class RequestData
+        Inherits UpdateRequestDataBase(Of CategoryType)
+    End Class
+
+
+    ''' <summary>
+    ''' NewItemId is a plain Integer with EmitDefaultValue off. A 0 is never sent, so a client reads
+    ''' 0 whenever the member is absent.
+    ''' </summary>
+    <DataContract()>
+    Public Class ResponseData
+        Inherits UpdateResponseDataBase
+
+        ''' <summary>
+        ''' Contains the newly assigned primary key of the created item.
+        ''' This property is a response data value and optional for output.
+        ''' </summary>
+        ''' <value></value>
+        ''' <returns></returns>
+        ''' <remarks></remarks>
+        <DataMember(EmitDefaultValue:=False)>
+        Public Property NewItemId() As Integer
+
+    End Class
+
+
+    ''' <summary>
+    ''' Clients match on this wrapper name, so renaming it breaks existing callers.
+    ''' </summary>
+    <MessageContract(WrapperName:="FrequentlyAskedQuestionCategoryTypeUpdate.Request")>
+    Public Class Request
+        Inherits UpdateRequestBase(Of CategoryType, RequestData)
+    End Class
+
+
+    <MessageContract(WrapperName:="FrequentlyAskedQuestionCategoryTypeUpdate.Response")>
+    Public Class Response
+        Inherits UpdateResponseBase(Of ResponseData)
+    End Class
+
+End Namespace

@@ -1,0 +1,22 @@
+Imports System.ServiceModel
+Imports System.ServiceModel.Web
+
+Namespace PrintingService.DeleteAgencyManualForm
+
+Public Class ResponseData
+    Inherits ResponseDataBase
+
+    ''' <summary>
+    ''' Success defaults to False, so an unset response reads as failure.
+    ''' </summary>
+    Public Property Success As Boolean
+
+End Class
+
+<MessageContract(WrapperName:="DeleteAgencyManualForm.Response")> _
+Public Class Response
+    Inherits ResponseBase(Of ResponseData)
+
+End Class
+
+End Namespace

@@ -1,0 +1,59 @@
+Namespace ScheduleRunnerService.DisableEnableAllSchedules
+    ''' <summary>
+    ''' Carries only Success back to the caller.
+    ''' </summary>
+    <Runtime.Serialization.DataContract()> _
+    Public Class ResponseData
+        Inherits ResponseDataBase
+
+        Public Sub New()
+
+        End Sub
+
+#Region " Properties "
+
+#Region " Success "
+
+        ''' <summary>
+        ''' False is not written, and an absent Success reads as False.
+        ''' </summary>
+        <Runtime.Serialization.DataMember(Name:="Success", EmitDefaultValue:=False)> _
+        Private m_Success As Boolean
+        Public Property Success() As Boolean
+            Get
+                Return m_Success
+            End Get
+            Set(ByVal value As Boolean)
+                m_Success = value
+            End Set
+        End Property
+
+#End Region
+
+#End Region
+
+    End Class
+
+    ''' <summary>
+    ''' Clients match on wrapper element names, so renaming them breaks compatibility.
+    ''' </summary>
+    <ServiceModel.MessageContract(WrapperName:="DisableEnableAllSchedules.Request")> _
+    Public Class Request
+        Inherits RequestBase(Of RequestData)
+
+        Public Sub New()
+
+        End Sub
+
+    End Class
+
+    <ServiceModel.MessageContract(WrapperName:="DisableEnableAllSchedules.Response")> _
+    Public Class Response
+        Inherits ResponseBase(Of ResponseData)
+
+        Public Sub New()
+
+        End Sub
+
+    End Class
+End Namespace

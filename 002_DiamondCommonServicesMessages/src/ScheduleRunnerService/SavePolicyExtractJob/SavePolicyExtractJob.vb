@@ -1,0 +1,65 @@
+Imports System.ServiceModel
+Imports System.Runtime.Serialization
+Imports System.Web.Script.Serialization
+Imports Diamond.Common.Objects.ScheduleRunner
+
+Namespace ScheduleRunnerService.SavePolicyExtractJob
+
+    <DataContract()>
+    Public Class RequestData
+        Inherits RequestDataBase
+
+        ''' <summary>
+        ''' A Nothing job is not written, so the receiver reads Nothing.
+        ''' </summary>
+        <DataMember(Name:="Job", EmitDefaultValue:=False)> Private m_Job As PolicyExtractJob
+
+        Public Property Job As PolicyExtractJob
+            Get
+                Return m_Job
+            End Get
+            Set(value As PolicyExtractJob)
+                m_Job = value
+            End Set
+        End Property
+    End Class
+
+    <DataContract()>
+    Public Class ResponseData
+        Inherits ResponseDataBase
+
+        ''' <summary>
+        ''' False is omitted and read back as False, so an explicit failure and an unset result
+        ''' arrive identically.
+        ''' </summary>
+        <DataMember(Name:="Success", EmitDefaultValue:=False)> Private m_Success As Boolean
+
+        Public Property Success As Boolean
+            Get
+                Return m_Success
+            End Get
+            Set(value As Boolean)
+                m_Success = value
+            End Set
+        End Property
+
+    End Class
+
+    <MessageContract(WrapperName:="SavePolicyExtractJob.Request")>
+    Public Class Request
+        Inherits RequestBase(Of RequestData)
+
+
+    End Class
+
+    ''' <summary>
+    ''' The wrapper name is the element name on the wire. Renaming it breaks existing callers.
+    ''' </summary>
+    <MessageContract(WrapperName:="SavePolicyExtractJob.Response")>
+    Public Class Response
+        Inherits ResponseBase(Of ResponseData)
+
+
+    End Class
+
+End Namespace

@@ -1,0 +1,33 @@
+Namespace ScheduleRunnerService.SaveWebRequestJob
+    <Runtime.Serialization.DataContract()> _
+    Public Class RequestData
+        Inherits RequestDataBase
+
+        Public Sub New()
+
+        End Sub
+
+#Region " Properties "
+
+#Region " Job "
+
+        ''' <summary>
+        ''' Omitted when Nothing. The service then receives no job at all rather than an empty one.
+        ''' </summary>
+        <Runtime.Serialization.DataMember(Name:="Job", EmitDefaultValue:=False)> _
+        Private m_Job As Objects.ScheduleRunner.WebRequestJob
+        Public Property Job() As Objects.ScheduleRunner.WebRequestJob
+            Get
+                Return m_Job
+            End Get
+            Set(ByVal value As Objects.ScheduleRunner.WebRequestJob)
+                m_Job = value
+            End Set
+        End Property
+
+#End Region
+
+#End Region
+
+    End Class
+End Namespace

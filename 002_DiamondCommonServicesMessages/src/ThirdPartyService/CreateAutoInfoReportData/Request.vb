@@ -1,0 +1,13 @@
+Imports System.ServiceModel
+
+Namespace ThirdPartyService.CreateAutoInfoReportData
+
+
+    ''' <summary>
+    ''' The wrapper name is on the wire; renaming it breaks existing callers.
+    ''' </summary>
+    <MessageContract(WrapperName:="CreateAutoInfoReportData.Request")>
+    Public Class Request
+        Inherits RequestBase(Of RequestData)
+    End Class
+End Namespace

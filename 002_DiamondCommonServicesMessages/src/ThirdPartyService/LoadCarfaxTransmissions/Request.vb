@@ -1,0 +1,12 @@
+Imports System.ServiceModel
+
+Namespace ThirdPartyService.LoadCarfaxTransmissions
+
+    ''' <summary>
+    ''' The wrapper name is on the wire; renaming it breaks existing callers.
+    ''' </summary>
+    <MessageContract(WrapperName:="LoadCarfaxTransmissions.Request")>
+    Public Class Request
+        Inherits RequestBase(Of RequestData)
+    End Class
+End Namespace

@@ -1,0 +1,12 @@
+Imports System.ServiceModel
+
+Namespace ThirdPartyService.LoadPropertyRiskInfoTransmissions
+    ''' <summary>
+    ''' The response wrapper name is part of the contract, paired with the request's.
+    ''' </summary>
+    <MessageContract(WrapperName:="LoadPropertyRiskInfoTransmissions.Response")>
+    Public Class Response
+        Inherits ResponseBase(Of ResponseData)
+
+    End Class
+End Namespace

@@ -1,0 +1,12 @@
+Imports System.ServiceModel
+
+Namespace ThirdPartyService.OrderAutoDiscovery
+
+    ''' <summary>
+    ''' The wrapper name is part of the wire contract; keep it stable.
+    ''' </summary>
+    <MessageContract(WrapperName:="OrderAutoDiscovery.Response")>
+    Public Class Response
+        Inherits ResponseBase(Of ResponseData)
+    End Class
+End Namespace

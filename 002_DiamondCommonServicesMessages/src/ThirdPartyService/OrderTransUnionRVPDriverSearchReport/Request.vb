@@ -1,0 +1,11 @@
+Imports System.ServiceModel
+
+Namespace ThirdPartyService.OrderTransUnionRVPDriverSearchReport
+    ''' <summary>
+    ''' The wrapper name is part of the wire contract; clients must match it.
+    ''' </summary>
+    <MessageContract(WrapperName:="OrderTransUnionRVPDriverSearchReport.Request")>
+    Public Class Request
+        Inherits RequestBase(Of RequestData)
+    End Class
+End Namespace

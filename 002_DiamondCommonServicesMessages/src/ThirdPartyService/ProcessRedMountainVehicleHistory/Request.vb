@@ -1,0 +1,11 @@
+Imports System.ServiceModel
+
+Namespace ThirdPartyService.ProcessRedMountainVehicleHistory
+    ''' <summary>
+    ''' The wrapper name is part of the wire contract; clients must match it.
+    ''' </summary>
+    <MessageContract(WrapperName:="ProcessRedMountainVehicleHistory.Request")>
+    Public Class Request
+        Inherits RequestBase(Of RequestData)
+    End Class
+End Namespace

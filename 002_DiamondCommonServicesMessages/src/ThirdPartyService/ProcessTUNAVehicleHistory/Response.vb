@@ -1,0 +1,11 @@
+Imports System.ServiceModel
+
+Namespace ThirdPartyService.ProcessTUNAVehicleHistory
+    ''' <summary>
+    ''' The response wrapper name is part of the contract, paired with the request's.
+    ''' </summary>
+    <MessageContract(WrapperName:="ProcessTUNAVehicleHistory.Response")>
+    Public Class Response
+        Inherits ResponseBase(Of ResponseData)
+    End Class
+End Namespace

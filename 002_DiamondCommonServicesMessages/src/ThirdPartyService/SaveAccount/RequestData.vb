@@ -1,0 +1,37 @@
+Imports System.ServiceModel
+Imports System.Runtime.Serialization
+Imports Diamond.Common.Objects.ThirdParty
+
+Namespace ThirdPartyService.SaveAccount
+
+    <DataContract()>
+    Public Class RequestData
+        Inherits RequestDataBase
+
+#Region " Private Members "
+
+        ''' <summary>
+        ''' The getter supplies no default. A request sent without an Account omits the element and
+        ''' the receiver reads Nothing.
+        ''' </summary>
+        <DataMember(Name:="Account", EmitDefaultValue:=False)>
+        Private m_Account As ChoicePointAccount
+
+#End Region
+
+#Region " Properties "
+
+        Public Property Account() As ChoicePointAccount
+            Get
+                Return m_Account
+            End Get
+            Set(ByVal inValue As ChoicePointAccount)
+                m_Account = inValue
+            End Set
+        End Property
+
+#End Region
+
+    End Class
+
+End Namespace

@@ -1,0 +1,73 @@
+Imports System.ServiceModel
+Imports System.Runtime.Serialization
+
+Namespace UtilityService.CountRemainingRecordsToProcess
+
+    ''' <summary>
+    ''' The protected fields carry DataMember, so they are serialized, not the public properties.
+    ''' </summary>
+    <DataContract()> _
+    Public Class RequestData
+        Inherits RequestDataBase
+
+        ''' <summary>
+        ''' The enum member with value 0 is not written for Type or Database. It still arrives as
+        ''' that same member because 0 is the field default.
+        ''' </summary>
+        <DataMember(Name:="Type", EmitDefaultValue:=False)> _
+        Protected m_Type As Common.Enums.Azure.ProcessType
+
+        <DataMember(Name:="Database", EmitDefaultValue:=False)> _
+        Protected m_Database As Common.Enums.Azure.ProcessDatabase
+
+        Public Property Type As Common.Enums.Azure.ProcessType
+            Get
+                Return m_Type
+            End Get
+            Set(ByVal value As Common.Enums.Azure.ProcessType)
+                m_Type = value
+            End Set
+        End Property
+
+        Public Property Database As Common.Enums.Azure.ProcessDatabase
+            Get
+                Return m_Database
+            End Get
+            Set(ByVal value As Common.Enums.Azure.ProcessDatabase)
+                m_Database = value
+            End Set
+        End Property
+    End Class
+
+    <DataContract()> _
+    Public Class ResponseData
+        Inherits ResponseDataBase
+
+        ''' <summary>
+        ''' A remaining count of 0 is left off the wire and deserializes as 0.
+        ''' </summary>
+        <DataMember(Name:="RecordCount", EmitDefaultValue:=False)> _
+        Protected m_RecordCount As Integer
+
+        Public Property RecordCount As Integer
+            Get
+                Return m_RecordCount
+            End Get
+            Set(ByVal value As Integer)
+                m_RecordCount = value
+            End Set
+        End Property
+
+    End Class
+
+    <MessageContract(WrapperName:="CountRemainingRecordsToProcess.Request")> _
+    Public Class Request
+        Inherits RequestBase(Of RequestData)
+    End Class
+
+    <MessageContract(WrapperName:="CountRemainingRecordsToProcess.Response")> _
+    Public Class Response
+        Inherits ResponseBase(Of ResponseData)
+    End Class
+
+End Namespace

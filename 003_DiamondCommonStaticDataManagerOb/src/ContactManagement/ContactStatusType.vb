@@ -1,0 +1,49 @@
+Imports System.Data
+Imports System.Runtime.Serialization
+Imports Diamond.Common.Enums
+Imports Diamond.Common.StaticDataManager.Objects.SystemData
+Namespace ContactManagement
+    ''' <summary>
+    ''' Reference row for a contact status type. Only fields marked DataMember travel in service
+    ''' calls, and they travel under the names given there.
+    ''' </summary>
+    <Serializable()> _
+    <DataContract(Namespace:="http://www.ralrolor.com/common/objects/1.0")> _
+    Public Class ContactStatusType
+        Inherits Diamond.Common.StaticDataManager.Objects.SystemData.GenericDescriptionSystemObject
+#Region "   Private Variables"
+        <DataMember(Name:="ContactStatusTypeId")> Private m_ContactStatusTypeId As Integer
+
+#End Region
+#Region "   Constructors"
+        Public Sub New()
+        End Sub
+
+        Public Sub New(ByVal drv As DataRowView)
+            MyBase.New(drv.Row)
+        End Sub
+
+        Public Sub New(ByVal dr As DataRow)
+            MyBase.New(dr)
+        End Sub
+#End Region
+#Region "   Private/Protected Methods"
+        ''' <summary>
+        ''' A DBNull in contactstatus_id makes Convert.ToInt32 throw InvalidCastException. A missing
+        ''' column throws ArgumentException from the DataRow indexer.
+        ''' </summary>
+        Protected Overrides Sub LoadObjectSpecificFromDataRow(ByVal dr As System.Data.DataRow)
+            m_ContactStatusTypeId = Convert.ToInt32(dr("contactstatus_id"))
+        End Sub
+#End Region
+
+#Region "   Public Properites"
+        Public ReadOnly Property ContactStatusTypeId() As Integer
+            Get
+                Return m_ContactStatusTypeId
+            End Get
+        End Property
+
+#End Region
+    End Class
+End Namespace

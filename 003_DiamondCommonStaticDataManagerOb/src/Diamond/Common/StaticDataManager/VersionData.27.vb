@@ -1,0 +1,716 @@
+Imports Diamond.Common.StaticDataManager.Objects
+Imports Diamond.Common.Objects
+Imports System.Web.Services
+
+Namespace Global.Diamond.Common.StaticDataManager
+  Partial Public Class VersionData
+    Inherits DataObjectBase
+
+    Partial Public Class TableAlias
+      ''' <summary>
+      ''' Each value here is the key other code passes to fetch one lookup table. The string value
+      ''' must match that key; the member name does not matter for lookup. These are Const, so
+      ''' Visual Basic copies each string into every assembly that reads it at compile time. A
+      ''' changed value reaches a caller only after that caller is rebuilt. TableAlias is Partial,
+      ''' so a name declared here must not be declared again in any other part of the class, or the
+      ''' build fails. The compiler does not check values for uniqueness: two members holding the
+      ''' same string would fetch the same table. The list is only roughly alphabetical, and
+      ''' placement has no effect on any value. Because they are constants, these values can also
+      ''' appear in Select Case labels and attribute arguments.
+      ''' </summary>
+      Public Const AccidentFree As String = "AccidentFree"
+      Public Const AccidentSurchargeType As String = "AccidentSurchargeType"
+      Public Const AccidentsViolationsCategory As String = "AccidentsViolationsCategory"
+      Public Const AccidentsViolationsType As String = "AccidentsViolationsType"
+      Public Const AccreditedBuilderType As String = "AccreditedBuilderType"
+      Public Const AdditionalInsuredType As String = "AdditionalInsuredType"
+      Public Const AdditionalInterestType As String = "AdditionalInterestType"
+      Public Const AdverseUnderwritingCode As String = "AdverseUnderwritingCode"
+      Public Const AggregateLiabilityIncrementType As String = "AggregateLiabilityIncrementType"
+      Public Const AircraftUseType As String = "AircraftUseType"
+      Public Const AirportBusinessType As String = "AirportBusinessType"
+      Public Const AirportCategoryType As String = "AirportCategoryType"
+      Public Const AlarmGradeType As String = "AlarmGradeType"
+      Public Const AnnualIncomeType As String = "AnnualIncomeType"
+      Public Const AnnualReceiptsType As String = "AnnualReceiptsType"
+      Public Const AntiLockType As String = "AntiLockType"
+      Public Const AntiTheftType As String = "AntiTheftType"
+      ''' <summary>
+      ''' Each value spells its key exactly as written, letter case included, so keep it unchanged
+      ''' when editing nearby lines.
+      ''' </summary>
+      Public Const APlusClaimType As String = "APlusClaimType"
+      Public Const AppExcessRatesReason As String = "AppExcessRatesReason"
+      Public Const ApprovedFenceType As String = "ApprovedFenceType"
+      Public Const ArchitecturalStyleType As String = "ArchitecturalStyleType"
+      Public Const ASLType As String = "ASLType"
+      Public Const AuditFrequencyType As String = "AuditFrequencyType"
+      Public Const AuditType As String = "AuditType"
+      Public Const AutoCoverageType As String = "AutoCoverageType"
+      Public Const AutomaticIncrease As String = "AutomaticIncrease"
+      Public Const AutomaticIncreasePercentType As String = "AutomaticIncreasePercentType"
+      Public Const AutoSymbolType As String = "AutoSymbolType"
+      Public Const BasicGroupIIRateType As String = "BasicGroupIIRateType"
+      Public Const BasicGroupIISymbolType As String = "BasicGroupIISymbolType"
+      Public Const BasicGroupIITerritoryType As String = "BasicGroupIITerritoryType"
+      Public Const BasisType As String = "BasisType"
+      ''' <summary>
+      ''' BCEGCode and BCEGType are separate keys that differ only by suffix, so each names its own
+      ''' table.
+      ''' </summary>
+      Public Const BCEGCode As String = "BCEGCode"
+      Public Const BCEGType As String = "BCEGType"
+      Public Const BillMethod As String = "BillMethod"
+      Public Const BillTo As String = "BillTo"
+      Public Const BlanketRatingOptionType As String = "BlanketRatingOptionType"
+      ''' <summary>
+      ''' BodyStyle and BodyType are distinct strings and select distinct tables. The same holds for
+      ''' ClaimBodyType further down.
+      ''' </summary>
+      Public Const BodyStyle As String = "BodyStyle"
+      Public Const BodyType As String = "BodyType"
+      Public Const BreedType As String = "BreedType"
+      Public Const BuildingHeightType As String = "BuildingHeightType"
+      Public Const BureauType As String = "BureauType"
+      Public Const BurglaryAlarmSystemType As String = "BurglaryAlarmSystemType"
+      Public Const BurglaryRobberyProtectiveSafeguardType As String = "BurglaryRobberyProtectiveSafeguardType"
+      Public Const BusinessIncomeType As String = "BusinessIncomeType"
+      Public Const BusinessPropertyLimit As String = "BusinessPropertyLimit"
+      Public Const BusinessPropertyType As String = "BusinessPropertyType"
+      Public Const BusinessPursuitType As String = "BusinessPursuitType"
+      Public Const BusinessType As String = "BusinessType"
+      Public Const BusinessUseCodeType As String = "BusinessUseCodeType"
+      Public Const CatastropheExposureType As String = "CatastropheExposureType"
+      Public Const CauseOfLossType As String = "CauseOfLossType"
+      Public Const CCType As String = "CCType"
+      Public Const CertificationType As String = "CertificationType"
+      Public Const ChecklistType As String = "ChecklistType"
+      Public Const CityLimitsType As String = "CityLimitsType"
+      Public Const CivilAuthorityIncreasedCoveragePeriodType As String = "CivilAuthorityIncreasedCoveragePeriodType"
+      Public Const ClaimAppraisalInstruction As String = "ClaimAppraisalInstruction"
+      Public Const ClaimAppraisalStatus As String = "ClaimAppraisalStatus"
+      Public Const ClaimAppraisalType As String = "ClaimAppraisalType"
+      Public Const ClaimBodyType As String = "ClaimBodyType"
+      Public Const ClaimCloseIssueType As String = "ClaimCloseIssueType"
+      Public Const ClaimClueDisp As String = "ClaimClueDisp"
+      ''' <summary>
+      ''' The Version suffix is part of the value itself, here and in ClaimConditionTypeVersion.
+      ''' Callers must pass the whole string; a key without the suffix is a different string.
+      ''' </summary>
+      Public Const ClaimConditionCategoryTypeVersion As String = "ClaimConditionCategoryTypeVersion"
+      Public Const ClaimConditionTypeVersion As String = "ClaimConditionTypeVersion"
+      ''' <summary>
+      ''' ClaimExposure sits ahead of ClaimDenialReason out of alphabetical order. Moving it changes
+      ''' nothing, since only the value is used.
+      ''' </summary>
+      Public Const ClaimExposure As String = "ClaimExposure"
+      Public Const ClaimDenialReason As String = "ClaimDenialReason"
+      Public Const ClaimFault As String = "ClaimFault"
+      Public Const ClaimForms As String = "ClaimForms"
+      Public Const ClaimLitigationBudgetPhase As String = "ClaimLitigationBudgetPhase"
+      Public Const ClaimLitigationBudgetTask As String = "ClaimLitigationBudgetTask"
+      Public Const ClaimLitigationSuitType As String = "ClaimLitigationSuitType"
+      Public Const ClaimLossDescriptionType As String = "ClaimLossDescriptionType"
+      Public Const ClaimLossIndicatorType As String = "ClaimLossIndicatorType"
+      Public Const ClaimLossType As String = "ClaimLossType"
+      Public Const ClaimMotionSummaryJudgmentType As String = "ClaimMotionSummaryJudgmentType"
+      Public Const ClaimNegotiationContactType As String = "ClaimNegotiationContactType"
+      Public Const ClaimNegotiationLitigationType As String = "ClaimNegotiationLitigationType"
+      Public Const ClaimNotifyUwType As String = "ClaimNotifyUwType"
+      Public Const ClaimPIPNegotiationType As String = "ClaimPIPNegotiationType"
+      Public Const ClaimReasonType As String = "ClaimReasonType"
+      Public Const ClaimReportedBy As String = "ClaimReportedBy"
+      Public Const ClaimReportedByMethod As String = "ClaimReportedByMethod"
+      Public Const ClaimSalvageType As String = "ClaimSalvageType"
+      Public Const ClaimSeverity As String = "ClaimSeverity"
+      Public Const ClaimShellPolicyCoverageOption As String = "ClaimShellPolicyCoverageOption"
+      Public Const ClaimTrackingType As String = "ClaimTrackingType"
+      Public Const ClaimTransactionCategory As String = "ClaimTransactionCategory"
+      ''' <summary>
+      ''' ClaimTransactionCategory and ClaimTransactionCategoryVersionType are two separate keys.
+      ''' One value being a prefix of the other does not relate the tables they fetch.
+      ''' </summary>
+      Public Const ClaimTransactionCategoryVersionType As String = "ClaimTransactionCategoryVersionType"
+      Public Const ClaimTransactionTrackingCode As String = "ClaimTransactionTrackingCode"
+      Public Const ClaimWitnessIncidentRelationship As String = "ClaimWitnessIncidentRelationship"
+      Public Const ClaimantType As String = "ClaimantType"
+      Public Const ClassType As String = "ClassType"
+      Public Const ClassificationType As String = "ClassificationType"
+      Public Const CoinsuranceType As String = "CoinsuranceType"
+      Public Const CollisionType As String = "CollisionType"
+      Public Const CombinationLockType As String = "CombinationLockType"
+      Public Const CommercialOccupancyType As String = "CommercialOccupancyType"
+      Public Const CommercialType As String = "CommercialType"
+      Public Const CommunicationSupplyType As String = "CommunicationSupplyType"
+      Public Const CompanyType As String = "CompanyType"
+      Public Const CompletionType As String = "CompletionType"
+      Public Const ComputationMethodType As String = "ComputationMethodType"
+      Public Const ConditionType As String = "ConditionType"
+      Public Const CondoRentalFrequencyType As String = "CondoRentalFrequencyType"
+      Public Const CondoRentalManagedType As String = "CondoRentalManagedType"
+      Public Const CondoRentedType As String = "CondoRentedType"
+      Public Const ConsentToRateType As String = "ConsentToRateType"
+      Public Const ConstructionStyleType As String = "ConstructionStyleType"
+      Public Const ConstructionType As String = "ConstructionType"
+      Public Const ContactReasonType As String = "ContactReasonType"
+      Public Const ConveyanceType As String = "ConveyanceType"
+      Public Const CoordinationOfBenefitsType As String = "CoordinationOfBenefitsType"
+      Public Const CourseType As String = "CourseType"
+      Public Const CoverageBasisType As String = "CoverageBasisType"
+      Public Const CoverageCode As String = "CoverageCode"
+      Public Const CoverageCodeCoverageTypeLink As String = "CoverageCodeCoverageTypeLink"
+      Public Const CoverageCodeUserType As String = "CoverageCodeUserType"
+      Public Const CoverageCodeVersionIncludedLimit As String = "CoverageCodeVersionIncludedLimit"
+      Public Const CoverageExposure As String = "CoverageExposure"
+      Public Const CoverageLimit As String = "CoverageLimit"
+      Public Const CoverageFormType As String = "CoverageFormType"
+      Public Const CoverageType As String = "CoverageType"
+      Public Const CreditFactorType As String = "CreditFactorType"
+      Public Const CreditScoreLookup As String = "CreditScoreLookup"
+      Public Const CreditScoreRequired As String = "CreditScoreRequired"
+      Public Const CTRBreakoutType As String = "CTRBreakoutType"
+      Public Const CurrentResidenceType As String = "CurrentResidenceType"
+      ''' <summary>
+      ''' Deductible and DeductibleType are separate keys, as are the other Deductible prefixed
+      ''' members below. Pick by the full value, not the shared prefix.
+      ''' </summary>
+      Public Const Deductible As String = "Deductible"
+      Public Const DeductibleCategoryType As String = "DeductibleCategoryType"
+      Public Const DeductiblePerType As String = "DeductiblePerType"
+      Public Const DeductibleType As String = "DeductibleType"
+      Public Const DependentCoverage As String = "DependentCoverage"
+      Public Const DependentCoverageCondition As String = "DependentCoverageCondition"
+      Public Const DependentCoverageTarget As String = "DependentCoverageTarget"
+      Public Const DescriptionOfOperationsType As String = "DescriptionOfOperationsType"
+      Public Const DiscountSurchargeOverrideFactorType As String = "DiscountSurchargeOverrideFactorType"
+      ''' <summary>
+      ''' DetailSettings sits after DiscountSurchargeOverrideFactorType out of alphabetical order.
+      ''' Placement has no effect on the value.
+      ''' </summary>
+      Public Const DetailSettings As String = "DetailSettings"
+      Public Const DiagramCodeType As String = "DiagramCodeType"
+      ''' <summary>
+      ''' Distance, DistanceBandType and DistanceToWater are three independent keys. A shared prefix
+      ''' does not group them.
+      ''' </summary>
+      Public Const Distance As String = "Distance"
+      Public Const DistanceBandType As String = "DistanceBandType"
+      Public Const DistanceToWater As String = "DistanceToWater"
+      Public Const DivingBoardType As String = "DivingBoardType"
+      Public Const DoesYardRateApplyType As String = "DoesYardRateApplyType"
+      Public Const DoorType As String = "DoorType"
+      Public Const DrivecamContractType As String = "DrivecamContractType"
+      ''' <summary>
+      ''' DriverType and DriveType differ by one letter and are separate keys. Using the wrong one
+      ''' fetches a different table with no compile error, because both are plain strings.
+      ''' </summary>
+      Public Const DriverType As String = "DriverType"
+      Public Const DriveType As String = "DriveType"
+      Public Const DriverExcludeReason As String = "DriverExcludeReason"
+      Public Const DriverExcludeType As String = "DriverExcludeType"
+      Public Const DriverOccupationType As String = "DriverOccupationType"
+      Public Const DriverTrainingProgramType As String = "DriverTrainingProgramType"
+      Public Const DuplicateRecordsType As String = "DuplicateRecordsType"
+      Public Const DwellingLocationType As String = "DwellingLocationType"
+      Public Const DwellingType As String = "DwellingType"
+      Public Const DwellingUse As String = "DwellingUse"
+      Public Const EarthquakeBuildingClassificationType As String = "EarthquakeBuildingClassificationType"
+      ''' <summary>
+      ''' EarthquakeDeductible and EarthquakeZone have no Type suffix in either the name or the
+      ''' value, unlike most members here. Do not append one when building a key by hand.
+      ''' </summary>
+      Public Const EarthquakeDeductible As String = "EarthquakeDeductible"
+      Public Const EarthquakeZone As String = "EarthquakeZone"
+      Public Const ECType As String = "ECType"
+      Public Const EducationType As String = "EducationType"
+      Public Const ElectronicStabilityType As String = "ElectronicStabilityType"
+      Public Const ElevationGradeType As String = "ElevationGradeType"
+      Public Const EmployeeTheftScheduleType As String = "EmployeeTheftScheduleType"
+      Public Const EmployerBusinessType As String = "EmployerBusinessType"
+      Public Const EmploymentDurationType As String = "EmploymentDurationType"
+      Public Const EngineType As String = "EngineType"
+      Public Const EntityType As String = "EntityType"
+      Public Const ExceptedCauseOfLossType As String = "ExceptedCauseOfLossType"
+      Public Const ExclusionType As String = "ExclusionType"
+      Public Const ExhibitEMailType As String = "ExhibitEMailType"
+      Public Const ExhibitPhoneType As String = "ExhibitPhoneType"
+      Public Const ExperienceCredit As String = "ExperienceCredit"
+      Public Const ExperienceRatingPeriodStatusType As String = "ExperienceRatingPeriodStatusType"
+      Public Const ExperienceRatingPeriodType As String = "ExperienceRatingPeriodType"
+      Public Const ExperienceRatingType As String = "ExperienceRatingType"
+      Public Const ExtendedNumberOfDaysType As String = "ExtendedNumberOfDaysType"
+      Public Const ExtendedPeriodType As String = "ExtendedPeriodType"
+      Public Const ExtendedPeriodOfIndemnityOptionType As String = "ExtendedPeriodOfIndemnityOptionType"
+      Public Const ExtendFarmIncomeOptionType As String = "ExtendFarmIncomeOptionType"
+      Public Const ExtendNonOwnershipRatingType As String = "ExtendNonOwnershipRatingType"
+      Public Const ExtentOfProtectionType As String = "ExtentOfProtectionType"
+      Public Const FaithfulPerformanceOfDutyType As String = "FaithfulPerformanceOfDutyType"
+      Public Const FamilyUnits As String = "FamilyUnits"
+      Public Const FarmConstructionType As String = "FarmConstructionType"
+      Public Const FarmDescriptionType As String = "FarmDescriptionType"
+      Public Const FarmedByType As String = "FarmedByType"
+      Public Const FarmProtectionClassType As String = "FarmProtectionClassType"
+      Public Const FarmSizeType As String = "FarmSizeType"
+      Public Const FarmStructureType As String = "FarmStructureType"
+      Public Const FarmType As String = "FarmType"
+      Public Const FarmUseCodeType As String = "FarmUseCodeType"
+      Public Const FellowEmployeeCoverageType As String = "FellowEmployeeCoverageType"
+      Public Const FilingActionType As String = "FilingActionType"
+      Public Const FilingRequiredType As String = "FilingRequiredType"
+      Public Const FilingStatusType As String = "FilingStatusType"
+      Public Const FireAlarmType As String = "FireAlarmType"
+      Public Const FireBurglarAlarmType As String = "FireBurglarAlarmType"
+      Public Const FireDepartmentDistanceType As String = "FireDepartmentDistanceType"
+      Public Const FireDistrictName As String = "FireDistrictName"
+      Public Const FireHydrantDistanceType As String = "FireHydrantDistanceType"
+      Public Const FireplaceType As String = "FireplaceType"
+      Public Const FloodZoneType As String = "FloodZoneType"
+      ''' <summary>
+      ''' Form and FormType are distinct keys, and a caller asking for one does not receive the
+      ''' other.
+      ''' </summary>
+      Public Const Form As String = "Form"
+      Public Const FormType As String = "FormType"
+      Public Const FoundationType As String = "FoundationType"
+      Public Const FuelType As String = "FuelType"
+      Public Const GeneralFloater As String = "GeneralFloater"
+      Public Const GeoCodeOverride As String = "GeoCodeOverride"
+      Public Const GeoCodeRequired As String = "GeoCodeRequired"
+      Public Const GeoCodeType As String = "GeoCodeType"
+      Public Const GroupType As String = "GroupType"
+      Public Const HAGType As String = "HAGType"
+      Public Const HeatingType As String = "HeatingType"
+      Public Const HomeBasedBusinessBusinessLocationType As String = "HomeBasedBusinessBusinessLocationType"
+      Public Const HomeBasedBusinessClassCode As String = "HomeBasedBusinessClassCode"
+      Public Const HomeBasedBusinessClassificationType As String = "HomeBasedBusinessClassificationType"
+      Public Const HomeBasedBusinessCoverageType As String = "HomeBasedBusinessCoverageType"
+      Public Const HomeBasedBusinessFormOfBusinessType As String = "HomeBasedBusinessFormOfBusinessType"
+      Public Const Horsepower As String = "Horsepower"
+      Public Const HPCCType As String = "HPCCType"
+      ''' <summary>
+      ''' The Hull keys here and the Watercraft Hull keys further down are separate strings. Nothing
+      ''' in this class ties a Hull key to its Watercraft counterpart, so each names its own table.
+      ''' </summary>
+      Public Const HullDeductibleClassI As String = "HullDeductibleClassI"
+      Public Const HullDeductibleClassII As String = "HullDeductibleClassII"
+      Public Const HullDesignType As String = "HullDesignType"
+      Public Const HullFuelTankType As String = "HullFuelTankType"
+      Public Const HullMaterialType As String = "HullMaterialType"
+      Public Const HullType As String = "HullType"
+      ''' <summary>
+      ''' HullTypeClassI and HullTypeClassII put the class at the end of the value.
+      ''' WatercraftHullClassIType and WatercraftHullClassIIType put it before Type. Copy the exact
+      ''' value rather than a pattern.
+      ''' </summary>
+      Public Const HullTypeClassI As String = "HullTypeClassI"
+      Public Const HullTypeClassII As String = "HullTypeClassII"
+      Public Const HurricaneConstructionType As String = "HurricaneConstructionType"
+      Public Const HurricaneDeckType As String = "HurricaneDeckType"
+      Public Const HurricaneInspectionType As String = "HurricaneInspectionType"
+      Public Const HurricaneInternalPressure As String = "HurricaneInternalPressure"
+      Public Const HurricaneMinimumLoadType As String = "HurricaneMinimumLoadType"
+      Public Const HurricanePressureType As String = "HurricanePressureType"
+      Public Const HurricaneProtectionType As String = "HurricaneProtectionType"
+      Public Const HurricaneTerritoryExposure As String = "HurricaneTerritoryExposure"
+      Public Const HurricaneResistantType As String = "HurricaneResistantType"
+      Public Const HurricaneRoofType As String = "HurricaneRoofType"
+      Public Const HurricaneWallConnectionType As String = "HurricaneWallConnectionType"
+      Public Const HurricaneWaterType As String = "HurricaneWaterType"
+      ''' <summary>
+      ''' HurricaneWindSpeed and HurricaneWindSpeedType are two keys that differ only by suffix.
+      ''' </summary>
+      Public Const HurricaneWindSpeed As String = "HurricaneWindSpeed"
+      Public Const HurricaneWindSpeedType As String = "HurricaneWindSpeedType"
+      Public Const IncidentalCoverageType As String = "IncidentalCoverageType"
+      Public Const InclusionExclusionCoverageAppliesToType As String = "InclusionExclusionCoverageAppliesToType"
+      Public Const InclusionExclusionCoverageType As String = "InclusionExclusionCoverageType"
+      Public Const InclusionExclusionLiabilityCoverageType As String = "InclusionExclusionLiabilityCoverageType"
+      Public Const InclusionExclusionProgramType As String = "InclusionExclusionProgramType"
+      Public Const InclusionExclusionScheduledItemParagraphReferenceType As String = "InclusionExclusionScheduledItemParagraphReferenceType"
+      Public Const InclusionExclusionScheduledItemPositionTitleType As String = "InclusionExclusionScheduledItemPositionTitleType"
+      Public Const InclusionExclusionScheduledItemPropertyExclusionType As String = "InclusionExclusionScheduledItemPropertyExclusionType"
+      Public Const InclusionExclusionScheduledItemPropertyType As String = "InclusionExclusionScheduledItemPropertyType"
+      Public Const InclusionExclusionScheduledItemType As String = "InclusionExclusionScheduledItemType"
+      Public Const InclusionExclusionScheduledItemWaiverOfSubrogationAmountType As String = "InclusionExclusionScheduledItemWaiverOfSubrogationAmountType"
+      Public Const InclusionExclusionSectionType As String = "InclusionExclusionSectionType"
+      Public Const InclusionExclusionType As String = "InclusionExclusionType"
+      Public Const IncreasedCostOfLoss As String = "IncreasedCostOfLoss"
+      Public Const IncreasedLimit As String = "IncreasedLimit"
+      Public Const IncreaseVacantPremiumType As String = "IncreaseVacantPremiumType"
+      Public Const IndemnityOptionType As String = "IndemnityOptionType"
+      Public Const InflationGuardType As String = "InflationGuardType"
+      Public Const InlandMarineType As String = "InlandMarineType"
+      Public Const InspectionFeeType As String = "InspectionFeeType"
+      Public Const InsuranceLapsedType As String = "InsuranceLapsedType"
+      Public Const InsuranceRiskServicesInspectionType As String = "InsuranceRiskServicesInspectionType"
+      Public Const InsuranceScoreType As String = "InsuranceScoreType"
+      Public Const InsuranceScoreCreditType As String = "InsuranceScoreCreditType"
+      Public Const InsuredIsType As String = "InsuredIsType"
+      Public Const InterfaceXslMaps As String = "InterfaceXslMaps"
+      Public Const IssueException As String = "IssueException"
+      Public Const IssueStatus As String = "IssueStatus"
+      Public Const KeroseneHeaterType As String = "KeroseneHeaterType"
+      Public Const LengthType As String = "LengthType"
+      Public Const LessorsLiabilityType As String = "LessorsLiabilityType"
+      Public Const LiabilityDetailGroupType As String = "LiabilityDetailGroupType"
+      Public Const LiabilityDetailOptionType As String = "LiabilityDetailOptionType"
+      ''' <summary>
+      ''' LiabilityLimit, LiabilityOption and LiabilityType are independent keys, and each fetches
+      ''' its own table.
+      ''' </summary>
+      Public Const LiabilityLimit As String = "LiabilityLimit"
+      Public Const LiabilityOption As String = "LiabilityOption"
+      Public Const LiabilitySurchargeGroup As String = "LiabilitySurchargeGroup"
+      Public Const LiabilityType As String = "LiabilityType"
+      Public Const LicenseStatus As String = "LicenseStatus"
+      Public Const LicenseType As String = "LicenseType"
+      Public Const LimitedPerilsCategoryType As String = "LimitedPerilsCategoryType"
+      Public Const LimitType As String = "LimitType"
+      Public Const LimitsOnLossPaymentsType As String = "LimitsOnLossPaymentsType"
+      Public Const LiquorLiabilityClassCodeType As String = "LiquorLiabilityClassCodeType"
+      Public Const LivestockType As String = "LivestockType"
+      Public Const LoadingChargeType As String = "LoadingChargeType"
+      Public Const LocationAcreageCountyType As String = "LocationAcreageCountyType"
+      Public Const LocationAcreageType As String = "LocationAcreageType"
+      Public Const LocationCostEstimatorSourceType As String = "LocationCostEstimatorSourceType"
+      Public Const LocationDefault As String = "LocationDefault"
+      Public Const LocationType As String = "LocationType"
+      Public Const LocationUnderwritingCode As String = "LocationUnderwritingCode"
+      Public Const LossCreditDebitType As String = "LossCreditDebitType"
+      Public Const LossDevelopmentFactorType As String = "LossDevelopmentFactorType"
+      Public Const LossDevelopmentType As String = "LossDevelopmentType"
+      Public Const LossFreeType As String = "LossFreeType"
+      Public Const LossHistoryComboAdditionType As String = "LossHistoryComboAdditionType"
+      Public Const LossHistoryLocationType As String = "LossHistoryLocationType"
+      Public Const LossHistoryRequired As String = "LossHistoryRequired"
+      Public Const LossHistorySource As String = "LossHistorySource"
+      Public Const LossHistoryStatusType As String = "LossHistoryStatusType"
+      Public Const LossHistorySurcharge As String = "LossHistorySurcharge"
+      Public Const LossHistoryTypeOfLoss As String = "LossHistoryTypeOfLoss"
+      Public Const LossHistoryViolationClassType As String = "LossHistoryViolationClassType"
+      Public Const LossHistoryViolationCodeType As String = "LossHistoryViolationCodeType"
+      Public Const MajorConvictionLevelOneType As String = "MajorConvictionLevelOneType"
+      Public Const MajorConvictionLevelTwoType As String = "MajorConvictionLevelTwoType"
+      ''' <summary>
+      ''' The value drops the Type that ends the member name, so the key is MajorSurcharge.
+      ''' MinorSurchargeType keeps Type in its value, so the two surcharge keys do not follow one
+      ''' pattern. Building a key from the member name would produce a string that matches neither.
+      ''' </summary>
+      Public Const MajorSurchargeType As String = "MajorSurcharge"
+      Public Const ManualReview As String = "ManualReview"
+      Public Const ManuscriptEndorsementCoverageType As String = "ManuscriptEndorsementCoverageType"
+      Public Const MasonryType As String = "MasonryType"
+      Public Const MasonryVeneerLimitationPercentageType As String = "MasonryVeneerLimitationPercentageType"
+      Public Const MedicalPaymentsType As String = "MedicalPaymentsType"
+      Public Const MetroRequestType As String = "MetroRequestType"
+      Public Const MIBReportType As String = "MIBReportType"
+      Public Const MIBSupplementType As String = "MIBSupplementType"
+      Public Const MileageRangeType As String = "MileageRangeType"
+      Public Const MilitaryType As String = "MilitaryType"
+      Public Const MinimumPercentageRentedUsedType As String = "MinimumPercentageRentedUsedType"
+      Public Const MiningPropertiesBusinessIncomeType As String = "MiningPropertiesBusinessIncomeType"
+      ''' <summary>
+      ''' Unlike MajorSurchargeType, this value keeps the Type suffix, so its value matches its
+      ''' name.
+      ''' </summary>
+      Public Const MinorSurchargeType As String = "MinorSurchargeType"
+      Public Const MiscellaneousLiabilityType As String = "MiscellaneousLiabilityType"
+      Public Const MobileFarm As String = "MobileFarm"
+      Public Const MobileHomeContentsCoverageType As String = "MobileHomeContentsCoverageType"
+      Public Const MobileHomeCookingLocation As String = "MobileHomeCookingLocation"
+      Public Const MobileHomeExteriorConstructionType As String = "MobileHomeExteriorConstructionType"
+      ''' <summary>
+      ''' The value repeats the member name letter for letter. A corrected spelling in either place
+      ''' alone would make the name and the key disagree, and a new key would no longer match the
+      ''' one stored with the data.
+      ''' </summary>
+      Public Const MobileHomeFoundationConstuctionType As String = "MobileHomeFoundationConstuctionType"
+      Public Const MobileHomeSkirtType As String = "MobileHomeSkirtType"
+      Public Const MobileHomeTieDownType As String = "MobileHomeTieDownType"
+      Public Const MobileHomeWiringType As String = "MobileHomeWiringType"
+      Public Const ModifierOption As String = "ModifierOption"
+      Public Const ModifierType As String = "ModifierType"
+      Public Const MonthlyPeriodType As String = "MonthlyPeriodType"
+      Public Const MotorType As String = "MotorType"
+      Public Const MotorUseType As String = "MotorUseType"
+      Public Const MultipleInsuranceCoverageType As String = "MultipleInsuranceCoverageType"
+      Public Const NamedInsuredsBusinessType As String = "NamedInsuredsBusinessType"
+      ''' <summary>
+      ''' NavigationalLimit and NavigationalLimitType are separate keys, even though one value is a
+      ''' prefix of the other.
+      ''' </summary>
+      Public Const NavigationalLimit As String = "NavigationalLimit"
+      Public Const NavigationalLimitType As String = "NavigationalLimitType"
+      Public Const NCIUAType As String = "NCIUAType"
+      Public Const NonBoundError As String = "NonBoundError"
+      Public Const NumberInHouseholdType As String = "NumberInHouseholdType"
+      Public Const NumberOfChimneysType As String = "NumberOfChimneysType"
+      Public Const NumberOfDaysType As String = "NumberOfDaysType"
+      Public Const NumberOfFamilies As String = "NumberOfFamilies"
+      Public Const NumberOfLosses As String = "NumberOfLosses"
+      Public Const NumberOfPoolTablesType As String = "NumberOfPoolTablesType"
+      Public Const NumberOfStoriesType As String = "NumberOfStoriesType"
+      Public Const NumberOfUnits As String = "NumberOfUnits"
+      Public Const OccupancyCode As String = "OccupancyCode"
+      Public Const OccupancyStatus As String = "OccupancyStatus"
+      Public Const OccupancyType As String = "OccupancyType"
+      Public Const OccupationType As String = "OccupationType"
+      Public Const OpeningProtectionType As String = "OpeningProtectionType"
+      Public Const OperationType As String = "OperationType"
+      Public Const OperatorAgeType As String = "OperatorAgeType"
+      Public Const OperatorType As String = "OperatorType"
+      Public Const OperatorUseType As String = "OperatorUseType"
+      Public Const OrdinaryPayrollType As String = "OrdinaryPayrollType"
+      Public Const OtherCoverages As String = "OtherCoverages"
+      Public Const OtherInsuranceCarrierType As String = "OtherInsuranceCarrierType"
+      Public Const OtherThanCollisionSubType As String = "OtherThanCollisionSubType"
+      Public Const OtherThanCollisionType As String = "OtherThanCollisionType"
+      Public Const OverrideDepositPremiumReasonType As String = "OverrideDepositPremiumReasonType"
+      Public Const OwnerInformation As String = "OwnerInformation"
+      Public Const OwnerType As String = "OwnerType"
+      Public Const PackageModificationAssignmentType As String = "PackageModificationAssignmentType"
+      Public Const PackagePartType As String = "PackagePartType"
+      Public Const PackageType As String = "PackageType"
+      Public Const PassengerLiabilityType As String = "PassengerLiabilityType"
+      Public Const PerformanceType As String = "PerformanceType"
+      Public Const PersonalFloater As String = "PersonalFloater"
+      Public Const PersonalLiabilityType As String = "PersonalLiabilityType"
+      Public Const PersonalPropertyRateGradeType As String = "PersonalPropertyRateGradeType"
+      Public Const PersonalPropertyRateGroupType As String = "PersonalPropertyRateGroupType"
+      Public Const PersonalPropertyType As String = "PersonalPropertyType"
+      Public Const PersonsInHousehold As String = "PersonsInHousehold"
+      ''' <summary>
+      ''' The value is PilotNum, without the Type in the member name. Use the constant itself
+      ''' wherever the key is needed, not a string derived from the name.
+      ''' </summary>
+      Public Const PilotNumType As String = "PilotNum"
+      Public Const PilotCertificationType As String = "PilotCertificationType"
+      Public Const PilotHistoryType As String = "PilotHistoryType"
+      Public Const PIPMedicalExpenseDeductible As String = "PIPMedicalExpenseDeductible"
+      Public Const PIPMedicalExpenseDeductibleOption As String = "PIPMedicalExpenseDeductibleOption"
+      Public Const PIPType As String = "PIPType"
+      Public Const PIPWorkLossPerson As String = "PIPWorkLossPerson"
+      Public Const PolicyAgencyFlagsCode As String = "PolicyAgencyFlagsCode"
+      Public Const PolicyAuditStatus As String = "PolicyAuditStatus"
+      Public Const PolicyExceptionType As String = "PolicyExceptionType"
+      Public Const PolicyModificationType As String = "PolicyModificationType"
+      Public Const PolicyTerm As String = "PolicyTerm"
+      Public Const PolicyTermUserType As String = "PolicyTermUserType"
+      Public Const PolicyType As String = "PolicyType"
+      Public Const PolicyTypeCoverageCodeVersionLink As String = "PolicyTypeCoverageCodeVersionLink"
+      Public Const PolicyUnderwritingAnswerType As String = "PolicyUnderwritingAnswerType"
+      Public Const PolicyUnderwritingCode As String = "PolicyUnderwritingCode"
+      Public Const PolicyUnderwritingCodeClassificationTypeVersionLink As String = "PolicyUnderwritingCodeClassificationTypeVersionLink"
+      Public Const PolicyUnderwritingExtraAnswerType As String = "PolicyUnderwritingExtraAnswerType"
+      Public Const Power As String = "Power"
+      Public Const PowerSupplyType As String = "PowerSupplyType"
+      Public Const PowerType As String = "PowerType"
+      Public Const PredictiveScoreGroupType As String = "PredictiveScoreGroupType"
+      Public Const PreferredPartner As String = "PreferredPartner"
+      Public Const PremisesType As String = "PremisesType"
+      Public Const PremiumAdjustmentPeriodType As String = "PremiumAdjustmentPeriodType"
+      Public Const PremiumChargeType As String = "PremiumChargeType"
+      Public Const PreviousEmploymentDurationType As String = "PreviousEmploymentDurationType"
+      ''' <summary>
+      ''' PreviousInsurer and PriorCarrierPreviousInsurer are separate keys. The second is not the
+      ''' first with a prefix applied at lookup time, so each needs its own constant.
+      ''' </summary>
+      Public Const PreviousInsurer As String = "PreviousInsurer"
+      Public Const PriceNewType As String = "PriceNewType"
+      Public Const PrimaryHeatingType As String = "PrimaryHeatingType"
+      Public Const PriorCarrierPreviousInsurer As String = "PriorCarrierPreviousInsurer"
+      Public Const PriorCarrierDurationType As String = "PriorCarrierDurationType"
+      Public Const PriorCarrierRollover As String = "PriorCarrierRollover"
+      Public Const PriorCarrierType As String = "PriorCarrierType"
+      Public Const ProblemPolicyAccountReason As String = "ProblemPolicyAccountReason"
+      Public Const ProfessionalLiabilityType As String = "ProfessionalLiabilityType"
+      Public Const ProfessionalType As String = "ProfessionalType"
+      Public Const ProgramType As String = "ProgramType"
+      ''' <summary>
+      ''' ProgramTypeCoverageCodeVersionIncludedLimit and ProgramTypeCoverageCodeVersionLimit differ
+      ''' only by Included. A caller passing one receives the table for that exact value only.
+      ''' </summary>
+      Public Const ProgramTypeCoverageCodeVersionIncludedLimit As String = "ProgramTypeCoverageCodeVersionIncludedLimit"
+      Public Const ProgramTypeCoverageCodeVersionLimit As String = "ProgramTypeCoverageCodeVersionLimit"
+      Public Const PropertyClassificationType As String = "PropertyClassificationType"
+      Public Const PropertyInspectionConditionProblem As String = "PropertyInspectionConditionProblem"
+      Public Const PropertyInspectionITVProblem As String = "PropertyInspectionITVProblem"
+      Public Const PropertyInspectionVacantSale As String = "PropertyInspectionVacantSale"
+      Public Const PropertyInspectionVendor As String = "PropertyInspectionVendor"
+      Public Const PropertyInterestType As String = "PropertyInterestType"
+      Public Const ProtectionClass As String = "ProtectionClass"
+      Public Const ProtectiveDeviceConnectionType As String = "ProtectiveDeviceConnectionType"
+      Public Const ProtectiveDeviceConstructionType As String = "ProtectiveDeviceConstructionType"
+      Public Const ProtectiveDeviceType As String = "ProtectiveDeviceType"
+      Public Const ProtectiveDeviceTypeClassification As String = "ProtectiveDeviceTypeClassification"
+      Public Const PublicProtectionType As String = "PublicProtectionType"
+      Public Const PurchaseType As String = "PurchaseType"
+      Public Const QuestionnaireRiskType As String = "QuestionnaireRiskType"
+      Public Const RadiusType As String = "RadiusType"
+      Public Const RateStatusType As String = "RateStatusType"
+      Public Const RateInformationType As String = "RateInformationType"
+      Public Const RatingConstructionProtectionCodeType As String = "RatingConstructionProtectionCodeType"
+      Public Const RatingProcedureType As String = "RatingProcedureType"
+      Public Const RatingType As String = "RatingType"
+      Public Const RecreationalVehicleType As String = "RecreationalVehicleType"
+      Public Const ReferralApprovedBy As String = "ReferralApprovedBy"
+      Public Const ReferralReasonType As String = "ReferralReasonType"
+      Public Const ReferralType As String = "ReferralType"
+      Public Const RegisteredOwnerType As String = "RegisteredOwnerType"
+      Public Const ReinstateFeeType As String = "ReinstateFeeType"
+      Public Const RejectionPIPWorkLoss As String = "RejectionPIPWorkLoss"
+      Public Const RelationshipType As String = "RelationshipType"
+      Public Const RentalFrequencyType As String = "RentalFrequencyType"
+      Public Const RentedToOthersType As String = "RentedToOthersType"
+      ''' <summary>
+      ''' ReplacementValue has no Type suffix in its value. Append nothing when passing it.
+      ''' </summary>
+      Public Const ReplacementValue As String = "ReplacementValue"
+      Public Const ReportAgencyType As String = "ReportAgencyType"
+      Public Const ReportingPeriodType As String = "ReportingPeriodType"
+      Public Const ResidenceInfoDetailType As String = "ResidenceInfoDetailType"
+      Public Const ResidentialBusinessType As String = "ResidentialBusinessType"
+      Public Const RestorationMonths As String = "RestorationMonths"
+      Public Const RestraintType As String = "RestraintType"
+      Public Const RewriteFeeType As String = "RewriteFeeType"
+      Public Const RiskCharacteristicType As String = "RiskCharacteristicType"
+      Public Const RiskGradeDefinitionType As String = "RiskGradeDefinitionType"
+      Public Const RiskGradeSelectionType As String = "RiskGradeSelectionType"
+      Public Const RiskType As String = "RiskType"
+      Public Const RoofCoverType As String = "RoofCoverType"
+      ''' <summary>
+      ''' RoofDeckAttachment and RoofDeckAttachmentType are two distinct keys that differ only by
+      ''' suffix. RoofDeckConstruction has no Type form here.
+      ''' </summary>
+      Public Const RoofDeckAttachment As String = "RoofDeckAttachment"
+      Public Const RoofDeckAttachmentType As String = "RoofDeckAttachmentType"
+      Public Const RoofDeckConstruction As String = "RoofDeckConstruction"
+      Public Const RoofingMaterialType As String = "RoofingMaterialType"
+      Public Const RoofShapeType As String = "RoofShapeType"
+      Public Const RoofType As String = "RoofType"
+      Public Const RoofWallConnectionType As String = "RoofWallConnectionType"
+      Public Const RVDeductibleType As String = "RVDeductibleType"
+      Public Const RVWatercraftType As String = "RVWatercraftType"
+      Public Const ScheduledItemsCategory As String = "ScheduledItemsCategory"
+      Public Const ScheduledItemsCombo As String = "ScheduledItemsCombo"
+      Public Const ScheduledItemsType As String = "ScheduledItemsType"
+      Public Const ScheduledRatingType As String = "ScheduledRatingType"
+      Public Const ScheduledRatingReasonType As String = "ScheduledRatingReasonType"
+      Public Const SeatingCapacityType As String = "SeatingCapacityType"
+      Public Const SecondaryClassType As String = "SecondaryClassType"
+      Public Const SecondaryClassUsageType As String = "SecondaryClassUsageType"
+      Public Const SecondaryHeatingType As String = "SecondaryHeatingType"
+      Public Const SecuredCommunityType As String = "SecuredCommunityType"
+      Public Const ShutterType As String = "ShutterType"
+      Public Const SizeType As String = "SizeType"
+      Public Const SnowballError As String = "SnowballError"
+      Public Const SnowplowOperationsType As String = "SnowplowOperationsType"
+      Public Const SpaceHeaterType As String = "SpaceHeaterType"
+      Public Const SpecialClassCodeType As String = "SpecialClassCodeType"
+      Public Const SpeciesType As String = "SpeciesType"
+      Public Const SpecifiedPerilsType As String = "SpecifiedPerilsType"
+      Public Const SprinklerType As String = "SprinklerType"
+      ''' <summary>
+      ''' SR22Type and SR50FilingRequiredType start with digits after the letters. The values keep
+      ''' those digits exactly as written.
+      ''' </summary>
+      Public Const SR22Type As String = "SR22Type"
+      Public Const SR50FilingRequiredType As String = "SR50FilingRequiredType"
+      Public Const StabilityType As String = "StabilityType"
+      Public Const StateActType As String = "StateActType"
+      Public Const SteelType As String = "SteelType"
+      Public Const StorageContainerType As String = "StorageContainerType"
+      ''' <summary>
+      ''' StorageType and TypeOfStorage hold different strings, so they fetch different tables
+      ''' despite the similar wording.
+      ''' </summary>
+      Public Const StorageType As String = "StorageType"
+      Public Const StormShutterType As String = "StormShutterType"
+      Public Const StructureType As String = "StructureType"
+      Public Const StructureUsage As String = "StructureUsage"
+      Public Const StudentMiles As String = "StudentMiles"
+      Public Const StudentType As String = "StudentType"
+      Public Const SubLineCodeType As String = "SubLineCodeType"
+      Public Const SubTypeType As String = "SubTypeType"
+      Public Const SuperiorRiskType As String = "SuperiorRiskType"
+      Public Const SwimmingPoolLocationType As String = "SwimmingPoolLocationType"
+      Public Const TerritoryExposure As String = "TerritoryExposure"
+      Public Const TerritoryGroup As String = "TerritoryGroup"
+      Public Const TerritoryType As String = "TerritoryType"
+      Public Const TheftInstallationType As String = "TheftInstallationType"
+      Public Const TheftLiabilityLimit As String = "TheftLiabilityLimit"
+      Public Const TheftLimit As String = "TheftLimit"
+      Public Const TheftRate As String = "TheftRate"
+      Public Const ThirdPartyDesigneeType As String = "ThirdPartyDesigneeType"
+      Public Const TierType As String = "TierType"
+      Public Const TimePeriodType As String = "TimePeriodType"
+      Public Const TortType As String = "TortType"
+      Public Const TownshipCodeType As String = "TownshipCodeType"
+      Public Const TrailerType As String = "TrailerType"
+      Public Const TransactionReason As String = "TransactionReason"
+      Public Const TransportType As String = "TransportType"
+      ''' <summary>
+      ''' TypeOfLoss and LossHistoryTypeOfLoss are separate keys, and neither is derived from the
+      ''' other.
+      ''' </summary>
+      Public Const TypeOfLoss As String = "TypeOfLoss"
+      Public Const TypeOfStorage As String = "TypeOfStorage"
+      Public Const ULClassificationType As String = "ULClassificationType"
+      Public Const UnderwritingTabControlType As String = "UnderwritingTabControlType"
+      Public Const UnitFloorType As String = "UnitFloorType"
+      Public Const UsageType As String = "UsageType"
+      Public Const USCitizenType As String = "USCitizenType"
+      Public Const UseCodeType As String = "UseCodeType"
+      Public Const ValuationMethodType As String = "ValuationMethodType"
+      Public Const ValueCodeType As String = "ValueCodeType"
+      Public Const VaultDoorType As String = "VaultDoorType"
+      Public Const VehicleAnnualMilesType As String = "VehicleAnnualMilesType"
+      Public Const VehicleInfoLookupType As String = "VehicleInfoLookupType"
+      Public Const VehicleNonownedCode As String = "VehicleNonownedCode"
+      Public Const VehicleRatingType As String = "VehicleRatingType"
+      Public Const VehicleType As String = "VehicleType"
+      Public Const VehicleTitleStatusType As String = "VehicleTitleStatusType"
+      Public Const VehicleUseType As String = "VehicleUseType"
+      Public Const VehicleValueType As String = "VehicleValueType"
+      Public Const ViolationClassType As String = "ViolationClassType"
+      Public Const ViolationCodeType As String = "ViolationCodeType"
+      Public Const ViolationConvictionType As String = "ViolationConvictionType"
+      Public Const ViolationSource As String = "ViolationSource"
+      Public Const VMMType As String = "VMMType"
+      Public Const WaitingPeriodType As String = "WaitingPeriodType"
+      Public Const WaiveVehicleInspectionReason As String = "WaiveVehicleInspectionReason"
+      Public Const WallMaterialType As String = "WallMaterialType"
+      Public Const WarehouseConstruction As String = "WarehouseConstruction"
+      Public Const WarehouseProtectionClass As String = "WarehouseProtectionClass"
+      Public Const WatchmanServiceType As String = "WatchmanServiceType"
+      ''' <summary>
+      ''' WatercraftHullClassIType and WatercraftHullClassIIType differ by one letter inside the
+      ''' value. Swapping them compiles but selects the other table.
+      ''' </summary>
+      Public Const WatercraftHullClassIType As String = "WatercraftHullClassIType"
+      Public Const WatercraftHullClassIIType As String = "WatercraftHullClassIIType"
+      Public Const WatercraftHullDesignType As String = "WatercraftHullDesignType"
+      Public Const WatercraftHullFuelTankType As String = "WatercraftHullFuelTankType"
+      Public Const WatercraftHullMaterialType As String = "WatercraftHullMaterialType"
+      Public Const WatercraftHullType As String = "WatercraftHullType"
+      Public Const WatercraftType As String = "WatercraftType"
+      Public Const WatercraftUseType As String = "WatercraftUseType"
+      Public Const WaterDamageLimitType As String = "WaterDamageLimitType"
+      Public Const WaterSupplyType As String = "WaterSupplyType"
+      Public Const WindBorneDebrisType As String = "WindBorneDebrisType"
+      Public Const WindClassType As String = "WindClassType"
+      Public Const WindowProtection As String = "WindowProtection"
+      Public Const WindPoolType As String = "WindPoolType"
+      Public Const WindProtectiveDevicesType As String = "WindProtectiveDevicesType"
+      Public Const WindResistiveType As String = "WindResistiveType"
+      Public Const WindStormConstructionType As String = "WindStormConstructionType"
+      Public Const WindStormCoverageType As String = "WindStormCoverageType"
+      Public Const WoodStoveType As String = "WoodStoveType"
+      Public Const WorkLossExclusion As String = "WorkLossExclusion"
+      Public Const YearType As String = "YearType"
+      Public Const ZoneType As String = "ZoneType"
+    End Class
+
+  End Class
+
+End Namespace

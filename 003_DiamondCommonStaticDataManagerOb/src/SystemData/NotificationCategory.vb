@@ -1,0 +1,64 @@
+Imports System.Data
+Imports System.Runtime.Serialization
+
+Namespace SystemData
+    ''' <summary>
+    ''' Notification category. Only the id is specific to this type.
+    ''' </summary>
+    <DataContract(Namespace:="http://www.ralrolor.com/common/objects/1.0")> _
+    <Serializable()> _
+    Public Class NotificationCategory
+        Inherits GenericDescriptionSystemObject
+
+#Region "Member Variables"
+
+        <DataMember(Name:="NotificationCategoryId")> Private m_NotificationCategoryId As Integer
+
+#End Region
+
+#Region "Constructors"
+
+        Public Sub New()
+
+        End Sub
+
+        ''' <summary>
+        ''' Only the view's underlying row is read, so the view's sort or filter has no effect on
+        ''' the values loaded.
+        ''' </summary>
+        Public Sub New(ByVal drv As DataRowView)
+            MyBase.New(drv.Row)
+        End Sub
+
+        Public Sub New(ByVal dr As DataRow)
+            MyBase.New(dr)
+        End Sub
+
+#End Region
+
+
+#Region "Public methods"
+
+        Protected Overrides Sub LoadObjectSpecificFromDataRow(ByVal dr As DataRow)
+            ' A DBNull or missing notificationcategory_id column throws.
+            NotificationCategoryId = dr("notificationcategory_id")
+        End Sub
+
+#End Region
+
+#Region "Public properties"
+
+        Public Property NotificationCategoryId() As Integer
+            Get
+                Return m_NotificationCategoryId
+            End Get
+            Set(ByVal value As Integer)
+                m_NotificationCategoryId = value
+            End Set
+        End Property
+
+#End Region
+
+    End Class
+
+End Namespace

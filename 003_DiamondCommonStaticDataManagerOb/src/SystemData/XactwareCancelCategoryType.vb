@@ -1,0 +1,62 @@
+Imports System.Runtime.Serialization
+
+Namespace SystemData
+  ''' <summary>
+  ''' Description lookup keyed by xactwarecancelcategorytype_id. The description text comes from the
+  ''' base load.
+  ''' </summary>
+  <Serializable(), DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0")> _
+  Public Class XactwareCancelCategoryType
+    Inherits GenericDescriptionSystemObject
+
+#Region "Member Variables"
+
+    <DataMember(Name:="XactwareCancelCategoryTypeId")> Private m_XactwareCancelCategoryTypeId As Int32
+
+#End Region
+
+#Region "Properties"
+
+    Public Property XactwareCancelCategoryTypeId() As Int32
+      Get
+        Return m_XactwareCancelCategoryTypeId
+      End Get
+      Set(ByVal value As Int32)
+        m_XactwareCancelCategoryTypeId = value
+      End Set
+    End Property
+
+#End Region
+
+#Region "Constructors"
+
+    Public Sub New()
+
+    End Sub
+
+    Public Sub New(ByVal drv As DataRowView)
+      MyBase.New(drv.Row)
+    End Sub
+
+    Public Sub New(ByVal dr As DataRow)
+      MyBase.New(dr)
+    End Sub
+
+#End Region
+
+#Region "DataBase Functions"
+
+    ''' <summary>
+    ''' The id column must be present and non-null, or CInt throws InvalidCastException.
+    ''' </summary>
+    Protected Overrides Sub LoadObjectSpecificFromDataRow(dr As System.Data.DataRow)
+
+      XactwareCancelCategoryTypeId = CInt(dr("xactwarecancelcategorytype_id"))
+
+    End Sub
+
+#End Region
+
+  End Class
+
+End Namespace

@@ -1,0 +1,54 @@
+Imports System.Runtime.Serialization
+Imports System.Data
+Imports Diamond.Common.StaticDataManager.Objects.VersionData
+
+Namespace VersionData
+''' <summary>
+''' The default contract name is the class name, so renaming the class breaks peers.
+''' </summary>
+<Serializable(), DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0")> _
+Public Class WatercraftUseType
+    Inherits GenericVersionObject
+
+#Region " Class Level Variables "
+    <DataMemberAttribute(name:="WatercraftUseTypeId")> Private m_WatercraftUseTypeId As Integer
+#End Region
+
+#Region " Constructors "
+    Public Sub New()
+        MyBase.New()
+    End Sub
+
+    Public Sub New(ByVal drv As DataRowView)
+        MyBase.New(drv)
+    End Sub
+
+    Public Sub New(ByVal dr As DataRow)
+        MyBase.New(dr)
+    End Sub
+#End Region
+
+#Region " Properties "
+
+    Protected Overrides sub LoadObjectSpecificFromDataRow(byval dr as datarow)
+        ' Column lookup ignores case unless two columns differ only in case, so the capital W
+        ' still matches.
+        WatercraftUseTypeId = CInt(dr("Watercraftusetype_id"))
+    end sub
+
+    ''' <summary>
+    ''' Gets or sets the watercraftusetype_id
+    ''' </summary>
+    Public Property WatercraftUseTypeId() As Integer
+        Get
+            Return m_WatercraftUseTypeId
+        End Get
+        Set(ByVal value As Integer)
+            m_WatercraftUseTypeId = value
+        End Set
+    End Property
+
+#End Region
+    
+End Class
+End Namespace
