@@ -8,22 +8,22 @@ Namespace Enums
     <Runtime.Serialization.DataContract(Name:=NameOf(CoverageGroupingID))>
     Public Enum CoverageGroupingID
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(CoverageGroupingID.none))>
+        <Runtime.Serialization.EnumMember(Value:="0")>
         none = 0
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(CoverageGroupingID.primary))>
+        <Runtime.Serialization.EnumMember(Value:="1")>
         primary = 1
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(CoverageGroupingID.secondary))>
+        <Runtime.Serialization.EnumMember(Value:="2")>
         secondary = 2
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(CoverageGroupingID.tertiary))>
+        <Runtime.Serialization.EnumMember(Value:="3")>
         tertiary = 3
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(CoverageGroupingID.quarternary))>
+        <Runtime.Serialization.EnumMember(Value:="4")>
         quarternary = 4
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(CoverageGroupingID.quintenary))>
+        <Runtime.Serialization.EnumMember(Value:="5")>
         quintenary = 5
 
     End Enum

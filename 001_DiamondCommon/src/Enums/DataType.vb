@@ -14,52 +14,52 @@ Namespace Enums
         ''' Unassigned is -1, but an unset DataType field holds 0, which is NA. Code looking for an
         ''' unset value sees NA, not Unassigned.
         ''' </summary>
-        <Runtime.Serialization.EnumMember(Value:=CInt(DataType.Unassigned))>
+        <Runtime.Serialization.EnumMember(Value:="-1")>
         <Browsable(False)>
         Unassigned = -1
-        <Runtime.Serialization.EnumMember(Value:=CInt(DataType.NA))>
+        <Runtime.Serialization.EnumMember(Value:="0")>
         <Description("N/A")>
         NA = 0
         ''' <summary>
         ''' Integer, Date and Boolean are bracketed because they are VB keywords. The brackets are
         ''' not part of the name, so DataType.Integer refers to the member without them.
         ''' </summary>
-        <Runtime.Serialization.EnumMember(Value:=CInt(DataType.Integer))>
+        <Runtime.Serialization.EnumMember(Value:="3")>
         [Integer] = 3
-        <Runtime.Serialization.EnumMember(Value:=CInt(DataType.Numeric))>
+        <Runtime.Serialization.EnumMember(Value:="5")>
         <Browsable(False)>
         Numeric = 5
-        <Runtime.Serialization.EnumMember(Value:=CInt(DataType.Currency))>
+        <Runtime.Serialization.EnumMember(Value:="6")>
         <Browsable(False)>
         Currency = 6
-        <Runtime.Serialization.EnumMember(Value:=CInt(DataType.Date))>
+        <Runtime.Serialization.EnumMember(Value:="7")>
         [Date] = 7
-        <Runtime.Serialization.EnumMember(Value:=CInt(DataType.Boolean))>
+        <Runtime.Serialization.EnumMember(Value:="11")>
         [Boolean] = 11
-        <Runtime.Serialization.EnumMember(Value:=CInt(DataType.Combo))>
+        <Runtime.Serialization.EnumMember(Value:="12")>
         Combo = 12
-        <Runtime.Serialization.EnumMember(Value:=CInt(DataType.Binary))>
+        <Runtime.Serialization.EnumMember(Value:="128")>
         <Browsable(False)>
         Binary = 128
-        <Runtime.Serialization.EnumMember(Value:=CInt(DataType.FixedLengthCharacter))>
+        <Runtime.Serialization.EnumMember(Value:="129")>
         <Browsable(False)>
         FixedLengthCharacter = 129
-        <Runtime.Serialization.EnumMember(Value:=CInt(DataType.Timestamp))>
+        <Runtime.Serialization.EnumMember(Value:="135")>
         <Browsable(False)>
         Timestamp = 135
-        <Runtime.Serialization.EnumMember(Value:=CInt(DataType.VariableLengthCharacter))>
+        <Runtime.Serialization.EnumMember(Value:="200")>
         <Description("Text")>
         VariableLengthCharacter = 200
-        <Runtime.Serialization.EnumMember(Value:=CInt(DataType.FileName))>
+        <Runtime.Serialization.EnumMember(Value:="201")>
         <Description("File Name")>
         FileName = 201
-        <Runtime.Serialization.EnumMember(Value:=CInt(DataType.DirectoryName))>
+        <Runtime.Serialization.EnumMember(Value:="202")>
         <Description("Directory Name")>
         DirectoryName = 202
-        <Runtime.Serialization.EnumMember(Value:=CInt(DataType.Password))>
+        <Runtime.Serialization.EnumMember(Value:="203")>
         <Description("Password")>
         Password = 203
-        <Runtime.Serialization.EnumMember(Value:=CInt(DataType.HTMlText))>
+        <Runtime.Serialization.EnumMember(Value:="204")>
         <Description("Password")>
         HTMlText = 204
     End Enum
@@ -67,16 +67,16 @@ Namespace Enums
     <Serializable>
     <Runtime.Serialization.DataContract(Name:=NameOf(DateType))>
     Public Enum DateType
-        <Runtime.Serialization.EnumMember(Value:=CInt(DateType.Time))>
+        <Runtime.Serialization.EnumMember(Value:="0")>
         Time = 0
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(DateType.ShortDate))>
+        <Runtime.Serialization.EnumMember(Value:="1")>
         ShortDate = 1
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(DateType.LongDate))>
+        <Runtime.Serialization.EnumMember(Value:="2")>
         LongDate = 2
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(DateType.ShortDateTime))>
+        <Runtime.Serialization.EnumMember(Value:="3")>
         ShortDateTime = 3
     End Enum
 
@@ -87,35 +87,35 @@ Namespace Enums
     <Serializable>
     <Runtime.Serialization.DataContract(Name:=NameOf(ErrorType))>
     Public Enum ErrorType
-        <Runtime.Serialization.EnumMember(Value:=CInt(ErrorType.None))>
+        <Runtime.Serialization.EnumMember(Value:="0")>
         <EditorBrowsable(EditorBrowsableState.Never)>
         None = 0
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(ErrorType.CriticalError))>
+        <Runtime.Serialization.EnumMember(Value:="1")>
         CriticalError = 1
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(ErrorType.Warning))>
+        <Runtime.Serialization.EnumMember(Value:="2")>
         Warning = 2
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(ErrorType.Transfer))>
+        <Runtime.Serialization.EnumMember(Value:="3")>
         Transfer = 3
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(ErrorType.DisplayOnly))>
+        <Runtime.Serialization.EnumMember(Value:="4")>
         DisplayOnly = 4
     End Enum
 
     <Serializable>
     <Runtime.Serialization.DataContract(Name:=NameOf(InsCollectionListBoxType))>
     Public Enum InsCollectionListBoxType
-        <Runtime.Serialization.EnumMember(Value:=CInt(InsCollectionListBoxType.NotAssigned))>
+        <Runtime.Serialization.EnumMember(Value:="0")>
         NotAssigned = 0
-        <Runtime.Serialization.EnumMember(Value:=CInt(InsCollectionListBoxType.Driver))>
+        <Runtime.Serialization.EnumMember(Value:="1")>
         Driver = 1
-        <Runtime.Serialization.EnumMember(Value:=CInt(InsCollectionListBoxType.Vehicle))>
+        <Runtime.Serialization.EnumMember(Value:="2")>
         Vehicle = 2
-        <Runtime.Serialization.EnumMember(Value:=CInt(InsCollectionListBoxType.Applicant))>
+        <Runtime.Serialization.EnumMember(Value:="3")>
         Applicant = 3
-        <Runtime.Serialization.EnumMember(Value:=CInt(InsCollectionListBoxType.Location))>
+        <Runtime.Serialization.EnumMember(Value:="4")>
         Location = 4
     End Enum
 End Namespace

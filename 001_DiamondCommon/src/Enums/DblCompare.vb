@@ -7,13 +7,13 @@ Namespace Enums
     <Serializable>
     <Runtime.Serialization.DataContract(Name:=NameOf(DblCompare))>
     Public Enum DblCompare
-        <Runtime.Serialization.EnumMember(Value:=CInt(Enums.DblCompare.LessThan))>
+        <Runtime.Serialization.EnumMember(Value:="0")>
         LessThan = 0
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(Enums.DblCompare.EqualTo))>
+        <Runtime.Serialization.EnumMember(Value:="1")>
         EqualTo = 1
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(Enums.DblCompare.GreaterThan))>
+        <Runtime.Serialization.EnumMember(Value:="2")>
         GreaterThan = 2
     End Enum
 End Namespace

@@ -9,22 +9,22 @@ Namespace Enums
     <Runtime.Serialization.DataContract(Name:=NameOf(DependentCoverageConditionType))>
     Public Enum DependentCoverageConditionType
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(Enums.DependentCoverageConditionType.UnAssigned))>
+        <Runtime.Serialization.EnumMember(Value:="-1")>
         UnAssigned = -1
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(Enums.DependentCoverageConditionType.NA))>
+        <Runtime.Serialization.EnumMember(Value:="0")>
         NA = 0
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(Enums.DependentCoverageConditionType.AndAlsoNotHasCoverage))>
+        <Runtime.Serialization.EnumMember(Value:="1")>
         AndAlsoNotHasCoverage = 1
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(Enums.DependentCoverageConditionType.AndAlsoHasCoverage))>
+        <Runtime.Serialization.EnumMember(Value:="2")>
         AndAlsoHasCoverage = 2
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(Enums.DependentCoverageConditionType.OrElseHasCoverage))>
+        <Runtime.Serialization.EnumMember(Value:="3")>
         OrElseHasCoverage = 3
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(Enums.DependentCoverageConditionType.OrElseNotHasCoverage))>
+        <Runtime.Serialization.EnumMember(Value:="4")>
         OrElseNotHasCoverage = 4
 
     End Enum

@@ -8,22 +8,22 @@ Namespace Enums
     <Runtime.Serialization.DataContract(Name:=NameOf(DocumentTypes))>
     Public Enum DocumentTypes
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(DocumentTypes.All))>
+        <Runtime.Serialization.EnumMember(Value:="0")>
         All = 0
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(DocumentTypes.ApplicationPreview))>
+        <Runtime.Serialization.EnumMember(Value:="9")>
         ApplicationPreview = 9
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(DocumentTypes.IDCards))>
+        <Runtime.Serialization.EnumMember(Value:="7")>
         IDCards = 7
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(DocumentTypes.Invoice))>
+        <Runtime.Serialization.EnumMember(Value:="6")>
         Invoice = 6
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(DocumentTypes.NewBusinessApplication))>
+        <Runtime.Serialization.EnumMember(Value:="8")>
         NewBusinessApplication = 8
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(DocumentTypes.NewBusinessDec))>
+        <Runtime.Serialization.EnumMember(Value:="1")>
         NewBusinessDec = 1
 
     End Enum

@@ -8,30 +8,30 @@ Namespace Enums
     <Runtime.Serialization.DataContract(Name:=NameOf(DriverProcessingData))>
     Public Enum DriverProcessingData
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(DriverProcessingData.CreditScore))>
+        <Runtime.Serialization.EnumMember(Value:="0")>
         CreditScore = 0
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(DriverProcessingData.Employment))>
+        <Runtime.Serialization.EnumMember(Value:="1")>
         Employment = 1
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(DriverProcessingData.FilingInfo))>
+        <Runtime.Serialization.EnumMember(Value:="2")>
         FilingInfo = 2
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(DriverProcessingData.PolicyUnderwriting))>
+        <Runtime.Serialization.EnumMember(Value:="3")>
         PolicyUnderwriting = 3
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(DriverProcessingData.LossHistory))>
+        <Runtime.Serialization.EnumMember(Value:="4")>
         LossHistory = 4
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(DriverProcessingData.Modifier))>
+        <Runtime.Serialization.EnumMember(Value:="5")>
         Modifier = 5
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(DriverProcessingData.TieringInfo))>
+        <Runtime.Serialization.EnumMember(Value:="6")>
         TieringInfo = 6
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(DriverProcessingData.PhoneEmail))>
+        <Runtime.Serialization.EnumMember(Value:="7")>
         PhoneEmail = 7
-        <Runtime.Serialization.EnumMember(Value:=CInt(DriverProcessingData.Violations))>
+        <Runtime.Serialization.EnumMember(Value:="8")>
         Violations = 8
 
     End Enum

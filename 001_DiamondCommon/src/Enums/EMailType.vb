@@ -10,29 +10,29 @@ Namespace Enums
     <Serializable>
     <Runtime.Serialization.DataContract(Name:=NameOf(EMailType))>
     Public Enum EMailType
-        <Runtime.Serialization.EnumMember(Value:=CInt(EMailType.BLANK))>
+        <Runtime.Serialization.EnumMember(Value:="-1")>
         BLANK = -1
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(EMailType.None))>
+        <Runtime.Serialization.EnumMember(Value:="0")>
         <EditorBrowsable(EditorBrowsableState.Never)>
         None = 0
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(EMailType.Home))>
+        <Runtime.Serialization.EnumMember(Value:="1")>
         Home = 1
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(EMailType.Business))>
+        <Runtime.Serialization.EnumMember(Value:="2")>
         Business = 2
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(EMailType.Other))>
+        <Runtime.Serialization.EnumMember(Value:="3")>
         Other = 3
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(EMailType.Commissions))>
+        <Runtime.Serialization.EnumMember(Value:="4")>
         Commissions = 4
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(EMailType.Documents))>
+        <Runtime.Serialization.EnumMember(Value:="5")>
         Documents = 5
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(EMailType.PremiumBilling))>
+        <Runtime.Serialization.EnumMember(Value:="6")>
         PremiumBilling = 6
     End Enum
 End Namespace

@@ -12,102 +12,102 @@ Namespace Enums
         ''' Values run from 1 to 30 without gaps, each one higher than the last. New members go at
         ''' 31 and up rather than reusing a number.
         ''' </summary>
-        <Runtime.Serialization.EnumMember(Value:=CInt(FieldAlias.LocationProgramTypeId))>
+        <Runtime.Serialization.EnumMember(Value:="1")>
         LocationProgramTypeId = 1
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(FieldAlias.PolicyLevelProgramTypeId))>
+        <Runtime.Serialization.EnumMember(Value:="2")>
         PolicyLevelProgramTypeId = 2
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(FieldAlias.UserCategoryId))>
+        <Runtime.Serialization.EnumMember(Value:="3")>
         UserCategoryId = 3
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(FieldAlias.DriverTierTypeId))>
+        <Runtime.Serialization.EnumMember(Value:="4")>
         DriverTierTypeId = 4
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(FieldAlias.PriorCarrierPreviousInsurerTypeId))>
+        <Runtime.Serialization.EnumMember(Value:="5")>
         PriorCarrierPreviousInsurerTypeId = 5
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(FieldAlias.FirstNonDeletedLocationProgramTypeId))>
+        <Runtime.Serialization.EnumMember(Value:="6")>
         FirstNonDeletedLocationProgramTypeId = 6
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(FieldAlias.PolicyLevelLiabilityOptionId))>
+        <Runtime.Serialization.EnumMember(Value:="7")>
         PolicyLevelLiabilityOptionId = 7
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(FieldAlias.PolicyLevelEntityTypeId))>
+        <Runtime.Serialization.EnumMember(Value:="8")>
         PolicyLevelEntityTypeId = 8
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(FieldAlias.PackagePartsHasPackagePartTypeId))>
+        <Runtime.Serialization.EnumMember(Value:="9")>
         PackagePartsHasPackagePartTypeId = 9
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(FieldAlias.PackagePartTypeId))>
+        <Runtime.Serialization.EnumMember(Value:="10")>
         PackagePartTypeId = 10
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(FieldAlias.PolicyInfosHasPolicyTypeId))>
+        <Runtime.Serialization.EnumMember(Value:="11")>
         PolicyInfosHasPolicyTypeId = 11
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(FieldAlias.PolicyInformationCoveragesHaveCoverageCodeId))>
+        <Runtime.Serialization.EnumMember(Value:="12")>
         PolicyInformationCoveragesHaveCoverageCodeId = 12
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(FieldAlias.PolicyInfoPolicyTypeId))>
+        <Runtime.Serialization.EnumMember(Value:="13")>
         PolicyInfoPolicyTypeId = 13
 
         ''' <summary>
         ''' This member (14) and the next one (15) differ by one word and one number. Picking the
         ''' wrong one still compiles and serializes.
         ''' </summary>
-        <Runtime.Serialization.EnumMember(Value:=CInt(FieldAlias.UnderlyingPolicyInfosHaveActivePolicyTypeId))>
+        <Runtime.Serialization.EnumMember(Value:="14")>
         UnderlyingPolicyInfosHaveActivePolicyTypeId = 14
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(FieldAlias.UnderlyingPolicyInfosHavePolicyTypeId))>
+        <Runtime.Serialization.EnumMember(Value:="15")>
         UnderlyingPolicyInfosHavePolicyTypeId = 15
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(FieldAlias.UnderlyingPolicyInfoHasLobId))>
+        <Runtime.Serialization.EnumMember(Value:="16")>
         UnderlyingPolicyInfoHasLobId = 16
 
         ''' <summary>
         ''' The long name has no effect on the wire, since the serialized value is the number 17,
         ''' not the name.
         ''' </summary>
-        <Runtime.Serialization.EnumMember(Value:=CInt(FieldAlias.DifferenceBetweenEffectiveDateAndFirstNonDeletedLocationModifierDate))>
+        <Runtime.Serialization.EnumMember(Value:="17")>
         DifferenceBetweenEffectiveDateAndFirstNonDeletedLocationModifierDate = 17
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(FieldAlias.UnderlyingPolicyInfoCoveragesHaveCoverageCodeId))>
+        <Runtime.Serialization.EnumMember(Value:="18")>
         UnderlyingPolicyInfoCoveragesHaveCoverageCodeId = 18
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(FieldAlias.PersonalUmbrellaProgramTypeId))>
+        <Runtime.Serialization.EnumMember(Value:="19")>
         PersonalUmbrellaProgramTypeId = 19
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(FieldAlias.FarmMachineryOpenPerilsScheduledItemCategory))>
+        <Runtime.Serialization.EnumMember(Value:="20")>
         FarmMachineryOpenPerilsScheduledItemCategory = 20
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(FieldAlias.ObjectIsNew))>
+        <Runtime.Serialization.EnumMember(Value:="21")>
         ObjectIsNew = 21
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(FieldAlias.ClaimSubmissionStatus))>
+        <Runtime.Serialization.EnumMember(Value:="22")>
         ClaimSubmissionStatus = 22
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(FieldAlias.ClaimAutomaticAssignmentEnabled))>
+        <Runtime.Serialization.EnumMember(Value:="23")>
         ClaimAutomaticAssignmentEnabled = 23
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(FieldAlias.ClaimSubmissionFeaturesEnabled))>
+        <Runtime.Serialization.EnumMember(Value:="24")>
         ClaimSubmissionFeaturesEnabled = 24
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(FieldAlias.ClaimFeatureAutomaticAssignmentEnabled))>
+        <Runtime.Serialization.EnumMember(Value:="25")>
         ClaimFeatureAutomaticAssignmentEnabled = 25
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(FieldAlias.DamageEvaluationEnabled))>
+        <Runtime.Serialization.EnumMember(Value:="26")>
         DamageEvaluationEnabled = 26
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(FieldAlias.TransactionTypeId))>
+        <Runtime.Serialization.EnumMember(Value:="27")>
         TransactionTypeId = 27
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(FieldAlias.LocationFormTypeId))>
+        <Runtime.Serialization.EnumMember(Value:="28")>
         LocationFormTypeId = 28
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(FieldAlias.BillMethodId))>
+        <Runtime.Serialization.EnumMember(Value:="29")>
         BillMethodId = 29
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(FieldAlias.PolicyStatusCodeId))>
+        <Runtime.Serialization.EnumMember(Value:="30")>
         PolicyStatusCodeId = 30
 
     End Enum

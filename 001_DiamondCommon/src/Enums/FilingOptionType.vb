@@ -7,13 +7,13 @@ Namespace Enums
     <Runtime.Serialization.DataContract(Name:=NameOf(FilingOptionType))>
     Public Enum FilingOptionType As Byte
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(FilingOptionType.NA))>
+        <Runtime.Serialization.EnumMember(Value:="0")>
         NA = 0
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(FilingOptionType.Term))>
+        <Runtime.Serialization.EnumMember(Value:="1")>
         Term = 1
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(FilingOptionType.OpenEnded))>
+        <Runtime.Serialization.EnumMember(Value:="2")>
         OpenEnded = 2
 
     End Enum

@@ -8,16 +8,16 @@ Namespace Enums
     <Runtime.Serialization.DataContract(Name:=NameOf(GenericProcessLogStatusType))>
     Public Enum GenericProcessLogStatusType
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(GenericProcessLogStatusType.Undetermined))>
+        <Runtime.Serialization.EnumMember(Value:="0")>
         Undetermined = 0
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(GenericProcessLogStatusType.Running))>
+        <Runtime.Serialization.EnumMember(Value:="1")>
         Running = 1
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(GenericProcessLogStatusType.Completed))>
+        <Runtime.Serialization.EnumMember(Value:="2")>
         Completed = 2
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(GenericProcessLogStatusType.Failed))>
+        <Runtime.Serialization.EnumMember(Value:="3")>
         Failed = 3
 
     End Enum

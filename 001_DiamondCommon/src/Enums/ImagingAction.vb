@@ -7,13 +7,13 @@ Namespace Enums
     <Runtime.Serialization.DataContract(Name:=NameOf(ImagingAction))>
     Public Enum ImagingAction
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(ImagingAction.Search))>
+        <Runtime.Serialization.EnumMember(Value:="1")>
         Search = 1
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(ImagingAction.Import))>
+        <Runtime.Serialization.EnumMember(Value:="2")>
         Import = 2
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(ImagingAction.PrintBC))>
+        <Runtime.Serialization.EnumMember(Value:="3")>
         PrintBC = 3
 
     End Enum

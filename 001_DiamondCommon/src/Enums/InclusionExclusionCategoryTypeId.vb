@@ -8,19 +8,19 @@ Namespace Enums
     <Runtime.Serialization.DataContract(Name:=NameOf(InclusionExclusionCategoryTypeId))>
     Public Enum InclusionExclusionCategoryTypeId
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(InclusionExclusionCategoryTypeId.NotAssigned))>
+        <Runtime.Serialization.EnumMember(Value:="0")>
         NotAssigned = 0
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(InclusionExclusionCategoryTypeId.InclusionExclusion))>
+        <Runtime.Serialization.EnumMember(Value:="1")>
         InclusionExclusion = 1
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(InclusionExclusionCategoryTypeId.NamedIndividual))>
+        <Runtime.Serialization.EnumMember(Value:="2")>
         NamedIndividual = 2
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(InclusionExclusionCategoryTypeId.BarnBuilding))>
+        <Runtime.Serialization.EnumMember(Value:="3")>
         BarnBuilding = 3
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(InclusionExclusionCategoryTypeId.Waivers))>
+        <Runtime.Serialization.EnumMember(Value:="4")>
         Waivers = 4
 
 

@@ -9,22 +9,22 @@ Namespace Enums
     <Runtime.Serialization.DataContract(Name:=NameOf(InclusionExclusionParentTypeId))>
     Public Enum InclusionExclusionParentTypeId
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(InclusionExclusionParentTypeId.NotAssigned))>
+        <Runtime.Serialization.EnumMember(Value:="0")>
         NotAssigned = 0
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(InclusionExclusionParentTypeId.PolicyLevel))>
+        <Runtime.Serialization.EnumMember(Value:="1")>
         PolicyLevel = 1
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(InclusionExclusionParentTypeId.Location))>
+        <Runtime.Serialization.EnumMember(Value:="2")>
         Location = 2
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(InclusionExclusionParentTypeId.InlandMarineCoverage))>
+        <Runtime.Serialization.EnumMember(Value:="3")>
         InlandMarineCoverage = 3
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(InclusionExclusionParentTypeId.BarnBuilding))>
+        <Runtime.Serialization.EnumMember(Value:="4")>
         BarnBuilding = 4
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(InclusionExclusionParentTypeId.InlandMarine))>
+        <Runtime.Serialization.EnumMember(Value:="5")>
         InlandMarine = 5
 
     End Enum

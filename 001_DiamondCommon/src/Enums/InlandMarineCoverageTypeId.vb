@@ -8,25 +8,25 @@ Namespace Enums
     <Runtime.Serialization.DataContract(Name:=NameOf(InlandMarineCoverageTypeId))>
     Public Enum InlandMarineCoverageTypeId
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(InlandMarineCoverageTypeId.None))>
+        <Runtime.Serialization.EnumMember(Value:="0")>
         None = 0
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(InlandMarineCoverageTypeId.Min))>
+        <Runtime.Serialization.EnumMember(Value:="1")>
         Min = 1
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(InlandMarineCoverageTypeId.Other))>
+        <Runtime.Serialization.EnumMember(Value:="2")>
         Other = 2
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(InlandMarineCoverageTypeId.GeneralFloater))>
+        <Runtime.Serialization.EnumMember(Value:="3")>
         GeneralFloater = 3
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(InlandMarineCoverageTypeId.Farm))>
+        <Runtime.Serialization.EnumMember(Value:="4")>
         Farm = 4
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(InlandMarineCoverageTypeId.PersonalArticles))>
+        <Runtime.Serialization.EnumMember(Value:="5")>
         PersonalArticles = 5
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(InlandMarineCoverageTypeId.Exhibit))>
+        <Runtime.Serialization.EnumMember(Value:="6")>
         Exhibit = 6
 
     End Enum

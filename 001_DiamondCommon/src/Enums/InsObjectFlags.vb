@@ -9,18 +9,18 @@ Namespace Enums
     <Runtime.Serialization.DataContract(Name:=NameOf(InsObjectFlags))>
     Friend Enum InsObjectFlags
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(InsObjectFlags.IsChanged))>
+        <Runtime.Serialization.EnumMember(Value:="1")>
         IsChanged = 1
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(InsObjectFlags.ShouldLoad))>
+        <Runtime.Serialization.EnumMember(Value:="2")>
         ShouldLoad = 2
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(InsObjectFlags.ShouldSave))>
+        <Runtime.Serialization.EnumMember(Value:="4")>
         ShouldSave = 4
 
-        <Runtime.Serialization.EnumMember(Value:=CInt(InsObjectFlags.SupportTransaction))>
+        <Runtime.Serialization.EnumMember(Value:="8")>
         SupportTransaction = 8
-        <Runtime.Serialization.EnumMember(Value:=CInt(InsObjectFlags.ShouldSaveDetermined))>
+        <Runtime.Serialization.EnumMember(Value:="16")>
         ShouldSaveDetermined = 16
 
     End Enum
