@@ -1,5 +1,10 @@
-''' <summary>
-''' This class has no members of its own, so it adds nothing beyond Object.
-''' </summary>
-Public Class IPDetObjWithFireInfo
-End Class
+Namespace Objects.Interfaces
+    ''' <summary>
+    ''' A policy detail object that carries the fire inspections of its property.
+    ''' </summary>
+    Public Interface IPDetObjWithFireInfo
+        Inherits IInsPolicyDetailObject
+
+        Property PropertyInspections As InsCollection(Of Policy.PropertyInspection)
+    End Interface
+End Namespace

@@ -7,6 +7,8 @@ Namespace Objects.Interfaces
 	Public Interface IObjWithUnitNum
         Inherits IInsObject
 
+        Property UnitNum As IdValue
+
         ''' <summary>
         ''' Both return member names as plain strings. Renaming the parent property or field breaks
         ''' them without a compile error.

@@ -3,7 +3,7 @@ Namespace Objects.Interfaces
     ''' PackageUnitNum is an IdValue, unlike PackagePartNum, which is a plain Integer.
     ''' </summary>
     Public Interface IPDetObjWithPackageUnitNum
-        Inherits IPDetObjWithPackagePartNum, IPDetObjWithDisplayNum
+        Inherits IPDetObjWithPackagePartNum, IPDetObjWithDisplayNum, IPDetObjWithUnitNum
 
         Property PackageUnitNum As IdValue
     End Interface

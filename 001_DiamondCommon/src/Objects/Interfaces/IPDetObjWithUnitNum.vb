@@ -3,8 +3,6 @@ Namespace Objects.Interfaces
     ''' Every contract that inherits this one must implement SetParentNums as well.
     ''' </summary>
     Public Interface IPDetObjWithUnitNum
-        Inherits IInsPolicyDetailObject, IObjWithUnitNum
-
-        Sub SetParentNums(ByVal parentDatas As ParentData())
+        Inherits IPDetObjBase
     End Interface
 End Namespace

@@ -1,0 +1,11 @@
+Namespace Objects.Interfaces
+    ''' <summary>
+    ''' A policy detail object rated with a fire protection class.
+    ''' </summary>
+    Public Interface IPDetObjWithProtectionClass
+        Inherits IInsPolicyDetailObject
+
+        Property ProtectionClass As String
+        Property ProtectionClassId As Integer
+    End Interface
+End Namespace
