@@ -110,10 +110,4 @@ Partial Public Module Extensions
     Next
   End Function
 
-  Public Enum ForEachChildPredicateResult
-    Done = 0
-    Proceed = 1
-    Remove = 2
-  End Enum
-
 End Module

@@ -4,6 +4,32 @@ Imports Diamond.Common.Objects.Interfaces
 
 Namespace Objects
     ''' <summary>
+    ''' A child property descriptor seen without its types: the Children lists of InsObject hold
+    ''' these, and the recursive walks (ResetIsChangedAfterLoad, ShouldSaveRecursive, ForEachChild)
+    ''' read and write the child through them.
+    ''' </summary>
+    Public MustInherit Class Child
+
+        Public MustOverride ReadOnly Property IsCollectionType As Boolean
+        Public MustOverride ReadOnly Property PropertyName As String
+        Public MustOverride ReadOnly Property Type As Type
+        Public MustOverride ReadOnly Property InsObjectType As Type
+
+        ''' <summary>The child as a collection; a single child comes back in a one-item collection.</summary>
+        Public MustOverride Function GetValueAsIInsCollection(ByVal parent As InsObject) As IInsCollection
+        Public MustOverride Function GetValue(ByVal parent As InsObject) As IInsObject
+        Public MustOverride Sub SetValue(ByVal parent As InsObject, ByVal value As IInsObject)
+
+    End Class
+
+    ''' <summary>
+    ''' A child property descriptor of a given parent type.
+    ''' </summary>
+    Public MustInherit Class Child(Of parentType As InsObject)
+        Inherits Child
+    End Class
+
+    ''' <summary>
     ''' Describes one child property of parentType through a getter and a setter delegate, so
     ''' callers holding only an InsObject can read or assign it. In builds without DEBUG, a parent
     ''' or value of the wrong type is not reported: reads return Nothing and writes are skipped.

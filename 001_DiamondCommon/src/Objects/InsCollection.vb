@@ -396,7 +396,7 @@ Namespace Objects
         End Property
 
         Private m_nActiveIndex As Integer = 0
-        Public Property CurrentItemIndex() As Integer
+        Public Property CurrentItemIndex() As Integer Implements IInsCollection.CurrentItemIndex
             Get
                 Return m_nActiveIndex
             End Get
@@ -895,13 +895,13 @@ Namespace Objects
                     ' implementing both only gets DetailStatusCode set.
                     Dim myType As IInsPolicyDetailObject = TryCast(Items(x), IInsPolicyDetailObject)
                     If myType IsNot Nothing Then
-                        myType.DetailStatusCode = StatusCodeEnum.Deleted
+                        myType.DetailStatusCode = Enums.StatusCode.Deleted
                         x += 1
 
                     Else
                         Dim statusType As IStatusCode = TryCast(Items(x), IStatusCode)
                         If statusType IsNot Nothing Then
-                            statusType.StatusCode = StatusCodeEnum.Deleted
+                            statusType.StatusCode = Enums.StatusCode.Deleted
                             x += 1
                         Else
                             ' Existing items that implement neither interface are left unchanged.
@@ -931,7 +931,7 @@ Namespace Objects
             End If
         End Sub
 
-        Public Overridable Function IndexForItem(ByVal check As T) As Integer
+        Public Overridable Function IndexForItem(ByVal check As T) As Integer Implements IInsCollection(Of T).IndexForItem
             Dim lastIndex As Integer = Me.Count - 1
             ' A Nothing argument always gives -1. Nothing is never stored, so there is nothing to
             ' match.
@@ -1261,7 +1261,7 @@ Namespace Objects
         ''' </summary>
         ''' <remarks>This call will be made to determine whether or not this object should be loaded.  If the 
         ''' collection is empty for whatever reason, there is no need to attempt a load.</remarks>
-        Public Sub DetermineCollectionShouldLoad()
+        Public Sub DetermineCollectionShouldLoad() Implements IInsCollection.DetermineCollectionShouldLoad
             ' This only ever lowers ShouldLoad to False. Only ResetAfterLoad or deserialization
             ' raises it again.
             If Me.Count = 0 Then
@@ -1274,7 +1274,7 @@ Namespace Objects
         ''' </summary>
         ''' <remarks>Resets the State of this collection so subsiquent calls to 
         ''' DetermineCollectionShouldLoad will make it callable if empty.</remarks>
-        Public Sub ResetAfterLoad()
+        Public Sub ResetAfterLoad() Implements IInsCollection.ResetAfterLoad
             Me.ShouldLoad = True
         End Sub
 
@@ -1288,7 +1288,7 @@ Namespace Objects
         ''' <value></value>
         ''' <returns></returns>
         ''' <remarks></remarks>
-        Public Property ShouldLoad() As Boolean
+        Public Property ShouldLoad() As Boolean Implements IInsCollection.ShouldLoad
             Get
                 Return m_ShouldLoad
             End Get
@@ -1328,9 +1328,9 @@ Namespace Objects
             If GetType(T).GetInterface(GetType(IInsPolicyDetailObject).Name) IsNot Nothing Then
                 ' The interface is matched by simple name. IInsPolicyDetailObject wins when T
                 ' implements both interfaces.
-                Return Me.Filter(Function(x) DirectCast(x, IInsPolicyDetailObject).DetailStatusCode <> StatusCodeEnum.Deleted)
+                Return Me.Filter(Function(x) DirectCast(x, IInsPolicyDetailObject).DetailStatusCode <> Enums.StatusCode.Deleted)
             ElseIf GetType(T).GetInterface(GetType(IStatusCode).Name) IsNot Nothing Then
-                Return Me.Filter(Function(x) DirectCast(x, IStatusCode).StatusCode <> StatusCodeEnum.Deleted)
+                Return Me.Filter(Function(x) DirectCast(x, IStatusCode).StatusCode <> Enums.StatusCode.Deleted)
             Else
                 ' For other types, every item is returned. In all cases the result is a new
                 ' collection holding the same instances.
@@ -1517,6 +1517,14 @@ Namespace Objects
                 InternalCurrent = Nothing
             End Sub
 
+        End Structure
+
+        ''' <summary>
+        ''' One key of a multi-key Sort: the value to order by and its direction.
+        ''' </summary>
+        Public Structure SortCondition
+            Public Property Condition As Func(Of T, Object)
+            Public Property Order As SortOrder
         End Structure
 
     End Class

@@ -80,7 +80,7 @@ Namespace Objects
         ''' Data persistence of InsObject can be handled on its own or through a Transaction Controller
         ''' which handles Transactions by adding an InsTransactionManager or implementing IInsTransactionManager.
         ''' </summary>
-        Public Overridable ReadOnly Property TransactionManager As IInsTransactionManager(Of IInsObject)
+        Public Overridable ReadOnly Property TransactionManager As IInsTransactionManager(Of IInsObject) Implements IInsObject.TransactionManager
             Get
                 ' The manager is created on first access. When the current manager's Current is
                 ' Nothing, a new manager is built around the old one and replaces it, so
@@ -719,7 +719,7 @@ Namespace Objects
         ''' <remarks>
         ''' One interesting use for this is like in Less Terms Saving or UpdateViaProperty.
         ''' </remarks>
-        Public Event HasChanged As IBindableObject.HasChangedEventHandler
+        Public Event HasChanged As IBindableObject.HasChangedEventHandler Implements IBindableObject.HasChanged
 
         Public Property IsChanged() As Boolean
             Get

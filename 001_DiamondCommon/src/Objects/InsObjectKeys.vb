@@ -99,7 +99,7 @@ Namespace Objects
 		<DataMember(Name:="UnitNumFieldName", EmitDefaultValue:=False)>
 		Protected m_UnitNumFieldName As String
 
-		Public Property UnitNum As IdValue
+		Public Property UnitNum As IdValue Implements IObjWithUnitNum.UnitNum
 			Get
 				Return m_UnitNum
 			End Get

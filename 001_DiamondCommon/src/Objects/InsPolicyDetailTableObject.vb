@@ -21,7 +21,7 @@ Namespace Objects
 
 #End Region
 
-		Public Overrides Property PolicyId() As Integer
+		Public Overrides Property PolicyId() As Integer Implements Interfaces.IInsPolicyDetailObject.PolicyId
 			Get
 				Return MyBase.PolicyId
 			End Get
@@ -30,7 +30,7 @@ Namespace Objects
 			End Set
 		End Property
 
-		Public Overrides Property PolicyImageNum() As Integer
+		Public Overrides Property PolicyImageNum() As Integer Implements Interfaces.IInsPolicyDetailObject.PolicyImageNum
 			Get
 				Return MyBase.PolicyImageNum
 			End Get

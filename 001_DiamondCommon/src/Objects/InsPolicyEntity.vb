@@ -27,8 +27,7 @@ Namespace Objects
         Protected m_DetailStatusCode As Integer
 
         ''' <summary>
-        ''' PolicyId and PolicyImageNum together satisfy IInsPolicyDetailObject. DetailStatusCode is
-        ''' a plain property outside that interface.
+        ''' PolicyId, PolicyImageNum and DetailStatusCode together satisfy IInsPolicyDetailObject.
         ''' </summary>
         Public Property PolicyId() As Integer Implements Interfaces.IInsPolicyDetailObject.PolicyId
             Get
@@ -48,7 +47,7 @@ Namespace Objects
             End Set
         End Property
 
-        Public Property DetailStatusCode() As Integer
+        Public Property DetailStatusCode() As Integer Implements Interfaces.IInsPolicyDetailObject.DetailStatusCode
             Get
                 Return Me.m_DetailStatusCode
             End Get

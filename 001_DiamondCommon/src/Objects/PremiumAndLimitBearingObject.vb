@@ -360,7 +360,7 @@ Public Class PremiumAndLimitBearingObject
    ''' <summary>
    ''' Writes go through SetFieldValue like every other field of this class.
    ''' </summary>
-   Public Overrides Property PolicyId As Integer
+   Public Overrides Property PolicyId As Integer Implements Interfaces.IInsPolicyDetailObject.PolicyId
       Get
          Return m_PolicyId
       End Get
@@ -369,7 +369,7 @@ Public Class PremiumAndLimitBearingObject
       End Set
    End Property
 
-   Public Overrides Property PolicyImageNum As Integer
+   Public Overrides Property PolicyImageNum As Integer Implements Interfaces.IInsPolicyDetailObject.PolicyImageNum
       Get
          Return m_PolicyImageNum
       End Get

@@ -34,6 +34,10 @@ Namespace Objects.Interfaces
         '''<returns>Object copy of this object</returns>
         Overloads Function MakeCopy(ByVal clearKeys As Boolean) As IInsObject
 
+        Overloads Function MakeCopy(ByVal returnType As Type) As Object
+
+        ReadOnly Property TransactionManager As IInsTransactionManager(Of IInsObject)
+
         '''<summary>
         '''  Populates the calling objects properties with corresponding values from the Source object
         '''</summary>
