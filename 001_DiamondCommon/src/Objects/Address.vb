@@ -1527,7 +1527,7 @@ Namespace Objects
 			End Set
 		End Property
 
-		Public Property TaxCodeAddressMatchTypeId() As Integer
+		Public Property TaxCodeAddressMatchTypeId() As Integer Implements ITaxCodeAddress.TaxCodeAddressMatchTypeId
 			Get
 				Return m_TaxCodeAddressMatchTypeId
 			End Get

@@ -15,7 +15,7 @@ Namespace Objects
     <DataTable("Connection_Company", "Coverage", "", {"policy_id", "policyimage_num", "coverage_num"})>
     Public Class Coverage
         Inherits PremiumAndLimitBearingObject
-        Implements IPDetObjWithDisplayNum, IPDetObjWithAddedDeletedImageNum
+        Implements IPDetObjWithDisplayNum, IPDetObjWithAddedDeletedImageNum, IHasRatingVersion
 
         ''' <summary>
         ''' Rows are keyed by policy_id, policyimage_num and coverage_num. The text fields below are
@@ -435,7 +435,7 @@ Namespace Objects
                    $"Increased({ManualLimitIncreased}), Total({ManualLimitAmount}), FullTerm({FullTermPremium})"
         End Function
 
-        Public Overrides ReadOnly Property PremiumValue(premType As PremiumType) As Decimal
+        Public Overrides Property PremiumValue(premType As PremiumType) As Decimal
             Get
                 ' Only the manual premium comes from CoverageDetail. It is 0 when there is no
                 ' detail, even if the base class holds a value for that type.
@@ -450,6 +450,10 @@ Namespace Objects
                     Return MyBase.PremiumValue(premType)
                 End If
             End Get
+            Set(value As Decimal)
+                ' Writes of every premium type, the manual one too, go to the base class.
+                MyBase.PremiumValue(premType) = value
+            End Set
         End Property
 
 #Region "Private Fields"

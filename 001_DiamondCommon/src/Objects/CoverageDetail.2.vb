@@ -6,33 +6,6 @@ Namespace Objects
   Partial Public Class CoverageDetail
     Inherits InsPolicyDetailTableObject
 
-#Region "Local Variables"
-    ''' <summary>
-    ''' This is the only field whose starting value is not its type's default. A new record reports
-    ''' CoverageBasisTypeId as 1 without any setter having run. The initializer assigns the field
-    ''' directly, so this starting 1 never passes through SetFieldValue. Changing the number changes
-    ''' what every new, untouched record carries.
-    ''' </summary>
-    Private m_CoverageBasisTypeId As Integer = 1
-    ''' <summary>
-    ''' The explicit False here matches the Boolean default, so removing it changes nothing. The
-    ''' same goes for the = 0 on MobileHomeContentsCoverageTypeId.
-    ''' </summary>
-    Private m_IsMineSubsidence As Boolean = False
-    Private m_IsRefrigerationMaintenanceAgreement As Boolean = False
-    Private m_IsBreakdownOrContamination As Boolean = False
-    Private m_IsPowerOutage As Boolean = False
-    ''' <summary>
-    ''' Unlike the string fields above, these three start as String.Empty, not Nothing. A new record
-    ''' returns an empty string for them but Nothing for Buildings, Comments and the like. Code that
-    ''' tests with "Is Nothing" treats the two groups differently.
-    ''' </summary>
-    Private m_NameInformation As String = String.Empty
-    Private m_AddressInformation As String = String.Empty
-    Private m_EmployeeBenefitsProgram As String = String.Empty
-    Private m_MobileHomeContentsCoverageTypeId As Integer = 0
-#End Region
-
 #Region "Properties"
 
     ''' <summary>

@@ -343,10 +343,11 @@ Namespace Objects
         ''' EmitDefaultValue is True here, unlike the members around it, so a CoverageBasisTypeId of
         ''' 0 is still written to the payload. Switching it to False would drop the element whenever
         ''' the value is 0, and readers would then see 0 only because that is the Integer default.
+        ''' A new record starts with 1; the initializer does not go through SetFieldValue.
         ''' </summary>
         <DataMember(Name:="CoverageBasisTypeId", EmitDefaultValue:=True)>
         <DataField("coveragebasistype_id")>
-        Protected m_CoverageBasisTypeId As Integer
+        Protected m_CoverageBasisTypeId As Integer = 1
 
         <DataMember(Name:="RateBasis", EmitDefaultValue:=False)>
         <DataField("rate_basis")>
@@ -466,11 +467,11 @@ Namespace Objects
 
         <DataMember(Name:="IsMineSubsidence", EmitDefaultValue:=False)>
         <DataField("is_mine_subsidence")>
-        Protected m_IsMineSubsidence As Boolean
+        Protected m_IsMineSubsidence As Boolean = False
 
         <DataMember(Name:="IsRefrigerationMaintenanceAgreement", EmitDefaultValue:=False)>
         <DataField("is_refrigeration_maintenance_agreement")>
-        Protected m_IsRefrigerationMaintenanceAgreement As Boolean
+        Protected m_IsRefrigerationMaintenanceAgreement As Boolean = False
 
         <DataMember(Name:="IsRefrigeratedBackupSystem", EmitDefaultValue:=False)>
         <DataField("is_refrigerated_backup_system")>
@@ -478,27 +479,30 @@ Namespace Objects
 
         <DataMember(Name:="IsBreakdownOrContamination", EmitDefaultValue:=False)>
         <DataField("is_breakdown_or_contamination")>
-        Protected m_IsBreakdownOrContamination As Boolean
+        Protected m_IsBreakdownOrContamination As Boolean = False
 
         <DataMember(Name:="IsPowerOutage", EmitDefaultValue:=False)>
         <DataField("is_power_outage")>
-        Protected m_IsPowerOutage As Boolean
+        Protected m_IsPowerOutage As Boolean = False
 
+        ''' <summary>
+        ''' These three start as String.Empty, not Nothing, unlike the other string fields.
+        ''' </summary>
         <DataMember(Name:="NameInformation", EmitDefaultValue:=False)>
         <DataField("name_information")>
-        Protected m_NameInformation As String
+        Protected m_NameInformation As String = String.Empty
 
         <DataMember(Name:="AddressInformation", EmitDefaultValue:=False)>
         <DataField("address_information")>
-        Protected m_AddressInformation As String
+        Protected m_AddressInformation As String = String.Empty
 
         <DataMember(Name:="EmployeeBenefitsProgram", EmitDefaultValue:=False)>
         <DataField("employee_benefits_program")>
-        Protected m_EmployeeBenefitsProgram As String
+        Protected m_EmployeeBenefitsProgram As String = String.Empty
 
         <DataMember(Name:="MobileHomeContentsCoverageTypeId", EmitDefaultValue:=False)>
         <DataField("mobilehomecontentscoveragetype_id")>
-        Protected m_MobileHomeContentsCoverageTypeId As Integer
+        Protected m_MobileHomeContentsCoverageTypeId As Integer = 0
 
         <DataMember(Name:="IfAnyBasis", EmitDefaultValue:=False)>
         <DataField("if_any_basis")>

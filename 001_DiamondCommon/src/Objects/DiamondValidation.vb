@@ -62,8 +62,8 @@ Namespace Objects
 		''' </summary>
 		Public Sub Merge(ByVal other As DiamondValidation)
 			If other Is Nothing OrElse Not other.HasAnyItems Then Return
-			For Each item In other.ValidationItems.ToList()
-				ValidationItems.Add(item)
+			For Each validationItem As ValidationItem In other.ValidationItems.ToList()
+				ValidationItems.Add(validationItem)
 			Next
 		End Sub
 
@@ -72,10 +72,9 @@ Namespace Objects
 		''' </summary>
 		Public Sub MergeWithoutDuplicates(ByVal other As DiamondValidation)
 			If other Is Nothing OrElse Not other.HasAnyItems Then Return
-			For Each item In other.ValidationItems.ToList()
-				Dim candidate = item
+			For Each candidate As ValidationItem In other.ValidationItems.ToList()
 				If Not ValidationItems.Any(Function(x) x IsNot Nothing AndAlso candidate IsNot Nothing AndAlso x.ItemType = candidate.ItemType AndAlso String.Equals(x.Message, candidate.Message, StringComparison.OrdinalIgnoreCase)) Then
-					ValidationItems.Add(item)
+					ValidationItems.Add(candidate)
 				End If
 			Next
 		End Sub
