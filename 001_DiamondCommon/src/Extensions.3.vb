@@ -591,6 +591,62 @@ Partial Public Module Extensions
 
 #End Region
 
+#Region " XElement Extensions "
+
+    <Extension()>
+    Public Function GetAttribute(element As XElement, attributeName As String) As XAttribute
+        ' The name is matched on its local part, ignoring case, as web attribute names are.
+        If element Is Nothing OrElse String.IsNullOrEmpty(attributeName) Then Return Nothing
+        Return element.Attributes().FirstOrDefault(Function(a) String.Compare(a.Name.LocalName, attributeName, StringComparison.OrdinalIgnoreCase) = 0)
+    End Function
+
+    <Extension()>
+    Public Function HasAttribute(element As XElement, attributeName As String) As Boolean
+        Return GetAttribute(element, attributeName) IsNot Nothing
+    End Function
+
+    <Extension()>
+    Public Function GetAttributeValue(element As XElement, attributeName As String, Optional defaultValue As String = Nothing) As String
+        ' As for web attributes, a Nothing default becomes an empty string.
+        If defaultValue Is Nothing Then defaultValue = String.Empty
+        Dim attribute As XAttribute = GetAttribute(element, attributeName)
+        Return If(attribute IsNot Nothing, attribute.Value, defaultValue)
+    End Function
+
+    ''' <summary>
+    ''' Writes the web attributes onto the element, in the dictionary's order, skipping the ignored
+    ''' names and any whose value is Nothing or blank. An attribute the element already has is
+    ''' overwritten.
+    ''' </summary>
+    <Extension()>
+    Public Sub AddAttributes(element As XElement, webAttributes As WebAttributeDictionary, ignoredAttributes As IEnumerable(Of String))
+        AddAttributes(element, webAttributes, ignoredAttributes, False)
+    End Sub
+
+    ''' <summary>
+    ''' As AddAttributes, but blank values are written too, as empty strings.
+    ''' </summary>
+    <Extension()>
+    Public Sub AddAttributesWithBlankValues(element As XElement, webAttributes As WebAttributeDictionary, ignoredAttributes As IEnumerable(Of String))
+        AddAttributes(element, webAttributes, ignoredAttributes, True)
+    End Sub
+
+    Private Sub AddAttributes(element As XElement, webAttributes As WebAttributeDictionary, ignoredAttributes As IEnumerable(Of String), withBlankValues As Boolean)
+        If element Is Nothing OrElse webAttributes.SafeCount() = 0 Then Exit Sub
+        Dim hasIgnoredAttributes As Boolean = ignoredAttributes.SafeCount > 0
+        For Each webAttribute As WebAttribute In webAttributes.Values
+            If webAttribute Is Nothing OrElse String.IsNullOrWhiteSpace(webAttribute.Name) Then Continue For
+            If hasIgnoredAttributes AndAlso ignoredAttributes.Contains(webAttribute.Name, StringComparer.OrdinalIgnoreCase) Then Continue For
+            Dim value As String = Convert.ToString(webAttribute.Value)
+            ' Dates are written as date-only text, the form the loaders read back.
+            If TypeOf webAttribute.Value Is InsDateTime Then value = DirectCast(webAttribute.Value, InsDateTime).DateTime.ToShortDateString()
+            If Not withBlankValues AndAlso String.IsNullOrWhiteSpace(value) Then Continue For
+            element.SetAttributeValue(webAttribute.Name, If(value, String.Empty))
+        Next
+    End Sub
+
+#End Region
+
 #Region " WebControl Extensions "
 
     <Extension()>

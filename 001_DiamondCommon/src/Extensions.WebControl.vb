@@ -162,6 +162,15 @@ Partial Public Module Extensions
         End If
     End Sub
 
+    ''' <summary>
+    ''' Registers of precompiled site assemblies (App_Web_*, App_Code) name a build of the site
+    ''' rather than a control library, so they lose to any other register of the same prefix.
+    ''' </summary>
+    Private Function IsPrecompiledWebRegister(webRegister As WebRegister) As Boolean
+        Return webRegister IsNot Nothing AndAlso webRegister.HasAssembly AndAlso
+            (webRegister.Assembly.StartsWith("App_Web_", StringComparison.OrdinalIgnoreCase) OrElse webRegister.Assembly.StartsWith("App_Code", StringComparison.OrdinalIgnoreCase))
+    End Function
+
     <Extension()> Public Function GetTagPrefix(ByVal webControl As WebControl) As String
         Dim tagPrefix As String = String.Empty
 

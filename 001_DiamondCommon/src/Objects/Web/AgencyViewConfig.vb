@@ -15,7 +15,7 @@ Namespace Objects.Web
 ''' payload comes back as its CLR default (False, 0 or Nothing), not as the initializer value.
 ''' </summary>
 <Serializable>
-<Table("Connection_Diamond", "WebVersionControllerConfig", originalClass:="cx.WebVersionControllerConfig", originalTable:="WebVersionControllerConfig", keys:={"webversion_id", "webversioncontrollerconfig_id"})>
+<Table("Connection_Diamond", "WebVersionControllerConfig", Nothing, "cx.WebVersionControllerConfig", "WebVersionControllerConfig", "webversion_id", "webversioncontrollerconfig_id")>
 <DataContract(Namespace:="http://www.ralrolor.com/common/objects/1.0")>
 <KnownType(GetType(AgencyViewTopBottomConfig))>
 Public Class AgencyViewConfig

@@ -3,7 +3,7 @@ Imports System.Xml.Linq
 Imports Diamond.Common.Composer.Objects
 Imports Diamond.Common.Composer.Objects.Web
 Imports Diamond.Common.Objects
-Imports Insuresoft.RuleEngine.Common
+Imports Ralrolor.RuleEngine.Common
 
 Namespace Objects.Web
 
@@ -246,39 +246,39 @@ Namespace Objects.Web
         ''' ShowDocumentLibraryOnQuoteButton are not. Passing Nothing throws on the first property
         ''' read. An empty list means these nine flags match.
         ''' </summary>
-        Function Compare(otherAgencyTopBottomViewConfig As AgencyViewTopBottomConfig) As List(Of Insuresoft.RuleEngine.Common.ComponentChanges)
+        Function Compare(otherAgencyTopBottomViewConfig As AgencyViewTopBottomConfig) As List(Of Ralrolor.RuleEngine.Common.ComponentChanges)
 
-            Dim lCollOfComponentChanges As New List(Of Insuresoft.RuleEngine.Common.ComponentChanges)
+            Dim lCollOfComponentChanges As New List(Of Ralrolor.RuleEngine.Common.ComponentChanges)
 
             If (Not Me.ShowPolicyNav = otherAgencyTopBottomViewConfig.ShowPolicyNav) Then
                 ' Each entry records this instance's value, not the other's. The Boolean turns
                 ' into "True" or "False" in the text, for example "show tabs has been set to
                 ' False". Each check passes its own number, 1 to 9, in the order written.
-                Insuresoft.RuleEngine.Common.Common.AddComponentChangesToList(lCollOfComponentChanges, "show policy navigation has been set to " & Me.ShowPolicyNav, "ShowPolicyNav", Me.ShowPolicyNav, 1, Nothing, 0)
+                Ralrolor.RuleEngine.Common.Common.AddComponentChangesToList(lCollOfComponentChanges, "show policy navigation has been set to " & Me.ShowPolicyNav, "ShowPolicyNav", Me.ShowPolicyNav, 1, Nothing, 0)
             End If
             If (Not Me.ShowPolicyInfo = otherAgencyTopBottomViewConfig.ShowPolicyInfo) Then
-                Insuresoft.RuleEngine.Common.Common.AddComponentChangesToList(lCollOfComponentChanges, "show policy info has been set to " & Me.ShowPolicyInfo, "ShowPolicyInfo", Me.ShowPolicyInfo, 2, Nothing, 0)
+                Ralrolor.RuleEngine.Common.Common.AddComponentChangesToList(lCollOfComponentChanges, "show policy info has been set to " & Me.ShowPolicyInfo, "ShowPolicyInfo", Me.ShowPolicyInfo, 2, Nothing, 0)
             End If
             If (Not Me.ShowNavButtons = otherAgencyTopBottomViewConfig.ShowNavButtons) Then
-                Insuresoft.RuleEngine.Common.Common.AddComponentChangesToList(lCollOfComponentChanges, "show navigation buttons has been set to " & Me.ShowNavButtons, "ShowNavButtons", Me.ShowNavButtons, 3, Nothing, 0)
+                Ralrolor.RuleEngine.Common.Common.AddComponentChangesToList(lCollOfComponentChanges, "show navigation buttons has been set to " & Me.ShowNavButtons, "ShowNavButtons", Me.ShowNavButtons, 3, Nothing, 0)
             End If
             If (Not Me.ShowTabs = otherAgencyTopBottomViewConfig.ShowTabs) Then
-                Insuresoft.RuleEngine.Common.Common.AddComponentChangesToList(lCollOfComponentChanges, "show tabs has been set to " & Me.ShowTabs, "ShowTabs", Me.ShowTabs, 4, Nothing, 0)
+                Ralrolor.RuleEngine.Common.Common.AddComponentChangesToList(lCollOfComponentChanges, "show tabs has been set to " & Me.ShowTabs, "ShowTabs", Me.ShowTabs, 4, Nothing, 0)
             End If
             If (Not Me.ShowCancelQuoteButton = otherAgencyTopBottomViewConfig.ShowCancelQuoteButton) Then
-                Insuresoft.RuleEngine.Common.Common.AddComponentChangesToList(lCollOfComponentChanges, "show cancel quote button has been set to " & Me.ShowCancelQuoteButton, "ShowCancelQuoteButton", Me.ShowCancelQuoteButton, 5, Nothing, 0)
+                Ralrolor.RuleEngine.Common.Common.AddComponentChangesToList(lCollOfComponentChanges, "show cancel quote button has been set to " & Me.ShowCancelQuoteButton, "ShowCancelQuoteButton", Me.ShowCancelQuoteButton, 5, Nothing, 0)
             End If
             If (Not Me.ShowCancelReinstatementQuoteButton = otherAgencyTopBottomViewConfig.ShowCancelReinstatementQuoteButton) Then
-                Insuresoft.RuleEngine.Common.Common.AddComponentChangesToList(lCollOfComponentChanges, "show cancel reinstatement button has been set to " & Me.ShowCancelReinstatementQuoteButton, "ShowCancelReinstatementQuoteButton", Me.ShowCancelReinstatementQuoteButton, 6, Nothing, 0)
+                Ralrolor.RuleEngine.Common.Common.AddComponentChangesToList(lCollOfComponentChanges, "show cancel reinstatement button has been set to " & Me.ShowCancelReinstatementQuoteButton, "ShowCancelReinstatementQuoteButton", Me.ShowCancelReinstatementQuoteButton, 6, Nothing, 0)
             End If
             If (Not Me.ShowQuoteSection = otherAgencyTopBottomViewConfig.ShowQuoteSection) Then
-                Insuresoft.RuleEngine.Common.Common.AddComponentChangesToList(lCollOfComponentChanges, "show quote type radio buttons has been set to " & Me.ShowQuoteSection, "ShowQuoteSection", Me.ShowQuoteSection, 7, Nothing, 0)
+                Ralrolor.RuleEngine.Common.Common.AddComponentChangesToList(lCollOfComponentChanges, "show quote type radio buttons has been set to " & Me.ShowQuoteSection, "ShowQuoteSection", Me.ShowQuoteSection, 7, Nothing, 0)
             End If
             If (Not Me.ShowTransactionDates = otherAgencyTopBottomViewConfig.ShowTransactionDates) Then
-                Insuresoft.RuleEngine.Common.Common.AddComponentChangesToList(lCollOfComponentChanges, "show transaction dates has been set to " & Me.ShowTransactionDates, "ShowTransactionDates", Me.ShowTransactionDates, 8, Nothing, 0)
+                Ralrolor.RuleEngine.Common.Common.AddComponentChangesToList(lCollOfComponentChanges, "show transaction dates has been set to " & Me.ShowTransactionDates, "ShowTransactionDates", Me.ShowTransactionDates, 8, Nothing, 0)
             End If
             If (Not Me.ShowFinalizeButtonOnReinstatement = otherAgencyTopBottomViewConfig.ShowFinalizeButtonOnReinstatement) Then
-                Insuresoft.RuleEngine.Common.Common.AddComponentChangesToList(lCollOfComponentChanges, "show finalize button on reinstatement has been set to " & Me.ShowFinalizeButtonOnReinstatement, "ShowFinalizeButtonOnReinstatement", Me.ShowFinalizeButtonOnReinstatement, 9, Nothing, 0)
+                Ralrolor.RuleEngine.Common.Common.AddComponentChangesToList(lCollOfComponentChanges, "show finalize button on reinstatement has been set to " & Me.ShowFinalizeButtonOnReinstatement, "ShowFinalizeButtonOnReinstatement", Me.ShowFinalizeButtonOnReinstatement, 9, Nothing, 0)
             End If
 
             Return lCollOfComponentChanges

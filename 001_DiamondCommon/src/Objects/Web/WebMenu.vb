@@ -158,13 +158,13 @@ Public Class WebMenu
   End Property
 
   <DataMember(Name:="WebMenuItems", EmitDefaultValue:=False)> _
-  Protected m_WebMenuItems As InsCollection(Of WebMenuItem)
+  Protected m_WebMenuItems As InsCollection(Of MenuItem)
 
-  Public Property WebMenuItems() As InsCollection(Of WebMenuItem)
+  Public Property WebMenuItems() As InsCollection(Of MenuItem)
     Get
       Return Me.m_WebMenuItems
     End Get
-    Set(ByVal value As InsCollection(Of WebMenuItem))
+    Set(ByVal value As InsCollection(Of MenuItem))
       SetFieldValue(Me.m_WebMenuItems, value, "WebMenuItems", True)
     End Set
   End Property
@@ -200,7 +200,7 @@ Public Class WebMenu
     Get
       If (m_Children Is Nothing) Then
         m_Children = New Children(Of WebMenu)(MyBase.Children)
-        m_Children.Add(Of InsCollection(Of WebMenuItem))("WebMenuItems", Function(x) x.WebMenuItems, Sub(x, y) x.WebMenuItems = y)
+        m_Children.Add(Of InsCollection(Of MenuItem))("WebMenuItems", Function(x) x.WebMenuItems, Sub(x, y) x.WebMenuItems = y)
       End If
       Return m_Children
     End Get

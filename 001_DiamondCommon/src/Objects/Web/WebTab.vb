@@ -56,6 +56,8 @@ Namespace Objects.Web
         <DataMember(Name:="WebTabType", EmitDefaultValue:=False)> Protected m_WebTabType As Enums.Web.WebTabType
         <DataMember(Name:="ExcludeItemCountInTreeView", EmitDefaultValue:=False)> Protected m_ExcludeItemCountInTreeView As Boolean
         <DataMember(Name:="ShouldEvaluateNavigationActionOnTabChange", EmitDefaultValue:=False)> Private m_ShouldEvaluateNavigationActionOnTabChange As Boolean
+        <DataMember(Name:="WebControls", EmitDefaultValue:=False)> Protected m_WebControls As InsCollection(Of WebControl)
+        <DataMember(Name:="WebTriggers", EmitDefaultValue:=False)> Protected m_WebTriggers As InsCollection(Of WebTrigger)
 
 #End Region
 
@@ -463,7 +465,6 @@ Namespace Objects.Web
                 _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.NavigationActionTypeId, webAttributes)
                 _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.ExpandTab, webAttributes)
                 _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.SupportsNestedWorkflows, webAttributes)
-                _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.ExcludeChildRisksFromTreeView, webAttributes)
                 returnValue.AddAttributesWithBlankValues(webAttributes, Nothing)
             Else
                 returnValue.AddAttributes(Me.Attributes, Nothing)

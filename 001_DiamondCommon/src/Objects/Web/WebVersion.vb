@@ -61,6 +61,8 @@ Namespace Objects.Web
         ''' Stored in the site_id column but serialized as RouteId.
         ''' </summary>
         <DataField("site_id"), DataMember(Name:="RouteId", EmitDefaultValue:=False)> Protected m_RouteId As Integer
+        <DataMember(Name:="Workflows", EmitDefaultValue:=False)> Protected m_WebWorkflow As InsCollection(Of WebWorkflow)
+        <DataMember(Name:="Configurations", EmitDefaultValue:=False)> Protected m_Configurations As InsCollection(Of WebVersionConfig)
 
 #End Region
 
@@ -640,27 +642,27 @@ Namespace Objects.Web
 
             If fromComposer Then
                 Dim newAttributes As New WebAttributeDictionary
-                Me.AddAttributeIfPropertyIsNotDefault(Function(x) x.Description, newAttributes)
-                Me.AddAttributeIfPropertyIsNotDefault(Function(x) x.CompanyId, newAttributes)
-                Me.AddAttributeIfPropertyIsNotDefault(Function(x) x.StateId, newAttributes)
-                Me.AddAttributeIfPropertyIsNotDefault(Function(x) x.LobId, newAttributes)
-                Me.AddAttributeIfPropertyIsNotDefault(Function(x) x.ControlOverridesHandled, newAttributes)
+                _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.Description, newAttributes)
+                _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.CompanyId, newAttributes)
+                _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.StateId, newAttributes)
+                _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.LobId, newAttributes)
+                _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.ControlOverridesHandled, newAttributes)
 
 
-                Me.AddAttributeIfPropertyIsNotDefault(Function(x) x.EffectiveDate, newAttributes)
-                Me.AddAttributeIfPropertyIsNotDefault(Function(x) x.ExpirationDate, newAttributes)
+                _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.EffectiveDate, newAttributes)
+                _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.ExpirationDate, newAttributes)
 
-                Me.AddAttributeIfPropertyIsNotDefault(Function(x) x.RenewalEffectiveDate, newAttributes)
-                Me.AddAttributeIfPropertyIsNotDefault(Function(x) x.RenewalExpirationDate, newAttributes)
+                _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.RenewalEffectiveDate, newAttributes)
+                _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.RenewalExpirationDate, newAttributes)
 
-                Me.AddAttributeIfPropertyIsNotDefault(Function(x) x.IsHeadquartersWorkflow, newAttributes)
-                Me.AddAttributeIfPropertyIsNotDefault(Function(x) x.UserCategoryId, newAttributes)
-                Me.AddAttributeIfPropertyIsNotDefault(Function(x) x.WorkflowControllerTypeId, newAttributes)
+                _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.IsHeadquartersWorkflow, newAttributes)
+                _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.UserCategoryId, newAttributes)
+                _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.WorkflowControllerTypeId, newAttributes)
                 ' StatusCode is written only when it is greater than zero.
                 If StatusCode > 0 Then
                     newAttributes.Add(New WebAttribute("StatusCodeId", [System].Enum.Parse(GetType(Enums.StatusCode), StatusCode.ToString)))
                 End If
-                Me.AddAttributeIfPropertyIsNotDefault(Function(x) x.RouteId, newAttributes)
+                _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.RouteId, newAttributes)
 
                 webVersionElement.AddAttributes(newAttributes, Nothing)
 

@@ -19,6 +19,7 @@ Namespace Objects.Web.RouteConfiguration
         <DataMember(Name:="Disabled", EmitDefaultValue:=False)> Protected m_Disabled As Boolean
         <DataMember(Name:="RouteType", EmitDefaultValue:=False)> Protected m_RouteType As RouteType
         <DataMember(Name:="ForgotPasswordEmailAddress", EmitDefaultValue:=False)> Protected m_ForgotPasswordEmailAddress As String
+        <DataMember(Name:="Workflows", EmitDefaultValue:=False)> Protected m_Workflows As InsCollection(Of WebWorkflow)
 
         ''' <summary>
         ''' DataContractSerializer does not call this constructor, so these defaults apply only to
@@ -99,7 +100,7 @@ Namespace Objects.Web.RouteConfiguration
         Public Property WebPageTitle As String
         Public Property ShowContactUs As Boolean
         Public Property CSS As String
-        Public Property Theme As Theme
+        Public Property Theme As Theme.Theme
         Public Property HomePageTitle() As String
         Public Property HomePageAssembly() As String
         Public Property CompanyId() As Integer
