@@ -86,7 +86,7 @@ Partial Public Module Extensions
             If Not result AndAlso webControl.HasAssemblyNamespace AndAlso Not String.IsNullOrWhiteSpace(assemblyNamespace) Then
                 Dim currentControlType As Type = webControl.GetWebControlType
                 Dim nameSpaceAssembly As String = Nothing
-                Dim namespaceWebRegister As WebRegister = FindWebRegister(webControl, nameSpaceAssembly)
+                Dim namespaceWebRegister As WebRegister = FindWebRegister(webControl, assemblyNamespace)
 
                 If namespaceWebRegister IsNot Nothing Then nameSpaceAssembly = namespaceWebRegister.Assembly
 
@@ -450,8 +450,8 @@ Partial Public Module Extensions
             If webControl.HasAssemblyNamespace Then
                 Dim webRegister As WebRegister = Nothing
 
-                ' The register is matched with a case-sensitive comparison of AssemblyNamespace.
-                If webControl.WebRegisters.SafeCount > 0 Then webRegister = webControl.WebRegisters.Find(Function(wr) wr.AssemblyNamespace = webControl.AssemblyNamespace)
+                ' The register is matched with a case-sensitive comparison of its Namespace with the control's AssemblyNamespace.
+                If webControl.WebRegisters.SafeCount > 0 Then webRegister = webControl.WebRegisters.Find(Function(wr) wr.Namespace = webControl.AssemblyNamespace)
 
                 Dim prefix As String = webControl.GetTagPrefix(webRegister)
 

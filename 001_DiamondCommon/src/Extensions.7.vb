@@ -353,15 +353,19 @@ Partial Public Module Extensions
                 .EffectiveDate = New InsDateTime(InsDateTime.DiamondDateString(versionXElement.@EffectiveDate))
                 .ExpirationDate = New InsDateTime(InsDateTime.DiamondDateString(versionXElement.@ExpirationDate))
                 Dim renewalEffectiveDate As Date
-                ' When the renewal date is missing or unparseable, the renewal range falls
-                ' back to the ordinary effective date.
+                ' A parsed renewal date is used; when it is missing or unparseable, the renewal
+                ' range falls back to the ordinary effective date.
                 If Not Date.TryParse(versionXElement.@RenewalEffectiveDate, renewalEffectiveDate) Then
                     .RenewalEffectiveDate = .EffectiveDate
+                Else
+                    .RenewalEffectiveDate = New InsDateTime(renewalEffectiveDate)
                 End If
                 Dim renewalExpirationDate As Date
                 ' Same fallback as above, for the expiration date.
                 If Not Date.TryParse(versionXElement.@RenewalExpirationDate, renewalExpirationDate) Then
                     .RenewalExpirationDate = .ExpirationDate
+                Else
+                    .RenewalExpirationDate = New InsDateTime(renewalExpirationDate)
                 End If
                 ' A missing or malformed PreviousWebVersionId becomes 0, and a missing or
                 ' malformed IsHeadquartersWorkflow becomes False.

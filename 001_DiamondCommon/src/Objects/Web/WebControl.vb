@@ -44,9 +44,9 @@ Namespace Objects.Web
         Private Shared ReadOnly ConfigAttributeNames As String() = {"ConfigName", "WebControlReference", "UseDefaultConstructor", "IgnoredControls"}
 
         ''' <summary>
-        ''' Attributes kept for the configuration only, never rendered into markup.
+        ''' Attributes that the control's own properties hold; they are never rendered into markup.
         ''' </summary>
-        Private Shared ReadOnly InternalAttributeNames As String() = {"ConfigName", "WebControlReference", "UseDefaultConstructor", "IgnoredControls", "WebControlId", "Title", "AssemblyNamespace", "Language", "DoNotSave"}
+        Private Shared ReadOnly InternalAttributeNames As String() = {"ConfigName", "WebControlReference", "UseDefaultConstructor", "WebControlId", "Title", "AssemblyNamespace", "Language"}
 
         Public Shared ReadOnly Property AspWebRegister As WebRegister
             Get
@@ -432,8 +432,8 @@ Namespace Objects.Web
         ''' <summary>
         ''' The control as a WebControl element of the configuration XML. Title, AssemblyNamespace,
         ''' WebControlId, ConfigName, WebControlReference and UseDefaultConstructor come from the
-        ''' properties; the other attributes follow, internal ones left out except those the
-        ''' composer form asks for. The Layout and nested workflows follow as child elements.
+        ''' properties; the other attributes follow, internal ones left out. The layout (the pending one when BuildConfigXml has built one)
+        ''' and the nested workflows follow as child elements.
         ''' </summary>
         Public Function ToXElement(fromComposer As Boolean, ignoredAttributes As IEnumerable(Of String)) As XElement
             Dim element As New XElement("WebControl")
@@ -450,7 +450,12 @@ Namespace Objects.Web
             Dim attributes As WebAttributeDictionary = If(fromComposer, Me.NonInternalAttributes(), Me.SavableAttributes())
             element.AddAttributes(attributes, skipped)
 
-            If HasLayout Then element.Add(Layout)
+            ' A layout built by BuildConfigXml and not yet saved replaces the loaded one.
+            If Not String.IsNullOrWhiteSpace(m_PendingLayout) Then
+                element.Add(XDocument.Parse(m_PendingLayout).Root)
+            ElseIf HasLayout Then
+                element.Add(Layout)
+            End If
             For Each webWorkflow As WebWorkflow In WebWorkflows
                 element.Add(webWorkflow.ToXElement(fromComposer, False))
             Next
