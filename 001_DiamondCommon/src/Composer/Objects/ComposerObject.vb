@@ -17,6 +17,20 @@ Namespace Composer.Objects
     Inherits InsObject
 
 #Region " Fields "
+    <System.Runtime.Serialization.DataMember(Name:="CustomerCompanies", EmitDefaultValue:=False)> _
+    Protected m_CustomerCompanies As InsCollection(Of CustomerCompany)
+    <System.Runtime.Serialization.DataMember(Name:="CustomerStates", EmitDefaultValue:=False)> _
+    Protected m_CustomerStates As InsCollection(Of CustomerState)
+    <System.Runtime.Serialization.DataMember(Name:="CustomerLOBs", EmitDefaultValue:=False)> _
+    Protected m_CustomerLOBs As InsCollection(Of CustomerLOB)
+    <System.Runtime.Serialization.DataMember(Name:="CustomerCompanyStateLOBs", EmitDefaultValue:=False)> _
+    Protected m_CustomerCompanyStateLOBs As InsCollection(Of CustomerCompanyStateLOB)
+    <System.Runtime.Serialization.DataMember(Name:="CustomerCompanyStates", EmitDefaultValue:=False)> _
+    Protected m_CustomerCompanyStates As InsCollection(Of CustomerCompanyState)
+    <System.Runtime.Serialization.DataMember(Name:="CustomerCompanyLOBs", EmitDefaultValue:=False)> _
+    Protected m_CustomerCompanyLOBs As InsCollection(Of CustomerCompanyLOB)
+    <System.Runtime.Serialization.DataMember(Name:="CustomerProductTypeVersions", EmitDefaultValue:=False)> _
+    Protected m_CustomerProductTypeVersions As InsCollection(Of ProductTypeVersion)
 #End Region
 
 #Region " Constructors "

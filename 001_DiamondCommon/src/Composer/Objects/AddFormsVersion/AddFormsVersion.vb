@@ -16,7 +16,7 @@ Namespace Composer.Objects.AddFormsVersion
     <DataContract(Namespace:="http://www.ralrolor.com/common/objects/1.0")> _
     <Table("Connection_Composer", "AddFormsVersion", "addformsversion_id", "AddFormsVersion", "AddFormsVersion", New String() {"addformsversion_id"})> _
     Public Class AddFormsVersion
-        Inherits Diamond.Common.Objects.ComponentBase
+        Inherits Diamond.Common.Composer.Objects.ComponentBase
 
 #Region " Constructors "
 

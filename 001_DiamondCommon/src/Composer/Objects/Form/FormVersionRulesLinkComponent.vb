@@ -15,7 +15,7 @@ Namespace Composer.Objects.Form
 	<Serializable(), CLSCompliant(True), DataContract(Namespace:="http://www.ralrolor.com/common/objects/1.0")> _
 	<DataTable("Connection_Diamond", "FormVersionRulesLink", "", New String() {""})> _
 	Public Class FormVersionRulesLinkComponent
-        Inherits Diamond.Common.Objects.ComponentBase
+        Inherits Diamond.Common.Composer.Objects.ComponentBase
 
 #Region " Constructors "
 

@@ -18,7 +18,7 @@ Namespace Composer.Objects.Form
     <Table("Connection_Composer", "CustomerForm", Nothing, "CustomerForm", "Form",
            New String() {"customer_id", "form_id"})> _
     Public Class Forms
-        Inherits Diamond.Common.Objects.ComponentBase
+        Inherits Diamond.Common.Composer.Objects.ComponentBase
 
 #Region " Constructors "
 
