@@ -30,7 +30,7 @@ Namespace Composer.Objects
 
         <DataField("statuscode_id")> _
         <DataMember(Name:="StatusCodeId", EmitDefaultValue:=False)> _
-        Protected m_StatusCodeId As Enums.StatusCode
+        Protected m_StatusCodeId As Common.Enums.StatusCode
 
         <DataField("version_dscr")> _
         <DataMember(Name:="VersionDescription", EmitDefaultValue:=False)> _
@@ -115,11 +115,11 @@ Namespace Composer.Objects
             End Set
         End Property
 
-        Public Property StatusCodeId() As Enums.StatusCode
+        Public Property StatusCodeId() As Common.Enums.StatusCode
             Get
                 Return m_StatusCodeId
             End Get
-            Set(ByVal Value As Enums.StatusCode)
+            Set(ByVal Value As Common.Enums.StatusCode)
                 SetFieldValue(m_StatusCodeId, Value, "StatusCodeId", True)
             End Set
         End Property

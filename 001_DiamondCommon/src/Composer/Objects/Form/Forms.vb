@@ -224,10 +224,10 @@ Namespace Composer.Objects.Form
             If otherForm Is Nothing OrElse otherForm.FormId = -1 Then
                 AddComponentChangesToList(changes, "the form (" & FormId & ")" & FormDescription & " (" & FormNumber & ") was created.", "Header", "Created", 0, Nothing, 0)
                 Return changes
-            ElseIf StatusCode = ComponentStatus.Deleted AndAlso otherForm.StatusCode = ComponentStatus.Current Then
+            ElseIf StatusCode = Common.Enums.StatusCode.Deleted AndAlso otherForm.StatusCode = Common.Enums.StatusCode.Active Then
                 AddComponentChangesToList(changes, "The form (" & FormId & ")" & FormDescription & " (" & FormNumber & ") was deleted.", "Header", "Deleted", 0, Nothing, 0)
                 Return changes
-            ElseIf StatusCode = ComponentStatus.Current AndAlso otherForm.StatusCode = ComponentStatus.Deleted Then
+            ElseIf StatusCode = Common.Enums.StatusCode.Active AndAlso otherForm.StatusCode = Common.Enums.StatusCode.Deleted Then
                 AddComponentChangesToList(changes, "The form (" & FormId & ")" & FormDescription & " (" & FormNumber & ") was undeleted.", "Header", "UnDeleted", 0, Nothing, 0)
                 Return changes
             End If

@@ -441,10 +441,10 @@ Namespace Composer.Objects.Rating
                 Ralrolor.RuleEngine.Common.Common.AddComponentChangesToList(changes, "the rating version (" & RatingVersionId &
                 ") was created.", "Header", "Created", 0, Nothing, 0)
                 Return changes
-            ElseIf StatusCode = Common.StatusCode.Deleted AndAlso otherRatingVersion.StatusCode = Common.StatusCode.Active Then
+            ElseIf StatusCode = Common.Enums.StatusCode.Deleted AndAlso otherRatingVersion.StatusCode = Common.Enums.StatusCode.Active Then
                 Ralrolor.RuleEngine.Common.Common.AddComponentChangesToList(changes, "The rating version (" & RatingVersionId & ") was deleted.", "Header", "Deleted", 0, Nothing, 0)
                 Return changes
-            ElseIf StatusCode = Common.StatusCode.Active AndAlso otherRatingVersion.StatusCode = Common.StatusCode.Deleted Then
+            ElseIf StatusCode = Common.Enums.StatusCode.Active AndAlso otherRatingVersion.StatusCode = Common.Enums.StatusCode.Deleted Then
                 Ralrolor.RuleEngine.Common.Common.AddComponentChangesToList(changes, "The form (" & RatingVersionId & ") was undeleted.", "Header", "UnDeleted", 0, Nothing, 0)
                 Return changes
             Else
