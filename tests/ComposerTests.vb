@@ -47,12 +47,12 @@ Public Class ComposerTests
         Public Overrides Property ComponentId As Integer
 
         Protected Overrides Sub AddComponentChangesToListForChangedRow(changes As List(Of ComponentChanges), columnName As String, currentRow As DataRow, foundRow As DataRow, rowHasChanged As Boolean)
-            Common.AddComponentChangesToList(changes, $"{columnName} changed", columnName, currentRow(columnName), 1,
+            AddComponentChangesToList(changes, $"{columnName} changed", columnName, currentRow(columnName), 1,
                                              New Dictionary(Of String, String) From {{"type_code", CStr(currentRow("type_code"))}}, CInt(currentRow("workspace_key")))
         End Sub
 
         Protected Overrides Sub AddComponentChangesToListForNewRow(changes As List(Of ComponentChanges), currentRow As DataRow)
-            Common.AddComponentChangesToList(changes, $"{currentRow("type_code")} added", "RowAdded", currentRow("type_code"), 1,
+            AddComponentChangesToList(changes, $"{currentRow("type_code")} added", "RowAdded", currentRow("type_code"), 1,
                                              New Dictionary(Of String, String) From {{"type_code", CStr(currentRow("type_code"))}}, CInt(currentRow("workspace_key")))
         End Sub
     End Class
