@@ -170,15 +170,16 @@ Namespace Composer.Objects
 
         ''' <summary>
         ''' Built once per instance on top of the base children. Each registration pairs a list's
-        ''' property name with an accessor that wraps that list as an InsCollection.
+        ''' property name with an accessor that wraps that list as an InsCollection, and a setter
+        ''' that stores a collection back as a new list.
         ''' </summary>
         Public Overrides ReadOnly Property Children As Children
             Get
                 If m_Children Is Nothing Then
                     m_Children = New Children(Of RevisionLogEntry)(MyBase.Children)
-                    m_Children.Add(Of InsCollection(Of RevisionLogEntry))("MergeEntries", Function(x) x.MergeEntries.ToInsCollection)
-                    m_Children.Add(Of InsCollection(Of RevisionLogMergeLink))("MergeLinks", Function(x) x.MergeLinks.ToInsCollection)
-                    m_Children.Add(Of InsCollection(Of RevisionLogMetadataLink))("MetadataLinks", Function(x) x.MetadataLinks.ToInsCollection)
+                    m_Children.Add(Of InsCollection(Of RevisionLogEntry))("MergeEntries", Function(x) x.MergeEntries.ToInsCollection, Sub(x, y) x.MergeEntries = y?.ToList())
+                    m_Children.Add(Of InsCollection(Of RevisionLogMergeLink))("MergeLinks", Function(x) x.MergeLinks.ToInsCollection, Sub(x, y) x.m_MergeLinks = y?.ToList())
+                    m_Children.Add(Of InsCollection(Of RevisionLogMetadataLink))("MetadataLinks", Function(x) x.MetadataLinks.ToInsCollection, Sub(x, y) x.m_MetadataLinks = y?.ToList())
                 End If
 
                 Return m_Children
