@@ -459,7 +459,7 @@ Namespace Composer.Objects
         ''' </summary>
         ''' <value></value>
         ''' <remarks></remarks>
-        Public Property StatusCode() As Integer Implements Common.Objects.Interfaces.IStatusCode.StatusCodeId
+        Public Property StatusCode() As Integer Implements Common.Objects.Interfaces.IStatusCode.StatusCode
             Get
                 Return m_StatusCodeId
             End Get
