@@ -42,12 +42,6 @@ Namespace Objects.RuleEngine
         <DataMember(EmitDefaultValue:=False, Name:="Reason"), DataField("reason")>
         Protected m_Reason As String
 
-        ''' <summary>
-        ''' Filled only for level 3 overrides; otherwise it is Nothing and omitted when serialized.
-        ''' </summary>
-        <DataMember(EmitDefaultValue:=False, Name:="Message"), DataField("message_text")>
-        Protected m_Message As String
-
 #End Region
 
 #Region "Public Properties"
@@ -103,15 +97,6 @@ Namespace Objects.RuleEngine
             End Get
             Set(Value As String)
                 SetFieldValue(m_Reason, Value, "Reason", True)
-            End Set
-        End Property
-
-        Public Property Message As String
-            Get
-                Return m_Message
-            End Get
-            Set(Value As String)
-                SetFieldValue(m_Message, Value, "Message", True)
             End Set
         End Property
 

@@ -445,7 +445,7 @@ Namespace Composer.Objects.Rating
                 Ralrolor.RuleEngine.Common.Common.AddComponentChangesToList(changes, "The rating version (" & RatingVersionId & ") was deleted.", "Header", "Deleted", 0, Nothing, 0)
                 Return changes
             ElseIf StatusCode = Common.Enums.StatusCode.Active AndAlso otherRatingVersion.StatusCode = Common.Enums.StatusCode.Deleted Then
-                Ralrolor.RuleEngine.Common.Common.AddComponentChangesToList(changes, "The form (" & RatingVersionId & ") was undeleted.", "Header", "UnDeleted", 0, Nothing, 0)
+                Ralrolor.RuleEngine.Common.Common.AddComponentChangesToList(changes, "The rating version (" & RatingVersionId & ") was undeleted.", "Header", "UnDeleted", 0, Nothing, 0)
                 Return changes
             Else
                 ' The "Changed" header is added before any field is checked, so the list is never
@@ -494,7 +494,7 @@ Namespace Composer.Objects.Rating
                                                 "Exclude From Renewal", ExcludeFromRenewal, 9, Nothing, 0)
                 End If
                 If Not NumberOfRatingPasses = otherRatingVersion.NumberOfRatingPasses Then
-                    Ralrolor.RuleEngine.Common.Common.AddComponentChangesToList(changes, "Number of rating passes has been changed to" & NumberOfRatingPasses,
+                    Ralrolor.RuleEngine.Common.Common.AddComponentChangesToList(changes, "Number of rating passes has been changed to " & NumberOfRatingPasses,
                                                 "Number of Rating Passes", NumberOfRatingPasses, 10, Nothing, 0)
                 End If
                 If BypassRating <> otherRatingVersion.BypassRating Then
