@@ -12,6 +12,10 @@ Namespace Objects.Policy
         ''' </summary>
         <NonSerialized()>
         Private m_Children As Children(Of AdditionalInformation)
+        <Runtime.Serialization.DataMember(Name:="ApplicationAttachments", EmitDefaultValue:=False)>
+        Private m_ApplicationAttachments As InsCollection(Of ApplicationAttachment)
+        <Runtime.Serialization.DataMember(Name:="FormEndorsements", EmitDefaultValue:=False)>
+        Private m_FormEndorsements As InsCollection(Of FormEndorsement)
 
         Public Sub New()
             MyBase.New()

@@ -357,6 +357,10 @@ Namespace Objects.Policy
         ''' </summary>
         <NonSerialized>
         Private m_Children As Children(Of AdditionalInterest)
+        <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+        Protected m_Coverages As InsCollection(Of Coverage)
+        <DataMember(Name:="Modifiers", EmitDefaultValue:=False)>
+        Protected m_Modifiers As InsCollection(Of Modifier)
         Public Overrides ReadOnly Property Children As Children
             Get
                 If m_Children Is Nothing Then

@@ -709,6 +709,16 @@ Namespace Objects.Policy
 
         <NonSerialized()>
         Private m_Children As Children(Of Aircraft)
+        <DataMember(Name:="AdditionalInterests", EmitDefaultValue:=False)>
+        Protected m_AdditionalInterests As InsCollection(Of AdditionalInterest)
+        <DataMember(Name:="AircraftUses", EmitDefaultValue:=False)>
+        Protected m_AircraftUses As InsCollection(Of AircraftUse)
+        <DataMember(Name:="Conditions", EmitDefaultValue:=False)>
+        Protected m_Conditions As InsCollection(Of Condition)
+        <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+        Protected m_Coverages As InsCollection(Of Coverage)
+        <DataMember(Name:="Modifiers", EmitDefaultValue:=False)>
+        Protected m_Modifiers As InsCollection(Of Modifier)
 
 #Region "Serialization"
 

@@ -141,6 +141,8 @@ Partial Public Class AircraftUse
     ''' Nothing and is rebuilt on first read.
     ''' </summary>
     <NonSerialized()> Private m_Children As Children(Of AircraftUse)
+    <DataMember(Name:="Conditions", EmitDefaultValue:=False)>
+    Protected m_Conditions As InsCollection(Of Condition)
     Public Overrides ReadOnly Property Children As Children
         Get
             If m_Children Is Nothing Then

@@ -397,6 +397,14 @@ Namespace Objects.Policy
         ''' </summary>
         <NonSerialized()>
         Private m_Children As Children(Of Airport)
+        <DataMember(Name:="Aircrafts", EmitDefaultValue:=False)>
+        Protected m_Aircrafts As InsCollection(Of Aircraft)
+        <DataMember(Name:="Conditions", EmitDefaultValue:=False)>
+        Protected m_Conditions As InsCollection(Of Condition)
+        <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+        Protected m_Coverages As InsCollection(Of Coverage)
+        <DataMember(Name:="Modifiers", EmitDefaultValue:=False)>
+        Protected m_Modifiers As InsCollection(Of Modifier)
 
         ''' <summary>
         ''' Built once per instance on top of the base children. Each entry pairs a property name

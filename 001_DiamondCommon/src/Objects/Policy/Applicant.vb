@@ -674,6 +674,8 @@ Namespace Objects.Policy
         ''' first access.
         ''' </summary>
         <NonSerialized()> Private m_Children As Children(Of Applicant)
+        <DataMember(Name:="LossHistories", EmitDefaultValue:=False)>
+        Protected m_LossHistories As InsCollection(Of LossHistory)
 
 #End Region
 

@@ -45,6 +45,8 @@ Namespace Objects.Policy
 
         <DataField("approval_date")>
         <DataMember(Name:="ApprovalDate")> Protected m_ApprovalDate As InsDateTime
+        <DataMember(Name:="Authorities", EmitDefaultValue:=False)>
+        Protected m_Authorities As InsCollection(Of ApprovalRuleAuthority)
 
 #End Region
 

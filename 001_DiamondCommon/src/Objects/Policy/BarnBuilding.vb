@@ -1053,6 +1053,24 @@ Public Class BarnBuilding
     ''' </summary>
     <NonSerialized()>
     Private m_Children As Children(Of BarnBuilding)
+    <DataMember(Name:="AdditionalInterests", EmitDefaultValue:=False)>
+    Protected m_AdditionalInterests As InsCollection(Of AdditionalInterest)
+    <DataMember(Name:="ClassificationCodes", EmitDefaultValue:=False)>
+    Protected m_ClassificationCodes As InsCollection(Of ClassificationCode)
+    <DataMember(Name:="Classifications", EmitDefaultValue:=False)>
+    Protected m_Classifications As InsCollection(Of Classification)
+    <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+    Protected m_Coverages As InsCollection(Of Coverage)
+    <DataMember(Name:="GLClassifications", EmitDefaultValue:=False)>
+    Protected m_GLClassifications As InsCollection(Of GLClassification)
+    <DataMember(Name:="InclusionsExclusions", EmitDefaultValue:=False)>
+    Protected m_InclusionsExclusions As InsCollection(Of InclusionExclusion)
+    <DataMember(Name:="Modifiers", EmitDefaultValue:=False)>
+    Protected m_Modifiers As InsCollection(Of Modifier)
+    <DataMember(Name:="OptionalCoverageEs", EmitDefaultValue:=False)>
+    Protected m_OptionalCoverageEs As InsCollection(Of OptionalCoverageE)
+    <DataMember(Name:="ScheduledCoverages", EmitDefaultValue:=False)>
+    Protected m_ScheduledCoverages As InsCollection(Of ScheduledCoverage)
     ''' <summary>
     ''' Registry of this entity's child objects by name, each paired with a getter and a setter
     ''' delegate. It is built on first read and cached for the life of the instance. It starts from

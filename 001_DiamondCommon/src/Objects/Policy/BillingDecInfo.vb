@@ -151,6 +151,8 @@ Namespace Objects.Policy
         ''' on its first use of Children.
         ''' </summary>
         <NonSerialized()> Private m_Children As Children(Of BillingDecInfo)
+        <DataMember(Name:="Installments", EmitDefaultValue:=False)>
+        Protected m_Installments As InsCollection(Of Installment)
 
         ''' <summary>
         ''' Extends the base children with Installments, so code walking Children reaches each

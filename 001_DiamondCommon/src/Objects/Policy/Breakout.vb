@@ -41,6 +41,8 @@ Namespace Objects.Policy
         ''' again.
         ''' </summary>
         <NonSerialized()> Private m_Children As Children(Of Breakout)
+        <DataMember(Name:="BreakoutDetails", EmitDefaultValue:=False)>
+        Private m_BreakoutDetails As InsCollection(Of BreakoutDetails)
 
 #End Region
 

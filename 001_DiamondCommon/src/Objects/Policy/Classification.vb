@@ -309,6 +309,8 @@ Public Class Classification
     ''' with Nothing here and rebuilds it on first access.
     ''' </summary>
     <NonSerialized()> Private m_Children As Policy.Children(Of Classification)
+    <DataMember(Name:="PolicyUnderwritings", EmitDefaultValue:=False)>
+    Protected m_PolicyUnderwritings As InsCollection(Of PolicyUnderwriting)
 #End Region
 
 

@@ -72,6 +72,8 @@ Namespace Objects.Policy
 
 		<DataField("agencycommissiondetailtype_id"), System.Runtime.Serialization.DataMember(Name:="AgencyCommissionDetailTypeId", EmitDefaultValue:=False)> _
 		Protected m_AgencyCommissionDetailTypeId As Integer
+		<Runtime.Serialization.DataMember(Name:="AgencyCommissionInfos", EmitDefaultValue:=False)>
+		Protected m_AgencyCommissionInfos As InsCollection(Of Diamond.Common.Objects.Policy.Agency.AgencyCommissionInfo)
 
 		''' <summary>
 		''' Interface implements

@@ -1015,6 +1015,20 @@ Namespace Objects.Policy
         ''' </summary>
         <NonSerialized()>
         Private m_Children As Children(Of Driver)
+        <DataMember(Name:="AccidentViolations", EmitDefaultValue:=False)>
+        Protected m_AccidentViolations As InsCollection(Of AccidentViolation)
+        <DataMember(Name:="CoverageRatingVersions", EmitDefaultValue:=False)>
+        Protected m_CoverageRatingVersions As InsCollection(Of CoverageRatingVersion)
+        <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+        Protected m_Coverages As InsCollection(Of Coverage)
+        <DataMember(Name:="FilingHistories", EmitDefaultValue:=False)>
+        Protected m_FilingHistories As InsCollection(Of FilingHistory)
+        <DataMember(Name:="LossHistories", EmitDefaultValue:=False)>
+        Protected m_LossHistories As InsCollection(Of LossHistory)
+        <DataMember(Name:="Modifiers", EmitDefaultValue:=False)>
+        Protected m_Modifiers As InsCollection(Of Modifier)
+        <DataMember(Name:="PolicyUnderwritings", EmitDefaultValue:=False)>
+        Protected m_PolicyUnderwritings As InsCollection(Of PolicyUnderwriting)
 
         ''' <summary>
         ''' Must equal the DataMember Name on m_DriverNum, not the .NET property name. The property

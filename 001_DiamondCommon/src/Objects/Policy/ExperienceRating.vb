@@ -220,6 +220,8 @@ Namespace Objects.Policy
 		''' Not serialized; rebuilt lazily on top of MyBase.Children so inherited entries are kept.
 		''' </summary>
 		<NonSerialized()> Private m_Children As Children(Of ExperienceRating)
+		<DataMember(Name:="ExperienceRatingPeriods", EmitDefaultValue:=False)>
+		Protected m_ExperienceRatingPeriods As InsCollection(Of ExperienceRatingPeriod)
 		Public Overrides ReadOnly Property Children() As Children
 			Get
 				If m_Children Is Nothing Then

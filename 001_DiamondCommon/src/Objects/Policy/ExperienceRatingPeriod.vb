@@ -328,6 +328,8 @@ Namespace Objects.Policy
         ''' Not serialized; rebuilt on first read and layered on MyBase.Children.
         ''' </summary>
         <NonSerialized()> Private m_Children As Children(Of ExperienceRatingPeriod)
+        <DataMember(Name:="LossHistories", EmitDefaultValue:=False)>
+        Protected m_LossHistories As InsCollection(Of LossHistory)
         Public Overrides ReadOnly Property Children() As Children
             Get
                 If m_Children Is Nothing Then

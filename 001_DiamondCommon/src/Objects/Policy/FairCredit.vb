@@ -39,6 +39,8 @@ Namespace Objects.Policy
 		''' Not serialized. It is rebuilt on the first Children read after deserialization.
 		''' </summary>
 		<NonSerialized()> Private m_Children As Children(Of FairCredit)
+		<DataMember(Name:="CreditFactors", EmitDefaultValue:=False)>
+		Protected m_CreditFactors As InsCollection(Of Policy.CreditFactor)
 
 #End Region
 

@@ -104,6 +104,10 @@ Namespace Objects.Policy
         ''' </summary>
         <NonSerialized>
         Private m_Children As Children(Of FarmStructure)
+        <DataMember(Name:="AdditionalInterests", EmitDefaultValue:=False)>
+        Protected m_AdditionalInterests As InsCollection(Of AdditionalInterest)
+        <DataMember(Name:="FarmStructureOtherStructures", EmitDefaultValue:=False)>
+        Protected m_FarmStructureOtherStructures As InsCollection(Of FarmStructuresOtherStructure)
 
 
 #End Region
@@ -495,6 +499,8 @@ Namespace Objects.Policy
 
         <NonSerialized>
         Private m_Children As Children(Of FarmStructuresOtherStructure)
+        <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+        Protected m_Coverages As InsCollection(Of Coverage)
 
 
 #End Region

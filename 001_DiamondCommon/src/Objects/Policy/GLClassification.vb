@@ -442,6 +442,10 @@ Partial Public Class GLClassification
     ''' </summary>
     <NonSerialized()>
     Private m_Children As Children(Of GLClassification)
+    <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+    Protected m_Coverages As InsCollection(Of Coverage)
+    <DataMember(Name:="ScheduledCoverages", EmitDefaultValue:=False)>
+    Protected m_ScheduledCoverages As InsCollection(Of ScheduledCoverage)
 
     Public Overrides ReadOnly Property Children As Children
         Get

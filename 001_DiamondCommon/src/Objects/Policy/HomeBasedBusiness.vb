@@ -291,6 +291,12 @@ Namespace Objects.Policy
         ''' Nothing and is rebuilt on the first access to Children.
         ''' </summary>
         <NonSerialized> Private m_Children As Children(Of HomeBasedBusiness)
+        <DataMember(Name:="AdditionalInsureds", EmitDefaultValue:=False)>
+        Protected m_AdditionalInsureds As InsCollection(Of AdditionalInsured)
+        <DataMember(Name:="AdditionalInterests", EmitDefaultValue:=False)>
+        Protected m_AdditionalInterests As InsCollection(Of AdditionalInterest)
+        <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+        Protected m_Coverages As InsCollection(Of Coverage)
         Public Overrides ReadOnly Property Children() As Common.Objects.Children
             Get
                 If m_Children Is Nothing Then

@@ -551,6 +551,12 @@ Namespace Objects.Policy
 
         <NonSerialized()> _
       Private m_Children As Children(Of Image)
+      <DataMember(Name:="AdditionalPolicyHolders", EmitDefaultValue:=False)>
+      Protected m_AdditionalPolicyHolders As InsCollection(Of AdditionalPolicyHolder)
+      <DataMember(Name:="ContactInformation", EmitDefaultValue:=False)>
+      Protected m_ContactInformation As InsCollection(Of ContactInformation)
+      <DataMember(Name:="PackageParts", EmitDefaultValue:=False)>
+      Protected m_PackageParts As InsCollection(Of PackagePart)
 
         ''' <summary>
         ''' DataContractSerializer does not call constructors or field initializers when it builds

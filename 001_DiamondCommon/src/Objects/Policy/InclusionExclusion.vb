@@ -477,6 +477,10 @@ Namespace Objects.Policy
 
         <NonSerialized()>
         Private m_Children As Children(Of InclusionExclusion)
+        <DataMember(Name:="InclusionExclusionScheduledItems", EmitDefaultValue:=False)>
+        Protected m_InclusionExclusionScheduledItems As InsCollection(Of InclusionExclusionScheduledItem)
+        <DataMember(Name:="States", EmitDefaultValue:=False)>
+        Protected m_States As InsCollection(Of InclusionExclusionState)
         Public Overrides ReadOnly Property Children() As Children
             Get
                 ' Built once per instance on first access and chained to the base class children,

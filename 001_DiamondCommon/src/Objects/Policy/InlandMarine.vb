@@ -511,6 +511,12 @@ Namespace Objects.Policy
 
         <NonSerialized()>
         Private m_Children As Children(Of InlandMarine)
+        <DataMember(Name:="AdditionalInterests", EmitDefaultValue:=False)>
+        Protected m_AdditionalInterests As InsCollection(Of AdditionalInterest)
+        <DataMember(Name:="InclusionsExclusions", EmitDefaultValue:=False)>
+        Protected m_InclusionsExclusions As InsCollection(Of InclusionExclusion)
+        <DataMember(Name:="ScheduledItems", EmitDefaultValue:=False)>
+        Protected m_ScheduledItems As InsCollection(Of ScheduledItem)
         Public Overrides ReadOnly Property Children As Children
             Get
                 ' The child map is built once, on first access, and cached. m_Children is

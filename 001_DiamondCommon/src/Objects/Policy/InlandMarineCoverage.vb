@@ -940,6 +940,8 @@ Namespace Objects.Policy
 		''' </summary>
 		<NonSerialized()>
 		Private m_Children As Children(Of InlandMarineCoverage)
+		<DataMember(Name:="InclusionsExclusions", EmitDefaultValue:=False)>
+		Protected m_InclusionsExclusions As InsCollection(Of InclusionExclusion)
 		Public Overrides ReadOnly Property Children As Children
 			Get
 				If m_Children Is Nothing Then

@@ -97,6 +97,10 @@ Namespace Objects.Policy
         ''' </summary>
         <NonSerialized()>
         Private m_Children As Children(Of LOB)
+        <DataMember(Name:="MultiPolicyDiscountPolicyLinks", EmitDefaultValue:=False)>
+        Protected m_MultiPolicyDiscountPolicyLinks As InsCollection(Of MultiPolicyDiscountPolicyLink)
+        <DataMember(Name:="UnderlyingPolicies", EmitDefaultValue:=False)>
+        Protected m_UnderlyingPolicies As InsCollection(Of UnderlyingPolicy)
         Public Overrides ReadOnly Property Children As Children
             Get
                 If m_Children Is Nothing Then

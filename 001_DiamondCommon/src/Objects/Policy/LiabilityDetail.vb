@@ -93,6 +93,8 @@ Namespace Objects.Policy
 		<DataField("rate")>
 		<DataMember(EmitDefaultValue:=False, Name:="Rate")> _
 		Protected m_Rate As Decimal = 0
+		<DataMember(Name:="LiabilityDetailItems", EmitDefaultValue:=False)>
+		Protected m_LiabilityDetailItems As InsCollection(Of LiabilityDetailItem)
 #End Region
 
 #Region "Properties"

@@ -2432,6 +2432,34 @@ Namespace Objects.Policy
         ''' </summary>
         <NonSerialized()>
         Private m_Children As Children(Of Location)
+        <DataMember(Name:="AdditionalInterests", EmitDefaultValue:=False)>
+        Protected m_AdditionalInterests As InsCollection(Of AdditionalInterest)
+        <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+        Protected m_Coverages As InsCollection(Of Coverage)
+        <DataMember(Name:="Exclusions", EmitDefaultValue:=False)>
+        Protected m_exclusions As InsCollection(Of Exclusion)
+        <DataMember(Name:="HomeBasedBusinesses", EmitDefaultValue:=False)>
+        Protected m_HomeBasedBusinesses As InsCollection(Of HomeBasedBusiness)
+        <DataMember(Name:="IncidentalDwellings", EmitDefaultValue:=False)>
+        Protected m_IncidentalDwellings As InsCollection(Of Coverage)
+        <DataMember(Name:="IncomeLosses", EmitDefaultValue:=False)>
+        Protected m_IncomeLosses As InsCollection(Of IncomeLoss)
+        <DataMember(Name:="InlandMarines", EmitDefaultValue:=False)>
+        Protected m_inlandMarines As InsCollection(Of InlandMarine)
+        <DataMember(Name:="Modifiers", EmitDefaultValue:=False)>
+        Protected m_modifiers As InsCollection(Of Modifier)
+        <DataMember(Name:="OptionalLiabilities", EmitDefaultValue:=False)>
+        Protected m_optionalLiabilities As InsCollection(Of OptionalLiability)
+        <DataMember(Name:="OptionalProperties", EmitDefaultValue:=False)>
+        Protected m_optionalProperties As InsCollection(Of OptionalProperty)
+        <DataMember(Name:="PropertyInspections", EmitDefaultValue:=False)>
+        Protected m_propertyInspections As InsCollection(Of PropertyInspection)
+        <DataMember(Name:="ResidentNames", EmitDefaultValue:=False)>
+        Protected m_residentNames As InsCollection(Of ResidentName)
+        <DataMember(Name:="RvWatercrafts", EmitDefaultValue:=False)>
+        Protected m_rvWatercrafts As InsCollection(Of RvWatercraft)
+        <DataMember(Name:="SectionCoverages", EmitDefaultValue:=False)>
+        Protected m_SectionCoverages As InsCollection(Of SectionCoverage)
 #End Region
     End Class
 End Namespace

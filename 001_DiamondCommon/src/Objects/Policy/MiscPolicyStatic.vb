@@ -110,6 +110,14 @@ Namespace Objects.Policy
         <DataField("pendingquoteimage_num")>
         <DataMember(Name:="PendingQuoteImageNum", EmitDefaultValue:=False)>
         Protected m_PendingQuoteImageNum As Integer
+        <DataMember(Name:="Agencies", EmitDefaultValue:=False)>
+        Protected m_Agencies As InsCollection(Of Transactions.Agency)
+        <DataMember(Name:="AgencyProducers", EmitDefaultValue:=False)>
+        Protected m_AgencyProducers As InsCollection(Of Transactions.AgencyProducer)
+        <DataMember(Name:="FinancialAgencies", EmitDefaultValue:=False)>
+        Protected m_FinancialAgencies As InsCollection(Of Transactions.Agency)
+        <DataMember(Name:="FinancialAgencyProducers", EmitDefaultValue:=False)>
+        Protected m_FinancialAgencyProducers As InsCollection(Of Transactions.AgencyProducer)
 
 #Region " Public Properties "
 

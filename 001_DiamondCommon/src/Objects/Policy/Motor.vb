@@ -115,6 +115,10 @@ Namespace Objects.Policy
 		''' </summary>
 		<NonSerialized>
 		Private m_Children As Children(Of Motor)
+		<DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+		Protected m_Coverages As InsCollection(Of Coverage)
+		<DataMember(Name:="Modifiers", EmitDefaultValue:=False)>
+		Protected m_modifiers As InsCollection(Of Modifier)
 
 		''' <summary>
 		''' NameOf keeps this string in step if MotorNum is renamed. It names the private property

@@ -697,6 +697,16 @@ Namespace Objects.Policy
         ''' on first use.
         ''' </summary>
         <NonSerialized()> Private m_Children As Children(Of Motorcycle)
+        <DataMember(Name:="AdditionalInterests", EmitDefaultValue:=False)>
+        Protected m_AdditionalInterests As Objects.InsCollection(Of AdditionalInterest)
+        <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+        Protected m_Coverages As Objects.InsCollection(Of Coverage)
+        <DataMember(Name:="ExcessLimits", EmitDefaultValue:=False)>
+        Protected m_ExcessLimits As Objects.InsCollection(Of ExcessLimit)
+        <DataMember(Name:="Modifiers", EmitDefaultValue:=False)>
+        Protected m_Modifiers As Objects.InsCollection(Of Modifier)
+        <DataMember(Name:="ScheduledItems", EmitDefaultValue:=False)>
+        Protected m_ScheduledItems As Objects.InsCollection(Of ScheduledItem)
 
         ''' <summary>
         '''  Extends the children of <see cref="InsObject" />

@@ -713,6 +713,10 @@ Namespace Objects.Policy
         ''' </summary>
         <NonSerialized()>
         Private m_Children As Children(Of Oden)
+        <DataMember(Name:="OdenAI", EmitDefaultValue:=False)>
+        Protected m_OdenAI As InsCollection(Of OdenAdditionalInterest)
+        <DataMember(Name:="OdenThirdPartyDesignees", EmitDefaultValue:=False)>
+        Protected m_OdenThirdPartyDesignees As InsCollection(Of OdenThirdPartyDesignee)
         ''' <summary>
         ''' Built on first access and then cached for the life of the instance. It extends the base
         ''' class's Children with the OdenAI collection only; OdenThirdPartyDesignees is not added

@@ -422,6 +422,10 @@ Namespace Objects.Policy
         ''' </summary>
         <NonSerialized()> _
         Private m_Children As Children(Of OtherStructures)
+        <DataMember(Name:="AdditionalInterests", EmitDefaultValue:=False)>
+        Protected m_AdditionalInterests As InsCollection(Of AdditionalInterest)
+        <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+        Protected m_Coverages As InsCollection(Of Coverage)
 
 #End Region
 

@@ -154,6 +154,26 @@ Namespace Objects.Policy
         ''' read after that.
         ''' </summary>
         <NonSerialized()> Private m_Children As Children(Of Pilot)
+        <DataMember(Name:="AccidentViolations", EmitDefaultValue:=False)>
+        Protected m_AccidentViolations As InsCollection(Of AccidentViolation)
+        <DataMember(Name:="PilotAircraftUseAssignments", EmitDefaultValue:=False)>
+        Protected m_AircraftUseAssignments As InsCollection(Of AircraftUse)
+        <DataMember(Name:="Certifications", EmitDefaultValue:=False)>
+        Protected m_Certifications As InsCollection(Of Certification)
+        <DataMember(Name:="Conditions", EmitDefaultValue:=False)>
+        Protected m_Conditions As InsCollection(Of Condition)
+        <DataMember(Name:="CoverageRatingVersions", EmitDefaultValue:=False)>
+        Protected m_CoverageRatingVersions As InsCollection(Of CoverageRatingVersion)
+        <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+        Protected m_Coverages As InsCollection(Of Coverage)
+        <DataMember(Name:="FilingHistories", EmitDefaultValue:=False)>
+        Protected m_FilingHistories As InsCollection(Of FilingHistory)
+        <DataMember(Name:="LossHistories", EmitDefaultValue:=False)>
+        Protected m_LossHistories As InsCollection(Of LossHistory)
+        <DataMember(Name:="Modifiers", EmitDefaultValue:=False)>
+        Protected m_Modifiers As InsCollection(Of Modifier)
+        <DataMember(Name:="PilotHistories", EmitDefaultValue:=False)>
+        Protected m_PilotHistories As InsCollection(Of PilotHistory)
 
 #End Region
 

@@ -1500,6 +1500,28 @@ Namespace Objects.Policy
 
         <NonSerialized()>
         Private m_Children As Children(Of Policy)
+        <DataMember(Name:="AccountHistories", EmitDefaultValue:=False)>
+        Protected m_AccountHistories As InsCollection(Of History)
+        <DataMember(Name:="BillingInvoiceData", EmitDefaultValue:=False)>
+        Protected m_BillingInvoiceData As InsCollection(Of BillingInvoiceData)
+        <DataMember(Name:="Claim", EmitDefaultValue:=False)>
+        Protected m_Claims As InsCollection(Of Claims.Claim)
+        <DataMember(Name:="ClaimsList", EmitDefaultValue:=False)>
+        Protected m_ClaimsList As InsCollection(Of Claims.List.ClaimListData)
+        <DataMember(Name:="ExperienceModications", EmitDefaultValue:=False)>
+        Protected m_ExperienceMods As InsCollection(Of ExperienceModification)
+        <DataMember(Name:="FutureEvents", EmitDefaultValue:=False)>
+        Protected m_FutureEvents As InsCollection(Of FutureEvent)
+        <DataMember(Name:="Histories", EmitDefaultValue:=False)>
+        Protected m_Histories As InsCollection(Of History)
+        <DataMember(Name:="PolicyChecklistItems", EmitDefaultValue:=False)>
+        Protected m_PolicyChecklistItems As InsCollection(Of PolicyChecklistItem)
+        <DataMember(Name:="PrintProcess", EmitDefaultValue:=False)>
+        Protected m_PrintProcess As InsCollection(Of PrintProcess)
+        <DataMember(Name:="PrintProcessBillingInformation", EmitDefaultValue:=False)>
+        Protected m_PrintProcessBillingInfo As InsCollection(Of PrintProcessBillingInformation)
+        <DataMember(Name:="PrintProcessReceiptInformation", EmitDefaultValue:=False)>
+        Protected m_PrintProcessReceiptInformation As InsCollection(Of PrintProcessReceiptInformation)
         ''' <summary>
         ''' Built once per instance and then cached. It wraps the base class's set, so base
         ''' registrations are kept alongside the ones added here. The field is NonSerialized, so a

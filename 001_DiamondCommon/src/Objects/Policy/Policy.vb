@@ -289,6 +289,8 @@ Namespace Objects.Policy
       End Get
     End Property
     <NonSerialized> Private m_Children As Children(Of RvWatercraftEquipment)
+    <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+    Protected m_Coverages As InsCollection(Of Coverage)
     ''' <summary>
     ''' Runs just before the serializer reads the fields. Blank or whitespace-only text is set to
     ''' Nothing so that EmitDefaultValue:=False leaves the member out of the payload. For example, a

@@ -28,6 +28,8 @@ Namespace Objects.Policy
 
         <DataField("note", True), DataMember(Name:="NoteDetails", EmitDefaultValue:=False)>
         Protected m_NoteDetails As String
+        <DataMember(Name:="NotesTypeLinks", EmitDefaultValue:=False)>
+        Protected m_NotesTypeLinks As InsCollection(Of NotesTypeLink)
 
 #End Region
 

@@ -141,6 +141,10 @@ Namespace Objects.Policy
         ''' </summary>
         <NonSerialized()>
         Private m_Children As Children(Of PolicyForm)
+        <DataMember(Name:="ESignRecipientTypes", EmitDefaultValue:=False)>
+        Protected m_ESignRecipientTypes As InsCollection(Of ESignInterface.RecipientType)
+        <DataMember(Name:="PolicyFormAdditionalInfo", EmitDefaultValue:=False)>
+        Protected m_PolicyFormAdditionalInfo As InsCollection(Of PolicyFormAdditionalInfo)
 
         Public Property PolicyFormNum As Integer
             Get

@@ -481,6 +481,54 @@ Partial Public Class PolicyLevel
 
     <DataMember(Name:="PilotHistory", EmitDefaultValue:=False)>
     Protected m_PilotHistory As PilotHistory
+    <DataMember(Name:="AutoSymbolDescriptions", EmitDefaultValue:=False)>
+    Protected m_AutoSymbolDescriptions As InsCollection(Of AutoSymbolDescription)
+    <DataMember(Name:="AutoSymbols", EmitDefaultValue:=False)>
+    Protected m_AutoSymbols As InsCollection(Of AutoSymbol)
+    <DataMember(Name:="Breakouts", EmitDefaultValue:=False)>
+    Protected m_Breakouts As InsCollection(Of Breakout)
+    <DataMember(Name:="ClassCodes", EmitDefaultValue:=False)>
+    Protected m_ClassCodes As InsCollection(Of ClassCode)
+    <DataMember(Name:="Conditions", EmitDefaultValue:=False)>
+    Protected m_Conditions As InsCollection(Of Condition)
+    <DataMember(Name:="CoveragesIM", EmitDefaultValue:=False)>
+    Protected m_CoveragesIM As InsCollection(Of InlandMarineCoverage)
+    <DataMember(Name:="ExcessLimits", EmitDefaultValue:=False)>
+    Protected m_ExcessLimits As InsCollection(Of ExcessLimit)
+    <DataMember(Name:="ExperienceRatings", EmitDefaultValue:=False)>
+    Protected m_ExperienceRatings As InsCollection(Of ExperienceRating)
+    <DataMember(Name:="InclusionsExclusions", EmitDefaultValue:=False)>
+    Protected m_InclusionsExclusions As InsCollection(Of InclusionExclusion)
+    <DataMember(Name:="LossRatios", EmitDefaultValue:=False)>
+    Protected m_LossRatios As InsCollection(Of LossRatio)
+    <DataMember(Name:="PersonalLiabilities", EmitDefaultValue:=False)>
+    Protected m_PersonalLiabilities As InsCollection(Of PersonalLiability)
+    <DataMember(Name:="PolicyDetailFees", EmitDefaultValue:=False)>
+    Protected m_PolicyDetailFees As InsCollection(Of PolicyDetailFee)
+    <DataMember(Name:="PolicyImageAgentReview", EmitDefaultValue:=False)>
+    Protected m_PolicyImageAgentReview As InsCollection(Of PolicyImageAgentReview)
+    <DataMember(Name:="PolicyInfos", EmitDefaultValue:=False)>
+    Protected m_PolicyInfos As InsCollection(Of PolicyInfo)
+    <DataMember(Name:="PolicyModifications", EmitDefaultValue:=False)>
+    Protected m_PolicyModifications As InsCollection(Of PolicyModification)
+    <DataMember(Name:="PolicyPromos", EmitDefaultValue:=False)>
+    Protected m_PolicyPromos As InsCollection(Of PolicyPromo)
+    <DataMember(Name:="ProblemPolicyAccounts", EmitDefaultValue:=False)>
+    Protected m_ProblemPolicyAccounts As InsCollection(Of ProblemPolicyAccount)
+    <DataMember(Name:="ProfessionalLiabilities", EmitDefaultValue:=False)>
+    Protected m_ProfessionalLiabilities As InsCollection(Of ProfessionalLiability)
+    <DataMember(Name:="RequiredDocuments", EmitDefaultValue:=False)>
+    Protected m_RequiredDocuments As InsCollection(Of RequiredDocument)
+    <DataMember(Name:="ScheduledRatings", EmitDefaultValue:=False)>
+    Protected m_ScheduledRatings As InsCollection(Of ScheduledRating)
+    <DataMember(Name:="StudentsAwayAtSchool", EmitDefaultValue:=False)>
+    Protected m_StudentsAwayAtSchool As InsCollection(Of StudentAwayAtSchool)
+    <DataMember(Name:="ThirdPartyDesignees", EmitDefaultValue:=False)>
+    Protected m_ThirdPartyDesignees As InsCollection(Of ThirdPartyDesignee)
+    <DataMember(Name:="UnderlyingPolicyNumbers", EmitDefaultValue:=False)>
+    Protected m_UnderlyingPolicyNumbers As InsCollection(Of UnderlyingPolicyNumber)
+    <DataMember(Name:="ValidateAddresses", EmitDefaultValue:=False)>
+    Protected m_ValidateAddresses As InsCollection(Of Address)
     ''' <summary>
     ''' Keep these strings in step with the PolicyLevelPilotHistoryLink table. They are not checked
     ''' at compile time.

@@ -806,6 +806,8 @@ Namespace Objects.Policy
         ''' here and rebuilds the map on first access.
         ''' </summary>
         <NonSerialized()> Private m_Children As Children(Of ProfessionalLiability)
+        <Runtime.Serialization.DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+        Protected m_Coverages As InsCollection(Of Coverage)
         Public Overrides ReadOnly Property Children() As Children
             Get
                 If m_Children Is Nothing Then

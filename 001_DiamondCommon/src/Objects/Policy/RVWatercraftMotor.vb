@@ -280,6 +280,8 @@ Partial Public Class RvWatercraftMotor
     ''' after a copy it is Nothing and is rebuilt on first use of Children.
     ''' </summary>
     <NonSerialized()> Private m_Children As Children(Of RvWatercraftMotor)
+    <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+    Protected m_Coverages As InsCollection(Of Coverage)
     Public Overrides ReadOnly Property Children() As Children
         Get
             If m_Children Is Nothing Then
@@ -605,6 +607,8 @@ Partial Public Class RvWatercraftTrailer
     ''' use of Children.
     ''' </summary>
     <NonSerialized()> Private m_Children As Children(Of RvWatercraftTrailer)
+    <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+    Protected m_Coverages As InsCollection(Of Coverage)
     Public Overrides ReadOnly Property Children() As Children
         Get
             If m_Children Is Nothing Then

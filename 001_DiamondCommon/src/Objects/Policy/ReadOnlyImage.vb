@@ -474,6 +474,8 @@ Namespace Objects.Policy
         ''' </summary>
         <DataMember(Name:="Policy", EmitDefaultValue:=False)> _
         Protected m_Policy As ReadOnlyPolicy
+        <DataMember(Name:="PackageParts", EmitDefaultValue:=False)>
+        Protected m_PackageParts As InsCollection(Of ReadOnlyPackagePart)
 
 #End Region
 

@@ -52,6 +52,8 @@ Partial Public Class ResidenceInfo
     ''' </summary>
     <NonSerialized()> _
     Private m_Children As Children(Of ResidenceInfo)
+    <DataMember(Name:="ResidenceInfoDetails", EmitDefaultValue:=False)>
+    Protected m_ResidenceInfoDetails As InsCollection(Of ResidenceInfoDetail)
 
 #End Region
 

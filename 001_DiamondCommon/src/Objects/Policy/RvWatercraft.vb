@@ -259,6 +259,22 @@ Namespace Objects.Policy
 
         <NonSerialized()> _
             Private m_Children As Children(Of RvWatercraft)
+            <DataMember(Name:="AddedOperators", EmitDefaultValue:=False)>
+            Protected m_AddedOperators As InsCollection(Of [Operator])
+            <DataMember(Name:="AdditionalInterests", EmitDefaultValue:=False)>
+            Protected m_AdditionalInterests As InsCollection(Of AdditionalInterest)
+            <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+            Protected m_Coverages As InsCollection(Of Coverage)
+            <DataMember(Name:="Operators", EmitDefaultValue:=False)>
+            Protected m_Operators As InsCollection(Of [Operator])
+            <DataMember(Name:="RemovedOperators", EmitDefaultValue:=False)>
+            Protected m_RemovedOperators As InsCollection(Of [Operator])
+            <DataMember(Name:="RvWatercraftEquipment", EmitDefaultValue:=False)>
+            Protected m_RvWatercraftEquipment As InsCollection(Of RvWatercraftEquipment)
+            <DataMember(Name:="RvWatercraftMotors", EmitDefaultValue:=False)>
+            Protected m_RvWatercraftMotors As InsCollection(Of RvWatercraftMotor)
+            <DataMember(Name:="RvWatercraftTrailers", EmitDefaultValue:=False)>
+            Protected m_RvWatercraftTrailers As InsCollection(Of RvWatercraftTrailer)
 
 #Region "Public Methods"
 

@@ -265,6 +265,10 @@ Partial Public Class ScheduledItem
     ''' This is not a data member either, so after deserialization the list is rebuilt on first use.
     ''' </summary>
     <System.NonSerialized> Private m_Children As Children(Of ScheduledItem)
+    <Runtime.Serialization.DataMember(Name:="AdditionalInterests", EmitDefaultValue:=False)>
+    Protected m_AdditionalInterests As InsCollection(Of AdditionalInterest)
+    <Runtime.Serialization.DataMember(Name:="Modifiers", EmitDefaultValue:=False)>
+    Protected m_Modifiers As InsCollection(Of Modifier)
 
     ''' <summary>
     ''' With EmitDefaultValue False only Nothing is skipped, not String.Empty, so blank text is

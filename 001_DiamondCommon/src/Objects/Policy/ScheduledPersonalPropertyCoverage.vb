@@ -160,6 +160,8 @@ Partial Public Class ScheduledPersonalPropertyCoverage
     ''' This is not a data member, so it is rebuilt on first use after deserialization.
     ''' </summary>
     <System.NonSerialized> Private m_Children As Children(Of ScheduledPersonalPropertyCoverage)
+    <Runtime.Serialization.DataMember(Name:="PeakSeasonCoverages", EmitDefaultValue:=False)>
+    Protected m_PeakSeasonCoverage As InsCollection(Of Coverage)
 
     <System.Runtime.Serialization.OnSerializing()>
     Friend Sub OnSerializingMethod(context As System.Runtime.Serialization.StreamingContext)

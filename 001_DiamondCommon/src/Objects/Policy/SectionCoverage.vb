@@ -1013,6 +1013,10 @@ Public Class SectionCoverage
    ''' first use.
    ''' </summary>
    <NonSerialized()> Dim m_Children As Children(Of SectionCoverage)
+   <DataMember(Name:="AdditionalInterests", EmitDefaultValue:=False)>
+   Protected m_AdditionalInterests As InsCollection(Of AdditionalInterest)
+   <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+   Protected m_Coverages As InsCollection(Of Coverage)
     ''' <summary>
     ''' Built once, on first access. It wraps the base class children and adds this type's
     ''' collections. Each entry's name must match the property it reads and writes.

@@ -159,6 +159,10 @@ Namespace Objects.Policy
         ''' getter on first use.
         ''' </summary>
         <NonSerialized()> Private m_Children As Children(Of ThirdPartyDesignee)
+        <DataMember(Name:="Emails", EmitDefaultValue:=False)>
+        Protected m_Emails As InsCollection(Of Email)
+        <DataMember(Name:="Phones", EmitDefaultValue:=False)>
+        Protected m_Phones As InsCollection(Of Phone)
 #End Region
 
 #Region "Serialization Methods"

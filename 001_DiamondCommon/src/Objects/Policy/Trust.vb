@@ -181,6 +181,8 @@ Namespace Objects.Policy
         ''' </summary>
         <NonSerialized()> _
         Private m_Children As Children(Of Trust)
+        <DataMember(Name:="Trustees", EmitDefaultValue:=False)>
+        Protected m_Trustees As InsCollection(Of Trustee)
         Public Overrides ReadOnly Property Children As Children
             Get
                 If m_Children Is Nothing Then

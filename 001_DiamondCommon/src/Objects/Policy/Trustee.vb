@@ -118,6 +118,10 @@ Namespace Objects.Policy
 
         <DataMember(Name:="Address", EmitDefaultValue:=False)>
         Protected m_Address As Address
+        <DataMember(Name:="Emails", EmitDefaultValue:=False)>
+        Protected m_Emails As InsCollection(Of Email)
+        <DataMember(Name:="Phones", EmitDefaultValue:=False)>
+        Protected m_Phones As InsCollection(Of Phone)
         <LinkTable("TrusteeAddressLink", New String() {"policy_id", "policyimage_num", "trustee_num", "address_id"}, New String() {"detailstatuscode_id", "added_date", "pcadded_date"})>
         Public Property Address As Address
             Get

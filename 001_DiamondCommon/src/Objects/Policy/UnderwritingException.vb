@@ -72,6 +72,8 @@ Namespace Objects.Policy
     ' Other properties
     <NonSerialized()> _
     Private m_Children As Children(Of UnderwritingException)
+    <DataMember(Name:="Reasons", EmitDefaultValue:=False)>
+    Private m_Reasons As InsCollection(Of UnderwritingExceptionReason)
 
     ''' <summary>
     ''' Field initializers run only through this constructor. Data contract deserialization skips

@@ -47,6 +47,10 @@ Namespace Objects.Policy
 
     <NonSerialized()> _
     Private m_Children As Children(Of UnscheduledPersonalPropertyCoverage)
+    <DataMember(Name:="Exclusions", EmitDefaultValue:=False)>
+    Protected m_Exclusions As InsCollection(Of Exclusion)
+    <DataMember(Name:="PeakSeasonCoverages", EmitDefaultValue:=False)>
+    Protected m_PeakSeasonCoverages As InsCollection(Of Coverage)
 #End Region
 
 #Region "Contruction"

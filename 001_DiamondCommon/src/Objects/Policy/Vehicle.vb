@@ -766,6 +766,34 @@ Namespace Objects.Policy
         ''' The vin_override column is separate from override_vin, mapped to m_OverrideVin.
         ''' </summary>
         <DataField("vin_override")> <DataMember(Name:="VinOverride", EmitDefaultValue:=False)> Protected m_VinOverride As Boolean
+        <DataMember(Name:="AdditionalInterests", EmitDefaultValue:=False)>
+        Protected m_AdditionalInterests As InsCollection(Of AdditionalInterest)
+        <DataMember(Name:="CoverageRatingVersions", EmitDefaultValue:=False)>
+        Protected m_CoverageRatingVersions As InsCollection(Of CoverageRatingVersion)
+        <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+        Protected m_Coverages As InsCollection(Of Coverage)
+        <DataMember(Name:="ExcessLimits", EmitDefaultValue:=False)>
+        Protected m_ExcessLimit As InsCollection(Of ExcessLimit)
+        <DataMember(Name:="LocationInsightAddressScores", EmitDefaultValue:=False)>
+        Protected m_LocationInsightAddressScores As InsCollection(Of LocationInsightAddressScore)
+        <DataMember(Name:="Modifiers", EmitDefaultValue:=False)>
+        Protected m_Modifiers As InsCollection(Of Modifier)
+        <DataMember(Name:="MotorcycleLayups", EmitDefaultValue:=False)>
+        Protected m_MotorcycleLayups As InsCollection(Of MotorcycleLayup)
+        <DataMember(Name:="Motors", EmitDefaultValue:=False)>
+        Protected m_Motors As InsCollection(Of Motor)
+        <DataMember(Name:="PolicyUnderwritings", EmitDefaultValue:=False)>
+        Protected m_PolicyUnderwritings As InsCollection(Of PolicyUnderwriting)
+        <DataMember(Name:="ScheduledItems", EmitDefaultValue:=False)>
+        Protected m_ScheduledItems As InsCollection(Of ScheduledItem)
+        <DataMember(Name:="TrailerLists", EmitDefaultValue:=False)>
+        Protected m_Trailer As InsCollection(Of Trailer)
+        <DataMember(Name:="VehicleDriverExclusions", EmitDefaultValue:=False)>
+        Protected m_VehicleDriverExclusions As InsCollection(Of VehicleDriverExclusion)
+        <DataMember(Name:="VehicleNonOwnedItems", EmitDefaultValue:=False)>
+        Protected m_VehicleNonOwnedItems As InsCollection(Of VehicleNonOwned)
+        <DataMember(Name:="VehicleSymbols", EmitDefaultValue:=False)>
+        Protected m_VehicleSymbols As InsCollection(Of VehicleSymbol)
 
 #End Region
 

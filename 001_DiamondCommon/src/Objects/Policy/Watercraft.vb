@@ -1578,6 +1578,20 @@ Public Class Watercraft
     ''' </summary>
     <NonSerialized()>
     Private m_Children As Children(Of Watercraft)
+    <DataMember(Name:="AdditionalInterests", EmitDefaultValue:=False)>
+    Protected m_AdditionalInterests As InsCollection(Of AdditionalInterest)
+    <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+    Protected m_Coverages As InsCollection(Of Coverage)
+    <DataMember(Name:="Modifiers", EmitDefaultValue:=False)>
+    Protected m_Modifiers As InsCollection(Of Modifier)
+    <DataMember(Name:="Motors", EmitDefaultValue:=False)>
+    Protected m_Motor As InsCollection(Of Motor)
+    <DataMember(Name:="PolicyUnderwritings", EmitDefaultValue:=False)>
+    Protected m_PolicyUnderwritings As InsCollection(Of PolicyUnderwriting)
+    <DataMember(Name:="ScheduledItems", EmitDefaultValue:=False)>
+    Protected m_ScheduledItems As InsCollection(Of ScheduledItem)
+    <DataMember(Name:="Trailers", EmitDefaultValue:=False)>
+    Protected m_Trailer As InsCollection(Of Trailer)
 
     ''' <remarks> This is used in Children Process </remarks>
     Public Overrides ReadOnly Property Children As Children

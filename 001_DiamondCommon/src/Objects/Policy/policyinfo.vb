@@ -1293,6 +1293,42 @@ Namespace Objects.Policy
         ''' with Nothing here and the Children getter rebuilds the map on first use.
         ''' </summary>
         <NonSerialized()> Private m_Children As Children(Of PolicyInfo)
+        <DataMember(Name:="Aircrafts", EmitDefaultValue:=False)>
+        Protected m_Aircrafts As InsCollection(Of Aircraft)
+        <DataMember(Name:="Airports", EmitDefaultValue:=False)>
+        Protected m_Airports As InsCollection(Of Airport)
+        <DataMember(Name:="BusinessOwnersInformationOtherThanContractors", EmitDefaultValue:=False)>
+        Protected m_BusinessOwnersInformationOtherThanContractors As InsCollection(Of BusinessOwnersInformationOtherThanContractors)
+        <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+        Protected m_Coverages As InsCollection(Of Coverage)
+        <DataMember(Name:="Drivers", EmitDefaultValue:=False)>
+        Protected m_Drivers As InsCollection(Of Driver)
+        <DataMember(Name:="FarmLiabilities", EmitDefaultValue:=False)>
+        Protected m_FarmLiabilities As InsCollection(Of FarmLiability)
+        <DataMember(Name:="LiabilityDetails", EmitDefaultValue:=False)>
+        Protected m_LiabilityDetails As InsCollection(Of LiabilityDetail)
+        <DataMember(Name:="Locations", EmitDefaultValue:=False)>
+        Protected m_Locations As InsCollection(Of Location)
+        <DataMember(Name:="MiscellaneousLiabilities", EmitDefaultValue:=False)>
+        Protected m_MiscellaneousLiabilities As InsCollection(Of MiscellaneousLiability)
+        <DataMember(Name:="PersonalLiabilities", EmitDefaultValue:=False)>
+        Protected m_PersonalLiabilities As InsCollection(Of PersonalLiability)
+        <DataMember(Name:="Pilots", EmitDefaultValue:=False)>
+        Protected m_Pilots As InsCollection(Of Pilot)
+        <DataMember(Name:="ProfessionalLiabilities", EmitDefaultValue:=False)>
+        Protected m_ProfessionalLiabilities As InsCollection(Of ProfessionalLiability)
+        <DataMember(Name:="RecreationalVehicles", EmitDefaultValue:=False)>
+        Protected m_RecreationalVehicles As InsCollection(Of RecreationalVehicle)
+        <DataMember(Name:="RVWatercrafts", EmitDefaultValue:=False)>
+        Protected m_RVWatercrafts As InsCollection(Of RvWatercraft)
+        <DataMember(Name:="ScheduledCoverages", EmitDefaultValue:=False)>
+        Protected m_ScheduledCoverages As InsCollection(Of ScheduledCoverage)
+        <DataMember(Name:="Vehicles", EmitDefaultValue:=False)>
+        Protected m_Vehicles As InsCollection(Of Vehicle)
+        <DataMember(Name:="Watercrafts", EmitDefaultValue:=False)>
+        Protected m_Watercrafts As InsCollection(Of Watercraft)
+        <DataMember(Name:="YouthfulOperators", EmitDefaultValue:=False)>
+        Protected m_YouthfulOperators As InsCollection(Of YouthfulOperator)
 
 #End Region
 

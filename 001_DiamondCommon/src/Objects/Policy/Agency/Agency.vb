@@ -1199,6 +1199,34 @@ Namespace Objects.Policy.Agency
         ''' </summary>
         <NonSerialized()> _
         Dim m_Children As Children(Of Agency)
+        <DataMember(Name:="AgencyActivityDetailInformation", EmitDefaultValue:=False)>
+        Protected m_AgencyActivityDetailInformation As InsCollection(Of AgencyActivityDetailItem)
+        <DataMember(Name:="AgencyCustomData", EmitDefaultValue:=False)>
+        Protected m_AgencyCustomData As InsCollection(Of AgencyCustomDataItem)
+        <DataMember(Name:="AgencyEdocsDownloads", EmitDefaultValue:=False)>
+        Protected m_AgencyEdocsDownloads As InsCollection(Of AgencyEdocsDownload)
+        <DataMember(Name:="AgencyProducers", EmitDefaultValue:=False)>
+        Protected m_AgencyProducers As InsCollection(Of AgencyProducer)
+        <DataMember(Name:="AgencyProfiles", EmitDefaultValue:=False)>
+        Protected m_AgencyProfiles As InsCollection(Of AgencyProfile)
+        <DataMember(Name:="AgencyQueues", EmitDefaultValue:=False)>
+        Protected m_AgencyQueues As InsCollection(Of AgencyQueue)
+        <DataMember(Name:="AgencySecondaryUnderwriters", EmitDefaultValue:=False)>
+        Protected m_AgencySecondaryUnderwriters As InsCollection(Of AgencySecondaryUnderwriter)
+        <DataMember(Name:="AgencySuppressedFormCategories", EmitDefaultValue:=False)>
+        Protected m_AgencySuppressedFormCategories As InsCollection(Of AgencyFormCategorySuppressionLink)
+        <DataMember(Name:="AgencyWorkflowQueues", EmitDefaultValue:=False)>
+        Protected m_AgencyWorkflowQueues As InsCollection(Of AgencyWorkflowQueue)
+        <DataMember(Name:="CompanyStateLobs", EmitDefaultValue:=False)>
+        Protected m_CompanyStateLobs As InsCollection(Of Administration.CompanyStateLOBAgency)
+        <DataMember(Name:="ClaimProvider", EmitDefaultValue:=False)>
+        Protected m_MedicalProvider As InsCollection(Of MedicalProvider)
+        <DataMember(Name:="OtherCarriers", EmitDefaultValue:=False)>
+        Protected m_OtherCarriers As InsCollection(Of Name)
+        <DataMember(Name:="SystemContactEmails", EmitDefaultValue:=False)>
+        Protected m_SystemContactEmails As InsCollection(Of Email)
+        <DataMember(Name:="SystemContactPhones", EmitDefaultValue:=False)>
+        Protected m_SystemContactPhones As InsCollection(Of Phone)
         ''' <summary>
         ''' Lists every child object and collection under a fixed key with a getter and a setter.
         ''' The list is built once per instance on top of MyBase.Children, so the base type's

@@ -267,6 +267,8 @@ Partial Public Class AgencyBookTransfer
     ''' rebuilds the registry on first use.
     ''' </summary>
     <System.NonSerialized()> Private m_Children As Children(Of AgencyBookTransfer)
+    <DataMember(Name:="AgencyBookTransferPolicies", EmitDefaultValue:=False)>
+    Protected m_AgencyBookTransferPolicies As InsCollection(Of AgencyBookTransferPolicy)
     Public Overrides ReadOnly Property Children() As Children
         Get
             If m_Children Is Nothing Then

@@ -153,6 +153,8 @@ Namespace Objects.Policy.Agency
         ''' deserialization. It is rebuilt on the first read of Children.
         ''' </summary>
         <NonSerialized()> Private m_Children As Children(Of AgencyBookTransferPlan)
+        <DataMember(Name:="AgencyBookTransfers", EmitDefaultValue:=False)>
+        Protected m_AgencyBookTransfers As InsCollection(Of AgencyBookTransfer)
         Public Overrides ReadOnly Property Children As Children
             Get
                 If (Me.m_Children Is Nothing) Then

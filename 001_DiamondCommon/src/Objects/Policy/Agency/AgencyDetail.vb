@@ -52,6 +52,14 @@ Namespace Objects.Policy.Agency
         ''' deserialization it is Nothing, and it is rebuilt on the next read of Children.
         ''' </summary>
         <NonSerialized()> Private m_Children As Children(Of AgencyDetail)
+        <DataMember(Name:="AgencyCollection", EmitDefaultValue:=False)>
+        Private m_Agencies As InsCollection(Of Agency)
+        <DataMember(Name:="AgencyGroupCollection", EmitDefaultValue:=False)>
+        Private m_AgencyGroups As InsCollection(Of AgencyGroup)
+        <DataMember(Name:="AgencyManagementSystemCollection", EmitDefaultValue:=False)>
+        Private m_AgencyManagementSystems As InsCollection(Of AgencyManagementSystem)
+        <DataMember(Name:="RatingDiskCollection", EmitDefaultValue:=False)>
+        Private m_RatingDisks As InsCollection(Of RatingDisk)
 
         ''' <summary>
         ''' Built on first read and cached after that. It wraps the base class's Children and adds

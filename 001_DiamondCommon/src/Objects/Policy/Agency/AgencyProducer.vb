@@ -246,6 +246,8 @@ Partial Public Class AgencyProducer
     ''' Not serialized. The registry is rebuilt on first access after deserialization.
     ''' </summary>
     <System.NonSerialized()> Private m_Children As Children(Of AgencyProducer)
+    <DataMember(Name:="Licenses", EmitDefaultValue:=False)>
+    Protected m_Licenses As InsCollection(Of ProducerLicense)
     Public Overrides ReadOnly Property Children() As Children
         Get
             If m_Children Is Nothing Then

@@ -165,6 +165,8 @@ Namespace Objects.Policy.Agency
         End Property
 
         <DataField("print_agencygroup_id"), System.Runtime.Serialization.DataMember(Name:="PrintAgencyGroupId", EmitDefaultValue:=False)> Protected m_PrintAgencyGroupId As Integer
+        <Runtime.Serialization.DataMember(Name:="PrintAgencies", EmitDefaultValue:=False)>
+        Protected m_PrintAgencies As InsCollection(Of Agency)
         Public Property PrintAgencyGroupId() As Integer
             Get
                 Return m_PrintAgencyGroupId

@@ -127,6 +127,8 @@ Partial Public Class ProducerLicense
     <DataMember(Name:="ProducerLicenseNumber", EmitDefaultValue:=False)>
     <DataField("agencyproducerlicense_num")>
     Protected m_ProducerLicenseNumber As Integer
+    <DataMember(Name:="Assignments", EmitDefaultValue:=False)>
+    Protected m_Assignments As InsCollection(Of ProducerLicenseAssignment)
     Public Property ProducerLicenseNumber() As Integer
         Get
             Return m_ProducerLicenseNumber
