@@ -752,18 +752,6 @@ Partial Public Class Location
             Me.SetFieldValue(Of Boolean)(Me.m_EarthquakeExclusion, Value, "EarthquakeExclusion")
         End Set
     End Property
-    ''' <summary>
-    ''' DisplayNum is stored as set. Nothing in this class keeps it unique across locations or
-    ''' renumbers after a deletion.
-    ''' </summary>
-    Public Property DisplayNum() As Integer
-        Get
-            Return Me.m_DisplayNum
-        End Get
-        Set(ByVal Value As Integer)
-            Me.SetFieldValue(Of Integer)(Me.m_DisplayNum, Value, "DisplayNum")
-        End Set
-    End Property
     Public Property DayCareSurcharge() As Boolean
         Get
             Return Me.m_DayCareSurcharge

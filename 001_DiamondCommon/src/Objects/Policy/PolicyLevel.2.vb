@@ -18,16 +18,6 @@ Namespace Objects.Policy
         Inherits InsPolicyDetailTableObject
         Implements IPDetObjWithUnitNum, IPDetObjWithModifiers, IPDetObjWithPackagePartNum, IPDetObjWithCoverages, ICoverageDefaultPlanRiskWithCoverages
 
-#Region " Private Variables "
-
-        ''' <summary>
-        ''' Starts as an empty string, so RiskGrade reads "" on a new record while the other string
-        ''' properties read Nothing. Code that tests for a missing value has to allow for both.
-        ''' </summary>
-        Private m_RiskGrade As String = ""
-
-#End Region
-
 #Region " Methods "
         Public Function ParentUnitNumPropertyName() As String Implements IPDetObjWithUnitNum.ParentUnitNumPropertyName
             ' Must stay equal to the name the UnitNum setter passes to SetFieldValue, since that

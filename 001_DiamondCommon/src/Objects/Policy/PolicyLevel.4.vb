@@ -7,12 +7,6 @@ Namespace Objects.Policy
 Partial Public Class PolicyLevel
     Inherits InsPolicyDetailTableObject
 
-    ''' <summary>
-    ''' The DataMember Name fixes the serialized name apart from the field name. Changing it stops
-    ''' data written under the old name from being read back into this member.
-    ''' </summary>
-    <DataMember(Name:="PersonalInlandMarine", EmitDefaultValue:=False)> _
-    Protected m_PersonalInlandMarine As PersonalInlandMarine
     Public Property PersonalInlandMarine() As PersonalInlandMarine
         Get
             ' Reading this property never returns Nothing. The first read creates an empty
@@ -51,8 +45,6 @@ Partial Public Class PolicyLevel
         End Set
     End Property
 
-    <DataMember(Name:="TaxAddress", EmitDefaultValue:=False)> _
-    Protected m_TaxAddress As Address
     Public Property TaxAddress() As Address
         Get
             ' TaxAddress is not created lazily and stays Nothing until assigned. Callers must
@@ -88,8 +80,6 @@ Partial Public Class PolicyLevel
         End Set
     End Property
 
-    <DataMember(Name:="AgentName", EmitDefaultValue:=False)> _
-    Protected m_AgentName As Name
     Public Property AgentName() As Name
         Get
             ' AgentName stays Nothing until assigned, so callers must check before using its
@@ -101,8 +91,6 @@ Partial Public Class PolicyLevel
         End Set
     End Property
 
-    <DataMember(Name:="ThirdPartyData", EmitDefaultValue:=False)> _
-    Protected m_ThirdPartyData As ThirdParty.ThirdPartyData
     Public Property ThirdPartyData() As ThirdParty.ThirdPartyData
         Get
             ' ThirdPartyData uses the same lazy pattern as PersonalInlandMarine. The first read
@@ -118,8 +106,6 @@ Partial Public Class PolicyLevel
         End Set
     End Property
 
-    <DataMember(Name:="StudentAwayData", EmitDefaultValue:=False)> _
-    Protected m_StudentAwayData As StudentAwayAtSchool
     Public Property StudentAwayData() As StudentAwayAtSchool
         Get
             ' StudentAwayData holds a single StudentAwayAtSchool in its own field, separate from
@@ -137,8 +123,6 @@ Partial Public Class PolicyLevel
         End Set
     End Property
 
-    <DataMember(Name:="PersonalUmbrella", EmitDefaultValue:=False)>
-    Protected m_PersonalUmbrella As PersonalUmbrella
     Public Property PersonalUmbrella() As PersonalUmbrella
         Get
             ' PersonalUmbrella stays Nothing until assigned. A read does not create one.
@@ -273,8 +257,6 @@ Partial Public Class PolicyLevel
         End Set
     End Property
 
-    <DataMember(Name:="OtherPolicy", EmitDefaultValue:=False)>
-    Protected m_OtherPolicy As OtherPolicy
     Public Property OtherPolicy() As OtherPolicy
         Get
             ' OtherPolicy stays Nothing until assigned, so callers must check before use.
@@ -286,8 +268,6 @@ Partial Public Class PolicyLevel
         End Set
     End Property
 
-    <DataMember(Name:="TieringInformation", EmitDefaultValue:=False)>
-    Protected m_TieringInformation As TieringInformation
     ''' <summary>
     ''' These column names are plain strings, so they are checked only at run time. Keep both arrays
     ''' in step with the PolicyLevelTieringInfoLink table, because a renamed column is not caught at
@@ -305,8 +285,6 @@ Partial Public Class PolicyLevel
         End Set
     End Property
 
-    <DataMember(Name:="RenewalOffers", EmitDefaultValue:=False)>
-    Protected m_RenewalOffers As RenewalOffer
     Public Property RenewalOffers() As RenewalOffer
         Get
             ' RenewalOffers holds one RenewalOffer object, not a collection, and stays Nothing
@@ -349,8 +327,6 @@ Partial Public Class PolicyLevel
         End Set
     End Property
 
-    <DataMember(Name:="CommissionContribution", EmitDefaultValue:=False)>
-    Protected m_CommissionContribution As CommissionContribution
     Public Property CommissionContribution() As CommissionContribution
         Get
             ' CommissionContribution is created on first read and its change state is reset. Once
@@ -434,8 +410,6 @@ Partial Public Class PolicyLevel
         End Set
     End Property
 
-    <DataMember(Name:="OtherInsurance", EmitDefaultValue:=False)> _
-    Protected m_OtherInsurance As OtherInsurance
     Public Property OtherInsurance() As OtherInsurance
         Get
             ' OtherInsurance stays Nothing until assigned, so callers must check before use.
@@ -479,8 +453,6 @@ Partial Public Class PolicyLevel
         End Set
     End Property
 
-    <DataMember(Name:="PilotHistory", EmitDefaultValue:=False)>
-    Protected m_PilotHistory As PilotHistory
     <DataMember(Name:="AutoSymbolDescriptions", EmitDefaultValue:=False)>
     Protected m_AutoSymbolDescriptions As InsCollection(Of AutoSymbolDescription)
     <DataMember(Name:="AutoSymbols", EmitDefaultValue:=False)>

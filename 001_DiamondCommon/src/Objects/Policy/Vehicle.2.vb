@@ -24,7 +24,6 @@ Partial Public Class Vehicle
     MyBase.New()
   End Sub
 
-  Private m_DamageRemarks As String = String.Empty
   Public Function ParentUnitNumPropertyName() As String Implements Interfaces.IPDetObjWithCoverages.ParentUnitNumPropertyName
     ' Coverages link back to their vehicle through this property name, paired with the column name
     ' from ParentUnitNumFieldName. UnitNum records its changes under this same name, so these

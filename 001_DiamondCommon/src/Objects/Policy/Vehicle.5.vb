@@ -483,19 +483,6 @@ Namespace Objects.Policy
 			End Set
 		End Property
 
-		''' <summary>
-		''' DisplayNum is stored on its own. Nothing in this class keeps it in step with
-		''' VehicleDisplayNum.
-		''' </summary>
-		<Obsolete("Duplicate field, will be removed in 515; Use VehicleDisplayNum")>
-		Public Property DisplayNum As Integer
-			Get
-				Return m_DisplayNum
-			End Get
-			Set(value As Integer)
-				Me.SetFieldValue(Of Integer)(m_DisplayNum, value, "DisplayNum", True)
-			End Set
-		End Property
 
 		''' <summary>
 		''' VinOverride is stored on its own. Nothing in this class keeps it in step with
