@@ -483,11 +483,11 @@ Namespace Objects.Policy
         ''' <summary>
         '''     Aircraft make and model.
         ''' </summary>
-        Public Property AircraftMakeModel() As policy.AircraftMakeModel
+        Public Property AircraftMakeModel() As AircraftMakeModel
             Get
                 Return m_AircraftMakeModel
             End Get
-            Set(value As policy.AircraftMakeModel)
+            Set(value As AircraftMakeModel)
                 SetFieldValue(m_AircraftMakeModel, value, "AircraftMakeModel", False)
             End Set
         End Property

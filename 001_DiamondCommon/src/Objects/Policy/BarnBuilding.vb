@@ -3,7 +3,6 @@
 Imports System.Runtime.Serialization
 Imports Diamond.Common.Attributes
 Imports Diamond.Common.ErrorHandling
-Imports Diamond.Common.Objects.Operation
 Imports Diamond.Common.Enums
 Imports Diamond.Common.Objects.ReplacementCost
 Imports Diamond.Common.Objects.Interfaces

@@ -290,13 +290,13 @@ Public Class Classification
     End Property
 #End Region
 #Region "Children Setup"
-    Public Overrides ReadOnly Property Children As Policy.Children
+    Public Overrides ReadOnly Property Children As Children
         Get
             ' Built once on first access, extending the base class's children. Registering the
             ' getter lambdas means a comparison that walks the children will create the default
             ' Coverage and an empty underwriting collection.
             If m_Children Is Nothing Then
-                m_Children = New Policy.Children(Of Classification)(MyBase.Children)
+                m_Children = New Children(Of Classification)(MyBase.Children)
                 m_Children.Add(Of Coverage)("Coverage", Function(x) x.Coverage, Sub(x, y) x.Coverage = y)                   'Required for peer comparison
                 m_Children.Add(Of InsCollection(Of PolicyUnderwriting))("PolicyUnderwritings", Function(x) x.PolicyUnderwritings, Sub(x, y) x.PolicyUnderwritings = y)
             End If
@@ -308,7 +308,7 @@ Public Class Classification
     ''' This is not a data member and is marked NonSerialized, so a deserialized instance starts
     ''' with Nothing here and rebuilds it on first access.
     ''' </summary>
-    <NonSerialized()> Private m_Children As Policy.Children(Of Classification)
+    <NonSerialized()> Private m_Children As Children(Of Classification)
     <DataMember(Name:="PolicyUnderwritings", EmitDefaultValue:=False)>
     Protected m_PolicyUnderwritings As InsCollection(Of PolicyUnderwriting)
 #End Region

@@ -15,7 +15,7 @@ Namespace Objects.Policy
 	''' </summary>
 	<DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0"), Serializable()> _
 	<DataTable("Connection_Company", "FairCredit", "", New String() {"policy_id", "policyimage_num", "faircredit_num"})> _
-	<KnownType(GetType(Policy.CreditFactor))> _
+	<KnownType(GetType(CreditFactor))> _
 	Partial Public Class FairCredit
 		Inherits InsPolicyDetailTableObject
 
@@ -40,7 +40,7 @@ Namespace Objects.Policy
 		''' </summary>
 		<NonSerialized()> Private m_Children As Children(Of FairCredit)
 		<DataMember(Name:="CreditFactors", EmitDefaultValue:=False)>
-		Protected m_CreditFactors As InsCollection(Of Policy.CreditFactor)
+		Protected m_CreditFactors As InsCollection(Of CreditFactor)
 
 #End Region
 
@@ -55,7 +55,7 @@ Namespace Objects.Policy
 			Me.m_ClueRefNumber = String.Empty
 			Me.m_CreditRefNumber = String.Empty
 			' New objects always start with an empty CreditFactors collection instead of Nothing.
-			m_CreditFactors = New InsCollection(Of Policy.CreditFactor)
+			m_CreditFactors = New InsCollection(Of CreditFactor)
 		End Sub
 
 #End Region
@@ -175,18 +175,18 @@ Namespace Objects.Policy
 			Get
 				If (Me.m_Children Is Nothing) Then
 					Me.m_Children = New Children(Of FairCredit)(MyBase.Children)
-					Me.m_Children.Add(Of InsCollection(Of Policy.CreditFactor))("CreditFactors", Function(s) s.CreditFactors, Sub(s, v) s.CreditFactors = v)
+					Me.m_Children.Add(Of InsCollection(Of CreditFactor))("CreditFactors", Function(s) s.CreditFactors, Sub(s, v) s.CreditFactors = v)
 				End If
 				Return Me.m_Children
 			End Get
 		End Property
 
-		Public Property CreditFactors As InsCollection(Of Policy.CreditFactor)
+		Public Property CreditFactors As InsCollection(Of CreditFactor)
 			Get
 				Return m_CreditFactors
 			End Get
-			Set(ByVal value As InsCollection(Of Policy.CreditFactor))
-				SetFieldValue(Of InsCollection(Of Policy.CreditFactor))(m_CreditFactors, value, "CreditFactors", False)
+			Set(ByVal value As InsCollection(Of CreditFactor))
+				SetFieldValue(Of InsCollection(Of CreditFactor))(m_CreditFactors, value, "CreditFactors", False)
 			End Set
 		End Property
 

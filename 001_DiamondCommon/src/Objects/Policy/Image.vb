@@ -535,7 +535,7 @@ Namespace Objects.Policy
         Protected m_BillingAddressee As BillingAddressee
 
         <DataMember(Name:="AgencyBookTransfer", EmitDefaultValue:=False)>
-        Protected m_AgencyBookTransfer As AgencyBookTransfer
+        Protected m_AgencyBookTransfer As Agency.AgencyBookTransfer
 
         <DataMember(Name:="Agency", EmitDefaultValue:=False)>
         Protected m_Agency As Agency.Agency
@@ -2045,17 +2045,17 @@ Namespace Objects.Policy
             End Set
         End Property
 
-        Public Property AgencyBookTransfer() As AgencyBookTransfer
+        Public Property AgencyBookTransfer() As Agency.AgencyBookTransfer
             Get
                 ' This is created lazily in the same way as BillingAddressee, so it is never
                 ' Nothing when read.
                 If m_AgencyBookTransfer Is Nothing Then
-                    m_AgencyBookTransfer = New AgencyBookTransfer()
+                    m_AgencyBookTransfer = New Agency.AgencyBookTransfer()
                     m_AgencyBookTransfer.ResetIsChanged()
                 End If
                 Return Me.m_AgencyBookTransfer
             End Get
-            Set(value As AgencyBookTransfer)
+            Set(value As Agency.AgencyBookTransfer)
                 Me.m_AgencyBookTransfer = value
             End Set
         End Property

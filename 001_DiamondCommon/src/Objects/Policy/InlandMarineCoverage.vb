@@ -256,7 +256,7 @@ Namespace Objects.Policy
 		Public Function ParentUnitNumFieldName() As String Implements IPDetParentObjSupportNums.ParentUnitNumFieldName
 			Return "coverage_num"
 		End Function
-		Public Sub SetParentNums(parentDatas() As DataObjects.ParentData) Implements IPDetObjSupportNums.SetParentNums
+		Public Sub SetParentNums(parentDatas() As ParentData) Implements IPDetObjSupportNums.SetParentNums
 			Throw New NotImplementedException
 		End Sub
 #End Region

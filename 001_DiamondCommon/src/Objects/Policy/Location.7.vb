@@ -62,18 +62,18 @@ Partial Public Class Location
     End Set
   End Property
 
-  Private m_Acreages As InsCollection(Of Acreage)
+  Private m_Acreages As InsCollection(Of InsAcreage)
   ''' <summary>
   ''' Acreages is Overridable. A derived class that overrides it takes over the lazy creation, so
   ''' code in this class should read the property rather than rely on m_Acreages being filled.
   ''' </summary>
-  Public Overridable Property Acreages() As InsCollection(Of Acreage)
+  Public Overridable Property Acreages() As InsCollection(Of InsAcreage)
     Get
-      If m_Acreages Is Nothing Then m_Acreages = New InsCollection(Of Acreage)
+      If m_Acreages Is Nothing Then m_Acreages = New InsCollection(Of InsAcreage)
       Return m_Acreages
     End Get
-    Set(ByVal value As InsCollection(Of Acreage))
-      SetFieldValue(Of InsCollection(Of Acreage))(m_Acreages, value, "Acreages", False)
+    Set(ByVal value As InsCollection(Of InsAcreage))
+      SetFieldValue(Of InsCollection(Of InsAcreage))(m_Acreages, value, "Acreages", False)
     End Set
   End Property
 

@@ -107,7 +107,7 @@ Namespace Objects.Policy
           ' ThirdPartyData is one object from the ThirdParty namespace, held under the same name
           ' as its property.
           m_Children.Add(Of ThirdPartyData)("ThirdPartyData", Function(x) x.ThirdPartyData, Sub(x, y) x.ThirdPartyData = y)
-          m_Children.Add(Of InsCollection(Of Acreage))("Acreages", Function(x) x.Acreages, Sub(x, y) x.Acreages = y)
+          m_Children.Add(Of InsCollection(Of InsAcreage))("Acreages", Function(x) x.Acreages, Sub(x, y) x.Acreages = y)
           m_Children.Add(Of InsCollection(Of CanineInformation))("CanineInformation", Function(x) x.CanineInformation, Sub(x, y) x.CanineInformation = y)
           m_Children.Add(Of InsCollection(Of Trust))("Trusts", Function(x) x.Trusts, Sub(x, y) x.Trusts = y)
           m_Children.Add(Of Elevation)("Elevation", Function(x) x.Elevation, Sub(x, y) x.Elevation = y)

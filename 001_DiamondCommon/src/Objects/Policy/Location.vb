@@ -21,7 +21,6 @@ Namespace Objects.Policy
     <KnownType(GetType(Name))>
     <KnownType(GetType(IncomeLoss))>
     <KnownType(GetType(BarnBuilding))>
-    <KnownType(GetType(b))>
     <KnownType(GetType(PersonalProperty))>
     <KnownType(GetType(RvWatercraft))>
     <KnownType(GetType(InlandMarine))>

@@ -11,7 +11,7 @@ Namespace Objects.Policy
     <Serializable(), DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0")>
     <DataLoader("Connection_Company", "MobileHomePark")>
     <DataTable("Connection_Company", "MobileHomePark", "mobilehomepark_id", "mobilehomepark_id")>
-    <KnownType(GetType(Policy.Coverage))>
+    <KnownType(GetType(Coverage))>
     Public Class MobileHomePark
         Inherits InsTableObject
         Implements IStatusCode

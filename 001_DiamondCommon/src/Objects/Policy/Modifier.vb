@@ -12,7 +12,7 @@ Namespace Objects.Policy
     <DataLoader("Connection_Company", "Modifier")>
     <DataTable("Connection_Company", "Modifier", "", "policy_id", "policyimage_num", "modifier_num")>
     Public Class Modifier
-        Inherits Policy.InsPolicyDetailTableObject
+        Inherits InsPolicyDetailTableObject
         Implements IPDetObjWithAddedDeletedImageNum, IObjWithUnitNum
 
 #Region " Member Variables "

@@ -11,7 +11,7 @@ Namespace Objects.Policy
 ''' </summary>
 <Serializable()> _
 <DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0")> _
-<DataTable("Connection_Company", "OtherStructuresRented", , {"policy_id",
+<DataTable("Connection_Company", "OtherStructuresRented", "", {"policy_id",
                                                     "policyimage_num",
                                                     "location_num",
                                                     "otherstructuresrented_num"})> _

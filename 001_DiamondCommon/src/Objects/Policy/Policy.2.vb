@@ -1476,13 +1476,13 @@ Namespace Objects.Policy
         End Property
 
         <DataMember(Name:="CreditCardData", EmitDefaultValue:=False)>
-        Protected m_CreditCardData As CreditCard
-        Public Property CreditCardData As CreditCard
+        Protected m_CreditCardData As Billing.CreditCard
+        Public Property CreditCardData As Billing.CreditCard
             Get
                 ' Can be Nothing and is then omitted when serialized.
                 Return m_CreditCardData
             End Get
-            Set(value As CreditCard)
+            Set(value As Billing.CreditCard)
                 SetFieldValue(m_CreditCardData, value, "CreditCardData", False)
             End Set
         End Property

@@ -85,7 +85,7 @@ Namespace Objects.Policy
       End Set
     End Property
 
-    Public Property Name As Diamond.Common.Objects.Policy.Name
+    Public Property Name As Diamond.Common.Objects.Name
       Get
         ' Unlike the id getters, this one creates no default, so Name can be Nothing. It carries
         ' no DataField, so it is not mapped to a LocationResidentNameLink column and is reached

@@ -177,7 +177,7 @@ Public Class SectionCoverage
     ''' coming just before sectioncoverage_num in the table key. An empty array throws before
     ''' anything is assigned.
     ''' </summary>
-    Public Sub SetParentNums(ByVal parentDatas As Common.ParentData()) Implements IPDetObjWithSubCoverages.SetParentNums
+    Public Sub SetParentNums(ByVal parentDatas As ParentData()) Implements IPDetObjWithSubCoverages.SetParentNums
         LocationNum = CType(parentDatas(0).ParentNum, IdValue)
     End Sub
 
@@ -1021,7 +1021,7 @@ Public Class SectionCoverage
     ''' Built once, on first access. It wraps the base class children and adds this type's
     ''' collections. Each entry's name must match the property it reads and writes.
     ''' </summary>
-    Public Overrides ReadOnly Property Children() As Common.Children
+    Public Overrides ReadOnly Property Children() As Children
         Get
             If m_Children Is Nothing Then
                 m_Children = New Children(Of SectionCoverage)(MyBase.Children)

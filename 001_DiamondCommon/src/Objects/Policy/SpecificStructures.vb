@@ -70,7 +70,7 @@ Namespace Objects.Policy
         ''' attribute on its property, and both travel in the data contract as nested objects.
         ''' </summary>
         <DataMember(Name:="Address", EmitDefaultValue:=False)>
-        Protected m_Address As Diamond.Common.Objects.Policy.Address
+        Protected m_Address As Diamond.Common.Objects.Address
 
         ''' <summary>
         ''' This field is Private, unlike the others, so derived classes reach it only through the
@@ -210,18 +210,18 @@ Namespace Objects.Policy
         ''' </summary>
         <LinkTable("SpecificStructuresAddressLink", New String() {"policy_id", "policyimage_num", "location_num", "specificstructures_num", "address_id"},
                                                     New String() {"detailstatuscode_id", "added_date", "pcadded_date", "packagepart_num", "last_modified_date"})>
-        Public Property Address As Diamond.Common.Objects.Policy.Address
+        Public Property Address As Diamond.Common.Objects.Address
             Get
                 ' The Address is created on first read and reset so that reading alone is not
                 ' counted as a change. Unlike Coverage, this getter never returns Nothing.
                 If m_Address Is Nothing Then
-                    m_Address = New Diamond.Common.Objects.Policy.Address()
+                    m_Address = New Diamond.Common.Objects.Address()
                     m_Address.ResetIsChanged()
                 End If
                 Return m_Address
             End Get
-            Set(ByVal value As Diamond.Common.Objects.Policy.Address)
-                SetFieldValue(Of Diamond.Common.Objects.Policy.Address)(m_Address, value, "Address", False)
+            Set(ByVal value As Diamond.Common.Objects.Address)
+                SetFieldValue(Of Diamond.Common.Objects.Address)(m_Address, value, "Address", False)
             End Set
         End Property
         Public Property Coverage As Coverage

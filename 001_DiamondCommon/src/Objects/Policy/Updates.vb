@@ -13,7 +13,7 @@ Namespace Objects.Policy
     DataContract(Namespace:="http://www.ralrolor.com/common/objects/1.0"), _
     Attributes.DataLoader("Connection_Company", "Updates"), _
     Attributes.DataTable("Connection_Company", "Updates", _
-                         Constants.TableUpdates, _
+                         "", _
                          New String() {"policy_id", "policyimage_num", "updates_num"})> _
     Public Class Updates
         Inherits InsPolicyDetailTableObject

@@ -473,7 +473,6 @@ Partial Public Class Vehicle
   ''' <summary>
   ''' Title V-2 VIN, will add to V-1 for fun
   ''' </summary>
-  Dim m_ExternalId As String = String.Empty
   ''' <summary>
   ''' ExternalId is stored apart from Vin; setting one never sets the other.
   ''' </summary>
@@ -537,7 +536,6 @@ Partial Public Class Vehicle
   ''' PrincipalDriverNum carries it on the property itself.
   ''' </summary>
   <IgnoreParentAttribute()>
-  Dim m_AntiTheftDiscountAmount As Decimal
   Public Property AntiTheftDiscountAmount As Decimal
     Get
       Return m_AntiTheftDiscountAmount
@@ -688,7 +686,6 @@ Partial Public Class Vehicle
     End Set
   End Property
 
-  Dim m_Vin As String = String.Empty
   ''' <summary>
   ''' Vin is independent of ExternalId; both must be set where both are read.
   ''' </summary>
@@ -723,7 +720,6 @@ Partial Public Class Vehicle
     End Set
   End Property
 
-  Dim m_AntiTheftPercentage As String = String.Empty
   ''' <summary>
   ''' AntiTheftPercentage is a string, while AntiTheftDiscountPercentage is an Integer and
   ''' AntiTheftDiscountAmount a Decimal. These are three separate values, with no conversion between
@@ -747,7 +743,6 @@ Partial Public Class Vehicle
     End Set
   End Property
 
-  Dim m_Make As String = String.Empty
   Public Property Make As String
     Get
       Return m_Make
@@ -830,7 +825,6 @@ Partial Public Class Vehicle
   End Property
 
   'possible enum needed here, will leave as string for legacy reasons
-  Dim m_VehicleType As String = String.Empty
   ''' <summary>
   ''' VehicleType is a free string kept apart from the integer VehicleTypeId; neither is derived
   ''' from the other.
@@ -866,7 +860,6 @@ Partial Public Class Vehicle
     End Set
   End Property
 
-  Dim m_County As String = String.Empty
   Public Property County As String
     Get
       Return m_County
@@ -912,7 +905,6 @@ Partial Public Class Vehicle
     End Set
   End Property
 
-  Dim m_Cylinders As String = String.Empty
   Public Property Cylinders As String
     Get
       Return m_Cylinders
@@ -943,7 +935,6 @@ Partial Public Class Vehicle
     End Set
   End Property
 
-  Dim m_ClassCode As String = String.Empty
   ''' <summary>
   ''' Starts as String.Empty; ManuallyEnteredClass is a separate flag and is not set by changing
   ''' this value.
@@ -988,7 +979,6 @@ Partial Public Class Vehicle
   ''' Attribute on the field rather than the property, as with m_AntiTheftDiscountAmount.
   ''' </summary>
   <IgnoreParentAttribute()>
-  Dim m_RestraintDiscountAmount As Decimal
   Public Property RestraintDiscountAmount As Decimal
     Get
       Return m_RestraintDiscountAmount
@@ -998,7 +988,6 @@ Partial Public Class Vehicle
     End Set
   End Property
 
-  Dim m_BusinessUseDescription As String = String.Empty
   Public Property BusinessUseDescription As String
     Get
       Return m_BusinessUseDescription
@@ -1052,7 +1041,6 @@ Partial Public Class Vehicle
   ''' Attribute on the field rather than the property, as with m_AntiTheftDiscountAmount.
   ''' </summary>
   <IgnoreParentAttribute()>
-  Dim m_AccidentConvictionAmount As Decimal
   Public Property AccidentConvictionAmount As Decimal
     Get
       Return m_AccidentConvictionAmount
@@ -1109,7 +1097,6 @@ Partial Public Class Vehicle
   ''' <summary>
   ''' This is the RV unique vehicle ID, completely different than the existing Diamond ID
   ''' </summary>  
-  Dim m_WarpId As String = String.Empty
   ''' <summary>
   ''' Starts as String.Empty, so an unset id reads as empty, never Nothing.
   ''' </summary>
@@ -1244,7 +1231,6 @@ Partial Public Class Vehicle
     End Set
   End Property
 
-  Dim m_License As String = String.Empty
   Public Property License As String
     Get
       Return m_License
@@ -1258,7 +1244,6 @@ Partial Public Class Vehicle
   ''' Title V-2 Day Light
   ''' </summary>
   ''' <remarks>Not sure if we need this</remarks>
-  Dim m_DayLightPercentage As String = String.Empty
   ''' <summary>
   ''' This string percentage sits beside the Integer DayLightAmount and DayRunLightId; none is
   ''' computed from another here.
@@ -1338,7 +1323,6 @@ Partial Public Class Vehicle
   ''' <summary>
   ''' Title V-2 Diamond.Common.Enums.ReasonID used by the SPs to label the ExcessRateRea value
   ''' </summary>
-  Dim m_ExcessRateReason As String = String.Empty
   ''' <summary>
   ''' An empty string is the starting value, so an unset reason reads as String.Empty, never
   ''' Nothing.

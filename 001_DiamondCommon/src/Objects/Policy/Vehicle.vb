@@ -122,7 +122,7 @@ Namespace Objects.Policy
         <DataField("year")> <DataMember(Name:="Year", EmitDefaultValue:=False)> Protected m_Year As Int32
         <DataField("cov_prop")> <DataMember(Name:="CoveredPropertyAmount", EmitDefaultValue:=False)> Protected m_CoveredPropertyAmount As Decimal
         <DataField("additional_equipment")> <DataMember(Name:="AdditionalEquipment", EmitDefaultValue:=False)> Protected m_AdditionalEquipment As Boolean
-        <DataField("external_id")> <DataMember(Name:="ExternalId", EmitDefaultValue:=False)> Protected m_ExternalId As String
+        <DataField("external_id")> <DataMember(Name:="ExternalId", EmitDefaultValue:=False)> Protected m_ExternalId As String = String.Empty
         <DataField("vehicletype_id")> <DataMember(Name:="VehicleTypeId", EmitDefaultValue:=False)> Protected m_VehicleTypeId As Integer
         <DataField("enginetype_id")> <DataMember(Name:="EngineTypeId", EmitDefaultValue:=False)> Protected m_EngineTypeId As Integer
         <DataField("sizetype_id")> <DataMember(Name:="SizeTypeId", EmitDefaultValue:=False)> Protected m_SizeTypeId As Integer
@@ -158,16 +158,16 @@ Namespace Objects.Policy
         ''' The VIN is text. The override flags override_vin and vin_override, declared further
         ''' down, are two separate columns.
         ''' </summary>
-        <DataField("vin")> <DataMember(Name:="Vin", EmitDefaultValue:=False)> Protected m_Vin As String
+        <DataField("vin")> <DataMember(Name:="Vin", EmitDefaultValue:=False)> Protected m_Vin As String = String.Empty
         <DataField("extra_auto")> <DataMember(Name:="ExtraAuto", EmitDefaultValue:=False)> Protected m_ExtraAuto As Boolean
         <DataField("suspend_coverage")> <DataMember(Name:="SuspendCoverage", EmitDefaultValue:=False)> Protected m_SuspendCoverage As Boolean
         ''' <summary>
         ''' A String percentage. It is distinct from the Integer antitheft_disc_pct and the Decimal
         ''' antitheft_disc_amt columns.
         ''' </summary>
-        <DataField("antitheftper")> <DataMember(Name:="AntiTheftPercentage", EmitDefaultValue:=False)> Protected m_AntiTheftPercentage As String
+        <DataField("antitheftper")> <DataMember(Name:="AntiTheftPercentage", EmitDefaultValue:=False)> Protected m_AntiTheftPercentage As String = String.Empty
         <DataField("vehicleusetype_id")> <DataMember(Name:="VehicleUseTypeId", EmitDefaultValue:=False)> Protected m_VehicleUseTypeId As Integer
-        <DataField("make")> <DataMember(Name:="Make", EmitDefaultValue:=False)> Protected m_Make As String
+        <DataField("make")> <DataMember(Name:="Make", EmitDefaultValue:=False)> Protected m_Make As String = String.Empty
         <DataField("stated_amt")> <DataMember(Name:="StatedAmount", EmitDefaultValue:=False)> Protected m_StatedAmount As Decimal
         ''' <summary>
         ''' The field is spelled m_VehiclevalueId while the contract name is VehicleValueId. Only
@@ -187,10 +187,10 @@ Namespace Objects.Policy
         ''' </summary>
         <DataField("multicarper")> <DataMember(Name:="MultiCarPercentage", EmitDefaultValue:=False)> Protected m_MultiCarPercentage As String
         <DataField("points")> <DataMember(Name:="Points", EmitDefaultValue:=False)> Protected m_Points As Int32
-        <DataField("vehicle_type")> <DataMember(Name:="VehicleType", EmitDefaultValue:=False)> Protected m_VehicleType As String
+        <DataField("vehicle_type")> <DataMember(Name:="VehicleType", EmitDefaultValue:=False)> Protected m_VehicleType As String = String.Empty
         <DataField("accident_free_disc_pct")> <DataMember(Name:="AccidentFreeDiscountPercentage", EmitDefaultValue:=False)> Protected m_AccidentFreeDiscountPercentage As Integer
         <DataField("nonowned_extended")> <DataMember(Name:="NonOwnedExtended", EmitDefaultValue:=False)> Protected m_NonOwnedExtended As Boolean
-        <DataField("county")> <DataMember(Name:="County", EmitDefaultValue:=False)> Protected m_County As String
+        <DataField("county")> <DataMember(Name:="County", EmitDefaultValue:=False)> Protected m_County As String = String.Empty
         <DataField("motorcycle_layupend")> <DataMember(Name:="MotorcycleLayupEndDate", EmitDefaultValue:=False)> Protected m_MotorcycleLayupEndDate As InsDateTime
         <DataField("car_pool")> <DataMember(Name:="CarPool", EmitDefaultValue:=False)> Protected m_CarPool As Boolean
         ''' <summary>
@@ -198,14 +198,14 @@ Namespace Objects.Policy
         ''' </summary>
         <DataField("inc_symbol")> <DataMember(Name:="IncreasedSymbol", EmitDefaultValue:=False)> Protected m_IncreasedSymbol As Integer
         <DataField("restraint_disc")> <DataMember(Name:="RestraintDiscount", EmitDefaultValue:=False)> Protected m_RestraintDiscount As Boolean
-        <DataField("cylinders")> <DataMember(Name:="Cylinders", EmitDefaultValue:=False)> Protected m_Cylinders As String
+        <DataField("cylinders")> <DataMember(Name:="Cylinders", EmitDefaultValue:=False)> Protected m_Cylinders As String = String.Empty
         <DataField("prior_insurance_disc")> <DataMember(Name:="PriorInsuranceDiscount", EmitDefaultValue:=False)> Protected m_PriorInsuranceDiscount As Boolean
         ''' <summary>
         ''' The anti_theft_discount column is separate from antitheft_disc, which two other fields
         ''' in this class share.
         ''' </summary>
         <DataField("anti_theft_discount")> <DataMember(Name:="AntiTheftDiscount", EmitDefaultValue:=False)> Protected m_AntiTheftDiscount As Boolean
-        <DataField("class_code")> <DataMember(Name:="ClassCode", EmitDefaultValue:=False)> Protected m_ClassCode As String
+        <DataField("class_code")> <DataMember(Name:="ClassCode", EmitDefaultValue:=False)> Protected m_ClassCode As String = String.Empty
         <DataField("days")> <DataMember(Name:="Days", EmitDefaultValue:=False)> Protected m_Days As Int32
         <DataField("physicaldamagegroup_id")> <DataMember(Name:="PhysicalDamageGroupId", EmitDefaultValue:=False)> Protected m_PhysicalDamageGroupId As Integer
         ''' <summary>
@@ -214,7 +214,7 @@ Namespace Objects.Policy
         ''' </summary>
         <DataField("antilockamt")> <DataMember(Name:="AntiLockAmount", EmitDefaultValue:=False)> Protected m_AntiLockAmount As Integer
         <DataField("restraint_disc_amt")> <DataMember(Name:="RestraintDiscountAmount", EmitDefaultValue:=False)> Protected m_RestraintDiscountAmount As Decimal
-        <DataField("business_use_description")> <DataMember(Name:="BusinessUseDescription", EmitDefaultValue:=False)> Protected m_BusinessUseDescription As String
+        <DataField("business_use_description")> <DataMember(Name:="BusinessUseDescription", EmitDefaultValue:=False)> Protected m_BusinessUseDescription As String = String.Empty
         <DataField("manual_youth_operator")> <DataMember(Name:="ManualYouthOperator", EmitDefaultValue:=False)> Protected m_ManualYouthOperator As Boolean
         ''' <summary>
         ''' The inexperienced operator percentage and amount are both Decimal, in separate columns.
@@ -230,7 +230,7 @@ Namespace Objects.Policy
         <DataField("multicaramt")> <DataMember(Name:="MultiCarAmount", EmitDefaultValue:=False)> Protected m_MultiCarAmount As Integer
         <DataField("worklossamt")> <DataMember(Name:="WorkLossAmount", EmitDefaultValue:=False)> Protected m_WorkLossAmount As Decimal
         <DataField("prior_months_with_company")> <DataMember(Name:="PriorMonthsWithCompany", EmitDefaultValue:=False)> Protected m_PriorMonthsWithCompany As Integer
-        <DataField("warp_id")> <DataMember(Name:="WarpId", EmitDefaultValue:=False)> Protected m_WarpId As String
+        <DataField("warp_id")> <DataMember(Name:="WarpId", EmitDefaultValue:=False)> Protected m_WarpId As String = String.Empty
         <DataField("restrainttype_id")> <DataMember(Name:="RestraintTypeId", EmitDefaultValue:=False)> Protected m_RestraintTypeId As Integer
         ''' <summary>
         ''' Maps to manual_class, the same column as m_ManualClass. The contract carries both, as
@@ -257,11 +257,11 @@ Namespace Objects.Policy
         ''' </summary>
         <DataField("rated_occ_driver_num")> <DataMember(Name:="RatedOccasionalDriverNum", EmitDefaultValue:=False)> Protected m_RatedOccasionalDriverNum As Integer
         <DataField("worklossper")> <DataMember(Name:="WorkLossPercentage", EmitDefaultValue:=False)> Protected m_WorkLossPercentage As Decimal
-        <DataField("license")> <DataMember(Name:="License", EmitDefaultValue:=False)> Protected m_License As String
+        <DataField("license")> <DataMember(Name:="License", EmitDefaultValue:=False)> Protected m_License As String = String.Empty
         ''' <summary>
         ''' The daylight percentage is String, while the daylight amount is Int32.
         ''' </summary>
-        <DataField("daylightper")> <DataMember(Name:="DayLightPercentage", EmitDefaultValue:=False)> Protected m_DayLightPercentage As String
+        <DataField("daylightper")> <DataMember(Name:="DayLightPercentage", EmitDefaultValue:=False)> Protected m_DayLightPercentage As String = String.Empty
         <DataField("liabilitysurchargegroup_id")> <DataMember(Name:="LiabilitySurchargeGroupId", EmitDefaultValue:=False)> Protected m_LiabilitySurchargeGroupId As Integer
         <DataField("nonowned_named")> <DataMember(Name:="NonOwnedNamed", EmitDefaultValue:=False)> Protected m_NonOwnedNamed As Boolean
         ''' <summary>
@@ -277,7 +277,7 @@ Namespace Objects.Policy
         ''' <summary>
         ''' Free text explaining the excess rate. Nothing is not written to the contract.
         ''' </summary>
-        <DataField("excess_rate_reason")> <DataMember(Name:="ExcessRateReason", EmitDefaultValue:=False)> Protected m_ExcessRateReason As String
+        <DataField("excess_rate_reason")> <DataMember(Name:="ExcessRateReason", EmitDefaultValue:=False)> Protected m_ExcessRateReason As String = String.Empty
         <DataField("annual_miles")> <DataMember(Name:="AnnualMiles", EmitDefaultValue:=False)> Protected m_AnnualMiles As Integer
         <DataField("layup_credit")> <DataMember(Name:="LayupCredit", EmitDefaultValue:=False)> Protected m_LayupCredit As Boolean
         <DataField("joint_owned")> <DataMember(Name:="JointOwned", EmitDefaultValue:=False)> Protected m_JointOwned As Boolean

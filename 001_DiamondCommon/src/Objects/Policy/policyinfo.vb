@@ -4,7 +4,7 @@ Imports Diamond.Common.Attributes
 Namespace Objects.Policy
 
     <Serializable(), _
-     KnownType(GetType(Diamond.Common.Objects.Policy.Coverage)), _
+     KnownType(GetType(Diamond.Common.Objects.Coverage)), _
      KnownType(GetType(Diamond.Common.Objects.Policy.ScheduledCoverage)), _
      DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0"), _
      Diamond.Common.Attributes.DataTable("Connection_Company", "PolicyInfo", "", New String() {"policy_id", "policyimage_num", "policyinfo_num"})> _
