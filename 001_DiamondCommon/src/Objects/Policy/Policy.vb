@@ -85,7 +85,7 @@ Namespace Objects.Policy
       End Set
     End Property
 
-    Public Property Name As Diamond.Common.Objects.Policy.Name
+    Public Property Name As Diamond.Common.Objects.Name
       Get
         ' Unlike the id getters, this one creates no default, so Name can be Nothing. It carries
         ' no DataField, so it is not mapped to a LocationResidentNameLink column and is reached
@@ -289,6 +289,8 @@ Namespace Objects.Policy
       End Get
     End Property
     <NonSerialized> Private m_Children As Children(Of RvWatercraftEquipment)
+    <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+    Protected m_Coverages As InsCollection(Of Coverage)
     ''' <summary>
     ''' Runs just before the serializer reads the fields. Blank or whitespace-only text is set to
     ''' Nothing so that EmitDefaultValue:=False leaves the member out of the payload. For example, a
