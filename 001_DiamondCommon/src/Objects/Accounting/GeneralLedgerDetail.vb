@@ -139,6 +139,22 @@ Namespace Objects.Accounting
         ''' either. After deserialization it is Nothing and is rebuilt on the next access.
         ''' </summary>
         <NonSerialized()> Private m_Children As Children(Of GeneralLedgerDetail)
+        <DataMember(Name:="AgencyStatementAdjustments", EmitDefaultValue:=False)>
+        Private m_AgencyStatementAdjustments As InsCollection(Of GLAdjustments)
+        <DataMember(Name:="Commissions", EmitDefaultValue:=False)>
+        Private m_Commissions As InsCollection(Of GeneralLedgerEntryDetail)
+        <DataMember(Name:="LossReserves", EmitDefaultValue:=False)>
+        Private m_LossReserves As InsCollection(Of GLClaimsInfo)
+        <DataMember(Name:="OtherRecovery", EmitDefaultValue:=False)>
+        Private m_OtherRecovery As InsCollection(Of GLClaimsInfo)
+        <DataMember(Name:="PolicyAdjustments", EmitDefaultValue:=False)>
+        Private m_PolicyAdjustments As InsCollection(Of GLAdjustments)
+        <DataMember(Name:="PremiumBySubline", EmitDefaultValue:=False)>
+        Private m_PremiumBySubline As InsCollection(Of GLPremiumBySubline)
+        <DataMember(Name:="Salvage", EmitDefaultValue:=False)>
+        Private m_Salvage As InsCollection(Of GLClaimsInfo)
+        <DataMember(Name:="Subro", EmitDefaultValue:=False)>
+        Private m_Subro As InsCollection(Of GLClaimsInfo)
         Public Overrides ReadOnly Property Children() As Children
             Get
                 ' Built once and then cached. It starts from the base class's children and adds

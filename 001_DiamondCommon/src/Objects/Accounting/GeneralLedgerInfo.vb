@@ -44,6 +44,8 @@ Namespace Objects.Accounting
         ''' </summary>
         <NonSerialized()>
         Private m_Children As Children(Of GeneralLedgerInfo)
+        <DataMember(Name:="GeneralLedgerEntries", EmitDefaultValue:=False)>
+        Private m_GeneralLedgerEntries As InsCollection(Of GeneralLedgerEntry)
 
         Public Overrides ReadOnly Property Children() As Children
             Get

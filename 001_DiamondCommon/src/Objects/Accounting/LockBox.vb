@@ -74,6 +74,8 @@ Namespace Objects.Accounting
         ''' Children rebuilds it on first use.
         ''' </summary>
         <NonSerialized()> Private m_Children As Children(Of LockBox)
+        <DataMember(Name:="Details", EmitDefaultValue:=False)>
+        Private m_Details As InsCollection(Of LockBoxDetail)
 
 #End Region
 

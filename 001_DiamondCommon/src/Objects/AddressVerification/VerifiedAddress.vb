@@ -44,6 +44,8 @@ Namespace Objects.AddressVerification
         ''' </summary>
         <DataMember(EmitDefaultValue:=False, Name:="GeoCodeInformationRecords")> _
         Protected m_GeoCodeInformation As Diamond.Common.Objects.GeoCode.GeoCodeInformation
+        <DataMember(Name:="AddressPerilInfo", EmitDefaultValue:=False)>
+        Private m_AddressPerilInfo As InsCollection(Of Diamond.Common.Objects.BiPerilTerritory.AddressPerilInfo)
 
 #End Region
 

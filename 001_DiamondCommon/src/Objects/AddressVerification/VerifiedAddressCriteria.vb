@@ -204,6 +204,8 @@ Namespace Objects.AddressVerification
         ''' </summary>
         <NonSerialized()> _
         Private m_Children As Children(Of VerifiedAddressCriteria)
+        <DataMember(Name:="Addresses", EmitDefaultValue:=False)>
+        Private m_Addresses As InsCollection(Of VerifiedAddress)
 
         ''' <summary>
         ''' Registers Addresses by name, with a getter and setter, on top of the entries from

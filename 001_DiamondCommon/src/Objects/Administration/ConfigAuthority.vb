@@ -107,6 +107,8 @@ Partial Public Class ConfigAuthority
     <DataField("enabled")>
     <DataMember(Name:="Enabled", EmitDefaultValue:=False)> _
     Protected m_Enabled As Boolean
+    <DataMember(Name:="CoverageCodeLinks", EmitDefaultValue:=False)>
+    Private m_CoverageCodeLinks As InsCollection(Of ConfigAuthorityCoverageCodeLink)
     Public Property Enabled As Boolean
         Get
             Return m_Enabled

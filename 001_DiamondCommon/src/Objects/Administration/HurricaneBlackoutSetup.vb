@@ -21,6 +21,8 @@ Namespace Objects.Administration
         ''' A cache that is not serialized. It is rebuilt on first access after deserialization.
         ''' </summary>
         <NonSerialized()> Private m_Children As Children(Of HurricaneBlackoutSetup)
+        <DataMember(Name:="Locations", EmitDefaultValue:=False)>
+        Private m_Locations As InsCollection(Of IBlackoutLocation)
 
 #Region "Public Properties"
 

@@ -49,6 +49,8 @@ Namespace Objects.Administration
         <DataField("users_id")> _
         <DataMember(Name:="UsersId", EmitDefaultValue:=False)> _
         Protected m_UsersId As Int32
+        <DataMember(Name:="Details", EmitDefaultValue:=False)>
+        Private m_Details As InsCollection(Of AgencyInformationImportLogDetail)
 
 #End Region
 

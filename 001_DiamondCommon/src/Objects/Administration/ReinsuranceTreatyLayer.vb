@@ -233,6 +233,14 @@ Namespace Objects.Administration
     ''' </summary>
     <NonSerialized()>
     Private m_Children As Children(Of ReinsuranceTreatyLayer)
+    <DataMember(Name:="ReinsuranceFacultativeCoverages", EmitDefaultValue:=False)>
+    Private m_ReinsuranceFacultativeCoverages As InsCollection(Of ReinsuranceFacultativeCoverageLink)
+    <DataMember(Name:="ReinsuranceTreatyCompanyStateLobLinks", EmitDefaultValue:=False)>
+    Private m_ReinsuranceTreatyCompanyStateLobLinks As InsCollection(Of ReinsuranceTreatyCompanyStateLobLink)
+    <DataMember(Name:="ReinsuranceTreatyCoverages", EmitDefaultValue:=False)>
+    Private m_ReinsuranceTreatyCoverages As InsCollection(Of ReinsuranceTreatyCoverageLink)
+    <DataMember(Name:="ReinsuranceTreatyParticipantInfo", EmitDefaultValue:=False)>
+    Private m_ReinsuranceTreatyParticipantInfo As InsCollection(Of ReinsuranceTreatyParticipantInfo)
     ''' <summary>
     ''' The registration is built once and wraps MyBase.Children, so entries from the base class are
     ''' kept. Each name string must match the property its lambdas read and write. The compiler

@@ -37,6 +37,8 @@ Namespace Objects.Administration
     Protected m_DefaultSelection As Boolean
     <DataField("is_override"), DataMember(name:="IsOverride", EmitDefaultValue:=False)>
     Protected m_IsOverride As Boolean
+    <DataMember(Name:="Fields", EmitDefaultValue:=False)>
+    Private m_Fields As InsCollection(Of SearchTypeFieldConfiguration)
 
 #End Region
 

@@ -77,6 +77,8 @@ Partial Public Class UserAgencyLink
    <DataField("code", True)> _
    <DataMember(Name:="AgencyCode", EmitDefaultValue:=False)> _
    Protected m_AgencyCode As String
+   <DataMember(Name:="SelectedAgencyProducers", EmitDefaultValue:=False)>
+   Private m_SelectedAgencyProducers As InsCollection(Of GetProducersByAgency)
 #End Region
 #Region "Constuctor"
 #End Region

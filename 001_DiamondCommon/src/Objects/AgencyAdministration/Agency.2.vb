@@ -96,6 +96,18 @@ Namespace Objects.AgencyAdministration
         ''' </summary>
         <NonSerialized()>
         Private m_Children As Children(Of AgencyStaticInfo)
+        <DataMember(Name:="AgencyCompanies", EmitDefaultValue:=False)>
+        Private m_AgencyCompanies As InsCollection(Of AgencyCompanies)
+        <DataMember(Name:="AgencyLOBs", EmitDefaultValue:=False)>
+        Private m_AgencyLOBs As InsCollection(Of AgencyLOBs)
+        <DataMember(Name:="AgencyStates", EmitDefaultValue:=False)>
+        Private m_AgencyStates As InsCollection(Of AgencyStates)
+        <DataMember(Name:="BillMethods", EmitDefaultValue:=False)>
+        Private m_BillMethods As InsCollection(Of BillMethods)
+        <DataMember(Name:="PolicyIssuanceActions", EmitDefaultValue:=False)>
+        Private m_PolicyIssuanceActions As InsCollection(Of PolicyIssuanceActions)
+        <DataMember(Name:="PrinterTypes", EmitDefaultValue:=False)>
+        Private m_PrinterTypes As InsCollection(Of PrinterTypes)
 
         Public Overrides ReadOnly Property Children As Children
             Get

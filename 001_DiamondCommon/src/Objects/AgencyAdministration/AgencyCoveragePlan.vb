@@ -104,6 +104,8 @@ Namespace Objects.AgencyAdministration
         ''' rebuilt on first use.
         ''' </summary>
         <NonSerialized()> Private m_Children As Children(Of AgencyCoveragePlan)
+        <DataMember(Name:="CoveragePlanDetails", EmitDefaultValue:=False)>
+        Private m_CoveragePlanDetails As InsCollection(Of AgencyCoveragePlanDetail)
         Overrides ReadOnly Property Children() As Children
             Get
                 If m_Children Is Nothing Then

@@ -60,6 +60,8 @@ Namespace Objects.AgencyAdministration
 
         <NonSerialized()>
         Private m_Children As Children(Of AgencyInfo)
+        <DataMember(Name:="AgencyCoveragePlans", EmitDefaultValue:=False)>
+        Private m_AgencyCoveragePlans As InsCollection(Of AgencyCoveragePlan)
 
         Public Overrides ReadOnly Property Children As Children
             Get

@@ -28,6 +28,7 @@ Namespace Objects.AgencyAdministration
         ''' </summary>
         <NonSerialized()>
         Private m_Children As Children(Of CoveragePlanDetails)
+        Private m_CoveragePlanDetails As InsCollection(Of CoveragePlanDetail)
 
         Public Overrides ReadOnly Property Children As Children
             Get

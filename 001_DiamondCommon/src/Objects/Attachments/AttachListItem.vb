@@ -62,6 +62,8 @@ Namespace Objects.Attachments
         <DataField("policy_number", True), DataMember(Name:="PolicyNumber", EmitDefaultValue:=False)> Protected m_PolicyNumber As String = String.Empty
         <DataMember(Name:="Level", EmitDefaultValue:=False)> Protected m_Level As String = String.Empty
         <DataMember(Name:="Thumbnail", EmitDefaultValue:=False)> Protected m_Thumbnail As Byte()
+        <DataMember(Name:="AttachmentUserCategoryLinks", EmitDefaultValue:=False)>
+        Private m_AttachmentUserCategoryLinks As InsCollection(Of AttachmentUserCategoryLink)
 
 #End Region
 

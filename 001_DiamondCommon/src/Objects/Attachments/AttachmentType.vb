@@ -51,6 +51,8 @@ Namespace Objects.Attachments
         <DataField("attachmenttypecategory_id")>
         <DataMember(Name:="AttachmentTypeCategoryId", EmitDefaultValue:=False)>
         Protected m_AttachmentTypeCategoryId As IdValue
+        <DataMember(Name:="AttachmentLevels", EmitDefaultValue:=False)>
+        Private m_AttachmentLevels As InsCollection(Of AttachmentTypeAttachmentLevelLink)
 
 #End Region
 

@@ -554,6 +554,8 @@ Partial Public Class RefundCheckData
     ''' until the Children getter rebuilds it.
     ''' </summary>
     <NonSerialized()> Private m_Children As Children(Of RefundCheckData)
+    <DataMember(Name:="CheckPayees", EmitDefaultValue:=False)>
+    Private m_CheckPayees As InsCollection(Of Checks.CheckPayee)
 
     Public Overrides ReadOnly Property Children As Children
         Get
@@ -724,6 +726,8 @@ Partial Public Class ShortBillingPreview
     ''' the Children getter.
     ''' </summary>
     <NonSerialized()> Private m_Children As Children(Of ShortBillingPreview)
+    <DataMember(Name:="Installments", EmitDefaultValue:=False)>
+    Private m_Installments As InsCollection(Of Installment)
 
     Public Overrides ReadOnly Property Children As Children
         Get

@@ -17,6 +17,9 @@ Partial Public Class BillingSummary
         ''' </summary>
         <NonSerialized()>
         Private m_Children As Children(Of BillingSummary)
+        Private m_FutureActivities As InsCollection(Of Objects.FutureActivity)
+        Private m_Payments As InsCollection(Of Objects.Payment)
+        Private m_Summary As InsCollection(Of Objects.Summary)
         Public Sub New()
         End Sub
 

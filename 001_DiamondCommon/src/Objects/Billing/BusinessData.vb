@@ -162,6 +162,72 @@ Partial Public Class BusinessData
     ''' Children rebuilds it on first use.
     ''' </summary>
     <NonSerialized()> Private m_Children As Children(Of BusinessData)
+    <DataMember(Name:="AccountImages", EmitDefaultValue:=False)>
+    Private m_AccountImages As InsCollection(Of AccountImage)
+    <DataMember(Name:="AccountReceivableOutstandings", EmitDefaultValue:=False)>
+    Private m_AccountReceivableOutstandings As InsCollection(Of AccountReceivableOutstanding)
+    <DataMember(Name:="AccountReceivablePolicyImages", EmitDefaultValue:=False)>
+    Private m_AccountReceivablePolicyImages As InsCollection(Of Policy.Image)
+    <DataMember(Name:="AccountReceivables", EmitDefaultValue:=False)>
+    Private m_AccountReceivables As InsCollection(Of AccountReceivable)
+    <DataMember(Name:="AccruedCharges", EmitDefaultValue:=False)>
+    Private m_AccruedCharges As InsCollection(Of AccruedCharge)
+    <DataMember(Name:="ActivityOrders", EmitDefaultValue:=False)>
+    Private m_ActivityOrders As InsCollection(Of ActivityOrder)
+    <DataMember(Name:="BilledByDueDates", EmitDefaultValue:=False)>
+    Private m_BilledByDueDates As InsCollection(Of BilledAmount)
+    <DataMember(Name:="BillingAccounts", EmitDefaultValue:=False)>
+    Private m_BillingAccounts As InsCollection(Of BillingAccount)
+    <DataMember(Name:="CarryDatePolicyImages", EmitDefaultValue:=False)>
+    Private m_CarryDatePolicyImages As InsCollection(Of Policy.Image)
+    <DataMember(Name:="CashDetails", EmitDefaultValue:=False)>
+    Private m_CashDetails As InsCollection(Of CashDetail)
+    <DataMember(Name:="Cashes", EmitDefaultValue:=False)>
+    Private m_Cashes As InsCollection(Of Cash)
+    <DataMember(Name:="CashMChgDetails", EmitDefaultValue:=False)>
+    Private m_CashMChgDetails As InsCollection(Of CashMChgDetail)
+    <DataMember(Name:="ChargesCredits", EmitDefaultValue:=False)>
+    Private m_ChargesCredits As InsCollection(Of ChargeCredit)
+    <DataMember(Name:="FutureCashes", EmitDefaultValue:=False)>
+    Private m_FutureCashes As InsCollection(Of FutureCash)
+    <DataMember(Name:="FutureNotices", EmitDefaultValue:=False)>
+    Private m_FutureNotices As InsCollection(Of FutureNotice)
+    <DataMember(Name:="HurricaneBlackout", EmitDefaultValue:=False)>
+    Private m_HurricaneBlackout As InsCollection(Of HurricaneBlackout)
+    <DataMember(Name:="InstallmentCancelFeeDetails", EmitDefaultValue:=False)>
+    Private m_InstallmentCancelFeeDetails As InsCollection(Of InstallmentCancelFeeDetail)
+    <DataMember(Name:="InstallmentDetails", EmitDefaultValue:=False)>
+    Private m_InstallmentDetails As InsCollection(Of InstallmentDetail)
+    <DataMember(Name:="InstallmentPercentages", EmitDefaultValue:=False)>
+    Private m_InstallmentPercentages As InsCollection(Of InstallmentPercentage)
+    <DataMember(Name:="Installments", EmitDefaultValue:=False)>
+    Private m_Installments As InsCollection(Of Installment)
+    <DataMember(Name:="InvoiceDueDates", EmitDefaultValue:=False)>
+    Private m_InvoiceDueDates As InsCollection(Of InvoiceDueDate)
+    <DataMember(Name:="InvoiceImages", EmitDefaultValue:=False)>
+    Private m_InvoiceImages As InsCollection(Of InvoiceImage)
+    <DataMember(Name:="Invoices", EmitDefaultValue:=False)>
+    Private m_Invoices As InsCollection(Of Invoice)
+    <DataMember(Name:="MiscCharges", EmitDefaultValue:=False)>
+    Private m_MiscCharges As InsCollection(Of MiscCharge)
+    <DataMember(Name:="Notices", EmitDefaultValue:=False)>
+    Private m_Notices As InsCollection(Of Notice)
+    <DataMember(Name:="OutstandingAmounts", EmitDefaultValue:=False)>
+    Private m_OutstandingAmounts As InsCollection(Of OutstandingAmount)
+    <DataMember(Name:="PayPlanInstallments", EmitDefaultValue:=False)>
+    Private m_PayPlanInstallments As InsCollection(Of PayPlanInstallment)
+    <DataMember(Name:="PayrollDeductInstallmentSchedule", EmitDefaultValue:=False)>
+    Private m_PayRollDeductInstallmentSchedule As InsCollection(Of PayrollDeductionInstallmentSchedule)
+    <DataMember(Name:="PolicyImageAgencyFee", EmitDefaultValue:=False)>
+    Private m_PolicyImageAgencyFee As InsCollection(Of PolicyImageAgencyFee)
+    <DataMember(Name:="PolicyImageDividends", EmitDefaultValue:=False)>
+    Private m_PolicyImageDividends As InsCollection(Of PolicyImageDividend)
+    <DataMember(Name:="PolicyImageNotices", EmitDefaultValue:=False)>
+    Private m_PolicyImageNotices As InsCollection(Of PolicyImageNotice)
+    <DataMember(Name:="PolicyImages", EmitDefaultValue:=False)>
+    Private m_PolicyImages As InsCollection(Of Policy.Image)
+    <DataMember(Name:="Versions", EmitDefaultValue:=False)>
+    Private m_Versions As InsCollection(Of BillingVersion)
 
     Public Property TotalCash() As Decimal
         Get

@@ -540,6 +540,36 @@ Namespace Objects.Billing
     End Property
     <DataMember(Name:="DoesPolicyHavePendingRefund", EmitDefaultValue:=False)> _
     Protected m_DoesPolicyHavePendingRefund As Boolean
+    <DataMember(Name:="AccountHistory", EmitDefaultValue:=False)>
+    Private m_AccountHistory As InsCollection(Of AccountHistory)
+    <DataMember(Name:="AccountReceivables", EmitDefaultValue:=False)>
+    Private m_AccountReceivables As InsCollection(Of AccountReceivable)
+    <DataMember(Name:="BillingAccountPolicyLinks", EmitDefaultValue:=False)>
+    Private m_BillingAccountPolicyLinks As InsCollection(Of BillingAccountPolicyLink)
+    <DataMember(Name:="CashDetails", EmitDefaultValue:=False)>
+    Private m_CashDetails As InsCollection(Of CashDetail)
+    <DataMember(Name:="CheckAutoRefundPayees", EmitDefaultValue:=False)>
+    Private m_CheckAutoRefundPayees As InsCollection(Of CheckAutoRefundPayee)
+    <DataMember(Name:="FutureCredits", EmitDefaultValue:=False)>
+    Private m_FutureCredits As InsCollection(Of Future)
+    <DataMember(Name:="Futures", EmitDefaultValue:=False)>
+    Private m_Futures As InsCollection(Of Future)
+    <DataMember(Name:="Histories", EmitDefaultValue:=False)>
+    Private m_Histories As InsCollection(Of History)
+    <DataMember(Name:="Invoice", EmitDefaultValue:=False)>
+    Private m_Invoice As InsCollection(Of Invoice)
+    <DataMember(Name:="InvoiceDueDate", EmitDefaultValue:=False)>
+    Private m_InvoiceDueDate As InsCollection(Of InvoiceDueDate)
+    <DataMember(Name:="MiscCharges", EmitDefaultValue:=False)>
+    Private m_MiscCharges As InsCollection(Of Diamond.Common.Objects.Policy.MiscCharge)
+    <DataMember(Name:="PayrollDeductionInstallmentSchedule", EmitDefaultValue:=False)>
+    Private m_PayrollDeductionInstallmentSchedule As InsCollection(Of Diamond.Common.Objects.PayrollDeduction.PayrollDeductionInstallmentSchedule)
+    <DataMember(Name:="Previews", EmitDefaultValue:=False)>
+    Private m_Previews As InsCollection(Of PayPlanPreview)
+    <DataMember(Name:="StatementDetails", EmitDefaultValue:=False)>
+    Private m_StatementDetails As InsCollection(Of Statement)
+    <DataMember(Name:="Statements", EmitDefaultValue:=False)>
+    Private m_Statements As InsCollection(Of Statement)
 
 #End Region 'Public Properties Billing
 

@@ -611,6 +611,8 @@ Namespace Objects.Billing
         ''' </summary>
         <NonSerialized()> _
         Private m_Children As Children(Of BillingAccount)
+        <DataMember(Name:="BillingAccountAddressGeoCodeInfoLinks", EmitDefaultValue:=False)>
+        Private m_BillingAccountAddressGeoCodeInfoLinks As InsCollection(Of BillingAccountAddressGeoCodeInfoLink)
         Public Overrides ReadOnly Property Children() As Children
             Get
                 If m_Children Is Nothing Then
@@ -728,6 +730,8 @@ Namespace Objects.Billing
 
         <NonSerialized()> _
         Private m_Children As Children(Of BillingAccountInfo)
+        Private m_BillingAccountPolicyLinks As InsCollection(Of BillingAccountPolicyLink)
+        Private m_BillingAccounts As InsCollection(Of BillingAccount)
         Public Overrides ReadOnly Property Children() As Children
             Get
                 ' Built once per instance on first access. It is not serialized and is rebuilt

@@ -629,6 +629,12 @@ Namespace Objects.Billing
         ''' deserialization it is Nothing and is rebuilt on first read.
         ''' </summary>
         <NonSerialized()> Private m_Children As Children(Of TransactionData)
+        <DataMember(Name:="AccountReceivables", EmitDefaultValue:=False)>
+        Private m_AccountReceivables As InsCollection(Of AccountReceivable)
+        <DataMember(Name:="BillingAccountLobOrderPolicyLinks", EmitDefaultValue:=False)>
+        Private m_BillingAccountLobOrderPolicyLinks As InsCollection(Of BillingAccountLobOrderPolicyLink)
+        <DataMember(Name:="Future", EmitDefaultValue:=False)>
+        Private m_Future As InsCollection(Of Future)
         Public Overrides ReadOnly Property Children() As Children
             Get
                 ' The list is built once per instance and reused. It wraps MyBase.Children, so the

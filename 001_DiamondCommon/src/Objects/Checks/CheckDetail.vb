@@ -43,6 +43,8 @@ Namespace Objects.Checks
         ''' Not serialized. On a received copy the registry is rebuilt on its first read.
         ''' </summary>
         <NonSerialized()> Private m_Children As Children(Of CheckDetail)
+        <DataMember(Name:="CheckInfoArray", EmitDefaultValue:=False)>
+        Private m_CheckInfoArray As InsCollection(Of CheckInfo)
         ''' <summary>
         ''' Built once on top of the base registry, with a getter and a setter for each child. The
         ''' registered names are the property names.

@@ -2048,6 +2048,8 @@ Namespace Objects.Checks
         ''' Nothing, and the Children getter builds it again on first use.
         ''' </summary>
         <NonSerialized()> Private m_Children As Children(Of CheckInfo)
+        <DataMember(Name:="Subline", EmitDefaultValue:=False)>
+        Private m_Subline As InsCollection(Of GeneralLedgerEntryDetail)
 
         ''' <summary>
         '''     Children children objects exposed for the diff function and other operations.

@@ -181,6 +181,10 @@ Namespace Objects.Checks
     ''' </summary>
     <NonSerialized>
     Private m_Children As Children(Of CompanyStateLob)
+    <DataMember(Name:="Company", EmitDefaultValue:=False)>
+    Private m_Company As InsCollection(Of Company)
+    <DataMember(Name:="Lob", EmitDefaultValue:=False)>
+    Private m_Lob As InsCollection(Of Lob)
 
 #End Region
 

@@ -43,6 +43,7 @@ Namespace Objects.Checks
 		''' </summary>
 		<NonSerialized()> _
 		Private m_Children As Children(Of PositivePay)
+		Private m_PositivePayBankAccounts As InsCollection(Of PositivePayBankAccount)
 		Public Overrides ReadOnly Property Children() As Children
 			Get
 				If Me.m_Children Is Nothing Then

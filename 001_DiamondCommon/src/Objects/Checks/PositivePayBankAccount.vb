@@ -35,6 +35,8 @@ Namespace Objects.Checks
 		''' </summary>
 		<NonSerialized()>
 		Private m_Children As Children(Of PositivePayBankAccount)
+		<DataMember(Name:="Checks", EmitDefaultValue:=False)>
+		Private m_Checks As InsCollection(Of CheckDetail)
 
 #End Region ' Class Data
 

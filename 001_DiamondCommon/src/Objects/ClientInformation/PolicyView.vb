@@ -128,6 +128,16 @@ Partial Public Class PolicyView
     <DataField("trans_users_id")> _
     <DataMember(Name:="TransactionUsersId", EmitDefaultValue:=False)> _
     Private m_TransactionUsersId As Integer
+    <DataMember(Name:="Claims", EmitDefaultValue:=False)>
+    Private m_Claims As InsCollection(Of ClaimView)
+    <DataMember(Name:="Installments", EmitDefaultValue:=False)>
+    Private m_Installments As InsCollection(Of InstallmentView)
+    <DataMember(Name:="Invoices", EmitDefaultValue:=False)>
+    Private m_Invoices As InsCollection(Of InvoiceView)
+    <DataMember(Name:="Policyholders", EmitDefaultValue:=False)>
+    Private m_Policyholders As InsCollection(Of PolicyholderView)
+    <DataMember(Name:="Transactions", EmitDefaultValue:=False)>
+    Private m_Transactions As InsCollection(Of PolicyTransactionView)
 
 #End Region
 

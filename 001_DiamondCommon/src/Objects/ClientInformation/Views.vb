@@ -692,6 +692,8 @@ Partial Public Class ClaimView
     <DataField("claimcontrolstatus_id")> _
     <DataMember(name:="ClaimControlStatusId", EmitDefaultValue:=False)> _
     Protected m_ClaimControlStatusId As Integer
+    <DataMember(Name:="Transactions", EmitDefaultValue:=False)>
+    Private m_Transactions As InsCollection(Of ClaimTransactionView)
 
     ''' <summary>
     ''' Initializes a default instance of <see cref="ClaimView"/> object
@@ -1111,6 +1113,10 @@ End Class
 <Serializable()> _
 Partial Public Class DetailView
     Inherits InsObject
+    Private m_Accounts As InsCollection(Of AccountView)
+    Private m_Contacts As InsCollection(Of ContactView)
+    Private m_History As InsCollection(Of HistoryView)
+    Private m_Policies As InsCollection(Of PolicyView)
 
     ''' <summary>
     ''' Initializes a default instance of <see cref="DetailView"/> object

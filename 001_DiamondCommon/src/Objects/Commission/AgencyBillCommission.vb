@@ -347,6 +347,8 @@ Namespace Objects.Commission
     ''' </summary>
     <DataMember(Name:="Balance", EmitDefaultValue:=False)>
     Protected m_Balance As Decimal
+    <DataMember(Name:="AgencyBillCommissionPaymentLinks", EmitDefaultValue:=False)>
+    Private m_AgencyBillCommissionPaymentLinks As InsCollection(Of AgencyBillCommissionPaymentLink)
     Public Property Balance As Decimal
       Get
         Return Me.m_Balance

@@ -555,6 +555,10 @@ Partial Public Class Contact
     ''' </summary>
     <NonSerialized()> _
     Private m_Children As Children(Of Contact)
+    <DataMember(Name:="Emails", EmitDefaultValue:=False)>
+    Private m_Emails As InsCollection(Of Email)
+    <DataMember(Name:="Phones", EmitDefaultValue:=False)>
+    Private m_Phones As InsCollection(Of Phone)
 
 
     Public Sub New()

@@ -118,6 +118,12 @@ Namespace Objects.Modifiers
         ''' </summary>
         <NonSerialized()>
         Private m_Children As Children(Of ModifierEditor)
+        <DataMember(Name:="DataObjectTypes", EmitDefaultValue:=False)>
+        Private m_DataObjectTypes As InsCollection(Of ModifierDataObjectTypes)
+        <DataMember(Name:="ModVersions", EmitDefaultValue:=False)>
+        Private m_ModVersions As InsCollection(Of ModifierVersion)
+        <DataMember(Name:="SaveOptions", EmitDefaultValue:=False)>
+        Private m_SaveOptions As InsCollection(Of SaveItem)
         Public Overrides ReadOnly Property Children As Children
             Get
                 If m_Children Is Nothing Then

@@ -91,6 +91,10 @@ Namespace Objects.OnReviewNotification
 
         <NonSerialized>
         Private m_Children As Children(Of ClueAuto)
+        <DataMember(Name:="SubjectSection", EmitDefaultValue:=False)>
+        Private m_SubjectSection As InsCollection(Of AutoSubjectIdentification)
+        <DataMember(Name:="VehicleSection", EmitDefaultValue:=False)>
+        Private m_VehicleSection As InsCollection(Of VehicleIdentificationSection)
         ''' <summary>
         ''' The list is built once and cached on top of the base class's entries. The field is
         ''' NonSerialized and has no DataMember, so a deserialized object rebuilds it on first use.

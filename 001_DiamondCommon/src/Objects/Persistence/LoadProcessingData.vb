@@ -106,6 +106,8 @@ Namespace Objects.Persistence
 		''' </summary>
 		<NonSerialized>
 		Private m_Children As Children(Of LoadProcessingData)
+		<DataMember(Name:="Operators", EmitDefaultValue:=False)>
+		Private m_Operators As InsCollection(Of [Operator])
 
 
 		Public Sub New(image As Image, diamondValidation As DiamondValidation)

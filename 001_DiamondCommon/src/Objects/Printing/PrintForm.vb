@@ -170,6 +170,8 @@ Namespace Objects.Printing
     Private m_SuppressedDate As Date = New Date(1800, 1, 1)
     <DataMember(Name:="SuppressedReason", EmitDefaultValue:=False)>
     Private m_SuppressedReason As String
+    <DataMember(Name:="PrintRecipients", EmitDefaultValue:=False)>
+    Private m_PrintRecipients As InsCollection(Of PrintRecipient)
 
 
     ''' <summary>

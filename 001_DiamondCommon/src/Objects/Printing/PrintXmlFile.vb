@@ -270,6 +270,14 @@ Public Class PrintXmlFile
     ''' </summary>
     <NonSerialized()> _
     Private m_Children As Children(Of PrintXmlFile)
+    <DataMember(Name:="Notes", EmitDefaultValue:=False)>
+    Private m_Notes As InsCollection(Of Note)
+    <DataMember(Name:="PolicyDetailSettings", EmitDefaultValue:=False)>
+    Private m_PolicyDetailSettings As InsCollection(Of Policy.PolicyDetailSetting)
+    <DataMember(Name:="PolicyForms", EmitDefaultValue:=False)>
+    Private m_PolicyForms As InsCollection(Of Policy.PolicyForms.PolicyFormView)
+    <DataMember(Name:="PrintForms", EmitDefaultValue:=False)>
+    Private m_PrintForms As InsCollection(Of PrintForm)
 
     ''' <summary>
     ''' Built once per instance, then reused. Entries go through the public properties, so a read

@@ -380,6 +380,8 @@ Namespace Objects.Printing
         ''' </summary>
         <DataField("callfire_optin_optout_timestamp"), DataMember(Name:="CallFireOptInOptOutTimestamp", EmitDefaultValue:=False)>
         Protected m_CallFireOptInOptOutTimestamp As Long
+        <DataMember(Name:="FormVersions", EmitDefaultValue:=False)>
+        Private m_FormVersions As InsCollection(Of PolicyPrintDistributionFormVersionLink)
 
 #End Region
 

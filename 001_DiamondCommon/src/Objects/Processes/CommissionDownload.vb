@@ -37,6 +37,8 @@ Namespace Objects.Processes
         <DataField("creation_date", True)>
         <DataMember(Name:="CREATION_DATE", EmitDefaultValue:=False)>
         Protected m_CreationDate As String
+        <DataMember(Name:="AgentSummary", EmitDefaultValue:=False)>
+        Private m_AgentSummary As InsCollection(Of AgentSummry)
 
 #End Region
 
@@ -401,6 +403,8 @@ Namespace Objects.Processes
         <DataField("statement_dt", True)>
         <DataMember(Name:="STATEMENT_DT", EmitDefaultValue:=False)>
         Protected m_StatementDate As String
+        <DataMember(Name:="TransDetails", EmitDefaultValue:=False)>
+        Private m_TransDetails As InsCollection(Of TransDetail)
 
 #End Region
 

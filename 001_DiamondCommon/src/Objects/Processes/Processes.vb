@@ -443,6 +443,8 @@ Namespace Objects.Processes
         ''' Children
         ''' </summary>
         <System.NonSerialized()> Private m_Children As Children(Of DownloadXML)
+        <DataMember(Name:="PolicyForms", EmitDefaultValue:=False)>
+        Private m_PolicyForms As InsCollection(Of PolicyFormView)
         Public Overrides ReadOnly Property Children As Children
             Get
                 If Me.m_Children Is Nothing Then
@@ -661,6 +663,8 @@ Namespace Objects.Processes
         ''' Children
         ''' </summary>
         <System.NonSerialized()> Private m_Children As Children(Of GenericProcessLog)
+        <DataMember(Name:="Messages", EmitDefaultValue:=False)>
+        Private m_Messages As InsCollection(Of GenericProcessLogMessage)
         ''' <summary>
         ''' The list is built once per instance and chained to the base children. It is rebuilt
         ''' after deserialization because the field is NonSerialized.

@@ -28,6 +28,8 @@ Namespace Objects.ScheduleRunner
 
         <DataMember(Name:="RenewalsId", EmitDefaultValue:=False)> _
         Private m_RenewalsId As Integer
+        <DataMember(Name:="Items", EmitDefaultValue:=False)>
+        Private m_Items As InsCollection(Of Global.Diamond.Common.Objects.Lookup.GetCSLA)
 
         ''' <summary>
         ''' Items starts as an empty collection here. DataContractSerializer does not run

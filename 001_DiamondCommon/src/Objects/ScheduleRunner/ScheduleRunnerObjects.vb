@@ -438,6 +438,8 @@ Namespace Objects.ScheduleRunner
         <DataField("var_parameter")>
         <DataMember(Name:="VarParameter", EmitDefaultValue:=False)>
         Protected m_VarParameter As String
+        <DataMember(Name:="Parameters", EmitDefaultValue:=False)>
+        Private m_Parameters As InsCollection(Of ServiceProcessJobParameter)
 
         Public Property VarParameter() As String
             Get

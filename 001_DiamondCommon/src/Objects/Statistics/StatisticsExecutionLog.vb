@@ -259,6 +259,8 @@ Namespace Objects.Statistics
         ''' on first access after deserialization.
         ''' </summary>
         <NonSerialized()> Private m_Children As Children(Of StatisticsExecutionLog)
+        <DataMember(Name:="StatisticsExecutionLogCompanyStateLobLink", EmitDefaultValue:=False)>
+        Private m_StatisticsExecutionLogCompanyStateLobLink As InsCollection(Of StatisticsExecutionLogCompanyStateLobLink)
 
         Public Overrides ReadOnly Property Children As Children
             Get

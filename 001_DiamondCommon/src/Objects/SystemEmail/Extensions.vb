@@ -189,7 +189,7 @@ Namespace Objects.SystemEmail
 		''' as given without a format check, and every new item gets a status code of 1.
 		''' </summary>
 		<System.Runtime.CompilerServices.Extension>
-		Public Function Add(ByVal instance As Ralrolor.RuleEngine.Common.InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem), ByVal address As String, ByVal addressTypeId As Diamond.Common.Enums.SystemEmail.AddressType) As Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem
+		Public Function Add(ByVal instance As InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem), ByVal address As String, ByVal addressTypeId As Diamond.Common.Enums.SystemEmail.AddressType) As Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem
 
 			Dim item As Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem = Nothing
 
@@ -213,7 +213,7 @@ Namespace Objects.SystemEmail
 		''' address must check the sentinel that matches the method.
 		''' </summary>
 		<System.Runtime.CompilerServices.Extension>
-		Public Function GetEmailAddress(ByVal instance As Ralrolor.RuleEngine.Common.InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem), ByVal type As Diamond.Common.Enums.SystemEmail.AddressType) As String
+		Public Function GetEmailAddress(ByVal instance As InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem), ByVal type As Diamond.Common.Enums.SystemEmail.AddressType) As String
 
 			Dim address As Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem = instance.GetEmailAddressInstance(type)
 
@@ -230,15 +230,15 @@ Namespace Objects.SystemEmail
 		''' in collection order is returned.
 		''' </summary>
 		<System.Runtime.CompilerServices.Extension>
-		Public Function GetEmailAddressInstance(ByVal instance As Ralrolor.RuleEngine.Common.InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem), ByVal type As Diamond.Common.Enums.SystemEmail.AddressType) As Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem
+		Public Function GetEmailAddressInstance(ByVal instance As InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem), ByVal type As Diamond.Common.Enums.SystemEmail.AddressType) As Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem
 			Return (From x In instance
 					Where (x.AddressTypeId = type AndAlso x.IsActive)).FirstOrDefault()
 		End Function
 
 		<System.Runtime.CompilerServices.Extension>
-		Public Function GetEmailAddresses(ByVal instance As Ralrolor.RuleEngine.Common.InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem), ByVal type As AddressType) As String
+		Public Function GetEmailAddresses(ByVal instance As InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem), ByVal type As AddressType) As String
 
-			Dim addresses As Ralrolor.RuleEngine.Common.InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem) = instance.GetEmailAddressInstances(type)
+			Dim addresses As InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem) = instance.GetEmailAddressInstances(type)
 			If (addresses IsNot Nothing AndAlso addresses.Count > 0) Then
 				Dim addressList As New StringBuilder()
 				For Each address In addresses
@@ -257,7 +257,7 @@ Namespace Objects.SystemEmail
 		End Function
 
 		<System.Runtime.CompilerServices.Extension>
-        Public Function GetEmailAddressInstances(ByVal instance As Ralrolor.RuleEngine.Common.InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem), ByVal type As AddressType) As Ralrolor.RuleEngine.Common.InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem)
+        Public Function GetEmailAddressInstances(ByVal instance As InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem), ByVal type As AddressType) As InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem)
             Return instance.Filter(Function(x) x.AddressTypeId = type AndAlso x.IsActive)
         End Function
 
@@ -266,7 +266,7 @@ Namespace Objects.SystemEmail
 		''' </summary>
         ''' <returns>Returns True(1) if valid, else False(0)</returns>
 		<System.Runtime.CompilerServices.Extension>
-		Public Function Validate(ByVal instance As Ralrolor.RuleEngine.Common.InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem), ByVal diamondValidation As Diamond.Common.Objects.Messages.DiamondValidation, ByVal pattern As String, ByVal systemEmailTypeId As Integer, ByVal config As Diamond.Common.Objects.SystemEmail.Configuration) As Boolean
+		Public Function Validate(ByVal instance As InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem), ByVal diamondValidation As Diamond.Common.Objects.Messages.DiamondValidation, ByVal pattern As String, ByVal systemEmailTypeId As Integer, ByVal config As Diamond.Common.Objects.SystemEmail.Configuration) As Boolean
 
 			' Inactive addresses are skipped entirely. Only addresses that pass their own
 			' validation are counted, so a malformed From address yields its format error and also
@@ -413,7 +413,7 @@ Namespace Objects.SystemEmail
 		''' and no active flag is consulted.
 		''' </summary>
 		<System.Runtime.CompilerServices.Extension>
-		Public Function IsOptionEnabled(ByVal instance As Ralrolor.RuleEngine.Common.InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationOptionType), ByVal systemEmailOptionTypeId As Diamond.Common.Enums.SystemEmail.OptionType) As Boolean
+		Public Function IsOptionEnabled(ByVal instance As InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationOptionType), ByVal systemEmailOptionTypeId As Diamond.Common.Enums.SystemEmail.OptionType) As Boolean
 			If (instance IsNot Nothing AndAlso instance.Count > 0) Then
 				Dim option1 = (From x In instance
 							   Where (x.SystemEmailOptionTypeId = systemEmailOptionTypeId)).FirstOrDefault()
@@ -428,7 +428,7 @@ Namespace Objects.SystemEmail
 		''' Validates the ConfigurationOptionType collection
 		''' </summary>
 		<System.Runtime.CompilerServices.Extension>
-		Public Function Validate(ByVal instance As Ralrolor.RuleEngine.Common.InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationOptionType), ByVal diamondValidation As Diamond.Common.Objects.Messages.DiamondValidation) As Boolean
+		Public Function Validate(ByVal instance As InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationOptionType), ByVal diamondValidation As Diamond.Common.Objects.Messages.DiamondValidation) As Boolean
 
 			' A Nothing or empty collection is valid. Every option is validated, so messages from
 			' all invalid options are collected.

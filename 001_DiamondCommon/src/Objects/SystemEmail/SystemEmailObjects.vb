@@ -21,7 +21,7 @@ Namespace Objects.SystemEmail
 	<KnownType(GetType(ConfigurationOptionType))>
 	Partial Public Class Configuration
 
-		Inherits Ralrolor.RuleEngine.Common.InsTableObject
+		Inherits InsTableObject
 
 		Public Sub New()
 			MyBase.New()
@@ -74,6 +74,10 @@ Namespace Objects.SystemEmail
 		<DataField("message_subject")>
 		<DataMember(Name:="Subject", EmitDefaultValue:=False)>
 		Protected m_Subject As String
+		<DataMember(Name:="Addresses", EmitDefaultValue:=False)>
+		Private m_Addresses As InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem)
+		<DataMember(Name:="Options", EmitDefaultValue:=False)>
+		Private m_Options As InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationOptionType)
 
 		#End Region
 
@@ -173,19 +177,19 @@ Namespace Objects.SystemEmail
 		''' Created on first read, so Addresses is never Nothing and extension methods on it need no
 		''' Nothing check.
 		''' </summary>
-		Public ReadOnly Property Addresses As Ralrolor.RuleEngine.Common.InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem)
+		Public ReadOnly Property Addresses As InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem)
 			Get
 				If (m_Addresses Is Nothing) Then
-					m_Addresses = New Ralrolor.RuleEngine.Common.InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem)()
+					m_Addresses = New InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem)()
 				End If
 				Return m_Addresses
 			End Get
 		End Property
 
-		Public ReadOnly Property Options As Ralrolor.RuleEngine.Common.InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationOptionType)
+		Public ReadOnly Property Options As InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationOptionType)
 			Get
 				If (m_Options Is Nothing) Then
-					m_Options = New Ralrolor.RuleEngine.Common.InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationOptionType)()
+					m_Options = New InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationOptionType)()
 				End If
 				Return m_Options
 			End Get
@@ -329,7 +333,7 @@ Namespace Objects.SystemEmail
 	<DataFieldMissing("added_date")>
 	Public Class OptionType
 
-		Inherits Ralrolor.RuleEngine.Common.InsTableObject
+		Inherits InsTableObject
 
 		#Region "Database Fields"
 
@@ -434,7 +438,7 @@ Namespace Objects.SystemEmail
 	<DataFieldMissing("added_date")>
 	Public Class ServerListItem
 
-		Inherits Ralrolor.RuleEngine.Common.InsTableObject
+		Inherits InsTableObject
 
 		''' <summary>
 		''' Strings start empty so a new item never holds Nothing in them. DataContract

@@ -208,6 +208,12 @@ Namespace Objects.Transactions
 		End Property
 		<DataMember(Name:="IsCollection", EmitDefaultValue:=False)> _
 		Protected m_IsCollection As Boolean
+		<DataMember(Name:="PolicyImageCompareFields", EmitDefaultValue:=False)>
+		Private m_PolicyImageCompareFields As InsCollection(Of PolicyImageCompareField)
+		<DataMember(Name:="PolicyImageCompareObjects", EmitDefaultValue:=False)>
+		Private m_PolicyImageCompareObjects As InsCollection(Of PolicyImageCompareObject)
+		<DataMember(Name:="PolicyImageComparePrimaryKeyFields", EmitDefaultValue:=False)>
+		Private m_PolicyImageComparePrimaryKeyFields As InsCollection(Of PolicyImageComparePrimaryKeyField)
 
 #End Region
 

@@ -48,6 +48,16 @@ Partial Public Class SubmitTransInfoStatic
     ''' Not serialized. The registry is rebuilt on the first read of Children after deserialization.
     ''' </summary>
     <NonSerialized()> Private m_Children As Children(Of SubmitTransInfoStatic)
+    <DataMember(Name:="TransReasons", EmitDefaultValue:=False)>
+    Private m_TransReasons As InsCollection(Of TransReason)
+    <DataMember(Name:="TransSources", EmitDefaultValue:=False)>
+    Private m_TransSources As InsCollection(Of TransSource)
+    <DataMember(Name:="TransTypes", EmitDefaultValue:=False)>
+    Private m_TransTypes As InsCollection(Of Diamond.Common.Objects.TransType)
+    <DataMember(Name:="Users", EmitDefaultValue:=False)>
+    Private m_Users As InsCollection(Of User)
+    <DataMember(Name:="WfQueues", EmitDefaultValue:=False)>
+    Private m_WfQueues As InsCollection(Of WfQueue)
 
 #End Region
 

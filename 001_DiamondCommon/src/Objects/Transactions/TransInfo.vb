@@ -22,6 +22,12 @@ Partial Public Class TransInfo
     ''' Not serialized. The registry is rebuilt on the first read of Children after deserialization.
     ''' </summary>
     <NonSerialized()> Private m_Children As Children(Of TransInfo)
+    <DataMember(Name:="PackageParts", EmitDefaultValue:=False)>
+    Private m_PackageParts As InsCollection(Of Policy.PackagePart)
+    <DataMember(Name:="PolicyImages", EmitDefaultValue:=False)>
+    Private m_PolicyImages As InsCollection(Of Policy.Image)
+    <DataMember(Name:="Workflows", EmitDefaultValue:=False)>
+    Private m_Workflows As InsCollection(Of Workflow.Workflow)
 
     Public Property SystemDate() As Date
         Get

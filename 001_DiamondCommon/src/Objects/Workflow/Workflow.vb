@@ -168,6 +168,8 @@ Namespace Objects.Workflow
         <DataMember(Name:="Priority", EmitDefaultValue:=False)> Protected m_Priority As String
         <DataMember(Name:="AircraftType", EmitDefaultValue:=False)> Protected m_AircraftType As String
         <DataMember(Name:="AircraftUse", EmitDefaultValue:=False)> Protected m_AircraftUse As String
+        <DataMember(Name:="WorkflowAttachmentLinks", EmitDefaultValue:=False)>
+        Private m_WorkflowAttachmentLinks As InsCollection(Of WorkflowAttachmentLink)
 
         Public Sub New()
         End Sub

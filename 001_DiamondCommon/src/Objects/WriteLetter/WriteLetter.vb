@@ -285,6 +285,8 @@ Namespace Objects.WriteLetter
 		''' next read of Children.
 		''' </summary>
 		<NonSerialized()> Private m_Children As Children(Of WordTemplate)
+		<DataMember(Name:="Fields", EmitDefaultValue:=False)>
+		Private m_Fields As InsCollection(Of WordTemplateField)
 
 		Public Overrides ReadOnly Property Children() As Children
 			Get
@@ -484,6 +486,8 @@ Namespace Objects.WriteLetter
 #End Region
 
 		<NonSerialized()> Private m_Children As Children(Of WriteLetterData)
+		<DataMember(Name:="Fields", EmitDefaultValue:=False)>
+		Private m_Fields As InsCollection(Of WordTemplateField)
 		Public Overrides ReadOnly Property Children() As Children
 			Get
 				' Built once per instance, on first read. WordDoc and Fields are registered under

@@ -83,6 +83,8 @@ DataTable("Connection_Diamond", "WebContact", "webcontact_id", New String() {"we
         <DataMember(Name:="AgencyId", EmitDefaultValue:=False), _
         DataField("agency_id")> _
         Protected m_AgencyId As Integer
+        <DataMember(Name:="Phones", EmitDefaultValue:=False)>
+        Private m_Phones As InsCollection(Of Phone)
 
 #End Region
 

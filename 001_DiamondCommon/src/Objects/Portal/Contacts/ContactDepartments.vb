@@ -74,6 +74,10 @@ Partial Public Class ContactDepartment
         <DataMember(Name:="AgencyId", EmitDefaultValue:=False), _
         DataField("agency_id")> _
         Protected m_AgencyId As Integer
+        <DataMember(Name:="Contacts", EmitDefaultValue:=False)>
+        Private m_Contacts As InsCollection(Of Contact)
+        <DataMember(Name:="Phones", EmitDefaultValue:=False)>
+        Private m_Phones As InsCollection(Of Phone)
 
 #End Region
 

@@ -60,6 +60,8 @@ Namespace Objects.Portal.FrequentlyAskedQuestions
         <DataMember(Name:="RouteId", EmitDefaultValue:=False), _
         DataField("route_id")> _
         Protected m_RouteId As Integer
+        <DataMember(Name:="Questions", EmitDefaultValue:=False)>
+        Private m_Questions As InsCollection(Of Question)
 
 #End Region
 

@@ -14,6 +14,9 @@ Namespace Objects.Workflow.OpenTasksScreen
         ''' after deserialization and is rebuilt when next read.
         ''' </summary>
         <NonSerialized()> Private m_Children As Children(Of UserSettings)
+        Private m_Columns As InsCollection(Of UserSettingsColumn)
+        Private m_FieldDefaults As InsCollection(Of FieldDefaultByUser)
+        Private m_MilestoneWorkPlanColumns As InsCollection(Of UserSettingsWorkPlanColumn)
 
         Public Property Columns As InsCollection(Of UserSettingsColumn)
             Get
