@@ -5,7 +5,7 @@ Namespace Objects.Accounting
 ''' </summary>
 <Serializable(), System.Runtime.Serialization.DataContract([Namespace]:="http://vendor.example/common/objects/1.0", Name:="AccountingAgencyReceipt")>
 <Attributes.DataTable("connection_company", "AccountingAgencyReceipts", "accountingagencyreceipts_id", "accountingagencyreceipts_id")>
-<Attributes.DataSelect("connection_company", "assp_AccountingAgencyReceipts_Load", Common.Objects.BusinessObject.Crud.ReadByParentOnly)>
+<Attributes.DataSelect("connection_company", "assp_AccountingAgencyReceipts_Load", 1)>
 <Attributes.DataFieldMissing(New String() {"added_date", "pcadded_date", "accountingsuspendedcash_id"})>
 Public Class AgencyReceipt
     Inherits Entity

@@ -327,7 +327,7 @@ Namespace Objects.Accounting
         Protected m_Name As Name
 
         <System.Runtime.Serialization.DataMember(Name:="CreditCardData", EmitDefaultValue:=False)> _
-        Protected m_CreditCardData As CreditCard
+        Protected m_CreditCardData As Billing.CreditCard
 
         <System.Runtime.Serialization.DataMember(Name:="CheckPayee", EmitDefaultValue:=False)> _
         Protected m_CheckPayee As BillingAddressee
@@ -663,12 +663,12 @@ Namespace Objects.Accounting
         ''' Unlike Name, this getter and the CheckPayee getter can return Nothing, so callers must
         ''' check before use.
         ''' </summary>
-        Public Property CreditCardData As CreditCard
+        Public Property CreditCardData As Billing.CreditCard
             Get
                 Return m_CreditCardData
             End Get
-            Set(ByVal value As CreditCard)
-                MyBase.SetFieldValue(Of CreditCard)(m_CreditCardData, value, "CreditCardData", False)
+            Set(ByVal value As Billing.CreditCard)
+                MyBase.SetFieldValue(Of Billing.CreditCard)(m_CreditCardData, value, "CreditCardData", False)
             End Set
         End Property
 

@@ -205,7 +205,7 @@ Namespace Objects.Administration
 		Private m_Selected As Boolean
 
 		<Runtime.Serialization.DataMember(Name:="DiamondValidation", EmitDefaultValue:=False)>
-		Protected m_DiamondValidation As Composite.DiamondValidation
+		Protected m_DiamondValidation As DiamondValidation
 
 		<Runtime.Serialization.DataMember(Name:="UseNegotiationFactor", EmitDefaultValue:=False)>
 		Private m_UseNegotiationFactor As Boolean
@@ -384,10 +384,10 @@ Namespace Objects.Administration
 		''' Created on first read, so the getter never returns Nothing, even when a deserialized
 		''' message left the field unset. Only this assembly and derived classes can replace it.
 		''' </summary>
-		Public Property DiamondValidation() As Composite.DiamondValidation
+		Public Property DiamondValidation() As DiamondValidation
 			Get
 				If m_DiamondValidation Is Nothing Then
-					m_DiamondValidation = New Composite.DiamondValidation
+					m_DiamondValidation = New DiamondValidation
 				End If
 				Return m_DiamondValidation
 			End Get

@@ -45,7 +45,7 @@ End Class
 < _
  Serializable(), _
  DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0"), _
- DataTable("Connection_Company", "UserAgencyLink", , "users_id", "agency_id"), _
+ DataTable("Connection_Company", "UserAgencyLink", Nothing, "users_id", "agency_id"), _
  KnownType(GetType(GetProducersByAgency))> _
 Partial Public Class UserAgencyLink
    Inherits UserLinkBase
@@ -161,7 +161,7 @@ End Class
 < _
  Serializable(), _
  DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0"), _
- DataTable("Connection_Company", "UserEmployeeLink", , "users_id", "employee_id")> _
+ DataTable("Connection_Company", "UserEmployeeLink", Nothing, "users_id", "employee_id")> _
 Public Class UserEmployeeLink
    Inherits UserLinkBase
 #Region "Fields"
@@ -197,7 +197,7 @@ End Class
 < _
  Serializable(), _
  DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0"), _
- DataTable("Connection_Company", "UserClientLink", , "users_id", "client_id")> _
+ DataTable("Connection_Company", "UserClientLink", Nothing, "users_id", "client_id")> _
 Public Class UserClientLink
    Inherits UserLinkBase
 #Region "Fields"
@@ -421,7 +421,7 @@ End Class
 ''' </summary>
 <Serializable(),
  DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0"),
- DataTable("Connection_Company", "UsersAuthority", , "users_id", "userscompanybranchdeptusertype_id", "authoritygroup_id", "authority_id")>
+ DataTable("Connection_Company", "UsersAuthority", Nothing, "users_id", "userscompanybranchdeptusertype_id", "authoritygroup_id", "authority_id")>
 Public Class UsersAuthority
    Inherits InsObject
 
@@ -720,7 +720,7 @@ End Class
 ''' </summary>
 <Serializable(), _
  DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0"), _
- DataTable("Connection_Company", "ReportLobLink", , "report_id", "lob_id"), _
+ DataTable("Connection_Company", "ReportLobLink", Nothing, "report_id", "lob_id"), _
  DataFieldMissing("pcadded_date", "added_date")> _
 Public Class ReportLobLink
    Inherits InsObject
@@ -806,7 +806,7 @@ End Class
 ''' </summary>
 <Serializable(), _
  DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0"), _
- DataTable("Connection_Company", "ReportReportLevelLink", , "report_id", "reportlevel_id"), _
+ DataTable("Connection_Company", "ReportReportLevelLink", Nothing, "report_id", "reportlevel_id"), _
  DataFieldMissing("pcadded_date", "added_date")> _
 Public Class ReportReportLevelLink
    Inherits InsObject
@@ -891,7 +891,7 @@ End Class
 ''' </summary>
 <Serializable(), _
  DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0"), _
- DataTable("Connection_Company", "vVersion", , "version_id")> _
+ DataTable("Connection_Company", "vVersion", Nothing, "version_id")> _
  Public Class ReportVersion
    Inherits InsTableObject
 #Region "Fields"

@@ -28,7 +28,7 @@ Public Class Users
     ''' contract and is reached through Children under the key "Name".
     ''' </summary>
     <DataMember(Name:="Name", EmitDefaultValue:=False)>
-    Protected m_Name As Common.Objects.Administration.Name
+    Protected m_Name As Common.Objects.Name
 
     <DataField("display_name", True)>
     <DataMember(Name:="DisplayName", EmitDefaultValue:=False)>
@@ -61,11 +61,11 @@ Public Class Users
         End Set
     End Property
 
-    Public Shadows Property Name() As Common.Objects.Administration.Name
+    Public Shadows Property Name() As Common.Objects.Name
         Get
             Return m_Name
         End Get
-        Set(ByVal Value As Common.Objects.Administration.Name)
+        Set(ByVal Value As Common.Objects.Name)
             SetFieldValue(m_Name, Value, "Name", False)
         End Set
     End Property
@@ -162,7 +162,7 @@ Public Class Users
         Get
             If m_Children Is Nothing Then
                 m_Children = New Children(Of Users)(MyBase.Children)
-                Me.m_Children.Add(Of Common.Objects.Administration.Name)("Name", Function(x As Users) x.Name, Sub(x As Users, Value As Common.Objects.Administration.Name) x.Name = Value)
+                Me.m_Children.Add(Of Common.Objects.Name)("Name", Function(x As Users) x.Name, Sub(x As Users, Value As Common.Objects.Name) x.Name = Value)
             End If
             Return (m_Children)
         End Get

@@ -17,43 +17,43 @@ Partial Public Class BillingSummary
         ''' </summary>
         <NonSerialized()>
         Private m_Children As Children(Of BillingSummary)
-        Private m_FutureActivities As InsCollection(Of Objects.FutureActivity)
-        Private m_Payments As InsCollection(Of Objects.Payment)
-        Private m_Summary As InsCollection(Of Objects.Summary)
+        Private m_FutureActivities As InsCollection(Of Billing.FutureActivity)
+        Private m_Payments As InsCollection(Of Billing.Payment)
+        Private m_Summary As InsCollection(Of Billing.Summary)
         Public Sub New()
         End Sub
 
-        Public Property Summary() As InsCollection(Of Objects.Summary)
+        Public Property Summary() As InsCollection(Of Billing.Summary)
             Get
                 ' The getter never returns Nothing. An unset collection, or one set to Nothing, is
                 ' replaced by a new empty one, so callers can add items without checking.
-                If m_Summary Is Nothing Then m_Summary = New InsCollection(Of Objects.Summary)()
+                If m_Summary Is Nothing Then m_Summary = New InsCollection(Of Billing.Summary)()
                 Return m_Summary
             End Get
-            Set(value As InsCollection(Of Objects.Summary))
-                Me.SetFieldValue(Of InsCollection(Of Objects.Summary))(m_Summary, value, "Summary", False)
+            Set(value As InsCollection(Of Billing.Summary))
+                Me.SetFieldValue(Of InsCollection(Of Billing.Summary))(m_Summary, value, "Summary", False)
             End Set
         End Property
 
-        Public Property FutureActivities() As InsCollection(Of Objects.FutureActivity)
+        Public Property FutureActivities() As InsCollection(Of Billing.FutureActivity)
             Get
                 ' Same lazy creation as Summary.
-                If m_FutureActivities Is Nothing Then m_FutureActivities = New InsCollection(Of Objects.FutureActivity)()
+                If m_FutureActivities Is Nothing Then m_FutureActivities = New InsCollection(Of Billing.FutureActivity)()
                 Return m_FutureActivities
             End Get
-            Set(value As InsCollection(Of Objects.FutureActivity))
-                Me.SetFieldValue(Of InsCollection(Of Objects.FutureActivity))(m_FutureActivities, value, "FutureActivities", False)
+            Set(value As InsCollection(Of Billing.FutureActivity))
+                Me.SetFieldValue(Of InsCollection(Of Billing.FutureActivity))(m_FutureActivities, value, "FutureActivities", False)
             End Set
         End Property
 
-        Public Property Payments() As InsCollection(Of Objects.Payment)
+        Public Property Payments() As InsCollection(Of Billing.Payment)
             Get
                 ' Same lazy creation as Summary.
-                If m_Payments Is Nothing Then m_Payments = New InsCollection(Of Objects.Payment)()
+                If m_Payments Is Nothing Then m_Payments = New InsCollection(Of Billing.Payment)()
                 Return m_Payments
             End Get
-            Set(value As InsCollection(Of Objects.Payment))
-                Me.SetFieldValue(Of InsCollection(Of Objects.Payment))(m_Payments, value, "Payments", False)
+            Set(value As InsCollection(Of Billing.Payment))
+                Me.SetFieldValue(Of InsCollection(Of Billing.Payment))(m_Payments, value, "Payments", False)
             End Set
         End Property
 
@@ -67,9 +67,9 @@ Partial Public Class BillingSummary
             Get
                 If m_Children Is Nothing Then
                     m_Children = New Children(Of BillingSummary)(MyBase.Children)
-                    m_Children.Add(Of InsCollection(Of Objects.Summary))("Summary", Function(x) x.Summary, Sub(x, y) x.Summary = y)
-                    m_Children.Add(Of InsCollection(Of Objects.FutureActivity))("FutureActivities", Function(x) x.FutureActivities, Sub(x, y) x.FutureActivities = y)
-                    m_Children.Add(Of InsCollection(Of Objects.Payment))("Payments", Function(x) x.Payments, Sub(x, y) x.Payments = y)
+                    m_Children.Add(Of InsCollection(Of Billing.Summary))("Summary", Function(x) x.Summary, Sub(x, y) x.Summary = y)
+                    m_Children.Add(Of InsCollection(Of Billing.FutureActivity))("FutureActivities", Function(x) x.FutureActivities, Sub(x, y) x.FutureActivities = y)
+                    m_Children.Add(Of InsCollection(Of Billing.Payment))("Payments", Function(x) x.Payments, Sub(x, y) x.Payments = y)
                 End If
                 Return m_Children
             End Get

@@ -193,7 +193,7 @@ Partial Public Class BusinessData
     <DataMember(Name:="FutureNotices", EmitDefaultValue:=False)>
     Private m_FutureNotices As InsCollection(Of FutureNotice)
     <DataMember(Name:="HurricaneBlackout", EmitDefaultValue:=False)>
-    Private m_HurricaneBlackout As InsCollection(Of HurricaneBlackout)
+    Private m_HurricaneBlackout As InsCollection(Of Administration.HurricaneBlackout)
     <DataMember(Name:="InstallmentCancelFeeDetails", EmitDefaultValue:=False)>
     Private m_InstallmentCancelFeeDetails As InsCollection(Of InstallmentCancelFeeDetail)
     <DataMember(Name:="InstallmentDetails", EmitDefaultValue:=False)>
@@ -1012,13 +1012,13 @@ Partial Public Class BusinessData
         End Set
     End Property
 
-    Public Property HurricaneBlackout() As InsCollection(Of HurricaneBlackout)
+    Public Property HurricaneBlackout() As InsCollection(Of Administration.HurricaneBlackout)
         Get
-            If m_HurricaneBlackout Is Nothing Then m_HurricaneBlackout = New InsCollection(Of HurricaneBlackout)()
+            If m_HurricaneBlackout Is Nothing Then m_HurricaneBlackout = New InsCollection(Of Administration.HurricaneBlackout)()
             Return m_HurricaneBlackout
         End Get
-        Set(ByVal value As InsCollection(Of HurricaneBlackout))
-            Me.SetFieldValue(Of InsCollection(Of HurricaneBlackout))(m_HurricaneBlackout, value, "HurricaneBlackout", False)
+        Set(ByVal value As InsCollection(Of Administration.HurricaneBlackout))
+            Me.SetFieldValue(Of InsCollection(Of Administration.HurricaneBlackout))(m_HurricaneBlackout, value, "HurricaneBlackout", False)
         End Set
     End Property
 
@@ -1141,7 +1141,7 @@ Partial Public Class BusinessData
                 m_Children.Add(Of InsCollection(Of AccountReceivable))("AccountReceivables", Function(x) x.AccountReceivables, Sub(x, y) x.AccountReceivables = y)
                 m_Children.Add(Of InsCollection(Of AccountReceivableOutstanding))("AccountReceivableOutstandings", Function(x) x.AccountReceivableOutstandings, Sub(x, y) x.AccountReceivableOutstandings = y)
                 m_Children.Add(Of InsCollection(Of PolicyImageDividend))("PolicyImageDividends", Function(x) x.PolicyImageDividends, Sub(x, y) x.PolicyImageDividends = y)
-                m_Children.Add(Of InsCollection(Of HurricaneBlackout))("HurricaneBlackout", Function(x) x.HurricaneBlackout, Sub(x, y) x.HurricaneBlackout = y)
+                m_Children.Add(Of InsCollection(Of Administration.HurricaneBlackout))("HurricaneBlackout", Function(x) x.HurricaneBlackout, Sub(x, y) x.HurricaneBlackout = y)
                 ' Only the members added above are registered. InvoiceDueDates,
                 ' PayrollDeductInstallmentSchedule, InstallmentPercentages, BillingFilingInfo,
                 ' BillingAccounts and the three BillingAccount link objects are not, so a walk of

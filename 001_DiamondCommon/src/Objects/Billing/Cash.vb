@@ -205,7 +205,7 @@ Namespace Objects.Billing
         Dim m_TokenPayment As TokenPayment
 
         <DataMember(Name:="CreditCardTokenData", EmitDefaultValue:=False)>
-        Dim m_CreditCardTokenData As CreditCard.CreditCardTokenData
+        Dim m_CreditCardTokenData As Objects.CreditCard.CreditCardTokenData
 
         <DataMember(Name:="User", EmitDefaultValue:=False)>
         Dim m_User As User
@@ -703,15 +703,15 @@ Namespace Objects.Billing
         ''' Created on first read the same way as TokenPayment. The new instance is marked unchanged
         ''' so that reading it alone does not make the record look edited.
         ''' </summary>
-        Public Property CreditCardTokenData As CreditCard.CreditCardTokenData
+        Public Property CreditCardTokenData As Objects.CreditCard.CreditCardTokenData
             Get
                 If m_CreditCardTokenData Is Nothing Then
-                    m_CreditCardTokenData = New CreditCard.CreditCardTokenData
+                    m_CreditCardTokenData = New Objects.CreditCard.CreditCardTokenData
                     m_CreditCardTokenData.ResetIsChanged()
                 End If
                 Return m_CreditCardTokenData
             End Get
-            Set(value As CreditCard.CreditCardTokenData)
+            Set(value As Objects.CreditCard.CreditCardTokenData)
                 SetFieldValue(m_CreditCardTokenData, value, "CreditCardTokenData", False)
             End Set
         End Property
@@ -902,7 +902,7 @@ Namespace Objects.Billing
                     m_Children = New Children(Of Cash)(MyBase.Children)
 
                     m_Children.Add(Of TokenPayment)("TokenPayment", Function(x) x.TokenPayment, Sub(x, y) x.TokenPayment = y)
-                    m_Children.Add(Of CreditCard.CreditCardTokenData)("CreditCardTokenData", Function(x) x.CreditCardTokenData, Sub(x, y) x.CreditCardTokenData = y)
+                    m_Children.Add(Of Objects.CreditCard.CreditCardTokenData)("CreditCardTokenData", Function(x) x.CreditCardTokenData, Sub(x, y) x.CreditCardTokenData = y)
                     m_Children.Add(Of User)("User", Function(x) x.User, Sub(x, y) x.User = y)
                 End If
                 Return m_Children

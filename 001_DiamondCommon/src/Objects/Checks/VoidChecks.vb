@@ -22,7 +22,7 @@ Namespace Objects.Checks
 		Protected m_VoidCount As Integer
 
 		<DataField("void_date"), DataMember(Name:="VoidDate", EmitDefaultValue:=False)>
-		Protected m_VoidDate As Diamond.Common.Types.InsDateTime
+		Protected m_VoidDate As Diamond.Common.Objects.InsDateTime
 
 		<DataMember(Name:="Check", EmitDefaultValue:=False)>
 		Private m_Check As Checks
@@ -52,11 +52,11 @@ Namespace Objects.Checks
 			End Set
 		End Property
 
-		Public Property VoidDate() As Diamond.Common.Types.InsDateTime
+		Public Property VoidDate() As Diamond.Common.Objects.InsDateTime
 			Get
 				Return m_VoidDate
 			End Get
-			Set(ByVal value As Diamond.Common.Types.InsDateTime)
+			Set(ByVal value As Diamond.Common.Objects.InsDateTime)
 				SetFieldValue(m_VoidDate, value, NameOf(VoidDate), True)
 			End Set
 		End Property

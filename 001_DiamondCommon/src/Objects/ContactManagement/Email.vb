@@ -27,7 +27,7 @@ Public Class Email
     ''' Has no DataField. nameaddresssource_id is one of the ContactEmailLink columns.
     ''' </summary>
     <DataMember(Name:="NameAddressSourceId", EmitDefaultValue:=False)> _
-    Protected m_NameAddressSourceId As NameAddressSource
+    Protected m_NameAddressSourceId As Enums.ContactManagement.NameAddressSource
 
     <DataField("emailtype_id")> _
     <DataMember(Name:="TypeId", EmitDefaultValue:=False)> _
@@ -87,11 +87,11 @@ Public Class Email
         End Get
     End Property
 
-    Public Property NameAddressSourceId() As NameAddressSource
+    Public Property NameAddressSourceId() As Enums.ContactManagement.NameAddressSource
         Get
             Return m_NameAddressSourceId
         End Get
-        Set(ByVal value As NameAddressSource)
+        Set(ByVal value As Enums.ContactManagement.NameAddressSource)
             ' Only a different value reaches SetFieldValue, so setting the current value records
             ' no change.
             If Not value = m_NameAddressSourceId Then

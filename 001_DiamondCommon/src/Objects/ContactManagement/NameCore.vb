@@ -40,7 +40,7 @@ Namespace Objects.ContactManagement
 		<DataField("maritalstatus_id")> <DataMember(Name:="MaritalStatusId", EmitDefaultValue:=True)> Protected m_MaritalStatusId As Integer
 		<DataField("middle_name")> <DataMember(Name:="MiddleName", EmitDefaultValue:=False)> Protected m_MiddleName As String
 		<DataField("name_id")> <DataMember(Name:="NameId", EmitDefaultValue:=False)> Protected m_NameId As IdValue
-		<DataField("nameaddresssource_id")> <DataMember(Name:="NameAddressSourceId", EmitDefaultValue:=False)> Protected m_NameAddressSourceId As NameAddressSource
+		<DataField("nameaddresssource_id")> <DataMember(Name:="NameAddressSourceId", EmitDefaultValue:=False)> Protected m_NameAddressSourceId As Enums.ContactManagement.NameAddressSource
 		<DataField("title")> <DataMember(Name:="PositionTitle", EmitDefaultValue:=False)> Protected m_PositionTitle As String
 		<DataField("personalnameprefix_dscr")> <DataMember(Name:="PrefixName", EmitDefaultValue:=False)> Protected m_PrefixName As String
 		<DataField("salutation")> <DataMember(Name:="Salutation", EmitDefaultValue:=False)> Protected m_Salutation As String
@@ -295,11 +295,11 @@ Namespace Objects.ContactManagement
 		''' <summary>
 		''' Indicates the source of this name/address combination.
 		''' </summary>
-		Public Property NameAddressSourceId() As NameAddressSource
+		Public Property NameAddressSourceId() As Enums.ContactManagement.NameAddressSource
 			Get
 				Return m_NameAddressSourceId
 			End Get
-			Set(ByVal value As NameAddressSource)
+			Set(ByVal value As Enums.ContactManagement.NameAddressSource)
 				SetFieldValue(m_NameAddressSourceId, value, "NameAddressSourceId", True)
 			End Set
 		End Property

@@ -22,7 +22,7 @@ Namespace Objects.ContactManagement
 		''' </summary>
 		Protected Const DefaultPhoneNumber As String = "(000)000-0000"
 
-		<DataField("nameaddresssource_id", True)> <DataMember(Name:="NameAddressSourceId", EmitDefaultValue:=False)> Protected m_NameAddressSourceId As NameAddressSource
+		<DataField("nameaddresssource_id", True)> <DataMember(Name:="NameAddressSourceId", EmitDefaultValue:=False)> Protected m_NameAddressSourceId As Enums.ContactManagement.NameAddressSource
 		<DataField("extension")> <DataMember(Name:="Extension", EmitDefaultValue:=False)> Protected m_Extension As Integer
 		<DataField("phonetype_id")> <DataMember(Name:="TypeId", EmitDefaultValue:=False)> Protected m_TypeId As PhoneType
 		<DataMember(Name:="TypeDescription", EmitDefaultValue:=False)> Protected m_TypeDescription As String
@@ -133,11 +133,11 @@ Namespace Objects.ContactManagement
 		''' <summary>
 		''' Indicates the source of this phone number.
 		''' </summary>
-		Public Property NameAddressSourceId() As NameAddressSource
+		Public Property NameAddressSourceId() As Enums.ContactManagement.NameAddressSource
 			Get
 				Return m_NameAddressSourceId
 			End Get
-			Set(ByVal Value As NameAddressSource)
+			Set(ByVal Value As Enums.ContactManagement.NameAddressSource)
 				If Not Value = m_NameAddressSourceId Then
 					SetFieldValue(m_NameAddressSourceId, Value, "NameAddressSourceId", True)
 				End If

@@ -330,8 +330,8 @@ Namespace Objects.DMV
 			Get
 				Return m_EndingDate
 			End Get
-			Set(value As [Date])
-				SetFieldValue(Of [Date])(m_EndingDate, value, "EndingDate", True)
+			Set(value As Date)
+				SetFieldValue(Of Date)(m_EndingDate, value, "EndingDate", True)
 			End Set
 		End Property
 
@@ -366,8 +366,8 @@ Namespace Objects.DMV
 			Get
 				Return m_LastDateRan
 			End Get
-			Set(value As [Date])
-				SetFieldValue(Of [Date])(m_LastDateRan, value, "LastDateRan", True)
+			Set(value As Date)
+				SetFieldValue(Of Date)(m_LastDateRan, value, "LastDateRan", True)
 			End Set
 		End Property
 

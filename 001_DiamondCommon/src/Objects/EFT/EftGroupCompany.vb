@@ -9,8 +9,8 @@ Namespace Objects.EFT
 	''' </summary>
 	<Serializable()> _
 	<DataContract(Namespace:="http://www.ralrolor.com/common/objects/1.0")> _
-	<DataTable("Connection_Company", "EftGroupCompanyLink", , "eftgroup_id", "companystatelob_id")> _
-	<DataLoader("Connection_Company", "EftGroupCompanyLink", "assp_EftGroupCompanyLink_LoadByEftGroupID")> _
+	<DataTable("Connection_Company", "EftGroupCompanyLink", Nothing, "eftgroup_id", "companystatelob_id")> _
+	<DataLoader("Connection_Company", "EftGroupCompanyLink", "assp_EftGroupCompanyLink_LoadByEftGroupID", 0)> _
 	Public Class EftGroupCompany
         Inherits InsObject
 

@@ -7,7 +7,7 @@ Namespace Objects.Entities
 	<IdField()> _
 	<DebuggerStepThrough()> _
 	Public Class AdditionalInsured
-		Inherits Objects.Entities.Entity
+		Inherits Objects.Entity
 
 		''' <summary>
 		''' Integer members equal to 0 are omitted on write and read back as 0.

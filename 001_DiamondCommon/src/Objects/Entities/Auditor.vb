@@ -9,7 +9,7 @@ Namespace Objects.Entities
 	<IdField()> _
 	<DebuggerStepThrough()> _
 	Public Class Auditor
-		Inherits Objects.Entities.Entity
+		Inherits Objects.Entity
 
 		''' <summary>
 		''' Adds no members; all data and serialization behaviour comes from Entity.

@@ -10,7 +10,7 @@ Namespace Objects.Entities
 	<DebuggerStepThrough()> _
 	<IdField()> _
 	Public Class OffPrem
-		Inherits Objects.Entities.Entity
+		Inherits Objects.Entity
 
 		''' <summary>
 		''' A Type of 0 is not written, because EmitDefaultValue is False. It reads back as 0, the

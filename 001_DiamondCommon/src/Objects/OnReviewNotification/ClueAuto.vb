@@ -2,7 +2,7 @@ Imports System.Runtime.Serialization
 
 Namespace Objects.OnReviewNotification
 
-    <Serializable, KnownType(GetType(AutoSubjectIdentification))>
+    <Serializable, KnownType(GetType(ThirdParty.AutoSubjectIdentification))>
     <System.Runtime.Serialization.DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0")>
     Partial Public Class ClueAuto
         Inherits InsObject
@@ -12,10 +12,10 @@ Namespace Objects.OnReviewNotification
         ''' so is GroupSearchSec below.
         ''' </summary>
         <DataMember(Name:="InquirySection", EmitDefaultValue:=False)>
-        Private m_InquirySection As InquiryIdentificationSection
+        Private m_InquirySection As ThirdParty.InquiryIdentificationSection
 
         <DataMember(Name:="GroupSearchSec", EmitDefaultValue:=False)>
-        Private m_GroupSearchSec As GroupSearchIdentification
+        Private m_GroupSearchSec As ThirdParty.GroupSearchIdentification
 
         Public Sub New()
 
@@ -40,51 +40,51 @@ Namespace Objects.OnReviewNotification
             End If
         End Function
 
-        Public Property InquirySection As InquiryIdentificationSection
+        Public Property InquirySection As ThirdParty.InquiryIdentificationSection
             Get
                 ' The section is created on first read, so callers never get Nothing.
                 ' ResetIsChanged is called on the new section before it is returned, which the
                 ' collection getters below do not do.
                 If m_InquirySection Is Nothing Then
-                    m_InquirySection = New InquiryIdentificationSection
+                    m_InquirySection = New ThirdParty.InquiryIdentificationSection
                     m_InquirySection.ResetIsChanged()
                 End If
                 Return m_InquirySection
             End Get
-            Set(value As InquiryIdentificationSection)
+            Set(value As ThirdParty.InquiryIdentificationSection)
                 SetFieldValue(m_InquirySection, value, "InquirySection", False)
             End Set
         End Property
 
-        Public Property GroupSearchSec As GroupSearchIdentification
+        Public Property GroupSearchSec As ThirdParty.GroupSearchIdentification
             Get
                 If m_GroupSearchSec Is Nothing Then
-                    m_GroupSearchSec = New GroupSearchIdentification
+                    m_GroupSearchSec = New ThirdParty.GroupSearchIdentification
                     m_GroupSearchSec.ResetIsChanged()
                 End If
                 Return m_GroupSearchSec
             End Get
-            Set(value As GroupSearchIdentification)
+            Set(value As ThirdParty.GroupSearchIdentification)
                 SetFieldValue(m_GroupSearchSec, value, "GroupSearchSec", False)
             End Set
         End Property
 
-        Public Property SubjectSection As InsCollection(Of AutoSubjectIdentification)
+        Public Property SubjectSection As InsCollection(Of ThirdParty.AutoSubjectIdentification)
             Get
-                If m_SubjectSection Is Nothing Then m_SubjectSection = New InsCollection(Of AutoSubjectIdentification)
+                If m_SubjectSection Is Nothing Then m_SubjectSection = New InsCollection(Of ThirdParty.AutoSubjectIdentification)
                 Return m_SubjectSection
             End Get
-            Set(value As InsCollection(Of AutoSubjectIdentification))
+            Set(value As InsCollection(Of ThirdParty.AutoSubjectIdentification))
                 SetFieldValue(m_SubjectSection, value, "SubjectSection", False)
             End Set
         End Property
 
-        Public Property VehicleSection As InsCollection(Of VehicleIdentificationSection)
+        Public Property VehicleSection As InsCollection(Of ThirdParty.VehicleIdentificationSection)
             Get
-                If m_VehicleSection Is Nothing Then m_VehicleSection = New InsCollection(Of VehicleIdentificationSection)
+                If m_VehicleSection Is Nothing Then m_VehicleSection = New InsCollection(Of ThirdParty.VehicleIdentificationSection)
                 Return m_VehicleSection
             End Get
-            Set(value As InsCollection(Of VehicleIdentificationSection))
+            Set(value As InsCollection(Of ThirdParty.VehicleIdentificationSection))
                 SetFieldValue(m_VehicleSection, value, "VehicleSection", False)
             End Set
         End Property
@@ -92,9 +92,9 @@ Namespace Objects.OnReviewNotification
         <NonSerialized>
         Private m_Children As Children(Of ClueAuto)
         <DataMember(Name:="SubjectSection", EmitDefaultValue:=False)>
-        Private m_SubjectSection As InsCollection(Of AutoSubjectIdentification)
+        Private m_SubjectSection As InsCollection(Of ThirdParty.AutoSubjectIdentification)
         <DataMember(Name:="VehicleSection", EmitDefaultValue:=False)>
-        Private m_VehicleSection As InsCollection(Of VehicleIdentificationSection)
+        Private m_VehicleSection As InsCollection(Of ThirdParty.VehicleIdentificationSection)
         ''' <summary>
         ''' The list is built once and cached on top of the base class's entries. The field is
         ''' NonSerialized and has no DataMember, so a deserialized object rebuilds it on first use.
@@ -105,10 +105,10 @@ Namespace Objects.OnReviewNotification
             Get
                 If m_Children Is Nothing Then
                     m_Children = New Children(Of ClueAuto)(MyBase.Children)
-                    m_Children.Add(Of InquiryIdentificationSection)("InquirySection", Function(x) x.InquirySection, Sub(x, y) x.InquirySection = y)
-                    m_Children.Add(Of GroupSearchIdentification)("GroupSearchSec", Function(x) x.GroupSearchSec, Sub(x, y) x.GroupSearchSec = y)
-                    m_Children.Add(Of InsCollection(Of AutoSubjectIdentification))("SubjectSection", Function(x) x.SubjectSection, Sub(x, y) x.SubjectSection = y)
-                    m_Children.Add(Of InsCollection(Of VehicleIdentificationSection))("VehicleSection", Function(x) x.VehicleSection, Sub(x, y) x.VehicleSection = y)
+                    m_Children.Add(Of ThirdParty.InquiryIdentificationSection)("InquirySection", Function(x) x.InquirySection, Sub(x, y) x.InquirySection = y)
+                    m_Children.Add(Of ThirdParty.GroupSearchIdentification)("GroupSearchSec", Function(x) x.GroupSearchSec, Sub(x, y) x.GroupSearchSec = y)
+                    m_Children.Add(Of InsCollection(Of ThirdParty.AutoSubjectIdentification))("SubjectSection", Function(x) x.SubjectSection, Sub(x, y) x.SubjectSection = y)
+                    m_Children.Add(Of InsCollection(Of ThirdParty.VehicleIdentificationSection))("VehicleSection", Function(x) x.VehicleSection, Sub(x, y) x.VehicleSection = y)
                 End If
                 Return m_Children
             End Get

@@ -44,14 +44,14 @@ Public Class PrintXmlFile
     <DataMember(Name:="BatchOrder")> _
     Protected m_BatchOrder As Integer
 
-    <DataField("diamond_version")> _
+    <Attributes.DataField("diamond_version")> _
     <DataMember(Name:="DiamondVersion")> _
     Protected m_DiamondVersion As String
 
     <DataMember(Name:="PrintReasonId")> _
     Protected m_PrintReasonId As Integer
 
-    <DataField("exportstatus_date", True)> _
+    <Attributes.DataField("exportstatus_date", True)> _
     <DataMember(Name:="ExportStatusDate")> _
     Protected m_ExportStatusDate As DateTime
 

@@ -53,7 +53,7 @@ Partial Public Class SubmitTransInfoStatic
     <DataMember(Name:="TransSources", EmitDefaultValue:=False)>
     Private m_TransSources As InsCollection(Of TransSource)
     <DataMember(Name:="TransTypes", EmitDefaultValue:=False)>
-    Private m_TransTypes As InsCollection(Of Diamond.Common.Objects.TransType)
+    Private m_TransTypes As InsCollection(Of Diamond.Common.Objects.Transactions.TransType)
     <DataMember(Name:="Users", EmitDefaultValue:=False)>
     Private m_Users As InsCollection(Of User)
     <DataMember(Name:="WfQueues", EmitDefaultValue:=False)>
@@ -184,12 +184,12 @@ Partial Public Class SubmitTransInfoStatic
         End Set
     End Property
 
-    Public Property TransTypes As InsCollection(Of Diamond.Common.Objects.TransType)
+    Public Property TransTypes As InsCollection(Of Diamond.Common.Objects.Transactions.TransType)
         Get
-            If m_TransTypes Is Nothing Then m_TransTypes = New InsCollection(Of Diamond.Common.Objects.TransType)
+            If m_TransTypes Is Nothing Then m_TransTypes = New InsCollection(Of Diamond.Common.Objects.Transactions.TransType)
             Return m_TransTypes
         End Get
-        Set(ByVal Value As InsCollection(Of Diamond.Common.Objects.TransType))
+        Set(ByVal Value As InsCollection(Of Diamond.Common.Objects.Transactions.TransType))
             Me.SetFieldValue(m_TransTypes, Value, "TransTypes")
         End Set
     End Property
@@ -237,7 +237,7 @@ Partial Public Class SubmitTransInfoStatic
                 m_Children = New Children(Of SubmitTransInfoStatic)(MyBase.Children)
                 ' Entry names are the same as the property names.
                 m_Children.Add(Of InsCollection(Of TransReason))("TransReasons", Function(x) x.TransReasons, Sub(x, y) x.TransReasons = y)
-                m_Children.Add(Of InsCollection(Of Diamond.Common.Objects.TransType))("TransTypes", Function(x) x.TransTypes, Sub(x, y) x.TransTypes = y)
+                m_Children.Add(Of InsCollection(Of Diamond.Common.Objects.Transactions.TransType))("TransTypes", Function(x) x.TransTypes, Sub(x, y) x.TransTypes = y)
                 m_Children.Add(Of InsCollection(Of TransSource))("TransSources", Function(x) x.TransSources, Sub(x, y) x.TransSources = y)
                 m_Children.Add(Of InsCollection(Of WfQueue))("WfQueues", Function(x) x.WfQueues, Sub(x, y) x.WfQueues = y)
                 m_Children.Add(Of InsCollection(Of User))("Users", Function(x) x.Users, Sub(x, y) x.Users = y)

@@ -28,13 +28,13 @@ Namespace Objects.Billing.Integration
         Property ChangeInWrittenPremium() As Decimal
         Property TransactionUsersId() As Integer
         Property WorkflowQueueId() As Integer
-        Property Client() As DBEntity
+        Property Client() As IDBEntity
         ''' <summary>
         ''' Client, Insured2 and BillToEntity are separate DBEntity references, and any of them can
         ''' be Nothing.
         ''' </summary>
-        Property Insured2() As DBEntity
-        Property BillToEntity() As DBEntity
+        Property Insured2() As IDBEntity
+        Property BillToEntity() As IDBEntity
         Property AgencyId() As Integer
         Property AgencyProducerId() As Integer
     End Interface
