@@ -21,7 +21,7 @@ Namespace Objects.SystemEmail
         ''' <returns>Returns True(1) if valid, else False(0)</returns>
 		<System.Runtime.CompilerServices.Extension>
 		<System.Diagnostics.CodeAnalysis.SuppressMessage("Style", "IDE0060:Remove unused parameter", Justification:="<Pending>")>
-		Public Function Validate(ByVal instance As Diamond.Common.Objects.SystemEmail.ServerListItem, ByVal diamondValidation As Diamond.Common.Objects.Messages.DiamondValidation) As Boolean
+		Public Function Validate(ByVal instance As Diamond.Common.Objects.SystemEmail.ServerListItem, ByVal diamondValidation As Diamond.Common.Objects.DiamondValidation) As Boolean
 
 			' Both checks run on their own, so a server with neither a name nor a login name gets
 			' two errors. Only the name and login name are required here; the password, port and
@@ -103,7 +103,7 @@ Namespace Objects.SystemEmail
 		''' </summary>
 		<System.Runtime.CompilerServices.Extension>
 		<System.Diagnostics.CodeAnalysis.SuppressMessage("Style", "IDE0060:Remove unused parameter", Justification:="<Pending>")>
-		Public Function Validate(ByVal instance As Diamond.Common.Objects.SystemEmail.Configuration, ByVal diamondValidation As Diamond.Common.Objects.Messages.DiamondValidation, ByVal pattern As String) As Boolean
+		Public Function Validate(ByVal instance As Diamond.Common.Objects.SystemEmail.Configuration, ByVal diamondValidation As Diamond.Common.Objects.DiamondValidation, ByVal pattern As String) As Boolean
 
             Dim isValid = True
 
@@ -266,7 +266,7 @@ Namespace Objects.SystemEmail
 		''' </summary>
         ''' <returns>Returns True(1) if valid, else False(0)</returns>
 		<System.Runtime.CompilerServices.Extension>
-		Public Function Validate(ByVal instance As InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem), ByVal diamondValidation As Diamond.Common.Objects.Messages.DiamondValidation, ByVal pattern As String, ByVal systemEmailTypeId As Integer, ByVal config As Diamond.Common.Objects.SystemEmail.Configuration) As Boolean
+		Public Function Validate(ByVal instance As InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem), ByVal diamondValidation As Diamond.Common.Objects.DiamondValidation, ByVal pattern As String, ByVal systemEmailTypeId As Integer, ByVal config As Diamond.Common.Objects.SystemEmail.Configuration) As Boolean
 
 			' Inactive addresses are skipped entirely. Only addresses that pass their own
 			' validation are counted, so a malformed From address yields its format error and also
@@ -341,7 +341,7 @@ Namespace Objects.SystemEmail
         ''' <returns>Returns True(1) if valid, else False(0)</returns>
 		<System.Runtime.CompilerServices.Extension>
 		<System.Diagnostics.CodeAnalysis.SuppressMessage("Style", "IDE0060:Remove unused parameter", Justification:="<Pending>")>
-		Public Function Validate(ByVal instance As Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem, ByVal diamondValidation As Diamond.Common.Objects.Messages.DiamondValidation, ByVal pattern As String) As Boolean
+		Public Function Validate(ByVal instance As Diamond.Common.Objects.SystemEmail.ConfigurationAddressListItem, ByVal diamondValidation As Diamond.Common.Objects.DiamondValidation, ByVal pattern As String) As Boolean
 
 			' A missing or inactive item returns True with no messages. Each remaining check is
 			' independent, so one item can produce several errors. The format check is skipped
@@ -428,7 +428,7 @@ Namespace Objects.SystemEmail
 		''' Validates the ConfigurationOptionType collection
 		''' </summary>
 		<System.Runtime.CompilerServices.Extension>
-		Public Function Validate(ByVal instance As InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationOptionType), ByVal diamondValidation As Diamond.Common.Objects.Messages.DiamondValidation) As Boolean
+		Public Function Validate(ByVal instance As InsCollection(Of Diamond.Common.Objects.SystemEmail.ConfigurationOptionType), ByVal diamondValidation As Diamond.Common.Objects.DiamondValidation) As Boolean
 
 			' A Nothing or empty collection is valid. Every option is validated, so messages from
 			' all invalid options are collected.
@@ -457,7 +457,7 @@ Namespace Objects.SystemEmail
 		''' </summary>
 		<System.Runtime.CompilerServices.Extension>
 		<System.Diagnostics.CodeAnalysis.SuppressMessage("Style", "IDE0060:Remove unused parameter", Justification:="<Pending>")>
-		Public Function Validate(ByVal instance As Diamond.Common.Objects.SystemEmail.ConfigurationOptionType, ByVal diamondValidation As Diamond.Common.Objects.Messages.DiamondValidation) As Boolean
+		Public Function Validate(ByVal instance As Diamond.Common.Objects.SystemEmail.ConfigurationOptionType, ByVal diamondValidation As Diamond.Common.Objects.DiamondValidation) As Boolean
 
 			' The value is checked only when it is not empty and only for the CheckboxChecked data
 			' type, which accepts "1" or "0" after trimming: " 1 " passes, while "true" and "yes"
@@ -526,7 +526,7 @@ Namespace Objects.SystemEmail
 		''' Adds a validation result object to the specified collection.
 		''' </summary>
 		<System.Runtime.CompilerServices.Extension>
-		Private Sub AddValidationMessage(ByVal diamondValidation As Diamond.Common.Objects.Messages.DiamondValidation, ByVal type As ValidationItemType, ByVal message As String)
+		Private Sub AddValidationMessage(ByVal diamondValidation As Diamond.Common.Objects.DiamondValidation, ByVal type As ValidationItemType, ByVal message As String)
 			' With no validation object the messages are dropped, but the returned Boolean still
 			' reports the failure.
 			If (diamondValidation IsNot Nothing) Then
