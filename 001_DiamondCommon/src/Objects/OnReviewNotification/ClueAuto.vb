@@ -1,6 +1,6 @@
 Imports System.Runtime.Serialization
 
-Namespace Objects.OnReviewNotification
+Namespace Objects.ThirdParty
 
     <Serializable, KnownType(GetType(AutoSubjectIdentification))>
     <System.Runtime.Serialization.DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0")>

@@ -1102,7 +1102,7 @@ Namespace Objects.ThirdParty
         ''' m_Children is never serialized, a deserialized instance builds a new one here from
         ''' whatever the base class holds at that point.
         ''' </summary>
-        Public Overrides ReadOnly Property Children() As Common.Children
+        Public Overrides ReadOnly Property Children() As Diamond.Common.Objects.Children
             Get
                 ' Creating the collection here, rather than only in a constructor, also covers
                 ' instances made by the data contract serializer, which runs no constructor.

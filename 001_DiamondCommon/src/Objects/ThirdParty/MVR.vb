@@ -71,7 +71,7 @@ Namespace Objects.ThirdParty
         ''' children creates both when absent. IsEmpty still returns True for those placeholders,
         ''' but a created Header is then written on serialization because only Nothing is omitted.
         ''' </summary>
-        Public Overrides ReadOnly Property Children() As Ralrolor.RuleEngine.Common.Children
+        Public Overrides ReadOnly Property Children() As Diamond.Common.Objects.Children
             Get
                 If m_Children Is Nothing Then
                     m_Children = New Children(Of MVR)(MyBase.Children)

@@ -56,7 +56,7 @@ Namespace Objects.ThirdParty
 #Region " Derived "
 #Region " Children "
         <NonSerialized()> Private m_Children As Children(Of MailingAddress)
-        Public Overrides ReadOnly Property Children() As Ralrolor.RuleEngine.Common.Children
+        Public Overrides ReadOnly Property Children() As Diamond.Common.Objects.Children
             Get
                 If m_Children Is Nothing Then
                     m_Children = New Children(Of MailingAddress)(MyBase.Children)

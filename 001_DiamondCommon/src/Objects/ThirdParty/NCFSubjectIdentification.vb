@@ -121,7 +121,7 @@ Namespace Objects.ThirdParty
         ''' created, though, the spouse and address placeholders are written when serializing, since
         ''' EmitDefaultValue:=False omits only Nothing.
         ''' </summary>
-        Public Overrides ReadOnly Property Children() As Ralrolor.RuleEngine.Common.Children
+        Public Overrides ReadOnly Property Children() As Diamond.Common.Objects.Children
             Get
                 If m_Children Is Nothing Then
                     m_Children = New Children(Of NCFSubjectIdentification)(MyBase.Children)

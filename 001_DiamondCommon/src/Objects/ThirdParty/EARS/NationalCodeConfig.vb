@@ -7,7 +7,7 @@ Namespace Objects.ThirdParty.EARS
     ''' earsnationalcodeconfig_id. The serialized name comes from the DataContract, so renaming this
     ''' class leaves the serialized name unchanged.
     ''' </summary>
-    <Serializable(), DataContract(Name:="EARSNationalCodeConfig", [Namespace]:=Instantiator.Namespace)>
+    <Serializable(), DataContract(Name:="EARSNationalCodeConfig", [Namespace]:=Diamond.Common.Objects.SerializationNameSpace)>
     <DataTable("Connection_Company", "EARSNationalCodeConfig", "earsnationalcodeconfig_id", "earsnationalcodeconfig_id")>
     <DataFieldMissing("added_date")>
     Public Class NationalCodeConfig

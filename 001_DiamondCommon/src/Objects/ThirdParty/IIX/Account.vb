@@ -6,7 +6,7 @@ Namespace Objects.ThirdParty.IIX
     ''' Object for table: <see cref="AccountTable">IIXAccount</see>
     ''' </summary>
     <Serializable()>
-    <DataContract(Name:="IIXAccount", [Namespace]:=Instantiator.Namespace)>
+    <DataContract(Name:="IIXAccount", [Namespace]:=Diamond.Common.Objects.SerializationNameSpace)>
     <DataTable("Connection_Company", "IIXAccount", "iixaccount_id", "iixaccount_id")>
     <DataFieldMissing("added_date")>
     Public Class Account

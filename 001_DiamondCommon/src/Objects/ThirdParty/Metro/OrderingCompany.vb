@@ -49,7 +49,7 @@ Namespace Objects.ThirdParty.Metro
         ''' here and stay empty. The entity must not be Nothing, since its Name is read straight
         ''' away. A Nothing Name or Address just skips that group.
         ''' </summary>
-        Sub New(entity As Ralrolor.RuleEngine.Common.Objects.Entity)
+        Sub New(entity As Diamond.Common.Objects.Entity)
             Me.New()
 
             If entity.Name IsNot Nothing Then

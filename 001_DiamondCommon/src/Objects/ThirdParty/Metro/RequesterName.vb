@@ -34,7 +34,7 @@ Namespace Objects.ThirdParty.Metro
         ''' Copies names, the first phone and the first email from the entity; RequesterID is not
         ''' set. The entity must not be Nothing. A Nothing Name skips the names.
         ''' </summary>
-        Sub New(entity As Ralrolor.RuleEngine.Common.Objects.Entity)
+        Sub New(entity As Diamond.Common.Objects.Entity)
             Me.New()
             ' Values are copied as given, so a Nothing name part is stored as Nothing until a
             ' serialization pass turns it into String.Empty.

@@ -6,7 +6,7 @@ Namespace Objects.ThirdParty.IIX.MVR
     ''' <summary>
     ''' Temporary holding object used for MVRType job
     ''' </summary>
-    <DataContract(Name:="IIX_Request_MVR_Entity", [Namespace]:=Instantiator.Namespace)>
+    <DataContract(Name:="IIX_Request_MVR_Entity", [Namespace]:=Diamond.Common.Objects.SerializationNameSpace)>
     Public Class Entity
         Inherits Name
 

@@ -6,7 +6,7 @@ Namespace Objects.ThirdParty.IIX.MVR
     ''' <summary>
     ''' IIX Request Packet is a Holder for Application level information.
     ''' </summary>
-    <DataContract(Name:="IIX_MVR_RequestPacket", [Namespace]:=Instantiator.Namespace)>
+    <DataContract(Name:="IIX_MVR_RequestPacket", [Namespace]:=Diamond.Common.Objects.SerializationNameSpace)>
     Partial Public Class RequestPacket
         Inherits InsObject
 

@@ -21,7 +21,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
         ''' PropertyChanged, so handlers see the new value. The event fires even when the value has
         ''' not changed.
         ''' </summary>
-        Private policyStatusField As CDISPolicyStatusEnum
+        Private policyStatusField As PolicyStatusEnum
 
         ''' <summary>
         ''' PolicyStatus is an enum and can never be Nothing, so this flag is what tells a missing
@@ -68,11 +68,11 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
         ''' serializer throws. A new element needs its own number in the sequence.
         ''' </summary>
         <XmlElementAttribute(Order:=0)> _
-        Public Property PolicyStatus() As CDISPolicyStatusEnum
+        Public Property PolicyStatus() As PolicyStatusEnum
             Get
                 Return Me.policyStatusField
             End Get
-            Set(ByVal value As CDISPolicyStatusEnum)
+            Set(ByVal value As PolicyStatusEnum)
                 Me.policyStatusField = value
                 Me.RaisePropertyChanged("PolicyStatus")
             End Set

@@ -420,7 +420,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
 		
 		Private driversLicenseTypeField() As CDISDriversLicenseType
 		
-		Private vehicleOperatorIndicatorField As CDISVehicleOperatorIndicatorEnum
+		Private vehicleOperatorIndicatorField As VehicleOperatorIndicatorEnum
 		
 		Private vehicleOperatorIndicatorFieldSpecified As Boolean
 		
@@ -625,7 +625,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
 		End Property
 		
 		<System.Xml.Serialization.XmlElementAttribute(Order:=14)> _
-		Public Property VehicleOperatorIndicator() As CDISVehicleOperatorIndicatorEnum
+		Public Property VehicleOperatorIndicator() As VehicleOperatorIndicatorEnum
 			Get
 				Return Me.vehicleOperatorIndicatorField
 			End Get

@@ -111,9 +111,9 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
 
         Private carrierPolicyField As CarrierPolicyType
 
-        Private subjectsField() As Claims.ClaimSubjectType
+        Private subjectsField() As ClaimSubjectType
 
-        Private vehicleField As Claims.ClaimVehicleType
+        Private vehicleField As ClaimVehicleType
 
         ''' <summary>
         ''' Date is a value type with no Specified flag, so this element is always written. Left
@@ -194,22 +194,22 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
         ''' rather than written as nil.
         ''' </summary>
         <System.Xml.Serialization.XmlArrayAttribute(Order:=6), System.Xml.Serialization.XmlArrayItemAttribute("Subject", IsNullable:=False)>
-        Public Property Subjects() As Claims.ClaimSubjectType()
+        Public Property Subjects() As ClaimSubjectType()
             Get
                 Return Me.subjectsField
             End Get
-            Set(ByVal value As Claims.ClaimSubjectType())
+            Set(ByVal value As ClaimSubjectType())
                 Me.subjectsField = value
                 Me.RaisePropertyChanged("Subjects")
             End Set
         End Property
 
         <System.Xml.Serialization.XmlElementAttribute(Order:=7)>
-        Public Property Vehicle() As Claims.ClaimVehicleType
+        Public Property Vehicle() As ClaimVehicleType
             Get
                 Return Me.vehicleField
             End Get
-            Set(ByVal value As Claims.ClaimVehicleType)
+            Set(ByVal value As ClaimVehicleType)
                 Me.vehicleField = value
                 Me.RaisePropertyChanged("Vehicle")
             End Set

@@ -62,36 +62,36 @@ Namespace Objects.ThirdParty.ReportObjects.CLUEPersonalAuto
         ''' Nothing and is omitted, but once a read has created it, even an empty Recap is written
         ''' out.
         ''' </summary>
-        <DataMember(Name:= "Recap", EmitDefaultValue:= False)> Private m_Recap As Recap
-        Public Property Recap() As Recap
+        <DataMember(Name:= "Recap", EmitDefaultValue:= False)> Private m_Recap As RecapDataItem
+        Public Property Recap() As RecapDataItem
             Get
                 ' Created on first read, so this getter never returns Nothing. The field is set
                 ' directly rather than through SetFieldValue, and the new object's change state is
                 ' reset, so a plain read does not go through the setter.
                 If m_Recap Is Nothing Then
-                    m_Recap = New Recap()
+                    m_Recap = New RecapDataItem()
                     m_Recap.ResetIsChanged()
                 End If
                 Return m_Recap
             End Get
             Set
 
-                SetFieldValue(Of Recap)(m_Recap, value, NameOf(Recap), False)
+                SetFieldValue(Of RecapDataItem)(m_Recap, value, NameOf(Recap), False)
             End Set
         End Property
 
-        <DataMember(Name:="SearchRequest", EmitDefaultValue:=False)> Private m_SearchRequest As SearchRequest
-        Public Property SearchRequest() As SearchRequest
+        <DataMember(Name:="SearchRequest", EmitDefaultValue:=False)> Private m_SearchRequest As SearchRequestDataItem
+        Public Property SearchRequest() As SearchRequestDataItem
             Get
                 If m_SearchRequest Is Nothing Then
-                    m_SearchRequest = New SearchRequest()
+                    m_SearchRequest = New SearchRequestDataItem()
                     m_SearchRequest.ResetIsChanged()
                 End If
                 Return m_SearchRequest
             End Get
-            Set(ByVal value As SearchRequest)
+            Set(ByVal value As SearchRequestDataItem)
 
-                SetFieldValue(Of SearchRequest)(m_SearchRequest, value, NameOf(SearchRequest), False)
+                SetFieldValue(Of SearchRequestDataItem)(m_SearchRequest, value, NameOf(SearchRequest), False)
             End Set
         End Property
 
@@ -202,8 +202,8 @@ Namespace Objects.ThirdParty.ReportObjects.CLUEPersonalAuto
                 If m_Children Is Nothing Then
                     m_Children = New Children(Of ClueAutoReportData)(MyBase.Children)
                     m_Children.Add(Of GeneralReportInfo)(NameOf(GeneralReportInfo), Function(x) x.GeneralReportInfo, Sub(x, y) x.GeneralReportInfo = y)
-                    m_Children.Add(Of Recap)(NameOf(Recap), Function(x) x.Recap, Sub(x, y) x.Recap = y)
-                    m_Children.Add(Of SearchRequest)(NameOf(SearchRequest), Function(x) x.SearchRequest, Sub(x, y) x.SearchRequest = y)
+                    m_Children.Add(Of RecapDataItem)(NameOf(Recap), Function(x) x.Recap, Sub(x, y) x.Recap = y)
+                    m_Children.Add(Of SearchRequestDataItem)(NameOf(SearchRequest), Function(x) x.SearchRequest, Sub(x, y) x.SearchRequest = y)
                     m_Children.Add(Of InsCollection(Of ReportedClaimHistory))(NameOf(ReportedClaimHistories), Function(x) x.ReportedClaimHistories, Sub(x, y) x.ReportedClaimHistories = y)
                     m_Children.Add(Of InsCollection(Of VehicleSearchResult))(NameOf(VehicleSearchResults), Function(x) x.VehicleSearchResults, Sub(x, y) x.VehicleSearchResults = y)
                     m_Children.Add(Of InsCollection(Of PossibleRelatedClaim))(NameOf(PossibleRelatedClaims), Function(x) x.PossibleRelatedClaims, Sub(x, y) x.PossibleRelatedClaims = y)

@@ -6,6 +6,9 @@ Namespace Objects.ThirdParty.ReportObjects.NCF
 	Partial Public Class ReportData
 		Inherits InsObject
 
+		<DataMember(Name:="RecordGroups", EmitDefaultValue:=False)>
+		Private m_RecordGroups As InsCollection(Of RecordGroup)
+
 		''' <summary>
 		''' Deserialization does not call this constructor. For that reason the RecordGroups getter
 		''' also creates the collection when it is Nothing.

@@ -237,14 +237,14 @@ Namespace Objects.ThirdParty.ReportObjects.VeriskIIXMVR
         ''' first read. Once read, that instance is no longer Nothing, so it is written out even
         ''' though EmitDefaultValue is False.
         ''' </summary>
-        <DataMember(Name:="GeneralReport", EmitDefaultValue:=False)> Private m_GeneralReport As ReportObjects.GeneralReport
+        <DataMember(Name:="GeneralReport", EmitDefaultValue:=False)> Private m_GeneralReport As GeneralReport
         ''' <summary>
         ''' Has neither DataMember nor serialized state, so neither serializer carries it. After
         ''' deserialization it is Nothing, and Children rebuilds it on next access.
         ''' </summary>
         <NonSerialized()> Private m_Children As Children(Of MVRReportData)
         <DataMember(Name:="ViolationsType", EmitDefaultValue:=False)> Private m_ViolationsType As ViolationsType
-        <DataMember(Name:="DriverLicense", EmitDefaultValue:=False)> Private m_DriverLicense As ReportObjects.DriverLicense
+        <DataMember(Name:="DriverLicense", EmitDefaultValue:=False)> Private m_DriverLicense As DriverLicense
 #End Region
 
 #Region " Properties "
@@ -266,19 +266,19 @@ Namespace Objects.ThirdParty.ReportObjects.VeriskIIXMVR
             End Set
         End Property
 
-        Public Property GeneralReport() As ReportObjects.GeneralReport
+        Public Property GeneralReport() As GeneralReport
             Get
                 ' The first read creates an empty report and calls ResetIsChanged on it. It
                 ' assigns the field directly rather than through SetFieldValue, so callers never
                 ' get Nothing.
                 If (m_GeneralReport Is Nothing) Then
-                    m_GeneralReport = New ReportObjects.GeneralReport()
+                    m_GeneralReport = New GeneralReport()
                     m_GeneralReport.ResetIsChanged()
                 End If
                 Return m_GeneralReport
             End Get
 
-            Set(ByVal value As ReportObjects.GeneralReport)
+            Set(ByVal value As GeneralReport)
                 SetFieldValue(m_GeneralReport, value, "GeneralReport", False)
             End Set
         End Property
@@ -310,17 +310,17 @@ Namespace Objects.ThirdParty.ReportObjects.VeriskIIXMVR
             End Set
         End Property
 
-        Public Property DriverLicense() As ReportObjects.DriverLicense
+        Public Property DriverLicense() As DriverLicense
             Get
                 ' Same lazy creation as GeneralReport.
                 If (m_DriverLicense Is Nothing) Then
-                    m_DriverLicense = New ReportObjects.DriverLicense()
+                    m_DriverLicense = New DriverLicense()
                     m_DriverLicense.ResetIsChanged()
                 End If
                 Return m_DriverLicense
             End Get
 
-            Set(ByVal value As ReportObjects.DriverLicense)
+            Set(ByVal value As DriverLicense)
                 SetFieldValue(m_DriverLicense, value, "DriverLicense", False)
             End Set
         End Property
@@ -332,9 +332,9 @@ Namespace Objects.ThirdParty.ReportObjects.VeriskIIXMVR
                 ' any call through them creates an empty child where none existed.
                 If (m_Children Is Nothing) Then
                     m_Children = New Children(Of MVRReportData)(MyBase.Children)
-                    m_Children.Add(Of ReportObjects.GeneralReport)("GeneralReport", Function(x) x.GeneralReport, Sub(x, y) x.GeneralReport = y)
+                    m_Children.Add(Of GeneralReport)("GeneralReport", Function(x) x.GeneralReport, Sub(x, y) x.GeneralReport = y)
                     m_Children.Add(Of InsCollection(Of Violation))("Violations", Function(x) x.Violations, Sub(x, y) x.Violations = y)
-                    m_Children.Add(Of ReportObjects.DriverLicense)("DriverLicense", Function(x) x.DriverLicense, Sub(x, y) x.DriverLicense = y)
+                    m_Children.Add(Of DriverLicense)("DriverLicense", Function(x) x.DriverLicense, Sub(x, y) x.DriverLicense = y)
                     m_Children.Add(Of ViolationsType)("ViolationsType", Function(x) x.ViolationsType, Sub(x, y) x.ViolationsType = y)
                 End If
                 Return m_Children

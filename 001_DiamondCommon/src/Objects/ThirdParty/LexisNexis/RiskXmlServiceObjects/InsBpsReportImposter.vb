@@ -1,0 +1,12 @@
+Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
+
+    ''' <summary>
+    ''' The service's InsBpsReportImposter element, as InsBPSReportIndividual.vb names it. It holds only what its
+    ''' users read and write.
+    ''' </summary>
+    <System.SerializableAttribute(),
+     System.Xml.Serialization.XmlTypeAttribute([Namespace]:="urn:lnrisk:ws:wsinsurancerules:ruleplan@ver=1")>
+    Partial Public Class InsBpsReportImposter
+    End Class
+
+End Namespace
