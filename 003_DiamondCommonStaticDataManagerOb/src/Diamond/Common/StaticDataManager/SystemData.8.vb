@@ -132,7 +132,6 @@ Partial Public Class SystemData
     ''' Each table below is created empty on first read of its property. The public getters
     ''' therefore never return Nothing, even before any data has been loaded into them.
     ''' </summary>
-    Private WithEvents m_StaticDataConfigurationTypeExclusionVersionDetails As InsCollection(Of StaticDataConfigurationTypeExclusionVersionDetail)
 
     ''' <summary>
     ''' Holds all StaticDataConfigurationTypeExclusionVersionDetail in the StaticDataConfigurationTypeExclusionVersionDetails collection.
@@ -167,7 +166,6 @@ Partial Public Class SystemData
 
 
 #Region "collection property"
-    Private WithEvents m_Suffixes As InsCollection(Of [Suffix])
 
     ''' <summary>
     ''' Holds all [Suffix] in the [Suffix] collection.
@@ -199,7 +197,6 @@ Partial Public Class SystemData
 #Region "TaxCodeAddressMatchType"
 
 #Region "properties"
-    Private WithEvents m_TaxCodeAddressMatchTypes As InsCollection(Of TaxCodeAddressMatchType)
 
     ''' <summary>
     ''' Holds all TaxCodeAddressMatchType in the TaxCodeAddressMatchType collection.
@@ -227,7 +224,6 @@ Partial Public Class SystemData
 #Region "TaxCodeCountyFIPS"
 
 #Region "properties"
-    Private WithEvents m_TaxCodeCountyFIPSes As InsCollection(Of TaxCodeCountyFIPS)
 
     ''' <summary>
     ''' Holds all TaxCodeCountyFIPS in the TaxCodeCountyFIPS collection.
@@ -257,7 +253,6 @@ Partial Public Class SystemData
 #Region "TaxCodeKYFootnoteType"
 
 #Region "properties"
-    Private WithEvents m_TaxCodeKYFootnoteTypes As InsCollection(Of TaxCodeKYFootnoteType)
 
     ''' <summary>
     ''' Holds all TaxCodeKYFootnoteType in the TaxCodeKYFootnoteType collection.
@@ -297,7 +292,6 @@ Partial Public Class SystemData
 #Region "TaxCodeKYProductType"
 
 #Region "properties"
-    Private WithEvents m_TaxCodeKYProductTypes As InsCollection(Of TaxCodeKYProductType)
 
     ''' <summary>
     ''' Holds all TaxCodeKYProductType in the TaxCodeKYProductType collection.
@@ -326,7 +320,6 @@ Partial Public Class SystemData
 #Region "TaxCodeKYType"
 
 #Region "properties"
-    Private WithEvents m_TaxCodeKYTypes As InsCollection(Of TaxCodeKYType)
 
     ''' <summary>
     ''' Holds all TaxCodeKYType in the TaxCodeKYType collection.
@@ -355,7 +348,6 @@ Partial Public Class SystemData
 #Region "TaxCodeStreetNumberType"
 
 #Region "properties"
-    Private WithEvents m_TaxCodeStreetNumberTypes As InsCollection(Of TaxCodeStreetNumberType)
 
     ''' <summary>
     ''' Holds all TaxCodeStreetNumberType in the TaxCodeStreetNumberType collection.
@@ -384,7 +376,6 @@ Partial Public Class SystemData
 #Region "TaxMunicipalityType"
 
 #Region "properties"
-    Private WithEvents m_TaxMunicipalityTypes As InsCollection(Of TaxMunicipalityType)
 
     ''' <summary>
     ''' Holds all TaxMunicipalityType in the TaxMunicipalityType collection.
@@ -412,7 +403,6 @@ Partial Public Class SystemData
 #Region "TaxRateCoverageType"
 
 #Region "properties"
-    Private WithEvents m_TaxRateCoverageTypes As InsCollection(Of TaxRateCoverageType)
 
     ''' <summary>
     ''' Holds all TaxRateCoverageType in the TaxRateCoverageType collection.
@@ -441,7 +431,6 @@ Partial Public Class SystemData
 #Region "TaxType"
 
 #Region "properties"
-    Private WithEvents m_TaxTypes As InsCollection(Of TaxType)
 
     ''' <summary>
     ''' Holds all TaxType in the TaxType collection.
@@ -501,7 +490,6 @@ Partial Public Class SystemData
 
 
 #Region "collection property"
-    Private WithEvents m_TemporaryDisabilityBenefitExtinguishmentCodes As InsCollection(Of TemporaryDisabilityBenefitExtinguishmentCode)
 
     ''' <summary>
     ''' Holds all TemporaryDisabilityBenefitExtinguishmentCode in the TemporaryDisabilityBenefitExtinguishmentCode collection.
@@ -532,7 +520,6 @@ Partial Public Class SystemData
 
 
 #Region "collection property"
-    Private WithEvents m_ThirdPartyInterfaceTypeConfigs As InsCollection(Of ThirdPartyInterfaceTypeConfig)
 
     ''' <summary>
     ''' Holds all ThirdPartyInterfaceTypeConfig in the ThirdPartyInterfaceTypeConfig collection.
@@ -580,7 +567,6 @@ Partial Public Class SystemData
 
 
 #Region "collection property"
-    Private WithEvents m_ThirdPartyInterfaceTypeConfigOptions As InsCollection(Of ThirdPartyInterfaceTypeConfigOption)
 
     ''' <summary>
     ''' Holds all ThirdPartyInterfaceTypeConfigOption in the ThirdPartyInterfaceTypeConfigOption collection.
@@ -627,7 +613,6 @@ Partial Public Class SystemData
 #Region "TierAdjustmentType"
 
 #Region "properties"
-    Private WithEvents m_TierAdjustmentTypes As InsCollection(Of TierAdjustmentType)
 
     ''' <summary>
     ''' Holds all TierAdjustmentType in the TierAdjustmentType collection.
@@ -687,7 +672,6 @@ Partial Public Class SystemData
 #Region "TierLevel"
 
 #Region "properties"
-    Private WithEvents m_TierLevels As InsCollection(Of TierLevel)
 
     ''' <summary>
     ''' Holds all TierLevel in the TierLevel collection.
@@ -745,7 +729,6 @@ Partial Public Class SystemData
 #Region "TimeZone"
 
 #Region "properties"
-    Private WithEvents m_TimeZones As InsCollection(Of TimeZone)
 
     ''' <summary>
     ''' Holds all TimeZone in the TimeZone collection.
@@ -785,7 +768,6 @@ Partial Public Class SystemData
 #Region "TranslatorConfiguration"
 
 #Region "properties"
-    Private WithEvents m_TranslatorConfigurations As InsCollection(Of TranslatorConfiguration)
 
     ''' <summary>
     ''' Holds all TranslatorConfiguration in the TranslatorConfiguration collection.

@@ -466,9 +466,9 @@ Partial Public Class SystemData
 
         MyBase.New(userTypeId)
 
-        ' Tables and support objects are loaded only when Contains accepts the dataset. Otherwise
+        ' Tables and support objects are loaded only when CanLoad accepts the dataset. Otherwise
         ' the object keeps its initial empty state.
-        If Me.Contains(sourceData) Then LoadData(sourceData)
+        If Me.CanLoad(sourceData) Then LoadData(sourceData)
         ' The edition is recorded whether or not anything was loaded, so an unloaded object still
         ' carries the edition it was built for.
         m_CacheEdition = cacheEdition

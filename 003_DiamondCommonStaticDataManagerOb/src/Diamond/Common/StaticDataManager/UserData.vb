@@ -30,7 +30,7 @@ Namespace Global.Diamond.Common.StaticDataManager
     Public Property Settings() As UserSettings
       Get
         ' DirectCast throws InvalidCastException if the stored item is not a UserSettings.
-        Return DirectCast(Me(CACHE_KEY_SETTINGS), UserSettings)
+        Return DirectCast(RetrieveItem(CACHE_KEY_SETTINGS), UserSettings)
       End Get
       Set(ByVal Value As UserSettings)
         SaveItem(CACHE_KEY_SETTINGS, Value)

@@ -13,16 +13,6 @@ Partial Public Class VersionData
     ''' The DataMember names are the serialized contract names. Fields can be renamed freely while
     ''' Name stays the same, but changing Name breaks data exchanged with existing clients.
     ''' </summary>
-    <DataMember(Name:="CoverageCodeCoverageTypeLinks")> Private m_CoverageCodeCoverageTypeLinks As InsCollection(Of CoverageCodeCoverageTypeLink)
-    <DataMember(Name:="CoverageCodeVersionIncludedLimits")> Private m_CoverageCodeVersionIncludedLimits As InsCollection(Of CoverageCodeVersionIncludedLimit)
-    <DataMember(Name:="CoverageFormTypes")> Private m_CoverageFormTypes As InsCollection(Of CoverageFormType)
-    <DataMember(Name:="CoverageLimits")> Private m_CoverageLimits As InsCollection(Of CoverageLimit)
-    <DataMember(Name:="CoverageTypes")> Private m_CoverageTypes As InsCollection(Of CoverageType)
-    <DataMember(Name:="CreditFactorTypes")> Private m_CreditFactorTypes As InsCollection(Of CreditFactorType)
-    <DataMember(Name:="CreditScoreLookups")> Private m_CreditScoreLookups As InsCollection(Of CreditScoreLookup)
-    <DataMember(Name:="CreditScoreRequireds")> Private m_CreditScoreRequireds As InsCollection(Of CreditScoreRequired)
-    <DataMember(Name:="CTRBreakoutTypes")> Private m_CTRBreakoutTypes As InsCollection(Of CTRBreakoutType)
-    <DataMember(Name:="CurrentResidenceTypes")> Private m_CurrentResidenceTypes As InsCollection(Of CurrentResidenceType)
 
 
 #Region " CoverageCodeCoverageTypeLink Collection "

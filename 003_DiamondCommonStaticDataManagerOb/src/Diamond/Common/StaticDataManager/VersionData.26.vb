@@ -74,8 +74,6 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' serialized data. Renaming the field leaves the data compatible, but changing Name breaks
         ''' payloads already stored or sent and clients expecting the old name.
         ''' </summary>
-        <DataMember(Name:="WatchmanServiceTypes")> _
-        Private m_WatchmanServiceTypes As InsCollection(Of Objects.VersionData.WatchmanServiceType)
 
 #End Region 'Member
 
@@ -108,8 +106,6 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' Element name WaterDamageLimitTypes is part of the serialized form. Keep it unchanged
         ''' while old data or other services still read it.
         ''' </summary>
-        <DataMember(Name:="WaterDamageLimitTypes")> _
-        Private m_WaterDamageLimitTypes As InsCollection(Of Objects.VersionData.WaterDamageLimitType)
 
 #End Region 'Member
 
@@ -147,8 +143,6 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' Element name WaterSupplyTypes is part of the serialized form. The Short key used by the
         ''' lookup above does not limit what ids deserialization can load into this list.
         ''' </summary>
-        <DataMember(Name:="WaterSupplyTypes")> _
-        Private m_WaterSupplyTypes As InsCollection(Of Objects.VersionData.WaterSupplyType)
 
 #End Region 'Member
 
@@ -180,8 +174,6 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 #Region "Member"
 
-        <DataMember(Name:="WatercraftHullTypes")> _
-        Private m_WatercraftHullTypes As InsCollection(Of Objects.VersionData.WatercraftHullType)
 
 #End Region 'Member
 
@@ -210,8 +202,6 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 #Region "Member"
 
-        <DataMember(Name:="WatercraftHullMaterialTypes")> _
-        Private m_WatercraftHullMaterialTypes As InsCollection(Of Objects.VersionData.WatercraftHullMaterialType)
 
 #End Region 'Member
 
@@ -239,8 +229,6 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 #Region "Member"
 
-        <DataMember(Name:="WatercraftHullDesignTypes")> _
-        Private m_WatercraftHullDesignTypes As InsCollection(Of Objects.VersionData.WatercraftHullDesignType)
 
 #End Region 'Member
 
@@ -273,8 +261,6 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 #Region "Member"
 
-        <DataMember(Name:="WatercraftHullFuelTankTypes")> _
-        Private m_WatercraftHullFuelTankTypes As InsCollection(Of Objects.VersionData.WatercraftHullFuelTankType)
 
 #End Region 'Member
 
@@ -306,8 +292,6 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 #Region "Member"
 
-        <DataMember(Name:="WatercraftHullClassITypes")> _
-        Private m_WatercraftHullClassITypes As InsCollection(Of Objects.VersionData.WatercraftHullClassIType)
 
 #End Region 'Member
 
@@ -339,8 +323,6 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 #Region "Member"
 
-        <DataMember(Name:="WatercraftHullClassIITypes")> _
-        Private m_WatercraftHullClassIITypes As InsCollection(Of Objects.VersionData.WatercraftHullClassIIType)
 
 #End Region 'Member
 
@@ -368,8 +350,6 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 #Region "Member"
 
-        <DataMember(Name:="WatercraftTypes")> _
-        Private m_WatercraftTypes As InsCollection(Of Objects.VersionData.WatercraftType)
 
 #End Region 'Member
 
@@ -399,8 +379,6 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 #Region "Member"
 
-        <DataMember(Name:="WatercraftUseTypes")> _
-        Private m_WatercraftUseTypes As InsCollection(Of Objects.VersionData.WatercraftUseType)
 
 #End Region 'Member
 
@@ -441,8 +419,6 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' Element name WindBorneDebrisTypes is part of the serialized form. Entries loaded here
         ''' with ids above 255 stay in the list but cannot be found by the Byte lookup.
         ''' </summary>
-        <DataMember(Name:="WindBorneDebrisTypes")> _
-        Private m_WindBorneDebrisTypes As InsCollection(Of Objects.VersionData.WindBorneDebrisType)
 
 #End Region 'Member
 
@@ -472,8 +448,6 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 #Region "Member"
 
-        <DataMember(Name:="WindClassTypes")> _
-        Private m_WindClassTypes As InsCollection(Of Objects.VersionData.WindClassType)
 
 #End Region 'Member
 
@@ -503,8 +477,6 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 #Region "Member"
 
-        <DataMember(Name:="WindPoolTypes")> _
-        Private m_WindPoolTypes As InsCollection(Of Objects.VersionData.WindPoolType)
 
 #End Region 'Member
 
@@ -532,8 +504,6 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 #Region "Member"
 
-        <DataMember(Name:="WindProtectiveDevicesTypes")> _
-        Private m_WindProtectiveDevicesTypes As InsCollection(Of Objects.VersionData.WindProtectiveDevicesType)
 
 #End Region 'Member
 
@@ -567,8 +537,6 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 #Region "Member"
 
-        <DataMember(Name:="WindowProtections")> _
-        Private m_WindowProtections As InsCollection(Of Objects.VersionData.WindowProtection)
 
 #End Region 'Member
 
@@ -598,8 +566,6 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 #Region "Member"
 
-        <DataMember(Name:="WindResistiveTypes")> _
-        Private m_WindResistiveTypes As InsCollection(Of Objects.VersionData.WindResistiveType)
 
 #End Region 'Member
 
@@ -629,8 +595,6 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 #Region "Member"
 
-        <DataMember(Name:="WindStormConstructionTypes")> _
-        Private m_WindStormConstructionTypes As InsCollection(Of Objects.VersionData.WindStormConstructionType)
 
 #End Region 'Member
 
@@ -660,8 +624,6 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 #Region "Member"
 
-        <DataMember(Name:="WindStormCoverageTypes")> _
-        Private m_WindStormCoverageTypes As InsCollection(Of Objects.VersionData.WindStormCoverageType)
 
 #End Region 'Member
 
@@ -689,8 +651,6 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 #Region "Member"
 
-        <DataMember(Name:="WoodStoveTypes")> _
-        Private m_WoodStoveTypes As InsCollection(Of Objects.VersionData.WoodStoveType)
 
 #End Region 'Member
 
@@ -722,8 +682,6 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 #Region "Member"
 
-        <DataMember(Name:="WorkLossExclusions")> _
-        Private m_WorkLossExclusions As InsCollection(Of Objects.VersionData.WorkLossExclusion)
 
 #End Region 'Member
 
@@ -753,8 +711,6 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 #Region "Member"
 
-        <DataMember(Name:="YearTypes")> _
-        Private m_YearTypes As InsCollection(Of Objects.VersionData.YearType)
 
 #End Region 'Member
 
@@ -787,8 +743,6 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' Element name ZoneTypes is part of the serialized form. Keep it unchanged while stored
         ''' data still uses it.
         ''' </summary>
-        <DataMember(Name:="ZoneTypes")> _
-        Private m_ZoneTypes As InsCollection(Of Objects.VersionData.ZoneType)
 
 #End Region 'Member
 

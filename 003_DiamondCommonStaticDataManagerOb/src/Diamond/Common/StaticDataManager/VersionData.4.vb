@@ -16,8 +16,8 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' </summary>
         Public Sub New(ByVal sourceData As DataSet, ByVal versionId As Integer, ByVal userTypeId As Integer, ByVal cacheEdition As Integer)
             ' Visual Basic requires the base constructor call to be the first statement. The field
-            ' initializers below run right after this call and before the rest of this body. So
-            ' every collection already exists, empty, when LoadData is reached.
+            ' initializers in VersionData.vb run right after this call and before the rest of this
+            ' body. So every collection already exists, empty, when LoadData is reached.
             MyBase.New(userTypeId)
 
             ' Version and edition are stored before any loading, so anything reached from LoadData
@@ -27,7 +27,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             m_CacheEdition = cacheEdition
 
             'Add our statis data
-            If Me(sourceData) Then
+            If CanLoad(sourceData) Then
                 ' This runs only when the check above is true. When it is false, the object still
                 ' carries its version, edition and user type, but every collection below stays
                 ' empty and the caller gets no error.

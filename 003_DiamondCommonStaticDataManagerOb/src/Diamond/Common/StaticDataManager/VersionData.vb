@@ -44,956 +44,956 @@ Namespace Global.Diamond.Common.StaticDataManager
         <DataMember(Name:="VersionId")>
         Private m_VersionId As Integer
         ''' <summary>
-        ''' None of the lists is initialized here, so a new instance has every list set to Nothing
-        ''' until it is filled. IsRequired defaults to false. A payload that lacks an element leaves
+        ''' Each list is created empty with New, so a new instance has zero entries in every list
+        ''' until it is filled, and the loaders can add to it. IsRequired defaults to false. A payload that lacks an element leaves
         ''' that list Nothing instead of failing, so readers must handle Nothing as well as an empty
         ''' list. EmitDefaultValue defaults to true, so a list left as Nothing is still written out
         ''' as a nil element. A peer that does not know an element skips it, so adding a member does
         ''' not break an older reader.
         ''' </summary>
         <DataMember(Name:="AccidentFrees")>
-        Private m_AccidentFrees As InsCollection(Of AccidentFree)
+        Private m_AccidentFrees As New InsCollection(Of AccidentFree)
         <DataMember(Name:="AccidentSurchargeTypes")>
-        Private m_AccidentSurchargeTypes As InsCollection(Of AccidentSurchargeType)
+        Private m_AccidentSurchargeTypes As New InsCollection(Of AccidentSurchargeType)
         <DataMember(Name:="AccidentsViolationsCategories")>
-        Private m_AccidentsViolationsCategories As InsCollection(Of AccidentsViolationsCategory)
+        Private m_AccidentsViolationsCategories As New InsCollection(Of AccidentsViolationsCategory)
         <DataMember(Name:="AccidentsViolationsTypes")>
-        Private m_AccidentsViolationsTypes As InsCollection(Of AccidentsViolationsType)
+        Private m_AccidentsViolationsTypes As New InsCollection(Of AccidentsViolationsType)
         <DataMember(Name:="AccreditedBuilderTypes")>
-        Private m_AccreditedBuilderTypes As InsCollection(Of AccreditedBuilderType)
+        Private m_AccreditedBuilderTypes As New InsCollection(Of AccreditedBuilderType)
         <DataMember(Name:="AdditionalInsuredTypes")>
-        Private m_AdditionalInsuredTypes As InsCollection(Of AdditionalInsuredType)
+        Private m_AdditionalInsuredTypes As New InsCollection(Of AdditionalInsuredType)
         <DataMember(Name:="AdditionalInterestTypes")>
-        Private m_AdditionalInterestTypes As InsCollection(Of AdditionalInterestType)
+        Private m_AdditionalInterestTypes As New InsCollection(Of AdditionalInterestType)
         <DataMember(Name:="AdverseUnderwritingCodes")>
-        Private m_AdverseUnderwritingCodes As InsCollection(Of AdverseUnderwritingCode)
+        Private m_AdverseUnderwritingCodes As New InsCollection(Of AdverseUnderwritingCode)
         <DataMember(Name:="AggregateLiabilityIncrementTypes")>
-        Private m_AggregateLiabilityIncrementTypes As InsCollection(Of AggregateLiabilityIncrementType)
+        Private m_AggregateLiabilityIncrementTypes As New InsCollection(Of AggregateLiabilityIncrementType)
         <DataMember(Name:="AircraftUseTypes")>
-        Private m_AircraftUseTypes As InsCollection(Of AircraftUseType)
+        Private m_AircraftUseTypes As New InsCollection(Of AircraftUseType)
         <DataMember(Name:="AirportBusinessTypes")>
-        Private m_AirportBusinessTypes As InsCollection(Of AirportBusinessType)
+        Private m_AirportBusinessTypes As New InsCollection(Of AirportBusinessType)
         <DataMember(Name:="AirportCategoryTypes")>
-        Private m_AirportCategoryTypes As InsCollection(Of AirportCategoryType)
+        Private m_AirportCategoryTypes As New InsCollection(Of AirportCategoryType)
         <DataMember(Name:="AlarmGradeTypes")>
-        Private m_AlarmGradeTypes As InsCollection(Of AlarmGradeType)
+        Private m_AlarmGradeTypes As New InsCollection(Of AlarmGradeType)
         <DataMember(Name:="AnnualIncomeTypes")>
-        Private m_AnnualIncomeTypes As InsCollection(Of AnnualIncomeType)
+        Private m_AnnualIncomeTypes As New InsCollection(Of AnnualIncomeType)
         <DataMember(Name:="AnnualReceiptsTypes")>
-        Private m_AnnualReceiptsTypes As InsCollection(Of AnnualReceiptsType)
+        Private m_AnnualReceiptsTypes As New InsCollection(Of AnnualReceiptsType)
         <DataMember(Name:="AntiLockTypes")>
-        Private m_AntiLockTypes As InsCollection(Of AntiLockType)
+        Private m_AntiLockTypes As New InsCollection(Of AntiLockType)
         <DataMember(Name:="AntiTheftTypes")>
-        Private m_AntiTheftTypes As InsCollection(Of AntiTheftType)
+        Private m_AntiTheftTypes As New InsCollection(Of AntiTheftType)
         <DataMember(Name:="APlusClaimTypes")>
-        Private m_APlusClaimTypes As InsCollection(Of APlusClaimType)
+        Private m_APlusClaimTypes As New InsCollection(Of APlusClaimType)
         <DataMember(Name:="AppExcessRatesReasons")>
-        Private m_AppExcessRatesReasons As InsCollection(Of AppExcessRatesReason)
+        Private m_AppExcessRatesReasons As New InsCollection(Of AppExcessRatesReason)
         <DataMember(Name:="ApprovedFenceTypes")>
-        Private m_ApprovedFenceTypes As InsCollection(Of ApprovedFenceType)
+        Private m_ApprovedFenceTypes As New InsCollection(Of ApprovedFenceType)
         <DataMember(Name:="ArchitecturalStyleTypes")>
-        Private m_ArchitecturalStyleTypes As InsCollection(Of ArchitecturalStyleType)
+        Private m_ArchitecturalStyleTypes As New InsCollection(Of ArchitecturalStyleType)
         <DataMember(Name:="ASLTypes")>
-        Private m_ASLTypes As InsCollection(Of ASLType)
+        Private m_ASLTypes As New InsCollection(Of ASLType)
         <DataMember(Name:="AuditFrequencyTypes")>
-        Private m_AuditFrequencyTypes As InsCollection(Of AuditFrequencyType)
+        Private m_AuditFrequencyTypes As New InsCollection(Of AuditFrequencyType)
         <DataMember(Name:="AuditTypes")>
-        Private m_AuditTypes As InsCollection(Of AuditType)
+        Private m_AuditTypes As New InsCollection(Of AuditType)
         <DataMember(Name:="AutoCoverageTypes")>
-        Private m_AutoCoverageTypes As InsCollection(Of AutoCoverageType)
+        Private m_AutoCoverageTypes As New InsCollection(Of AutoCoverageType)
         <DataMember(Name:="AutomaticIncreases")>
-        Private m_AutomaticIncreases As InsCollection(Of AutomaticIncrease)
+        Private m_AutomaticIncreases As New InsCollection(Of AutomaticIncrease)
         <DataMember(Name:="AutomaticIncreasePercentTypes")>
-        Private m_AutomaticIncreasePercentTypes As InsCollection(Of AutomaticIncreasePercentType)
+        Private m_AutomaticIncreasePercentTypes As New InsCollection(Of AutomaticIncreasePercentType)
         <DataMember(Name:="AutoSymbolTypes")>
-        Private m_AutoSymbolTypes As InsCollection(Of AutoSymbolType)
+        Private m_AutoSymbolTypes As New InsCollection(Of AutoSymbolType)
         <DataMember(Name:="BasicGroupIIRateTypes")>
-        Private m_BasicGroupIIRateTypes As InsCollection(Of BasicGroupIIRateType)
+        Private m_BasicGroupIIRateTypes As New InsCollection(Of BasicGroupIIRateType)
         <DataMember(Name:="BasicGroupIISymbolTypes")>
-        Private m_BasicGroupIISymbolTypes As InsCollection(Of BasicGroupIISymbolType)
+        Private m_BasicGroupIISymbolTypes As New InsCollection(Of BasicGroupIISymbolType)
         <DataMember(Name:="BasicGroupIITerritoryTypes")>
-        Private m_BasicGroupIITerritoryTypes As InsCollection(Of BasicGroupIITerritoryType)
+        Private m_BasicGroupIITerritoryTypes As New InsCollection(Of BasicGroupIITerritoryType)
         <DataMember(Name:="BasisTypes")>
-        Private m_BasisTypes As InsCollection(Of BasisType)
+        Private m_BasisTypes As New InsCollection(Of BasisType)
         <DataMember(Name:="BCEGCodes")>
-        Private m_BCEGCodes As InsCollection(Of BCEGCode)
+        Private m_BCEGCodes As New InsCollection(Of BCEGCode)
         <DataMember(Name:="BCEGTypes")>
-        Private m_BCEGTypes As InsCollection(Of BCEGType)
+        Private m_BCEGTypes As New InsCollection(Of BCEGType)
         <DataMember(Name:="BillMethods")>
-        Private m_BillMethods As InsCollection(Of BillMethod)
+        Private m_BillMethods As New InsCollection(Of BillMethod)
         <DataMember(Name:="BillTos")>
-        Private m_BillTos As InsCollection(Of BillTo)
+        Private m_BillTos As New InsCollection(Of BillTo)
         <DataMember(Name:="BlanketRatingOptionTypes")>
-        Private m_BlanketRatingOptionTypes As InsCollection(Of BlanketRatingOptionType)
+        Private m_BlanketRatingOptionTypes As New InsCollection(Of BlanketRatingOptionType)
         ''' <summary>
         ''' Protected, unlike most of the lists, so derived classes can read or replace it directly.
         ''' Reducing it to Private would break any derived class that uses it. The same applies to
         ''' m_BodyTypes below.
         ''' </summary>
         <DataMember(Name:="BodyStyles")>
-        Protected m_BodyStyles As InsCollection(Of BodyStyle)
+        Protected m_BodyStyles As New InsCollection(Of BodyStyle)
         <DataMember(Name:="BodyTypes")>
-        Protected m_BodyTypes As InsCollection(Of BodyType)
+        Protected m_BodyTypes As New InsCollection(Of BodyType)
         <DataMember(Name:="BreedTypes")>
-        Private m_BreedTypes As InsCollection(Of BreedType)
+        Private m_BreedTypes As New InsCollection(Of BreedType)
         <DataMember(Name:="BuildingHeightTypes")>
-        Private m_BuildingHeightTypes As InsCollection(Of BuildingHeightType)
+        Private m_BuildingHeightTypes As New InsCollection(Of BuildingHeightType)
         <DataMember(Name:="BureauTypes")>
-        Private m_BureauTypes As InsCollection(Of BureauType)
+        Private m_BureauTypes As New InsCollection(Of BureauType)
         <DataMember(Name:="BurglaryAlarmSystemTypes")>
-        Private m_BurglaryAlarmSystemTypes As InsCollection(Of BurglaryAlarmSystemType)
+        Private m_BurglaryAlarmSystemTypes As New InsCollection(Of BurglaryAlarmSystemType)
         <DataMember(Name:="BurglaryRobberyProtectiveSafeguardTypes")>
-        Private m_BurglaryRobberyProtectiveSafeguardTypes As InsCollection(Of BurglaryRobberyProtectiveSafeguardType)
+        Private m_BurglaryRobberyProtectiveSafeguardTypes As New InsCollection(Of BurglaryRobberyProtectiveSafeguardType)
         <DataMember(Name:="BusinessIncomeTypes")>
-        Private m_BusinessIncomeTypes As InsCollection(Of BusinessIncomeType)
+        Private m_BusinessIncomeTypes As New InsCollection(Of BusinessIncomeType)
         <DataMember(Name:="BusinessPropertyLimits")>
-        Private m_BusinessPropertyLimits As InsCollection(Of BusinessPropertyLimit)
+        Private m_BusinessPropertyLimits As New InsCollection(Of BusinessPropertyLimit)
         <DataMember(Name:="BusinessPropertyTypes")>
-        Private m_BusinessPropertyTypes As InsCollection(Of BusinessPropertyType)
+        Private m_BusinessPropertyTypes As New InsCollection(Of BusinessPropertyType)
         <DataMember(Name:="BusinessPursuitTypes")>
-        Private m_BusinessPursuitTypes As InsCollection(Of BusinessPursuitType)
+        Private m_BusinessPursuitTypes As New InsCollection(Of BusinessPursuitType)
         <DataMember(Name:="BusinessTypes")>
-        Private m_BusinessTypes As InsCollection(Of BusinessType)
+        Private m_BusinessTypes As New InsCollection(Of BusinessType)
         <DataMember(Name:="BusinessUseCodeTypes")>
-        Private m_BusinessUseCodeTypes As InsCollection(Of BusinessUseCodeType)
+        Private m_BusinessUseCodeTypes As New InsCollection(Of BusinessUseCodeType)
         <DataMember(Name:="CatastropheExposureTypes")>
-        Private m_CatastropheExposureTypes As InsCollection(Of CatastropheExposureType)
+        Private m_CatastropheExposureTypes As New InsCollection(Of CatastropheExposureType)
         <DataMember(Name:="CauseOfLossTypes")>
-        Private m_CauseOfLossTypes As InsCollection(Of CauseOfLossType)
+        Private m_CauseOfLossTypes As New InsCollection(Of CauseOfLossType)
         <DataMember(Name:="CCTypes")>
-        Private m_CCTypes As InsCollection(Of CCType)
+        Private m_CCTypes As New InsCollection(Of CCType)
         <DataMember(Name:="CertificationTypes")>
-        Private m_CertificationTypes As InsCollection(Of CertificationType)
+        Private m_CertificationTypes As New InsCollection(Of CertificationType)
         <DataMember(Name:="ChecklistTypes")>
-        Private m_ChecklistTypes As InsCollection(Of ChecklistType)
+        Private m_ChecklistTypes As New InsCollection(Of ChecklistType)
         ''' <summary>
         ''' The wire name is the singular CityLimitsType although the field holds a list. It must
         ''' stay exactly as it is for existing payloads to keep mapping onto this field.
         ''' </summary>
         <DataMember(Name:="CityLimitsType")>
-        Private m_CityLimitsType As InsCollection(Of CityLimitsType)
+        Private m_CityLimitsType As New InsCollection(Of CityLimitsType)
         <DataMember(Name:="CivilAuthorityIncreasedCoveragePeriodTypes")>
-        Private m_CivilAuthorityIncreasedCoveragePeriodTypes As InsCollection(Of CivilAuthorityIncreasedCoveragePeriodType)
+        Private m_CivilAuthorityIncreasedCoveragePeriodTypes As New InsCollection(Of CivilAuthorityIncreasedCoveragePeriodType)
         <DataMember(Name:="ClaimAppraisalInstructions")>
-        Private m_ClaimAppraisalInstructions As InsCollection(Of ClaimAppraisalInstruction)
+        Private m_ClaimAppraisalInstructions As New InsCollection(Of ClaimAppraisalInstruction)
         <DataMember(Name:="ClaimAppraisalStatuses")>
-        Private m_ClaimAppraisalStatuses As InsCollection(Of ClaimAppraisalStatus)
+        Private m_ClaimAppraisalStatuses As New InsCollection(Of ClaimAppraisalStatus)
         <DataMember(Name:="ClaimAppraisalTypes")>
-        Private m_ClaimAppraisalTypes As InsCollection(Of ClaimAppraisalType)
+        Private m_ClaimAppraisalTypes As New InsCollection(Of ClaimAppraisalType)
         <DataMember(Name:="ClaimBodyTypes")>
-        Private m_ClaimBodyTypes As InsCollection(Of ClaimBodyType)
+        Private m_ClaimBodyTypes As New InsCollection(Of ClaimBodyType)
         <DataMember(Name:="ClaimCloseIssueTypes")>
-        Private m_ClaimCloseIssueTypes As InsCollection(Of ClaimCloseIssueType)
+        Private m_ClaimCloseIssueTypes As New InsCollection(Of ClaimCloseIssueType)
         <DataMember(Name:="ClaimClueDisps")>
-        Private m_ClaimClueDisps As InsCollection(Of ClaimClueDisp)
+        Private m_ClaimClueDisps As New InsCollection(Of ClaimClueDisp)
         ''' <summary>
         ''' The element name ClaimConditionCategories does not follow the item type
         ''' ClaimConditionCategoryType. Only Name matters on the wire, so look this list up by that
         ''' name. ClaimConditions below works the same way with ClaimConditionType.
         ''' </summary>
         <DataMember(Name:="ClaimConditionCategories")>
-        Private m_ClaimConditionCategories As InsCollection(Of ClaimConditionCategoryType)
+        Private m_ClaimConditionCategories As New InsCollection(Of ClaimConditionCategoryType)
         <DataMember(Name:="ClaimConditions")>
-        Private m_ClaimConditions As InsCollection(Of ClaimConditionType)
+        Private m_ClaimConditions As New InsCollection(Of ClaimConditionType)
         <DataMember(Name:="ClaimDenialReasons")>
-        Private m_ClaimDenialReasons As InsCollection(Of ClaimDenialReason)
+        Private m_ClaimDenialReasons As New InsCollection(Of ClaimDenialReason)
         <DataMember(Name:="ClaimFaults")>
-        Private m_ClaimFaults As InsCollection(Of ClaimFault)
+        Private m_ClaimFaults As New InsCollection(Of ClaimFault)
         <DataMember(Name:="ClaimForms")>
-        Private m_ClaimForms As InsCollection(Of ClaimForms)
+        Private m_ClaimForms As New InsCollection(Of ClaimForms)
         <DataMember(Name:="ClaimLitigationBudgetPhases")>
-        Private m_ClaimLitigationBudgetPhases As InsCollection(Of ClaimLitigationBudgetPhase)
+        Private m_ClaimLitigationBudgetPhases As New InsCollection(Of ClaimLitigationBudgetPhase)
         <DataMember(Name:="ClaimLitigationBudgetTasks")>
-        Private m_ClaimLitigationBudgetTasks As InsCollection(Of ClaimLitigationBudgetTask)
+        Private m_ClaimLitigationBudgetTasks As New InsCollection(Of ClaimLitigationBudgetTask)
         <DataMember(Name:="ClaimLitigationSuitTypes")>
-        Private m_ClaimLitigationSuitTypes As InsCollection(Of ClaimLitigationSuitType)
+        Private m_ClaimLitigationSuitTypes As New InsCollection(Of ClaimLitigationSuitType)
         <DataMember(Name:="ClaimLossDescriptionTypes")>
-        Private m_ClaimLossDescriptionTypes As InsCollection(Of ClaimLossDescriptionType)
+        Private m_ClaimLossDescriptionTypes As New InsCollection(Of ClaimLossDescriptionType)
         <DataMember(Name:="ClaimLossIndicatorTypes")>
-        Private m_ClaimLossIndicatorTypes As InsCollection(Of ClaimLossIndicatorType)
+        Private m_ClaimLossIndicatorTypes As New InsCollection(Of ClaimLossIndicatorType)
         <DataMember(Name:="ClaimLossTypes")>
-        Private m_ClaimLossTypes As InsCollection(Of ClaimLossType)
+        Private m_ClaimLossTypes As New InsCollection(Of ClaimLossType)
         <DataMember(Name:="ClaimMotionSummaryJudgmentTypes")>
-        Private m_ClaimMotionSummaryJudgmentTypes As InsCollection(Of ClaimMotionSummaryJudgmentType)
+        Private m_ClaimMotionSummaryJudgmentTypes As New InsCollection(Of ClaimMotionSummaryJudgmentType)
         <DataMember(Name:="ClaimNegotiationContactTypes")>
-        Private m_ClaimNegotiationContactTypes As InsCollection(Of ClaimNegotiationContactType)
+        Private m_ClaimNegotiationContactTypes As New InsCollection(Of ClaimNegotiationContactType)
         <DataMember(Name:="ClaimNegotiationLitigationTypes")>
-        Private m_ClaimNegotiationLitigationTypes As InsCollection(Of ClaimNegotiationLitigationType)
+        Private m_ClaimNegotiationLitigationTypes As New InsCollection(Of ClaimNegotiationLitigationType)
         <DataMember(Name:="ClaimNotifyUwTypes")>
-        Private m_ClaimNotifyUwTypes As InsCollection(Of ClaimNotifyUwType)
+        Private m_ClaimNotifyUwTypes As New InsCollection(Of ClaimNotifyUwType)
         <DataMember(Name:="ClaimPIPNegotiationTypes")>
-        Private m_ClaimPIPNegotiationTypes As InsCollection(Of ClaimPIPNegotiationType)
+        Private m_ClaimPIPNegotiationTypes As New InsCollection(Of ClaimPIPNegotiationType)
         <DataMember(Name:="ClaimReasonTypes")>
-        Private m_ClaimReasonTypes As InsCollection(Of ClaimReasonType)
+        Private m_ClaimReasonTypes As New InsCollection(Of ClaimReasonType)
         <DataMember(Name:="ClaimReportedBys")>
-        Private m_ClaimReportedBys As InsCollection(Of ClaimReportedBy)
+        Private m_ClaimReportedBys As New InsCollection(Of ClaimReportedBy)
         <DataMember(Name:="ClaimReportedByMethods")>
-        Private m_ClaimReportedByMethods As InsCollection(Of ClaimReportedByMethod)
+        Private m_ClaimReportedByMethods As New InsCollection(Of ClaimReportedByMethod)
         <DataMember(Name:="ClaimSalvageTypes")>
-        Private m_ClaimSalvageTypes As InsCollection(Of ClaimSalvageType)
+        Private m_ClaimSalvageTypes As New InsCollection(Of ClaimSalvageType)
         <DataMember(Name:="ClaimSeverities")>
-        Private m_ClaimSeverities As InsCollection(Of ClaimSeverity)
+        Private m_ClaimSeverities As New InsCollection(Of ClaimSeverity)
         <DataMember(Name:="ClaimShellPolicyCoverageOptions")>
-        Private m_ClaimShellPolicyCoverageOptions As InsCollection(Of ClaimShellPolicyCoverageOption)
+        Private m_ClaimShellPolicyCoverageOptions As New InsCollection(Of ClaimShellPolicyCoverageOption)
         <DataMember(Name:="ClaimTrackingTypes")>
-        Private m_ClaimTrackingTypes As InsCollection(Of ClaimTrackingType)
+        Private m_ClaimTrackingTypes As New InsCollection(Of ClaimTrackingType)
         <DataMember(Name:="ClaimTransactionCategories")>
-        Private m_ClaimTransactionCategories As InsCollection(Of ClaimTransactionCategory)
+        Private m_ClaimTransactionCategories As New InsCollection(Of ClaimTransactionCategory)
         <DataMember(Name:="ClaimTransactionCategoryVersionTypes")>
-        Private m_ClaimTransactionCategoryVersionTypes As InsCollection(Of ClaimTransactionCategoryVersionType)
+        Private m_ClaimTransactionCategoryVersionTypes As New InsCollection(Of ClaimTransactionCategoryVersionType)
         <DataMember(Name:="ClaimTransactionTrackingCodes")>
-        Private m_ClaimTransactionTrackingCodes As InsCollection(Of ClaimTransactionTrackingCode)
+        Private m_ClaimTransactionTrackingCodes As New InsCollection(Of ClaimTransactionTrackingCode)
         <DataMember(Name:="ClaimWitnessIncidentRelationships")>
-        Private m_ClaimWitnessIncidentRelationships As InsCollection(Of ClaimWitnessIncidentRelationship)
+        Private m_ClaimWitnessIncidentRelationships As New InsCollection(Of ClaimWitnessIncidentRelationship)
         <DataMember(Name:="ClaimantTypes")>
-        Private m_ClaimantTypes As InsCollection(Of ClaimantType)
+        Private m_ClaimantTypes As New InsCollection(Of ClaimantType)
         <DataMember(Name:="ClassificationTypes")>
-        Private m_ClassificationTypes As InsCollection(Of ClassificationType)
+        Private m_ClassificationTypes As New InsCollection(Of ClassificationType)
         <DataMember(Name:="ClassTypes")>
-        Private m_ClassTypes As InsCollection(Of ClassType)
+        Private m_ClassTypes As New InsCollection(Of ClassType)
         <DataMember(Name:="CoinsuranceTypes")>
-        Private m_CoinsuranceTypes As InsCollection(Of CoinsuranceType)
+        Private m_CoinsuranceTypes As New InsCollection(Of CoinsuranceType)
         <DataMember(Name:="CollisionTypes")>
-        Private m_CollisionTypes As InsCollection(Of CollisionType)
+        Private m_CollisionTypes As New InsCollection(Of CollisionType)
         <DataMember(Name:="CombinationLockTypes")>
-        Private m_CombinationLockTypes As InsCollection(Of CombinationLockType)
+        Private m_CombinationLockTypes As New InsCollection(Of CombinationLockType)
         <DataMember(Name:="CommercialOccupancyTypes")>
-        Private m_CommercialOccupancyTypes As InsCollection(Of CommercialOccupancyType)
+        Private m_CommercialOccupancyTypes As New InsCollection(Of CommercialOccupancyType)
         <DataMember(Name:="CommercialTypes")>
-        Private m_CommercialTypes As InsCollection(Of CommercialType)
+        Private m_CommercialTypes As New InsCollection(Of CommercialType)
         <DataMember(Name:="CommunicationSupplyTypes")>
-        Private m_CommunicationSupplyTypes As InsCollection(Of CommunicationSupplyType)
+        Private m_CommunicationSupplyTypes As New InsCollection(Of CommunicationSupplyType)
         <DataMember(Name:="CompanyTypes")>
-        Private m_CompanyTypes As InsCollection(Of CompanyType)
+        Private m_CompanyTypes As New InsCollection(Of CompanyType)
         <DataMember(Name:="CompletionTypes")>
-        Private m_CompletionTypes As InsCollection(Of CompletionType)
+        Private m_CompletionTypes As New InsCollection(Of CompletionType)
         <DataMember(Name:="ComputationMethodTypes")>
-        Private m_ComputationMethodTypes As InsCollection(Of ComputationMethodType)
+        Private m_ComputationMethodTypes As New InsCollection(Of ComputationMethodType)
         <DataMember(Name:="ConditionTypes")>
-        Private m_ConditionTypes As InsCollection(Of ConditionType)
+        Private m_ConditionTypes As New InsCollection(Of ConditionType)
         <DataMember(Name:="CondoRentalFrequencyTypes")>
-        Private m_CondoRentalFrequencyTypes As InsCollection(Of CondoRentalFrequencyType)
+        Private m_CondoRentalFrequencyTypes As New InsCollection(Of CondoRentalFrequencyType)
         <DataMember(Name:="CondoRentalManagedTypes")>
-        Private m_CondoRentalManagedTypes As InsCollection(Of CondoRentalManagedType)
+        Private m_CondoRentalManagedTypes As New InsCollection(Of CondoRentalManagedType)
         <DataMember(Name:="CondoRentedTypes")>
-        Private m_CondoRentedTypes As InsCollection(Of CondoRentedType)
+        Private m_CondoRentedTypes As New InsCollection(Of CondoRentedType)
         <DataMember(Name:="ConsentToRateTypes")>
-        Private m_ConsentToRateTypes As InsCollection(Of ConsentToRateType)
+        Private m_ConsentToRateTypes As New InsCollection(Of ConsentToRateType)
         <DataMember(Name:="ConstructionStyleTypes")>
-        Private m_ConstructionStyleTypes As InsCollection(Of ConstructionStyleType)
+        Private m_ConstructionStyleTypes As New InsCollection(Of ConstructionStyleType)
         <DataMember(Name:="ConstructionTypes")>
-        Private m_ConstructionTypes As InsCollection(Of ConstructionType)
+        Private m_ConstructionTypes As New InsCollection(Of ConstructionType)
         <DataMember(Name:="ContactReasonTypes")>
-        Private m_ContactReasonTypes As InsCollection(Of ContactReasonType)
+        Private m_ContactReasonTypes As New InsCollection(Of ContactReasonType)
         <DataMember(Name:="ConveyanceTypes")>
-        Private m_ConveyanceTypes As InsCollection(Of ConveyanceType)
+        Private m_ConveyanceTypes As New InsCollection(Of ConveyanceType)
         <DataMember(Name:="CoordinationOfBenefitsTypes")>
-        Private m_CoordinationOfBenefitsTypes As InsCollection(Of CoordinationOfBenefitsType)
+        Private m_CoordinationOfBenefitsTypes As New InsCollection(Of CoordinationOfBenefitsType)
         <DataMember(Name:="CourseTypes")>
-        Private m_CourseTypes As InsCollection(Of CourseType)
+        Private m_CourseTypes As New InsCollection(Of CourseType)
         <DataMember(Name:="CoverageBasisTypes")>
-        Private m_CoverageBasisTypes As InsCollection(Of CoverageBasisType)
+        Private m_CoverageBasisTypes As New InsCollection(Of CoverageBasisType)
         ''' <summary>
         ''' The wire name is the singular CoverageCodeVersionUserType although the field holds a
         ''' list. It must stay as it is for existing payloads to keep mapping here.
         ''' </summary>
         <DataMember(Name:="CoverageCodeVersionUserType")>
-        Private m_CoverageCodeVersionUserType As InsCollection(Of CoverageCodeVersionUserType)
+        Private m_CoverageCodeVersionUserType As New InsCollection(Of CoverageCodeVersionUserType)
         <DataMember(Name:="CoverageCodes")>
-        Private m_CoverageCodes As InsCollection(Of CoverageCode)
+        Private m_CoverageCodes As New InsCollection(Of CoverageCode)
         <DataMember(Name:="CoverageCodeCoverageTypeLinks")>
-        Private m_CoverageCodeCoverageTypeLinks As InsCollection(Of CoverageCodeCoverageTypeLink)
+        Private m_CoverageCodeCoverageTypeLinks As New InsCollection(Of CoverageCodeCoverageTypeLink)
         <DataMember(Name:="CoverageCodeVersionIncludedLimits")>
-        Private m_CoverageCodeVersionIncludedLimits As InsCollection(Of CoverageCodeVersionIncludedLimit)
+        Private m_CoverageCodeVersionIncludedLimits As New InsCollection(Of CoverageCodeVersionIncludedLimit)
         <DataMember(Name:="CoverageFormTypes")>
-        Private m_CoverageFormTypes As InsCollection(Of CoverageFormType)
+        Private m_CoverageFormTypes As New InsCollection(Of CoverageFormType)
         <DataMember(Name:="CoverageLimits")>
-        Private m_CoverageLimits As InsCollection(Of CoverageLimit)
+        Private m_CoverageLimits As New InsCollection(Of CoverageLimit)
         <DataMember(Name:="CoverageTypes")>
-        Private m_CoverageTypes As InsCollection(Of CoverageType)
+        Private m_CoverageTypes As New InsCollection(Of CoverageType)
         <DataMember(Name:="CreditFactorTypes")>
-        Private m_CreditFactorTypes As InsCollection(Of CreditFactorType)
+        Private m_CreditFactorTypes As New InsCollection(Of CreditFactorType)
         <DataMember(Name:="CreditScoreLookups")>
-        Private m_CreditScoreLookups As InsCollection(Of CreditScoreLookup)
+        Private m_CreditScoreLookups As New InsCollection(Of CreditScoreLookup)
         <DataMember(Name:="CreditScoreRequireds")>
-        Private m_CreditScoreRequireds As InsCollection(Of CreditScoreRequired)
+        Private m_CreditScoreRequireds As New InsCollection(Of CreditScoreRequired)
         <DataMember(Name:="CTRBreakoutTypes")>
-        Private m_CTRBreakoutTypes As InsCollection(Of CTRBreakoutType)
+        Private m_CTRBreakoutTypes As New InsCollection(Of CTRBreakoutType)
         <DataMember(Name:="CurrentResidenceTypes")>
-        Private m_CurrentResidenceTypes As InsCollection(Of CurrentResidenceType)
+        Private m_CurrentResidenceTypes As New InsCollection(Of CurrentResidenceType)
         <DataMember(Name:="Deductibles")>
-        Private m_Deductibles As InsCollection(Of Deductible)
+        Private m_Deductibles As New InsCollection(Of Deductible)
         <DataMember(Name:="DeductibleCategoryTypes")>
-        Private m_DeductibleCategoryTypes As InsCollection(Of DeductibleCategoryType)
+        Private m_DeductibleCategoryTypes As New InsCollection(Of DeductibleCategoryType)
         <DataMember(Name:="DeductiblePerTypes")>
-        Private m_DeductiblePerTypes As InsCollection(Of DeductiblePerType)
+        Private m_DeductiblePerTypes As New InsCollection(Of DeductiblePerType)
         <DataMember(Name:="DeductibleTypes")>
-        Private m_DeductibleTypes As InsCollection(Of DeductibleType)
+        Private m_DeductibleTypes As New InsCollection(Of DeductibleType)
         <DataMember(Name:="DependentCoverages")>
-        Private m_DependentCoverages As InsCollection(Of DependentCoverage)
+        Private m_DependentCoverages As New InsCollection(Of DependentCoverage)
         <DataMember(Name:="DependentCoverageConditions")>
-        Private m_DependentCoverageConditions As InsCollection(Of DependentCoverageCondition)
+        Private m_DependentCoverageConditions As New InsCollection(Of DependentCoverageCondition)
         <DataMember(Name:="DependentCoverageTargets")>
-        Private m_DependentCoverageTargets As InsCollection(Of DependentCoverageTarget)
+        Private m_DependentCoverageTargets As New InsCollection(Of DependentCoverageTarget)
         <DataMember(Name:="DescriptionOfOperationsTypes")>
-        Private m_DescriptionOfOperationsTypes As InsCollection(Of DescriptionOfOperationsType)
+        Private m_DescriptionOfOperationsTypes As New InsCollection(Of DescriptionOfOperationsType)
         <DataMember(Name:="DiagramCodeTypes")>
-        Private m_DiagramCodeTypes As InsCollection(Of DiagramCodeType)
+        Private m_DiagramCodeTypes As New InsCollection(Of DiagramCodeType)
         <DataMember(Name:="DiscountSurchargeOverrideFactorTypes")>
-        Private m_DiscountSurchargeOverrideFactorTypes As InsCollection(Of DiscountSurchargeOverrideFactorType)
+        Private m_DiscountSurchargeOverrideFactorTypes As New InsCollection(Of DiscountSurchargeOverrideFactorType)
         <DataMember(Name:="DistanceBandTypes")>
-        Private m_DistanceBandTypes As InsCollection(Of DistanceBandType)
+        Private m_DistanceBandTypes As New InsCollection(Of DistanceBandType)
         <DataMember(Name:="DistanceToWaters")>
-        Private m_DistanceToWaters As InsCollection(Of DistanceToWater)
+        Private m_DistanceToWaters As New InsCollection(Of DistanceToWater)
         <DataMember(Name:="DistanceTypes")>
-        Private m_DistanceTypes As InsCollection(Of DistanceType)
+        Private m_DistanceTypes As New InsCollection(Of DistanceType)
         <DataMember(Name:="DivingBoardTypes")>
-        Private m_DivingBoardTypes As InsCollection(Of DivingBoardType)
+        Private m_DivingBoardTypes As New InsCollection(Of DivingBoardType)
         ''' <summary>
         ''' The wire name ends in Types, but the items are DoesYardRateApply. Changing the item type
         ''' changes what is serialized; changing the Name changes where it is found.
         ''' </summary>
         <DataMember(Name:="DoesYardRateApplyTypes")>
-        Private m_DoesYardRateApplyTypes As InsCollection(Of DoesYardRateApply)
+        Private m_DoesYardRateApplyTypes As New InsCollection(Of DoesYardRateApply)
         <DataMember(Name:="DoorTypes")>
-        Private m_DoorTypes As InsCollection(Of DoorType)
+        Private m_DoorTypes As New InsCollection(Of DoorType)
         <DataMember(Name:="DriverTypes")>
-        Private m_DriverTypes As InsCollection(Of DriverType)
+        Private m_DriverTypes As New InsCollection(Of DriverType)
         <DataMember(Name:="DrivecamContractTypes")>
-        Private m_DrivecamContractTypes As InsCollection(Of DrivecamContractType)
+        Private m_DrivecamContractTypes As New InsCollection(Of DrivecamContractType)
         <DataMember(Name:="DriveTypes")>
-        Private m_DriveTypes As InsCollection(Of DriveType)
+        Private m_DriveTypes As New InsCollection(Of DriveType)
         <DataMember(Name:="DriverExcludeReasons")>
-        Private m_DriverExcludeReasons As InsCollection(Of DriverExcludeReason)
+        Private m_DriverExcludeReasons As New InsCollection(Of DriverExcludeReason)
         <DataMember(Name:="DriverExcludeTypes")>
-        Private m_DriverExcludeTypes As InsCollection(Of DriverExcludeType)
+        Private m_DriverExcludeTypes As New InsCollection(Of DriverExcludeType)
         <DataMember(Name:="DriverOccupationTypes")>
-        Private m_DriverOccupationTypes As InsCollection(Of DriverOccupationType)
+        Private m_DriverOccupationTypes As New InsCollection(Of DriverOccupationType)
         <DataMember(Name:="DriverTrainingProgramTypes")>
-        Private m_DriverTrainingProgramTypes As InsCollection(Of DriverTrainingProgramType)
+        Private m_DriverTrainingProgramTypes As New InsCollection(Of DriverTrainingProgramType)
         ''' <summary>
         ''' The field is plural, m_DuplicateRecordsTypes, while the wire name is the singular
         ''' DuplicateRecordsType. Renaming the field is harmless, but changing the Name breaks
         ''' existing payloads.
         ''' </summary>
         <DataMember(Name:="DuplicateRecordsType")>
-        Private m_DuplicateRecordsTypes As InsCollection(Of DuplicateRecordsType)
+        Private m_DuplicateRecordsTypes As New InsCollection(Of DuplicateRecordsType)
         <DataMember(Name:="DwellingLocationTypes")>
-        Private m_DwellingLocationTypes As InsCollection(Of DwellingLocationType)
+        Private m_DwellingLocationTypes As New InsCollection(Of DwellingLocationType)
         <DataMember(Name:="DwellingTypes")>
-        Private m_DwellingTypes As InsCollection(Of DwellingType)
+        Private m_DwellingTypes As New InsCollection(Of DwellingType)
         <DataMember(Name:="DwellingUseTypes")>
-        Private m_DwellingUseTypes As InsCollection(Of DwellingUseType)
+        Private m_DwellingUseTypes As New InsCollection(Of DwellingUseType)
         <DataMember(Name:="EarthquakeBuildingClassificationTypes")>
-        Private m_EarthquakeBuildingClassificationTypes As InsCollection(Of EarthquakeBuildingClassificationType)
+        Private m_EarthquakeBuildingClassificationTypes As New InsCollection(Of EarthquakeBuildingClassificationType)
         <DataMember(Name:="EarthquakeDeductibles")>
-        Private m_EarthquakeDeductibles As InsCollection(Of EarthquakeDeductible)
+        Private m_EarthquakeDeductibles As New InsCollection(Of EarthquakeDeductible)
         <DataMember(Name:="EarthquakeZones")>
-        Private m_EarthquakeZones As InsCollection(Of EarthquakeZone)
+        Private m_EarthquakeZones As New InsCollection(Of EarthquakeZone)
         <DataMember(Name:="ECTypes")>
-        Private m_ECTypes As InsCollection(Of ECType)
+        Private m_ECTypes As New InsCollection(Of ECType)
         <DataMember(Name:="EducationTypes")>
-        Private m_EducationTypes As InsCollection(Of EducationType)
+        Private m_EducationTypes As New InsCollection(Of EducationType)
         ''' <summary>
         ''' The field is plural, but the wire name is the singular ElectronicStabilityType. The Name
         ''' is what existing payloads match on.
         ''' </summary>
         <DataMember(Name:="ElectronicStabilityType")>
-        Private m_ElectronicStabilityTypes As InsCollection(Of ElectronicStabilityType)
+        Private m_ElectronicStabilityTypes As New InsCollection(Of ElectronicStabilityType)
         <DataMember(Name:="ElevationGradeTypes")>
-        Private m_ElevationGradeTypes As InsCollection(Of ElevationGradeType)
+        Private m_ElevationGradeTypes As New InsCollection(Of ElevationGradeType)
         <DataMember(Name:="EmployeeTheftScheduleTypes")>
-        Private m_EmployeeTheftScheduleTypes As InsCollection(Of EmployeeTheftScheduleType)
+        Private m_EmployeeTheftScheduleTypes As New InsCollection(Of EmployeeTheftScheduleType)
         <DataMember(Name:="EmployerBusinessTypes")>
-        Private m_EmployerBusinessTypes As InsCollection(Of EmployerBusinessType)
+        Private m_EmployerBusinessTypes As New InsCollection(Of EmployerBusinessType)
         <DataMember(Name:="EmploymentDurationTypes")>
-        Private m_EmploymentDurationTypes As InsCollection(Of EmploymentDurationType)
+        Private m_EmploymentDurationTypes As New InsCollection(Of EmploymentDurationType)
         <DataMember(Name:="EngineTypes")>
-        Private m_EngineTypes As InsCollection(Of EngineType)
+        Private m_EngineTypes As New InsCollection(Of EngineType)
         <DataMember(Name:="EntityTypes")>
-        Private m_EntityTypes As InsCollection(Of EntityType)
+        Private m_EntityTypes As New InsCollection(Of EntityType)
         <DataMember(Name:="ExceptedCauseOfLossTypes")>
-        Private m_ExceptedCauseOfLossTypes As InsCollection(Of ExceptedCauseOfLossType)
+        Private m_ExceptedCauseOfLossTypes As New InsCollection(Of ExceptedCauseOfLossType)
         <DataMember(Name:="ExclusionTypes")>
-        Private m_ExclusionTypes As InsCollection(Of ExclusionType)
+        Private m_ExclusionTypes As New InsCollection(Of ExclusionType)
         <DataMember(Name:="ExhibitEMailTypes")>
-        Private m_ExhibitEMailTypes As InsCollection(Of ExhibitEMailType)
+        Private m_ExhibitEMailTypes As New InsCollection(Of ExhibitEMailType)
         <DataMember(Name:="ExhibitPhoneTypes")>
-        Private m_ExhibitPhoneTypes As InsCollection(Of ExhibitPhoneType)
+        Private m_ExhibitPhoneTypes As New InsCollection(Of ExhibitPhoneType)
         <DataMember(Name:="ExperienceCredits")>
-        Private m_ExperienceCredits As InsCollection(Of ExperienceCredit)
+        Private m_ExperienceCredits As New InsCollection(Of ExperienceCredit)
         <DataMember(Name:="ExperienceRatingPeriodStatusTypes")>
-        Private m_ExperienceRatingPeriodStatusTypes As InsCollection(Of ExperienceRatingPeriodStatusType)
+        Private m_ExperienceRatingPeriodStatusTypes As New InsCollection(Of ExperienceRatingPeriodStatusType)
         <DataMember(Name:="ExperienceRatingPeriodTypes")>
-        Private m_ExperienceRatingPeriodTypes As InsCollection(Of ExperienceRatingPeriodType)
+        Private m_ExperienceRatingPeriodTypes As New InsCollection(Of ExperienceRatingPeriodType)
         <DataMember(Name:="ExperienceRatingTypes")>
-        Private m_ExperienceRatingTypes As InsCollection(Of ExperienceRatingType)
+        Private m_ExperienceRatingTypes As New InsCollection(Of ExperienceRatingType)
         <DataMember(Name:="ExtendedNumberofDaysTypes")>
-        Private m_ExtendedNumberofDaysTypes As InsCollection(Of ExtendedNumberOfDaysType)
+        Private m_ExtendedNumberofDaysTypes As New InsCollection(Of ExtendedNumberOfDaysType)
         <DataMember(Name:="ExtendedPeriodOfIndemnityOptionTypes")>
-        Private m_ExtendedPeriodOfIndemnityOptionTypes As InsCollection(Of ExtendedPeriodOfIndemnityOptionType)
+        Private m_ExtendedPeriodOfIndemnityOptionTypes As New InsCollection(Of ExtendedPeriodOfIndemnityOptionType)
         <DataMember(Name:="ExtendedPeriodTypes")>
-        Private m_ExtendedPeriodTypes As InsCollection(Of ExtendedPeriodType)
+        Private m_ExtendedPeriodTypes As New InsCollection(Of ExtendedPeriodType)
         <DataMember(Name:="ExtendFarmIncomeOptionTypes")>
-        Private m_ExtendFarmIncomeOptionTypes As InsCollection(Of ExtendFarmIncomeOptionType)
+        Private m_ExtendFarmIncomeOptionTypes As New InsCollection(Of ExtendFarmIncomeOptionType)
         ''' <summary>
         ''' The field is plural, but the wire name is the singular ExtendNonOwnershipRatingType. The
         ''' Name is what existing payloads match on.
         ''' </summary>
         <DataMember(Name:="ExtendNonOwnershipRatingType")>
-        Private m_ExtendNonOwnershipRatingTypes As InsCollection(Of ExtendNonOwnershipRatingType)
+        Private m_ExtendNonOwnershipRatingTypes As New InsCollection(Of ExtendNonOwnershipRatingType)
         <DataMember(Name:="ExtentOfProtectionTypes")>
-        Private m_ExtentOfProtectionTypes As InsCollection(Of ExtentOfProtectionType)
+        Private m_ExtentOfProtectionTypes As New InsCollection(Of ExtentOfProtectionType)
         <DataMember(Name:="FaithfulPerformanceOfDutyTypes")>
-        Private m_FaithfulPerformanceOfDutyTypes As InsCollection(Of FaithfulPerformanceOfDutyType)
+        Private m_FaithfulPerformanceOfDutyTypes As New InsCollection(Of FaithfulPerformanceOfDutyType)
         <DataMember(Name:="FamilyUnits")>
-        Private m_FamilyUnits As InsCollection(Of FamilyUnits)
+        Private m_FamilyUnits As New InsCollection(Of FamilyUnits)
         <DataMember(Name:="FarmTypes")>
-        Private m_FarmTypes As InsCollection(Of FarmType)
+        Private m_FarmTypes As New InsCollection(Of FarmType)
         <DataMember(Name:="FarmConstructionTypes")>
-        Private m_FarmConstructionTypes As InsCollection(Of FarmConstructionType)
+        Private m_FarmConstructionTypes As New InsCollection(Of FarmConstructionType)
         <DataMember(Name:="FarmDescriptionTypes")>
-        Private m_FarmDescriptionTypes As InsCollection(Of FarmDescriptionType)
+        Private m_FarmDescriptionTypes As New InsCollection(Of FarmDescriptionType)
         <DataMember(Name:="FarmedByTypes")>
-        Private m_FarmedByTypes As InsCollection(Of FarmedByType)
+        Private m_FarmedByTypes As New InsCollection(Of FarmedByType)
         <DataMember(Name:="FarmProtectionClassTypes")>
-        Private m_FarmProtectionClassTypes As InsCollection(Of FarmProtectionClassType)
+        Private m_FarmProtectionClassTypes As New InsCollection(Of FarmProtectionClassType)
         <DataMember(Name:="FarmSizeTypes")>
-        Private m_FarmSizeTypes As InsCollection(Of FarmSizeType)
+        Private m_FarmSizeTypes As New InsCollection(Of FarmSizeType)
         <DataMember(Name:="FarmStructureTypes")>
-        Private m_FarmStructureTypes As InsCollection(Of FarmStructureType)
+        Private m_FarmStructureTypes As New InsCollection(Of FarmStructureType)
         <DataMember(Name:="FarmUseCodeTypes")>
-        Private m_FarmUseCodeTypes As InsCollection(Of FarmUseCodeType)
+        Private m_FarmUseCodeTypes As New InsCollection(Of FarmUseCodeType)
         <DataMember(Name:="FellowEmployeeCoverageTypes")>
-        Private m_FellowEmployeeCoverageTypes As InsCollection(Of FellowEmployeeCoverageType)
+        Private m_FellowEmployeeCoverageTypes As New InsCollection(Of FellowEmployeeCoverageType)
         <DataMember(Name:="FilingActionTypes")>
-        Private m_FilingActionTypes As InsCollection(Of FilingActionType)
+        Private m_FilingActionTypes As New InsCollection(Of FilingActionType)
         <DataMember(Name:="FilingRequiredTypes")>
-        Private m_FilingRequiredTypes As InsCollection(Of FilingRequiredType)
+        Private m_FilingRequiredTypes As New InsCollection(Of FilingRequiredType)
         <DataMember(Name:="FilingStatusTypes")>
-        Private m_FilingStatusTypes As InsCollection(Of FilingStatusType)
+        Private m_FilingStatusTypes As New InsCollection(Of FilingStatusType)
         <DataMember(Name:="FireAlarmTypes")>
-        Private m_FireAlarmTypes As InsCollection(Of FireAlarmType)
+        Private m_FireAlarmTypes As New InsCollection(Of FireAlarmType)
         <DataMember(Name:="FireBurglarAlarmTypes")>
-        Private m_FireBurglarAlarmTypes As InsCollection(Of FireBurglarAlarmType)
+        Private m_FireBurglarAlarmTypes As New InsCollection(Of FireBurglarAlarmType)
         <DataMember(Name:="FireDepartmentDistanceTypes")>
-        Private m_FireDepartmentDistanceTypes As InsCollection(Of FireDepartmentDistanceType)
+        Private m_FireDepartmentDistanceTypes As New InsCollection(Of FireDepartmentDistanceType)
         <DataMember(Name:="FireDistrictNames")>
-        Private m_FireDistrictNames As InsCollection(Of FireDistrictName)
+        Private m_FireDistrictNames As New InsCollection(Of FireDistrictName)
         <DataMember(Name:="FireHydrantDistances")>
-        Private m_FireHydrantDistances As InsCollection(Of FireHydrantDistance)
+        Private m_FireHydrantDistances As New InsCollection(Of FireHydrantDistance)
         <DataMember(Name:="FireplaceTypes")>
-        Private m_FireplaceTypes As InsCollection(Of FireplaceType)
+        Private m_FireplaceTypes As New InsCollection(Of FireplaceType)
         <DataMember(Name:="FloodZoneTypes")>
-        Private m_FloodZoneTypes As InsCollection(Of FloodZoneType)
+        Private m_FloodZoneTypes As New InsCollection(Of FloodZoneType)
         <DataMember(Name:="Forms")>
-        Private m_Forms As InsCollection(Of Form)
+        Private m_Forms As New InsCollection(Of Form)
         <DataMember(Name:="FormTypes")>
-        Private m_FormTypes As InsCollection(Of FormType)
+        Private m_FormTypes As New InsCollection(Of FormType)
         <DataMember(Name:="FoundationTypes")>
-        Private m_FoundationTypes As InsCollection(Of FoundationType)
+        Private m_FoundationTypes As New InsCollection(Of FoundationType)
         <DataMember(Name:="FuelTypes")>
-        Private m_FuelTypes As InsCollection(Of FuelType)
+        Private m_FuelTypes As New InsCollection(Of FuelType)
         <DataMember(Name:="GeneralFloaterTypes")>
-        Private m_GeneralFloaterTypes As InsCollection(Of GeneralFloaterType)
+        Private m_GeneralFloaterTypes As New InsCollection(Of GeneralFloaterType)
         <DataMember(Name:="GeoCodeOverrides")>
-        Private m_GeoCodeOverrides As InsCollection(Of GeoCodeOverride)
+        Private m_GeoCodeOverrides As New InsCollection(Of GeoCodeOverride)
         <DataMember(Name:="GeoCodeRequireds")>
-        Private m_GeoCodeRequireds As InsCollection(Of GeoCodeRequired)
+        Private m_GeoCodeRequireds As New InsCollection(Of GeoCodeRequired)
         <DataMember(Name:="GeoCodeTypes")>
-        Private m_GeoCodeTypes As InsCollection(Of GeoCodeType)
+        Private m_GeoCodeTypes As New InsCollection(Of GeoCodeType)
         <DataMember(Name:="GroupTypes")>
-        Private m_GroupTypes As InsCollection(Of GroupType)
+        Private m_GroupTypes As New InsCollection(Of GroupType)
         <DataMember(Name:="HAGTypes")>
-        Private m_HAGTypes As InsCollection(Of HAGType)
+        Private m_HAGTypes As New InsCollection(Of HAGType)
         <DataMember(Name:="HeatingTypes")>
-        Private m_HeatingTypes As InsCollection(Of HeatingType)
+        Private m_HeatingTypes As New InsCollection(Of HeatingType)
         <DataMember(Name:="HomeBasedBusinessBusinessLocationTypes")>
-        Private m_HomeBasedBusinessBusinessLocationTypes As InsCollection(Of HomeBasedBusinessBusinessLocationType)
+        Private m_HomeBasedBusinessBusinessLocationTypes As New InsCollection(Of HomeBasedBusinessBusinessLocationType)
         <DataMember(Name:="HomeBasedBusinessClassCodes")>
-        Private m_HomeBasedBusinessClassCodes As InsCollection(Of HomeBasedBusinessClassCode)
+        Private m_HomeBasedBusinessClassCodes As New InsCollection(Of HomeBasedBusinessClassCode)
         <DataMember(Name:="HomeBasedBusinessClassificationTypes")>
-        Private m_HomeBasedBusinessClassificationTypes As InsCollection(Of HomeBasedBusinessClassificationType)
+        Private m_HomeBasedBusinessClassificationTypes As New InsCollection(Of HomeBasedBusinessClassificationType)
         <DataMember(Name:="HomeBasedBusinessCoverageTypes")>
-        Private m_HomeBasedBusinessCoverageTypes As InsCollection(Of HomeBasedBusinessCoverageType)
+        Private m_HomeBasedBusinessCoverageTypes As New InsCollection(Of HomeBasedBusinessCoverageType)
         <DataMember(Name:="HomeBasedBusinessFormOfBusinessTypes")>
-        Private m_HomeBasedBusinessFormOfBusinessTypes As InsCollection(Of HomeBasedBusinessFormOfBusinessType)
+        Private m_HomeBasedBusinessFormOfBusinessTypes As New InsCollection(Of HomeBasedBusinessFormOfBusinessType)
         <DataMember(Name:="Horsepowers")>
-        Private m_Horsepowers As InsCollection(Of Horsepower)
+        Private m_Horsepowers As New InsCollection(Of Horsepower)
         <DataMember(Name:="HpCcTypes")>
-        Private m_HpCcTypes As InsCollection(Of HpCcType)
+        Private m_HpCcTypes As New InsCollection(Of HpCcType)
         <DataMember(Name:="HullDeductibleClassI")>
-        Private m_HullDeductibleClassI As InsCollection(Of HullDeductibleClassI)
+        Private m_HullDeductibleClassI As New InsCollection(Of HullDeductibleClassI)
         <DataMember(Name:="HullDeductibleClassII")>
-        Private m_HullDeductibleClassII As InsCollection(Of HullDeductibleClassII)
+        Private m_HullDeductibleClassII As New InsCollection(Of HullDeductibleClassII)
         <DataMember(Name:="HullTypeClassI")>
-        Private m_HullTypeClassI As InsCollection(Of HullTypeClassI)
+        Private m_HullTypeClassI As New InsCollection(Of HullTypeClassI)
         <DataMember(Name:="HullTypeClassII")>
-        Private m_HullTypeClassII As InsCollection(Of HullTypeClassII)
+        Private m_HullTypeClassII As New InsCollection(Of HullTypeClassII)
         <DataMember(Name:="HurricaneConstructionTypes")>
-        Private m_HurricaneConstructionTypes As InsCollection(Of HurricaneConstructionType)
+        Private m_HurricaneConstructionTypes As New InsCollection(Of HurricaneConstructionType)
         <DataMember(Name:="HurricaneDeckTypes")>
-        Private m_HurricaneDeckTypes As InsCollection(Of HurricaneDeckType)
+        Private m_HurricaneDeckTypes As New InsCollection(Of HurricaneDeckType)
         <DataMember(Name:="HurricaneInspectionTypes")>
-        Private m_HurricaneInspectionTypes As InsCollection(Of HurricaneInspectionType)
+        Private m_HurricaneInspectionTypes As New InsCollection(Of HurricaneInspectionType)
         <DataMember(Name:="HurricaneInternalPressures")>
-        Private m_HurricaneInternalPressures As InsCollection(Of HurricaneInternalPressure)
+        Private m_HurricaneInternalPressures As New InsCollection(Of HurricaneInternalPressure)
         <DataMember(Name:="HurricaneMinimumLoadTypes")>
-        Private m_HurricaneMinimumLoadTypes As InsCollection(Of HurricaneMinimumLoadType)
+        Private m_HurricaneMinimumLoadTypes As New InsCollection(Of HurricaneMinimumLoadType)
         <DataMember(Name:="HurricanePressureTypes")>
-        Private m_HurricanePressureTypes As InsCollection(Of HurricanePressureType)
+        Private m_HurricanePressureTypes As New InsCollection(Of HurricanePressureType)
         <DataMember(Name:="HurricaneProtectionTypes")>
-        Private m_HurricaneProtectionTypes As InsCollection(Of HurricaneProtectionType)
+        Private m_HurricaneProtectionTypes As New InsCollection(Of HurricaneProtectionType)
         <DataMember(Name:="HurricaneResistantTypes")>
-        Private m_HurricaneResistantTypes As InsCollection(Of HurricaneResistantType)
+        Private m_HurricaneResistantTypes As New InsCollection(Of HurricaneResistantType)
         <DataMember(Name:="HurricaneRoofTypes")>
-        Private m_HurricaneRoofTypes As InsCollection(Of HurricaneRoofType)
+        Private m_HurricaneRoofTypes As New InsCollection(Of HurricaneRoofType)
         <DataMember(Name:="HurricaneTerritoryExposures")>
-        Private m_HurricaneTerritoryExposures As InsCollection(Of HurricaneTerritoryExposure)
+        Private m_HurricaneTerritoryExposures As New InsCollection(Of HurricaneTerritoryExposure)
         <DataMember(Name:="HurricaneWallConnectionTypes")>
-        Private m_HurricaneWallConnectionTypes As InsCollection(Of HurricaneWallConnectionType)
+        Private m_HurricaneWallConnectionTypes As New InsCollection(Of HurricaneWallConnectionType)
         <DataMember(Name:="HurricaneWaterTypes")>
-        Private m_HurricaneWaterTypes As InsCollection(Of HurricaneWaterType)
+        Private m_HurricaneWaterTypes As New InsCollection(Of HurricaneWaterType)
         <DataMember(Name:="HurricaneWindSpeeds")>
-        Private m_HurricaneWindSpeeds As InsCollection(Of HurricaneWindSpeed)
+        Private m_HurricaneWindSpeeds As New InsCollection(Of HurricaneWindSpeed)
         <DataMember(Name:="HurricaneWindSpeedTypes")>
-        Private m_HurricaneWindSpeedTypes As InsCollection(Of HurricaneWindSpeedType)
+        Private m_HurricaneWindSpeedTypes As New InsCollection(Of HurricaneWindSpeedType)
         <DataMember(Name:="IncidentalCoverageTypes")>
-        Private m_IncidentalCoverageTypes As InsCollection(Of IncidentalCoverageType)
+        Private m_IncidentalCoverageTypes As New InsCollection(Of IncidentalCoverageType)
         <DataMember(Name:="InclusionExclusionCoverageAppliesToTypes")>
-        Private m_InclusionExclusionCoverageAppliesToTypes As InsCollection(Of InclusionExclusionCoverageAppliesToType)
+        Private m_InclusionExclusionCoverageAppliesToTypes As New InsCollection(Of InclusionExclusionCoverageAppliesToType)
         <DataMember(Name:="InclusionExclusionCoverageTypes")>
-        Private m_InclusionExclusionCoverageTypes As InsCollection(Of InclusionExclusionCoverageType)
+        Private m_InclusionExclusionCoverageTypes As New InsCollection(Of InclusionExclusionCoverageType)
         <DataMember(Name:="InclusionExclusionLiabilityCoverageTypes")>
-        Private m_InclusionExclusionLiabilityCoverageTypes As InsCollection(Of InclusionExclusionLiabilityCoverageType)
+        Private m_InclusionExclusionLiabilityCoverageTypes As New InsCollection(Of InclusionExclusionLiabilityCoverageType)
         <DataMember(Name:="InclusionExclusionProgramTypes")>
-        Private m_InclusionExclusionProgramTypes As InsCollection(Of InclusionExclusionProgramType)
+        Private m_InclusionExclusionProgramTypes As New InsCollection(Of InclusionExclusionProgramType)
         <DataMember(Name:="InclusionExclusionScheduledItemParagraphReferenceTypes")>
-        Private m_InclusionExclusionScheduledItemParagraphReferenceTypes As InsCollection(Of InclusionExclusionScheduledItemParagraphReferenceType)
+        Private m_InclusionExclusionScheduledItemParagraphReferenceTypes As New InsCollection(Of InclusionExclusionScheduledItemParagraphReferenceType)
         <DataMember(Name:="InclusionExclusionScheduledItemPositionTitleTypes")>
-        Private m_InclusionExclusionScheduledItemPositionTitleTypes As InsCollection(Of InclusionExclusionScheduledItemPositionTitleType)
+        Private m_InclusionExclusionScheduledItemPositionTitleTypes As New InsCollection(Of InclusionExclusionScheduledItemPositionTitleType)
         <DataMember(Name:="InclusionExclusionScheduledItemPropertyTypes")>
-        Private m_InclusionExclusionScheduledItemPropertyTypes As InsCollection(Of InclusionExclusionScheduledItemPropertyType)
+        Private m_InclusionExclusionScheduledItemPropertyTypes As New InsCollection(Of InclusionExclusionScheduledItemPropertyType)
         <DataMember(Name:="InclusionExclusionScheduledItemPropertyExclusionTypes")>
-        Private m_InclusionExclusionScheduledItemPropertyExclusionTypes As InsCollection(Of InclusionExclusionScheduledItemPropertyExclusionType)
+        Private m_InclusionExclusionScheduledItemPropertyExclusionTypes As New InsCollection(Of InclusionExclusionScheduledItemPropertyExclusionType)
         <DataMember(Name:="InclusionExclusionScheduledItemTypes")>
-        Private m_InclusionExclusionScheduledItemTypes As InsCollection(Of InclusionExclusionScheduledItemType)
+        Private m_InclusionExclusionScheduledItemTypes As New InsCollection(Of InclusionExclusionScheduledItemType)
         <DataMember(Name:="InclusionExclusionScheduledItemWaiverOfSubrogationAmountTypes")>
-        Private m_InclusionExclusionScheduledItemWaiverOfSubrogationAmountTypes As InsCollection(Of InclusionExclusionScheduledItemWaiverOfSubrogationAmountType)
+        Private m_InclusionExclusionScheduledItemWaiverOfSubrogationAmountTypes As New InsCollection(Of InclusionExclusionScheduledItemWaiverOfSubrogationAmountType)
         <DataMember(Name:="InclusionExclusionTypes")>
-        Private m_InclusionExclusionTypes As InsCollection(Of InclusionExclusionType)
+        Private m_InclusionExclusionTypes As New InsCollection(Of InclusionExclusionType)
         ''' <summary>
         ''' The wire name is IncreasedCostOfLoss, while the field is m_IncreasedCostOfLosses. Only
         ''' the Name has to stay fixed.
         ''' </summary>
         <DataMember(Name:="IncreasedCostOfLoss")>
-        Private m_IncreasedCostOfLosses As InsCollection(Of IncreasedCostOfLoss)
+        Private m_IncreasedCostOfLosses As New InsCollection(Of IncreasedCostOfLoss)
         <DataMember(Name:="IncreasedLimits")>
-        Private m_IncreasedLimits As InsCollection(Of IncreasedLimit)
+        Private m_IncreasedLimits As New InsCollection(Of IncreasedLimit)
         <DataMember(Name:="IncreaseVacantPremiumTypes")>
-        Private m_IncreaseVacantPremiumTypes As InsCollection(Of IncreaseVacantPremiumType)
+        Private m_IncreaseVacantPremiumTypes As New InsCollection(Of IncreaseVacantPremiumType)
         <DataMember(Name:="IndemnityOptionTypes")>
-        Private m_IndemnityOptionTypes As InsCollection(Of IndemnityOptionType)
+        Private m_IndemnityOptionTypes As New InsCollection(Of IndemnityOptionType)
         <DataMember(Name:="InlandMarineTypes")>
-        Private m_InlandMarineTypes As InsCollection(Of InlandMarineType)
+        Private m_InlandMarineTypes As New InsCollection(Of InlandMarineType)
         <DataMember(Name:="InflationGuardTypes")>
-        Private m_InflationGuardTypes As InsCollection(Of InflationGuardType)
+        Private m_InflationGuardTypes As New InsCollection(Of InflationGuardType)
         <DataMember(Name:="InspectionFeeTypes")>
-        Private m_InspectionFeeTypes As InsCollection(Of InspectionFeeType)
+        Private m_InspectionFeeTypes As New InsCollection(Of InspectionFeeType)
         <DataMember(Name:="InsuranceLapsedTypes")>
-        Private m_InsuranceLapsedTypes As InsCollection(Of InsuranceLapsedType)
+        Private m_InsuranceLapsedTypes As New InsCollection(Of InsuranceLapsedType)
         ''' <summary>
         ''' The field is plural, but the wire name is the singular
         ''' InsuranceRiskServicesInspectionType. The Name is what existing payloads match on.
         ''' </summary>
         <DataMember(Name:="InsuranceRiskServicesInspectionType")>
-        Private m_InsuranceRiskServicesInspectionTypes As InsCollection(Of InsuranceRiskServicesInspectionType)
+        Private m_InsuranceRiskServicesInspectionTypes As New InsCollection(Of InsuranceRiskServicesInspectionType)
         <DataMember(Name:="InsuranceScoreTypes")>
-        Private m_InsuranceScoreTypes As InsCollection(Of InsuranceScoreType)
+        Private m_InsuranceScoreTypes As New InsCollection(Of InsuranceScoreType)
         <DataMember(Name:="InsuranceScoreCreditTypes")>
-        Private m_InsuranceScoreCreditTypes As InsCollection(Of InsuranceScoreCreditType)
+        Private m_InsuranceScoreCreditTypes As New InsCollection(Of InsuranceScoreCreditType)
         <DataMember(Name:="InsuredIsTypes")>
-        Private m_InsuredIsTypes As InsCollection(Of InsuredIsType)
+        Private m_InsuredIsTypes As New InsCollection(Of InsuredIsType)
         <DataMember(Name:="InterfaceXslMaps")>
-        Private m_InterfaceXslMaps As InsCollection(Of InterfaceXslMaps)
+        Private m_InterfaceXslMaps As New InsCollection(Of InterfaceXslMaps)
         <DataMember(Name:="IssueExceptions")>
-        Private m_IssueExceptions As InsCollection(Of IssueException)
+        Private m_IssueExceptions As New InsCollection(Of IssueException)
         <DataMember(Name:="IssueStatuses")>
-        Private m_IssueStatuses As InsCollection(Of IssueStatus)
+        Private m_IssueStatuses As New InsCollection(Of IssueStatus)
         <DataMember(Name:="KeroseneHeaterTypes")>
-        Private m_KeroseneHeaterTypes As InsCollection(Of KeroseneHeaterType)
+        Private m_KeroseneHeaterTypes As New InsCollection(Of KeroseneHeaterType)
         <DataMember(Name:="LengthTypes")>
-        Private m_LengthTypes As InsCollection(Of LengthType)
+        Private m_LengthTypes As New InsCollection(Of LengthType)
         <DataMember(Name:="LessorsLiabilityTypes")>
-        Private m_LessorsLiabilityTypes As InsCollection(Of LessorsLiabilityType)
+        Private m_LessorsLiabilityTypes As New InsCollection(Of LessorsLiabilityType)
         <DataMember(Name:="LiabilityDetailGroupTypes")>
-        Private m_LiabilityDetailGroupTypes As InsCollection(Of LiabilityDetailGroupType)
+        Private m_LiabilityDetailGroupTypes As New InsCollection(Of LiabilityDetailGroupType)
         <DataMember(Name:="LiabilityDetailOptionTypes")>
-        Private m_LiabilityDetailOptionTypes As InsCollection(Of LiabilityDetailOptionType)
+        Private m_LiabilityDetailOptionTypes As New InsCollection(Of LiabilityDetailOptionType)
         <DataMember(Name:="LiabilityLimits")>
-        Private m_LiabilityLimits As InsCollection(Of LiabilityLimit)
+        Private m_LiabilityLimits As New InsCollection(Of LiabilityLimit)
         <DataMember(Name:="LiabilityOptions")>
-        Private m_LiabilityOptions As InsCollection(Of LiabilityOption)
+        Private m_LiabilityOptions As New InsCollection(Of LiabilityOption)
         ''' <summary>
         ''' The wire name ends in Types, but the items are LiabilitySurchargeGroup.
         ''' </summary>
         <DataMember(Name:="LiabilitySurchargeGroupTypes")>
-        Private m_LiabilitySurchargeGroupTypes As InsCollection(Of LiabilitySurchargeGroup)
+        Private m_LiabilitySurchargeGroupTypes As New InsCollection(Of LiabilitySurchargeGroup)
         <DataMember(Name:="LiabilityTypes")>
-        Private m_LiabilityTypes As InsCollection(Of LiabilityType)
+        Private m_LiabilityTypes As New InsCollection(Of LiabilityType)
         <DataMember(Name:="LicenseStatuses")>
-        Private m_LicenseStatuses As InsCollection(Of LicenseStatus)
+        Private m_LicenseStatuses As New InsCollection(Of LicenseStatus)
         <DataMember(Name:="LicenseTypes")>
-        Private m_LicenseTypes As InsCollection(Of LicenseType)
+        Private m_LicenseTypes As New InsCollection(Of LicenseType)
         <DataMember(Name:="LimitTypes")>
-        Private m_LimitTypes As InsCollection(Of LimitType)
+        Private m_LimitTypes As New InsCollection(Of LimitType)
         <DataMember(Name:="LimitedPerilsCategoryTypes")>
-        Private m_LimitedPerilsCategoryTypes As InsCollection(Of LimitedPerilsCategoryType)
+        Private m_LimitedPerilsCategoryTypes As New InsCollection(Of LimitedPerilsCategoryType)
         <DataMember(Name:="LimitsOnLossPaymentsTypes")>
-        Private m_LimitsOnLossPaymentsTypes As InsCollection(Of LimitsOnLossPaymentsType)
+        Private m_LimitsOnLossPaymentsTypes As New InsCollection(Of LimitsOnLossPaymentsType)
         <DataMember(Name:="LiquorLiabilityClassCodeTypes")>
-        Private m_LiquorLiabilityClassCodeTypes As InsCollection(Of LiquorLiabilityClassCodeType)
+        Private m_LiquorLiabilityClassCodeTypes As New InsCollection(Of LiquorLiabilityClassCodeType)
         <DataMember(Name:="LivestockTypes")>
-        Private m_LivestockTypes As InsCollection(Of LivestockType)
+        Private m_LivestockTypes As New InsCollection(Of LivestockType)
         <DataMember(Name:="LoadingChargeTypes")>
-        Private m_LoadingChargeTypes As InsCollection(Of LoadingChargeType)
+        Private m_LoadingChargeTypes As New InsCollection(Of LoadingChargeType)
         <DataMember(Name:="LocationAcreageCountyTypes")>
-        Private m_LocationAcreageCountyTypes As InsCollection(Of LocationAcreageCountyType)
+        Private m_LocationAcreageCountyTypes As New InsCollection(Of LocationAcreageCountyType)
         <DataMember(Name:="LocationAcreageTypes")>
-        Private m_LocationAcreageTypes As InsCollection(Of LocationAcreageType)
+        Private m_LocationAcreageTypes As New InsCollection(Of LocationAcreageType)
         ''' <summary>
         ''' The wire name has a lower-case c in "Locationcost", unlike the field. Element names are
         ''' matched case-sensitively, so this exact spelling must stay for data already written
         ''' under it to load into this field.
         ''' </summary>
         <DataMember(Name:="LocationcostEstimatorSourceTypes")>
-        Private m_LocationCostEstimatorSourceTypes As InsCollection(Of LocationCostEstimatorSourceType)
+        Private m_LocationCostEstimatorSourceTypes As New InsCollection(Of LocationCostEstimatorSourceType)
         <DataMember(Name:="LocationDefaults")>
-        Private m_LocationDefaults As InsCollection(Of LocationDefault)
+        Private m_LocationDefaults As New InsCollection(Of LocationDefault)
         <DataMember(Name:="LocationTypes")>
-        Private m_LocationTypes As InsCollection(Of LocationType)
+        Private m_LocationTypes As New InsCollection(Of LocationType)
         <DataMember(Name:="LocationUnderwritingCodes")>
-        Private m_LocationUnderwritingCodes As InsCollection(Of LocationUnderwritingCode)
+        Private m_LocationUnderwritingCodes As New InsCollection(Of LocationUnderwritingCode)
         <DataMember(Name:="LossCreditDebitTypes")>
-        Private m_LossCreditDebitTypes As InsCollection(Of LossCreditDebitType)
+        Private m_LossCreditDebitTypes As New InsCollection(Of LossCreditDebitType)
         <DataMember(Name:="LossDevelopmentFactorTypes")>
-        Private m_LossDevelopmentFactorTypes As InsCollection(Of LossDevelopmentFactorType)
+        Private m_LossDevelopmentFactorTypes As New InsCollection(Of LossDevelopmentFactorType)
         <DataMember(Name:="LossDevelopmentTypes")>
-        Private m_LossDevelopmentTypes As InsCollection(Of LossDevelopmentType)
+        Private m_LossDevelopmentTypes As New InsCollection(Of LossDevelopmentType)
         <DataMember(Name:="LossFreeTypes")>
-        Private m_LossFreeTypes As InsCollection(Of LossFreeType)
+        Private m_LossFreeTypes As New InsCollection(Of LossFreeType)
         <DataMember(Name:="LossHistoryComboAdditionTypes")>
-        Private m_LossHistoryComboAdditionTypes As InsCollection(Of LossHistoryComboAdditionType)
+        Private m_LossHistoryComboAdditionTypes As New InsCollection(Of LossHistoryComboAdditionType)
         <DataMember(Name:="LossHistoryLocationTypes")>
-        Private m_LossHistoryLocationTypes As InsCollection(Of LossHistoryLocationType)
+        Private m_LossHistoryLocationTypes As New InsCollection(Of LossHistoryLocationType)
         <DataMember(Name:="LossHistoryRequireds")>
-        Private m_LossHistoryRequireds As InsCollection(Of LossHistoryRequired)
+        Private m_LossHistoryRequireds As New InsCollection(Of LossHistoryRequired)
         <DataMember(Name:="LossHistorySources")>
-        Private m_LossHistorySources As InsCollection(Of LossHistorySource)
+        Private m_LossHistorySources As New InsCollection(Of LossHistorySource)
         <DataMember(Name:="LossHistoryStatusTypes")>
-        Private m_LossHistoryStatusTypes As InsCollection(Of LossHistoryStatusType)
+        Private m_LossHistoryStatusTypes As New InsCollection(Of LossHistoryStatusType)
         <DataMember(Name:="LossHistorySurcharges")>
-        Private m_LossHistorySurcharges As InsCollection(Of LossHistorySurcharge)
+        Private m_LossHistorySurcharges As New InsCollection(Of LossHistorySurcharge)
         <DataMember(Name:="LossHistoryTypeOfLosses")>
-        Private m_LossHistoryTypeOfLosses As InsCollection(Of LossHistoryTypeOfLoss)
+        Private m_LossHistoryTypeOfLosses As New InsCollection(Of LossHistoryTypeOfLoss)
         <DataMember(Name:="LossHistoryViolationClassTypes")>
-        Private m_LossHistoryViolationClassTypes As InsCollection(Of LossHistoryViolationClassType)
+        Private m_LossHistoryViolationClassTypes As New InsCollection(Of LossHistoryViolationClassType)
         <DataMember(Name:="LossHistoryViolationCodeTypes")>
-        Private m_LossHistoryViolationCodeTypes As InsCollection(Of LossHistoryViolationCodeType)
+        Private m_LossHistoryViolationCodeTypes As New InsCollection(Of LossHistoryViolationCodeType)
         <DataMember(Name:="MajorConvictionLevelOneTypes")>
-        Private m_MajorConvictionLevelOneTypes As InsCollection(Of MajorConvictionLevelOneType)
+        Private m_MajorConvictionLevelOneTypes As New InsCollection(Of MajorConvictionLevelOneType)
         <DataMember(Name:="MajorConvictionLevelTwoTypes")>
-        Private m_MajorConvictionLevelTwoTypes As InsCollection(Of MajorConvictionLevelTwoType)
+        Private m_MajorConvictionLevelTwoTypes As New InsCollection(Of MajorConvictionLevelTwoType)
         <DataMember(Name:="MajorSurchargeTypes")>
-        Private m_MajorSurchargeTypes As InsCollection(Of MajorSurchargeType)
+        Private m_MajorSurchargeTypes As New InsCollection(Of MajorSurchargeType)
         <DataMember(Name:="ManualReviews")>
-        Private m_ManualReviews As InsCollection(Of ManualReview)
+        Private m_ManualReviews As New InsCollection(Of ManualReview)
         <DataMember(Name:="ManuscriptEndorsementCoverageTypes")>
-        Private m_ManuscriptEndorsementCoverageTypes As InsCollection(Of ManuscriptEndorsementCoverageType)
+        Private m_ManuscriptEndorsementCoverageTypes As New InsCollection(Of ManuscriptEndorsementCoverageType)
         <DataMember(Name:="MasonryTypes")>
-        Private m_MasonryTypes As InsCollection(Of MasonryType)
+        Private m_MasonryTypes As New InsCollection(Of MasonryType)
         <DataMember(Name:="MasonryVeneerLimitationPercentageTypes")>
-        Private m_MasonryVeneerLimitationPercentageTypes As InsCollection(Of MasonryVeneerLimitationPercentageType)
+        Private m_MasonryVeneerLimitationPercentageTypes As New InsCollection(Of MasonryVeneerLimitationPercentageType)
         <DataMember(Name:="MedicalPaymentsTypes")>
-        Private m_MedicalPaymentsTypes As InsCollection(Of MedicalPaymentsType)
+        Private m_MedicalPaymentsTypes As New InsCollection(Of MedicalPaymentsType)
         <DataMember(Name:="MetroRequestTypes")>
-        Private m_MetroRequestTypes As InsCollection(Of MetroRequestType)
+        Private m_MetroRequestTypes As New InsCollection(Of MetroRequestType)
         <DataMember(Name:="MIBReportTypes")>
-        Private m_MIBReportTypes As InsCollection(Of MIBReportType)
+        Private m_MIBReportTypes As New InsCollection(Of MIBReportType)
         <DataMember(Name:="MIBSupplementTypes")>
-        Private m_MIBSupplementTypes As InsCollection(Of MIBSupplementType)
+        Private m_MIBSupplementTypes As New InsCollection(Of MIBSupplementType)
         <DataMember(Name:="MileageRangeTypes")>
-        Private m_MileageRangeTypes As InsCollection(Of MileageRangeType)
+        Private m_MileageRangeTypes As New InsCollection(Of MileageRangeType)
         <DataMember(Name:="MilitaryTypes")>
-        Private m_MilitaryTypes As InsCollection(Of MilitaryType)
+        Private m_MilitaryTypes As New InsCollection(Of MilitaryType)
         <DataMember(Name:="MinimumPercentageRentedUsedTypes")>
-        Private m_MinimumPercentageRentedUsedTypes As InsCollection(Of MinimumPercentageRentedUsedType)
+        Private m_MinimumPercentageRentedUsedTypes As New InsCollection(Of MinimumPercentageRentedUsedType)
         <DataMember(Name:="MiningPropertiesBusinessIncomeTypes")>
-        Private m_MiningPropertiesBusinessIncomeTypes As InsCollection(Of MiningPropertiesBusinessIncomeType)
+        Private m_MiningPropertiesBusinessIncomeTypes As New InsCollection(Of MiningPropertiesBusinessIncomeType)
         <DataMember(Name:="MinorSurchargeTypes")>
-        Private m_MinorSurchargeTypes As InsCollection(Of MinorSurchargeType)
+        Private m_MinorSurchargeTypes As New InsCollection(Of MinorSurchargeType)
         <DataMember(Name:="MiscellaneousLiabilityTypes")>
-        Private m_MiscellaneousLiabilityTypes As InsCollection(Of MiscellaneousLiabilityType)
+        Private m_MiscellaneousLiabilityTypes As New InsCollection(Of MiscellaneousLiabilityType)
         <DataMember(Name:="MobileFarmTypes")>
-        Private m_MobileFarmTypes As InsCollection(Of MobileFarmType)
+        Private m_MobileFarmTypes As New InsCollection(Of MobileFarmType)
         <DataMember(Name:="MobileHomeContentsCoverageTypes")>
-        Private m_MobileHomeContentsCoverageTypes As InsCollection(Of MobileHomeContentsCoverageType)
+        Private m_MobileHomeContentsCoverageTypes As New InsCollection(Of MobileHomeContentsCoverageType)
         <DataMember(Name:="MobileHomeCookingLocations")>
-        Private m_MobileHomeCookingLocations As InsCollection(Of MobileHomeCookingLocation)
+        Private m_MobileHomeCookingLocations As New InsCollection(Of MobileHomeCookingLocation)
         <DataMember(Name:="MobileHomeExteriorConstructionTypes")>
-        Private m_MobileHomeExteriorConstructionTypes As InsCollection(Of MobileHomeExteriorConstructionType)
+        Private m_MobileHomeExteriorConstructionTypes As New InsCollection(Of MobileHomeExteriorConstructionType)
         <DataMember(Name:="MobileHomeFoundationConstructionTypes")>
-        Private m_MobileHomeFoundationConstructionTypes As InsCollection(Of MobileHomeFoundationConstructionType)
+        Private m_MobileHomeFoundationConstructionTypes As New InsCollection(Of MobileHomeFoundationConstructionType)
         <DataMember(Name:="MobileHomeSkirtTypes")>
-        Private m_MobileHomeSkirtTypes As InsCollection(Of MobileHomeSkirtType)
+        Private m_MobileHomeSkirtTypes As New InsCollection(Of MobileHomeSkirtType)
         <DataMember(Name:="MobileHomeTieDownTypes")>
-        Private m_MobileHomeTieDownTypes As InsCollection(Of MobileHomeTieDownType)
+        Private m_MobileHomeTieDownTypes As New InsCollection(Of MobileHomeTieDownType)
         <DataMember(Name:="MobileHomeWiringTypes")>
-        Private m_MobileHomeWiringTypes As InsCollection(Of MobileHomeWiringType)
+        Private m_MobileHomeWiringTypes As New InsCollection(Of MobileHomeWiringType)
         <DataMember(Name:="ModifierOptions")>
-        Private m_ModifierOptions As InsCollection(Of ModifierOption)
+        Private m_ModifierOptions As New InsCollection(Of ModifierOption)
         <DataMember(Name:="ModifierTypes")>
-        Private m_ModifierTypes As InsCollection(Of ModifierType)
+        Private m_ModifierTypes As New InsCollection(Of ModifierType)
         <DataMember(Name:="MonthlyPeriodTypes")>
-        Private m_MonthlyPeriodTypes As InsCollection(Of MonthlyPeriodType)
+        Private m_MonthlyPeriodTypes As New InsCollection(Of MonthlyPeriodType)
         <DataMember(Name:="MotorTypes")>
-        Private m_MotorTypes As InsCollection(Of MotorType)
+        Private m_MotorTypes As New InsCollection(Of MotorType)
         <DataMember(Name:="MotorUseTypes")>
-        Private m_MotorUseTypes As InsCollection(Of MotorUseType)
+        Private m_MotorUseTypes As New InsCollection(Of MotorUseType)
         ''' <summary>
         ''' Protected, unlike most of the lists, so derived classes can use it directly. Reducing it
         ''' to Private would break any derived class that does.
         ''' </summary>
         <DataMember(Name:="MultipleInsuranceCoverageTypes")>
-        Protected m_MultipleInsuranceCoverageTypes As InsCollection(Of MultipleInsuranceCoverageType)
+        Protected m_MultipleInsuranceCoverageTypes As New InsCollection(Of MultipleInsuranceCoverageType)
         <DataMember(Name:="NamedInsuredsBusinessTypes")>
-        Private m_NamedInsuredsBusinessTypes As InsCollection(Of NamedInsuredsBusinessType)
+        Private m_NamedInsuredsBusinessTypes As New InsCollection(Of NamedInsuredsBusinessType)
         <DataMember(Name:="NavigationalLimitTypes")>
-        Private m_NavigationalLimitTypes As InsCollection(Of NavigationalLimitType)
+        Private m_NavigationalLimitTypes As New InsCollection(Of NavigationalLimitType)
         <DataMember(Name:="NCIUATypes")>
-        Private m_NCIUATypes As InsCollection(Of NCIUAType)
+        Private m_NCIUATypes As New InsCollection(Of NCIUAType)
         <DataMember(Name:="NonBoundErrors")>
-        Private m_NonBoundErrors As InsCollection(Of NonBoundError)
+        Private m_NonBoundErrors As New InsCollection(Of NonBoundError)
         <DataMember(Name:="NumberInHouseholdTypes")>
-        Private m_NumberInHouseholdTypes As InsCollection(Of NumberInHouseholdType)
+        Private m_NumberInHouseholdTypes As New InsCollection(Of NumberInHouseholdType)
         <DataMember(Name:="NumberOfChimneysTypes")>
-        Private m_NumberOfChimneysTypes As InsCollection(Of NumberOfChimneysType)
+        Private m_NumberOfChimneysTypes As New InsCollection(Of NumberOfChimneysType)
         <DataMember(Name:="NumberOfDaysTypes")>
-        Private m_NumberOfDaysTypes As InsCollection(Of NumberOfDaysType)
+        Private m_NumberOfDaysTypes As New InsCollection(Of NumberOfDaysType)
         ''' <summary>
         ''' The doubled s in NumberOfFamiliess is part of the wire name. It has to stay for existing
         ''' payloads to map here, as with NumberOfLossess, NumberOfUnitss and StudentMiless.
         ''' </summary>
         <DataMember(Name:="NumberOfFamiliess")>
-        Private m_NumberOfFamiliess As InsCollection(Of NumberOfFamilies)
+        Private m_NumberOfFamiliess As New InsCollection(Of NumberOfFamilies)
         <DataMember(Name:="NumberOfLossess")>
-        Private m_NumberOfLossess As InsCollection(Of NumberOfLosses)
+        Private m_NumberOfLossess As New InsCollection(Of NumberOfLosses)
         <DataMember(Name:="NumberOfPoolTablesTypes")>
-        Private m_NumberOfPoolTablesTypes As InsCollection(Of NumberOfPoolTablesType)
+        Private m_NumberOfPoolTablesTypes As New InsCollection(Of NumberOfPoolTablesType)
         <DataMember(Name:="NumberOfStoriesTypes")>
-        Private m_NumberOfStoriesTypes As InsCollection(Of NumberOfStoriesType)
+        Private m_NumberOfStoriesTypes As New InsCollection(Of NumberOfStoriesType)
         <DataMember(Name:="NumberOfUnitss")>
-        Private m_NumberOfUnitss As InsCollection(Of NumberOfUnits)
+        Private m_NumberOfUnitss As New InsCollection(Of NumberOfUnits)
         <DataMember(Name:="OccupancyCodes")>
-        Private m_OccupancyCodes As InsCollection(Of OccupancyCode)
+        Private m_OccupancyCodes As New InsCollection(Of OccupancyCode)
         <DataMember(Name:="OccupancyStatuses")>
-        Private m_OccupancyStatuses As InsCollection(Of OccupancyStatus)
+        Private m_OccupancyStatuses As New InsCollection(Of OccupancyStatus)
         <DataMember(Name:="OccupancyTypes")>
-        Private m_OccupancyTypes As InsCollection(Of OccupancyType)
+        Private m_OccupancyTypes As New InsCollection(Of OccupancyType)
         <DataMember(Name:="OccupationTypes")>
-        Private m_OccupationTypes As InsCollection(Of OccupationType)
+        Private m_OccupationTypes As New InsCollection(Of OccupationType)
         <DataMember(Name:="OpeningProtectionTypes")>
-        Private m_OpeningProtectionTypes As InsCollection(Of OpeningProtectionType)
+        Private m_OpeningProtectionTypes As New InsCollection(Of OpeningProtectionType)
         <DataMember(Name:="OperationTypes")>
-        Private m_OperationTypes As InsCollection(Of OperationType)
+        Private m_OperationTypes As New InsCollection(Of OperationType)
         <DataMember(Name:="OperatorAgeTypes")>
-        Private m_OperatorAgeTypes As InsCollection(Of OperatorAgeType)
+        Private m_OperatorAgeTypes As New InsCollection(Of OperatorAgeType)
         <DataMember(Name:="OperatorTypes")>
-        Private m_OperatorTypes As InsCollection(Of OperatorType)
+        Private m_OperatorTypes As New InsCollection(Of OperatorType)
         <DataMember(Name:="OperatorUseTypes")>
-        Private m_OperatorUseTypes As InsCollection(Of OperatorUseType)
+        Private m_OperatorUseTypes As New InsCollection(Of OperatorUseType)
         <DataMember(Name:="OrdinaryPayrollTypes")>
-        Private m_OrdinaryPayrollTypes As InsCollection(Of OrdinaryPayrollType)
+        Private m_OrdinaryPayrollTypes As New InsCollection(Of OrdinaryPayrollType)
         <DataMember(Name:="OtherCoveragesTypes")>
-        Private m_OtherCoveragesTypes As InsCollection(Of OtherCoveragesType)
+        Private m_OtherCoveragesTypes As New InsCollection(Of OtherCoveragesType)
         <DataMember(Name:="OtherThanCollisionSubTypes")>
-        Private m_OtherThanCollisionSubTypes As InsCollection(Of OtherThanCollisionSubType)
+        Private m_OtherThanCollisionSubTypes As New InsCollection(Of OtherThanCollisionSubType)
         <DataMember(Name:="OtherInsuranceCarrierTypes")>
-        Private m_OtherInsuranceCarrierTypes As InsCollection(Of OtherInsuranceCarrierType)
+        Private m_OtherInsuranceCarrierTypes As New InsCollection(Of OtherInsuranceCarrierType)
         <DataMember(Name:="OtherThanCollisionTypes")>
-        Private m_OtherThanCollisionTypes As InsCollection(Of OtherThanCollisionType)
+        Private m_OtherThanCollisionTypes As New InsCollection(Of OtherThanCollisionType)
         <DataMember(Name:="OverrideDepositPremiumReasonTypes")>
-        Private m_OverrideDepositPremiumReasonTypes As InsCollection(Of OverrideDepositPremiumReasonType)
+        Private m_OverrideDepositPremiumReasonTypes As New InsCollection(Of OverrideDepositPremiumReasonType)
         ''' <summary>
         ''' The wire name ends in Types, but the items are OwnerInformation.
         ''' </summary>
         <DataMember(Name:="OwnerInformationTypes")>
-        Private m_OwnerInformationTypes As InsCollection(Of OwnerInformation)
+        Private m_OwnerInformationTypes As New InsCollection(Of OwnerInformation)
         <DataMember(Name:="OwnerTypes")>
-        Private m_OwnerTypes As InsCollection(Of OwnerType)
+        Private m_OwnerTypes As New InsCollection(Of OwnerType)
         <DataMember(Name:="PackageModificationAssignmentTypes")>
-        Private m_PackageModificationAssignmentTypes As InsCollection(Of PackageModificationAssignmentType)
+        Private m_PackageModificationAssignmentTypes As New InsCollection(Of PackageModificationAssignmentType)
         <DataMember(Name:="PackageTypes")>
-        Private m_PackageTypes As InsCollection(Of PackageType)
+        Private m_PackageTypes As New InsCollection(Of PackageType)
         <DataMember(Name:="PassengerLiabilityTypes")>
-        Private m_PassengerLiabilityTypes As InsCollection(Of PassengerLiabilityType)
+        Private m_PassengerLiabilityTypes As New InsCollection(Of PassengerLiabilityType)
         <DataMember(Name:="PerformanceTypes")>
-        Private m_PerformanceTypes As InsCollection(Of PerformanceType)
+        Private m_PerformanceTypes As New InsCollection(Of PerformanceType)
         <DataMember(Name:="PersonalFloaterTypes")>
-        Private m_PersonalFloaterTypes As InsCollection(Of PersonalFloaterType)
+        Private m_PersonalFloaterTypes As New InsCollection(Of PersonalFloaterType)
         <DataMember(Name:="PersonalLiabilityTypes")>
-        Private m_PersonalLiabilityTypes As InsCollection(Of PersonalLiabilityType)
+        Private m_PersonalLiabilityTypes As New InsCollection(Of PersonalLiabilityType)
         <DataMember(Name:="PersonalPropertyRateGradeTypes")>
-        Private m_PersonalPropertyRateGradeTypes As InsCollection(Of PersonalPropertyRateGradeType)
+        Private m_PersonalPropertyRateGradeTypes As New InsCollection(Of PersonalPropertyRateGradeType)
         <DataMember(Name:="PersonalPropertyRateGroupTypes")>
-        Private m_PersonalPropertyRateGroupTypes As InsCollection(Of PersonalPropertyRateGroupType)
+        Private m_PersonalPropertyRateGroupTypes As New InsCollection(Of PersonalPropertyRateGroupType)
         <DataMember(Name:="PersonalPropertyTypes")>
-        Private m_PersonalPropertyTypes As InsCollection(Of PersonalPropertyType)
+        Private m_PersonalPropertyTypes As New InsCollection(Of PersonalPropertyType)
         <DataMember(Name:="PersonsInHouseholds")>
-        Private m_PersonsInHouseholds As InsCollection(Of PersonsInHousehold)
+        Private m_PersonsInHouseholds As New InsCollection(Of PersonsInHousehold)
         <DataMember(Name:="PilotCertificationTypes")>
-        Private m_PilotCertificationTypes As InsCollection(Of PilotCertificationType)
+        Private m_PilotCertificationTypes As New InsCollection(Of PilotCertificationType)
         <DataMember(Name:="PilotHistoryTypes")>
-        Private m_PilotHistoryTypes As InsCollection(Of PilotHistoryType)
+        Private m_PilotHistoryTypes As New InsCollection(Of PilotHistoryType)
         <DataMember(Name:="PIPMedicalExpenseDeductibles")>
-        Private m_PIPMedicalExpenseDeductibles As InsCollection(Of PIPMedicalExpenseDeductible)
+        Private m_PIPMedicalExpenseDeductibles As New InsCollection(Of PIPMedicalExpenseDeductible)
         <DataMember(Name:="PIPMedicalExpenseDeductibleOptions")>
-        Private m_PIPMedicalExpenseDeductibleOptions As InsCollection(Of PIPMedicalExpenseDeductibleOption)
+        Private m_PIPMedicalExpenseDeductibleOptions As New InsCollection(Of PIPMedicalExpenseDeductibleOption)
         <DataMember(Name:="PIPTypes")>
-        Private m_PIPTypes As InsCollection(Of PIPType)
+        Private m_PIPTypes As New InsCollection(Of PIPType)
         <DataMember(Name:="PIPWorkLossPersons")>
-        Private m_PIPWorkLossPersons As InsCollection(Of PIPWorkLossPerson)
+        Private m_PIPWorkLossPersons As New InsCollection(Of PIPWorkLossPerson)
         ''' <summary>
         ''' The wire name PolicyAgencyFlagsCodes does not follow the item type PolicyAgencyFlag.
         ''' Only the Name is matched on the wire.
         ''' </summary>
         <DataMember(Name:="PolicyAgencyFlagsCodes")>
-        Private m_PolicyAgencyFlagsCodes As InsCollection(Of PolicyAgencyFlag)
+        Private m_PolicyAgencyFlagsCodes As New InsCollection(Of PolicyAgencyFlag)
         <DataMember(Name:="PolicyAuditStatuses")>
-        Private m_PolicyAuditStatuses As InsCollection(Of PolicyAuditStatus)
+        Private m_PolicyAuditStatuses As New InsCollection(Of PolicyAuditStatus)
         <DataMember(Name:="PolicyExceptionTypes")>
-        Private m_PolicyExceptionTypes As InsCollection(Of PolicyExceptionType)
+        Private m_PolicyExceptionTypes As New InsCollection(Of PolicyExceptionType)
         <DataMember(Name:="PolicyModificationTypes")>
-        Private m_PolicyModificationTypes As InsCollection(Of PolicyModificationType)
+        Private m_PolicyModificationTypes As New InsCollection(Of PolicyModificationType)
         <DataMember(Name:="PolicyTerms")>
-        Private m_PolicyTerms As InsCollection(Of PolicyTerm)
+        Private m_PolicyTerms As New InsCollection(Of PolicyTerm)
         <DataMember(Name:="PolicyTermUserTypes")>
-        Private m_PolicyTermUserTypes As InsCollection(Of PolicyTermUserType)
+        Private m_PolicyTermUserTypes As New InsCollection(Of PolicyTermUserType)
         <DataMember(Name:="PolicyTypes")>
-        Private m_PolicyTypes As InsCollection(Of PolicyType)
+        Private m_PolicyTypes As New InsCollection(Of PolicyType)
         <DataMember(Name:="PolicyTypeCoverageCodeVersionLinks")>
-        Private m_PolicyTypeCoverageCodeVersionLinks As InsCollection(Of PolicyTypeCoverageCodeVersionLink)
+        Private m_PolicyTypeCoverageCodeVersionLinks As New InsCollection(Of PolicyTypeCoverageCodeVersionLink)
         <DataMember(Name:="PolicyUnderwritingCodes")>
-        Private m_PolicyUnderwritingCodes As InsCollection(Of PolicyUnderwritingCode)
+        Private m_PolicyUnderwritingCodes As New InsCollection(Of PolicyUnderwritingCode)
         <DataMember(Name:="PolicyUnderwritingCodeClassificationTypeVersionLinks")>
-        Private m_PolicyUnderwritingCodeClassificationTypeVersionLinks As InsCollection(Of PolicyUnderwritingCodeClassificationTypeVersionLink)
+        Private m_PolicyUnderwritingCodeClassificationTypeVersionLinks As New InsCollection(Of PolicyUnderwritingCodeClassificationTypeVersionLink)
         <DataMember(Name:="PowerSupplyTypes")>
-        Private m_PowerSupplyTypes As InsCollection(Of PowerSupplyType)
+        Private m_PowerSupplyTypes As New InsCollection(Of PowerSupplyType)
         <DataMember(Name:="PowerTypes")>
-        Private m_PowerTypes As InsCollection(Of PowerType)
+        Private m_PowerTypes As New InsCollection(Of PowerType)
         <DataMember(Name:="PredictiveScoreGroupTypes")>
-        Private m_PredictiveScoreGroupTypes As InsCollection(Of PredictiveScoreGroupType)
+        Private m_PredictiveScoreGroupTypes As New InsCollection(Of PredictiveScoreGroupType)
         <DataMember(Name:="PreferredPartners")>
-        Private m_PreferredPartners As InsCollection(Of PreferredPartner)
+        Private m_PreferredPartners As New InsCollection(Of PreferredPartner)
         <DataMember(Name:="PremisesTypes")>
-        Private m_PremisesTypes As InsCollection(Of PremisesType)
+        Private m_PremisesTypes As New InsCollection(Of PremisesType)
         <DataMember(Name:="PremiumAdjustmentPeriodTypes")>
-        Private m_PremiumAdjustmentPeriodTypes As InsCollection(Of PremiumAdjustmentPeriodType)
+        Private m_PremiumAdjustmentPeriodTypes As New InsCollection(Of PremiumAdjustmentPeriodType)
         <DataMember(Name:="PremiumChargeTypes")>
-        Private m_PremiumChargeTypes As InsCollection(Of PremiumChargeType)
+        Private m_PremiumChargeTypes As New InsCollection(Of PremiumChargeType)
         <DataMember(Name:="PreviousEmploymentDurationTypes")>
-        Private m_PreviousEmploymentDurationTypes As InsCollection(Of PreviousEmploymentDurationType)
+        Private m_PreviousEmploymentDurationTypes As New InsCollection(Of PreviousEmploymentDurationType)
         ''' <summary>
         ''' The field is plural, but the wire name is the singular PreviousInsurer. The Name is what
         ''' existing payloads match on.
         ''' </summary>
         <DataMember(Name:="PreviousInsurer")>
-        Private m_PreviousInsurers As InsCollection(Of PreviousInsurer)
+        Private m_PreviousInsurers As New InsCollection(Of PreviousInsurer)
         <DataMember(Name:="PriceNewTypes")>
-        Private m_PriceNewTypes As InsCollection(Of PriceNewType)
+        Private m_PriceNewTypes As New InsCollection(Of PriceNewType)
         <DataMember(Name:="PrimaryHeatingTypes")>
-        Private m_PrimaryHeatingTypes As InsCollection(Of PrimaryHeatingType)
+        Private m_PrimaryHeatingTypes As New InsCollection(Of PrimaryHeatingType)
         <DataMember(Name:="PriorCarrierDurationTypes")>
-        Private m_PriorCarrierDurationTypes As InsCollection(Of PriorCarrierDurationType)
+        Private m_PriorCarrierDurationTypes As New InsCollection(Of PriorCarrierDurationType)
         <DataMember(Name:="PriorCarrierPreviousInsurers")>
-        Private m_PriorCarrierPreviousInsurers As InsCollection(Of PriorCarrierPreviousInsurer)
+        Private m_PriorCarrierPreviousInsurers As New InsCollection(Of PriorCarrierPreviousInsurer)
         <DataMember(Name:="PriorCarrierRollovers")>
-        Private m_PriorCarrierRollovers As InsCollection(Of PriorCarrierRollover)
+        Private m_PriorCarrierRollovers As New InsCollection(Of PriorCarrierRollover)
         <DataMember(Name:="PriorCarrierTypes")>
-        Private m_PriorCarrierTypes As InsCollection(Of PriorCarrierType)
+        Private m_PriorCarrierTypes As New InsCollection(Of PriorCarrierType)
         <DataMember(Name:="ProblemPolicyAccountReasons")>
-        Private m_ProblemPolicyAccountReasons As InsCollection(Of ProblemPolicyAccountReason)
+        Private m_ProblemPolicyAccountReasons As New InsCollection(Of ProblemPolicyAccountReason)
         <DataMember(Name:="ProfessionalLiabilityTypes")>
-        Private m_ProfessionalLiabilityTypes As InsCollection(Of ProfessionalLiabilityType)
+        Private m_ProfessionalLiabilityTypes As New InsCollection(Of ProfessionalLiabilityType)
         <DataMember(Name:="ProfessionalTypes")>
-        Private m_ProfessionalTypes As InsCollection(Of ProfessionalType)
+        Private m_ProfessionalTypes As New InsCollection(Of ProfessionalType)
         <DataMember(Name:="ProgramTypes")>
-        Private m_ProgramTypes As InsCollection(Of ProgramType)
+        Private m_ProgramTypes As New InsCollection(Of ProgramType)
         <DataMember(Name:="ProgramTypeCoverageCodeVersionIncludedLimits")>
-        Private m_ProgramTypeCoverageCodeVersionIncludedLimits As InsCollection(Of ProgramTypeCoverageCodeVersionIncludedLimit)
+        Private m_ProgramTypeCoverageCodeVersionIncludedLimits As New InsCollection(Of ProgramTypeCoverageCodeVersionIncludedLimit)
         <DataMember(Name:="ProgramTypeCoverageCodeVersionLimits")>
-        Private m_ProgramTypeCoverageCodeVersionLimits As InsCollection(Of ProgramTypeCoverageCodeVersionLimit)
+        Private m_ProgramTypeCoverageCodeVersionLimits As New InsCollection(Of ProgramTypeCoverageCodeVersionLimit)
         <DataMember(Name:="PropertyClassificationTypes")>
-        Private m_PropertyClassificationTypes As InsCollection(Of PropertyClassificationType)
+        Private m_PropertyClassificationTypes As New InsCollection(Of PropertyClassificationType)
         <DataMember(Name:="PropertyInspectionConditionProblems")>
-        Private m_PropertyInspectionConditionProblems As InsCollection(Of PropertyInspectionConditionProblem)
+        Private m_PropertyInspectionConditionProblems As New InsCollection(Of PropertyInspectionConditionProblem)
         <DataMember(Name:="PropertyInspectionITVProblems")>
-        Private m_PropertyInspectionITVProblems As InsCollection(Of PropertyInspectionItvProblem)
+        Private m_PropertyInspectionITVProblems As New InsCollection(Of PropertyInspectionItvProblem)
         <DataMember(Name:="PropertyInspectionVacantSales")>
-        Private m_PropertyInspectionVacantSales As InsCollection(Of PropertyInspectionVacantSale)
+        Private m_PropertyInspectionVacantSales As New InsCollection(Of PropertyInspectionVacantSale)
         <DataMember(Name:="PropertyInspectionVendors")>
-        Private m_PropertyInspectionVendors As InsCollection(Of PropertyInspectionVendor)
+        Private m_PropertyInspectionVendors As New InsCollection(Of PropertyInspectionVendor)
         <DataMember(Name:="PropertyInterestTypes")>
-        Private m_PropertyInterestTypes As InsCollection(Of PropertyInterestType)
+        Private m_PropertyInterestTypes As New InsCollection(Of PropertyInterestType)
         <DataMember(Name:="ProtectionClasses")>
-        Private m_ProtectionClasses As InsCollection(Of ProtectionClass)
+        Private m_ProtectionClasses As New InsCollection(Of ProtectionClass)
         <DataMember(Name:="ProtectiveDeviceConnectionTypes")>
-        Private m_ProtectiveDeviceConnectionTypes As InsCollection(Of ProtectiveDeviceConnectionType)
+        Private m_ProtectiveDeviceConnectionTypes As New InsCollection(Of ProtectiveDeviceConnectionType)
         <DataMember(Name:="ProtectiveDeviceConstructionTypes")>
-        Private m_ProtectiveDeviceConstructionTypes As InsCollection(Of ProtectiveDeviceConstructionType)
+        Private m_ProtectiveDeviceConstructionTypes As New InsCollection(Of ProtectiveDeviceConstructionType)
         <DataMember(Name:="ProtectiveDeviceTypes")>
-        Private m_ProtectiveDeviceTypes As InsCollection(Of ProtectiveDeviceType)
+        Private m_ProtectiveDeviceTypes As New InsCollection(Of ProtectiveDeviceType)
         <DataMember(Name:="ProtectiveDeviceTypeClassifications")>
-        Private m_ProtectiveDeviceTypeClassifications As InsCollection(Of ProtectiveDeviceTypeClassification)
+        Private m_ProtectiveDeviceTypeClassifications As New InsCollection(Of ProtectiveDeviceTypeClassification)
         <DataMember(Name:="PublicProtectionTypes")>
-        Private m_PublicProtectionTypes As InsCollection(Of PublicProtectionType)
+        Private m_PublicProtectionTypes As New InsCollection(Of PublicProtectionType)
         <DataMember(Name:="PurchaseTypes")>
-        Private m_PurchaseTypes As InsCollection(Of PurchaseType)
+        Private m_PurchaseTypes As New InsCollection(Of PurchaseType)
         <DataMember(Name:="QuestionnaireRiskTypes")>
-        Private m_QuestionnaireRiskTypes As InsCollection(Of QuestionnaireRiskType)
+        Private m_QuestionnaireRiskTypes As New InsCollection(Of QuestionnaireRiskType)
         <DataMember(Name:="RadiusTypes")>
-        Private m_RadiusTypes As InsCollection(Of RadiusType)
+        Private m_RadiusTypes As New InsCollection(Of RadiusType)
         <DataMember(Name:="RateInformationTypes")>
-        Private m_RateInformationTypes As InsCollection(Of RateInformationType)
+        Private m_RateInformationTypes As New InsCollection(Of RateInformationType)
         <DataMember(Name:="RateStatusTypes")>
-        Private m_RateStatusTypes As InsCollection(Of RateStatusType)
+        Private m_RateStatusTypes As New InsCollection(Of RateStatusType)
         <DataMember(Name:="RatingConstructionProtectionCodeTypes")>
-        Private m_RatingConstructionProtectionCodeTypes As InsCollection(Of RatingConstructionProtectionCodeType)
+        Private m_RatingConstructionProtectionCodeTypes As New InsCollection(Of RatingConstructionProtectionCodeType)
         <DataMember(Name:="RatingProcedureTypes")>
-        Private m_RatingProcedureTypes As InsCollection(Of RatingProcedureType)
+        Private m_RatingProcedureTypes As New InsCollection(Of RatingProcedureType)
         <DataMember(Name:="RatingTypes")>
-        Private m_RatingTypes As InsCollection(Of RatingType)
+        Private m_RatingTypes As New InsCollection(Of RatingType)
         <DataMember(Name:="RecreationalVehicleTypes")>
-        Private m_RecreationalVehicleTypes As InsCollection(Of RecreationalVehicleType)
+        Private m_RecreationalVehicleTypes As New InsCollection(Of RecreationalVehicleType)
         ''' <summary>
         ''' These three referral lists are Protected, so derived classes can use them directly. This
         ''' one also has a singular wire name, ReferralApprovedBy, for a plural field, and that Name
         ''' must stay as it is.
         ''' </summary>
         <DataMember(Name:="ReferralApprovedBy")>
-        Protected m_ReferralApprovedBys As InsCollection(Of ReferralApprovedBy)
+        Protected m_ReferralApprovedBys As New InsCollection(Of ReferralApprovedBy)
         <DataMember(Name:="ReferralReasonTypes")>
-        Protected m_ReferralReasonTypes As InsCollection(Of ReferralReasonType)
+        Protected m_ReferralReasonTypes As New InsCollection(Of ReferralReasonType)
         <DataMember(Name:="ReferralTypes")>
-        Protected m_ReferralTypes As InsCollection(Of ReferralType)
+        Protected m_ReferralTypes As New InsCollection(Of ReferralType)
         <DataMember(Name:="ReinstateFeeTypes")>
-        Private m_ReinstateFeeTypes As InsCollection(Of ReinstateFeeType)
+        Private m_ReinstateFeeTypes As New InsCollection(Of ReinstateFeeType)
         <DataMember(Name:="RegisteredOwnerTypes")>
-        Private m_RegisteredOwnerTypes As InsCollection(Of RegisteredOwnerType)
+        Private m_RegisteredOwnerTypes As New InsCollection(Of RegisteredOwnerType)
         <DataMember(Name:="RejectionPIPWorkLosses")>
-        Private m_RejectionPIPWorkLosses As InsCollection(Of RejectionPIPWorkLoss)
+        Private m_RejectionPIPWorkLosses As New InsCollection(Of RejectionPIPWorkLoss)
         <DataMember(Name:="RelationshipTypes")>
-        Private m_RelationshipTypes As InsCollection(Of RelationshipType)
+        Private m_RelationshipTypes As New InsCollection(Of RelationshipType)
         ''' <summary>
         ''' This list has the same item type as m_RelationshipTypes but is a separate field with its
         ''' own element name. The three relationship lists are filled, serialized and read
@@ -1008,270 +1008,270 @@ Namespace Global.Diamond.Common.StaticDataManager
         <DataMember(Name:="RelationshipTypes_fr")>
         Private m_RelationshipTypes_fr As InsCollection(Of RelationshipType)
         <DataMember(Name:="RentalFrequencyTypes")>
-        Private m_RentalFrequencyTypes As InsCollection(Of RentalFrequencyType)
+        Private m_RentalFrequencyTypes As New InsCollection(Of RentalFrequencyType)
         <DataMember(Name:="RentedToOthersTypes")>
-        Private m_RentedToOthersTypes As InsCollection(Of RentedToOthersType)
+        Private m_RentedToOthersTypes As New InsCollection(Of RentedToOthersType)
         <DataMember(Name:="ReplacementValues")>
-        Private m_ReplacementValues As InsCollection(Of ReplacementValue)
+        Private m_ReplacementValues As New InsCollection(Of ReplacementValue)
         <DataMember(Name:="ReportAgencyTypes")>
-        Private m_ReportAgencyTypes As InsCollection(Of ReportAgencyType)
+        Private m_ReportAgencyTypes As New InsCollection(Of ReportAgencyType)
         <DataMember(Name:="ReportingPeriodTypes")>
-        Private m_ReportingPeriodTypes As InsCollection(Of ReportingPeriodType)
+        Private m_ReportingPeriodTypes As New InsCollection(Of ReportingPeriodType)
         <DataMember(Name:="ResidenceInfoDetailTypes")>
-        Private m_ResidenceInfoDetailTypes As InsCollection(Of ResidenceInfoDetailType)
+        Private m_ResidenceInfoDetailTypes As New InsCollection(Of ResidenceInfoDetailType)
         <DataMember(Name:="ResidentialBusinessTypes")>
-        Private m_ResidentialBusinessTypes As InsCollection(Of ResidentialBusinessType)
+        Private m_ResidentialBusinessTypes As New InsCollection(Of ResidentialBusinessType)
         <DataMember(Name:="RestorationMonths")>
-        Private m_RestorationMonths As InsCollection(Of RestorationMonth)
+        Private m_RestorationMonths As New InsCollection(Of RestorationMonth)
         <DataMember(Name:="RestraintTypes")>
-        Private m_RestraintTypes As InsCollection(Of RestraintType)
+        Private m_RestraintTypes As New InsCollection(Of RestraintType)
         <DataMember(Name:="RewriteFeeTypes")>
-        Private m_RewriteFeeTypes As InsCollection(Of RewriteFeeType)
+        Private m_RewriteFeeTypes As New InsCollection(Of RewriteFeeType)
         <DataMember(Name:="RiskCharacteristicTypes")>
-        Private m_RiskCharacteristicTypes As InsCollection(Of RiskCharacteristicType)
+        Private m_RiskCharacteristicTypes As New InsCollection(Of RiskCharacteristicType)
         <DataMember(Name:="RiskGradeDefinitionTypes")>
-        Private m_RiskGradeDefinitionTypes As InsCollection(Of RiskGradeDefinitionType)
+        Private m_RiskGradeDefinitionTypes As New InsCollection(Of RiskGradeDefinitionType)
         <DataMember(Name:="RiskGradeSelectionTypes")>
-        Private m_RiskGradeSelectionTypes As InsCollection(Of RiskGradeSelectionType)
+        Private m_RiskGradeSelectionTypes As New InsCollection(Of RiskGradeSelectionType)
         <DataMember(Name:="RiskTypes")>
-        Private m_RiskTypes As InsCollection(Of RiskType)
+        Private m_RiskTypes As New InsCollection(Of RiskType)
         <DataMember(Name:="RoofCoverTypes")>
-        Private m_RoofCoverTypes As InsCollection(Of RoofCoverType)
+        Private m_RoofCoverTypes As New InsCollection(Of RoofCoverType)
         <DataMember(Name:="RoofDeckAttachments")>
-        Private m_RoofDeckAttachments As InsCollection(Of RoofDeckAttachment)
+        Private m_RoofDeckAttachments As New InsCollection(Of RoofDeckAttachment)
         <DataMember(Name:="RoofDeckAttachmentTypes")>
-        Private m_RoofDeckAttachmentTypes As InsCollection(Of RoofDeckAttachmentType)
+        Private m_RoofDeckAttachmentTypes As New InsCollection(Of RoofDeckAttachmentType)
         <DataMember(Name:="RoofDeckConstructions")>
-        Private m_RoofDeckConstructions As InsCollection(Of RoofDeckConstruction)
+        Private m_RoofDeckConstructions As New InsCollection(Of RoofDeckConstruction)
         <DataMember(Name:="RoofingMaterialTypes")>
-        Private m_RoofingMaterialTypes As InsCollection(Of RoofingMaterialType)
+        Private m_RoofingMaterialTypes As New InsCollection(Of RoofingMaterialType)
         <DataMember(Name:="RoofShapeTypes")>
-        Private m_RoofShapeTypes As InsCollection(Of RoofShapeType)
+        Private m_RoofShapeTypes As New InsCollection(Of RoofShapeType)
         <DataMember(Name:="RoofTypes")>
-        Private m_RoofTypes As InsCollection(Of RoofType)
+        Private m_RoofTypes As New InsCollection(Of RoofType)
         <DataMember(Name:="RoofWallConnectionTypes")>
-        Private m_RoofWallConnectionTypes As InsCollection(Of RoofWallConnectionType)
+        Private m_RoofWallConnectionTypes As New InsCollection(Of RoofWallConnectionType)
         <DataMember(Name:="RVDeductibleTypes")>
-        Private m_RVDeductibleTypes As InsCollection(Of RVDeductibleType)
+        Private m_RVDeductibleTypes As New InsCollection(Of RVDeductibleType)
         <DataMember(Name:="RVWatercraftTypes")>
-        Private m_RVWatercraftTypes As InsCollection(Of RVWatercraftType)
+        Private m_RVWatercraftTypes As New InsCollection(Of RVWatercraftType)
         <DataMember(Name:="ScheduledItemsCategories")>
-        Private m_ScheduledItemsCategories As InsCollection(Of ScheduledItemsCategory)
+        Private m_ScheduledItemsCategories As New InsCollection(Of ScheduledItemsCategory)
         <DataMember(Name:="ScheduledItemsCombos")>
-        Private m_ScheduledItemsCombos As InsCollection(Of ScheduledItemsCombo)
+        Private m_ScheduledItemsCombos As New InsCollection(Of ScheduledItemsCombo)
         <DataMember(Name:="ScheduledItemsTypes")>
-        Private m_ScheduledItemsTypes As InsCollection(Of ScheduledItemsType)
+        Private m_ScheduledItemsTypes As New InsCollection(Of ScheduledItemsType)
         <DataMember(Name:="ScheduledRatingTypes")>
-        Private m_ScheduledRatingTypes As InsCollection(Of ScheduledRatingType)
+        Private m_ScheduledRatingTypes As New InsCollection(Of ScheduledRatingType)
         <DataMember(Name:="ScheduledRatingReasonTypes")>
-        Private m_ScheduledRatingReasonTypes As InsCollection(Of ScheduledRatingReasonType)
+        Private m_ScheduledRatingReasonTypes As New InsCollection(Of ScheduledRatingReasonType)
         <DataMember(Name:="SeatingCapacityTypes")>
-        Private m_SeatingCapacityTypes As InsCollection(Of SeatingCapacityType)
+        Private m_SeatingCapacityTypes As New InsCollection(Of SeatingCapacityType)
         <DataMember(Name:="SecondaryClassTypes")>
-        Private m_SecondaryClassTypes As InsCollection(Of SecondaryClassType)
+        Private m_SecondaryClassTypes As New InsCollection(Of SecondaryClassType)
         <DataMember(Name:="SecondaryClassUsageTypes")>
-        Private m_SecondaryClassUsageTypes As InsCollection(Of SecondaryClassUsageType)
+        Private m_SecondaryClassUsageTypes As New InsCollection(Of SecondaryClassUsageType)
         <DataMember(Name:="SecondaryHeatingTypes")>
-        Private m_SecondaryHeatingTypes As InsCollection(Of SecondaryHeatingType)
+        Private m_SecondaryHeatingTypes As New InsCollection(Of SecondaryHeatingType)
         <DataMember(Name:="SecuredCommunityTypes")>
-        Private m_SecuredCommunityTypes As InsCollection(Of SecuredCommunityType)
+        Private m_SecuredCommunityTypes As New InsCollection(Of SecuredCommunityType)
         <DataMember(Name:="ShutterTypes")>
-        Private m_ShutterTypes As InsCollection(Of ShutterType)
+        Private m_ShutterTypes As New InsCollection(Of ShutterType)
         <DataMember(Name:="SizeTypes")>
-        Private m_SizeTypes As InsCollection(Of SizeType)
+        Private m_SizeTypes As New InsCollection(Of SizeType)
         <DataMember(Name:="SnowballErrors")>
-        Private m_SnowballErrors As InsCollection(Of SnowballError)
+        Private m_SnowballErrors As New InsCollection(Of SnowballError)
         <DataMember(Name:="SnowplowOperationsTypes")>
-        Private m_SnowplowOperationsTypes As InsCollection(Of SnowplowOperationsType)
+        Private m_SnowplowOperationsTypes As New InsCollection(Of SnowplowOperationsType)
         <DataMember(Name:="SpaceHeaterTypes")>
-        Private m_SpaceHeaterTypes As InsCollection(Of SpaceHeaterType)
+        Private m_SpaceHeaterTypes As New InsCollection(Of SpaceHeaterType)
         <DataMember(Name:="SpecialClassCodeTypes")>
-        Private m_SpecialClassCodeTypes As InsCollection(Of SpecialClassCodeType)
+        Private m_SpecialClassCodeTypes As New InsCollection(Of SpecialClassCodeType)
         <DataMember(Name:="SpeciesTypes")>
-        Private m_SpeciesTypes As InsCollection(Of SpeciesType)
+        Private m_SpeciesTypes As New InsCollection(Of SpeciesType)
         <DataMember(Name:="SpecifiedPerilsTypes")>
-        Private m_SpecifiedPerilsTypes As InsCollection(Of SpecifiedPerilsType)
+        Private m_SpecifiedPerilsTypes As New InsCollection(Of SpecifiedPerilsType)
         <DataMember(Name:="SprinklerTypes")>
-        Private m_SprinklerTypes As InsCollection(Of SprinklerType)
+        Private m_SprinklerTypes As New InsCollection(Of SprinklerType)
         <DataMember(Name:="SR22Types")>
-        Private m_SR22Types As InsCollection(Of SR22Type)
+        Private m_SR22Types As New InsCollection(Of SR22Type)
         <DataMember(Name:="SR50FilingRequiredTypes")>
-        Private m_SR50FilingRequiredTypes As InsCollection(Of SR50FilingRequiredType)
+        Private m_SR50FilingRequiredTypes As New InsCollection(Of SR50FilingRequiredType)
         <DataMember(Name:="StateActTypes")>
-        Private m_StateActTypes As InsCollection(Of StateActType)
+        Private m_StateActTypes As New InsCollection(Of StateActType)
         <DataMember(Name:="SteelTypes")>
-        Private m_SteelTypes As InsCollection(Of SteelType)
+        Private m_SteelTypes As New InsCollection(Of SteelType)
         <DataMember(Name:="StorageContainerTypes")>
-        Private m_StorageContainerTypes As InsCollection(Of StorageContainerType)
+        Private m_StorageContainerTypes As New InsCollection(Of StorageContainerType)
         <DataMember(Name:="StorageTypes")>
-        Private m_StorageTypes As InsCollection(Of StorageType)
+        Private m_StorageTypes As New InsCollection(Of StorageType)
         <DataMember(Name:="StormShutterTypes")>
-        Private m_StormShutterTypes As InsCollection(Of StormShutterType)
+        Private m_StormShutterTypes As New InsCollection(Of StormShutterType)
         <DataMember(Name:="StructureTypes")>
-        Private m_StructureTypes As InsCollection(Of StructureType)
+        Private m_StructureTypes As New InsCollection(Of StructureType)
         <DataMember(Name:="StructureUsages")>
-        Private m_StructureUsages As InsCollection(Of StructureUsage)
+        Private m_StructureUsages As New InsCollection(Of StructureUsage)
         ''' <summary>
         ''' The doubled s in StudentMiless is part of the wire name and has to stay for existing
         ''' payloads to map here.
         ''' </summary>
         <DataMember(Name:="StudentMiless")>
-        Private m_StudentMiless As InsCollection(Of StudentMiles)
+        Private m_StudentMiless As New InsCollection(Of StudentMiles)
         <DataMember(Name:="StudentTypes")>
-        Private m_StudentTypes As InsCollection(Of StudentType)
+        Private m_StudentTypes As New InsCollection(Of StudentType)
         ''' <summary>
         ''' This declaration sits out of alphabetical order among the S names. The order has no
         ''' effect, because the serializer orders members by Name, not by position in the file.
         ''' </summary>
         <DataMember(Name:="StabilityTypes")>
-        Private m_StabilityTypes As InsCollection(Of StabilityType)
+        Private m_StabilityTypes As New InsCollection(Of StabilityType)
         <DataMember(Name:="SubLineCodeTypes")>
-        Private m_SubLineCodeTypes As InsCollection(Of SubLineCodeType)
+        Private m_SubLineCodeTypes As New InsCollection(Of SubLineCodeType)
         <DataMember(Name:="SubTypeTypes")>
-        Private m_SubTypeTypes As InsCollection(Of SubTypeType)
+        Private m_SubTypeTypes As New InsCollection(Of SubTypeType)
         <DataMember(Name:="SuperiorRiskTypes")>
-        Private m_SuperiorRiskTypes As InsCollection(Of SuperiorRiskType)
+        Private m_SuperiorRiskTypes As New InsCollection(Of SuperiorRiskType)
         <DataMember(Name:="SwimmingPoolLocationTypes")>
-        Private m_SwimmingPoolLocationTypes As InsCollection(Of SwimmingPoolLocationType)
+        Private m_SwimmingPoolLocationTypes As New InsCollection(Of SwimmingPoolLocationType)
         <DataMember(Name:="TransactionReasons")>
-        Private m_TransactionReasons As InsCollection(Of TransactionReason)
+        Private m_TransactionReasons As New InsCollection(Of TransactionReason)
         <DataMember(Name:="TerritoryExposures")>
-        Private m_TerritoryExposures As InsCollection(Of TerritoryExposure)
+        Private m_TerritoryExposures As New InsCollection(Of TerritoryExposure)
         <DataMember(Name:="TerritoryGroups")>
-        Private m_TerritoryGroups As InsCollection(Of TerritoryGroup)
+        Private m_TerritoryGroups As New InsCollection(Of TerritoryGroup)
         <DataMember(Name:="TerritoryTypes")>
-        Private m_TerritoryTypes As InsCollection(Of TerritoryType)
+        Private m_TerritoryTypes As New InsCollection(Of TerritoryType)
         <DataMember(Name:="TheftInstallationTypes")>
-        Private m_TheftInstallationTypes As InsCollection(Of TheftInstallationType)
+        Private m_TheftInstallationTypes As New InsCollection(Of TheftInstallationType)
         <DataMember(Name:="TheftLiabilityLimits")>
-        Private m_TheftLiabilityLimits As InsCollection(Of TheftLiabilityLimit)
+        Private m_TheftLiabilityLimits As New InsCollection(Of TheftLiabilityLimit)
         <DataMember(Name:="TheftLimitTypes")>
-        Private m_TheftLimitTypes As InsCollection(Of TheftLimitType)
+        Private m_TheftLimitTypes As New InsCollection(Of TheftLimitType)
         <DataMember(Name:="TheftRates")>
-        Private m_TheftRates As InsCollection(Of TheftRate)
+        Private m_TheftRates As New InsCollection(Of TheftRate)
         <DataMember(Name:="ThirdPartyDesigneeTypes")>
-        Private m_ThirdPartyDesigneeTypes As InsCollection(Of ThirdPartyDesigneeType)
+        Private m_ThirdPartyDesigneeTypes As New InsCollection(Of ThirdPartyDesigneeType)
         <DataMember(Name:="TierTypes")>
-        Private m_TierTypes As InsCollection(Of TierType)
+        Private m_TierTypes As New InsCollection(Of TierType)
         <DataMember(Name:="TimePeriodTypes")>
-        Private m_TimePeriodTypes As InsCollection(Of TimePeriodType)
+        Private m_TimePeriodTypes As New InsCollection(Of TimePeriodType)
         <DataMember(Name:="TortTypes")>
-        Private m_TortTypes As InsCollection(Of TortType)
+        Private m_TortTypes As New InsCollection(Of TortType)
         <DataMember(Name:="TownshipCodeTypes")>
-        Private m_TownshipCodeTypes As InsCollection(Of TownshipCodeType)
+        Private m_TownshipCodeTypes As New InsCollection(Of TownshipCodeType)
         <DataMember(Name:="TrailerTypes")>
-        Private m_TrailerTypes As InsCollection(Of TrailerType)
+        Private m_TrailerTypes As New InsCollection(Of TrailerType)
         <DataMember(Name:="TransportTypes")>
-        Private m_TransportTypes As InsCollection(Of TransportType)
+        Private m_TransportTypes As New InsCollection(Of TransportType)
         <DataMember(Name:="TypeOfLosses")>
-        Private m_TypeOfLosses As InsCollection(Of TypeOfLoss)
+        Private m_TypeOfLosses As New InsCollection(Of TypeOfLoss)
         <DataMember(Name:="TypeOfStorageTypes")>
-        Private m_TypeOfStorageTypes As InsCollection(Of TypeOfStorageType)
+        Private m_TypeOfStorageTypes As New InsCollection(Of TypeOfStorageType)
         <DataMember(Name:="ULClassificationTypes")>
-        Private m_ULClassificationTypes As InsCollection(Of ULClassificationType)
+        Private m_ULClassificationTypes As New InsCollection(Of ULClassificationType)
         <DataMember(Name:="USCitizenTypes")>
-        Private m_USCitizenTypes As InsCollection(Of USCitizenType)
+        Private m_USCitizenTypes As New InsCollection(Of USCitizenType)
         <DataMember(Name:="UsageTypes")>
-        Private m_UsageTypes As InsCollection(Of UsageType)
+        Private m_UsageTypes As New InsCollection(Of UsageType)
         <DataMember(Name:="UseCodeTypes")>
-        Private m_UseCodeTypes As InsCollection(Of UseCodeType)
+        Private m_UseCodeTypes As New InsCollection(Of UseCodeType)
         <DataMember(Name:="UnderwritingTabControlTypes")>
-        Private m_UnderwritingTabControlTypes As InsCollection(Of UnderwritingTabControlType)
+        Private m_UnderwritingTabControlTypes As New InsCollection(Of UnderwritingTabControlType)
         <DataMember(Name:="UnitFloorTypes")>
-        Private m_UnitFloorTypes As InsCollection(Of UnitFloorType)
+        Private m_UnitFloorTypes As New InsCollection(Of UnitFloorType)
         <DataMember(Name:="ValuationMethodTypes")>
-        Private m_ValuationMethodTypes As InsCollection(Of ValuationMethodType)
+        Private m_ValuationMethodTypes As New InsCollection(Of ValuationMethodType)
         <DataMember(Name:="ValueCodeTypes")>
-        Private m_ValueCodeTypes As InsCollection(Of ValueCodeType)
+        Private m_ValueCodeTypes As New InsCollection(Of ValueCodeType)
         <DataMember(Name:="VaultDoorTypes")>
-        Private m_VaultDoorTypes As InsCollection(Of VaultDoorType)
+        Private m_VaultDoorTypes As New InsCollection(Of VaultDoorType)
         <DataMember(Name:="VehicleAnnualMilesTypes")>
-        Private m_VehicleAnnualMilesTypes As InsCollection(Of VehicleAnnualMilesType)
+        Private m_VehicleAnnualMilesTypes As New InsCollection(Of VehicleAnnualMilesType)
         <DataMember(Name:="VehicleInfoLookupTypes")>
-        Private m_VehicleInfoLookupTypes As InsCollection(Of VehicleInfoLookupType)
+        Private m_VehicleInfoLookupTypes As New InsCollection(Of VehicleInfoLookupType)
         <DataMember(Name:="VehicleNonownedCodes")>
-        Private m_VehicleNonownedCodes As InsCollection(Of VehicleNonownedCode)
+        Private m_VehicleNonownedCodes As New InsCollection(Of VehicleNonownedCode)
         <DataMember(Name:="VehicleRatingTypes")>
-        Private m_VehicleRatingTypes As InsCollection(Of VehicleRatingType)
+        Private m_VehicleRatingTypes As New InsCollection(Of VehicleRatingType)
         <DataMember(Name:="VehicleTitleStatusTypes")>
-        Private m_VehicleTitleStatusTypes As InsCollection(Of VehicleTitleStatusType)
+        Private m_VehicleTitleStatusTypes As New InsCollection(Of VehicleTitleStatusType)
         <DataMember(Name:="VehicleTypes")>
-        Private m_VehicleTypes As InsCollection(Of VehicleType)
+        Private m_VehicleTypes As New InsCollection(Of VehicleType)
         <DataMember(Name:="VehicleUseTypes")>
-        Private m_VehicleUseTypes As InsCollection(Of VehicleUseType)
+        Private m_VehicleUseTypes As New InsCollection(Of VehicleUseType)
         <DataMember(Name:="VehicleValueTypes")>
-        Private m_VehicleValueTypes As InsCollection(Of VehicleValueType)
+        Private m_VehicleValueTypes As New InsCollection(Of VehicleValueType)
         <DataMember(Name:="ViolationClassTypes")>
-        Private m_ViolationClassTypes As InsCollection(Of ViolationClassType)
+        Private m_ViolationClassTypes As New InsCollection(Of ViolationClassType)
         <DataMember(Name:="ViolationCodeTypes")>
-        Private m_ViolationCodeTypes As InsCollection(Of ViolationCodeType)
+        Private m_ViolationCodeTypes As New InsCollection(Of ViolationCodeType)
         <DataMember(Name:="ViolationConvictionTypes")>
-        Private m_ViolationConvictionTypes As InsCollection(Of ViolationConvictionType)
+        Private m_ViolationConvictionTypes As New InsCollection(Of ViolationConvictionType)
         <DataMember(Name:="ViolationSources")>
-        Private m_ViolationSources As InsCollection(Of ViolationSource)
+        Private m_ViolationSources As New InsCollection(Of ViolationSource)
         <DataMember(Name:="VMMTypes")>
-        Private m_VMMTypes As InsCollection(Of VMMType)
+        Private m_VMMTypes As New InsCollection(Of VMMType)
         <DataMember(Name:="WaitingPeriodTypes")>
-        Private m_WaitingPeriodTypes As InsCollection(Of WaitingPeriodType)
+        Private m_WaitingPeriodTypes As New InsCollection(Of WaitingPeriodType)
         <DataMember(Name:="WaiveVehicleInspectionReasons")>
-        Private m_WaiveVehicleInspectionReasons As InsCollection(Of WaiveVehicleInspectionReason)
+        Private m_WaiveVehicleInspectionReasons As New InsCollection(Of WaiveVehicleInspectionReason)
         <DataMember(Name:="WallMaterialTypes")>
-        Private m_WallMaterialTypes As InsCollection(Of WallMaterialType)
+        Private m_WallMaterialTypes As New InsCollection(Of WallMaterialType)
         <DataMember(Name:="WarehouseConstructionTypes")>
-        Private m_WarehouseConstructionTypes As InsCollection(Of WarehouseConstructionType)
+        Private m_WarehouseConstructionTypes As New InsCollection(Of WarehouseConstructionType)
         <DataMember(Name:="WarehouseProtectionClassTypes")>
-        Private m_WarehouseProtectionClassTypes As InsCollection(Of WarehouseProtectionClassType)
+        Private m_WarehouseProtectionClassTypes As New InsCollection(Of WarehouseProtectionClassType)
         <DataMember(Name:="WatchmanServiceTypes")>
-        Private m_WatchmanServiceTypes As InsCollection(Of WatchmanServiceType)
+        Private m_WatchmanServiceTypes As New InsCollection(Of WatchmanServiceType)
         <DataMember(Name:="WaterDamageLimitTypes")>
-        Private m_WaterDamageLimitTypes As InsCollection(Of WaterDamageLimitType)
+        Private m_WaterDamageLimitTypes As New InsCollection(Of WaterDamageLimitType)
         <DataMember(Name:="WaterSupplyTypes")>
-        Private m_WaterSupplyTypes As InsCollection(Of WaterSupplyType)
+        Private m_WaterSupplyTypes As New InsCollection(Of WaterSupplyType)
         <DataMember(Name:="WatercraftHullTypes")>
-        Private m_WatercraftHullTypes As InsCollection(Of WatercraftHullType)
+        Private m_WatercraftHullTypes As New InsCollection(Of WatercraftHullType)
         <DataMember(Name:="WatercraftHullMaterialTypes")>
-        Private m_WatercraftHullMaterialTypes As InsCollection(Of WatercraftHullMaterialType)
+        Private m_WatercraftHullMaterialTypes As New InsCollection(Of WatercraftHullMaterialType)
         <DataMember(Name:="WatercraftHullDesignTypes")>
-        Private m_WatercraftHullDesignTypes As InsCollection(Of WatercraftHullDesignType)
+        Private m_WatercraftHullDesignTypes As New InsCollection(Of WatercraftHullDesignType)
         <DataMember(Name:="WatercraftHullFuelTankTypes")>
-        Private m_WatercraftHullFuelTankTypes As InsCollection(Of WatercraftHullFuelTankType)
+        Private m_WatercraftHullFuelTankTypes As New InsCollection(Of WatercraftHullFuelTankType)
         <DataMember(Name:="WatercraftHullClassITypes")>
-        Private m_WatercraftHullClassITypes As InsCollection(Of WatercraftHullClassIType)
+        Private m_WatercraftHullClassITypes As New InsCollection(Of WatercraftHullClassIType)
         <DataMember(Name:="WatercraftHullClassIITypes")>
-        Private m_WatercraftHullClassIITypes As InsCollection(Of WatercraftHullClassIIType)
+        Private m_WatercraftHullClassIITypes As New InsCollection(Of WatercraftHullClassIIType)
         <DataMember(Name:="WatercraftTypes")>
-        Private m_WatercraftTypes As InsCollection(Of WatercraftType)
+        Private m_WatercraftTypes As New InsCollection(Of WatercraftType)
         <DataMember(Name:="WatercraftUseTypes")>
-        Private m_WatercraftUseTypes As InsCollection(Of WatercraftUseType)
+        Private m_WatercraftUseTypes As New InsCollection(Of WatercraftUseType)
         <DataMember(Name:="WindBorneDebrisTypes")>
-        Private m_WindBorneDebrisTypes As InsCollection(Of WindBorneDebrisType)
+        Private m_WindBorneDebrisTypes As New InsCollection(Of WindBorneDebrisType)
         <DataMember(Name:="WindClassTypes")>
-        Private m_WindClassTypes As InsCollection(Of WindClassType)
+        Private m_WindClassTypes As New InsCollection(Of WindClassType)
         <DataMember(Name:="WindPoolTypes")>
-        Private m_WindPoolTypes As InsCollection(Of WindPoolType)
+        Private m_WindPoolTypes As New InsCollection(Of WindPoolType)
         <DataMember(Name:="WindProtectiveDevicesTypes")>
-        Private m_WindProtectiveDevicesTypes As InsCollection(Of WindProtectiveDevicesType)
+        Private m_WindProtectiveDevicesTypes As New InsCollection(Of WindProtectiveDevicesType)
         <DataMember(Name:="WindowProtections")>
-        Private m_WindowProtections As InsCollection(Of WindowProtection)
+        Private m_WindowProtections As New InsCollection(Of WindowProtection)
         <DataMember(Name:="WindResistiveTypes")>
-        Private m_WindResistiveTypes As InsCollection(Of WindResistiveType)
+        Private m_WindResistiveTypes As New InsCollection(Of WindResistiveType)
         <DataMember(Name:="WindStormConstructionTypes")>
-        Private m_WindStormConstructionTypes As InsCollection(Of WindStormConstructionType)
+        Private m_WindStormConstructionTypes As New InsCollection(Of WindStormConstructionType)
         <DataMember(Name:="WindStormCoverageTypes")>
-        Private m_WindStormCoverageTypes As InsCollection(Of WindStormCoverageType)
+        Private m_WindStormCoverageTypes As New InsCollection(Of WindStormCoverageType)
         <DataMember(Name:="WoodStoveTypes")>
-        Private m_WoodStoveTypes As InsCollection(Of WoodStoveType)
+        Private m_WoodStoveTypes As New InsCollection(Of WoodStoveType)
         <DataMember(Name:="WorkLossExclusions")>
-        Private m_WorkLossExclusions As InsCollection(Of WorkLossExclusion)
+        Private m_WorkLossExclusions As New InsCollection(Of WorkLossExclusion)
         <DataMember(Name:="YearTypes")>
-        Private m_YearTypes As InsCollection(Of YearType)
+        Private m_YearTypes As New InsCollection(Of YearType)
         ''' <summary>
         ''' This is the last list member. A new list needs its own DataMember with a Name not used
         ''' by any other member in the contract. Existing Names must be left unchanged so that
         ''' cached data and other tiers still load.
         ''' </summary>
         <DataMember(Name:="ZoneTypes")>
-        Private m_ZoneTypes As InsCollection(Of ZoneType)
+        Private m_ZoneTypes As New InsCollection(Of ZoneType)
 
 #End Region
 
