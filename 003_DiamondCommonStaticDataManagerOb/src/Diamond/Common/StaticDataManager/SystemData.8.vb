@@ -53,12 +53,12 @@ Partial Public Class SystemData
     ''' <returns></returns>
     Public ReadOnly Property StaticDataConfigurationTypeExclusionVersions(companyStateLobId As Integer, startDate As Date, endDate As Date) As InsCollection(Of StaticDataConfigurationTypeExclusionVersion)
         Get
-            ' A row applies when startDate falls in the half-open range [StartDate, EndDate). For
+            ' A row applies when startDate falls in the half-open range [ConfigurationStartDate, ConfigurationEndDate). For
             ' example, a row running 1/1 to 7/1 matches a startDate of 1/1 or 6/30 but not 7/1.
             ' The endDate argument is not part of this test.
             Return Me.StaticDataConfigurationTypeExclusionVersions.Filter(
               Function(x) x.CompanyStateLobId = companyStateLobId AndAlso
-                          startDate >= x.StartDate AndAlso startDate < x.EndDate)
+                          startDate >= x.ConfigurationStartDate AndAlso startDate < x.ConfigurationEndDate)
         End Get
     End Property
 
@@ -112,12 +112,12 @@ Partial Public Class SystemData
     ''' <returns></returns>
     Public ReadOnly Property StaticDataConfigurationTypeExclusionVersions(staticDataConfigurationTypeId As Integer, staticDataConfigurationLevelId As Integer, companyStateLobId As Integer, startDate As Date, endDate As Date) As InsCollection(Of StaticDataConfigurationTypeExclusionVersion)
         Get
-            ' All three keys must match exactly. The date test is the same half-open [StartDate,
-            ' EndDate) check on startDate alone, so a row ending on the transaction effective date
+            ' All three keys must match exactly. The date test is the same half-open [ConfigurationStartDate,
+            ' ConfigurationEndDate) check on startDate alone, so a row ending on the transaction effective date
             ' is not returned.
             Return Me.StaticDataConfigurationTypeExclusionVersions.Filter(
                  Function(x) x.StaticDataConfigurationTypeId = staticDataConfigurationTypeId AndAlso x.StaticDataConfigurationLevelId = staticDataConfigurationLevelId AndAlso x.CompanyStateLobId = companyStateLobId AndAlso
-                 startDate >= x.StartDate AndAlso startDate < x.EndDate)
+                 startDate >= x.ConfigurationStartDate AndAlso startDate < x.ConfigurationEndDate)
         End Get
     End Property
 #End Region

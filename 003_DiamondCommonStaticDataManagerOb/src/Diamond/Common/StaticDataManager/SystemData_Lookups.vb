@@ -187,21 +187,13 @@ Partial Public Class SystemData
         ' Returns the top-level parts of this company-state-lob (parent id 0) plus the parts whose
         ' parent belongs to it. A child's own CompanyStateLobId is not checked. Only one level is
         ' followed, so a grandchild is kept only when its direct parent carries this id. Each
-        ' child costs another scan of PackagePartTypes through the PackagePartType property.
+        ' child costs another scan of PackagePartTypes through the PackagePartType property (in
+        ' SystemData.7.vb); a part whose parent is not found is left out.
         ' Results come back ordered by Sort.
         Return (From x As Objects.SystemData.PackagePartType In PackagePartTypes
-                Where (x.CompanyStateLobId = companyStateLobId AndAlso x.ParentPackagePartTypeId = 0) OrElse PackagePartType(x.ParentPackagePartTypeId).CompanyStateLobId = companyStateLobId
+                Where (x.CompanyStateLobId = companyStateLobId AndAlso x.ParentPackagePartTypeId = 0) OrElse If(PackagePartType(x.ParentPackagePartTypeId)?.CompanyStateLobId = companyStateLobId, False)
                 Order By x.Sort).ToList
     End Function
-    ''' <summary>
-    ''' Read-only indexed lookup that GetPackagePartType calls for each parent. It returns Nothing
-    ''' when no entry has the id.
-    ''' </summary>
-    Public ReadOnly Property PackagePartType(ByVal packagePartTypeId As Integer) As Objects.SystemData.PackagePartType
-        Get
-            Return (From x As Objects.SystemData.PackagePartType In PackagePartTypes Where x.PackagePartTypeId = packagePartTypeId).FirstOrDefault
-        End Get
-    End Property
     Public Function GetPayrollDeductionType(ByVal payrollDeductionTypeId As Integer) As Objects.SystemData.PayrollDeductionType
         Return (From x As Objects.SystemData.PayrollDeductionType In PayrollDeductionTypes Where x.PayrollDeductionTypeId = payrollDeductionTypeId).FirstOrDefault
     End Function

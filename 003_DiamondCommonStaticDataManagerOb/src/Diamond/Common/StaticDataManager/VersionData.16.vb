@@ -460,7 +460,7 @@ Namespace Global.Diamond.Common.StaticDataManager
                 ' and SystemData. The result can therefore differ between calls with a different
                 ' configuration or user category. Whatever happens when staticDataConfiguration is
                 ' Nothing is decided by that helper.
-                Return Support.StaticDataConfigurationGetValues(m_LiquorLiabilityClassCodeTypes, staticDataConfiguration, StaticDataConfigurationType.LiquorLiabilityClassCode, UserCategoryId, SystemData)
+                Return Support.StaticDataConfigurationGetValues(m_LiquorLiabilityClassCodeTypes, staticDataConfiguration, StaticDataConfigurationType.LiquorLiabilityClassCodeType, UserCategoryId, SystemData)
             End Get
         End Property
 

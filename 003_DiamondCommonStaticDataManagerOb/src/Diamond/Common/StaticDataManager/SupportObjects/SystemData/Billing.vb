@@ -180,11 +180,11 @@ Namespace Global.Diamond.Common.StaticDataManager.SupportObjects.SystemData
         End Property
 
         ''' <summary>
-        ''' Default indexer, so an instance indexed with an id array returns the matching
-        ''' adjustments. An empty array gives an empty collection. A Nothing array makes Contains
+        ''' Returns the adjustments whose ids are in the array. An empty array gives an empty
+        ''' collection. A Nothing array makes Contains
         ''' throw ArgumentNullException. Ids with no matching adjustment are skipped.
         ''' </summary>
-        Default Public ReadOnly Property Adjustments(ByVal adjustmentIds() As Integer) As Diamond.Common.Objects.InsCollection(Of Diamond.Common.StaticDataManager.Objects.SystemData.Billing.Adjustment)
+        Public ReadOnly Property Adjustments(ByVal adjustmentIds() As Integer) As Diamond.Common.Objects.InsCollection(Of Diamond.Common.StaticDataManager.Objects.SystemData.Billing.Adjustment)
             Get
                 Return Me.Adjustments.Filter(Function(x As Diamond.Common.StaticDataManager.Objects.SystemData.Billing.Adjustment) adjustmentIds.Contains(x.BillingAdjustmentId))
             End Get

@@ -1,0 +1,182 @@
+Imports Diamond.Common.StaticDataManager.Objects
+Imports Diamond.Common.Objects
+
+Namespace Global.Diamond.Common.StaticDataManager
+
+Partial Public Class SystemData
+    Inherits DataObjectBase
+
+    ''' <summary>
+    ''' Fills the SystemData lists of the tables from D to L. Each string is the table alias in the
+    ''' data set, spelled like the element type; a missing table throws.
+    ''' </summary>
+    Protected Sub LoadData_D_L(ByVal sourceData As DataSet)
+        LoadData(Of Objects.SystemData.DepartmentCode)(sourceData, "DepartmentCode", DepartmentCodes, Nothing)
+        LoadData(Of Objects.SystemData.DigitalPaymentTransactionStatus)(sourceData, "DigitalPaymentTransactionStatus", DigitalPaymentTransactionStatuses, Nothing)
+        LoadData(Of Objects.SystemData.DocuSignCustomTabType)(sourceData, "DocuSignCustomTabType", DocuSignCustomTabTypes, Nothing)
+        LoadData(Of Objects.SystemData.DOIStatus)(sourceData, "DOIStatus", DOIStatus, Nothing)
+        LoadData(Of Objects.SystemData.DurationUninhabitableType)(sourceData, "DurationUninhabitableType", DurationUninhabitableTypes, Nothing)
+        LoadData(Of Objects.SystemData.EdocsType)(sourceData, "EdocsType", EdocsTypes, Nothing)
+        LoadData(Of Objects.SystemData.EFTGroup)(sourceData, "EFTGroup", EFTGroups, Nothing)
+        LoadData(Of Objects.SystemData.EFTGroupCompanyLink)(sourceData, "EFTGroupCompanyLink", EFTGroupCompanyLinks, Nothing)
+        LoadData(Of Objects.SystemData.EFTGroupType)(sourceData, "EFTGroupType", EFTGroupTypes, Nothing)
+        LoadData(Of Objects.SystemData.ElimAreaType)(sourceData, "ElimAreaType", ElimAreaTypes, Nothing)
+        LoadData(Of Objects.SystemData.EliosActionCode)(sourceData, "EliosActionCode", EliosActionCodes, Nothing)
+        LoadData(Of Objects.SystemData.EmailType)(sourceData, "EmailType", EmailTypes, Nothing)
+        LoadData(Of Objects.SystemData.EmploymentStatusType)(sourceData, "EmploymentStatusType", EmploymentStatusTypes, Nothing)
+        LoadData(Of Objects.SystemData.EntityType)(sourceData, "EntityType", EntityTypes, Nothing)
+        LoadData(Of Objects.SystemData.ESignMethod)(sourceData, "ESignMethod", ESignMethods, Nothing)
+        LoadData(Of Objects.SystemData.ESignStatusType)(sourceData, "ESignStatusType", ESignStatusTypes, Nothing)
+        LoadData(Of Objects.SystemData.ExtendedDatabaseProperties)(sourceData, "ExtendedDatabaseProperties", ExtendedDatabaseProperties, Nothing)
+        LoadData(Of Objects.SystemData.ExtendedProperties)(sourceData, "ExtendedProperties", SDMExtendedProperties, Nothing)
+        LoadData(Of Objects.SystemData.FarmBarnBuildingCategory)(sourceData, "FarmBarnBuildingCategory", FarmBarnBuildingCategorys, Nothing)
+        LoadData(Of Objects.SystemData.FieldAlias)(sourceData, "FieldAlias", FieldAliases, Nothing)
+        LoadData(Of Objects.SystemData.FireControlDistrictType)(sourceData, "FireControlDistrictType", FireControlDistrictTypes, Nothing)
+        LoadData(Of Objects.SystemData.FloodAdditionalInfoType)(sourceData, "FloodAdditionalInfoType", FloodAdditionalInfoTypes, Nothing)
+        LoadData(Of Objects.SystemData.FloodCauseOfLossFactorType)(sourceData, "FloodCauseOfLossFactorType", FloodCauseOfLossFactorTypes, Nothing)
+        LoadData(Of Objects.SystemData.FloodCauseOfLossType)(sourceData, "FloodCauseOfLossType", FloodCauseOfLossTypes, Nothing)
+        LoadData(Of Objects.SystemData.FloodCharacteristicType)(sourceData, "FloodCharacteristicType", FloodCharacteristicTypes, Nothing)
+        LoadData(Of Objects.SystemData.FoehnWindsType)(sourceData, "FoehnWindsType", FoehnWindsTypes, Nothing)
+        LoadData(Of Objects.SystemData.Form)(sourceData, "Form", Forms, Nothing)
+        LoadData(Of Objects.SystemData.FormAdditionalInformation)(sourceData, "FormAdditionalInformation", FormAdditionalInformations, Nothing)
+        LoadData(Of Objects.SystemData.FormAdditionalInformationOptionType)(sourceData, "FormAdditionalInformationOptionType", FormAdditionalInformationOptionTypes, Nothing)
+        LoadData(Of Objects.SystemData.FormVersion)(sourceData, "FormVersion", FormVersions, Nothing)
+        LoadData(Of Objects.SystemData.FormVersionRulesLink)(sourceData, "FormVersionRulesLink", FormVersionRulesLinks, Nothing)
+        LoadData(Of Objects.SystemData.FormCategoryType)(sourceData, "FormCategoryType", FormCategory, Nothing)
+        LoadData(Of Objects.SystemData.FuelIslandType)(sourceData, "FuelIslandType", FuelIslandTypes, Nothing)
+        LoadData(Of Objects.SystemData.GearType)(sourceData, "GearType", GearTypes, Nothing)
+        LoadData(Of Objects.SystemData.HazardDescriptionType)(sourceData, "HazardDescriptionType", HazardDescriptionTypes, Nothing)
+        LoadData(Of Objects.SystemData.HigherDensityType)(sourceData, "HigherDensityType", HigherDensityTypes, Nothing)
+        LoadData(Of Objects.SystemData.IAACancelReasonType)(sourceData, "IAACancelReasonType", IAACancelReasonType, Nothing)
+        LoadData(Of Objects.SystemData.IAACancelVehicleDispositionType)(sourceData, "IAACancelVehicleDispositionType", IAACancelVehicleDispositionType, Nothing)
+        LoadData(Of Objects.SystemData.IAAInspectionServiceType)(sourceData, "IAAInspectionServiceType", IAAInspectionServiceType, Nothing)
+        LoadData(Of Objects.SystemData.IAAVehicleType)(sourceData, "IAAVehicleType", IAAVehicleType, Nothing)
+        LoadData(Of Objects.SystemData.ICCClaimType)(sourceData, "ICCClaimType", ICCClaimTypes, Nothing)
+        LoadData(Of Objects.SystemData.ICCClosedWithoutPayReasonType)(sourceData, "ICCClosedWithoutPayReasonType", ICCClosedWithoutPayReasonTypes, Nothing)
+        LoadData(Of Objects.SystemData.ICCFinalPaymentIndicatorType)(sourceData, "ICCFinalPaymentIndicatorType", ICCFinalPaymentIndicatorTypes, Nothing)
+        LoadData(Of Objects.SystemData.ICCMitigationType)(sourceData, "ICCMitigationType", ICCMitigationTypes, Nothing)
+        LoadData(Of Objects.SystemData.ImmediateFormType)(sourceData, "ImmediateFormType", ImmediateFormType, Nothing)
+        LoadData(Of Objects.SystemData.ImpairmentBasisCode)(sourceData, "ImpairmentBasisCode", ImpairmentBasisCodes, Nothing)
+        LoadData(Of Objects.SystemData.InflationGuard)(sourceData, "InflationGuard", InflationGaurds, Nothing)
+        LoadData(Of Objects.SystemData.InjuryTypeCategory)(sourceData, "InjuryTypeCategory", InjuryTypeCategories, Nothing)
+        LoadData(Of Objects.SystemData.InlandMarineCoverageType)(sourceData, "InlandMarineCoverageType", InlandMarineCoverageTypes, Nothing)
+        LoadData(Of Objects.SystemData.InspectionInspectedBy)(sourceData, "InspectionInspectedBy", InspectionInspectedBys, Nothing)
+        LoadData(Of Objects.SystemData.InspectionReasonType)(sourceData, "InspectionReasonType", InspectionReasonTypes, Nothing)
+        LoadData(Of Objects.SystemData.InspectionStatusType)(sourceData, "InspectionStatusType", InspectionStatusTypes, Nothing)
+        LoadData(Of Objects.SystemData.InterfaceCategory)(sourceData, "InterfaceCategory", InterfaceCategories, Nothing)
+        LoadData(Of Objects.SystemData.InterfaceSettings)(sourceData, "InterfaceSettings", InterfaceSettings, Nothing)
+        LoadData(Of Objects.SystemData.InterfaceType)(sourceData, "InterfaceType", InterfaceTypes, Nothing)
+        LoadData(Of Objects.SystemData.InterfaceVendor)(sourceData, "InterfaceVendor", InterfaceVendors, Nothing)
+        LoadData(Of Objects.SystemData.ISO360ValueFoundationTypeMapping)(sourceData, "ISO360ValueFoundationTypeMapping", ISO360ValueFoundationTypeMappings, Nothing)
+        LoadData(Of Objects.SystemData.KpiType)(sourceData, "KpiType", KpiTypes, Nothing)
+        LoadData(Of Objects.SystemData.LanguageType)(sourceData, "LanguageType", LanguageTypes, Nothing)
+        LoadData(Of Objects.SystemData.LiabilityDetailCategoryType)(sourceData, "LiabilityDetailCategoryType", LiabilityDetailCategoryTypes, Nothing)
+        LoadData(Of Objects.SystemData.LoadEFTTransactionType)(sourceData, "LoadEFTTransactionType", LoadEFTTransactionType, Nothing)
+        LoadData(Of Objects.SystemData.LobPerCompanyState)(sourceData, "LobPerCompanyState", LobPerCompanyStates, Nothing)
+        LoadData(Of Objects.SystemData.LocationCode)(sourceData, "LocationCode", LocationCodes, Nothing)
+        LoadData(Of Objects.SystemData.LossHistoryFault)(sourceData, "LossHistoryFault", LossHistoryFaults, Nothing)
+    End Sub
+
+    ''' <summary>
+    ''' Fills the SystemData lists of the tables from R to Z. Each string is the table alias in the
+    ''' data set, spelled like the element type; a missing table throws.
+    ''' </summary>
+    Protected Sub LoadData_R_Z(ByVal sourceData As DataSet)
+        LoadData(Of Objects.SystemData.SearchType)(sourceData, "SearchType", SearchTypeCollection, Nothing)
+        LoadData(Of Objects.SystemData.SearchTypeFieldConfiguration)(sourceData, "SearchTypeFieldConfiguration", SearchTypeFieldConfigurationCollection, Nothing)
+        LoadData(Of Objects.SystemData.RatingVersion)(sourceData, "RatingVersion", RatingVersions, Nothing)
+        LoadData(Of Objects.SystemData.RecipientType)(sourceData, "RecipientType", RecipientTypes, Nothing)
+        LoadData(Of Objects.SystemData.RecipientTypeFormVersionLink)(sourceData, "RecipientTypeFormVersionLink", RecipientTypeFormVersionLinks, Nothing)
+        LoadData(Of Objects.SystemData.Recoupment)(sourceData, "Recoupment", Recoupments, Nothing)
+        LoadData(Of Objects.SystemData.RecoupmentType)(sourceData, "RecoupmentType", RecoupmentTypes, Nothing)
+        LoadData(Of Objects.SystemData.ReinstatementRule)(sourceData, "ReinstatementRule", ReinstatementRules, Nothing)
+        LoadData(Of Objects.SystemData.ReinsuranceASL)(sourceData, "ReinsuranceASL", ReinsuranceASLs, Nothing)
+        LoadData(Of Objects.SystemData.ReinsuranceCompanyType)(sourceData, "ReinsuranceCompanyType", ReinsuranceCompanyTypes, Nothing)
+        LoadData(Of Objects.SystemData.ReinsuranceParameterType)(sourceData, "ReinsuranceParameterType", ReinsuranceParameterTypes, Nothing)
+        LoadData(Of Objects.SystemData.ReinsuranceStatus)(sourceData, "ReinsuranceStatus", ReinsuranceStatuses, Nothing)
+        LoadData(Of Objects.SystemData.ReinsuranceTerminationMethod)(sourceData, "ReinsuranceTerminationMethod", ReinsuranceTerminationMethods, Nothing)
+        LoadData(Of Objects.SystemData.ReinsuranceType)(sourceData, "ReinsuranceType", ReinsuranceTypes, Nothing)
+        LoadData(Of Objects.SystemData.RelationshipType)(sourceData, "RelationshipType", RelationshipTypes, Nothing)
+        LoadData(Of Objects.SystemData.Report)(sourceData, "Report", Reports, Nothing)
+        LoadData(Of Objects.SystemData.ReportingMediumType)(sourceData, "ReportingMediumType", ReportingMediumTypes, Nothing)
+        LoadData(Of Objects.SystemData.ReportLevel)(sourceData, "ReportLevel", ReportLevels, Nothing)
+        LoadData(Of Objects.SystemData.ReprintLocation)(sourceData, "ReprintLocation", ReprintLocations, Nothing)
+        LoadData(Of Objects.SystemData.RequiredDocumentType)(sourceData, "RequiredDocumentType", RequiredDocumentTypes, Nothing)
+        LoadData(Of Objects.SystemData.RestrictedPolicyType)(sourceData, "RestrictedPolicyType", RestrictedPolicyTypes, Nothing)
+        LoadData(Of Objects.SystemData.RiskGradeDefinitionType)(sourceData, "RiskGradeDefinitionType", RiskGradeDefinitionTypes, Nothing)
+        LoadData(Of Objects.SystemData.RiskGradeLookup)(sourceData, "RiskGradeLookup", RiskGradeLookups, Nothing)
+        LoadData(Of Objects.SystemData.RiskGradeLookupNAICSTypeLink)(sourceData, "RiskGradeLookupNAICSTypeLink", RiskGradeLookupNAICSTypeLinks, Nothing)
+        LoadData(Of Objects.SystemData.RoundTo)(sourceData, "RoundTo", RoundTos, Nothing)
+        LoadData(Of Objects.SystemData.SAQStatusType)(sourceData, "SAQStatusType", SAQStatusTypes, Nothing)
+        LoadData(Of Objects.SystemData.SequenceResetType)(sourceData, "SequenceResetType", SequenceResetTypes, Nothing)
+        LoadData(Of Objects.SystemData.Sex)(sourceData, "Sex", Sexes, Nothing)
+        LoadData(Of Objects.SystemData.SexCategory)(sourceData, "SexCategory", SexCategories, Nothing)
+        LoadData(Of Objects.SystemData.ShellVersion)(sourceData, "ShellVersion", ShellVersions, Nothing)
+        LoadData(Of Objects.SystemData.SICType)(sourceData, "SICType", SICTypes, Nothing)
+        LoadData(Of Objects.SystemData.State)(sourceData, "State", States, Nothing)
+        LoadData(Of Objects.SystemData.StaticDataConfigurationTypeExclusionVersion)(sourceData, "StaticDataConfigurationTypeExclusionVersion", StaticDataConfigurationTypeExclusionVersions, Nothing)
+        LoadData(Of Objects.SystemData.StaticDataConfigurationTypeExclusionVersionDetail)(sourceData, "StaticDataConfigurationTypeExclusionVersionDetail", StaticDataConfigurationTypeExclusionVersionDetails, Nothing)
+        LoadData(Of Objects.SystemData.Suffix)(sourceData, "Suffix", Suffixes, Nothing)
+        LoadData(Of Objects.SystemData.TaxCodeAddressMatchType)(sourceData, "TaxCodeAddressMatchType", TaxCodeAddressMatchTypes, Nothing)
+        LoadData(Of Objects.SystemData.TaxCodeCountyFIPS)(sourceData, "TaxCodeCountyFIPS", TaxCodeCountyFIPSes, Nothing)
+        LoadData(Of Objects.SystemData.TaxCodeKYFootnoteType)(sourceData, "TaxCodeKYFootnoteType", TaxCodeKYFootnoteTypes, Nothing)
+        LoadData(Of Objects.SystemData.TaxCodeKYProductType)(sourceData, "TaxCodeKYProductType", TaxCodeKYProductTypes, Nothing)
+        LoadData(Of Objects.SystemData.TaxCodeKYType)(sourceData, "TaxCodeKYType", TaxCodeKYTypes, Nothing)
+        LoadData(Of Objects.SystemData.TaxCodeStreetNumberType)(sourceData, "TaxCodeStreetNumberType", TaxCodeStreetNumberTypes, Nothing)
+        LoadData(Of Objects.SystemData.TaxMunicipalityType)(sourceData, "TaxMunicipalityType", TaxMunicipalityTypes, Nothing)
+        LoadData(Of Objects.SystemData.TaxRateCoverageType)(sourceData, "TaxRateCoverageType", TaxRateCoverageTypes, Nothing)
+        LoadData(Of Objects.SystemData.TaxType)(sourceData, "TaxType", TaxTypes, Nothing)
+        LoadData(Of Objects.SystemData.TemporaryDisabilityBenefitExtinguishmentCode)(sourceData, "TemporaryDisabilityBenefitExtinguishmentCode", TemporaryDisabilityBenefitExtinguishmentCodes, Nothing)
+        LoadData(Of Objects.SystemData.ThirdPartyInterfaceTypeConfig)(sourceData, "ThirdPartyInterfaceTypeConfig", ThirdPartyInterfaceTypeConfigs, Nothing)
+        LoadData(Of Objects.SystemData.TierAdjustmentType)(sourceData, "TierAdjustmentType", TierAdjustmentTypes, Nothing)
+        LoadData(Of Objects.SystemData.TierLevel)(sourceData, "TierLevel", TierLevels, Nothing)
+        LoadData(Of Objects.SystemData.TimeZone)(sourceData, "TimeZone", TimeZones, Nothing)
+        LoadData(Of Objects.SystemData.TranslatorConfiguration)(sourceData, "TranslatorConfiguration", TranslatorConfigurations, Nothing)
+        LoadData(Of Objects.SystemData.TransSource)(sourceData, "TransSource", TransSources, Nothing)
+        LoadData(Of Objects.SystemData.TransType)(sourceData, "TransType", TransTypes, Nothing)
+        LoadData(Of Objects.SystemData.TransUnionMisMatchLookup)(sourceData, "TransUnionMisMatchLookup", TransUnionMisMatchLookups, Nothing)
+        LoadData(Of Objects.SystemData.TypeBureau)(sourceData, "TypeBureau", TypeBureaus, Nothing)
+        LoadData(Of Objects.SystemData.TypeOfSettlementLossConditionCode)(sourceData, "TypeOfSettlementLossConditionCode", TypeOfSettlementLossConditionCodes, Nothing)
+        LoadData(Of Objects.SystemData.UnderwritingType)(sourceData, "UnderwritingType", UnderwritingTypes, Nothing)
+        LoadData(Of Objects.SystemData.UnderwritingVersion)(sourceData, "UnderwritingVersion", UnderwritingVersions, Nothing)
+        LoadData(Of Objects.SystemData.UserCategory)(sourceData, "UserCategory", UserCategory, Nothing)
+        LoadData(Of Objects.SystemData.ValidationMessageType)(sourceData, "ValidationMessageType", ValidationMessageTypes, Nothing)
+        LoadData(Of Objects.SystemData.VehicleInfoLookupType)(sourceData, "VehicleInfoLookupType", VehicleInfoLookupType, Nothing)
+        LoadData(Of Objects.SystemData.VehicleLocationType)(sourceData, "VehicleLocationType", VehicleLocationTypes, Nothing)
+        LoadData(Of Objects.SystemData.Version)(sourceData, "Version", Versions, Nothing)
+        LoadData(Of Objects.SystemData.VisualTreeFilterType)(sourceData, "VisualTreeFilterType", VisualTreeFilterTypes, Nothing)
+        LoadData(Of Objects.SystemData.WaterType)(sourceData, "WaterType", WaterTypes, Nothing)
+        LoadData(Of Objects.SystemData.WingType)(sourceData, "WingType", WingTypes, Nothing)
+        LoadData(Of Objects.SystemData.W9ClassificationType)(sourceData, "W9ClassificationType", W9ClassificationTypes, Nothing)
+        LoadData(Of Objects.SystemData.WorkersCompNatureOfInjuryType)(sourceData, "WorkersCompNatureOfInjuryType", WorkersCompNatureOfInjuryTypes, Nothing)
+        LoadData(Of Objects.SystemData.WorkersCompNatureOfInjuryCategory)(sourceData, "WorkersCompNatureOfInjuryCategory", WorkersCompNatureOfInjuryCategories, Nothing)
+        LoadData(Of Objects.SystemData.WorkflowGroup)(sourceData, "WorkflowGroup", WorkflowGroups, Nothing)
+        LoadData(Of Objects.SystemData.WorkflowQueueType)(sourceData, "WorkflowQueueType", WorkflowQueueTypes, Nothing)
+        LoadData(Of Objects.SystemData.WorkflowSubType)(sourceData, "WorkflowSubType", WorkflowsubTypes, Nothing)
+        LoadData(Of Objects.SystemData.WorkflowType)(sourceData, "WorkflowType", WorkflowTypes, Nothing)
+        LoadData(Of Objects.SystemData.XactwareCancelCategoryType)(sourceData, "XactwareCancelCategoryType", XactwareCancelCategoryTypes, Nothing)
+        LoadData(Of Objects.SystemData.XactwareDeskAdjusterType)(sourceData, "XactwareDeskAdjusterType", XactwareDeskAdjusterTypes, Nothing)
+        LoadData(Of Objects.SystemData.XactwareRcvAcvType)(sourceData, "XactwareRcvAcvType", XactwareRcvAcvTypes, Nothing)
+        LoadData(Of Objects.SystemData.YesNo)(sourceData, "YesNo", YesNos, Nothing)
+    End Sub
+
+    ''' <summary>
+    ''' Loads the language tables of this range (State_fr, State_es, RelationshipType_fr, ...) into
+    ''' the list kept for that language.
+    ''' </summary>
+    Protected Sub LoadData_R_Z(ByVal sourceData As DataSet, ByVal language As String)
+        LoadData(Of Objects.SystemData.RelationshipType)(sourceData, "RelationshipType", LocalizedCollection(Of Objects.SystemData.RelationshipType)(language), language)
+        LoadData(Of Objects.SystemData.State)(sourceData, "State", LocalizedCollection(Of Objects.SystemData.State)(language), language)
+    End Sub
+
+    ''' <summary>
+    ''' No table from A to C or D to L has a language version.
+    ''' </summary>
+    Protected Sub LoadData_A_C(ByVal sourceData As DataSet, ByVal language As String)
+    End Sub
+
+    Protected Sub LoadData_D_L(ByVal sourceData As DataSet, ByVal language As String)
+    End Sub
+
+End Class
+End Namespace
