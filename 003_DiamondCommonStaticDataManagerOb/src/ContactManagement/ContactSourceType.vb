@@ -11,7 +11,7 @@ Namespace ContactManagement
     <Serializable()> _
     <DataContract(Namespace:="http://www.ralrolor.com/common/objects/1.0")> _
     Public Class ContactSourceType
-        Inherits Diamond.Common.StaticDataManager.Objects.SystemData.GenericDescriptionSystemObject
+        Inherits Diamond.Common.StaticDataManager.Objects.GenericDescriptionSystemObject
 #Region "   Private Variables"
         <DataMember(Name:="ContactSourceTypeId")> Private m_ContactSourceTypeId As Integer
 #End Region

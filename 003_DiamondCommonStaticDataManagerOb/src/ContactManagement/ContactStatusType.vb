@@ -10,7 +10,7 @@ Namespace ContactManagement
     <Serializable()> _
     <DataContract(Namespace:="http://www.ralrolor.com/common/objects/1.0")> _
     Public Class ContactStatusType
-        Inherits Diamond.Common.StaticDataManager.Objects.SystemData.GenericDescriptionSystemObject
+        Inherits Diamond.Common.StaticDataManager.Objects.GenericDescriptionSystemObject
 #Region "   Private Variables"
         <DataMember(Name:="ContactStatusTypeId")> Private m_ContactStatusTypeId As Integer
 

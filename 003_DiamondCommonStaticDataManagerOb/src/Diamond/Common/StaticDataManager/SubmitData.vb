@@ -32,22 +32,22 @@ Namespace Global.Diamond.Common.StaticDataManager
     ''' form.
     ''' </summary>
     <DataMember(Name:="Companies")> _
-Private m_Companies As New InsCollection(Of Company)
+Private m_Companies As New InsCollection(Of Objects.SubmitData.Company)
 
     <DataMember(Name:="CompanyStates")> _
-     Private m_CompanyStates As New InsCollection(Of CompanyState)
+     Private m_CompanyStates As New InsCollection(Of Objects.SubmitData.CompanyState)
 
     <DataMember(Name:="CompanyStateLobs")> _
-     Private m_CompanyStateLobs As New InsCollection(Of CompanyStateLob)
+     Private m_CompanyStateLobs As New InsCollection(Of Objects.SubmitData.CompanyStateLob)
 
     <DataMember(Name:="Lobs")> _
-     Private m_Lobs As New InsCollection(Of Lob)
+     Private m_Lobs As New InsCollection(Of Objects.SubmitData.Lob)
 
     <DataMember(Name:="QuoteSources")> _
-     Private m_QuoteSources As New InsCollection(Of QuoteSource)
+     Private m_QuoteSources As New InsCollection(Of Objects.SubmitData.QuoteSource)
 
     <DataMember(Name:="States")> _
-     Private m_States As New InsCollection(Of State)
+     Private m_States As New InsCollection(Of Objects.SubmitData.State)
 
 #End Region
 
@@ -143,7 +143,7 @@ Private m_Companies As New InsCollection(Of Company)
     '--------------------------------------------------------------------------------
     ' Companies
     '--------------------------------------------------------------------------------
-    Public ReadOnly Property Companies() As InsCollection(Of Company)
+    Public ReadOnly Property Companies() As InsCollection(Of Objects.SubmitData.Company)
       Get
         Return m_Companies
       End Get
@@ -152,7 +152,7 @@ Private m_Companies As New InsCollection(Of Company)
     '--------------------------------------------------------------------------------
     ' Company
     '--------------------------------------------------------------------------------
-    Default Public ReadOnly Property Company(ByVal companyId As Integer) As Company
+    Default Public ReadOnly Property Company(ByVal companyId As Integer) As Objects.SubmitData.Company
       Get
         ' This is the default property, so data(5) looks up company id 5.
         Return Companies.Find(Function(x) x.CompanyId = companyId)
@@ -162,7 +162,7 @@ Private m_Companies As New InsCollection(Of Company)
     '--------------------------------------------------------------------------------
     ' CompanyStates
     '--------------------------------------------------------------------------------
-    Public ReadOnly Property CompanyStates() As InsCollection(Of CompanyState)
+    Public ReadOnly Property CompanyStates() As InsCollection(Of Objects.SubmitData.CompanyState)
       Get
         Return m_CompanyStates
       End Get
@@ -171,7 +171,7 @@ Private m_Companies As New InsCollection(Of Company)
     '--------------------------------------------------------------------------------
     ' CompanyState
     '--------------------------------------------------------------------------------
-    Public ReadOnly Property CompanyState(ByVal companyId As Integer, ByVal stateId As Integer) As CompanyState
+    Public ReadOnly Property CompanyState(ByVal companyId As Integer, ByVal stateId As Integer) As Objects.SubmitData.CompanyState
       Get
         ' Both ids must match, because a company links to many states and a state to many
         ' companies.
@@ -182,7 +182,7 @@ Private m_Companies As New InsCollection(Of Company)
     '--------------------------------------------------------------------------------
     ' CompanyStateLobs
     '--------------------------------------------------------------------------------
-    Public ReadOnly Property CompanyStateLobs() As InsCollection(Of CompanyStateLob)
+    Public ReadOnly Property CompanyStateLobs() As InsCollection(Of Objects.SubmitData.CompanyStateLob)
       Get
         Return m_CompanyStateLobs
       End Get
@@ -191,7 +191,7 @@ Private m_Companies As New InsCollection(Of Company)
     '--------------------------------------------------------------------------------
     ' CompanyStateLob
     '--------------------------------------------------------------------------------
-    Public ReadOnly Property CompanyStateLob(ByVal companyStateLobId As Integer) As CompanyStateLob
+    Public ReadOnly Property CompanyStateLob(ByVal companyStateLobId As Integer) As Objects.SubmitData.CompanyStateLob
       Get
         Return CompanyStateLobs.ItemByKey(Function(x) x.CompanyStateLobId = companyStateLobId)
       End Get
@@ -200,7 +200,7 @@ Private m_Companies As New InsCollection(Of Company)
     '--------------------------------------------------------------------------------
     ' Lobs
     '--------------------------------------------------------------------------------
-    Public ReadOnly Property Lobs() As InsCollection(Of Lob)
+    Public ReadOnly Property Lobs() As InsCollection(Of Objects.SubmitData.Lob)
       Get
         Return m_Lobs
       End Get
@@ -209,15 +209,15 @@ Private m_Companies As New InsCollection(Of Company)
     '--------------------------------------------------------------------------------
     ' Lobs
     '--------------------------------------------------------------------------------
-    Public ReadOnly Property Lobs(ByVal companyId As Integer, ByVal stateId As Integer) As InsCollection(Of Lob)
+    Public ReadOnly Property Lobs(ByVal companyId As Integer, ByVal stateId As Integer) As InsCollection(Of Objects.SubmitData.Lob)
       Get
-        Dim lobResults As New InsCollection(Of Lob)
+        Dim lobResults As New InsCollection(Of Objects.SubmitData.Lob)
         ' Nothing for an Integer is 0. The value is overwritten before use.
         Dim lobId As Integer = Nothing
-        For Each lob As Lob In Me.Lobs
+        For Each lob As Objects.SubmitData.Lob In Me.Lobs
           lobId = lob.LobId
           ' Filter runs inside the iteration, so the lambda sees the current lobId.
-          Dim csls As InsCollection(Of CompanyStateLob) = CompanyStateLobs.Filter(Function(x) x.CompanyId = companyId AndAlso x.StateId = stateId AndAlso x.LobId = lobId)
+          Dim csls As InsCollection(Of Objects.SubmitData.CompanyStateLob) = CompanyStateLobs.Filter(Function(x) x.CompanyId = companyId AndAlso x.StateId = stateId AndAlso x.LobId = lobId)
           ' Exactly one link row is required. Zero rows, or a duplicate pair of rows, both leave
           ' the lob out. For example, company 3 and state 12 with two rows for lob 7 do not return
           ' lob 7.
@@ -232,7 +232,7 @@ Private m_Companies As New InsCollection(Of Company)
     '--------------------------------------------------------------------------------
     ' Lob
     '--------------------------------------------------------------------------------
-    Public ReadOnly Property Lob(ByVal companyId As Integer, ByVal stateId As Integer, ByVal lobId As Integer) As Lob
+    Public ReadOnly Property Lob(ByVal companyId As Integer, ByVal stateId As Integer, ByVal lobId As Integer) As Objects.SubmitData.Lob
       Get
         ' This rebuilds the filtered list on every call. A lob that exists but is not linked to
         ' the company and state is not returned.
@@ -243,7 +243,7 @@ Private m_Companies As New InsCollection(Of Company)
     '--------------------------------------------------------------------------------
     ' LobsNoState
     '--------------------------------------------------------------------------------
-    Public ReadOnly Property Lobs(ByVal lobIds() As Integer) As InsCollection(Of Lob)
+    Public ReadOnly Property Lobs(ByVal lobIds() As Integer) As InsCollection(Of Objects.SubmitData.Lob)
       Get
         ' The List constructor throws ArgumentNullException when lobIds is Nothing.
         Dim tmpLobIds As New List(Of Integer)(lobIds)
@@ -255,7 +255,7 @@ Private m_Companies As New InsCollection(Of Company)
     '--------------------------------------------------------------------------------
     ' QuoteSources
     '--------------------------------------------------------------------------------
-    Public ReadOnly Property QuoteSources() As InsCollection(Of QuoteSource)
+    Public ReadOnly Property QuoteSources() As InsCollection(Of Objects.SubmitData.QuoteSource)
       Get
         Return m_QuoteSources
       End Get
@@ -264,14 +264,14 @@ Private m_Companies As New InsCollection(Of Company)
     '--------------------------------------------------------------------------------
     ' States
     '--------------------------------------------------------------------------------
-    Public ReadOnly Property States(ByVal companyId As Integer) As InsCollection(Of State)
+    Public ReadOnly Property States(ByVal companyId As Integer) As InsCollection(Of Objects.SubmitData.State)
       Get
-        Dim stateResults As New InsCollection(Of State)
+        Dim stateResults As New InsCollection(Of Objects.SubmitData.State)
         Dim stateId As Integer = Nothing
 
-        For Each state As State In m_States
+        For Each state As Objects.SubmitData.State In m_States
           stateId = state.StateId
-          Dim store As InsCollection(Of CompanyState) = CompanyStates.Filter(Function(x) x.CompanyId = companyId AndAlso x.StateId = stateId)
+          Dim store As InsCollection(Of Objects.SubmitData.CompanyState) = CompanyStates.Filter(Function(x) x.CompanyId = companyId AndAlso x.StateId = stateId)
           ' The same exactly-one rule as Lobs(companyId, stateId), applied to company-state rows.
           If store.Count = 1 Then
             stateResults.Add(state)
