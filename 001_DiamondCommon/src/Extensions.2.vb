@@ -390,27 +390,27 @@ Partial Public Module Extensions
 	End Function
 
 	<Runtime.CompilerServices.Extension()>
-	Public Function Matches(source As Policy.PolicyHolder, compare As Client) As Boolean
+	Public Function Matches(source As Objects.Policy.PolicyHolder, compare As Client) As Boolean
 		Return InternalMatch("Policyholder", CType(source, Entity), "Client", CType(compare, Entity))
 	End Function
 
 	<Runtime.CompilerServices.Extension()>
-	Public Function Matches(source As Client, compare As Policy.PolicyHolder) As Boolean
+	Public Function Matches(source As Client, compare As Objects.Policy.PolicyHolder) As Boolean
 		Return InternalMatch("Client", CType(source, Entity), "Policyholder", CType(compare, Entity))
 	End Function
 
 	<Runtime.CompilerServices.Extension()>
-	Public Function Matches(source As Policy.PolicyHolder, compare As Client2) As Boolean
+	Public Function Matches(source As Objects.Policy.PolicyHolder, compare As Client2) As Boolean
 		Return InternalMatch("Policyholder", CType(source, Entity), "Client2", CType(compare, Entity))
 	End Function
 
 	<Runtime.CompilerServices.Extension()>
-	Public Function Matches(source As Client2, compare As Policy.PolicyHolder) As Boolean
+	Public Function Matches(source As Client2, compare As Objects.Policy.PolicyHolder) As Boolean
 		Return InternalMatch("Client2", CType(source, Entity), "Policyholder", CType(compare, Entity))
 	End Function
 
 	<Runtime.CompilerServices.Extension()>
-	Public Function Matches(source As Policy.PolicyHolder, compare As Policy.BillingAddressee) As Boolean
+	Public Function Matches(source As Objects.Policy.PolicyHolder, compare As Objects.Policy.BillingAddressee) As Boolean
 		Return InternalMatch("Policyholder", CType(source, Entity), "Payor", CType(compare, Entity))
 	End Function
 

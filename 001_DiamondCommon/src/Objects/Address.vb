@@ -1505,6 +1505,9 @@ Namespace Objects
 			End Set
 		End Property
 
+		<DataMember(Name:="BiPerilInfo", EmitDefaultValue:=False)>
+		Protected m_BiPerilInfo As InsCollection(Of AddressPerilInfo)
+
 		Public Property BiPerilInfo() As InsCollection(Of AddressPerilInfo)
 			Get
 				If m_BiPerilInfo Is Nothing Then m_BiPerilInfo = New InsCollection(Of AddressPerilInfo)

@@ -133,6 +133,9 @@ Namespace Objects
             End Set
         End Property
 
+        <DataMember(Name:="Contacts", EmitDefaultValue:=False)>
+        Protected m_Contacts As InsCollection(Of Contact)
+
         ''' <summary>
         ''' m_Contacts is not declared in this class, so it is an inherited field. The getter never
         ''' returns Nothing; it creates an empty collection on first read.
@@ -170,6 +173,9 @@ Namespace Objects
             End Set
         End Property
 
+        <DataMember(Name:="BillingAccounts", EmitDefaultValue:=False)>
+        Protected m_BillingAccounts As InsCollection(Of Billing.BillingAccount)
+
         ''' <summary>
         ''' Unlike the token collections below, this getter does not create a collection, so callers
         ''' must allow for Nothing.
@@ -182,6 +188,9 @@ Namespace Objects
                 SetFieldValue(m_BillingAccounts, value, "BillingAccounts")
             End Set
         End Property
+
+        <DataMember(Name:="CreditCardTokenData", EmitDefaultValue:=False)>
+        Protected m_CreditCardTokenData As InsCollection(Of CreditCard.CreditCardTokenData)
 
         ''' <summary>
         ''' The getter never returns Nothing; an empty collection is created on first read.
@@ -197,6 +206,9 @@ Namespace Objects
                 SetFieldValue(m_CreditCardTokenData, value, "CreditCardTokenData")
             End Set
         End Property
+
+        <DataMember(Name:="EFTTokenData", EmitDefaultValue:=False)>
+        Protected m_EFTTokenData As InsCollection(Of EFT.EFTTokenData)
 
         Public Property EFTTokenData() As InsCollection(Of EFT.EFTTokenData)
             Get

@@ -12,7 +12,7 @@ Namespace Objects
 	<Attributes.Definition("Client object")>
 	<DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0")>
 	<KnownType(GetType(StatusCode))>
-	<KnownType(GetType(AccountView))>
+	<KnownType(GetType(ClientInformation.AccountView))>
 	<KnownType(GetType(ClientTransactionView))>
 	<Attributes.DataLoader("Connection_Company", "Client")>
 	Public Class ClientView
@@ -71,15 +71,15 @@ Namespace Objects
 			End Set
 		End Property
 
-		Public Shadows Property Accounts() As InsCollection(Of AccountView)
+		Public Shadows Property Accounts() As InsCollection(Of ClientInformation.AccountView)
 			Get
 				If (m_Accounts Is Nothing) Then
-					m_Accounts = New InsCollection(Of AccountView)
+					m_Accounts = New InsCollection(Of ClientInformation.AccountView)
 				End If
 				Return m_Accounts
 			End Get
-			Set(ByVal value As InsCollection(Of AccountView))
-				SetFieldValue(Of InsCollection(Of AccountView))(m_Accounts, value, "Accounts", False)
+			Set(ByVal value As InsCollection(Of ClientInformation.AccountView))
+				SetFieldValue(Of InsCollection(Of ClientInformation.AccountView))(m_Accounts, value, "Accounts", False)
 			End Set
 		End Property
 

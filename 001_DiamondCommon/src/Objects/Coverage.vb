@@ -264,6 +264,9 @@ Namespace Objects
             End Set
         End Property
 
+        <DataMember(Name:="ScheduledTextCollection", EmitDefaultValue:=False)>
+        Protected m_ScheduledTextCollection As InsCollection(Of ScheduledText)
+
         Public Property ScheduledTextCollection As InsCollection(Of ScheduledText)
             Get
                 Return m_ScheduledTextCollection
@@ -272,6 +275,9 @@ Namespace Objects
                 SetFieldValue(m_ScheduledTextCollection, value, "ScheduledTextCollection", False)
             End Set
         End Property
+
+        <DataMember(Name:="CoverageAdditionalInfoCollection", EmitDefaultValue:=False)>
+        Protected m_CoverageAdditionalInfoCollection As InsCollection(Of CoverageAdditionalInfo)
 
         Public Property CoverageAdditionalInfoCollection As InsCollection(Of CoverageAdditionalInfo)
             Get
@@ -334,6 +340,9 @@ Namespace Objects
                 SetFieldValue(m_MissingInfoType, value, "MissingInfoType", True)
             End Set
         End Property
+
+        <DataMember(Name:="AdditionalInterests", EmitDefaultValue:=False)>
+        Protected m_AdditionalInterests As InsCollection(Of AdditionalInterest)
 
         ''' <summary>
         ''' The link row is keyed by coverage_num plus additionalinterest_num within a policy image.

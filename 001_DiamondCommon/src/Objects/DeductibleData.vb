@@ -11,6 +11,9 @@ Namespace Objects
 		Inherits InsObject
 
 
+        <DataMember(Name:="ComprehensiveDeductibles", EmitDefaultValue:=False)>
+        Protected m_ComprehensiveDeductibles As InsCollection(Of DeductibleDetail)
+
         ''' <summary>
         ''' The getter never returns Nothing: an empty collection is made on first read. Assigning
         ''' Nothing is allowed, and the next read then returns a new empty collection. A caller
@@ -29,6 +32,9 @@ Namespace Objects
             End Set
         End Property
 
+        <DataMember(Name:="CollisionDeductibles", EmitDefaultValue:=False)>
+        Protected m_CollisionDeductibles As InsCollection(Of DeductibleDetail)
+
         Public Property CollisionDeductibles As InsCollection(Of DeductibleDetail)
             Get
                 If m_CollisionDeductibles Is Nothing Then m_CollisionDeductibles = New InsCollection(Of DeductibleDetail)
@@ -39,6 +45,9 @@ Namespace Objects
                 m_CollisionDeductibles = value
             End Set
         End Property
+
+        <DataMember(Name:="AllOtherPerilsDeductibles", EmitDefaultValue:=False)>
+        Protected m_AllOtherPerilsDeductibles As InsCollection(Of DeductibleDetail)
 
         Public Property AllOtherPerilsDeductibles As InsCollection(Of DeductibleDetail)
             Get
@@ -53,6 +62,9 @@ Namespace Objects
         End Property
 
 
+
+        <DataMember(Name:="MIBasicCollisionDeductibles", EmitDefaultValue:=False)>
+        Protected m_MIBasicCollisionDeductibles As InsCollection(Of DeductibleDetail)
 
         ''' <summary>
         ''' The three MI collections are kept apart from CollisionDeductibles and from each other.
@@ -69,6 +81,9 @@ Namespace Objects
             End Set
         End Property
 
+        <DataMember(Name:="MILimitedCollisionDeductibles", EmitDefaultValue:=False)>
+        Protected m_MILimitedCollisionDeductibles As InsCollection(Of DeductibleDetail)
+
         Public Property MILimitedCollisionDeductibles As InsCollection(Of DeductibleDetail)
             Get
                 If m_MILimitedCollisionDeductibles Is Nothing Then m_MILimitedCollisionDeductibles = New InsCollection(Of DeductibleDetail)
@@ -80,6 +95,9 @@ Namespace Objects
                 m_MILimitedCollisionDeductibles = value
             End Set
         End Property
+        <DataMember(Name:="MIBroadenedCollisionDeductibles", EmitDefaultValue:=False)>
+        Protected m_MIBroadenedCollisionDeductibles As InsCollection(Of DeductibleDetail)
+
         Public Property MIBroadenedCollisionDeductibles As InsCollection(Of DeductibleDetail)
             Get
                 If m_MIBroadenedCollisionDeductibles Is Nothing Then m_MIBroadenedCollisionDeductibles = New InsCollection(Of DeductibleDetail)

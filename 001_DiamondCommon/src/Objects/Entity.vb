@@ -50,6 +50,9 @@ Namespace Objects
 
 #Region "  Public Properties -ies "
 
+		<DataMember(Name:="Emails", EmitDefaultValue:=False)>
+		Protected m_Emails As InsCollection(Of Email)
+
 		Public Property Emails() As InsCollection(Of Email)
 			Get
 				If m_Emails Is Nothing Then m_Emails = New InsCollection(Of Email)
@@ -59,6 +62,9 @@ Namespace Objects
 				SetFieldValue(m_Emails, Value, "Emails", False)
 			End Set
 		End Property
+
+		<DataMember(Name:="Phones", EmitDefaultValue:=False)>
+		Protected m_Phones As InsCollection(Of Phone)
 
 		Public Property Phones() As InsCollection(Of Phone)
 			Get

@@ -154,6 +154,9 @@ Namespace Objects
 
         End Class
 
+        <DataMember(Name:="Cities", EmitDefaultValue:=False)>
+        Protected m_Cities As InsCollection(Of ISOPassportLocationAddressTaxCodeEntity)
+
         ''' <summary>
         ''' Created on first read, so this getter never returns Nothing.
         ''' </summary>
@@ -168,6 +171,9 @@ Namespace Objects
                 SetFieldValue(Me.m_Cities, value, "Cities", False)
             End Set
         End Property
+
+        <DataMember(Name:="Counties", EmitDefaultValue:=False)>
+        Protected m_Counties As InsCollection(Of ISOPassportLocationAddressTaxCodeEntity)
 
         Public Property Counties() As InsCollection(Of ISOPassportLocationAddressTaxCodeEntity)
             Get

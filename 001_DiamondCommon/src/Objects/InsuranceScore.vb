@@ -124,6 +124,9 @@ Namespace Objects
 
 
 
+        <DataMember(Name:="Names", EmitDefaultValue:=False)>
+        Protected m_Names As InsCollection(Of Name)
+
         Public Property Names As InsCollection(Of Name)
             Get
                 If m_Names Is Nothing Then m_Names = New InsCollection(Of Name)()

@@ -227,6 +227,9 @@ Namespace Objects
             End Set
         End Property
 
+        <DataMember(Name:="AllLossData", EmitDefaultValue:=False)>
+        Protected m_AllLossData As InsCollection(Of TotalLossData)
+
         ''' <summary>
         ''' Loss records live in AllLossData apart from the counts. Adding or removing records
         ''' leaves every count field unchanged. After adding two records, HomeTotalCount still holds

@@ -245,6 +245,9 @@ Namespace Objects
 			End Set
 		End Property
 
+		<DataMember(Name:="ValidationLevel", EmitDefaultValue:=False)>
+		Protected m_ValidationLevel As InsCollection(Of ValidationLevel)
+
 		Public Property ValidationLevel As InsCollection(Of ValidationLevel)
 			Get
 				Return m_ValidationLevel

@@ -126,6 +126,9 @@ Namespace Objects
             End Set
         End Property
 
+        <DataMember(Name:="AllViolationData", EmitDefaultValue:=False)>
+        Protected m_AllViolationData As InsCollection(Of TotalViolationData)
+
         ''' <summary>
         ''' Violation records are kept apart from the counts. Adding a record to AllViolationData
         ''' leaves Auto3YearCount and the other counts unchanged. The getter creates an empty
