@@ -231,7 +231,7 @@ Partial Public Module Extensions
 			' The check runs against the growing target collection, so duplicates within
 			' itemsToMerge are added only once. itemsToMerge must not be Nothing, since For Each
 			' over Nothing throws.
-			If items.ItemForValue(Function(z) z = item) Is Nothing Then
+			If items.ItemForValue(Function(z) z.Matches(item)) Is Nothing Then
 				items.Add(item)
 			End If
 		Next
@@ -243,7 +243,7 @@ Partial Public Module Extensions
 			' The check runs against the growing target collection, so duplicates within
 			' itemsToMerge are added only once. itemsToMerge must not be Nothing, since For Each
 			' over Nothing throws.
-			If items.ItemForValue(Function(z) z = item) Is Nothing Then
+			If items.ItemForValue(Function(z) z.Matches(item)) Is Nothing Then
 				items.Add(item)
 			End If
 		Next

@@ -22,6 +22,15 @@ Partial Public Module Extensions
     Return props
   End Function
 
+  Private Function IsIntegerType(t As Type) As Boolean
+    Return t Is GetType(Byte) OrElse t Is GetType(SByte) OrElse t Is GetType(Short) OrElse t Is GetType(UShort) OrElse
+           t Is GetType(Integer) OrElse t Is GetType(UInteger) OrElse t Is GetType(Long) OrElse t Is GetType(ULong)
+  End Function
+
+  Private Function IsFloatType(t As Type) As Boolean
+    Return t Is GetType(Single) OrElse t Is GetType(Double) OrElse t Is GetType(Decimal)
+  End Function
+
   ''' <summary>
   ''' ByRef lets a Nothing collection be replaced in the caller's own variable.
   ''' </summary>

@@ -1829,7 +1829,7 @@ Namespace Objects
 		''' Converts a State enum to its Integer value for the lookup; no Address instance is
 		''' needed.
 		''' </summary>
-		Public Shared Function GetCountryIdFromStateId(ByVal stateId As State) As Integer
+		Public Shared Function GetCountryIdFromStateId(ByVal stateId As Enums.State) As Integer
 			Return CountryData.GetCountryIdFromStateId(CType(stateId, Integer))
 		End Function
 

@@ -308,7 +308,7 @@ Namespace Objects
                 If value Is Nothing OrElse value.GetType.IsAssignableFrom(GetType(childType)) Then
 
                     ' A Nothing value passes the check and clears the property through the setter.
-                    Setter(castObj, TryCast(value, childType))
+                    Setter.Invoke(castObj, TryCast(value, childType))
 
                 Else
 

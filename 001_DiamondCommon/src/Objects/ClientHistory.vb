@@ -62,7 +62,7 @@ Namespace Objects
                 Return m_ClientContactViewId
             End Get
             Set(value As Integer)
-                SetFieldValue(m_ClientContactViewId, value)
+                SetFieldValue2(m_ClientContactViewId, value)
             End Set
         End Property
 
@@ -71,7 +71,7 @@ Namespace Objects
                 Return m_PolicyNumber
             End Get
             Set(value As String)
-                SetFieldValue(m_PolicyNumber, value)
+                SetFieldValue2(m_PolicyNumber, value)
             End Set
         End Property
 
@@ -80,7 +80,7 @@ Namespace Objects
                 Return m_ClaimNumber
             End Get
             Set(value As String)
-                SetFieldValue(m_ClaimNumber, value)
+                SetFieldValue2(m_ClaimNumber, value)
             End Set
         End Property
 
@@ -89,7 +89,7 @@ Namespace Objects
                 Return m_Description
             End Get
             Set(value As String)
-                SetFieldValue(m_Description, value)
+                SetFieldValue2(m_Description, value)
             End Set
         End Property
 
@@ -98,7 +98,7 @@ Namespace Objects
                 Return m_Editable
             End Get
             Set(value As Boolean)
-                SetFieldValue(m_Editable, value)
+                SetFieldValue2(m_Editable, value)
             End Set
         End Property
 

@@ -39,7 +39,7 @@ Namespace Objects
 			End Get
 
 			Set(Value As System.Int32)
-				SetFieldValue("CurrentCarrierId", Value, m_CurrentCarrierId)
+				SetFieldValue(m_CurrentCarrierId, Value, "CurrentCarrierId")
 			End Set
 		End Property
 
@@ -50,7 +50,7 @@ Namespace Objects
 			End Get
 
 			Set(Value As System.Int32)
-				SetFieldValue("InterfaceTypeId", Value, m_InterfaceTypeId)
+				SetFieldValue(m_InterfaceTypeId, Value, "InterfaceTypeId")
 			End Set
 		End Property
 
@@ -61,7 +61,7 @@ Namespace Objects
 			End Get
 
 			Set(Value As System.Int32)
-				SetFieldValue("CurrentCarrierStatusId", Value, m_CurrentCarrierStatusId)
+				SetFieldValue(m_CurrentCarrierStatusId, Value, "CurrentCarrierStatusId")
 			End Set
 		End Property
 
@@ -71,7 +71,7 @@ Namespace Objects
 				Return m_TransmittedDate
 			End Get
 			Set(Value As InsDateTime)
-				SetFieldValue("TransmittedDate", Value, m_TransmittedDate)
+				SetFieldValue(m_TransmittedDate, Value, "TransmittedDate")
 			End Set
 		End Property
 

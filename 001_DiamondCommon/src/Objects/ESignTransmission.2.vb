@@ -38,7 +38,7 @@ Namespace Objects
 			End Get
 
 			Set(Value As IdValue)
-				SetFieldValue("ESignTransmissionId", Value, m_ESignTransmissionId)
+				SetFieldValue(m_ESignTransmissionId, Value, "ESignTransmissionId")
 			End Set
 		End Property
 
@@ -49,7 +49,7 @@ Namespace Objects
 			End Get
 
 			Set(Value As String)
-				SetFieldValue("EnvelopeUniqueIdentifier", Value, m_EnvelopeUniqueIdentifier)
+				SetFieldValue(m_EnvelopeUniqueIdentifier, Value, "EnvelopeUniqueIdentifier")
 			End Set
 		End Property
 
@@ -59,7 +59,7 @@ Namespace Objects
 			End Get
 
 			Set(Value As Integer)
-				SetFieldValue("FileLength", Value, m_FileLength)
+				SetFieldValue(m_FileLength, Value, "FileLength")
 			End Set
 		End Property
 

@@ -10,6 +10,7 @@ Namespace Objects
         Inherits IIsEqualTo
 
         Overloads Function Changed() As Boolean
+        ReadOnly Property IsInTransaction As Boolean
         Sub Start()
         Sub Start(ByVal mode As InsTransactionManager.ModeType)
         Sub RollBack()

@@ -264,7 +264,7 @@ Namespace Objects
         ''' </summary>
         ''' <returns></returns>
         ''' <remarks>Default is transactions ARE supported (true)</remarks>
-        Protected Property SupportTransaction() As Boolean
+        Protected Property SupportTransaction() As Boolean Implements IInsObject.SupportTransaction
             Get
                 ' When False, CurrentTransactionItem is always Nothing.
                 Return m_SupportTransaction

@@ -422,7 +422,7 @@ Namespace Objects
 				Return ToDecimal(provider)
 			End If
 
-			If (conversionType Is GetType([Date])) Then
+			If (conversionType Is GetType(DateTime)) Then
 				Return ToDateTime(provider)
 			End If
 

@@ -100,7 +100,7 @@ Namespace Objects
         ''' <summary>
         ''' Indicates whether this object supports transactions.
         ''' </summary>
-        Public Property SupportTransaction() As Boolean
+        Public Property SupportTransaction() As Boolean Implements IInsObject.SupportTransaction
             Get
                 Return Me(InsObjectFlags.SupportTransaction)
             End Get

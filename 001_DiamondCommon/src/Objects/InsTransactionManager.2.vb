@@ -86,7 +86,7 @@ Namespace Objects
        ''' <summary>
        ''' A transaction is open exactly while a snapshot exists.
        ''' </summary>
-       Public ReadOnly Property IsInTransaction() As Boolean
+       Public ReadOnly Property IsInTransaction() As Boolean Implements IInsTransactionManager(Of T).IsInTransaction
           Get
              Return Not (Me.CopyOfObject Is Nothing)
           End Get

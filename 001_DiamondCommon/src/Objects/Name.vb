@@ -56,7 +56,7 @@ Namespace Objects
         <DataField("dl_exp_date"), DataMember(Name:="DLExpDate", EmitDefaultValue:=False)>
         Protected m_DLExpDate As InsDateTime
         <DataField("dlstate_id"), DataMember(Name:="DLStateId", EmitDefaultValue:=True)>
-        Protected m_DLStateId As State
+        Protected m_DLStateId As Enums.State
         <DataField("first_name"), DataMember(Name:="FirstName", EmitDefaultValue:=False)>
         Protected m_FirstName As String
         <DataField("last_name"), DataMember(Name:="LastName", EmitDefaultValue:=False)>
@@ -154,7 +154,7 @@ Namespace Objects
             m_UnMaskedDLN = String.Empty
             m_UseLexisNexisMasking = False
             m_DLN = String.Empty
-            m_DLStateId = State.BLANK
+            m_DLStateId = Enums.State.BLANK
             m_FirstName = String.Empty
             m_LastName = String.Empty
             m_MaritalStatusId = -1
@@ -197,7 +197,7 @@ Namespace Objects
 
         Public Overrides ReadOnly Property IsEmpty As Boolean
             Get
-                If TypeId <> NameType.Company Then
+                If TypeId <> NameType.Commercial Then
                     Return String.IsNullOrEmpty(Me.PrefixName) AndAlso
                        String.IsNullOrEmpty(Me.FirstName) AndAlso
                        String.IsNullOrEmpty(Me.MiddleName) AndAlso
@@ -218,7 +218,7 @@ Namespace Objects
         End Property
         Public Overloads ReadOnly Property IsEmpty(ByVal decryptedTaxNum As String) As Boolean
             Get
-                If TypeId <> NameType.Company Then
+                If TypeId <> NameType.Commercial Then
                     Return String.IsNullOrEmpty(Me.PrefixName) AndAlso
                        String.IsNullOrEmpty(Me.FirstName) AndAlso
                        String.IsNullOrEmpty(Me.MiddleName) AndAlso
@@ -413,11 +413,11 @@ Namespace Objects
             End Set
         End Property
 
-        Public Property DLStateId() As State
+        Public Property DLStateId() As Enums.State
             Get
                 Return m_DLStateId
             End Get
-            Set(ByVal Value As State)
+            Set(ByVal Value As Enums.State)
                 SetFieldValue(m_DLStateId, Value, "DLStateId", True)
             End Set
         End Property
@@ -874,7 +874,7 @@ Namespace Objects
 #Region "  Private Functions  "
 
         Private Sub BuildSortName()
-            If TypeId = NameType.Company Then
+            If TypeId = NameType.Commercial Then
                 m_SortName = CommercialName1
             Else
                 Dim sortBuilder As New StringBuilder(80)
@@ -899,7 +899,7 @@ Namespace Objects
 
             Dim nameBuilder As New StringBuilder
 
-            If TypeId = NameType.Company Then
+            If TypeId = NameType.Commercial Then
                 If Not String.IsNullOrEmpty(CommercialName1) Then
                     nameBuilder.Append(CommercialName1)
                 End If
@@ -957,7 +957,7 @@ Namespace Objects
             Me.BirthDate = InsDateTime.Empty
             Me.DLDate = InsDateTime.Empty
             Me.DLN = String.Empty
-            Me.DLStateId = State.BLANK
+            Me.DLStateId = Enums.State.BLANK
             Me.FirstName = String.Empty
             Me.LastName = String.Empty
             Me.MaritalStatusId = -1
@@ -980,7 +980,7 @@ Namespace Objects
             Me.LexisNexisIdentifier = String.Empty
             Me.ExternalIdentifier = String.Empty
 
-            If TypeId = NameType.Company Then
+            If TypeId = NameType.Commercial Then
                 Me.TaxTypeId = TaxType.FEIN
             Else
                 Me.TaxTypeId = TaxType.SSN

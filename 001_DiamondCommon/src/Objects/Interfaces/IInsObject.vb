@@ -38,6 +38,8 @@ Namespace Objects.Interfaces
 
         ReadOnly Property TransactionManager As IInsTransactionManager(Of IInsObject)
 
+        Property SupportTransaction As Boolean
+
         '''<summary>
         '''  Populates the calling objects properties with corresponding values from the Source object
         '''</summary>
