@@ -12,12 +12,15 @@ Namespace Attributes
         Private m_TableName As String
         Private m_PrimaryKey As String()
         ''' <summary>
-        ''' The name of the table.
+        ''' The name of the table. TableAttribute sets it to the table part of a "schema.table" name.
         ''' </summary>
-        Public ReadOnly Property TableName() As String
+        Public Property TableName() As String
             Get
                 Return m_TableName
             End Get
+            Protected Set(value As String)
+                m_TableName = value
+            End Set
         End Property
         ''' <summary>
         ''' The names of the primary key fields.

@@ -1,0 +1,254 @@
+Imports System.ComponentModel
+Imports System.Data
+Imports Diamond.Common
+Imports Diamond.Common.Attributes
+Imports Diamond.Common.Objects
+Imports Newtonsoft.Json
+
+Public Class CoreTests
+
+    Private Shared Function NewPhone(number As String, Optional saved As Boolean = False) As Phone
+        Dim phone As New Phone With {.Number = number, .TypeId = Enums.PhoneType.Home}
+        If saved Then phone.ResetFlags()
+        Return phone
+    End Function
+
+    ' J1: change tracking runs through the child registry.
+    <Fact>
+    Public Sub ChangeTrackingFollowsChildren()
+        Dim entity As New Entity
+        entity.Phones.Add(NewPhone("(317)555-0101"))
+        Assert.True(entity.IsNew)
+        entity.ResetFlags()
+        Assert.False(entity.IsNew)
+        Assert.False(entity.ShouldSaveRecursive())
+        entity.Phones(0).Extension = 12
+        Assert.True(entity.Phones(0).IsChanged)
+        Assert.True(entity.ShouldSaveRecursive())
+    End Sub
+
+    ' J2: a deep copy is equal, owns its children, and equality skips [IgnoreForIsEqualTo].
+    <Fact>
+    Public Sub DeepCopyAndIsEqualTo()
+        Dim address As New Address With {.City = "Carmel", .Zip = "46032", .HouseNumber = "10"}
+        Dim copy As Address = CType(address.MakeCopy(), Address)
+        Assert.NotSame(address, copy)
+        Assert.True(address.IsEqualTo(copy))
+        copy.Fill(address)
+        Assert.True(address.IsEqualTo(copy))
+
+        Dim field = GetType(Address).GetField("m_DisplayAddress", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        field.SetValue(copy, "anything else")
+        Assert.True(address.IsEqualTo(copy))
+        copy.City = "Fishers"
+        Assert.False(address.IsEqualTo(copy))
+
+        Dim entity As New Entity
+        entity.Phones.Add(NewPhone("(317)555-0102"))
+        Dim entityCopy As Entity = entity.Copy()
+        Assert.NotSame(entity.Phones(0), entityCopy.Phones(0))
+        Assert.Equal("(317)555-0102", entityCopy.Phones(0).Number)
+    End Sub
+
+    ' J2: ClearKeysAndSetIsNew resets the key named by the DataTable attribute.
+    <Fact>
+    Public Sub ClearKeysResetsDataTableKey()
+        Dim phone As Phone = NewPhone("(317)555-0103", saved:=True)
+        phone.PhoneId = New IdValue(7)
+        phone.ClearKeysAndSetIsNew()
+        Assert.NotEqual(7, phone.PhoneId.Id)
+        Assert.True(phone.IsNew)
+        Assert.Equal("(317)555-0103", phone.Number)
+    End Sub
+
+    ' J2: ForEachChild visits the children and removes on request.
+    <Fact>
+    Public Sub ForEachChildRemoves()
+        Dim entity As New Entity
+        entity.Phones.Add(NewPhone("(317)555-0104"))
+        entity.Phones.Add(NewPhone("(317)555-0105"))
+        entity.ForEachChild(Function(child As InsObject, number As String)
+                                Dim phone = TryCast(child, Phone)
+                                If phone IsNot Nothing AndAlso phone.Number = number Then Return Extensions.ForEachChildPredicateResult.Remove
+                                Return Extensions.ForEachChildPredicateResult.Done
+                            End Function, "(317)555-0104")
+        Assert.Equal(1, entity.Phones.Count)
+        Assert.Equal("(317)555-0105", entity.Phones(0).Number)
+    End Sub
+
+    ' J3: data contract XML and JSON round trips, and file dump/load.
+    <Fact>
+    Public Sub DataContractRoundTrips()
+        Dim entity As New Entity
+        entity.Phones.Add(NewPhone("(317)555-0106"))
+        entity.Name.FirstName = "Ann"
+
+        Dim fromXml = InsObject.FromDataContract(Of Entity)(entity.ToDataContractXML())
+        Assert.True(entity.IsEqualTo(fromXml))
+
+        Dim fromJson = InsObject.CreateFromJSON(Of Entity)(entity.ToJSON())
+        Assert.Equal("Ann", fromJson.Name.FirstName)
+        Assert.Equal("(317)555-0106", fromJson.Phones(0).Number)
+
+        Dim file As String = IO.Path.GetTempFileName()
+        Try
+            entity.DumpToFile(file)
+            Dim loaded = InsObject.LoadFromFile(Of Entity)(file)
+            Assert.True(entity.IsEqualTo(loaded))
+        Finally
+            IO.File.Delete(file)
+        End Try
+    End Sub
+
+    ' J3: the validation collector travels in the data contract.
+    <Fact>
+    Public Sub ValidationRoundTripsAndMerges()
+        Dim validation As New DiamondValidation
+        validation.AddError("first")
+        Dim other As New DiamondValidation
+        other.AddWarning("second")
+        other.AddError("FIRST")
+        validation.MergeWithoutDuplicates(other)
+        Assert.Equal(2, validation.ValidationItems.Count)
+
+        Dim back = InsObject.FromDataContract(Of DiamondValidation)(validation.ToDataContractXML())
+        Assert.True(back.HasAnyItems())
+        Assert.Equal(Objects.ValidationItemType.ValidationWarning, back.ValidationItems(1).ItemType)
+        back.Clear()
+        Assert.False(back.HasAnyItems())
+    End Sub
+
+    ' J4: members read and written by dotted path, objects made by name.
+    <Fact>
+    Public Sub MemberPathAndDynamicCreation()
+        Dim entity As New Entity
+        entity.Phones.Add(NewPhone("(317)555-0107"))
+        entity.Phones.Add(NewPhone("(317)555-0108"))
+        Assert.True(InsObjectBase.SetValue(entity, "Phones(1).Extension", 44))
+        Assert.Equal(44, entity.Phones(1).Extension)
+        Assert.Equal("(317)555-0108", InsObjectBase.ParseToValue(entity, "Phones(1).Number"))
+
+        Dim made = InsObjectBase.CreateClassDynamically("Diamond.Common", "Objects.Phone", True, Nothing)
+        Assert.IsType(Of Phone)(made)
+    End Sub
+
+    ' J5: a saved item is kept marked deleted, a new one is dropped.
+    <Fact>
+    Public Sub CollectionSoftDelete()
+        Dim phones As New InsCollection(Of Phone)
+        phones.Add(NewPhone("(317)555-0109", saved:=True))
+        phones.Add(NewPhone("(317)555-0110"))
+        phones.RemoveOrDeleteAll()
+        Assert.Equal(1, phones.Count)
+        Assert.Equal(CInt(Enums.StatusCode.Deleted), phones(0).DetailStatusCode)
+        Assert.Equal(0, phones.NonDeletedItems().Count)
+    End Sub
+
+    ' J5: filter, find, item by key and multi-key sort.
+    <Fact>
+    Public Sub CollectionQueriesAndSort()
+        Dim phones As New InsCollection(Of Phone)
+        phones.Add(NewPhone("b")) : phones(0).Extension = 2
+        phones.Add(NewPhone("a")) : phones(1).Extension = 2
+        phones.Add(NewPhone("c")) : phones(2).Extension = 1
+        Assert.Equal(2, phones.Filter(Function(p) p.Extension = 2).Count)
+        Assert.Equal("c", phones.Find(Function(p) p.Extension = 1).Number)
+        Assert.Equal("a", phones.ItemByKey(Function(p) p.Number = "a").Number)
+
+        phones.Sort(New InsCollection(Of Phone).SortCondition With {.Condition = Function(p) p.Extension, .Order = Enums.SortOrder.Descending},
+                    New InsCollection(Of Phone).SortCondition With {.Condition = Function(p) p.Number, .Order = Enums.SortOrder.Ascending})
+        Assert.Equal({"a", "b", "c"}, phones.Select(Function(p) p.Number).ToArray())
+    End Sub
+
+    ' J6: RollBack restores the snapshot, Commit keeps the change.
+    <Fact>
+    Public Sub TransactionRollBackAndCommit()
+        Dim phone As Phone = NewPhone("(317)555-0111")
+        Dim manager As New InsTransactionManager(Of Phone)(phone)
+        manager.Start()
+        phone.Number = "(317)555-9999"
+        Assert.True(manager.Changed())
+        manager.RollBack()
+        Assert.Equal("(317)555-0111", phone.Number)
+        Assert.False(manager.IsInTransaction)
+
+        manager.Start()
+        phone.Number = "(317)555-0112"
+        manager.Commit()
+        Assert.Equal("(317)555-0112", phone.Number)
+        Assert.False(manager.IsInTransaction)
+
+        phone.ExtendedProperties("note") = 5
+        Assert.True(phone.ExtendedProperties.Contains("note"))
+        Assert.Equal(5, phone.ExtendedProperties("note"))
+    End Sub
+
+    ' J7: InsDateTime through its type converter and JSON converter; IdValue keys.
+    <Fact>
+    Public Sub DateAndIdConversions()
+        Dim converter = TypeDescriptor.GetConverter(GetType(InsDateTime))
+        Dim d = CType(converter.ConvertFrom("03/15/2024"), InsDateTime)
+        Assert.Equal(New Date(2024, 3, 15), d.DateTime)
+        Dim json = JsonConvert.SerializeObject(d, New InsDateTimeJsonConverter())
+        Dim back = JsonConvert.DeserializeObject(Of InsDateTime)(json, New InsDateTimeJsonConverter())
+        Assert.Equal(d.DateTime, back.DateTime)
+
+        Dim id = CType(TypeDescriptor.GetConverter(GetType(IdValue)).ConvertFrom("42"), IdValue)
+        Assert.Equal(42, id.Id)
+        Assert.True(id = 42)
+        Assert.True(New IdValue().IsNew)
+    End Sub
+
+    ' J8: O/R attributes build the schema and split schema-qualified table names.
+    <Fact>
+    Public Sub AttributesMakeColumnsAndTables()
+        Dim ds As New DataSet
+        Call New ASDataFieldAttribute("Phone", "phone_num", GetType(String)).MakeColumn(ds)
+        Call New ASDataFieldAttribute("Phone", "hidden", GetType(String), DataFieldModifiers.Exclude).MakeColumn(ds)
+        Assert.Equal(GetType(String), ds.Tables("Phone").Columns("phone_num").DataType)
+        Assert.Null(ds.Tables("Phone").Columns("hidden"))
+
+        Dim table As New TableAttribute("Connection_Company", "dbo.Policy", "policy_id", "cmp.Policy", "Policy", "policy_id")
+        Assert.Equal("dbo", table.TableSchemaName)
+        Assert.Equal("Policy", table.TableName)
+        Assert.Equal("cmp", table.ComposerTableSchemaName)
+        Assert.Equal(String.Empty, table.DeploymentTableSchemaName)
+    End Sub
+
+    ' J9: general extensions.
+    <Fact>
+    Public Sub GeneralExtensions()
+        Dim list As List(Of Integer) = Nothing
+        Assert.Equal(0, list.SafeCount())
+        list.SafeAdd(3)
+        Assert.Equal(1, list.SafeCount())
+        Assert.True(3.Matches(1, 3))
+        Dim phones As New InsCollection(Of Phone) From {NewPhone("x")}
+        phones.MergeWithoutDuplicates(New InsCollection(Of Phone) From {NewPhone("x"), NewPhone("y")})
+        Assert.Equal(2, phones.Count)
+    End Sub
+
+    ' J11: rounding, approximate comparison, countries and states.
+    <Fact>
+    Public Sub RoundingAndCountryData()
+        Assert.Equal(1.3D, Objects.Utility.DiamRound(1.25D, 1))
+        Assert.Equal(-1.3D, Objects.Utility.DiamRound(-1.25D, 1))
+        Assert.Equal(120D, Objects.Utility.DiamRound(123D, 10))
+        Assert.True(Objects.Utility.ApproxEqual(1.239, 1.231))
+        Assert.False(Objects.Utility.ApproxEqual(1.25, 1.239))
+
+        Dim countries As New DataTable
+        countries.Columns.Add("country_id", GetType(Integer)) : countries.Columns.Add("countryabbr") : countries.Columns.Add("countryname")
+        countries.Rows.Add(2, "CA", "Canada")
+        Dim states As New DataTable
+        states.Columns.Add("state_id", GetType(Integer)) : states.Columns.Add("state") : states.Columns.Add("statename") : states.Columns.Add("country_id", GetType(Integer))
+        states.Rows.Add(70, "ON", "Ontario", 2)
+        Objects.Utility.SetCountries(countries)
+        Objects.Utility.SetStates(states)
+
+        Dim address As New Address With {.StateId = 70}
+        Assert.Equal(2, address.CountryId)
+        Assert.Equal(2, Address.GetCountryIdFromStateId(CType(70, Enums.State)))
+    End Sub
+
+End Class
