@@ -685,7 +685,7 @@ Partial Public Module Extensions
             ' zero or several controls still loads all of them. The error is only recorded in the
             ' validation.
             If Not parentXElement.<WebControl>.SafeCount = 1 Then
-                xPath = _Shared.GetWebHierarchyXPathFromXElement(parentXElement, "")
+                xPath = Objects._Shared.GetWebHierarchyXPathFromXElement(parentXElement, "")
                 Dim errorMessage As String = "Invalid WebVersion XML: Must have exactly 1 control under tab: " & xPath
                 ' The same tab can be loaded more than once, so a message already present (matched
                 ' ignoring case) is not added again.

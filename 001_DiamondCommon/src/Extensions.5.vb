@@ -16,7 +16,7 @@ Partial Public Module Extensions
         Dim isDevXGrid As Boolean = gridViewControl.IsDevXGridView
 
         ' All changes are made on the result of Copy, not on the passed column control.
-        Dim webControl = gridViewGenericColumnControl.Copy(Of WebControl)()
+        Dim webControl = gridViewGenericColumnControl.Copy()
         ' ToHtml writes a control's WebRegisters ahead of its markup, so the column and the
         ' controls created below take the grid's registers.
         webControl.WebRegisters = gridViewControl.WebRegisters
@@ -199,7 +199,7 @@ Partial Public Module Extensions
     ''' </summary>
     <System.Runtime.CompilerServices.Extension>
     Public Function GetGenericGridViewColumn(ByVal gridViewColumnControl As WebControl, Optional ByRef unsupportedColumnType As Boolean = False) As WebControl
-        Dim webControl As WebControl = gridViewColumnControl.Copy(Of WebControl)()
+        Dim webControl As WebControl = gridViewColumnControl.Copy()
         ' The flag is reset here, so it reports only this call.
         unsupportedColumnType = False
 

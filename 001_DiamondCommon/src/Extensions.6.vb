@@ -139,7 +139,7 @@ Partial Public Module Extensions
                 isWebVersion = True
             ElseIf (webWorkflows.SafeCount() > 1) Then
                 ' Web Workflow section.  Will always be one WebWorkflow object underneath a single root WebWorkflow object.
-                Dim xPath As String = _Shared.GetWebHierarchyXPathFromXElement(parentXElement, "")
+                Dim xPath As String = Objects._Shared.GetWebHierarchyXPathFromXElement(parentXElement, "")
                 ' The error is recorded, but loading continues and the workflows are still added.
                 validation.AddError("WebVersion XML Error: There can only be one workflow underneath control: " & xPath)
                 isWebVersion = False
@@ -264,7 +264,7 @@ Partial Public Module Extensions
         'Now for factory web workflows that don't know their workflow id, if there is no config name, assign an id. In TIS, workflows will " Diamond.Services.GetKeyId" the id from the config name.
         If (isRootWorkflow AndAlso Not hasConfigName AndAlso (Not Int32.TryParse(workflowXElement.@WebWorkflowId, webWorkflowA.WebWorkflowId))) Then
             Dim xPath As String
-            xPath = _Shared.GetWebHierarchyXPathFromXElement(workflowXElement, "")
+            xPath = Objects._Shared.GetWebHierarchyXPathFromXElement(workflowXElement, "")
 
             validation.AddError("WebVersion XML Error: Missing WebWorkflowId on root workflow: " & xPath)
         End If

@@ -40,6 +40,40 @@ Partial Public Module Extensions
 
     End Function
 
+    ''' <summary>
+    ''' Reads the version's AgencyViewConfig element, if it has one, into the config: each XML
+    ''' attribute sets the property of the same name (ignoring case), converted from its text, and
+    ''' the AgencyViewTopConfig and AgencyViewBottomConfig children fill the two sub-configs the
+    ''' same way. Attributes that name no writable property are skipped.
+    ''' </summary>
+    Private Sub LoadAgencyViewConfigFromXML(versionXElement As Xml.Linq.XElement, agencyViewConfig As AgencyViewConfig)
+        Dim configXElement As Xml.Linq.XElement = versionXElement.Element("AgencyViewConfig")
+        If configXElement Is Nothing OrElse agencyViewConfig Is Nothing Then Exit Sub
+
+        LoadPropertiesFromXmlAttributes(configXElement, agencyViewConfig)
+        Dim topXElement As Xml.Linq.XElement = configXElement.Element("AgencyViewTopConfig")
+        If topXElement IsNot Nothing Then
+            If agencyViewConfig.AgencyViewTopConfig Is Nothing Then agencyViewConfig.AgencyViewTopConfig = New AgencyViewTopBottomConfig
+            LoadPropertiesFromXmlAttributes(topXElement, agencyViewConfig.AgencyViewTopConfig)
+        End If
+        Dim bottomXElement As Xml.Linq.XElement = configXElement.Element("AgencyViewBottomConfig")
+        If bottomXElement IsNot Nothing Then
+            If agencyViewConfig.AgencyViewBottomConfig Is Nothing Then agencyViewConfig.AgencyViewBottomConfig = New AgencyViewTopBottomConfig
+            LoadPropertiesFromXmlAttributes(bottomXElement, agencyViewConfig.AgencyViewBottomConfig)
+        End If
+    End Sub
+
+    Private Sub LoadPropertiesFromXmlAttributes(element As Xml.Linq.XElement, target As Object)
+        Dim targetType As Type = target.GetType()
+        For Each attribute As Xml.Linq.XAttribute In element.Attributes()
+            Dim propertyInfo As Reflection.PropertyInfo = targetType.GetProperty(attribute.Name.LocalName, Reflection.BindingFlags.Public Or Reflection.BindingFlags.Instance Or Reflection.BindingFlags.IgnoreCase)
+            If propertyInfo Is Nothing OrElse Not propertyInfo.CanWrite OrElse propertyInfo.GetIndexParameters().Length > 0 Then Continue For
+            Dim converter As TypeConverter = TypeDescriptor.GetConverter(propertyInfo.PropertyType)
+            If Not converter.CanConvertFrom(GetType(String)) Then Continue For
+            propertyInfo.SetValue(target, converter.ConvertFromInvariantString(attribute.Value))
+        Next
+    End Sub
+
     'Load package part types from the enumeration
     Private Function GetPackagePartTypes() As Dictionary(Of String, Integer)
 
@@ -116,7 +150,7 @@ Partial Public Module Extensions
         ' A workflow with no WebTab children is allowed only when it names a ConfigName. The
         ' error is recorded and loading continues.
         If SafeCount(parentXElement.Elements("WebTab")) = 0 AndAlso String.IsNullOrEmpty(parentXElement.GetAttributeValue("ConfigName", Nothing)) Then
-            Dim hierarchyPath As String = _Shared.GetWebHierarchyXPathFromXElement(parentXElement, "")
+            Dim hierarchyPath As String = Objects._Shared.GetWebHierarchyXPathFromXElement(parentXElement, "")
             validation.AddError("WebVersion XML Error: There must be at least one Tab underneath workflow: " & hierarchyPath)
         End If
         If parentXElement IsNot Nothing Then

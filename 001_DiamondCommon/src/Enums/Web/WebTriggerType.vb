@@ -24,5 +24,11 @@ Namespace Enums.Web
         ''' </summary>
         <EnumMember(Value:="9")> TriggerRulesPreTabSave = 9
         <EnumMember(Value:="10")> TriggerRulesPostTabSave = 10
+        ''' <summary>
+        ''' Triggers that act on one field alias each; a trigger loaded with several aliases is split
+        ''' into one trigger per alias.
+        ''' </summary>
+        <EnumMember(Value:="11")> AccountsChangeTrigger = 11
+        <EnumMember(Value:="12")> ManualBillingTrigger = 12
     End Enum
 End Namespace

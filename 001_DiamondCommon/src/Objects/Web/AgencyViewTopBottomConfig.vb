@@ -311,22 +311,21 @@ Namespace Objects.Web
 
             If fromComposer Then
                 Dim lAttColl As New WebAttributeDictionary
-                Dim lIsCurrentValueSameAsDefaultValue As Boolean
 
                 ' Each call checks one property against its DefaultValue attribute, so the element
                 ' lists only overridden settings. For example, after New() with all flags False,
                 ' the eight flags that default to True are written and
                 ' ShowCancelReinstatementQuoteButton is not. ShowDocumentLibraryOnQuoteButton is
                 ' never written here.
-                lIsCurrentValueSameAsDefaultValue = _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.ShowPolicyNav, lAttColl)
-                lIsCurrentValueSameAsDefaultValue = _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.ShowPolicyInfo, lAttColl)
-                lIsCurrentValueSameAsDefaultValue = _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.ShowNavButtons, lAttColl)
-                lIsCurrentValueSameAsDefaultValue = _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.ShowQuoteSection, lAttColl)
-                lIsCurrentValueSameAsDefaultValue = _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.ShowTransactionDates, lAttColl)
-                lIsCurrentValueSameAsDefaultValue = _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.ShowCancelQuoteButton, lAttColl)
-                lIsCurrentValueSameAsDefaultValue = _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.ShowCancelReinstatementQuoteButton, lAttColl)
-                lIsCurrentValueSameAsDefaultValue = _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.ShowTabs, lAttColl)
-                lIsCurrentValueSameAsDefaultValue = _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.ShowFinalizeButtonOnReinstatement, lAttColl)
+                _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.ShowPolicyNav, lAttColl)
+                _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.ShowPolicyInfo, lAttColl)
+                _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.ShowNavButtons, lAttColl)
+                _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.ShowQuoteSection, lAttColl)
+                _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.ShowTransactionDates, lAttColl)
+                _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.ShowCancelQuoteButton, lAttColl)
+                _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.ShowCancelReinstatementQuoteButton, lAttColl)
+                _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.ShowTabs, lAttColl)
+                _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.ShowFinalizeButtonOnReinstatement, lAttColl)
 
                 ' All collected attributes are added in a single call after every property has
                 ' been checked.

@@ -61,13 +61,13 @@ Namespace Objects.Web
         Public Function Compare(otherConfig As WebVersionConfig, getCompanyName As Func(Of Integer, String), getStateName As Func(Of Integer, String), getLobName As Func(Of Integer, String)) As List(Of ComponentChanges)
             Dim changes As New List(Of ComponentChanges)
             If otherConfig Is Nothing Then
-                Common.AddComponentChangesToList(changes, String.Format("The web version config ({0}) for {1}, {2}, {3} was created.", WebVersionConfigId, getCompanyName.Invoke(CompanyId), getStateName.Invoke(StateId), getLobName.Invoke(LobId)), "Header", "Created", 0, Nothing, 0)
+                Ralrolor.RuleEngine.Common.Common.AddComponentChangesToList(changes, String.Format("The web version config ({0}) for {1}, {2}, {3} was created.", WebVersionConfigId, getCompanyName.Invoke(CompanyId), getStateName.Invoke(StateId), getLobName.Invoke(LobId)), "Header", "Created", 0, Nothing, 0)
                 Return changes
             End If
-            Common.AddComponentChangesToList(changes, String.Format("Changes to the web version config {0}: ", WebVersionConfigId), "Header", "Changed", 0, Nothing, 0)
-            If CompanyId <> otherConfig.CompanyId Then Common.AddComponentChangesToList(changes, "the company has been changed to " & getCompanyName.Invoke(CompanyId), "CompanyId", CompanyId, 1, Nothing, 0)
-            If StateId <> otherConfig.StateId Then Common.AddComponentChangesToList(changes, "the state has been changed to " & getStateName.Invoke(StateId), "StateId", StateId, 2, Nothing, 0)
-            If LobId <> otherConfig.LobId Then Common.AddComponentChangesToList(changes, "the line of business has been changed to " & getLobName.Invoke(LobId), "LobId", LobId, 3, Nothing, 0)
+            Ralrolor.RuleEngine.Common.Common.AddComponentChangesToList(changes, String.Format("Changes to the web version config {0}: ", WebVersionConfigId), "Header", "Changed", 0, Nothing, 0)
+            If CompanyId <> otherConfig.CompanyId Then Ralrolor.RuleEngine.Common.Common.AddComponentChangesToList(changes, "the company has been changed to " & getCompanyName.Invoke(CompanyId), "CompanyId", CompanyId, 1, Nothing, 0)
+            If StateId <> otherConfig.StateId Then Ralrolor.RuleEngine.Common.Common.AddComponentChangesToList(changes, "the state has been changed to " & getStateName.Invoke(StateId), "StateId", StateId, 2, Nothing, 0)
+            If LobId <> otherConfig.LobId Then Ralrolor.RuleEngine.Common.Common.AddComponentChangesToList(changes, "the line of business has been changed to " & getLobName.Invoke(LobId), "LobId", LobId, 3, Nothing, 0)
             ' Only the header: nothing changed.
             If changes.Count = 1 Then changes.Clear()
             Return changes

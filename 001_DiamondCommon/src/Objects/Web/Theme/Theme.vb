@@ -88,6 +88,8 @@ Namespace Objects.Web.Theme
         ''' <summary>
         ''' Never returns Nothing. The first read stores a new empty collection.
         ''' </summary>
+        <DataMember(Name:="ThemeTags", EmitDefaultValue:=False)> Protected m_ThemeTags As InsCollection(Of ThemeTag)
+
         Public Overloads Property ThemeTags() As InsCollection(Of ThemeTag)
             Get
                 If m_ThemeTags Is Nothing Then m_ThemeTags = New InsCollection(Of ThemeTag)()
