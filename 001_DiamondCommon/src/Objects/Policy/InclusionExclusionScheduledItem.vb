@@ -529,11 +529,11 @@ Namespace Objects.Policy
         End Property
 
         Public Function ParentUnitNumFieldName() As String Implements IPDetObjWithUnitNum.ParentUnitNumFieldName
-            Return "InclusionExclusionScheduledItemNum"
+            Return "inclusionexclusionscheduleditem_num"
         End Function
 
         Public Function ParentUnitNumPropertyName() As String Implements IPDetObjWithUnitNum.ParentUnitNumPropertyName
-            Return "inclusionexclusionscheduleditem_num"
+            Return "InclusionExclusionScheduledItemNum"
         End Function
 
         Public Sub SetParentNums(parentDatas As ParentData()) Implements IPDetObjWithUnitNum.SetParentNums

@@ -62,7 +62,7 @@ Namespace Objects.Policy
 		End Function
 
 		Public Function ParentUnitNumFieldName() As String Implements Interfaces.IPDetObjWithUnitNum.ParentUnitNumFieldName
-			Return "policyinfo_num"
+			Return "otherpolicy_num"
 		End Function
 
 		Public Sub SetParentNums(parentDatas() As ParentData) Implements Interfaces.IPDetObjWithUnitNum.SetParentNums

@@ -99,11 +99,11 @@ Namespace Objects.Policy
         ''' not caught by the compiler.
         ''' </summary>
         Public Function ParentUnitNumPropertyName() As String Implements IPDetObjWithUnitNum.ParentUnitNumPropertyName
-            Return "LocationNum"
+            Return "PackagePartNum"
         End Function
 
         Public Function ParentUnitNumFieldName() As String Implements IPDetObjWithUnitNum.ParentUnitNumFieldName
-            Return "location_num"
+            Return "packagepart_num"
         End Function
 
         Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements IPDetObjWithUnitNum.SetParentNums

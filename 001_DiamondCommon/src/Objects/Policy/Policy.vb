@@ -380,7 +380,7 @@ Namespace Objects.Policy
     End Function
 
     Public Function ParentUnitNumFieldName() As String Implements IPDetObjWithPackageUnitNum.ParentUnitNumFieldName
-      Return "m_SafeDepositBoxNumber"
+      Return "safedepositbox_num"
     End Function
 
     Public Sub SetParentNums(parentDatas() As ParentData) Implements IPDetObjWithPackageUnitNum.SetParentNums

@@ -17,6 +17,56 @@ Namespace Objects.Policy
 
 #Region "	Constructors	"
 
+        Public Sub New()
+        End Sub
+
+        ''' <summary>
+        ''' Takes a snapshot of a live package part. IsRenewal comes from the part's PackagePartPolicy,
+        ''' and stays False when the part has none.
+        ''' </summary>
+        Public Sub New(part As PackagePart)
+            m_PolicyId = part.PolicyId
+            m_PolicyImageNum = part.PolicyImageNum
+            m_PackagePartNum = part.UnitNum
+            m_PackagePartTypeId = part.PackagePartTypeId
+            m_Cancelled = part.Cancelled
+            m_CoverageSuspended = part.CoverageSuspended
+            m_DetailStatusCode = part.DetailStatusCode
+            m_IsIndividuallyRated = part.IsIndividuallyRated
+            m_AddFormsVersionId = part.AddFormsVersionId
+            m_RatingVersionId = part.RatingVersionId
+            m_UnderwritingVersionId = part.UnderwritingVersionId
+            m_VersionId = part.VersionId
+            m_GuaranteedRatePeriodEffectiveDate = part.GuaranteedRatePeriodEffectiveDate
+            m_EffectiveDate = part.EffectiveDate
+            m_IsRated = part.IsRated
+            If part.PackagePartPolicy IsNot Nothing Then m_IsRenewal = part.PackagePartPolicy.IsRenewal
+            m_EstimatedPremium = part.EstimatedPremium
+            m_FullTermPremiumOffsetForPreviousImage = part.FullTermPremiumOffsetForPreviousImage
+            m_FullTermPremiumOffsetForReapplied = part.FullTermPremiumOffsetForReapplied
+            m_FullTermPremiumOnsetForCurrent = part.FullTermPremiumOnsetForCurrent
+            m_FullTermPremiumOnsetForReapplied = part.FullTermPremiumOnsetForReapplied
+            m_FullTermMinimumLiabilityPremium = part.FullTermMinimumLiabilityPremium
+            m_OffsetPremiumForPreviousImage = part.OffsetPremiumForPreviousImage
+            m_OffsetPremiumForReapplied = part.OffsetPremiumForReapplied
+            m_OnsetPremiumForCurrentImage = part.OnsetPremiumForCurrentImage
+            m_OnsetPremiumForReapplied = part.OnsetPremiumForReapplied
+            m_AnnualPremium = part.AnnualPremium
+            m_ChangeInFullTermPremium = part.ChangeInFullTermPremium
+            m_ChangeInWrittenPremium = part.ChangeInWrittenPremium
+            m_DifferenceChangeInFullTermPremium = part.DifferenceChangeInFullTermPremium
+            m_DifferenceChangeInWrittenPremium = part.DifferenceChangeInWrittenPremium
+            m_FullTermPremium = part.FullTermPremium
+            m_GuaranteedRatePeriodPremium = part.GuaranteedRatePeriodPremium
+            m_PreviousChangeInFullTermPremium = part.PreviousChangeInFullTermPremium
+            m_PreviousChangeInWrittenPremium = part.PreviousChangeInWrittenPremium
+            m_PreviousWrittenPremium = part.PreviousWrittenPremium
+            m_WrittenPremium = part.WrittenPremium
+            m_PreviousAuditWrittenPremium = part.PreviousAuditWrittenPremium
+            m_PreviousWrittenShortRatePremium = part.PreviousWrittenShortRatePremium
+        End Sub
+
+
         ''' <summary>
         ''' Identifies the part by number, type and version; the premium figures are left out.
         ''' </summary>

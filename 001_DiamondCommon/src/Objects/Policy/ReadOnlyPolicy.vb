@@ -420,6 +420,7 @@ Namespace Objects.Policy
             ' as the Policy's own Client object. Fields that are not assigned in this constructor
             ' keep their declared defaults.
             m_Client = New ReadOnlyClient(policy.Client)
+            m_PolicyId = policy.PolicyId
             m_NonRenewDate = policy.NonRenewDate
             m_PremiumTarget = policy.PremiumTarget
             m_Cancelled = policy.Cancelled

@@ -29,7 +29,7 @@ Namespace Objects.Policy
         End Function
 
         Public Function ParentUnitNumFieldName() As String Implements IPDetObjWithUnitNum.ParentUnitNumFieldName
-            Return "thirdpartydesigneed_num"
+            Return "thirdpartydesignee_num"
         End Function
 
 #Region "Public Properties"
