@@ -157,7 +157,7 @@ Public Class ExecutionLogDetail
         Set(ByVal value As String)
             ' Values longer than 255 characters are cut to the first 255 characters, for example
             ' 300 characters become 255. Shorter values are stored unchanged.
-            If Extensions.SafeLength(value) > 255 Then
+            If Global.Diamond.Common.Extensions.SafeLength(value) > 255 Then
                 value = value.Substring(0, 255)
             End If
             SetFieldValue(m_AssemblyClassNamespaceName, value, "AssemblyClassNamespaceName", True)

@@ -451,11 +451,12 @@ Namespace Objects.ScheduleRunner
         End Property
 
         Public Sub DeleteParameter(ByVal name As String)
-            ' Names match without regard to case, and only the first match in collection order is
-            ' touched. The parameter is not removed from Parameters; only its StatusCode changes.
+            ' Names match without regard to case, and only the first match in collection order that
+            ' is not already Deleted is touched. The parameter is not removed from Parameters; only
+            ' its StatusCode changes, and the lookups below then pass over it.
             ' name must not be Nothing, and neither may the Name of any parameter checked before
             ' the match, or ToLowerInvariant throws a NullReferenceException.
-            Dim parameter As ServiceProcessJobParameter = Parameters.FirstOrDefault(Function(x) x.Name.ToLowerInvariant = name.ToLowerInvariant)
+            Dim parameter As ServiceProcessJobParameter = Parameters.FirstOrDefault(Function(x) x.StatusCode <> Enums.StatusCode.Deleted AndAlso x.Name.ToLowerInvariant = name.ToLowerInvariant)
             If parameter Is Nothing Then Return
             parameter.StatusCode = Enums.StatusCode.Deleted
         End Sub
@@ -469,7 +470,7 @@ Namespace Objects.ScheduleRunner
             If Parameters.SafeCount > 0 Then
                 ' The same case-insensitive first-match rule as DeleteParameter applies, so "Poll
                 ' Interval" and "POLL INTERVAL" name the same parameter.
-                Dim parameter As ServiceProcessJobParameter = Parameters.FirstOrDefault(Function(x) x.Name.ToLowerInvariant = name.ToLowerInvariant)
+                Dim parameter As ServiceProcessJobParameter = Parameters.FirstOrDefault(Function(x) x.StatusCode <> Enums.StatusCode.Deleted AndAlso x.Name.ToLowerInvariant = name.ToLowerInvariant)
                 If parameter IsNot Nothing Then
                     result = parameter.Value
                 End If
@@ -481,12 +482,12 @@ Namespace Objects.ScheduleRunner
 
             ' An existing parameter keeps its own DataTypeId and name casing, and only its Value
             ' is replaced. dataTypeId is used only when a new parameter is appended.
-            Dim parameter As ServiceProcessJobParameter = Parameters.FirstOrDefault(Function(x) x.Name.ToLowerInvariant = name.ToLowerInvariant)
+            Dim parameter As ServiceProcessJobParameter = Parameters.FirstOrDefault(Function(x) x.StatusCode <> Enums.StatusCode.Deleted AndAlso x.Name.ToLowerInvariant = name.ToLowerInvariant)
             If parameter IsNot Nothing Then
                 parameter.Value = value
             Else
-                ' The lookup above runs first, so this method never adds a second parameter whose
-                ' name differs only in case. New parameters go to the end of Parameters.
+                ' The lookup above runs first, so this method never adds a second live parameter
+                ' whose name differs only in case. New parameters go to the end of Parameters.
                 Parameters.Add(New ServiceProcessJobParameter(name, dataTypeId, value))
             End If
         End Sub

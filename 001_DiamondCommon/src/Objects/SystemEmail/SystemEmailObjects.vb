@@ -200,7 +200,7 @@ Namespace Objects.SystemEmail
 		''' </summary>
 		Public ReadOnly Property ToAddress() As String
 			Get
-				Return Addresses.GetEmailAddresses(AddressType.To)
+				Return Addresses.GetEmailAddresses(Diamond.Common.Enums.SystemEmail.AddressType.To)
 			End Get
 		End Property
 
@@ -209,7 +209,7 @@ Namespace Objects.SystemEmail
 		''' </summary>
 		Public ReadOnly Property FromAddress() As String
 			Get
-				Return Addresses.GetEmailAddress(AddressType.From)
+				Return Addresses.GetEmailAddress(Diamond.Common.Enums.SystemEmail.AddressType.From)
 			End Get
 		End Property
 

@@ -30,7 +30,7 @@ Namespace Objects.Workflow
 				Return m_Dscr
 			End Get
 			Set(Value As String)
-				SetFieldValue("Dscr", Value, m_Dscr)
+				SetFieldValue(m_Dscr, Value, "Dscr")
 			End Set
 		End Property
 
@@ -41,7 +41,7 @@ Namespace Objects.Workflow
 			End Get
 
 			Set(Value As System.Int32)
-				SetFieldValue("WorkflowqueueId", Value, m_WorkflowqueueId)
+				SetFieldValue(m_WorkflowqueueId, Value, "WorkflowqueueId")
 			End Set
 		End Property
 
@@ -52,7 +52,7 @@ Namespace Objects.Workflow
 			End Get
 
 			Set(Value As System.Int32)
-				SetFieldValue("DetailStatusCodeId", Value, m_DetailStatusCodeId)
+				SetFieldValue(m_DetailStatusCodeId, Value, "DetailStatusCodeId")
 			End Set
 		End Property
 

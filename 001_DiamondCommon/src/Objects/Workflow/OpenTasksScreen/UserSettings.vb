@@ -94,7 +94,7 @@ Namespace Objects.Workflow.OpenTasksScreen
         Public Sub DefaultDisplaySortOrder(items As InsCollection(Of UserSettingsColumn))
             If items.SafeCount() = 0 Then Return
             Dim sortOrder As Byte = 0
-            For Each item In items
+            For Each item As UserSettingsColumn In items
                 item.DisplayOrder = sortOrder
                 sortOrder += 1
             Next
@@ -112,7 +112,7 @@ Namespace Objects.Workflow.OpenTasksScreen
         Public Sub DefaultSortOrder(items As InsCollection(Of UserSettingsColumn))
             If items.SafeCount() = 0 Then Return
             Dim sortOrder As Byte = 0
-            For Each item In items
+            For Each item As UserSettingsColumn In items
                 item.SortOrder = sortOrder
                 sortOrder += 1
             Next
@@ -128,7 +128,7 @@ Namespace Objects.Workflow.OpenTasksScreen
         Public Sub DefaultTooltipDisplayOrder(items As InsCollection(Of UserSettingsColumn))
             If items.SafeCount() = 0 Then Return
             Dim displayOrder As Byte = 0
-            For Each item In items
+            For Each item As UserSettingsColumn In items
                 item.TooltipDisplayOrder = displayOrder
                 displayOrder += 1
             Next
