@@ -1,6 +1,6 @@
 Imports System.Runtime.Serialization
 Imports Diamond.Common.Attributes
-Imports IdValue = Diamond.Common.Objects.Values.IdValue
+Imports IdValue = Diamond.Common.Objects.IdValue
 
 Namespace Objects.ThirdParty
     ''' <summary>

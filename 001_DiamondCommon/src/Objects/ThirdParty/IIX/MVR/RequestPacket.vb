@@ -11,6 +11,10 @@ Namespace Objects.ThirdParty.IIX.MVR
         Inherits InsObject
 
 #Region " Declarations "
+
+        <DataMember(Name:="Entities", EmitDefaultValue:=True)>
+        Private m_Entities As InsCollection(Of Entity)
+
 #End Region
 
 #Region " Properties "
