@@ -468,7 +468,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' ArgumentNullException instead of returning Nothing.
         ''' </summary>
         Public Function GetACDAppraiserTypeById(ids As Integer) As Objects.SystemData.ACDAppraiserType
-            Return Me.ACDAppraiserTypeList.Where(Function(x) x.ACDAppraiserTypeId = ids).FirstOrDefault()
+            Return Me.ACDAppraiserTypes.Where(Function(x) x.ACDAppraiserTypeId = ids).FirstOrDefault()
         End Function
 
         ''' <summary>
@@ -476,7 +476,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' entry in list order on duplicates.
         ''' </summary>
         Public Function GetACDAssignmentTypeById(ids As Integer) As Objects.SystemData.ACDAssignmentType
-            Return Me.ACDAssignmentTypeList.Where(Function(x) x.ACDAssignmentTypeId = ids).FirstOrDefault()
+            Return Me.ACDAssignmentTypes.Where(Function(x) x.ACDAssignmentTypeId = ids).FirstOrDefault()
         End Function
 
         ''' <summary>
@@ -484,7 +484,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' entry in list order on duplicates.
         ''' </summary>
         Public Function GetACDClaimAppraisalStatusById(ids As Integer) As Objects.SystemData.ACDClaimAppraisalStatus
-            Return Me.ACDClaimAppraisalStatusList.Where(Function(x) x.ACDClaimAppraisalStatusId = ids).FirstOrDefault()
+            Return Me.ACDClaimAppraisalStatuses.Where(Function(x) x.ACDClaimAppraisalStatusId = ids).FirstOrDefault()
         End Function
 
         ''' <summary>
@@ -492,7 +492,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' entry in list order on duplicates.
         ''' </summary>
         Public Function GetACDClaimTypeById(ids As Integer) As Objects.SystemData.ACDClaimType
-            Return Me.ACDClaimTypeList.Where(Function(x) x.ACDClaimTypeId = ids).FirstOrDefault()
+            Return Me.ACDClaimTypes.Where(Function(x) x.ACDClaimTypeId = ids).FirstOrDefault()
         End Function
 
         ''' <summary>
@@ -500,7 +500,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' entry in list order on duplicates.
         ''' </summary>
         Public Function GetActLossConditionCodeById(ids As Integer) As Objects.SystemData.ActLossConditionCode
-            Return Me.ActLossConditionCodeList.Where(Function(x) x.ActLossConditionCodeId = ids).FirstOrDefault()
+            Return Me.ActLossConditionCodes.Where(Function(x) x.ActLossConditionCodeId = ids).FirstOrDefault()
         End Function
 
         ''' <summary>
@@ -509,7 +509,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' ExcludeFromNewBusiness or ExcludeFromRenewal, or one whose dates have passed.
         ''' </summary>
         Public Function GetAddFormsVersionById(ids As Integer) As Objects.SystemData.AddFormsVersion
-            Return Me.AddFormsVersionList.Where(Function(x) x.AddFormsVersionId = ids).FirstOrDefault()
+            Return Me.AddFormsVersions.Where(Function(x) x.AddFormsVersionId = ids).FirstOrDefault()
         End Function
 
         ''' <summary>
@@ -525,14 +525,14 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' store's order, and it comes back empty rather than Nothing when no row qualifies.
         ''' </summary>
         Public Function GetAddFormsVersionByVersionIdValidNewBusiness(versionId As Integer, quoteEffectiveDate As Date, quoteExpirationDate As Date) As List(Of Objects.SystemData.AddFormsVersion)
-            Return Me.AddFormsVersionList.Where(Function(i) i.VersionId = versionId _
+            Return Me.AddFormsVersions.Where(Function(i) i.VersionId = versionId _
                                                 AndAlso Not i.ExcludeFromNewBusiness _
                                                 AndAlso i.AfvStartDate.Date <= quoteEffectiveDate.Date _
                                                 AndAlso i.AfvEndDate.Date >= quoteEffectiveDate.Date).ToList()
         End Function
 
         Public Function GetAddFormsVersionByVersionIdValidRenewBusiness(versionId As Integer, quoteEffectiveDate As Date, quoteExpirationDate As Date) As List(Of Objects.SystemData.AddFormsVersion)
-            Return Me.AddFormsVersionList.Where(Function(i) i.VersionId = versionId _
+            Return Me.AddFormsVersions.Where(Function(i) i.VersionId = versionId _
                                                 AndAlso Not i.ExcludeFromRenewal _
                                                 AndAlso i.AfvRenewalEffectiveDate.Date <= quoteEffectiveDate.Date _
                                                 AndAlso i.AfvRenewalExpirationDate.Date >= quoteEffectiveDate.Date _

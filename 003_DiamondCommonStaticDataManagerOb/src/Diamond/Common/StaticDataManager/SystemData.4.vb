@@ -36,7 +36,7 @@ Namespace Global.Diamond.Common.StaticDataManager
                 ' This reads through ClaimFirmTypes rather than the field. A lookup made before
                 ' any data is loaded therefore searches an empty list and returns Nothing instead
                 ' of failing.
-                Return ClaimFirmTypes.ItemByKey(Function(item) item.Id = claimFirmTypeId)
+                Return ClaimFirmTypes.ItemByKey(Function(item) item.ClaimFirmTypeId = claimFirmTypeId)
             End Get
         End Property
 
@@ -63,7 +63,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' The match is on Id alone. Any other property of the entry plays no part in the
                 ' lookup.
-                Return ClaimFirstPartySubroFileStatuses.ItemByKey(Function(item) item.Id = claimFirstPartySubroFileStatusId)
+                Return ClaimFirstPartySubroFileStatuses.ItemByKey(Function(item) item.ClaimFirstPartySubroFileStatusId = claimFirstPartySubroFileStatusId)
             End Get
         End Property
 
@@ -87,7 +87,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' The ID is captured by the lambda and compared exactly. An ID that no entry has
                 ' gives Nothing.
-                Return ClaimFormGroups.ItemByKey(Function(item) item.Id = claimFormGroupId)
+                Return ClaimFormGroups.ItemByKey(Function(item) item.ClaimFormGroupId = claimFormGroupId)
             End Get
         End Property
 
@@ -111,7 +111,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' This goes through ClaimFormLevels, so the lazy creation above also covers a
                 ' lookup made first.
-                Return ClaimFormLevels.ItemByKey(Function(item) item.Id = claimFormLevelId)
+                Return ClaimFormLevels.ItemByKey(Function(item) item.ClaimFormLevelId = claimFormLevelId)
             End Get
         End Property
 
@@ -136,7 +136,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' An ID with no matching entry returns Nothing, so callers must check the result
                 ' before using it.
-                Return ClaimFormTypes.ItemByKey(Function(item) item.Id = claimFormTypeId)
+                Return ClaimFormTypes.ItemByKey(Function(item) item.ClaimFormTypeId = claimFormTypeId)
             End Get
         End Property
 
@@ -159,7 +159,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         Public ReadOnly Property ClaimImpactSeverityType(ByVal claimImpactSeverityTypeId As Integer) As ClaimImpactSeverityType
             Get
                 ' The match is on Id only. Zero or a negative ID is compared like any other value.
-                Return ClaimImpactSeverityTypes.ItemByKey(Function(item) item.Id = claimImpactSeverityTypeId)
+                Return ClaimImpactSeverityTypes.ItemByKey(Function(item) item.ClaimImpactSeverityTypeId = claimImpactSeverityTypeId)
             End Get
         End Property
 
@@ -183,7 +183,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' This reads through ClaimLiabilityDecisionTypes, so the lookup works on an empty
                 ' list before data is loaded and returns Nothing.
-                Return ClaimLiabilityDecisionTypes.ItemByKey(Function(item) item.Id = ClaimLiabilityDecisionTypeId)
+                Return ClaimLiabilityDecisionTypes.ItemByKey(Function(item) item.ClaimLiabilityDecisionTypeId = ClaimLiabilityDecisionTypeId)
             End Get
         End Property
 
@@ -207,7 +207,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         Public ReadOnly Property ClaimLitigationClosureType(ByVal claimLitigationClosureTypeId As Integer) As ClaimLitigationClosureType
             Get
                 ' An ID with no entry gives Nothing rather than an error.
-                Return ClaimLitigationClosureTypes.ItemByKey(Function(item) item.Id = claimLitigationClosureTypeId)
+                Return ClaimLitigationClosureTypes.ItemByKey(Function(item) item.ClaimLitigationClosureTypeId = claimLitigationClosureTypeId)
             End Get
         End Property
 
@@ -232,7 +232,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' The match is on Id alone. Codes that share other values are still told apart by
                 ' Id.
-                Return ClaimLitigationCodes.ItemByKey(Function(item) item.Id = claimLitigationCodeId)
+                Return ClaimLitigationCodes.ItemByKey(Function(item) item.ClaimLitigationCodeId = claimLitigationCodeId)
             End Get
         End Property
 
@@ -256,7 +256,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' The county ID is compared with each entry's own Id, the same key every other
                 ' lookup in this class uses.
-                Return ClaimLitigationCounties.ItemByKey(Function(item) item.Id = countyId)
+                Return ClaimLitigationCounties.ItemByKey(Function(item) item.CountyId = countyId)
             End Get
         End Property
 
@@ -280,7 +280,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' This goes through the property, so a lookup made before loading searches an
                 ' empty list.
-                Return ClaimLitigationCourtTypes.ItemByKey(Function(item) item.Id = claimLitigationCourtTypeId)
+                Return ClaimLitigationCourtTypes.ItemByKey(Function(item) item.ClaimLitigationCourtTypeId = claimLitigationCourtTypeId)
             End Get
         End Property
 
@@ -303,7 +303,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         Public ReadOnly Property ClaimLitigationStatus(ByVal claimLitigationStatusId As Integer) As ClaimLitigationStatus
             Get
                 ' An ID with no entry returns Nothing.
-                Return ClaimLitigationStatuses.ItemByKey(Function(item) item.Id = claimLitigationStatusId)
+                Return ClaimLitigationStatuses.ItemByKey(Function(item) item.ClaimLitigationStatusId = claimLitigationStatusId)
             End Get
         End Property
 
@@ -326,7 +326,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         Public ReadOnly Property ClaimLocationOfLossType(ByVal claimLocationOfLossTypeId As Integer) As ClaimLocationOfLossType
             Get
                 ' The match is on Id only. Callers must handle Nothing for an unknown ID.
-                Return ClaimLocationOfLossTypes.ItemByKey(Function(item) item.Id = claimLocationOfLossTypeId)
+                Return ClaimLocationOfLossTypes.ItemByKey(Function(item) item.ClaimLocationOfLossTypeId = claimLocationOfLossTypeId)
             End Get
         End Property
 
@@ -391,7 +391,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' This goes through ClaimNegligenceTypes, so the lazy creation also covers a
                 ' lookup made first.
-                Return ClaimNegligenceTypes.ItemByKey(Function(item) item.Id = claimNegligenceTypeId)
+                Return ClaimNegligenceTypes.ItemByKey(Function(item) item.ClaimNegligenceTypeId = claimNegligenceTypeId)
             End Get
         End Property
 
@@ -414,7 +414,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         Public ReadOnly Property ClaimNotifyUwLevel(ByVal claimNotifyUwLevelId As Integer) As ClaimNotifyUwLevel
             Get
                 ' An ID with no matching entry returns Nothing.
-                Return ClaimNotifyUwLevels.ItemByKey(Function(item) item.Id = claimNotifyUwLevelId)
+                Return ClaimNotifyUwLevels.ItemByKey(Function(item) item.ClaimNotifyUwLevelId = claimNotifyUwLevelId)
             End Get
         End Property
 
@@ -438,7 +438,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         Public ReadOnly Property ClaimNumberFieldType(ByVal claimNumberFieldTypeId As Integer) As ClaimNumberFieldType
             Get
                 ' The match is on Id alone.
-                Return ClaimNumberFieldTypes.ItemByKey(Function(item) item.Id = claimNumberFieldTypeId)
+                Return ClaimNumberFieldTypes.ItemByKey(Function(item) item.ClaimNumberFieldTypeId = claimNumberFieldTypeId)
             End Get
         End Property
 
@@ -463,7 +463,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' This reads through ClaimOffices, so an early lookup finds nothing instead of
                 ' failing.
-                Return ClaimOffices.ItemByKey(Function(item) item.Id = claimOfficeId)
+                Return ClaimOffices.ItemByKey(Function(item) item.ClaimOfficeId = claimOfficeId)
             End Get
         End Property
 
@@ -486,7 +486,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         Public ReadOnly Property ClaimPayCycle(ByVal claimPayCycleId As Integer) As ClaimPayCycle
             Get
                 ' An ID with no pay cycle returns Nothing.
-                Return ClaimPayCycles.ItemByKey(Function(item) item.Id = claimPayCycleId)
+                Return ClaimPayCycles.ItemByKey(Function(item) item.ClaimPayCycleId = claimPayCycleId)
             End Get
         End Property
 
@@ -509,7 +509,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         Public ReadOnly Property ClaimPayType(ByVal claimPayTypeId As Integer) As ClaimPayType
             Get
                 ' The match is on Id only.
-                Return ClaimPayTypes.ItemByKey(Function(item) item.Id = claimPayTypeId)
+                Return ClaimPayTypes.ItemByKey(Function(item) item.ClaimPayTypeId = claimPayTypeId)
             End Get
         End Property
 
@@ -533,7 +533,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         Public ReadOnly Property ClaimPayeeChangeReason(ByVal claimPayeeChangeReasonId As Integer) As ClaimPayeeChangeReason
             Get
                 ' An ID with no change reason returns Nothing.
-                Return ClaimPayeeChangeReasons.ItemByKey(Function(item) item.Id = claimPayeeChangeReasonId)
+                Return ClaimPayeeChangeReasons.ItemByKey(Function(item) item.ClaimPayeeChangeReasonId = claimPayeeChangeReasonId)
             End Get
         End Property
 
@@ -562,7 +562,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' This goes through ClaimPayeeLevyTypes, so the block above also runs when the
                 ' lookup is the first read.
-                Return ClaimPayeeLevyTypes.ItemByKey(Function(item) item.Id = claimPayeeLevyTypeId)
+                Return ClaimPayeeLevyTypes.ItemByKey(Function(item) item.ClaimPayeeLevyTypeId = claimPayeeLevyTypeId)
             End Get
         End Property
 
@@ -591,7 +591,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' This reads through ClaimPayeeMultiplePartyPayeeRoles, so an early lookup
                 ' searches an empty list.
-                Return ClaimPayeeMultiplePartyPayeeRoles.ItemByKey(Function(item) item.Id = claimPayeeMultiplePartyPayeeRoleId)
+                Return ClaimPayeeMultiplePartyPayeeRoles.ItemByKey(Function(item) item.ClaimPayeeMultiplePartyPayeeRoleId = claimPayeeMultiplePartyPayeeRoleId)
             End Get
         End Property
 
@@ -614,7 +614,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         Public ReadOnly Property ClaimPayeePhrase(ByVal claimPayeePhraseId As Integer) As ClaimPayeePhrase
             Get
                 ' An ID with no phrase returns Nothing.
-                Return ClaimPayeePhrases.ItemByKey(Function(item) item.Id = claimPayeePhraseId)
+                Return ClaimPayeePhrases.ItemByKey(Function(item) item.ClaimPayeePhraseId = claimPayeePhraseId)
             End Get
         End Property
 
@@ -637,7 +637,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         Public ReadOnly Property ClaimPayeeQueryType(ByVal claimPayeeQueryTypeId As Integer) As ClaimPayeeQueryType
             Get
                 ' The match is on Id only.
-                Return ClaimPayeeQueryTypes.ItemByKey(Function(item) item.Id = claimPayeeQueryTypeId)
+                Return ClaimPayeeQueryTypes.ItemByKey(Function(item) item.ClaimPayeeQueryTypeId = claimPayeeQueryTypeId)
             End Get
         End Property
 
@@ -661,7 +661,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' This reads through ClaimPayeeStatuss, so an unknown ID or an unloaded list gives
                 ' Nothing.
-                Return ClaimPayeeStatuss.ItemByKey(Function(item) item.Id = claimPayeeStatusId)
+                Return ClaimPayeeStatuss.ItemByKey(Function(item) item.ClaimPayeeStatusId = claimPayeeStatusId)
             End Get
         End Property
 
@@ -684,7 +684,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         Public ReadOnly Property ClaimPayeeSubtype(ByVal claimPayeeSubtypeId As Integer) As ClaimPayeeSubtype
             Get
                 ' An ID with no subtype returns Nothing.
-                Return ClaimPayeeSubtypes.ItemByKey(Function(item) item.Id = claimPayeeSubtypeId)
+                Return ClaimPayeeSubtypes.ItemByKey(Function(item) item.ClaimPayeeSubtypeId = claimPayeeSubtypeId)
             End Get
         End Property
 
@@ -707,7 +707,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         Public ReadOnly Property ClaimPayeeType(ByVal claimPayeeTypeId As Integer) As ClaimPayeeType
             Get
                 ' The match is on Id alone.
-                Return ClaimPayeeTypes.ItemByKey(Function(item) item.Id = claimPayeeTypeId)
+                Return ClaimPayeeTypes.ItemByKey(Function(item) item.ClaimPayeeTypeId = claimPayeeTypeId)
             End Get
         End Property
 
@@ -730,7 +730,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         Public ReadOnly Property ClaimPaymentFormType(ByVal claimPaymentFormTypeId As Integer) As ClaimPaymentFormType
             Get
                 ' An ID with no payment form type returns Nothing.
-                Return ClaimPaymentFormTypes.ItemByKey(Function(item) item.Id = claimPaymentFormTypeId)
+                Return ClaimPaymentFormTypes.ItemByKey(Function(item) item.ClaimPaymentFormTypeId = claimPaymentFormTypeId)
             End Get
         End Property
 
@@ -754,7 +754,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' This reads through ClaimAssignmentLevels, so a lookup made before loading
                 ' searches an empty list.
-                Return ClaimAssignmentLevels.ItemByKey(Function(item) item.Id = ClaimAssignmentLevelId)
+                Return ClaimAssignmentLevels.ItemByKey(Function(item) item.ClaimAssignmentLevelId = ClaimAssignmentLevelId)
             End Get
         End Property
 
@@ -777,7 +777,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         Public ReadOnly Property ClaimPersonnelType(ByVal claimPersonnelTypeId As Integer) As ClaimPersonnelType
             Get
                 ' An ID with no personnel type returns Nothing.
-                Return ClaimPersonnelTypes.ItemByKey(Function(item) item.Id = claimPersonnelTypeId)
+                Return ClaimPersonnelTypes.ItemByKey(Function(item) item.ClaimPersonnelTypeId = claimPersonnelTypeId)
             End Get
         End Property
 

@@ -304,23 +304,23 @@ Partial Public Class SystemData
     End Property
 
     ''' <summary>
-    ''' Both date bounds are inclusive. With BeginDate 1/1 and EndDate 12/31, a newDate of exactly
+    ''' Both date bounds are inclusive. With NewEffectiveDate 1/1 and NewExpirationDate 12/31, a newDate of exactly
     ''' 12/31 is kept and 1/1 of the next year is not. CompanyStateLobId must also match.
     ''' </summary>
     Public ReadOnly Property ManualTierReasonsFilteredByNewDate(ByVal companyStateLobId As Integer, ByVal newDate As Date) As InsCollection(Of ManualTierReason)
         Get
-            ' A reason whose EndDate comes before its BeginDate can never match.
-            Return ManualTierReasons.Filter(Function(item) item.CompanyStateLobId = companyStateLobId AndAlso newDate >= item.BeginDate AndAlso newDate <= item.EndDate)
+            ' A reason whose NewExpirationDate comes before its NewEffectiveDate can never match.
+            Return ManualTierReasons.Filter(Function(item) item.CompanyStateLobId = companyStateLobId AndAlso newDate >= item.NewEffectiveDate AndAlso newDate <= item.NewExpirationDate)
         End Get
     End Property
 
     ''' <summary>
     ''' Same rule as the new-business filter: same company, state and line of business id, and
-    ''' renewalDate inside BeginDate through EndDate with both ends included.
+    ''' renewalDate inside RenewalEffectiveDate through RenewalExpirationDate with both ends included.
     ''' </summary>
     Public ReadOnly Property ManualTierReasonsFilteredByRenewalDate(ByVal companyStateLobId As Integer, ByVal renewalDate As Date) As InsCollection(Of ManualTierReason)
         Get
-            Return ManualTierReasons.Filter(Function(item) item.CompanyStateLobId = companyStateLobId AndAlso renewalDate >= item.BeginDate AndAlso renewalDate <= item.EndDate)
+            Return ManualTierReasons.Filter(Function(item) item.CompanyStateLobId = companyStateLobId AndAlso renewalDate >= item.RenewalEffectiveDate AndAlso renewalDate <= item.RenewalExpirationDate)
         End Get
     End Property
 

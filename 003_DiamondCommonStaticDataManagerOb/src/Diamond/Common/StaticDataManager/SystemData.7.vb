@@ -244,7 +244,7 @@ Partial Public Class SystemData
         Get
             ' This returns a collection, unlike NotesType below, so every note type carrying this
             ' id comes back.
-            Return NotesTypes.Filter(Function(item) item.NoteTypeId = noteTypeId)
+            Return NotesTypes.Filter(Function(item) item.NotesTypeId = noteTypeId)
         End Get
     End Property
     ''' <summary>
@@ -253,7 +253,7 @@ Partial Public Class SystemData
     Public ReadOnly Property NotesType(ByVal noteTypeId As Integer) As Objects.SystemData.NotesType
         Get
             ' A single object for the same id that NotesTypes(noteTypeId) filters on.
-            Return NotesTypes.ItemByKey(Function(item) item.NoteTypeId = noteTypeId)
+            Return NotesTypes.ItemByKey(Function(item) item.NotesTypeId = noteTypeId)
         End Get
     End Property
 

@@ -748,8 +748,8 @@ Partial Public Class SystemData
     Public ReadOnly Property TimeZone(standardTZName As String) As TimeZone
         Get
             ' The time zone is matched by its standard name with plain string equality, so the
-            ' spelling must match the stored StandardTZName exactly.
-            Return TimeZones.ItemByKey(Function(x) x.StandardTZName = standardTZName)
+            ' spelling must match the stored StandardTimeZoneName exactly.
+            Return TimeZones.ItemByKey(Function(x) x.StandardTimeZoneName = standardTZName)
         End Get
     End Property
 

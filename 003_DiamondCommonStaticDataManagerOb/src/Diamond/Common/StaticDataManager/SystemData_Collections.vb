@@ -427,7 +427,7 @@ Partial Public Class SystemData
         End Get
     End Property
 
-    Public ReadOnly Property CompanyStatelobs As InsCollection(Of Objects.SystemData.CompanyStateLOB)
+    Public ReadOnly Property CompanyStateLobs As InsCollection(Of Objects.SystemData.CompanyStateLOB)
         Get
             If m_CompanyStateLobs Is Nothing Then m_CompanyStateLobs = New InsCollection(Of Objects.SystemData.CompanyStateLOB)
             Return m_CompanyStateLobs
@@ -1334,6 +1334,64 @@ Partial Public Class SystemData
         Get
             If m_Versions Is Nothing Then m_Versions = New InsCollection(Of Objects.SystemData.Version)
             Return m_Versions
+        End Get
+    End Property
+
+#End Region
+
+#Region " Lookups "
+
+    ''' <summary>
+    ''' The version with this id, or Nothing.
+    ''' </summary>
+    Public ReadOnly Property Version(ByVal versionId As Integer) As Objects.SystemData.Version
+        Get
+            Return Versions.ItemByKey(Function(x) x.VersionId = versionId)
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The form with this id, or Nothing.
+    ''' </summary>
+    Public ReadOnly Property Form(ByVal formId As Integer) As Objects.SystemData.Form
+        Get
+            Return Forms.ItemByKey(Function(x) x.FormId = formId)
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The form versions of a company-state-LOB in effect on a date for a transaction type:
+    ''' renewal transactions (renewal, renewal offer, renewal underwriting) use the renewal
+    ''' effective and expiration dates, every other transaction the new business dates. Both ends
+    ''' count, by day.
+    ''' </summary>
+    Public ReadOnly Property FormVersion(ByVal transactionTypeId As Enums.TransType, ByVal companyStateLobId As Integer, ByVal effectiveDate As Date) As InsCollection(Of Objects.SystemData.FormVersion)
+        Get
+            Dim isRenewal = transactionTypeId = Enums.TransType.Renew OrElse transactionTypeId = Enums.TransType.RenewalOffer OrElse transactionTypeId = Enums.TransType.RenewalUnderwriting
+            Return FormVersions.Filter(Function(x) x.CompanyStateLobId = companyStateLobId AndAlso
+                                           If(isRenewal,
+                                              x.RenewalEffectiveDate.Date <= effectiveDate.Date AndAlso x.RenewalExpirationDate.Date >= effectiveDate.Date,
+                                              x.NewEffectiveDate.Date <= effectiveDate.Date AndAlso x.NewExpirationDate.Date >= effectiveDate.Date))
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The company-state-LOB of a company, state and line of business, or Nothing.
+    ''' </summary>
+    Public ReadOnly Property CompanyStateLob(ByVal companyId As Integer, ByVal stateId As Integer, ByVal lobId As Integer) As Objects.SystemData.CompanyStateLOB
+        Get
+            Return CompanyStateLobs.ItemByKey(Function(x) x.CompanyId = companyId AndAlso x.StateId = stateId AndAlso x.LobId = lobId)
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' The excluded-coverage links for a program type, form type and company-state-LOB on a date,
+    ''' with the rules of GetProgramTypeExcludedCoverageCodeLinksForPolicy: a program or form type
+    ''' of -1 matches any, and both dates count.
+    ''' </summary>
+    Public ReadOnly Property ProgramTypeExcludedCoverageCodeLinks(ByVal programTypeId As Integer, ByVal formTypeId As Integer, ByVal companyStateLobId As Integer, ByVal effectiveDate As Date) As InsCollection(Of Objects.SystemData.ProgramTypeExcludedCoverageCodeLink)
+        Get
+            Return ProgramTypeExcludedCoverageCodeLinks.Filter(Function(x) (x.ProgramTypeId = programTypeId OrElse x.ProgramTypeId = -1) AndAlso (x.FormTypeId = formTypeId OrElse x.FormTypeId = -1) AndAlso x.CompanyStateLobId = companyStateLobId AndAlso x.StartDate <= effectiveDate AndAlso x.EndDate >= effectiveDate)
         End Get
     End Property
 

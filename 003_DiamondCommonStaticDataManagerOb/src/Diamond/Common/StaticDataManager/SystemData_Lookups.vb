@@ -64,7 +64,7 @@ Partial Public Class SystemData
         Return (From x As Objects.SystemData.MaritalStatusUserType In Me.MaritalStatusUserTypes Where x.MaritalStatusId = maritalStatusId AndAlso x.UserTypeId = userTypeId).FirstOrDefault
     End Function
     Public Function GetMaritalStatus(ByVal maritalStatusId As Integer) As Objects.SystemData.MaritalStatus
-        Return (From x As Objects.SystemData.MaritalStatus In MaritalStatuss Where x.MaritalStatusId = maritalStatusId).FirstOrDefault
+        Return (From x As Objects.SystemData.MaritalStatus In MaritalStatuses Where x.MaritalStatusId = maritalStatusId).FirstOrDefault
     End Function
     Public Function GetMedicalBillServiceType(ByVal medicalServiceTypeId As Integer) As Objects.SystemData.MedicalBillServiceType
         Return (From x As Objects.SystemData.MedicalBillServiceType In MedicalBillServiceTypes Where x.MedicalBillServiceTypeId = medicalServiceTypeId).FirstOrDefault
@@ -88,7 +88,7 @@ Partial Public Class SystemData
         Return (From x As Objects.SystemData.MedicareSelfInsuredType In MedicareSelfInsuredTypes Where x.MedicareSelfInsuredTypeId = medicareSelfInsuredTypeId).FirstOrDefault
     End Function
     Public Function GetMIBOrderStatus(ByVal MIBOrderStatusId As Integer) As Objects.SystemData.MIBOrderStatus
-        Return (From x As Objects.SystemData.MIBOrderStatus In MIBOrderStatuss Where x.MIBOrderStatusId = MIBOrderStatusId).FirstOrDefault
+        Return (From x As Objects.SystemData.MIBOrderStatus In MIBOrderStatuses Where x.MIBOrderStatusId = MIBOrderStatusId).FirstOrDefault
     End Function
     Public Function GetMilestoneType(ByVal milestoneTypeId As Integer) As Objects.SystemData.MilestoneType
         Return (From x As Objects.SystemData.MilestoneType In MilestoneTypes Where x.MilestoneTypeId = milestoneTypeId).FirstOrDefault
@@ -171,7 +171,7 @@ Partial Public Class SystemData
         Return (From x As Objects.SystemData.NotificationReason In NotificationReasons Where x.NotificationReasonId = notificationReasonId).FirstOrDefault
     End Function
     Public Function GetNotificationStatus(ByVal NotificationStatusId As Integer) As Objects.SystemData.NotificationStatus
-        Return (From x As Objects.SystemData.NotificationStatus In NotificationStatuss Where x.NotificationStatusId = NotificationStatusId).FirstOrDefault
+        Return (From x As Objects.SystemData.NotificationStatus In NotificationStatuses Where x.NotificationStatusId = NotificationStatusId).FirstOrDefault
     End Function
     Public Function GetNotificationType(ByVal NotificationTypeId As Integer) As Objects.SystemData.NotificationType
         Return (From x As Objects.SystemData.NotificationType In NotificationTypes Where x.NotificationTypeId = NotificationTypeId).FirstOrDefault
@@ -265,7 +265,7 @@ Partial Public Class SystemData
         Return (From x As Objects.SystemData.Prefix In Prefixes Where x.PrefixId = prefixId).FirstOrDefault
     End Function
     Public Function GetPrintExportStatus(ByVal printExportStatusId As Integer) As Objects.SystemData.PrintExportStatus
-        Return (From x As Objects.SystemData.PrintExportStatus In PrintExportStatuss Where x.PrintExportStatusId = printExportStatusId).FirstOrDefault
+        Return (From x As Objects.SystemData.PrintExportStatus In PrintExportStatusList Where x.PrintExportStatusId = printExportStatusId).FirstOrDefault
     End Function
     Public Function GetPrintFormType(ByVal printFormTypeId As Integer) As Objects.SystemData.PrintFormType
         Return (From x As Objects.SystemData.PrintFormType In PrintFormTypes Where x.PrintFormTypeId = printFormTypeId).FirstOrDefault
@@ -286,7 +286,7 @@ Partial Public Class SystemData
         Return (From x As Objects.SystemData.PrintType In PrintTypes Where x.PrintTypeId = printTypeId).FirstOrDefault
     End Function
     Public Function GetPremiumBasis(ByVal premiumBasisId As Integer) As Objects.SystemData.PremiumBasis
-        Return (From x As Objects.SystemData.PremiumBasis In PremiumBasiss Where x.PremiumBasisId = premiumBasisId).FirstOrDefault
+        Return (From x As Objects.SystemData.PremiumBasis In PremiumBases Where x.PremiumBasisId = premiumBasisId).FirstOrDefault
     End Function
 
     Public Function GetProgramTypeExcludedCoverageCodeLinks(ByVal coverageCodeId As Integer, ByVal programTypeId As Integer, formTypeId As Integer, ByVal companyStateLobId As Integer, ByVal effectiveDate As Date) As List(Of Objects.SystemData.ProgramTypeExcludedCoverageCodeLink)

@@ -20,7 +20,7 @@ Partial Public Class VersionData
     ''' </summary>
     Public ReadOnly Property FireDepartmentDistanceType(ByVal fireDepartmentDistanceId As Integer) As Objects.VersionData.FireDepartmentDistanceType
         Get
-            Return FireDepartmentDistanceTypes().ItemByKey(Function(d) d.Id = fireDepartmentDistanceId)
+            Return FireDepartmentDistanceTypes().ItemByKey(Function(d) d.FireDepartmentDistanceId = fireDepartmentDistanceId)
         End Get
     End Property
 
@@ -42,7 +42,7 @@ Partial Public Class VersionData
         Get
             ' The lookup calls the list property with no argument, so editMode keeps its default
             ' of False. Since editMode has no effect, the lookup still sees the whole list.
-            Return FireDistrictNames().ItemByKey(Function(d) d.Id = fireDistrictNameId)
+            Return FireDistrictNames().ItemByKey(Function(d) d.FireDistrictNameId = fireDistrictNameId)
         End Get
     End Property
 
@@ -58,7 +58,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property FireHydrantDistance(ByVal fireHydrantDistanceId As Integer) As Objects.VersionData.FireHydrantDistance
         Get
-            Return FireHydrantDistances().ItemByKey(Function(d) d.Id = fireHydrantDistanceId)
+            Return FireHydrantDistances().ItemByKey(Function(d) d.FireHydrantDistanceId = fireHydrantDistanceId)
         End Get
     End Property
 
@@ -74,7 +74,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property FireplaceType(ByVal fireplaceTypeId As Integer) As Objects.VersionData.FireplaceType
         Get
-            Return FireplaceTypes().ItemByKey(Function(d) d.Id = fireplaceTypeId)
+            Return FireplaceTypes().ItemByKey(Function(d) d.FireplaceTypeId = fireplaceTypeId)
         End Get
     End Property
 
@@ -90,7 +90,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property FloodZoneType(ByVal floodZoneTypeId As Integer) As Objects.VersionData.FloodZoneType
         Get
-            Return FloodZoneTypes().ItemByKey(Function(d) d.Id = floodZoneTypeId)
+            Return FloodZoneTypes().ItemByKey(Function(d) d.FloodZoneTypeId = floodZoneTypeId)
         End Get
     End Property
 
@@ -106,7 +106,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property Form(ByVal formId As Integer) As Objects.VersionData.Form
         Get
-            Return Forms().ItemByKey(Function(d) d.Id = formId)
+            Return Forms().ItemByKey(Function(d) d.FormId = formId)
         End Get
     End Property
 
@@ -122,7 +122,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property FormType(ByVal formTypeId As Integer) As Objects.VersionData.FormType
         Get
-            Return FormTypes().ItemByKey(Function(d) d.Id = formTypeId)
+            Return FormTypes().ItemByKey(Function(d) d.FormTypeId = formTypeId)
         End Get
     End Property
 
@@ -137,7 +137,7 @@ Partial Public Class VersionData
         Get
             ' The enum is converted with CInt so it can be compared with the numeric
             ' CategoryTypeId on each form type.
-            Return FormTypes().Filter(Function(ft) ft.Id = formTypeId AndAlso ft.CategoryTypeId = CInt(categoryTypeId)).Count = 1
+            Return FormTypes().Filter(Function(ft) ft.FormTypeId = formTypeId AndAlso ft.CategoryTypeId = CInt(categoryTypeId)).Count = 1
         End Get
     End Property
 
@@ -153,7 +153,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property FoundationType(ByVal foundationTypeId As Integer) As Objects.VersionData.FoundationType
         Get
-            Return FoundationTypes().ItemByKey(Function(d) d.Id = foundationTypeId)
+            Return FoundationTypes().ItemByKey(Function(d) d.FoundationTypeId = foundationTypeId)
         End Get
     End Property
 
@@ -173,7 +173,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property FuelType(ByVal fuelTypeId As Integer) As Objects.VersionData.FuelType
         Get
-            Return FuelTypes().ItemByKey(Function(d) d.Id = fuelTypeId)
+            Return FuelTypes().ItemByKey(Function(d) d.FuelTypeId = fuelTypeId)
         End Get
     End Property
 
@@ -193,7 +193,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property GeneralFloaterType(ByVal generalFloaterId As Integer) As Objects.VersionData.GeneralFloaterType
         Get
-            Return GeneralFloaterTypes().ItemByKey(Function(d) d.Id = generalFloaterId)
+            Return GeneralFloaterTypes().ItemByKey(Function(d) d.GeneralFloaterId = generalFloaterId)
         End Get
     End Property
 
@@ -211,7 +211,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property GeoCodeOverride(ByVal geoCodeOverrideId As Integer) As Objects.VersionData.GeoCodeOverride
         Get
-            Return GeoCodeOverrides().ItemByKey(Function(d) d.Id = geoCodeOverrideId)
+            Return GeoCodeOverrides().ItemByKey(Function(d) d.GeoCodeOverrideId = geoCodeOverrideId)
         End Get
     End Property
 
@@ -227,7 +227,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property GeoCodeRequired(ByVal geoCodeRequiredId As Integer) As Objects.VersionData.GeoCodeRequired
         Get
-            Return GeoCodeRequireds().ItemByKey(Function(d) d.Id = geoCodeRequiredId)
+            Return GeoCodeRequireds().ItemByKey(Function(d) d.GeoCodeRequiredId = geoCodeRequiredId)
         End Get
     End Property
 
@@ -243,7 +243,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property GeoCodeType(ByVal geocodeTypeId As Integer) As Objects.VersionData.GeoCodeType
         Get
-            Return GeoCodeTypes().ItemByKey(Function(d) d.Id = geocodeTypeId)
+            Return GeoCodeTypes().ItemByKey(Function(d) d.GeoCodeTypeId = geocodeTypeId)
         End Get
     End Property
 
@@ -259,7 +259,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property GroupType(ByVal groupTypeId As Integer) As Objects.VersionData.GroupType
         Get
-            Return GroupTypes().ItemByKey(Function(d) d.Id = groupTypeId)
+            Return GroupTypes().ItemByKey(Function(d) d.GroupTypeId = groupTypeId)
         End Get
     End Property
 
@@ -283,7 +283,7 @@ Partial Public Class VersionData
         Get
             ' HAGTypes is called with empty parentheses, which matches its parameterless
             ' declaration.
-            Return HAGTypes().ItemByKey(Function(d) d.Id = hagTypeId)
+            Return HAGTypes().ItemByKey(Function(d) d.HAGTypeId = hagTypeId)
         End Get
     End Property
 
@@ -301,7 +301,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property HeatingType(ByVal heatingTypeId As Integer) As Objects.VersionData.HeatingType
         Get
-            Return HeatingTypes().ItemByKey(Function(d) d.Id = heatingTypeId)
+            Return HeatingTypes().ItemByKey(Function(d) d.HeatingTypeId = heatingTypeId)
         End Get
     End Property
 
@@ -319,7 +319,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property HomeBasedBusinessBusinessLocationType(ByVal homebasedbusinessbusinesslocationtypeId As Integer) As Objects.VersionData.HomeBasedBusinessBusinessLocationType
         Get
-            Return HomeBasedBusinessBusinessLocationTypes().ItemByKey(Function(d) d.Id = homebasedbusinessbusinesslocationtypeId)
+            Return HomeBasedBusinessBusinessLocationTypes().ItemByKey(Function(d) d.HomeBasedBusinessBusinessLocationTypeId = homebasedbusinessbusinesslocationtypeId)
         End Get
     End Property
 
@@ -352,7 +352,7 @@ Partial Public Class VersionData
     ''' </summary>
     Public ReadOnly Property HomeBasedBusinessClassCode(ByVal homebasedbusinessclasscodeId As Integer) As Objects.VersionData.HomeBasedBusinessClassCode
         Get
-            Return HomeBasedBusinessClassCodes().ItemByKey(Function(d) d.Id = homebasedbusinessclasscodeId)
+            Return HomeBasedBusinessClassCodes().ItemByKey(Function(d) d.HomeBasedBusinessClassCodeId = homebasedbusinessclasscodeId)
         End Get
     End Property
 
@@ -368,7 +368,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property HomeBasedBusinessClassificationType(ByVal homebasedbusinessclassificationtypeId As Integer) As Objects.VersionData.HomeBasedBusinessClassificationType
         Get
-            Return HomeBasedBusinessClassificationTypes().ItemByKey(Function(d) d.Id = homebasedbusinessclassificationtypeId)
+            Return HomeBasedBusinessClassificationTypes().ItemByKey(Function(d) d.HomeBasedBusinessClassificationTypeId = homebasedbusinessclassificationtypeId)
         End Get
     End Property
 
@@ -384,7 +384,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property HomeBasedBusinessCoverageType(ByVal homebasedbusinesscoveragetypeId As Integer) As Objects.VersionData.HomeBasedBusinessCoverageType
         Get
-            Return HomeBasedBusinessCoverageTypes().ItemByKey(Function(d) d.Id = homebasedbusinesscoveragetypeId)
+            Return HomeBasedBusinessCoverageTypes().ItemByKey(Function(d) d.HomeBasedBusinessCoverageTypeId = homebasedbusinesscoveragetypeId)
         End Get
     End Property
 
@@ -400,7 +400,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property HomeBasedBusinessFormOfBusinessType(ByVal homebasedbusinessformofbusinesstypeId As Integer) As Objects.VersionData.HomeBasedBusinessFormOfBusinessType
         Get
-            Return HomeBasedBusinessFormOfBusinessTypes().ItemByKey(Function(d) d.Id = homebasedbusinessformofbusinesstypeId)
+            Return HomeBasedBusinessFormOfBusinessTypes().ItemByKey(Function(d) d.HomeBasedBusinessFormOfBusinessTypeId = homebasedbusinessformofbusinesstypeId)
         End Get
     End Property
 
@@ -418,7 +418,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property Horsepower(ByVal horsepowerId As Integer) As Objects.VersionData.Horsepower
         Get
-            Return Horsepowers().ItemByKey(Function(d) d.Id = horsepowerId)
+            Return Horsepowers().ItemByKey(Function(d) d.HorsepowerId = horsepowerId)
         End Get
     End Property
 
@@ -434,7 +434,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property HpCcType(ByVal hpCcTypeID As Integer) As Objects.VersionData.HpCcType
         Get
-            Return HpCcTypes().ItemByKey(Function(d) d.Id = hpCcTypeID)
+            Return HpCcTypes().ItemByKey(Function(d) d.HpCcTypeId = hpCcTypeID)
         End Get
     End Property
 
@@ -509,7 +509,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property HurricaneConstructionType(ByVal hurricaneConstructionTypeId As Integer) As Objects.VersionData.HurricaneConstructionType
         Get
-            Return HurricaneConstructionTypes().ItemByKey(Function(d) d.Id = hurricaneConstructionTypeId)
+            Return HurricaneConstructionTypes().ItemByKey(Function(d) d.HurricaneConstructionTypeId = hurricaneConstructionTypeId)
         End Get
     End Property
 
@@ -525,7 +525,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property HurricaneDeckType(ByVal hurricaneDeckTypeId As Integer) As Objects.VersionData.HurricaneDeckType
         Get
-            Return HurricaneDeckTypes().ItemByKey(Function(d) d.Id = hurricaneDeckTypeId)
+            Return HurricaneDeckTypes().ItemByKey(Function(d) d.HurricaneDeckTypeId = hurricaneDeckTypeId)
         End Get
     End Property
 
@@ -541,7 +541,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property HurricaneInspectionType(ByVal hurricaneInspectionTypeId As Integer) As Objects.VersionData.HurricaneInspectionType
         Get
-            Return HurricaneInspectionTypes().ItemByKey(Function(d) d.Id = hurricaneInspectionTypeId)
+            Return HurricaneInspectionTypes().ItemByKey(Function(d) d.HurricaneInspectionTypeId = hurricaneInspectionTypeId)
         End Get
     End Property
 
@@ -557,7 +557,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property HurricaneInternalPressure(ByVal hurricaneInternalPressureId As Integer) As Objects.VersionData.HurricaneInternalPressure
         Get
-            Return HurricaneInternalPressures().ItemByKey(Function(d) d.Id = hurricaneInternalPressureId)
+            Return HurricaneInternalPressures().ItemByKey(Function(d) d.HurricaneInternalPressureId = hurricaneInternalPressureId)
         End Get
     End Property
 
@@ -573,7 +573,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property HurricaneMinimumLoadType(ByVal hurricaneMinimumLoadTypeId As Integer) As Objects.VersionData.HurricaneMinimumLoadType
         Get
-            Return HurricaneMinimumLoadTypes().ItemByKey(Function(d) d.Id = hurricaneMinimumLoadTypeId)
+            Return HurricaneMinimumLoadTypes().ItemByKey(Function(d) d.HurricaneMinimumLoadTypeId = hurricaneMinimumLoadTypeId)
         End Get
     End Property
 
@@ -589,7 +589,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property HurricanePressureType(ByVal hurricanePressureTypeId As Integer) As Objects.VersionData.HurricanePressureType
         Get
-            Return HurricanePressureTypes().ItemByKey(Function(d) d.Id = hurricanePressureTypeId)
+            Return HurricanePressureTypes().ItemByKey(Function(d) d.HurricanePressureTypeId = hurricanePressureTypeId)
         End Get
     End Property
 
@@ -605,7 +605,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property HurricaneProtectionType(ByVal hurricaneProtectionTypeId As Integer) As Objects.VersionData.HurricaneProtectionType
         Get
-            Return HurricaneProtectionTypes().ItemByKey(Function(d) d.Id = hurricaneProtectionTypeId)
+            Return HurricaneProtectionTypes().ItemByKey(Function(d) d.HurricaneProtectionTypeId = hurricaneProtectionTypeId)
         End Get
     End Property
 
@@ -621,7 +621,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property HurricaneResistantType(ByVal hurricaneResistantTypeId As Integer) As Objects.VersionData.HurricaneResistantType
         Get
-            Return HurricaneResistantTypes().ItemByKey(Function(d) d.Id = hurricaneResistantTypeId)
+            Return HurricaneResistantTypes().ItemByKey(Function(d) d.HurricaneResistantTypeId = hurricaneResistantTypeId)
         End Get
     End Property
 
@@ -637,7 +637,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property HurricaneRoofType(ByVal hurricaneRoofTypeId As Integer) As Objects.VersionData.HurricaneRoofType
         Get
-            Return HurricaneRoofTypes().ItemByKey(Function(d) d.Id = hurricaneRoofTypeId)
+            Return HurricaneRoofTypes().ItemByKey(Function(d) d.HurricaneRoofTypeId = hurricaneRoofTypeId)
         End Get
     End Property
 
@@ -653,7 +653,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property HurricaneTerritoryExposure(ByVal hurricaneTerritoryExposureId As Integer) As Objects.VersionData.HurricaneTerritoryExposure
         Get
-            Return HurricaneTerritoryExposures().ItemByKey(Function(d) d.Id = hurricaneTerritoryExposureId)
+            Return HurricaneTerritoryExposures().ItemByKey(Function(d) d.HurricaneTerritoryExposureId = hurricaneTerritoryExposureId)
         End Get
     End Property
 
@@ -669,7 +669,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property HurricaneWallConnectionType(ByVal hurricaneWallConnectionTypeId As Integer) As Objects.VersionData.HurricaneWallConnectionType
         Get
-            Return HurricaneWallConnectionTypes().ItemByKey(Function(d) d.Id = hurricaneWallConnectionTypeId)
+            Return HurricaneWallConnectionTypes().ItemByKey(Function(d) d.HurricaneWallConnectionTypeId = hurricaneWallConnectionTypeId)
         End Get
     End Property
 
@@ -685,7 +685,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property HurricaneWaterType(ByVal hurricaneWaterTypeId As Integer) As Objects.VersionData.HurricaneWaterType
         Get
-            Return HurricaneWaterTypes().ItemByKey(Function(d) d.Id = hurricaneWaterTypeId)
+            Return HurricaneWaterTypes().ItemByKey(Function(d) d.HurricaneWaterTypeId = hurricaneWaterTypeId)
         End Get
     End Property
 
@@ -701,7 +701,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property HurricaneWindSpeed(ByVal hurricaneWindSpeedId As Integer) As Objects.VersionData.HurricaneWindSpeed
         Get
-            Return HurricaneWindSpeeds().ItemByKey(Function(d) d.Id = hurricaneWindSpeedId)
+            Return HurricaneWindSpeeds().ItemByKey(Function(d) d.HurricaneWindSpeedId = hurricaneWindSpeedId)
         End Get
     End Property
 
@@ -717,7 +717,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property HurricaneWindSpeedType(ByVal hurricaneWindSpeedTypeId As Integer) As Objects.VersionData.HurricaneWindSpeedType
         Get
-            Return HurricaneWindSpeedTypes().ItemByKey(Function(d) d.Id = hurricaneWindSpeedTypeId)
+            Return HurricaneWindSpeedTypes().ItemByKey(Function(d) d.HurricaneWindSpeedTypeId = hurricaneWindSpeedTypeId)
         End Get
     End Property
 

@@ -11,7 +11,7 @@ Partial Public Class VersionData
         Get
             ' Single-item lookups in this class search the matching list by its Id key and always
             ' read that list with editMode set to False.
-            Return Me.PriorCarrierDurationTypes(False).ItemByKey(Function(i) i.Id = priorCarrierDurationTypeId)
+            Return Me.PriorCarrierDurationTypes(False).ItemByKey(Function(i) i.PriorCarrierDurationTypeId = priorCarrierDurationTypeId)
         End Get
     End Property
 
@@ -22,7 +22,7 @@ Partial Public Class VersionData
     End Property
     Public ReadOnly Property PriorCarrierPreviousInsurer(ByVal previousInsurerId As Integer) As PriorCarrierPreviousInsurer
         Get
-            Return Me.PriorCarrierPreviousInsurers(False).ItemByKey(Function(i) i.Id = previousInsurerId)
+            Return Me.PriorCarrierPreviousInsurers(False).ItemByKey(Function(i) i.PreviousInsurerId = previousInsurerId)
         End Get
     End Property
 
@@ -33,7 +33,7 @@ Partial Public Class VersionData
     End Property
     Public ReadOnly Property PriorCarrierRollover(ByVal PriorCarrierRolloverId As Integer) As PriorCarrierRollover
         Get
-            Return Me.PriorCarrierRollovers(False).ItemByKey(Function(i) i.Id = PriorCarrierRolloverId)
+            Return Me.PriorCarrierRollovers(False).ItemByKey(Function(i) i.PriorCarrierRolloverId = PriorCarrierRolloverId)
         End Get
     End Property
 
@@ -44,7 +44,7 @@ Partial Public Class VersionData
     End Property
     Public ReadOnly Property PriorCarrierType(ByVal PriorCarrierTypeId As Integer) As PriorCarrierType
         Get
-            Return Me.PriorCarrierTypes(False).ItemByKey(Function(i) i.Id = PriorCarrierTypeId)
+            Return Me.PriorCarrierTypes(False).ItemByKey(Function(i) i.PriorCarrierTypeId = PriorCarrierTypeId)
         End Get
     End Property
 
@@ -55,7 +55,7 @@ Partial Public Class VersionData
     End Property
     Public ReadOnly Property ProblemPolicyAccountReason(ByVal ProblemPolicyAccountReasonId As Integer) As ProblemPolicyAccountReason
         Get
-            Return Me.ProblemPolicyAccountReasons(False).ItemByKey(Function(i) i.Id = ProblemPolicyAccountReasonId)
+            Return Me.ProblemPolicyAccountReasons(False).ItemByKey(Function(i) i.ProblemPolicyAccountReasonId = ProblemPolicyAccountReasonId)
         End Get
     End Property
 
@@ -66,7 +66,7 @@ Partial Public Class VersionData
     End Property
     Public ReadOnly Property ProfessionalLiabilityType(ByVal professionalliabilityTypeId As Integer) As ProfessionalLiabilityType
         Get
-            Return Me.ProfessionalLiabilityTypes(False).ItemByKey(Function(i) i.Id = professionalliabilityTypeId)
+            Return Me.ProfessionalLiabilityTypes(False).ItemByKey(Function(i) i.ProfessionalLiabilityTypeId = professionalliabilityTypeId)
         End Get
     End Property
 
@@ -77,7 +77,7 @@ Partial Public Class VersionData
     End Property
     Public ReadOnly Property ProfessionalType(ByVal professionalTypeId As Integer) As ProfessionalType
         Get
-            Return Me.ProfessionalTypes(False).ItemByKey(Function(i) i.Id = professionalTypeId)
+            Return Me.ProfessionalTypes(False).ItemByKey(Function(i) i.ProfessionalTypeId = professionalTypeId)
         End Get
     End Property
 
@@ -88,7 +88,7 @@ Partial Public Class VersionData
     End Property
     Public ReadOnly Property ProgramType(ByVal programTypeId As Integer) As ProgramType
         Get
-            Return Me.ProgramTypes(False).ItemByKey(Function(i) i.Id = programTypeId)
+            Return Me.ProgramTypes(False).ItemByKey(Function(i) i.ProgramTypeId = programTypeId)
         End Get
     End Property
     ''' <summary>
@@ -99,7 +99,7 @@ Partial Public Class VersionData
         Get
             ' True only when exactly one program type has this id and this category. No match
             ' gives False, and so do two or more matching rows.
-            Return Me.ProgramTypes(False).Filter(Function(i) i.Id = programTypeId AndAlso i.Category = categoryTypeId).Count = 1
+            Return Me.ProgramTypes(False).Filter(Function(i) i.ProgramTypeId = programTypeId AndAlso i.Category = categoryTypeId).Count = 1
         End Get
     End Property
 
@@ -197,7 +197,7 @@ Partial Public Class VersionData
     End Property
     Public ReadOnly Property PropertyClassificationType(ByVal propertyClassificationTypeId As Integer) As PropertyClassificationType
         Get
-            Return Me.PropertyClassificationTypes(False).ItemByKey(Function(i) i.Id = propertyClassificationTypeId)
+            Return Me.PropertyClassificationTypes(False).ItemByKey(Function(i) i.PropertyClassificationTypeId = propertyClassificationTypeId)
         End Get
     End Property
 
@@ -208,7 +208,7 @@ Partial Public Class VersionData
     End Property
     Public ReadOnly Property PropertyInspectionConditionProblem(ByVal propertyInspectionConditionProblemId As Integer) As PropertyInspectionConditionProblem
         Get
-            Return Me.PropertyInspectionConditionProblems(False).ItemByKey(Function(i) i.Id = propertyInspectionConditionProblemId)
+            Return Me.PropertyInspectionConditionProblems(False).ItemByKey(Function(i) i.PropertyInspectionConditionProblemId = propertyInspectionConditionProblemId)
         End Get
     End Property
 
@@ -219,7 +219,7 @@ Partial Public Class VersionData
     End Property
     Public ReadOnly Property PropertyInspectionITVProblem(ByVal propertyInspectionITVProblemId As Integer) As PropertyInspectionItvProblem
         Get
-            Return Me.PropertyInspectionITVProblems(False).ItemByKey(Function(i) i.Id = propertyInspectionITVProblemId)
+            Return Me.PropertyInspectionITVProblems(False).ItemByKey(Function(i) i.PropertyInspectionItvProblemId = propertyInspectionITVProblemId)
         End Get
     End Property
 
@@ -230,7 +230,7 @@ Partial Public Class VersionData
     End Property
     Public ReadOnly Property PropertyInspectionVacantSale(ByVal propertyInspectionVacantSaleId As Integer) As PropertyInspectionVacantSale
         Get
-            Return Me.PropertyInspectionVacantSales(False).ItemByKey(Function(i) i.Id = propertyInspectionVacantSaleId)
+            Return Me.PropertyInspectionVacantSales(False).ItemByKey(Function(i) i.PropertyInspectionVacantSaleId = propertyInspectionVacantSaleId)
         End Get
     End Property
 
@@ -241,7 +241,7 @@ Partial Public Class VersionData
     End Property
     Public ReadOnly Property PropertyInspectionVendor(ByVal propertyInspectionVendorId As Integer) As PropertyInspectionVendor
         Get
-            Return Me.PropertyInspectionVendors(False).ItemByKey(Function(i) i.Id = propertyInspectionVendorId)
+            Return Me.PropertyInspectionVendors(False).ItemByKey(Function(i) i.PropertyInspectionVendorId = propertyInspectionVendorId)
         End Get
     End Property
 
@@ -252,7 +252,7 @@ Partial Public Class VersionData
     End Property
     Public ReadOnly Property PropertyInterestType(ByVal propertyinterestTypeId As Integer) As PropertyInterestType
         Get
-            Return Me.PropertyInterestTypes(False).ItemByKey(Function(i) i.Id = propertyinterestTypeId)
+            Return Me.PropertyInterestTypes(False).ItemByKey(Function(i) i.PropertyInterestTypeId = propertyinterestTypeId)
         End Get
     End Property
 
@@ -263,7 +263,7 @@ Partial Public Class VersionData
     End Property
     Public ReadOnly Property ProtectionClass(ByVal protectionClassId As Integer) As ProtectionClass
         Get
-            Return Me.ProtectionClasses(False).ItemByKey(Function(i) i.Id = protectionClassId)
+            Return Me.ProtectionClasses(False).ItemByKey(Function(i) i.ProtectionClassId = protectionClassId)
         End Get
     End Property
 
@@ -274,7 +274,7 @@ Partial Public Class VersionData
     End Property
     Public ReadOnly Property ProtectiveDeviceConnectionType(ByVal ProtectiveDeviceConnectionTypeId As Integer) As ProtectiveDeviceConnectionType
         Get
-            Return Me.ProtectiveDeviceConnectionTypes(False).ItemByKey(Function(i) i.Id = ProtectiveDeviceConnectionTypeId)
+            Return Me.ProtectiveDeviceConnectionTypes(False).ItemByKey(Function(i) i.ProtectiveDeviceConnectionTypeId = ProtectiveDeviceConnectionTypeId)
         End Get
     End Property
 
@@ -285,7 +285,7 @@ Partial Public Class VersionData
     End Property
     Public ReadOnly Property ProtectiveDeviceConstructionType(ByVal ProtectiveDeviceConstructionTypeId As Integer) As ProtectiveDeviceConstructionType
         Get
-            Return Me.ProtectiveDeviceConstructionTypes(False).ItemByKey(Function(i) i.Id = ProtectiveDeviceConstructionTypeId)
+            Return Me.ProtectiveDeviceConstructionTypes(False).ItemByKey(Function(i) i.ProtectiveDeviceConstructionTypeId = ProtectiveDeviceConstructionTypeId)
         End Get
     End Property
 
@@ -296,7 +296,7 @@ Partial Public Class VersionData
     End Property
     Public ReadOnly Property ProtectiveDeviceType(ByVal protectiveDeviceTypeId As Integer) As ProtectiveDeviceType
         Get
-            Return Me.ProtectiveDeviceTypes(False).ItemByKey(Function(i) i.Id = protectiveDeviceTypeId)
+            Return Me.ProtectiveDeviceTypes(False).ItemByKey(Function(i) i.ProtectiveDeviceTypeId = protectiveDeviceTypeId)
         End Get
     End Property
 
@@ -316,7 +316,7 @@ Partial Public Class VersionData
     End Property
     Public ReadOnly Property ProtectiveDeviceTypeClassification(ByVal protectiveDeviceTypeClassificationId As Integer) As ProtectiveDeviceTypeClassification
         Get
-            Return Me.ProtectiveDeviceTypeClassifications(False).ItemByKey(Function(i) i.Id = protectiveDeviceTypeClassificationId)
+            Return Me.ProtectiveDeviceTypeClassifications(False).ItemByKey(Function(i) i.ProtectiveDeviceTypeClassificationId = protectiveDeviceTypeClassificationId)
         End Get
     End Property
 
@@ -327,7 +327,7 @@ Partial Public Class VersionData
     End Property
     Public ReadOnly Property PublicProtectionType(ByVal publicProtectionTypeId As Integer) As PublicProtectionType
         Get
-            Return Me.PublicProtectionTypes(False).ItemByKey(Function(i) i.Id = publicProtectionTypeId)
+            Return Me.PublicProtectionTypes(False).ItemByKey(Function(i) i.PublicProtectionTypeId = publicProtectionTypeId)
         End Get
     End Property
 
@@ -338,7 +338,7 @@ Partial Public Class VersionData
     End Property
     Public ReadOnly Property PurchaseType(ByVal purchaseTypeId As Integer) As PurchaseType
         Get
-            Return Me.PurchaseTypes(False).ItemByKey(Function(i) i.Id = purchaseTypeId)
+            Return Me.PurchaseTypes(False).ItemByKey(Function(i) i.PurchaseTypeId = purchaseTypeId)
         End Get
     End Property
 
@@ -349,7 +349,7 @@ Partial Public Class VersionData
     End Property
     Public ReadOnly Property QuestionnaireRiskType(ByVal questionnaireRiskTypeId As Integer) As QuestionnaireRiskType
         Get
-            Return Me.QuestionnaireRiskTypes(False).ItemByKey(Function(i) i.Id = questionnaireRiskTypeId)
+            Return Me.QuestionnaireRiskTypes(False).ItemByKey(Function(i) i.QuestionnaireRiskTypeId = questionnaireRiskTypeId)
         End Get
     End Property
 

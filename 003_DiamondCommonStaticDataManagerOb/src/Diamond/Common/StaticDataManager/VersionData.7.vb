@@ -37,7 +37,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' A basis type that exists under a different coverage code is not returned here,
                 ' even when its Id matches basisTypeId.
-                Return Me.BasisTypesFilteredByCoverageCodeId(coverageCodeId).ItemByKey(Function(item As Objects.VersionData.BasisType) item.Id = basisTypeId)
+                Return Me.BasisTypesFilteredByCoverageCodeId(coverageCodeId).ItemByKey(Function(item As Objects.VersionData.BasisType) item.BasisTypeId = basisTypeId)
             End Get
         End Property
 
@@ -53,7 +53,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             ByVal BCEGCodeId As Integer) _
             As Objects.VersionData.BCEGCode
             Get
-                Return Me.BCEGCodes.ItemByKey(Function(item As Objects.VersionData.BCEGCode) item.Id = BCEGCodeId)
+                Return Me.BCEGCodes.ItemByKey(Function(item As Objects.VersionData.BCEGCode) item.BCEGCodeId = BCEGCodeId)
             End Get
         End Property
 
@@ -69,7 +69,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             ByVal bcegTypeId As Integer) _
             As Objects.VersionData.BCEGType
             Get
-                Return Me.BCEGTypes.ItemByKey(Function(item As Objects.VersionData.BCEGType) item.Id = bcegTypeId)
+                Return Me.BCEGTypes.ItemByKey(Function(item As Objects.VersionData.BCEGType) item.BCEGTypeId = bcegTypeId)
             End Get
         End Property
 
@@ -134,7 +134,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' A bill-to id resolves only when that entry also belongs to the given term and
                 ' bill method. The same id under another pair is not found.
-                Return Me.BillTos(policyTermId, billMethodId).ItemByKey(Function(item As Objects.VersionData.BillTo) item.Id = billToId)
+                Return Me.BillTos(policyTermId, billMethodId).ItemByKey(Function(item As Objects.VersionData.BillTo) item.BillToId = billToId)
             End Get
         End Property
 
@@ -151,7 +151,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         ByVal blanketRatingOptionTypeId As Integer) _
         As Objects.VersionData.BlanketRatingOptionType
             Get
-                Return Me.BlanketRatingOptionTypes.ItemByKey(Function(item As Objects.VersionData.BlanketRatingOptionType) item.Id = blanketRatingOptionTypeId)
+                Return Me.BlanketRatingOptionTypes.ItemByKey(Function(item As Objects.VersionData.BlanketRatingOptionType) item.BlanketRatingOptionTypeId = blanketRatingOptionTypeId)
             End Get
         End Property
 
@@ -175,7 +175,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             ByVal bodyTypeId As Integer) _
             As Objects.VersionData.BodyType
             Get
-                Return Me.BodyTypes.ItemByKey(Function(item As Objects.VersionData.BodyType) item.Id = bodyTypeId)
+                Return Me.BodyTypes.ItemByKey(Function(item As Objects.VersionData.BodyType) item.BodyTypeId = bodyTypeId)
             End Get
         End Property
 
@@ -212,7 +212,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' No species filter is applied, so any breed id resolves whatever its species.
                 ' Callers that need a species check must compare SpeciesTypeId themselves.
-                Return Me.BreedTypes.ItemByKey(Function(item As Objects.VersionData.BreedType) item.Id = breedtypeId)
+                Return Me.BreedTypes.ItemByKey(Function(item As Objects.VersionData.BreedType) item.BreedTypeId = breedtypeId)
             End Get
         End Property
 
@@ -228,7 +228,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             ByVal buildingHeightTypeId As Integer) _
             As Objects.VersionData.BuildingHeightType
             Get
-                Return Me.BuildingHeightTypes.ItemByKey(Function(item As Objects.VersionData.BuildingHeightType) item.Id = buildingHeightTypeId)
+                Return Me.BuildingHeightTypes.ItemByKey(Function(item As Objects.VersionData.BuildingHeightType) item.BuildingHeightTypeId = buildingHeightTypeId)
             End Get
         End Property
 
@@ -244,7 +244,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             ByVal bureauTypeId As Integer) _
             As Objects.VersionData.BureauType
             Get
-                Return Me.BureauTypes.ItemByKey(Function(item As Objects.VersionData.BureauType) item.Id = bureauTypeId)
+                Return Me.BureauTypes.ItemByKey(Function(item As Objects.VersionData.BureauType) item.BureauTypeId = bureauTypeId)
             End Get
         End Property
 
@@ -260,7 +260,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             ByVal BurglaryAlarmSystemTypeId As Integer) _
             As Objects.VersionData.BurglaryAlarmSystemType
             Get
-                Return Me.BurglaryAlarmSystemTypes.ItemByKey(Function(item As Objects.VersionData.BurglaryAlarmSystemType) item.Id = BurglaryAlarmSystemTypeId)
+                Return Me.BurglaryAlarmSystemTypes.ItemByKey(Function(item As Objects.VersionData.BurglaryAlarmSystemType) item.BurglaryAlarmSystemTypeId = BurglaryAlarmSystemTypeId)
             End Get
         End Property
 
@@ -280,7 +280,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 Return Me.BurglaryRobberyProtectiveSafeguardTypes.ItemByKey( _
                     Function(item As Objects.VersionData.BurglaryRobberyProtectiveSafeguardType) _
-                        item.Id = BurglaryRobberyProtectiveSafeguardTypeId)
+                        item.BurglaryRobberyProtectiveSafeguardTypeId = BurglaryRobberyProtectiveSafeguardTypeId)
             End Get
         End Property
 
@@ -301,7 +301,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 Return Me.BusinessIncomeTypes.ItemByKey( _
                     Function(item As Objects.VersionData.BusinessIncomeType) _
-                        item.Id = businessIncomeTypeId)
+                        item.BusinessIncomeTypeId = businessIncomeTypeId)
             End Get
         End Property
 
@@ -318,8 +318,8 @@ Namespace Global.Diamond.Common.StaticDataManager
                 As Objects.VersionData.BusinessPropertyLimit
             Get
                 ' The lambda's parameter type is not written. It is inferred from the element type
-                ' of BusinessPropertyLimits, so item.Id binds to whatever that collection holds.
-                Return BusinessPropertyLimits.ItemByKey(Function(item) item.Id = businessPropertyLimitId)
+                ' of BusinessPropertyLimits, so item.BusinessIncomeTypeId binds to whatever that collection holds.
+                Return BusinessPropertyLimits.ItemByKey(Function(item) item.BusinessIncomeTypeId = businessPropertyLimitId)
             End Get
         End Property
 
@@ -335,7 +335,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 Return Me.BusinessPropertyTypes.ItemByKey( _
                     Function(item As Objects.VersionData.BusinessPropertyType) _
-                        item.Id = businessPropertyTypeId)
+                        item.BusinessPropertyTypeId = businessPropertyTypeId)
             End Get
         End Property
 
@@ -353,7 +353,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 Return Me.BusinessPursuitTypes.ItemByKey( _
                     Function(item As Objects.VersionData.BusinessPursuitType) _
-                        item.Id = businessPursuitTypeId)
+                        item.BusinessPursuitTypeId = businessPursuitTypeId)
             End Get
         End Property
 
@@ -369,7 +369,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 Return Me.BusinessTypes.ItemByKey( _
                     Function(item As Objects.VersionData.BusinessType) _
-                        item.Id = businessTypeId)
+                        item.BusinessTypeId = businessTypeId)
             End Get
         End Property
 
@@ -385,7 +385,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 Return Me.BusinessUseCodeTypes.ItemByKey( _
                     Function(item As Objects.VersionData.BusinessUseCodeType) _
-                        item.Id = businessUseCodeTypeId)
+                        item.BusinessUseCodeTypeId = businessUseCodeTypeId)
             End Get
         End Property
 
@@ -402,7 +402,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             ByVal catastropheexposureTypeId As Integer) _
             As Objects.VersionData.CatastropheExposureType
             Get
-                Return Me.CatastropheExposureTypes.ItemByKey(Function(item As Objects.VersionData.CatastropheExposureType) item.Id = catastropheexposureTypeId)
+                Return Me.CatastropheExposureTypes.ItemByKey(Function(item As Objects.VersionData.CatastropheExposureType) item.CatastropheExposureTypeId = catastropheexposureTypeId)
             End Get
         End Property
 
@@ -419,7 +419,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             ByVal causeOfLossTypeId As Integer) _
             As Objects.VersionData.CauseOfLossType
             Get
-                Return Me.CauseOfLossTypes.ItemByKey(Function(item As Objects.VersionData.CauseOfLossType) item.Id = causeOfLossTypeId)
+                Return Me.CauseOfLossTypes.ItemByKey(Function(item As Objects.VersionData.CauseOfLossType) item.CauseOfLossTypeId = causeOfLossTypeId)
             End Get
         End Property
 
@@ -440,7 +440,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             As Objects.VersionData.CCType
             Get
                 ' Searches the full CCTypes list by Id, with no further filter.
-                Return Me.CCTypes.ItemByKey(Function(item As Objects.VersionData.CCType) item.Id = ccTypeId)
+                Return Me.CCTypes.ItemByKey(Function(item As Objects.VersionData.CCType) item.CCTypeId = ccTypeId)
             End Get
         End Property
 
@@ -473,7 +473,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' Lookup across all certification types. No category filter is applied, so an id
                 ' from any category resolves.
-                Return Me.CertificationTypes.ItemByKey(Function(item As Objects.VersionData.CertificationType) item.Id = certificationTypeId)
+                Return Me.CertificationTypes.ItemByKey(Function(item As Objects.VersionData.CertificationType) item.CertificationTypeId = certificationTypeId)
             End Get
         End Property
 
@@ -489,7 +489,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             ByVal ChecklistTypeId As Integer) _
             As Objects.VersionData.ChecklistType
             Get
-                Return Me.ChecklistTypes.ItemByKey(Function(item As Objects.VersionData.ChecklistType) item.Id = ChecklistTypeId)
+                Return Me.ChecklistTypes.ItemByKey(Function(item As Objects.VersionData.ChecklistType) item.ChecklistTypeID = ChecklistTypeId)
             End Get
         End Property
 
@@ -509,7 +509,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             ByVal CityLimitsTypeId As Integer) _
             As Objects.VersionData.CityLimitsType
             Get
-                Return Me.CityLimitsTypes.ItemByKey(Function(item As Objects.VersionData.CityLimitsType) item.Id = CityLimitsTypeId)
+                Return Me.CityLimitsTypes.ItemByKey(Function(item As Objects.VersionData.CityLimitsType) item.CityLimitsTypeId = CityLimitsTypeId)
             End Get
         End Property
 
@@ -548,7 +548,7 @@ Namespace Global.Diamond.Common.StaticDataManager
                 ' The Nothing test comes first. AndAlso short-circuits, so Count is never read on
                 ' Nothing. An empty subset skips the key search entirely.
                 If Not filteredPeriodTypes Is Nothing AndAlso filteredPeriodTypes.Count > 0 Then
-                    Return filteredPeriodTypes.ItemByKey(Function(item As Objects.VersionData.CivilAuthorityIncreasedCoveragePeriodType) item.Id = civilAuthorityIncreasedCoveragePeriodTypeId)
+                    Return filteredPeriodTypes.ItemByKey(Function(item As Objects.VersionData.CivilAuthorityIncreasedCoveragePeriodType) item.CivilAuthorityIncreasedCoveragePeriodTypeId = civilAuthorityIncreasedCoveragePeriodTypeId)
                 Else
                     ' Returned when the indemnity option type has no period types. Callers must
                     ' handle Nothing here.
@@ -569,7 +569,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             ByVal claimAppraisalInstructionId As Integer) _
             As Objects.VersionData.ClaimAppraisalInstruction
             Get
-                Return Me.ClaimAppraisalInstructions.ItemByKey(Function(item As Objects.VersionData.ClaimAppraisalInstruction) item.Id = claimAppraisalInstructionId)
+                Return Me.ClaimAppraisalInstructions.ItemByKey(Function(item As Objects.VersionData.ClaimAppraisalInstruction) item.ClaimAppraisalInstructionId = claimAppraisalInstructionId)
             End Get
         End Property
 
@@ -585,7 +585,7 @@ Namespace Global.Diamond.Common.StaticDataManager
                 ByVal claimAppraisalStatusId As Integer) _
                 As Objects.VersionData.ClaimAppraisalStatus
             Get
-                Return Me.ClaimAppraisalStatuses.ItemByKey(Function(item As Objects.VersionData.ClaimAppraisalStatus) item.Id = claimAppraisalStatusId)
+                Return Me.ClaimAppraisalStatuses.ItemByKey(Function(item As Objects.VersionData.ClaimAppraisalStatus) item.ClaimAppraisalStatusId = claimAppraisalStatusId)
             End Get
         End Property
 
@@ -601,7 +601,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             ByVal claimAppraisalTypeId As Integer) _
             As Objects.VersionData.ClaimAppraisalType
             Get
-                Return Me.ClaimAppraisalTypes.ItemByKey(Function(item As Objects.VersionData.ClaimAppraisalType) item.Id = claimAppraisalTypeId)
+                Return Me.ClaimAppraisalTypes.ItemByKey(Function(item As Objects.VersionData.ClaimAppraisalType) item.ClaimAppraisalTypeId = claimAppraisalTypeId)
             End Get
         End Property
 
@@ -620,7 +620,7 @@ Namespace Global.Diamond.Common.StaticDataManager
                 ' Reads the backing field directly rather than the ClaimBodyTypes property. This
                 ' matches the property today because the property returns the field unchanged. Any
                 ' logic later added to that getter would be bypassed here.
-                Return Me.m_ClaimBodyTypes.ItemByKey(Function(item As Objects.VersionData.ClaimBodyType) item.Id = claimBodyTypeId)
+                Return Me.m_ClaimBodyTypes.ItemByKey(Function(item As Objects.VersionData.ClaimBodyType) item.ClaimBodyTypeId = claimBodyTypeId)
             End Get
         End Property
 
@@ -640,7 +640,7 @@ Namespace Global.Diamond.Common.StaticDataManager
                 ' the ClaimCloseIssueTypes getter would not apply to this lookup.
                 Return Me.m_ClaimCloseIssueTypes.ItemByKey( _
                 Function(item As Objects.VersionData.ClaimCloseIssueType) _
-                    item.Id = ClaimCloseIssueTypeId)
+                    item.ClaimCloseIssueTypeId = ClaimCloseIssueTypeId)
             End Get
         End Property
 
@@ -657,7 +657,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             As Objects.VersionData.ClaimClueDisp
             Get
                 Return Me.ClaimClueDisps.ItemByKey(Function(item As Objects.VersionData.ClaimClueDisp) _
-                    item.Id = claimClueDispId)
+                    item.ClaimClueDispId = claimClueDispId)
             End Get
         End Property
 
@@ -679,7 +679,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 Return Me.ClaimConditionCategories.ItemByKey( _
                 Function(item As Objects.VersionData.ClaimConditionCategoryType) _
-                    item.Id = claimConditionCategoryId)
+                    item.ClaimConditionCategoryTypeId = claimConditionCategoryId)
             End Get
         End Property
 
@@ -701,7 +701,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 Return Me.ClaimConditions.ItemByKey( _
                 Function(item As Objects.VersionData.ClaimConditionType) _
-                    item.Id = claimConditionTypeId)
+                    item.ClaimConditionTypeId = claimConditionTypeId)
             End Get
         End Property
 
@@ -735,7 +735,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 Return Me.ClaimDenialReasons.ItemByKey( _
             Function(item As Objects.VersionData.ClaimDenialReason) _
-                item.Id = claimDenialReasonId)
+                item.ClaimDenialReasonId = claimDenialReasonId)
             End Get
         End Property
 
@@ -753,7 +753,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             ByVal claimFaultId As Integer) _
             As Objects.VersionData.ClaimFault
             Get
-                Return Me.ClaimFaults.ItemByKey(Function(item As Objects.VersionData.ClaimFault) item.Id = claimFaultId)
+                Return Me.ClaimFaults.ItemByKey(Function(item As Objects.VersionData.ClaimFault) item.ClaimFaultId = claimFaultId)
             End Get
         End Property
 
@@ -775,7 +775,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' Searches the full ClaimForms list by Id. The parameter is named claimFormsId to
                 ' match the element type.
-                Return Me.ClaimForms.ItemByKey(Function(item As Objects.VersionData.ClaimForms) item.Id = claimFormsId)
+                Return Me.ClaimForms.ItemByKey(Function(item As Objects.VersionData.ClaimForms) item.ClaimFormsId = claimFormsId)
             End Get
         End Property
 
