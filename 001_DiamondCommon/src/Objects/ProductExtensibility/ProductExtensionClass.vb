@@ -7,7 +7,7 @@ Namespace Objects.ProductExtensibility
     ''' </summary>
     <Serializable(),
     DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0"),
-     Attributes.DataTable("Connection_Company", "ProductExtensionClass",, "productextensionclass_id")>
+     Attributes.DataTable("Connection_Company", "ProductExtensionClass", "", "productextensionclass_id")>
     Public Class ProductExtensionClass
         Inherits InsObject
 

@@ -10,7 +10,7 @@ Namespace Objects.ProductExtensibility
     ''' </summary>
     <Serializable(),
     DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0"),
-     Attributes.DataTable("Connection_Company", "ProductExtensionImport",, "productextensionimport_id")>
+     Attributes.DataTable("Connection_Company", "ProductExtensionImport", "", "productextensionimport_id")>
     Public Class ProductExtensionImport
         Inherits InsObject
 

@@ -8,7 +8,7 @@ Namespace Objects.ProductExtensibility
     ''' </summary>
     <Serializable(),
     DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0"),
-     Attributes.DataTable("Connection_Company", "ProductExtensionReference",, "productextensionreference_id")>
+     Attributes.DataTable("Connection_Company", "ProductExtensionReference", "", "productextensionreference_id")>
     Public Class ProductExtensionReference
         Inherits InsObject
 

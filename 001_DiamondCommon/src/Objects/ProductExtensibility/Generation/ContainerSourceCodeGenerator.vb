@@ -28,16 +28,16 @@ Namespace Objects.ProductExtensibility.Generation
             ValidateLanguage()
         End Sub
 
-        Private ReadOnly Property Language() As Enums.ProductExtension.CompileLanguageType
+        Private ReadOnly Property Language() As Composer.Enums.ProductExtension.CompileLanguageType
             Get
                 ' A missing assembly falls back to VB.NET.
-                Return If(Assembly?.CompileLanguageTypeId, Enums.ProductExtension.CompileLanguageType.VBNET)
+                Return If(Assembly?.CompileLanguageTypeId, Composer.Enums.ProductExtension.CompileLanguageType.VBNET)
             End Get
         End Property
 
         Private ReadOnly Property IsCSharp() As Boolean
             Get
-                Return Language = Enums.ProductExtension.CompileLanguageType.CSHARP
+                Return Language = Composer.Enums.ProductExtension.CompileLanguageType.CSHARP
             End Get
         End Property
 
@@ -383,9 +383,9 @@ Namespace Objects.ProductExtensibility.Generation
 
             Select Case Language
 
-                Case Enums.ProductExtension.CompileLanguageType.CSHARP
+                Case Composer.Enums.ProductExtension.CompileLanguageType.CSHARP
                     footer = BuildCSharpFooter()
-                Case Enums.ProductExtension.CompileLanguageType.VBNET
+                Case Composer.Enums.ProductExtension.CompileLanguageType.VBNET
                     footer = BuildVBFooter()
             End Select
 
@@ -453,9 +453,9 @@ Namespace Objects.ProductExtensibility.Generation
             ' NA is rejected in the constructor. A language other than C# or VB gets no extension.
             Select Case Language
 
-                Case Enums.ProductExtension.CompileLanguageType.CSHARP
+                Case Composer.Enums.ProductExtension.CompileLanguageType.CSHARP
                     returnValue &= ".cs"
-                Case Enums.ProductExtension.CompileLanguageType.VBNET
+                Case Composer.Enums.ProductExtension.CompileLanguageType.VBNET
                     returnValue &= ".vb"
             End Select
 
@@ -467,9 +467,9 @@ Namespace Objects.ProductExtensibility.Generation
 
             Select Case Language
 
-                Case Enums.ProductExtension.CompileLanguageType.CSHARP
+                Case Composer.Enums.ProductExtension.CompileLanguageType.CSHARP
                     header = BuildCSharpHeader()
-                Case Enums.ProductExtension.CompileLanguageType.VBNET
+                Case Composer.Enums.ProductExtension.CompileLanguageType.VBNET
                     header = BuildVBHeader()
             End Select
 
@@ -656,7 +656,7 @@ Namespace Objects.ProductExtensibility.Generation
         End Function
 
         Private Sub ValidateLanguage()
-            If Language = Enums.ProductExtension.CompileLanguageType.NA Then Throw New InvalidEnumArgumentException("This class is not supported by the source generator.")
+            If Language = Composer.Enums.ProductExtension.CompileLanguageType.NA Then Throw New InvalidEnumArgumentException("This class is not supported by the source generator.")
         End Sub
 
     End Class
