@@ -9,7 +9,10 @@ Public Class WebTests
     ' tab holds one configurable control (it has a Layout).
     Private Shared ReadOnly VersionXml As XElement =
         <WebVersion WebVersionId="12" Description="Auto" CompanyId="1" StateId="5" LobId="7"
-            EffectiveDate="01/01/2026" ExpirationDate="12/31/2026" SiteId="3">
+            EffectiveDate="01/01/2026" ExpirationDate="12/31/2026" RenewalEffectiveDate="02/01/2026" SiteId="3">
+            <AgencyViewConfig ShowSaveExitButton="true" PolicyBridgingTabStripIndex="2">
+                <AgencyViewTopConfig ShowTabs="false"/>
+            </AgencyViewConfig>
             <WebWorkflow WebWorkflowId="1" DisplayType="Tab" Description="Quote">
                 <WebTab Title="Client">
                     <WebControl WebControlId="5" ConfigName="ClientInfo" Title="ClientInfo" AssemblyNamespace="Site.Controls">
@@ -57,6 +60,7 @@ Public Class WebTests
         Assert.True(version.IsAvailableForWorkflowTypeId(1, 5, 7, startDate, endDate, False, 3, WorkflowTypes.Quote))
         Assert.False(version.IsAvailableForWorkflowTypeId(1, 5, 7, startDate, endDate, False, 3, WorkflowTypes.Application))
         Assert.False(version.IsAvailableForWorkflowTypeId(1, 5, 7, startDate, New Date(2027, 1, 31), False, 3, WorkflowTypes.Quote))
+        Assert.False(version.IsAvailableForWorkflowTypeId(1, 5, 7, New Date(2026, 1, 15), endDate, True, 3, WorkflowTypes.Quote))
     End Sub
 
     <Fact>
@@ -66,6 +70,15 @@ Public Class WebTests
 
         Assert.True(version.IsConfiguredForCompanyStateLob(3, 9, 7))
         Assert.False(version.IsConfiguredForCompanyStateLob(3, 9, 8))
+    End Sub
+
+    <Fact>
+    Public Sub AgencyViewConfigIsReadFromVersionXml()
+        Dim config As AgencyViewConfig = LoadVersion().AgencyViewConfig
+
+        Assert.True(config.ShowSaveExitButton)
+        Assert.Equal(2, config.PolicyBridgingTabStripIndex)
+        Assert.False(config.AgencyViewTopConfig.ShowTabs)
     End Sub
 
     <Fact>

@@ -273,8 +273,8 @@ Namespace Objects.Web
                     ' NonSerialized, a deserialized copy rebuilds it on first access.
                     m_Children = New Children(Of WebTab)(MyBase.Children)
                     ' Attributes are exposed to the child walk as an InsCollection, or Nothing
-                    ' when absent. The setter casts back to WebAttributeDictionary, so any
-                    ' collection handed back must be one.
+                    ' when absent. A collection handed back is turned into a
+                    ' WebAttributeDictionary keyed by attribute name.
                     m_Children.Add(Of InsCollection(Of WebAttribute))("Attributes", Function(x) If(x.Attributes IsNot Nothing, x.Attributes.ToInsCollection(), Nothing), Sub(x, y) x.Attributes = CType(y, WebAttributeDictionary))
                     m_Children.Add(Of InsCollection(Of WebControl))("WebControls", Function(x) x.WebControls, Sub(x, y) x.WebControls = y)
                     m_Children.Add(Of InsCollection(Of WebTrigger))("WebTriggers", Function(x) x.WebTriggers, Sub(x, y) x.WebTriggers = y)

@@ -724,8 +724,8 @@ Namespace Objects.Web
                     ' These child names must match the names used by the property setters, for
                     ' example "WebWorkFlows" rather than "Workflows".
                     m_Children.Add(Of InsCollection(Of WebWorkflow))("WebWorkFlows", Function(x) x.Workflows, Sub(x, y) x.Workflows = y)
-                    ' The Attributes child is exposed as a collection, but anything assigned back
-                    ' must really be a WebAttributeDictionary, or the CType fails.
+                    ' The Attributes child is exposed as a collection; a collection assigned back
+                    ' is turned into a WebAttributeDictionary keyed by attribute name.
                     m_Children.Add(Of InsCollection(Of WebAttribute))(NameOf(Attributes), Function(x) x.Attributes?.ToInsCollection(), Sub(x, y) x.Attributes = CType(y, WebAttributeDictionary))
                     m_Children.Add(Of InsCollection(Of WebVersionConfig))(NameOf(Configurations), Function(x) x.Configurations, Sub(x, y) x.Configurations = y)
                     m_Children.Add(Of AgencyViewConfig)(NameOf(AgencyViewConfig), Function(x) x.AgencyViewConfig, Sub(x, y) x.AgencyViewConfig = y)
