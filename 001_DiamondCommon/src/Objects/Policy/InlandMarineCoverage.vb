@@ -256,7 +256,7 @@ Namespace Objects.Policy
 		Public Function ParentUnitNumFieldName() As String Implements IPDetParentObjSupportNums.ParentUnitNumFieldName
 			Return "coverage_num"
 		End Function
-		Public Sub SetParentNums(parentDatas() As DataObjects.ParentData) Implements IPDetObjSupportNums.SetParentNums
+		Public Sub SetParentNums(parentDatas() As ParentData) Implements IPDetObjSupportNums.SetParentNums
 			Throw New NotImplementedException
 		End Sub
 #End Region
@@ -940,6 +940,8 @@ Namespace Objects.Policy
 		''' </summary>
 		<NonSerialized()>
 		Private m_Children As Children(Of InlandMarineCoverage)
+		<DataMember(Name:="InclusionsExclusions", EmitDefaultValue:=False)>
+		Protected m_InclusionsExclusions As InsCollection(Of InclusionExclusion)
 		Public Overrides ReadOnly Property Children As Children
 			Get
 				If m_Children Is Nothing Then

@@ -6,11 +6,15 @@ Namespace Objects.ThirdParty.IIX.MVR
     ''' <summary>
     ''' IIX Request Packet is a Holder for Application level information.
     ''' </summary>
-    <DataContract(Name:="IIX_MVR_RequestPacket", [Namespace]:=Instantiator.Namespace)>
+    <DataContract(Name:="IIX_MVR_RequestPacket", [Namespace]:=Diamond.Common.Objects.SerializationNameSpace)>
     Partial Public Class RequestPacket
         Inherits InsObject
 
 #Region " Declarations "
+
+        <DataMember(Name:="Entities", EmitDefaultValue:=True)>
+        Private m_Entities As InsCollection(Of Entity)
+
 #End Region
 
 #Region " Properties "
