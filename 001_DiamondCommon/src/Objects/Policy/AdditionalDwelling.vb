@@ -86,6 +86,9 @@ Namespace Objects.Policy
             Return "additionaldwelling_num"
         End Function
 
+        Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+        End Sub
+
 
         Public Property LocationNum As Integer Implements IPDetObjWithPackageUnitNum.LocationNum
             Get

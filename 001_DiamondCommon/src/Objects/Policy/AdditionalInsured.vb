@@ -22,7 +22,7 @@ Partial Public Class AdditionalInsured
     <DataField("additionalinsured_num")>
     <DataMember(Name:="AdditionalInsuredNum", EmitDefaultValue:=False)>
 	Protected m_AdditionalInsuredNum As IdValue
-	Public Property UnitNum As IdValue
+	Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
         Get
             ' Created on first read, so UnitNum never returns Nothing, even when deserialization
             ' left the member out.
@@ -153,6 +153,9 @@ Partial Public Class AdditionalInsured
     Public Function ParentUnitNumFieldName() As String Implements IObjWithUnitNum.ParentUnitNumFieldName
         Return "additionalinsured_num"
     End Function
+
+    Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+    End Sub
 
     ''' <summary>
     ''' Blank or whitespace-only strings become Nothing, so EmitDefaultValue:=False drops them from

@@ -106,7 +106,7 @@ Namespace Objects.Policy
             Return InsObjectBase.GenerateCoverageCodeIds(Coverages)
         End Function
 
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If m_AdditionalInterestNum Is Nothing Then
                     m_AdditionalInterestNum = New IdValue()

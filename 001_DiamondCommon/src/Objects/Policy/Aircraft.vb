@@ -222,7 +222,7 @@ Namespace Objects.Policy
         ''' <summary>
         '''     Unit Number Property.
         ''' </summary>
-        Public Property UnitNum() As IdValue
+        Public Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 ' The first read allocates an IdValue, so callers never get Nothing. After that
                 ' read the field is no longer Nothing, and EmitDefaultValue:=False no longer omits

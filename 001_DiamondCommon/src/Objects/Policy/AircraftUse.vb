@@ -109,7 +109,7 @@ Partial Public Class AircraftUse
     ''' The getter always returns Nothing and the setter discards its value, so UnitNum cannot
     ''' identify this row.
     ''' </summary>
-    Public Property UnitNum() As IdValue
+    Public Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
         Get
             Return Nothing
         End Get

@@ -57,12 +57,15 @@ Namespace Objects.Policy
             Return "applicant_num"
         End Function
 
+        Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+        End Sub
+
         ''' <summary>
         ''' Shadows, so code that holds the base type reaches the base member, not this one. The
         ''' getter creates an empty IdValue on demand, so it never returns Nothing, even after being
         ''' set to Nothing.
         ''' </summary>
-        Public Shadows Property UnitNum As IdValue
+        Public Shadows Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If m_ApplicantNum Is Nothing Then
                     m_ApplicantNum = New IdValue()

@@ -55,7 +55,7 @@ Public Class AutoSymbol
 
 #End Region
 
-    Public Overridable Property UnitNum As IdValue
+    Public Overridable Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
         Get
             ' Created on first read, so UnitNum never returns Nothing.
             If m_AutoSymbolNum Is Nothing Then m_AutoSymbolNum = New IdValue

@@ -61,7 +61,7 @@ Public Class AutoSymbolDescription
     ''' The getter creates an IdValue on first read, so it never returns Nothing, even after the
     ''' setter stores Nothing.
     ''' </summary>
-    Public Overridable Property UnitNum As IdValue
+    Public Overridable Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
         Get
             If (Object.ReferenceEquals(Me.m_AutoSymbolDescriptionNum, Nothing)) Then
                 Me.m_AutoSymbolDescriptionNum = New IdValue

@@ -163,6 +163,9 @@ Public Class BarnBuilding
     Public Function ParentUnitNumFieldName() As String Implements IObjWithUnitNum.ParentUnitNumFieldName
         Return "farmbarnbuilding_num"
     End Function
+
+    Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+    End Sub
     ''' <summary>
     ''' DisplayNum is the interface name. The value is stored and reported as
     ''' FarmBarnBuildingDisplayNum, matching its DataMember.
@@ -287,7 +290,7 @@ Public Class BarnBuilding
     ''' FarmProtectionClassTypeId. This integer id is kept apart from the string ProtectionClass,
     ''' which is the member IPDetObjWithProtectionClass uses.
     ''' </summary>
-    Public Property ProtectionClassId() As Integer
+    Public Property ProtectionClassId() As Integer Implements Interfaces.IPDetObjWithProtectionClass.ProtectionClassId
         Get
             Return m_FarmProtectionClassTypeId
         End Get

@@ -17,7 +17,7 @@ Partial Public Class BlanketRating
     <DataField("blanketrating_num")>
     <DataMember(Name:="BlanketRatingNum", EmitDefaultValue:=False)>
     Protected m_BlanketRatingNum As IdValue
-    Public Property UnitNum As IdValue
+    Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
         Get
             If m_BlanketRatingNum Is Nothing Then m_BlanketRatingNum = New IdValue
 
@@ -94,6 +94,9 @@ Partial Public Class BlanketRating
     Public Function ParentUnitNumFieldName() As String Implements IObjWithUnitNum.ParentUnitNumFieldName
         Return "blanketrating_num"
     End Function
+
+    Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+    End Sub
 
     ''' <summary>
     ''' Lists only the rating options; the key numbers are not included.

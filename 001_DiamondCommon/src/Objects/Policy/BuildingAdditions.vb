@@ -18,7 +18,7 @@ Partial Public Class BuildingAdditions
 	<DataField("buildingadditions_num")>
 	<DataMember(Name:="BuildingAdditionsNum", EmitDefaultValue:=False)>
 	Protected m_BuildingAdditionsNum As IdValue
-	Public Property UnitNum As IdValue
+	Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
 		Get
 			If m_BuildingAdditionsNum Is Nothing Then m_BuildingAdditionsNum = New IdValue
 
@@ -231,6 +231,9 @@ Partial Public Class BuildingAdditions
     Public Function ParentUnitNumFieldName() As String Implements IObjWithUnitNum.ParentUnitNumFieldName
         Return "buildingadditions_num"
     End Function
+
+    Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+    End Sub
 
 	''' <summary>
 	''' Whitespace-only Calc is dropped from the payload, so "  " arrives as "" on the other side

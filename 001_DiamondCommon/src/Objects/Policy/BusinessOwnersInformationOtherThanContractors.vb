@@ -20,7 +20,7 @@ Partial Public Class BusinessOwnersInformationOtherThanContractors
     <DataField("businessownersinformationotherthancontractors_num")>
     <DataMember(Name:="BusinessOwnersInformationOtherThanContractorsNum", EmitDefaultValue:=False)>
     Protected m_BusinessOwnersInformationOtherThanContractorsNum As IdValue
-    Public Property UnitNum As IdValue
+    Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
         Get
             If m_BusinessOwnersInformationOtherThanContractorsNum Is Nothing Then m_BusinessOwnersInformationOtherThanContractorsNum = New IdValue
 
@@ -196,6 +196,9 @@ Partial Public Class BusinessOwnersInformationOtherThanContractors
     Public Function ParentUnitNumFieldName() As String Implements IObjWithUnitNum.ParentUnitNumFieldName
         Return "businessownersinformationotherthancontractors_num"
     End Function
+
+    Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+    End Sub
 
     ''' <summary>
     ''' Whitespace-only values are dropped, so "  " becomes "" both in the payload and in this

@@ -96,10 +96,13 @@ Namespace Objects.Policy
             Return "ctrbreakout_num"
         End Function
 
+        Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+        End Sub
+
         ''' <summary>
         ''' The unique identifier for this object
         ''' </summary>
-        Public Overloads Property UnitNum() As IdValue
+        Public Overloads Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 ' Created on first read so UnitNum never returns Nothing.
                 If m_CTRBreakoutNum Is Nothing Then m_CTRBreakoutNum = New IdValue
@@ -114,7 +117,7 @@ Namespace Objects.Policy
         ''' The property is DisplayNum, but the member and the name passed to SetFieldValue are
         ''' CTRBreakoutDisplayNum, and that name is what goes on the wire.
         ''' </summary>
-        Public Overloads Property DisplayNum() As Int32
+        Public Overloads Property DisplayNum() As Int32 Implements Interfaces.IPDetObjWithDisplayNum.DisplayNum
             Get
                 Return m_CTRBreakoutDisplayNum
             End Get

@@ -82,6 +82,9 @@ Namespace Objects.Policy
             ' Must match the DataField column on m_CanineNum.
             Return "canine_num"
         End Function
+
+        Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+        End Sub
 #End Region
 
 #Region "Public Properties"
@@ -89,7 +92,7 @@ Namespace Objects.Policy
         ''' Exposes m_CanineNum under the shared unit name. The first read creates an empty IdValue
         ''' without reporting a change, so callers never see Nothing, even after deserialization.
         ''' </summary>
-        Public Property UnitNum() As IdValue Implements IPDetObjUnit.UnitNum
+        Public Property UnitNum() As IdValue Implements IPDetObjWithPackageUnitNum.UnitNum
             Get
                 If Me.m_CanineNum Is Nothing Then
                     Me.m_CanineNum = New IdValue()
@@ -161,7 +164,7 @@ Namespace Objects.Policy
         ''' Reports changes as "CanineDisplayNum", the data member name, not "DisplayNum". Code
         ''' matching on the property name will not see them.
         ''' </summary>
-        Public Property DisplayNum() As Integer
+        Public Property DisplayNum() As Integer Implements Interfaces.IPDetObjWithDisplayNum.DisplayNum
             Get
                 Return Me.m_CanineDisplayNum
             End Get

@@ -62,10 +62,13 @@ Namespace Objects.Policy
             Return "classcode_num"
         End Function
 
+        Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+        End Sub
+
         ''' <summary>
         ''' The unique identifier for this object on related objects
         ''' </summary>
-        Public Overloads Property UnitNum() As IdValue
+        Public Overloads Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 ' Created on first read so UnitNum never returns Nothing, even when
                 ' deserialization left the member absent.

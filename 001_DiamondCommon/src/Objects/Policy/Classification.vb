@@ -74,7 +74,7 @@ Public Class Classification
 #End Region
 
 #Region "Properties"
-    Public Property UnitNum As IdValue
+    Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
         Get
             ' Created on first read, so UnitNum never returns Nothing.
             If m_ClassificationNum Is Nothing Then

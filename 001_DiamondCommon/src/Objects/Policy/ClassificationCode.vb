@@ -80,7 +80,7 @@ Namespace Objects.Policy
 		Public Sub SetParentNums(parentDatas() As ParentData) Implements IPDetObjWithUnitNum.SetParentNums
 		End Sub
 
-		Public Property UnitNum() As IdValue
+		Public Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
 			Get
 				' The IdValue is created on first read, so the getter never returns Nothing and
 				' reading it changes the object. A new IdValue is written on serialization, where

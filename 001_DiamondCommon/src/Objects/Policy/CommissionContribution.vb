@@ -106,7 +106,7 @@ Namespace Objects.Policy
 		End Sub
 
 		' moved the IdValue to the unit number
-		Public Property UnitNum As IdValue
+		Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
 			Get
 				' Created on first read, so the getter never returns Nothing and reading it alters
 				' the object. Once created, a non-null IdValue is written even if no number was

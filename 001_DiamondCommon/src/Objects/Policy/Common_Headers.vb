@@ -260,7 +260,7 @@ Namespace Objects.Policy
         ''' Key Field = True, Data Type = String, Field Size = 25, Req'd for Insert = True, Default Value = incidentalcoverageCd + ';' + crime.getDescr(crime_id) + ';' + IIF(IsNull(IncidentalCoverages_Limits.description)=True, ';NULL');IncidentalCoverages_Limits.description)
         ''' </summary>
 
-        Public Property UnitNum() As IdValue
+        Public Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If Me.m_IncidentalCoveragesNum Is Nothing Then Me.m_IncidentalCoveragesNum = New IdValue()
                 Return Me.m_IncidentalCoveragesNum
@@ -558,7 +558,7 @@ Namespace Objects.Policy
         ''' </summary>
         <DataField("lossofincome_num")> <DataMember(Name:="LossOfIncomeNum", EmitDefaultValue:=False)> Protected m_LossOfIncomeNum As IdValue
 
-        Public Property UnitNum() As IdValue
+        Public Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 ' As with PackageUnitNum, this getter never returns Nothing, and the empty IdValue
                 ' it creates is stored without passing through SetFieldValue.

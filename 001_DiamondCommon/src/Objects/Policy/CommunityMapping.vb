@@ -76,7 +76,7 @@ Namespace Objects.Policy
       Me.AddedDate = System.DateTime.Now.Date
     End Sub
 
-    Public Property DetailStatusCode() As Int32
+    Public Property DetailStatusCode() As Int32 Implements Interfaces.IInsPolicyDetailObject.DetailStatusCode
       Get
         Return m_DetailStatusCode
       End Get

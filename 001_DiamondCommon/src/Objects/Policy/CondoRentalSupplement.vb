@@ -123,7 +123,10 @@ Namespace Objects.Policy
             Return "condorentalsupplement_num"
         End Function
 
-        Public Overloads Property UnitNum() As IdValue
+        Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+        End Sub
+
+        Public Overloads Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
 
             Get
                 ' Created on first read so UnitNum never returns Nothing, even after a message

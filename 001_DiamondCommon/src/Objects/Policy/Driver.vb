@@ -1066,7 +1066,7 @@ Namespace Objects.Policy
         ''' name passed to SetFieldValue is the DataMember Name CoverageDefaultPlanApplied, as
         ''' elsewhere in this class, not the property name.
         ''' </summary>
-        Public Property Applied() As Boolean Implements ICoverageDefaultPlanRisk.Applied
+        Public Property Applied() As Boolean Implements ICoverageDefaultPlanRiskWithCoverages.Applied
             Get
                 Return Me.m_CoverageDefaultPlanApplied
             End Get
@@ -2393,7 +2393,7 @@ Namespace Objects.Policy
         ''' DriverNum. The guard covers a Driver read from a payload without DriverNum, where the
         ''' field initializer did not run.
         ''' </summary>
-        Public Overridable Property UnitNum() As IdValue
+        Public Overridable Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If Me.m_DriverNum Is Nothing Then Me.m_DriverNum = New IdValue
                 Return Me.m_DriverNum

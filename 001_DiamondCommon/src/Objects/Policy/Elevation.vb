@@ -112,7 +112,7 @@ Namespace Objects.Policy
 
 #Region " Properties "
 
-    Public Property DetailStatusCode As Int32
+    Public Property DetailStatusCode As Int32 Implements Interfaces.IInsPolicyDetailObject.DetailStatusCode
       Get
         Return Me.m_DetailStatusCode
       End Get

@@ -51,7 +51,7 @@ Namespace Objects.Policy
 		''' This must match the name passed to SetFieldValue in the UnitNum setter and the
 		''' DataMember name. That name is "ExclusionNum", not the VB property name UnitNum.
 		''' </summary>
-		Public Function ParentUnitNumPropertyName() As String
+		Public Function ParentUnitNumPropertyName() As String Implements Interfaces.IObjWithUnitNum.ParentUnitNumPropertyName
 			Return "ExclusionNum"
 		End Function
 
@@ -59,9 +59,12 @@ Namespace Objects.Policy
 		''' This must match the DataField column of m_ExclusionNum, which is also a key column of
 		''' the DataTable.
 		''' </summary>
-		Public Function ParentUnitNumFieldName() As String
+		Public Function ParentUnitNumFieldName() As String Implements Interfaces.IObjWithUnitNum.ParentUnitNumFieldName
 			Return "exclusion_num"
 		End Function
+
+		Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+		End Sub
 
 
 #End Region
@@ -72,7 +75,7 @@ Namespace Objects.Policy
 		''' The property is named UnitNum, but change tracking reports it as "ExclusionNum". Reading
 		''' it when it is unset creates and stores an empty IdValue.
 		''' </summary>
-		Public Property UnitNum() As IdValue
+		Public Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
 			Get
 				'lazy initialized under get to avoid serializing out an unused object,
 				If (m_ExclusionNum Is Nothing) Then

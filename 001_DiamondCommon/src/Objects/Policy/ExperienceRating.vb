@@ -90,7 +90,7 @@ Namespace Objects.Policy
         Public Sub SetParentNums(parentDatas() As ParentData) Implements IPDetObjWithUnitNum.SetParentNums
         End Sub
 
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
 				' Created on first read, so the getter never returns Nothing.
 				If m_ExperienceRatingNum Is Nothing Then m_ExperienceRatingNum = New IdValue

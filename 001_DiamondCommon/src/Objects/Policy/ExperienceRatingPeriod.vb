@@ -159,7 +159,7 @@ Namespace Objects.Policy
         ''' <summary>
         ''' Returns the parent rating's number, not ExperienceRatingPeriodNum.
         ''' </summary>
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 ' Created on first read, so the getter never returns Nothing.
                 If m_ExperienceRatingNum Is Nothing Then m_ExperienceRatingNum = New IdValue

@@ -133,6 +133,9 @@ Namespace Objects.Policy
             Return "farmstructures_num"
         End Function
 
+        Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+        End Sub
+
         Public Property LocationNum As Integer
             Get
                 Return m_LocationNum
@@ -155,7 +158,7 @@ Namespace Objects.Policy
         End Property
 
 
-        Public Property DisplayNum As Integer Implements IPDetObjWithUnitNum.DisplayNum
+        Public Property DisplayNum As Integer Implements IPDetObjWithUnitNum.DisplayNum, Interfaces.IPDetObjWithDisplayNum.DisplayNum
             Get
                 Return m_FarmStructuresDisplayNum
             End Get
@@ -526,6 +529,9 @@ Namespace Objects.Policy
             Return "farmstructures_num"
         End Function
 
+        Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+        End Sub
+
         Public Property FarmStructuresNum As Integer
             Get
                 Return m_FarmStructuresNum
@@ -548,7 +554,7 @@ Namespace Objects.Policy
         End Property
 
 
-        Public Property DisplayNum As Integer Implements IPDetObjWithUnitNum.DisplayNum
+        Public Property DisplayNum As Integer Implements IPDetObjWithUnitNum.DisplayNum, Interfaces.IPDetObjWithDisplayNum.DisplayNum
             Get
                 Return m_FarmStructuresOtherStructuresDisplayNum
             End Get

@@ -73,7 +73,7 @@ Namespace Objects.Policy
         ''' UnitNum. The getter creates an empty IdValue on first read, so callers never get
         ''' Nothing.
         ''' </summary>
-        Public Property UnitNum() As IdValue
+        Public Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If m_FilingHistoryNum Is Nothing Then
                     m_FilingHistoryNum = New IdValue()

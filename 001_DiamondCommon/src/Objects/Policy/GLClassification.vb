@@ -41,6 +41,9 @@ Partial Public Class GLClassification
         Return "glclassification_num"
     End Function
 
+    Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+    End Sub
+
     Public Property UnitNum As IdValue _
         Implements IPDetObjWithUnitNum.UnitNum
 

@@ -36,6 +36,9 @@ Namespace Objects.Policy
             Return "unit_num"
         End Function
 
+        Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+        End Sub
+
 #End Region
 
         ' Properties
@@ -43,7 +46,7 @@ Namespace Objects.Policy
 
         ' Primary Key
 
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 ' Never returns Nothing, including after reading data that omitted UnitNum. The
                 ' fresh IdValue is assigned directly, not through SetFieldValue.

@@ -221,7 +221,7 @@ Namespace Objects.Policy
         End Property
 
 
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If m_HomeBasedBusinessPropertyNum Is Nothing Then m_HomeBasedBusinessPropertyNum = New IdValue
                 Return m_HomeBasedBusinessPropertyNum

@@ -59,9 +59,12 @@ Namespace Objects.Policy
             Return "member_num"
         End Function
 
+        Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+        End Sub
+
 #Region "DBProperties"
 
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 ' Created on first read because a deserialized object skips the constructor and an
                 ' omitted number arrives as Nothing.

@@ -312,7 +312,7 @@ Public Class HurricaneMitigation
     ''' name given by ParentUnitNumPropertyName. Assigning Nothing is accepted, and the next read
     ''' replaces it with a new IdValue.
     ''' </summary>
-    Public Property UnitNum As IdValue
+    Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
         Set(value As IdValue)
 			Me.SetFieldValue(Of IdValue)(Me.m_HurricaneMitigationNum, value, "HurricaneMitigationNum")
 		End Set

@@ -106,6 +106,9 @@ Namespace Objects.Policy
             Return "irpmcredit_num"
         End Function
 
+        Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+        End Sub
+
 #Region "Properties"
 
         ''' <summary>
@@ -256,7 +259,7 @@ Namespace Objects.Policy
             End Set
         End Property
 
-        Public Property UnitNum() As IdValue
+        Public Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 ' The getter never returns Nothing. A missing IdValue is created on first read and
                 ' kept, so reading UnitNum alone leaves a unit value on the object that is then

@@ -510,6 +510,9 @@ Namespace Objects.Policy
             Return "inclusionexclusion_num"
         End Function
 
+        Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+        End Sub
+
         ''' <summary>
         ''' Repeats the name of the Private InclusionExclusionNum property and of its SetFieldValue
         ''' call. Renaming the property does not update this string.

@@ -207,7 +207,7 @@ Namespace Objects.Policy
         ''' direct assignment, which does not go through SetFieldValue and so is not recorded as a
         ''' change. A setter call with Nothing is stored as given, and the next read replaces it.
         ''' </summary>
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If m_InclusionExclusionScheduledItemNum Is Nothing Then m_InclusionExclusionScheduledItemNum = New IdValue()
                 Return m_InclusionExclusionScheduledItemNum

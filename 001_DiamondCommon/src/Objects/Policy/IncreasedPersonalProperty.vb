@@ -99,6 +99,9 @@ Namespace Objects.Policy
             Return "increasedpersonalprop_num"
         End Function
 
+        Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+        End Sub
+
         Property LocationNum() As Int32
             Get
                 Return m_LocationNum

@@ -24,7 +24,7 @@ Namespace Objects.Policy
 		''' DataMember name of m_IncreasedSpecialLimitsNum. The CLR property itself is called
 		''' UnitNum.
 		''' </summary>
-		Public Function ParentUnitNumPropertyName() As String Implements Interfaces.IUnitObject.ParentUnitNumPropertyName
+		Public Function ParentUnitNumPropertyName() As String Implements IPDetObjWithPackageUnitNum.ParentUnitNumPropertyName
 			Return "IncreasedSpecialLimitsNum"
 		End Function
 
@@ -32,9 +32,12 @@ Namespace Objects.Policy
 		''' Must equal the DataField column of m_IncreasedSpecialLimitsNum, which is also the last
 		''' column listed in the DataTable attribute.
 		''' </summary>
-		Public Function ParentUnitNumFieldName() As String Implements Interfaces.IFieldUniquePropertyUnitObject.ParentUnitNumFieldName
+		Public Function ParentUnitNumFieldName() As String Implements IPDetObjWithPackageUnitNum.ParentUnitNumFieldName
 			Return "increasedspeciallimits_num"
 		End Function
+
+		Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+		End Sub
 
 #Region "Fields"
 		''' <summary>

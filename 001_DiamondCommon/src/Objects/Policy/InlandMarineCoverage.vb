@@ -246,23 +246,23 @@ Namespace Objects.Policy
 		''' The value must match the DataMember name of m_InlandMarineCoverageNum, which is also the
 		''' name UnitNum passes to SetFieldValue.
 		''' </summary>
-		Public Function ParentUnitNumPropertyName() As String Implements IPDetParentObjSupportNums.ParentUnitNumPropertyName
+		Public Function ParentUnitNumPropertyName() As String Implements IPDetObjWithDisplayNum.ParentUnitNumPropertyName
 			Return "InlandMarineCoverageNum"
 		End Function
 		''' <summary>
 		''' The value must match the DataField of m_InlandMarineCoverageNum and the coverage_num key
 		''' column named in DataTable and LinkTable.
 		''' </summary>
-		Public Function ParentUnitNumFieldName() As String Implements IPDetParentObjSupportNums.ParentUnitNumFieldName
+		Public Function ParentUnitNumFieldName() As String Implements IPDetObjWithDisplayNum.ParentUnitNumFieldName
 			Return "coverage_num"
 		End Function
-		Public Sub SetParentNums(parentDatas() As ParentData) Implements IPDetObjSupportNums.SetParentNums
+		Public Sub SetParentNums(parentDatas() As ParentData)
 			Throw New NotImplementedException
 		End Sub
 #End Region
 
 #Region " Properties "
-		Public Property UnitNum As IdValue
+		Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
 			Get
 				' After deserialization the field can be Nothing even though it has an
 				' initializer, so it is rebuilt here. Callers can rely on a non-Nothing value.
@@ -276,7 +276,7 @@ Namespace Objects.Policy
 			End Set
 		End Property
 
-		Public Property DisplayNum As Integer
+		Public Property DisplayNum As Integer Implements Interfaces.IPDetObjWithDisplayNum.DisplayNum
 			Get
 				Return m_InlandMarineCoverageDisplayNum
 			End Get

@@ -106,7 +106,7 @@ Namespace Objects.Policy
         ''' <summary>
         ''' Must stay equal to the DataMember name of m_AcreageNum; change both together.
         ''' </summary>
-        Public Function ParentUnitNumPropertyName() As String Implements IUnitNumWithParent.ParentUnitNumPropertyName
+        Public Function ParentUnitNumPropertyName() As String Implements IPDetObjWithPackageUnitNum.ParentUnitNumPropertyName
             Return "AcreageNum"
         End Function
 
@@ -115,9 +115,12 @@ Namespace Objects.Policy
         ''' Must stay equal to the DataField column of m_AcreageNum, which is also the last key
         ''' column of the table.
         ''' </summary>
-        Public Function ParentUnitNumFieldName() As String Implements IUnitNumWithParent.ParentUnitNumFieldName
+        Public Function ParentUnitNumFieldName() As String Implements IPDetObjWithPackageUnitNum.ParentUnitNumFieldName
             Return "locationacreage_num"
         End Function
+
+        Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+        End Sub
 
         Public Overridable Property LocationNum() As Integer
             Get
@@ -128,7 +131,7 @@ Namespace Objects.Policy
             End Set
         End Property
 
-        Public Overridable Property UnitNum() As IdValue Implements Interfaces.IUnitNum.UnitNum
+        Public Overridable Property UnitNum() As IdValue Implements IPDetObjWithPackageUnitNum.UnitNum
             Get
                 ' Created on first read so callers never get Nothing. Once read, the field holds
                 ' an IdValue and EmitDefaultValue no longer skips it.

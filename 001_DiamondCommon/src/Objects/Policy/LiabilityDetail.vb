@@ -33,7 +33,7 @@ Namespace Objects.Policy
 		''' Must equal the name UnitNum passes to SetFieldValue and the DataMember name of
 		''' m_LiabilityDetailNum.
 		''' </summary>
-		Public Function ParentUnitNumPropertyName() As String Implements Interfaces.IUnitObject.ParentUnitNumPropertyName
+		Public Function ParentUnitNumPropertyName() As String Implements Interfaces.IPDetObjWithDisplayNum.ParentUnitNumPropertyName
 			Return "LiabilityDetailNum"
 		End Function
 
@@ -41,7 +41,7 @@ Namespace Objects.Policy
 		''' Must equal the DataField column of m_LiabilityDetailNum and the last column in the
 		''' DataTable attribute. LiabilityDetailItem uses the same column name in its own key.
 		''' </summary>
-		Public Function ParentUnitNumFieldName() As String Implements Interfaces.IFieldUniquePropertyUnitObject.ParentUnitNumFieldName
+		Public Function ParentUnitNumFieldName() As String Implements Interfaces.IPDetObjWithDisplayNum.ParentUnitNumFieldName
 			Return "liabilitydetail_num"
 		End Function
 
@@ -99,7 +99,7 @@ Namespace Objects.Policy
 
 #Region "Properties"
 
-		Public Property UnitNum As IdValue Implements Interfaces.IUnitObject.UnitNum
+		Public Property UnitNum As IdValue Implements Interfaces.IPDetObjWithDisplayNum.UnitNum
 			Get
 				' Creates the IdValue on first read, so UnitNum never returns Nothing. The
 				' creation writes the field directly and is not reported.

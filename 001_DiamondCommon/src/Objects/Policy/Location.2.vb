@@ -230,7 +230,7 @@ Namespace Objects.Policy
 #End Region
 
         ''' <exclude />
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 ' Reading UnitNum never returns Nothing. If the field holds Nothing, a fresh
                 ' IdValue is created and stored. That creation bypasses SetFieldValue, so it is

@@ -820,7 +820,7 @@ Namespace Objects.Policy
         <LinkTable("LocationCoverageLink", New String() {"policy_id", "policyimage_num", "location_num", "coverage_num"},
             New String() {"coveragecode_id", "detailstatuscode_id", "added_date", "pcadded_date", "packagepart_num", "last_modified_date"})>
         <CoverageExposure(CoverageExposureID.location)>
-        Public Property Coverages As InsCollection(Of Coverage) Implements CoverageReference.ICoverageDefaultPlanRisk.Coverages
+        Public Property Coverages As InsCollection(Of Coverage) Implements CoverageReference.ICoverageDefaultPlanRisk.Coverages, Interfaces.ICoverageDefaultPlanRiskWithCoverages.Coverages
             Get
                 If m_Coverages Is Nothing Then m_Coverages = New InsCollection(Of Coverage)()
                 Return m_Coverages

@@ -93,6 +93,9 @@ Public Class LocationWindstormCoverage
         Return "location_windstorm_num"
     End Function
 
+    Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+    End Sub
+
 #End Region
 
 #Region " Public Properties "

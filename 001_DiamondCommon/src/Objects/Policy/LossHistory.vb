@@ -46,13 +46,16 @@ Namespace Objects.Policy
         ''' LossHistoryNum property and its losshistory_num column. That column is also the last key
         ''' column in the DataTable attribute. Renaming one side without the other breaks the match.
         ''' </summary>
-        Public Function ParentUnitNumPropertyName() As String
+        Public Function ParentUnitNumPropertyName() As String Implements Interfaces.IObjWithUnitNum.ParentUnitNumPropertyName
             Return "LossHistoryNum"
         End Function
 
-        Public Function ParentUnitNumFieldName() As String
+        Public Function ParentUnitNumFieldName() As String Implements Interfaces.IObjWithUnitNum.ParentUnitNumFieldName
             Return "losshistory_num"
         End Function
+
+        Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+        End Sub
 
 #Region " Data Properties "
 

@@ -119,7 +119,7 @@ Namespace Objects.Policy
         ''' Reading replaces a Nothing field with a new IdValue. The getter never returns Nothing,
         ''' but it does write to the field.
         ''' </summary>
-        Public Property UnitNum() As IdValue
+        Public Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If m_MobileHomeNum Is Nothing Then
                     m_MobileHomeNum = New IdValue

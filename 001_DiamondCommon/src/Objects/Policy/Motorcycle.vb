@@ -206,6 +206,9 @@ Namespace Objects.Policy
 
         End Function
 
+        Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+        End Sub
+
         Public Function GetCoverageCodeIds() As Integer() Implements Interfaces.IPDetObjWithCoverages.GetCoverageCodeIds
             ' Reads through the Coverages property, which creates an empty collection when none
             ' exists, so the helper never receives Nothing from here.
@@ -228,7 +231,7 @@ Namespace Objects.Policy
                 Me.SetFieldValue(Of Boolean)(m_CoverageDefaultPlanApplied, value, "CoverageDefaultPlanApplied", True)
             End Set
         End Property
-        Public Overridable Property UnitNum() As IdValue
+        Public Overridable Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 ' Created on first read, so UnitNum never returns Nothing. The change name passed
                 ' to SetFieldValue is the data member name "MotorcycleNum", not the property name.
@@ -614,7 +617,7 @@ Namespace Objects.Policy
         ''' item's own number. The second array lists the extra columns carried on the link row.
         ''' </summary>
         <LinkTable("MotorcycleModifierLink", New String() {"policy_id", "policyimage_num", "motorcycle_num", "modifier_num"}, New String() {"detailstatuscode_id", "added_date", "pcadded_date", "packagepart_num", "last_modified_date"})> _
-        Public Property Modifiers() As Objects.InsCollection(Of Modifier)
+        Public Property Modifiers() As Objects.InsCollection(Of Modifier) Implements Interfaces.IPDetObjWithModifiers.Modifiers
             Get
                 If m_Modifiers Is Nothing Then m_Modifiers = New InsCollection(Of Modifier)
                 Return m_Modifiers

@@ -71,7 +71,7 @@ Namespace Objects.Policy
         ''' Overridable, so a subclass may replace this lazy creation. The base getter never returns
         ''' Nothing.
         ''' </summary>
-        Public Overridable Property UnitNum() As IdValue
+        Public Overridable Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If m_MultiPolicyDiscountPolicyLinkNum Is Nothing Then
                     m_MultiPolicyDiscountPolicyLinkNum = New IdValue

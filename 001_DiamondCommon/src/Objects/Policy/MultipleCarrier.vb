@@ -82,7 +82,7 @@ Public Class MultipleCarrier
     End Sub
 #End Region
 #Region " Package Part Object With Units Interface "
-    Public Property UnitNum() As IdValue
+    Public Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
         Get
             ' Created on first read, so UnitNum never returns Nothing, even after deserializing
             ' data that left the member out. The new value is assigned straight to the field, not

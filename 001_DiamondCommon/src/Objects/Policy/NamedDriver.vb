@@ -53,7 +53,7 @@ Public Class NamedDriver
     End Property
 #End Region
 #Region " Unit Property "
-    Public Property UnitNum() As IdValue
+    Public Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
         Get
             ' Created on first read, so UnitNum never returns Nothing, even when the member was
             ' left out of serialized data.

@@ -154,7 +154,7 @@ Public Class OptionalCoverage
         End Set
     End Property
 
-    Public Property UnitNum As IdValue
+    Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
         Get
             If m_OptionalCoveragesNum Is Nothing Then
                 m_OptionalCoveragesNum = New IdValue()
@@ -506,7 +506,7 @@ Public Class OptionalCoverageE
         End Set
     End Property
 
-    Public Property UnitNum As IdValue
+    Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
         Get
             ' The constructor normally sets this, but an instance built by deserialization may
             ' reach here with Nothing.

@@ -133,10 +133,9 @@ Namespace Objects.Policy
         End Sub
 
         ''' <summary>
-        ''' Backs both the package unit number interface and the additional unit number interface
-        ''' with the same field.
+        ''' Backs the package unit number interface.
         ''' </summary>
-        Public Property UnitNum() As IdValue Implements Interfaces.IPDetObjWithPackageUnitNum.UnitNum, Interfaces.IPDetObjWithAdditionalUnitNum.UnitNum
+        Public Property UnitNum() As IdValue Implements Interfaces.IPDetObjWithPackageUnitNum.UnitNum
             Get
                 ' Created on first read, so callers never get Nothing, even when deserialization
                 ' left the member out. The field is assigned directly rather than through
@@ -691,10 +690,9 @@ Namespace Objects.Policy
         End Property
 
         ''' <summary>
-        ''' Backs both the package unit number interface and the additional unit number interface
-        ''' with the same field.
+        ''' Backs the package unit number interface.
         ''' </summary>
-        Public Property UnitNum() As IdValue Implements Interfaces.IPDetObjWithPackageUnitNum.UnitNum, Interfaces.IPDetObjWithAdditionalUnitNum.UnitNum
+        Public Property UnitNum() As IdValue Implements Interfaces.IPDetObjWithPackageUnitNum.UnitNum
             Get
                 If m_LocationOptionalCoverageNum Is Nothing Then
                     m_LocationOptionalCoverageNum = New IdValue()

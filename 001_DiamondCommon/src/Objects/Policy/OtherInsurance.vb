@@ -56,6 +56,9 @@ Namespace Objects.Policy
 
         End Function
 
+        Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+        End Sub
+
         Public Function ParentUnitNumPropertyName() As String Implements Interfaces.IPDetObjWithUnitNum.ParentUnitNumPropertyName
 
             ' Must match the name UnitNum passes to SetFieldValue, which is the contract name and
@@ -64,7 +67,7 @@ Namespace Objects.Policy
 
         End Function
 
-        Public Property UnitNum() As IdValue
+        Public Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 ' Lazily created, so UnitNum never returns Nothing, even on a record not yet
                 ' numbered.

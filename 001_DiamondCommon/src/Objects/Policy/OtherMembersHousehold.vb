@@ -48,7 +48,10 @@ Namespace Objects.Policy
             Return "othermember_num"
         End Function
 
-        Public Property UnitNum() As IdValue Implements IPDetObjWithPackageUnitNum.UnitNum, IOrderedUnitNum.UnitNum
+        Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+        End Sub
+
+        Public Property UnitNum() As IdValue Implements IPDetObjWithPackageUnitNum.UnitNum
             Get
                 ' Created on first read so callers never get Nothing. That read assigns the field
                 ' directly, without going through SetFieldValue.
@@ -59,7 +62,7 @@ Namespace Objects.Policy
                 SetFieldValue(m_OtherMemberNum, value, "OtherMemberNum", True)
             End Set
         End Property
-        Public Property DisplayNum() As Integer Implements IPDetObjWithPackageUnitNum.DisplayNum, IOrderedUnitNum.DisplayNum
+        Public Property DisplayNum() As Integer Implements IPDetObjWithPackageUnitNum.DisplayNum
             Get
                 Return m_OtherMemberDisplayNum
             End Get

@@ -73,7 +73,7 @@ Namespace Objects.Policy
 
 #Region "Properties"
 
-		Public Property UnitNum As IdValue
+		Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
 			Get
 				Return Me.GetIdValue(m_OtherPolicyNum)
 			End Get

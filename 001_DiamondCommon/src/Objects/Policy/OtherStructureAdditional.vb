@@ -99,6 +99,9 @@ Public Class OtherStructureAdditional
         Return "otherstructuresadditional_num"
     End Function
 
+    Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+    End Sub
+
 #End Region
 
 #Region "Properties"
@@ -127,7 +130,7 @@ Public Class OtherStructureAdditional
         End Set
     End Property
 
-    Public Property DisplayNum() As Integer Implements Interfaces.IPDetObjWithSubUnitNum.DisplayNum
+    Public Property DisplayNum() As Integer Implements IPDetObjWithPackageUnitNum.DisplayNum
         Get
             Return m_OtherStructuresAdditionalDisplayNum
         End Get

@@ -99,6 +99,9 @@ Public Class OtherStructureRented
         Return "otherstructuresrented_num"
     End Function
 
+    Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+    End Sub
+
 #End Region
 
 #Region "Properties"
@@ -125,7 +128,7 @@ Public Class OtherStructureRented
         End Set
     End Property
 
-    Public Property DisplayNum() As Integer Implements Interfaces.IPDetObjWithSubUnitNum.DisplayNum
+    Public Property DisplayNum() As Integer Implements IPDetObjWithPackageUnitNum.DisplayNum
         Get
             Return m_OtherStructuresRentedDisplayNumber
         End Get

@@ -53,7 +53,7 @@ Partial Public Class OtherStructureSpecific
     ''' The first read stores a new empty IdValue directly in the field, bypassing SetFieldValue, so
     ''' the getter never returns Nothing. PackageUnitNum follows the same pattern.
     ''' </summary>
-    Public Property UnitNum() As IdValue
+    Public Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
         Get
             If(m_OtherStructuresSpecificNum Is Nothing) Then
                 m_OtherStructuresSpecificNum = New IdValue()

@@ -436,7 +436,7 @@ Namespace Objects.Policy
         ''' name on m_OtherStructuresNum. All three read "OtherStructuresNum" and have to change
         ''' together.
         ''' </summary>
-        Public Function ParentUnitNumPropertyName() As String
+        Public Function ParentUnitNumPropertyName() As String Implements Interfaces.IObjWithUnitNum.ParentUnitNumPropertyName
             Return "OtherStructuresNum"
         End Function
 
@@ -444,9 +444,12 @@ Namespace Objects.Policy
         ''' Must match the DataField on m_OtherStructuresNum and the otherstructures_num key column
         ''' named in the DataTable and LinkTable attributes.
         ''' </summary>
-        Public Function ParentUnitNumFieldName() As String
+        Public Function ParentUnitNumFieldName() As String Implements Interfaces.IObjWithUnitNum.ParentUnitNumFieldName
             Return "otherstructures_num"
         End Function
+
+        Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+        End Sub
 
 #End Region
 
@@ -456,7 +459,7 @@ Namespace Objects.Policy
         ''' The getter never returns Nothing. A missing IdValue is created straight into the field,
         ''' not through SetFieldValue, so reading the property does not go through the setter path.
         ''' </summary>
-        Public Overridable Property UnitNum() As Objects.IdValue
+        Public Overridable Property UnitNum() As Objects.IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If m_OtherStructuresNum Is Nothing Then m_OtherStructuresNum = New Objects.IdValue
                 Return m_OtherStructuresNum

@@ -50,7 +50,7 @@ Partial Public Class OtherStructuresCreditsAndDebits
     ''' The first read stores a new empty IdValue directly in the field, bypassing SetFieldValue, so
     ''' the getter never returns Nothing. Every IdValue property in this class does the same.
     ''' </summary>
-    Public Overridable Property UnitNum() As IdValue
+    Public Overridable Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
         Get
             If(m_OtherStructuresNum Is Nothing) Then
                 m_OtherStructuresNum = New IdValue()

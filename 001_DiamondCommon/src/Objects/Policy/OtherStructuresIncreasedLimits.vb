@@ -99,7 +99,7 @@ Namespace Objects.Policy
 		End Sub
 
 
-		Public Property UnitNum As IdValue
+		Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
 			Get
 				Return Me.GetIdValue(m_OtherStructuresIncreasedLimitsNum)
 			End Get

@@ -43,7 +43,7 @@ Partial Public Class OtherStructuresProtectiveDevices
     ''' The first read stores a new empty IdValue directly in the field, bypassing SetFieldValue.
     ''' Every IdValue property here follows this pattern, so none of their getters returns Nothing.
     ''' </summary>
-    Public Overridable Property UnitNum() As IdValue
+    Public Overridable Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
         Get
             If(m_OtherStructuresNum Is Nothing) Then
                 m_OtherStructuresNum = New IdValue()

@@ -142,7 +142,7 @@ Namespace Objects.Policy
         ''' Never returns Nothing. A read creates an empty IdValue, and that IdValue is then written
         ''' on serialization, because EmitDefaultValue False leaves out only a Nothing field.
         ''' </summary>
-        Public Property UnitNum() As IdValue
+        Public Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If m_PackagePartNum Is Nothing Then
                     m_PackagePartNum = New IdValue
@@ -187,7 +187,7 @@ Namespace Objects.Policy
         ''' Nothing here. Deserialization fills m_DetailStatusCode directly and does not run this
         ''' setter, so the children are not updated then.
         ''' </summary>
-        Public Property DetailStatusCode() As Integer Implements IStatusCode.DetailStatusCode
+        Public Property DetailStatusCode() As Integer Implements IStatusCode.DetailStatusCode, Interfaces.IInsPolicyDetailObject.DetailStatusCode
             Get
                 Return m_DetailStatusCode
             End Get

@@ -60,7 +60,7 @@ Namespace Objects.Policy
         ''' Never returns Nothing. A read creates an empty IdValue, which is then written on
         ''' serialization.
         ''' </summary>
-        Public Property UnitNum() As IdValue
+        Public Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If m_PerilPremiumNum Is Nothing Then
                     m_PerilPremiumNum = New IdValue

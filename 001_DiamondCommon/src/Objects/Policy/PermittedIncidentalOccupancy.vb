@@ -85,7 +85,7 @@ Namespace Objects.Policy
         ''' Never returns Nothing. A read creates an empty IdValue, which is then written on
         ''' serialization. PackageUnitNum and LocationNum below follow the same rule.
         ''' </summary>
-        Public Property UnitNum() As IdValue
+        Public Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If m_PermittedIncidentalOccupanciesNum Is Nothing Then
                     m_PermittedIncidentalOccupanciesNum = New IdValue

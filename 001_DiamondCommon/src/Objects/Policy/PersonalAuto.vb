@@ -55,7 +55,7 @@ Namespace Objects.Policy
         ''' from the stream. Creating it writes the field directly, without going through
         ''' SetFieldValue.
         ''' </summary>
-        Public Overridable Property UnitNum() As IdValue
+        Public Overridable Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If m_PersonalAutoNum Is Nothing Then
                     m_PersonalAutoNum = New IdValue

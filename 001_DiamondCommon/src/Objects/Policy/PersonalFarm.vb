@@ -56,7 +56,7 @@ Namespace Objects.Policy
         ''' Exposes m_CommercialFarmNum under the interface-facing name UnitNum. Change tracking and
         ''' serialization use "CommercialFarmNum".
         ''' </summary>
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 Return m_CommercialFarmNum
             End Get

@@ -28,7 +28,7 @@ Namespace Objects.Policy
 			<DataMember(Name:="PersonalInlandMarineNum", EmitDefaultValue:=False)>
 			Protected m_PersonalInlandMarineNum As IdValue
 
-		Public Property UnitNum As IdValue
+		Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
 			Get
 				' The getter creates the IdValue on first read, so UnitNum never returns Nothing.
 				' That first assignment writes the field directly and does not go through
@@ -623,7 +623,7 @@ Namespace Objects.Policy
 		''' This must equal the DataMember name and the name UnitNum passes to SetFieldValue.
 		''' Renaming one without the others breaks the match.
 		''' </summary>
-		Public Function ParentUnitNumPropertyName() As String
+		Public Function ParentUnitNumPropertyName() As String Implements Interfaces.IObjWithUnitNum.ParentUnitNumPropertyName
 			Return "PersonalInlandMarineNum"
 		End Function
 
@@ -631,7 +631,7 @@ Namespace Objects.Policy
 		''' This must equal the DataField column on m_PersonalInlandMarineNum and the last key
 		''' column in the DataTable attribute.
 		''' </summary>
-		Public Function ParentUnitNumFieldName() As String
+		Public Function ParentUnitNumFieldName() As String Implements Interfaces.IObjWithUnitNum.ParentUnitNumFieldName
 			Return "personalinlandmarine_num"
 		End Function
 

@@ -41,7 +41,7 @@ Namespace Objects.Policy
         ''' UnitNum is stored as locationpersonalliability_num and serialized as
         ''' LocationPersonalLiabilityNum.
         ''' </summary>
-        Public Overridable Property UnitNum() As IdValue
+        Public Overridable Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 ' The first read creates an empty IdValue, so this getter never returns Nothing.
                 If m_LocationPersonalLiabilityNum Is Nothing Then

@@ -75,7 +75,7 @@ Namespace Objects.Policy
                 SetFieldValue(m_LocationNum, value, "LocationNum", True)
             End Set
         End Property
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 ' The field is created on first read so callers never get Nothing, even after
                 ' deserialization leaves it unset.

@@ -273,6 +273,9 @@ Namespace Objects.Policy
 			Return "personalumbrella_num"
 		End Function
 
+		Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+		End Sub
+
 #End Region
 #Region "Class Interface"
 
@@ -282,7 +285,7 @@ Namespace Objects.Policy
 		''' changes m_PersonalUmbrellaNum, but the new object is stored without going through
 		''' SetFieldValue.
 		''' </summary>
-		Public Property UnitNum As IdValue
+		Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
 			Get
 				If m_PersonalUmbrellaNum Is Nothing Then
 					m_PersonalUmbrellaNum = New IdValue()

@@ -37,6 +37,9 @@ Namespace Objects.Policy
             Return "pilot_num"
         End Function
 
+        Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+        End Sub
+
         ''' <summary>
         ''' The Coverages getter never returns Nothing, so this always passes a collection, which
         ''' may be empty.

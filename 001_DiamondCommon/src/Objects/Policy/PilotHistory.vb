@@ -190,7 +190,7 @@ Namespace Objects.Policy
         ''' <summary>
         ''' The ID of the Pilot on this PilotHistory
         ''' </summary>
-        Public Property UnitNum() As IdValue
+        Public Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 ' The getter never returns Nothing. An instance built by deserialization without a
                 ' pilot number gets a new empty IdValue on first read.

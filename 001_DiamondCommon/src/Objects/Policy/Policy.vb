@@ -40,7 +40,7 @@ Namespace Objects.Policy
     Public Sub SetParentNums(parentDatas As ParentData()) Implements IPDetObjWithUnitNum.SetParentNums
       Throw New NotImplementedException()
     End Sub
-    Public Overridable Property UnitNum As Diamond.Common.Objects.IdValue
+    Public Overridable Property UnitNum As Diamond.Common.Objects.IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
       Get
         ' Reading UnitNum creates an empty IdValue on first use, so it never returns Nothing. Once
         ' it has been read, the member is no longer null and EmitDefaultValue:=False no longer
@@ -158,7 +158,7 @@ Namespace Objects.Policy
       Throw New NotImplementedException()
     End Sub
 
-    Public Property UnitNum As Diamond.Common.Objects.IdValue
+    Public Property UnitNum As Diamond.Common.Objects.IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
       Get
         If Me.m_RVWatercraftEquipmentNum Is Nothing Then
           Me.m_RVWatercraftEquipmentNum = New IdValue()
@@ -399,7 +399,7 @@ Namespace Objects.Policy
     ''' The change is recorded under "SafeDepositBoxNumber", the data member name, which is also
     ''' what ParentUnitNumPropertyName returns.
     ''' </summary>
-    Public Property UnitNum As IdValue
+    Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
       Get
         If Me.m_SafeDepositBoxNumber Is Nothing Then
           Me.m_SafeDepositBoxNumber = New IdValue()

@@ -68,7 +68,7 @@ Namespace Objects.Policy
             Throw New NotImplementedException()
         End Sub
 
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 ' Created on first read, so callers never get Nothing, even when the number was
                 ' never set or was missing from the payload.

@@ -33,6 +33,9 @@ Namespace Objects.Policy
 
         End Function
 
+        Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+        End Sub
+
         Public Function GetCoverageCodeIds() As Integer() Implements IPDetObjWithCoverages.GetCoverageCodeIds
             ' Worked out from Coverages on each call. Nothing is stored on this record, so the
             ' result reflects the collection as it is at call time.

@@ -427,7 +427,7 @@ Namespace Objects.Policy
         ''' CoverageExposure attribute marks this list as the policy exposure, so keep the two
         ''' attributes distinct when either list is copied.
         ''' </summary>
-        <DataMember(), CoverageExposure(Common.Enums.CoverageExposureID.policy)> Public Overloads Property Coverages() As InsCollection(Of Coverage)
+        <DataMember(), CoverageExposure(Common.Enums.CoverageExposureID.policy)> Public Overloads Property Coverages() As InsCollection(Of Coverage) Implements Interfaces.ICoverageDefaultPlanRiskWithCoverages.Coverages
             Set(value As InsCollection(Of Coverage))
                 SetFieldValue(Of InsCollection(Of Coverage))(m_Coverages, value, "Coverages", False)
             End Set
@@ -595,7 +595,7 @@ Namespace Objects.Policy
         ''' Modifier links are therefore keyed by policy image, not by this level. The second array
         ''' names the extra columns written on each link row.
         ''' </summary>
-        <DataMember(), LinkTable("PolicyImageModifierLink", New String() {"policy_id", "policyimage_num", "modifier_num"}, New String() {"detailstatuscode_id", "added_date", "pcadded_date", "packagepart_num", "last_modified_date"})> Public Overloads Property Modifiers() As InsCollection(Of Modifier)
+        <DataMember(), LinkTable("PolicyImageModifierLink", New String() {"policy_id", "policyimage_num", "modifier_num"}, New String() {"detailstatuscode_id", "added_date", "pcadded_date", "packagepart_num", "last_modified_date"})> Public Overloads Property Modifiers() As InsCollection(Of Modifier) Implements Interfaces.IPDetObjWithModifiers.Modifiers
             Set(value As InsCollection(Of Modifier))
                 SetFieldValue(Of InsCollection(Of Modifier))(m_Modifiers, value, "Modifiers", False)
             End Set

@@ -67,7 +67,7 @@ Namespace Objects.Policy
 
         End Sub
 
-        Public Property PolicyId As Int32
+        Public Property PolicyId As Int32 Implements Interfaces.IInsPolicyObject.PolicyId
             Get
                 Return m_PolicyId
             End Get
@@ -76,7 +76,7 @@ Namespace Objects.Policy
             End Set
         End Property
 
-        Public Property PolicyImageNum As Int32
+        Public Property PolicyImageNum As Int32 Implements Interfaces.IInsPolicyObject.PolicyImageNum
             Get
                 Return m_PolicyImageNum
             End Get
@@ -89,7 +89,7 @@ Namespace Objects.Policy
         ''' Unlike the IdValue getters in the other records, this getter does not create a value on
         ''' read. It returns Nothing until the number is set or arrives in a payload.
         ''' </summary>
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 Return m_PolicyLevelAdditionalInterestListNum
             End Get
@@ -98,7 +98,7 @@ Namespace Objects.Policy
             End Set
         End Property
 
-        Public Property DetailStatusCode As Int32
+        Public Property DetailStatusCode As Int32 Implements Interfaces.IInsPolicyDetailObject.DetailStatusCode
             Get
                 Return m_DetailStatusCode
             End Get

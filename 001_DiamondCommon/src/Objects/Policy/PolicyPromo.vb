@@ -82,7 +82,7 @@ Namespace Objects.Policy
             End Set
         End Property
 
-        Public Property UnitNum() As IdValue
+        Public Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 ' Created on first read, so this getter never returns Nothing.
                 If m_PolicyPromoNum Is Nothing Then m_PolicyPromoNum = New IdValue

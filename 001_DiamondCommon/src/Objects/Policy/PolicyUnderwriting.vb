@@ -76,7 +76,7 @@ Namespace Objects.Policy
         ''' never get Nothing. Until then the field stays Nothing and is left out when serialized.
         ''' The setter reports the change as "PolicyUnderwritingNum", not "UnitNum".
         ''' </summary>
-        Public Property UnitNum() As IdValue
+        Public Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If m_PolicyUnderwritingNum Is Nothing Then m_PolicyUnderwritingNum = New IdValue
                 Return m_PolicyUnderwritingNum

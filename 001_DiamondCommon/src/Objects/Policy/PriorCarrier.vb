@@ -170,7 +170,7 @@ Namespace Objects.Policy
 
 #End Region
 
-		Public Property UnitNum As IdValue
+		Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
 			Get
 				' A missing id is created on first read, so this getter never returns Nothing.
 				' Reading it also changes m_PriorCarrierNum from Nothing to a new IdValue.

@@ -78,7 +78,7 @@ Namespace Objects.Policy
         <DataField("professionalliability_num")> _
         <System.Runtime.Serialization.DataMember(Name:="ProfessionalLiabilityNum", EmitDefaultValue:=False)> _
         Protected m_ProfessionalLiabilityNum As IdValue
-        Public Overloads Property UnitNum() As IdValue
+        Public Overloads Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 ' Reading UnitNum creates an IdValue when none is set, so the getter never returns
                 ' Nothing. The field is assigned directly, without SetFieldValue. Once created it

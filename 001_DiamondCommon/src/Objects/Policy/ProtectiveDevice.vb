@@ -40,7 +40,7 @@ Namespace Objects.Policy
 		Public Sub SetParentNums(parentDatas() As ParentData) Implements IPDetObjWithUnitNum.SetParentNums
 		End Sub
 
-		Public Property UnitNum As IdValue
+		Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
 			Get
 				' Created on first read so callers never get Nothing. This assignment bypasses
 				' SetFieldValue, unlike the setter.

@@ -96,7 +96,10 @@ Partial Public Class RvWatercraftMotor
         Return "rvwatercraftmotor_num"
     End Function
 
-    Public Property UnitNum() As IdValue
+    Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+    End Sub
+
+    Public Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
         Get
             ' Created on first read, so callers never get Nothing, even when the member was left
             ' out of the payload.
@@ -441,7 +444,10 @@ Partial Public Class RvWatercraftTrailer
         Return "rvwatercrafttrailer_num"
     End Function
 
-    Public Property UnitNum() As IdValue
+    Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+    End Sub
+
+    Public Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
         Get
             ' Created on first read, so a member missing from the payload still reads as an
             ' IdValue and never as Nothing.

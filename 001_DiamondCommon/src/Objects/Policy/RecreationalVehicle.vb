@@ -162,7 +162,7 @@ Namespace Objects.Policy
         ''' The name passed to SetFieldValue is the data member name RecreationalVehicleDisplayNum,
         ''' not DisplayNum.
         ''' </summary>
-        Public Property DisplayNum As Integer
+        Public Property DisplayNum As Integer Implements Interfaces.IPDetObjWithDisplayNum.DisplayNum
             Get
                 Return m_RecreationalVehicleDisplayNum
             End Get

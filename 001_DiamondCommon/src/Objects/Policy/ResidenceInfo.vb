@@ -69,11 +69,14 @@ Partial Public Class ResidenceInfo
         Return "residenceinfo_num"
     End Function
 
+    Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+    End Sub
+
     ''' <summary>
     ''' Backed by m_ResidenceInfoNum and reports changes as "ResidenceInfoNum", not "UnitNum". The
     ''' getter creates a default IdValue on first read without going through SetFieldValue.
     ''' </summary>
-    Public Overridable Property UnitNum() As IdValue
+    Public Overridable Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
         Get
             If m_ResidenceInfoNum Is Nothing Then m_ResidenceInfoNum = New IdValue()
             Return m_ResidenceInfoNum

@@ -194,7 +194,7 @@ Namespace Objects.Policy
             End Set
         End Property
 
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 ' Creating the IdValue on first read means callers never get Nothing. After any
                 ' read the field is no longer Nothing, so it is serialized even if it was never
@@ -209,7 +209,7 @@ Namespace Objects.Policy
             End Set
         End Property
 
-        Public Property DisplayNum As Integer
+        Public Property DisplayNum As Integer Implements Interfaces.IPDetObjWithDisplayNum.DisplayNum
             Get
                 Return m_ResidentialBusinessDisplayNumber
             End Get
@@ -682,6 +682,9 @@ Namespace Objects.Policy
         Public Function ParentUnitNumFieldName() As String Implements IPDetObjWithUnitNum.ParentUnitNumFieldName
             Return "residentialbusiness_num"
         End Function
+
+        Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+        End Sub
 
 #End Region
 

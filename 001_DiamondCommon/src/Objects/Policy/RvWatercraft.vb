@@ -300,7 +300,7 @@ Namespace Objects.Policy
 
 #Region "Public Properties"
 
-        Public Property UnitNum() As IdValue
+        Public Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If m_RvWatercraftNum Is Nothing Then
                     m_RvWatercraftNum = New IdValue()

@@ -76,7 +76,7 @@ Partial Public Class ScheduledItem
     ''' Reading never yields Nothing. A missing number is replaced by a new IdValue directly,
     ''' without going through SetFieldValue.
     ''' </summary>
-    Public Property UnitNum As IdValue
+    Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
         Get
             If m_ScheduledItemsNum Is Nothing Then m_ScheduledItemsNum = New IdValue
             Return m_ScheduledItemsNum

@@ -50,7 +50,7 @@ Partial Public Class ScheduledPersonalPropertyCoverage
     End Sub
 #End Region
 
-    Public Property UnitNum As IdValue
+    Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
         Get
             If m_ScheduledFarmPersonalPropertyNum Is Nothing Then m_ScheduledFarmPersonalPropertyNum = New IdValue
             Return m_ScheduledFarmPersonalPropertyNum

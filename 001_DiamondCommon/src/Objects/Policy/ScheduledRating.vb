@@ -107,7 +107,7 @@ Namespace Objects.Policy
         ''' "ScheduledRatingNum". The getter creates an empty IdValue on first read, so it never
         ''' returns Nothing.
         ''' </summary>
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If m_ScheduledRatingNum Is Nothing Then m_ScheduledRatingNum = New IdValue()
                 Return m_ScheduledRatingNum

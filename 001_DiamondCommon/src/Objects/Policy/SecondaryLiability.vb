@@ -314,6 +314,9 @@ Namespace Objects.Policy
             Return "secondaryliability_num"
         End Function
 
+        Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+        End Sub
+
 #End Region
 
     End Class

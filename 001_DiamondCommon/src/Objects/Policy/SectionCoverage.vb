@@ -21,7 +21,6 @@ Public Class SectionCoverage
     Inherits InsPolicyEntity
     Implements IPDetObjWithSubCoverages
     Implements IPDetObjWithPackageUnitNum
-    Implements IPDetObjWithAdditionalInterests
     Implements IPDetObjWithAddedDeletedImageNum
     Implements ICoverageDefaultPlanRiskWithCoverages
 
@@ -210,7 +209,7 @@ Public Class SectionCoverage
     ''' the field initializer, is replaced by a new IdValue. That default is assigned directly, not
     ''' through SetFieldValue.
     ''' </summary>
-    Public Overloads Property UnitNum() As IdValue
+    Public Overloads Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
         Get
             If m_SectionCoverageNum Is Nothing Then m_SectionCoverageNum = New IdValue
             Return m_SectionCoverageNum
@@ -949,7 +948,7 @@ Public Class SectionCoverage
     ''' extra columns on the link row. The attribute order must match the DataTable key.
     ''' </summary>
     <LinkTable("SectionCoverageCoverageLink", {"policy_id", "policyimage_num", "location_num", "sectioncoverage_num", "coverage_num"}, {"detailstatuscode_id", "added_date", "pcadded_date", "last_modified_date", "packagepart_num"})>
-   Public Overloads Property Coverages() As InsCollection(Of Coverage)
+   Public Overloads Property Coverages() As InsCollection(Of Coverage) Implements Interfaces.IPDetObjWithSubCoverages.Coverages, Interfaces.ICoverageDefaultPlanRiskWithCoverages.Coverages
       Get
          ' The getter creates an empty collection when none is set, so callers and
          ' GetCoverageCodeIds never get Nothing.

@@ -110,7 +110,7 @@ Namespace Objects.Policy
         ''' The property is backed by m_SpecificStructuresNum. An empty IdValue is created on first
         ''' read, so the getter never returns Nothing.
         ''' </summary>
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If m_SpecificStructuresNum Is Nothing Then m_SpecificStructuresNum = New IdValue()
                 Return m_SpecificStructuresNum

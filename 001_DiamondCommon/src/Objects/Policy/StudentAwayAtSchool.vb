@@ -46,7 +46,7 @@ Namespace Objects.Policy
         ''' Must match the DataMember name of m_StudentNum and the name UnitNum passes to
         ''' SetFieldValue; keep all three in step.
         ''' </summary>
-        Public Function ParentUnitNumPropertyName() As String
+        Public Function ParentUnitNumPropertyName() As String Implements Interfaces.IObjWithUnitNum.ParentUnitNumPropertyName
             Return "StudentNum"
         End Function
 
@@ -54,7 +54,7 @@ Namespace Objects.Policy
         ''' Must match the DataField name of m_StudentNum and the student_num column in the table
         ''' key and every link-table key.
         ''' </summary>
-        Public Function ParentUnitNumFieldName() As String
+        Public Function ParentUnitNumFieldName() As String Implements Interfaces.IObjWithUnitNum.ParentUnitNumFieldName
             Return "student_num"
         End Function
 
@@ -69,7 +69,7 @@ Namespace Objects.Policy
         ''' UnitNum exposes the student number, and its change is recorded under "StudentNum", the
         ''' contract name, not "UnitNum". Reading it never returns Nothing.
         ''' </summary>
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If m_StudentNum Is Nothing Then m_StudentNum = New IdValue()
                 Return m_StudentNum

@@ -110,7 +110,7 @@ Namespace Objects.Policy
         ''' The getter never returns Nothing. A missing number is replaced by a new IdValue, which
         ''' is stored straight into the field rather than through SetFieldValue.
         ''' </summary>
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If m_StudentPersonalEffectsNumber Is Nothing Then m_StudentPersonalEffectsNumber = New IdValue
                 Return m_StudentPersonalEffectsNumber

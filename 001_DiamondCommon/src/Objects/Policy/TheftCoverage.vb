@@ -124,7 +124,7 @@ Namespace Objects.Policy
         ''' The getter never returns Nothing. A missing number is replaced by a new IdValue,
         ''' assigned directly to the field rather than through SetFieldValue.
         ''' </summary>
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If m_TheftCoverageNumber Is Nothing Then m_TheftCoverageNumber = New IdValue
                 Return m_TheftCoverageNumber

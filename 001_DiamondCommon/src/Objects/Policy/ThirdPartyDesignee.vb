@@ -32,13 +32,16 @@ Namespace Objects.Policy
             Return "thirdpartydesignee_num"
         End Function
 
+        Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+        End Sub
+
 #Region "Public Properties"
 
         ''' <summary>
         ''' Backed by the thirdpartydesignee_num key field. The getter creates an IdValue on first
         ''' read, so callers never receive Nothing.
         ''' </summary>
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If (m_ThirdPartyDesigneeNum Is Nothing) Then m_ThirdPartyDesigneeNum = New IdValue
                 Return m_ThirdPartyDesigneeNum

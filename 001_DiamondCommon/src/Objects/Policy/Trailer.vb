@@ -58,7 +58,7 @@ Namespace Objects.Policy
         ''' Created on first read so callers never get Nothing. Until then the field stays Nothing
         ''' and is left out when serialized.
         ''' </summary>
-        Public Property UnitNum() As IdValue
+        Public Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If m_TrailerNum Is Nothing Then m_TrailerNum = New IdValue
                 Return m_TrailerNum

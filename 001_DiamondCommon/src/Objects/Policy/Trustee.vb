@@ -48,7 +48,7 @@ Namespace Objects.Policy
         ''' The getter never returns Nothing. A missing number is replaced by a new IdValue stored
         ''' in the field, so the first read creates it.
         ''' </summary>
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If (m_TrusteeNum Is Nothing) Then
                     m_TrusteeNum = New IdValue

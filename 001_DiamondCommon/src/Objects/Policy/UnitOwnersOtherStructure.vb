@@ -100,7 +100,7 @@ Namespace Objects.Policy
         ''' The getter never returns Nothing. A missing number is replaced by a new IdValue, written
         ''' directly to the field rather than through SetFieldValue.
         ''' </summary>
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If m_UnitOwnersOtherStructuresNumber Is Nothing Then m_UnitOwnersOtherStructuresNumber = New IdValue
                 Return m_UnitOwnersOtherStructuresNumber

@@ -523,7 +523,7 @@ Namespace Objects.Policy
       End Set
     End Property
 
-    Public Property LinkNumber As String
+    Public Property LinkNumber As String Implements Interfaces.IObjWithLinkNumber.LinkNumber
       Get
         Return m_LinkNumber
       End Get

@@ -162,7 +162,7 @@ Namespace Objects.Policy
 		''' </summary>
 		<LinkTable("VehicleCoverageLink", New String() {"policy_id", "policyimage_num", "vehicle_num", "coverage_num"}, New String() {"coveragecode_id", "detailstatuscode_id", "added_date", "pcadded_date", "subcoveragecode_id", "packagepart_num", "last_modified_date"})>
 		<CoverageExposure(New CoverageExposureID() {CoverageExposureID.vehicle})>
-		Public Property Coverages As InsCollection(Of Coverage)
+		Public Property Coverages As InsCollection(Of Coverage) Implements Interfaces.ICoverageDefaultPlanRiskWithCoverages.Coverages
 			Get
 				If m_Coverages Is Nothing Then m_Coverages = New InsCollection(Of Coverage)()
 				Return m_Coverages
@@ -226,7 +226,7 @@ Namespace Objects.Policy
 		End Property
 
 		<LinkTable("VehicleModifierLink", New String() {"policy_id", "policyimage_num", "vehicle_num", "modifier_num"}, New String() {"detailstatuscode_id", "added_date", "pcadded_date", "packagepart_num", "last_modified_date"})>
-		Public Property Modifiers As InsCollection(Of Modifier)
+		Public Property Modifiers As InsCollection(Of Modifier) Implements Interfaces.IPDetObjWithModifiers.Modifiers
 			Get
 				If m_Modifiers Is Nothing Then m_Modifiers = New InsCollection(Of Modifier)()
 				Return m_Modifiers

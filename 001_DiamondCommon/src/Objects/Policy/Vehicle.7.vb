@@ -240,6 +240,9 @@ Partial Public Class VehicleDriverExclusion
         Return "driver_num"
     End Function
 
+    Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+    End Sub
+
 #Region "Private Member Variables"
 
     ''' <summary>
@@ -285,7 +288,7 @@ Partial Public Class VehicleDriverExclusion
     ''' The getter never returns Nothing: the first read creates an IdValue and stores it in the
     ''' field, so reading this property can change the object's state.
     ''' </summary>
-    Public Property UnitNum() As IdValue
+    Public Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
         Get
             If m_ExcludedDriverNum Is Nothing Then m_ExcludedDriverNum = New IdValue
             Return m_ExcludedDriverNum

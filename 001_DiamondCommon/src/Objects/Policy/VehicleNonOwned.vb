@@ -63,7 +63,7 @@ Namespace Objects.Policy
         Public Sub SetParentNums(parentDatas() As ParentData) Implements IPDetObjWithUnitNum.SetParentNums
         End Sub
 
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 ' Created on first read, so this getter never returns Nothing, even on a fresh or
                 ' deserialized object.

@@ -145,7 +145,7 @@ Namespace Objects.Policy
         ''' Returns the DataMember name of m_VehicleNum, the field behind UnitNum. Keep it in step
         ''' with that attribute.
         ''' </summary>
-        Public Function ParentUnitNumPropertyName() As String
+        Public Function ParentUnitNumPropertyName() As String Implements Interfaces.IObjWithUnitNum.ParentUnitNumPropertyName
             Return "VehicleNum"
         End Function
 
@@ -153,14 +153,17 @@ Namespace Objects.Policy
         ''' Returns the DataField column of m_VehicleNum. It must match the vehicle_num name in the
         ''' DataTable attribute.
         ''' </summary>
-        Public Function ParentUnitNumFieldName() As String
+        Public Function ParentUnitNumFieldName() As String Implements Interfaces.IObjWithUnitNum.ParentUnitNumFieldName
             Return "vehicle_num"
         End Function
+
+        Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+        End Sub
 
         ''' <summary>
         ''' The internal vehicle number assigned to the policy.
         ''' </summary>
-        Public Overridable Shadows Property UnitNum As IdValue
+        Public Overridable Shadows Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 ' Creates an empty IdValue so callers never get Nothing. The assignment is direct,
                 ' not through SetFieldValue.
@@ -402,7 +405,7 @@ Namespace Objects.Policy
         ''' The property name DisplayNum differs from the DataMember name VehicleDisplayNum. The
         ''' setter passes the DataMember name.
         ''' </summary>
-        Public Shadows Property DisplayNum As Integer
+        Public Shadows Property DisplayNum As Integer Implements Interfaces.IPDetObjWithDisplayNum.DisplayNum
             Get
                 Return m_VehicleDisplayNum
             End Get

@@ -70,7 +70,7 @@ Namespace Objects.Policy
         ''' Returns m_VehicleSymbolNum, created empty on first read instead of returning Nothing.
         ''' That assignment bypasses SetFieldValue.
         ''' </summary>
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If m_VehicleSymbolNum Is Nothing Then
                     m_VehicleSymbolNum = New IdValue

@@ -90,7 +90,7 @@ Public Class Watercraft
     <DataMember(Name:="WatercraftDisplayNum", EmitDefaultValue:=False)>
     Protected m_WatercraftDisplayNum As Integer
 
-    Public Property DisplayNum() As Integer
+    Public Property DisplayNum() As Integer Implements Interfaces.IPDetObjWithDisplayNum.DisplayNum
         Get
             Return m_WatercraftDisplayNum
         End Get
@@ -1361,7 +1361,7 @@ Public Class Watercraft
     "coverage_num", "watercraft_num"},
         New String() {"detailstatuscode_id", "coveragecode_id", "subcoveragecode_id", "added_date", "pcadded_date", "packagepart_num", "last_modified_date"})>
     <CoverageExposure(Enums.CoverageExposureID.coveredWatercraft)>
-    Public Property Coverages As InsCollection(Of Coverage)
+    Public Property Coverages As InsCollection(Of Coverage) Implements Interfaces.ICoverageDefaultPlanRiskWithCoverages.Coverages
         Get
             ' Never returns Nothing. Code that walks coverages, such as GetCoverageCodeIds, can
             ' rely on that.

@@ -91,7 +91,7 @@ Namespace Objects.Policy
 		''' Nothing: a missing number is replaced by a new IdValue, assigned directly rather than
 		''' through SetFieldValue.
 		''' </summary>
-		Public Overridable Property UnitNum As IdValue
+		Public Overridable Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If m_WorkersCompensationForResidenceEmployeesNum Is Nothing Then m_WorkersCompensationForResidenceEmployeesNum = New IdValue
                 Return m_WorkersCompensationForResidenceEmployeesNum

@@ -277,7 +277,7 @@ Namespace Objects.Policy
         ''' contract side and the table side. Both must change together with that field's DataMember
         ''' and DataField names.
         ''' </summary>
-        Public Function ParentUnitNumPropertyName() As String
+        Public Function ParentUnitNumPropertyName() As String Implements Interfaces.IObjWithUnitNum.ParentUnitNumPropertyName
             Return "PolicyInfoNum"
         End Function
 
@@ -285,9 +285,12 @@ Namespace Objects.Policy
         ''' This must equal the DataField name of m_PolicyInfoNum. It is also the third key column
         ''' in the class's DataTable attribute and in each LinkTable key list below.
         ''' </summary>
-        Public Function ParentUnitNumFieldName() As String
+        Public Function ParentUnitNumFieldName() As String Implements Interfaces.IObjWithUnitNum.ParentUnitNumFieldName
             Return "policyinfo_num"
         End Function
+
+        Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+        End Sub
 
 #End Region
 
@@ -297,7 +300,7 @@ Namespace Objects.Policy
         ''' The property is called UnitNum, but the field, the DataMember name and the name passed
         ''' to SetFieldValue are all PolicyInfoNum.
         ''' </summary>
-        Public Property UnitNum As Diamond.Common.Objects.IdValue
+        Public Property UnitNum As Diamond.Common.Objects.IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 ' The IdValue getters never return Nothing, because the first read allocates and
                 ' stores a new IdValue. A read can therefore turn a Nothing field, which
