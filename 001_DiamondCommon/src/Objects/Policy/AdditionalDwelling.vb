@@ -90,7 +90,7 @@ Namespace Objects.Policy
         End Sub
 
 
-        Public Property LocationNum As Integer Implements IPDetObjWithPackageUnitNum.LocationNum
+        Public Property LocationNum As Integer
             Get
                 Return m_LocationNum
             End Get

@@ -30,7 +30,6 @@ Public Class BarnBuilding
     Implements IPDetObjWithCoverages
     Implements IPDetObjWithDisplayNum
     Implements IPDetObjWithProtectionClass
-    Implements IPDetObjWithFireInfo
     Implements IPDetObjWithConstructionType
     Implements IPDetObjWithAddedDeletedImageNum
 #Region "Variables Declarations"

@@ -108,7 +108,7 @@ End Property
 ''' <para>Wrapper property for the "detailstatuscode_id" column value.</para>
 ''' <para>Database data type: Int32</para>
 ''' </summary>
-Public Property DetailStatusCode As Int32 Implements IStatusCode.DetailStatusCode, Interfaces.IInsPolicyDetailObject.DetailStatusCode
+Public Property DetailStatusCode As Int32 Implements IStatusCode.StatusCode, Interfaces.IInsPolicyDetailObject.DetailStatusCode
 	Get
 		Return m_DetailStatusCode
 	End Get

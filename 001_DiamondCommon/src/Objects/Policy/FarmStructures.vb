@@ -158,7 +158,7 @@ Namespace Objects.Policy
         End Property
 
 
-        Public Property DisplayNum As Integer Implements IPDetObjWithUnitNum.DisplayNum, Interfaces.IPDetObjWithDisplayNum.DisplayNum
+        Public Property DisplayNum As Integer Implements Interfaces.IPDetObjWithDisplayNum.DisplayNum
             Get
                 Return m_FarmStructuresDisplayNum
             End Get
@@ -554,7 +554,7 @@ Namespace Objects.Policy
         End Property
 
 
-        Public Property DisplayNum As Integer Implements IPDetObjWithUnitNum.DisplayNum, Interfaces.IPDetObjWithDisplayNum.DisplayNum
+        Public Property DisplayNum As Integer Implements Interfaces.IPDetObjWithDisplayNum.DisplayNum
             Get
                 Return m_FarmStructuresOtherStructuresDisplayNum
             End Get

@@ -88,11 +88,11 @@ Namespace Objects.Policy
         ''' Returns the name UnitNum passes to SetFieldValue, which is also the DataMember name, not
         ''' the VB property name UnitNum. Keep all three in step if any is renamed.
         ''' </summary>
-        Public Function ParentUnitNumPropertyName() As String Implements IPDetObjWithUnitNum.ParentUnitNumPropertyName
+        Public Function ParentUnitNumPropertyName() As String Implements IPDetObjWithDisplayNum.ParentUnitNumPropertyName
             Return "HomeBasedBusinessPropertyNum"
         End Function
 
-        Public Function ParentUnitNumFieldName() As String Implements IPDetObjWithUnitNum.ParentUnitNumFieldName
+        Public Function ParentUnitNumFieldName() As String Implements IPDetObjWithDisplayNum.ParentUnitNumFieldName
             Return "homebasedbusinessproperty_num"
         End Function
 

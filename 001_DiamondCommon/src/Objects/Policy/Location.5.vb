@@ -764,12 +764,12 @@ Partial Public Class Location
     ''' No order is enforced between EffectiveDate, LastCostEstimatorDate and LastInspectionDate.
     ''' Each goes to SetFieldValue on its own.
     ''' </summary>
-    Public Property EffectiveDate() As Common.InsDateTime
+    Public Property EffectiveDate() As InsDateTime
         Get
             Return Me.m_EffectiveDate
         End Get
-        Set(ByVal Value As Common.InsDateTime)
-            Me.SetFieldValue(Of Common.InsDateTime)(Me.m_EffectiveDate, Value, "EffectiveDate")
+        Set(ByVal Value As InsDateTime)
+            Me.SetFieldValue(Of InsDateTime)(Me.m_EffectiveDate, Value, "EffectiveDate")
         End Set
     End Property
     Public Property EmptyNest() As Boolean
@@ -840,20 +840,20 @@ Partial Public Class Location
             Me.SetFieldValue(Of Decimal)(Me.m_IrfProrata, Value, "IrfProrata")
         End Set
     End Property
-    Public Property LastCostEstimatorDate() As Common.InsDateTime
+    Public Property LastCostEstimatorDate() As InsDateTime
         Get
             Return Me.m_LastCostEstimatorDate
         End Get
-        Set(ByVal Value As Common.InsDateTime)
-            Me.SetFieldValue(Of Common.InsDateTime)(Me.m_LastCostEstimatorDate, Value, "LastCostEstimatorDate")
+        Set(ByVal Value As InsDateTime)
+            Me.SetFieldValue(Of InsDateTime)(Me.m_LastCostEstimatorDate, Value, "LastCostEstimatorDate")
         End Set
     End Property
-    Public Property LastInspectionDate() As Common.InsDateTime
+    Public Property LastInspectionDate() As InsDateTime
         Get
             Return Me.m_LastInspectionDate
         End Get
-        Set(ByVal Value As Common.InsDateTime)
-            Me.SetFieldValue(Of Common.InsDateTime)(Me.m_LastInspectionDate, Value, "LastInspectionDate")
+        Set(ByVal Value As InsDateTime)
+            Me.SetFieldValue(Of InsDateTime)(Me.m_LastInspectionDate, Value, "LastInspectionDate")
         End Set
     End Property
     Public Property MobileHomeParkName() As String

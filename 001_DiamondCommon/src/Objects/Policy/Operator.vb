@@ -227,7 +227,7 @@ Namespace Objects.Policy
         ''' hold Nothing here, because the initializer on the field does not run, so the getter
         ''' creates a new IdValue and never returns Nothing.
         ''' </summary>
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements IPDetObjWithPackageUnitNum.UnitNum
             Get
                 If m_OperatorNum Is Nothing Then
                     m_OperatorNum = New IdValue

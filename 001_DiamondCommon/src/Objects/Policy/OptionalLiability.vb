@@ -152,7 +152,7 @@ Namespace Objects.Policy
             End Set
         End Property
 
-        Public Property LocationNum() As Integer Implements Interfaces.IPDetObjWithPackageUnitNum.LocationNum
+        Public Property LocationNum() As Integer
             Get
                 Return m_LocationNum
             End Get
@@ -680,7 +680,7 @@ Namespace Objects.Policy
             Throw New NotImplementedException()
         End Sub
 
-        Public Property LocationNum() As Integer Implements Interfaces.IPDetObjWithPackageUnitNum.LocationNum
+        Public Property LocationNum() As Integer
             Get
                 Return m_LocationNum
             End Get

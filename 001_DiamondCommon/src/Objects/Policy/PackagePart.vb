@@ -187,7 +187,7 @@ Namespace Objects.Policy
         ''' Nothing here. Deserialization fills m_DetailStatusCode directly and does not run this
         ''' setter, so the children are not updated then.
         ''' </summary>
-        Public Property DetailStatusCode() As Integer Implements IStatusCode.DetailStatusCode, Interfaces.IInsPolicyDetailObject.DetailStatusCode
+        Public Property DetailStatusCode() As Integer Implements IStatusCode.StatusCode, Interfaces.IInsPolicyDetailObject.DetailStatusCode
             Get
                 Return m_DetailStatusCode
             End Get

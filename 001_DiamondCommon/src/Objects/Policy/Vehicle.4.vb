@@ -972,10 +972,9 @@ Namespace Objects.Policy
             End Get
         End Property
         ''' <summary>
-        ''' This property implements IPDetObjWithModifiers, so that interface fixes its name and its
-        ''' Byte type, and changing either breaks the implementation. A Byte holds only 0 to 255.
+        ''' A Byte holds only 0 to 255.
         ''' </summary>
-        Public Property InteractionAdjustmentLevel As Byte Implements IPDetObjWithModifiers.InteractionAdjustmentLevel
+        Public Property InteractionAdjustmentLevel As Byte
             Get
                 Return Me.m_InteractionAdjustmentLevel
             End Get
@@ -983,11 +982,7 @@ Namespace Objects.Policy
                 Me.SetFieldValue(Me.m_InteractionAdjustmentLevel, value, "InteractionAdjustmentLevel", True)
             End Set
         End Property
-        ''' <summary>
-        ''' Also implements IPDetObjWithModifiers. Code that reads modifiers through the interface
-        ''' gets this same field.
-        ''' </summary>
-        Public Property InteractionAdjustmentFactor As Decimal Implements IPDetObjWithModifiers.InteractionAdjustmentFactor
+        Public Property InteractionAdjustmentFactor As Decimal
             Get
                 Return Me.m_InteractionAdjustmentFactor
             End Get
