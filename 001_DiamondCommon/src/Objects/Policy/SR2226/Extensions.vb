@@ -61,8 +61,8 @@ Namespace Objects.Policy.SR2226
             If item.ImportFormatTypeId <= 0 Then
                 diamondValidation.AddError("SR2226 Account Configuration - The import format type has not been provided")
                 valid = False
-            ElseIf Not [Enum].IsDefined(GetType(ThirdParty.EARS.ImportFormatType), item.ImportFormatTypeId) Then
-                diamondValidation.AddError(String.Format("EARS Account Configuration - The import format type '{0}' is not valid", CType(item.ImportFormatTypeId, ImportFormatType).GetDescription()))
+            ElseIf Not [Enum].IsDefined(GetType(Enums.Policy.SR2226.ImportFormatType), item.ImportFormatTypeId) Then
+                diamondValidation.AddError(String.Format("SR2226 Account Configuration - The import format type '{0}' is not valid", CType(item.ImportFormatTypeId, Enums.Policy.SR2226.ImportFormatType).GetDescription()))
                 valid = False
             End If
 
