@@ -88,7 +88,7 @@ Public Class Users
     Public ReadOnly Property FullName() As String
         Get
             Select Case UsercategoryId
-                Case User.Usercategory.Agent
+                Case Enums.UserCategory.UserCategory_Agency
                     If Me.Name Is Nothing Then
                         Return String.Format("{0} @ {1}", LoginName, DisplayName)
                     Else

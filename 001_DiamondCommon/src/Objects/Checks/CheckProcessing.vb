@@ -185,6 +185,8 @@ Namespace Objects.Checks
     Private m_Company As InsCollection(Of Company)
     <DataMember(Name:="Lob", EmitDefaultValue:=False)>
     Private m_Lob As InsCollection(Of Lob)
+    <DataMember(Name:="State", EmitDefaultValue:=False)>
+    Private m_State As InsCollection(Of State)
 
 #End Region
 

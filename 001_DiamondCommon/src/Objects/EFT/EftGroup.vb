@@ -361,7 +361,7 @@ Namespace Objects.EFT
 				Return Me.m_EFTGroupType
 			End Get
 			Set(value As Byte)
-				SetFieldValue(Of Byte)(Me.m_EFTGroupType, value)
+				SetFieldValue(Of Byte)(Me.m_EFTGroupType, value, "EFTGroupType")
 			End Set
 		End Property
 

@@ -76,12 +76,12 @@ Namespace Objects.Transactions
         End Property
 
         <DataMember(Name:="TransTypeId", EmitDefaultValue:=False)>
-        Protected m_TransTypeId As TransType
-        Public Property TransTypeId As TransType
+        Protected m_TransTypeId As Enums.TransType
+        Public Property TransTypeId As Enums.TransType
             Get
                 Return m_TransTypeId
             End Get
-            Set(value As TransType)
+            Set(value As Enums.TransType)
                 SetFieldValue(m_TransTypeId, value, "TransTypeId", True)
             End Set
         End Property

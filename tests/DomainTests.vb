@@ -1,0 +1,169 @@
+Imports System.IO
+Imports System.Runtime.Serialization
+Imports Diamond.Common.Objects
+Imports ScheduleRunner = Diamond.Common.Objects.ScheduleRunner
+Imports SystemEmail = Diamond.Common.Objects.SystemEmail
+Imports EmailAddressType = Diamond.Common.Enums.SystemEmail.AddressType
+Imports PeriodType = Diamond.Common.Enums.EndOfPeriod.PeriodType
+Imports ActionType = Diamond.Common.Enums.ScheduleRunner.AssociatedJobActionType
+Imports CompletionStatus = Diamond.Common.Enums.Workflow.WorkflowCompletionStatus
+
+''' <summary>
+''' Domain objects outside Policy: scheduled jobs, system e-mail, end-of-period configuration, IP
+''' restrictions, workflow status and task-grid settings, WCF settings read from rows, and the
+''' data-contract round trip of the domain contracts.
+''' </summary>
+Public Class DomainTests
+
+    Private Shared Function RoundTrip(Of T)(ByVal value As T) As T
+        Dim serializer As New DataContractSerializer(GetType(T))
+        Using stream As New MemoryStream()
+            serializer.WriteObject(stream, value)
+            stream.Position = 0
+            Return DirectCast(serializer.ReadObject(stream), T)
+        End Using
+    End Function
+
+    ' J17: parameters stored by name; the EOP job keeps and clears its associated job ids.
+    <Fact>
+    Public Sub J17_EopJobAssociatedJobIdsLiveInItsParameters()
+        Dim job As New ScheduleRunner.EopJob()
+        Assert.Equal(-1, job.GetAssociatedJobId(PeriodType.Month, ActionType.PreProcess))
+        job.SetAssociatedJobId(PeriodType.Month, ActionType.PreProcess, 42)
+        Assert.Equal(42, job.GetAssociatedJobId(PeriodType.Month, ActionType.PreProcess))
+        Assert.Equal("42", job.GetParameterValue("END OF MONTH PRE-PROCESS JOB ID"))
+
+        job.SetAssociatedJobId(PeriodType.Month, ActionType.PreProcess, 0)
+        Assert.Equal(-1, job.GetAssociatedJobId(PeriodType.Month, ActionType.PreProcess))
+        Assert.Equal(Diamond.Common.Enums.StatusCode.Deleted, job.Parameters.Single().StatusCode)
+    End Sub
+
+    <Fact>
+    Public Sub J17_SqlServerJobInitialPollIntervalFallsBackToPollInterval()
+        Dim job As New ScheduleRunner.SQLServerJob()
+        Assert.Equal(30, job.InitialPollInterval)
+        job.PollInterval = 45
+        Assert.Equal(45, job.InitialPollInterval)
+    End Sub
+
+    Private Shared Function EmailConfiguration() As SystemEmail.Configuration
+        Dim config As New SystemEmail.Configuration()
+        config.SystemEmailTypeId = Diamond.Common.Enums.SystemEmail.SystemEmailType.EndOfPeriod
+        config.SystemEmailServerListId = 1
+        config.Description = "End of period notice"
+        Dim toItem = SystemEmail.Extensions.Add(config.Addresses, "ops@example.com", EmailAddressType.To)
+        toItem.SystemEmailTypeId = config.SystemEmailTypeId
+        Return config
+    End Function
+
+    ' J18: a configuration with a To and a From address is valid and reports its addresses.
+    <Fact>
+    Public Sub J18_ConfigurationWithToAndFromIsValid()
+        Dim config = EmailConfiguration()
+        Dim fromItem = SystemEmail.Extensions.Add(config.Addresses, "noreply@example.com", EmailAddressType.From)
+        fromItem.SystemEmailTypeId = config.SystemEmailTypeId
+        Dim validation As New DiamondValidation()
+
+        Assert.True(SystemEmail.Extensions.Validate(config, validation, ""))
+        Assert.False(validation.HasAnyItems())
+        Assert.Equal("noreply@example.com", config.FromAddress)
+        Assert.Equal("ops@example.com", config.ToAddress)
+    End Sub
+
+    ' Rule: an e-mail configuration without a From address is refused.
+    <Fact>
+    Public Sub EmailConfigurationWithoutFromIsRefused()
+        Dim config = EmailConfiguration()
+        Dim validation As New DiamondValidation()
+
+        Assert.False(SystemEmail.Extensions.Validate(config, validation, ""))
+        Assert.Contains(validation.ValidationItems, Function(i) i.Message = "From email address is required.")
+    End Sub
+
+    ' J19: an end-of-period configuration needs a name and a period type; IP text that does not
+    ' parse reads as the empty address.
+    <Fact>
+    Public Sub J19_EndOfPeriodConfigurationAndIPAddressRules()
+        Dim config As New EndOfPeriod.Configuration()
+        config.PeriodTypeId = PeriodType.Day
+        Dim validation As New DiamondValidation()
+        Assert.False(EndOfPeriod.Extensions.IsValid(config, validation))
+        Assert.Equal("The configuration name is required.", validation.ValidationItems.Single().Message)
+        config.Name = "Daily"
+        Assert.True(EndOfPeriod.Extensions.IsValid(config, New DiamondValidation()))
+
+        Assert.Equal(Net.IPAddress.Parse("10.1.2.3"), Administration.SecurityGroupIPAddressRestriction.ParseAddress("10.1.2.3"))
+        Assert.True(Administration.SecurityGroupIPAddressRestriction.IsAddressEmpty("10.1.2"))
+    End Sub
+
+    Private Shared Function TaskDueOn10thEscalatedOn15th() As Workflow.Workflow
+        Dim task As New Workflow.Workflow()
+        task.DueDate = CType(#3/10/2025#, InsDateTime)
+        task.EscalationDate = CType(#3/15/2025#, InsDateTime)
+        Return task
+    End Function
+
+    ' Rule: an overdue task is marked overdue (J24: status from the dates).
+    <Fact>
+    Public Sub OverdueTaskIsMarkedOverdue()
+        Dim task = TaskDueOn10thEscalatedOn15th()
+        task.SetWorkflowCompletionStatusId(#3/12/2025#)
+        Assert.Equal(CompletionStatus.Overdue, task.WorkflowCompletionStatusId)
+    End Sub
+
+    <Fact>
+    Public Sub J24_CompletedAndEscalatedTasks()
+        Dim task = TaskDueOn10thEscalatedOn15th()
+        task.SetWorkflowCompletionStatusId(#3/16/2025#)
+        Assert.Equal(CompletionStatus.Escalated, task.WorkflowCompletionStatusId)
+        task.CompletedByUsersId = 7
+        task.SetWorkflowCompletionStatusId(#3/16/2025#)
+        Assert.Equal(CompletionStatus.Completed, task.WorkflowCompletionStatusId)
+    End Sub
+
+    ' J24: default task-grid columns missing from the user's settings are added hidden.
+    <Fact>
+    Public Sub J24_MergeDefaultColumnsAddsMissingColumnsHidden()
+        Dim settings As New Workflow.OpenTasksScreen.UserSettings()
+        settings.Columns.Add(New Workflow.OpenTasksScreen.UserSettingsColumn() With {.WorkflowColumnId = 1, .Visible = True, .UserId = 5})
+        Dim defaults As New InsCollection(Of Workflow.OpenTasksScreen.UserSettingsColumn)
+        defaults.Add(New Workflow.OpenTasksScreen.UserSettingsColumn() With {.WorkflowColumnId = 1, .Visible = False})
+        defaults.Add(New Workflow.OpenTasksScreen.UserSettingsColumn() With {.WorkflowColumnId = 2, .Visible = True})
+
+        settings.MergeDefaultColumns(5, defaults)
+
+        Assert.Equal(2, settings.Columns.Count)
+        Dim added = settings.Columns.Single(Function(c) c.WorkflowColumnId = 2)
+        Assert.True(settings.Columns.Single(Function(c) c.WorkflowColumnId = 1).Visible)
+        Assert.False(added.Visible)
+        Assert.Equal(5, added.UserId)
+    End Sub
+
+    ' J27: WCF settings built from a DataRow; missing columns keep their defaults.
+    <Fact>
+    Public Sub J27_WcfClientEndpointFromDataRow()
+        Dim table As New System.Data.DataTable()
+        table.Columns.Add("wcfclientendpoint_id", GetType(Integer))
+        table.Columns.Add("name", GetType(String))
+        table.Columns.Add("url_address", GetType(String))
+        Dim row = table.Rows.Add(3, "Billing", "http://host/billing.svc")
+
+        Dim endpoint As New WCF.WCFClientEndpoint(row)
+
+        Assert.Equal("Endpoint(3): Name: Billing, Address: http://host/billing.svc", endpoint.ToString())
+        Assert.Equal(0, endpoint.WCFBindingId)
+    End Sub
+
+    ' J28: blank strings are sent as Nothing and read back as "", the sender keeps "".
+    <Fact>
+    Public Sub J28_ContractRoundTripTurnsBlankStringsIntoEmpty()
+        Dim parameter As New ScheduleRunner.ServiceProcessJobParameter("Job Name", Diamond.Common.Enums.DataType.VariableLengthCharacter, "   ")
+
+        Dim copy = RoundTrip(parameter)
+
+        Assert.Equal("Job Name", copy.Name)
+        Assert.Equal("", copy.Value)
+        Assert.Equal("", parameter.Value)
+    End Sub
+
+End Class
