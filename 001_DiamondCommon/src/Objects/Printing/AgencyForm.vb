@@ -74,7 +74,7 @@ Namespace Objects.Printing
         Return m_AgencyID
       End Get
       Set(value As Int32)
-        SetFieldValue(Of Int32)(m_AgencyID, value, "AgencyForm", isSearchableField:=True)
+        SetFieldValue(Of Int32)(m_AgencyID, value, "AgencyForm", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -83,7 +83,7 @@ Namespace Objects.Printing
         Return m_AgencyFormNum
       End Get
       Set(value As Int32)
-        SetFieldValue(Of Int32)(m_AgencyFormNum, value, "AgencyFormNum", isSearchableField:=True)
+        SetFieldValue(Of Int32)(m_AgencyFormNum, value, "AgencyFormNum", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -92,7 +92,7 @@ Namespace Objects.Printing
         Return m_FormVersionId
       End Get
       Set(value As Int32)
-        SetFieldValue(Of Int32)(m_FormVersionId, value, "FormVersionId", isSearchableField:=True)
+        SetFieldValue(Of Int32)(m_FormVersionId, value, "FormVersionId", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -101,7 +101,7 @@ Namespace Objects.Printing
         Return m_SuppressPrint
       End Get
       Set(value As Boolean)
-        SetFieldValue(Of Boolean)(m_SuppressPrint, value, "SuppressPrint", isSearchableField:=True)
+        SetFieldValue(Of Boolean)(m_SuppressPrint, value, "SuppressPrint", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -110,7 +110,7 @@ Namespace Objects.Printing
         Return m_Processed
       End Get
       Set(value As Boolean)
-        SetFieldValue(Of Boolean)(m_Processed, value, "Processed", isSearchableField:=True)
+        SetFieldValue(Of Boolean)(m_Processed, value, "Processed", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -119,7 +119,7 @@ Namespace Objects.Printing
         Return m_PrintXMLAgencyId
       End Get
       Set(value As Int32)
-        SetFieldValue(Of Int32)(m_PrintXMLAgencyId, value, "PrintXMLAgencyId", isSearchableField:=True)
+        SetFieldValue(Of Int32)(m_PrintXMLAgencyId, value, "PrintXMLAgencyId", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -128,7 +128,7 @@ Namespace Objects.Printing
         Return m_AttachmentReason
       End Get
       Set(value As String)
-        SetFieldValue(Of String)(m_AttachmentReason, value, "AttachmentReason", isSearchableField:=True)
+        SetFieldValue(Of String)(m_AttachmentReason, value, "AttachmentReason", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -137,7 +137,7 @@ Namespace Objects.Printing
         Return m_UsersId
       End Get
       Set(value As Int32)
-        SetFieldValue(Of Int32)(m_UsersId, value, "UsersId", isSearchableField:=True)
+        SetFieldValue(Of Int32)(m_UsersId, value, "UsersId", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -146,7 +146,7 @@ Namespace Objects.Printing
         Return m_DetailStatusCodeId
       End Get
       Set(value As Int32)
-        SetFieldValue(Of Int32)(m_DetailStatusCodeId, value, "DetailStatusCodeId", isSearchableField:=True)
+        SetFieldValue(Of Int32)(m_DetailStatusCodeId, value, "DetailStatusCodeId", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -155,7 +155,7 @@ Namespace Objects.Printing
         Return m_FormNumber
       End Get
       Set(value As String)
-        SetFieldValue(Of String)(m_FormNumber, value, "FormNumber", isSearchableField:=True)
+        SetFieldValue(Of String)(m_FormNumber, value, "FormNumber", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -218,7 +218,7 @@ Namespace Objects.Printing
         Return m_EditionDate
       End Get
       Set(value As Date)
-        SetFieldValue(Of Date)(m_EditionDate, value, "EditionDate", isSearchableField:=True)
+        SetFieldValue(Of Date)(m_EditionDate, value, "EditionDate", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -227,7 +227,7 @@ Namespace Objects.Printing
         Return m_NewEffectiveDate
       End Get
       Set(value As Date)
-        SetFieldValue(Of Date)(m_NewEffectiveDate, value, "NewEffectiveDate", isSearchableField:=True)
+        SetFieldValue(Of Date)(m_NewEffectiveDate, value, "NewEffectiveDate", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -236,7 +236,7 @@ Namespace Objects.Printing
         Return m_NewExpirationDate
       End Get
       Set(value As Date)
-        SetFieldValue(Of Date)(m_NewExpirationDate, value, "NewExpirationDate", isSearchableField:=True)
+        SetFieldValue(Of Date)(m_NewExpirationDate, value, "NewExpirationDate", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -245,7 +245,7 @@ Namespace Objects.Printing
         Return m_EditionVersion
       End Get
       Set(value As String)
-        SetFieldValue(Of String)(m_EditionVersion, value, "EditionVersion", isSearchableField:=True)
+        SetFieldValue(Of String)(m_EditionVersion, value, "EditionVersion", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -254,7 +254,7 @@ Namespace Objects.Printing
         Return m_Description
       End Get
       Set(value As String)
-        SetFieldValue(Of String)(m_Description, value, "Description", isSearchableField:=True)
+        SetFieldValue(Of String)(m_Description, value, "Description", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -263,7 +263,7 @@ Namespace Objects.Printing
         Return m_IsManualForm
       End Get
       Set(value As Boolean)
-        SetFieldValue(Of Boolean)(m_IsManualForm, value, "IsManualForm", isSearchableField:=True)
+        SetFieldValue(Of Boolean)(m_IsManualForm, value, "IsManualForm", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -272,7 +272,7 @@ Namespace Objects.Printing
         Return m_PrintTypeId
       End Get
       Set(value As Int32)
-        SetFieldValue(Of Int32)(m_PrintTypeId, value, "PrintTypeId", isSearchableField:=True)
+        SetFieldValue(Of Int32)(m_PrintTypeId, value, "PrintTypeId", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -286,7 +286,7 @@ Namespace Objects.Printing
       End Get
       Set(value As InsCollection(Of PrintRecipient))
         SetFieldValue(Of InsCollection(Of PrintRecipient))(
-                      m_PrintRecipients, value, "PrintRecipients", isSearchableField:=True)
+                      m_PrintRecipients, value, "PrintRecipients", propertySetsIsChanged:=True)
       End Set
     End Property
     Protected m_PrintRecipients As InsCollection(Of PrintRecipient)

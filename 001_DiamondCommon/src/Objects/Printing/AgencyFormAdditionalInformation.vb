@@ -62,7 +62,7 @@ Namespace Objects.Printing
         Return m_AgencyId
       End Get
       Set(value As Int32)
-        SetFieldValue(Of Int32)(m_AgencyId, value, "AgencyId", isSearchableField:=True)
+        SetFieldValue(Of Int32)(m_AgencyId, value, "AgencyId", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -71,7 +71,7 @@ Namespace Objects.Printing
         Return m_AgencyFormNum
       End Get
       Set(value As Int32)
-        SetFieldValue(Of Int32)(m_AgencyFormNum, value, "AgencyFormNum", isSearchableField:=True)
+        SetFieldValue(Of Int32)(m_AgencyFormNum, value, "AgencyFormNum", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -80,7 +80,7 @@ Namespace Objects.Printing
         Return m_AgencyFormAdditionalInfoNum
       End Get
       Set(value As Int32)
-        SetFieldValue(Of Int32)(m_AgencyFormAdditionalInfoNum, value, "AgencyFormAdditionalInfoNum", isSearchableField:=True)
+        SetFieldValue(Of Int32)(m_AgencyFormAdditionalInfoNum, value, "AgencyFormAdditionalInfoNum", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -89,7 +89,7 @@ Namespace Objects.Printing
         Return m_FormAdditionalInformationId
       End Get
       Set(value As Int32)
-        SetFieldValue(Of Int32)(m_FormAdditionalInformationId, value, "FormAdditionalInformationId", isSearchableField:=True)
+        SetFieldValue(Of Int32)(m_FormAdditionalInformationId, value, "FormAdditionalInformationId", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -98,7 +98,7 @@ Namespace Objects.Printing
         Return m_Description
       End Get
       Set(value As String)
-        SetFieldValue(Of String)(m_Description, value, "Description", isSearchableField:=True)
+        SetFieldValue(Of String)(m_Description, value, "Description", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -107,7 +107,7 @@ Namespace Objects.Printing
         Return m_AddInfo
       End Get
       Set(value As String)
-        SetFieldValue(Of String)(m_AddInfo, value, "AddInfo", isSearchableField:=True)
+        SetFieldValue(Of String)(m_AddInfo, value, "AddInfo", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -116,7 +116,7 @@ Namespace Objects.Printing
         Return m_DetailStatusCodeId
       End Get
       Set(value As Int32)
-        SetFieldValue(Of Int32)(m_DetailStatusCodeId, value, "DetailStatusCodeId", isSearchableField:=True)
+        SetFieldValue(Of Int32)(m_DetailStatusCodeId, value, "DetailStatusCodeId", propertySetsIsChanged:=True)
       End Set
     End Property
 

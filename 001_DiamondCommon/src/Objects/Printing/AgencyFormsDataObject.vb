@@ -35,7 +35,7 @@ Namespace Objects.Printing
         Return m_MaxAgencyFormNum
       End Get
       Set(ByVal Value As Int32)
-        SetFieldValue(Of Int32)(m_MaxAgencyFormNum, Value, "MaxAgencyFormNum", isSearchableField:=True)
+        SetFieldValue(Of Int32)(m_MaxAgencyFormNum, Value, "MaxAgencyFormNum", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -63,7 +63,7 @@ Namespace Objects.Printing
         Return m_AgencyId
       End Get
       Set(value As Int32)
-        SetFieldValue(Of Int32)(m_AgencyId, value, "AgencyId", isSearchableField:=True)
+        SetFieldValue(Of Int32)(m_AgencyId, value, "AgencyId", propertySetsIsChanged:=True)
       End Set
     End Property
 

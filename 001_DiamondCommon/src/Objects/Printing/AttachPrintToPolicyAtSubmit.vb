@@ -39,7 +39,7 @@ Namespace Objects.Printing
         Return m_Description
       End Get
       Set(value As String)
-        SetFieldValue(Of String)(m_Description, value, "Description", isSearchableField:=True)
+        SetFieldValue(Of String)(m_Description, value, "Description", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -48,7 +48,7 @@ Namespace Objects.Printing
         Return m_FormCategoryTypeId
       End Get
       Set(value As Int32)
-        SetFieldValue(Of Int32)(m_FormCategoryTypeId, value, "FormCategoryTypeId", isSearchableField:=True)
+        SetFieldValue(Of Int32)(m_FormCategoryTypeId, value, "FormCategoryTypeId", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -57,7 +57,7 @@ Namespace Objects.Printing
         Return m_AttachmentDescription
       End Get
       Set(value As String)
-        SetFieldValue(Of String)(m_AttachmentDescription, value, "AttachmentDescription", isSearchableField:=True)
+        SetFieldValue(Of String)(m_AttachmentDescription, value, "AttachmentDescription", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -66,7 +66,7 @@ Namespace Objects.Printing
         Return m_AttachmentTypeId
       End Get
       Set(value As Int32)
-        SetFieldValue(Of Int32)(m_AttachmentTypeId, value, "AttachmentTypeId", isSearchableField:=True)
+        SetFieldValue(Of Int32)(m_AttachmentTypeId, value, "AttachmentTypeId", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -75,7 +75,7 @@ Namespace Objects.Printing
         Return m_FileName
       End Get
       Set(value As String)
-        SetFieldValue(Of String)(m_FileName, value, "FileName", isSearchableField:=True)
+        SetFieldValue(Of String)(m_FileName, value, "FileName", propertySetsIsChanged:=True)
       End Set
     End Property
 

@@ -52,7 +52,7 @@ Namespace Objects.Printing
       Set(value As IdValue)
         ' Makes sure the current field is not Nothing before SetFieldValue runs.
         If m_EmailTemplateHistoryId Is Nothing Then m_EmailTemplateHistoryId = New IdValue
-        SetFieldValue(Of IdValue)(m_EmailTemplateHistoryId, value, "EmailTemplateHistoryId", isSearchableField:=True)
+        SetFieldValue(Of IdValue)(m_EmailTemplateHistoryId, value, "EmailTemplateHistoryId", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -63,7 +63,7 @@ Namespace Objects.Printing
       End Get
       Set(value As IdValue)
         If m_EmailTemplateId Is Nothing Then m_EmailTemplateId = New IdValue
-        SetFieldValue(Of IdValue)(m_EmailTemplateId, value, "EmailTemplateId", isSearchableField:=True)
+        SetFieldValue(Of IdValue)(m_EmailTemplateId, value, "EmailTemplateId", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -72,7 +72,7 @@ Namespace Objects.Printing
         Return m_UsersId
       End Get
       Set(value As Int32)
-        SetFieldValue(Of Int32)(m_UsersId, value, "UsersId", isSearchableField:=True)
+        SetFieldValue(Of Int32)(m_UsersId, value, "UsersId", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -81,7 +81,7 @@ Namespace Objects.Printing
         Return m_UserName
       End Get
       Set(value As String)
-        SetFieldValue(Of String)(m_UserName, value, "UserName", isSearchableField:=True)
+        SetFieldValue(Of String)(m_UserName, value, "UserName", propertySetsIsChanged:=True)
       End Set
     End Property
 

@@ -42,7 +42,7 @@ Namespace Objects.Printing
         Return m_PolicyPrintDistributionId
       End Get
       Set(value As Int32)
-        SetFieldValue(Of Int32)(m_PolicyPrintDistributionId, value, "PolicyPrintDistributionId", isSearchableField:=True)
+        SetFieldValue(Of Int32)(m_PolicyPrintDistributionId, value, "PolicyPrintDistributionId", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -51,7 +51,7 @@ Namespace Objects.Printing
         Return m_FormVersionId
       End Get
       Set(value As Int32)
-        SetFieldValue(Of Int32)(m_FormVersionId, value, "FormVersionId", isSearchableField:=True)
+        SetFieldValue(Of Int32)(m_FormVersionId, value, "FormVersionId", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -60,7 +60,7 @@ Namespace Objects.Printing
         Return m_DetailStatusCodeId
       End Get
       Set(value As Int32)
-        SetFieldValue(Of Int32)(m_DetailStatusCodeId, value, "DetailStatusCodeId", isSearchableField:=True)
+        SetFieldValue(Of Int32)(m_DetailStatusCodeId, value, "DetailStatusCodeId", propertySetsIsChanged:=True)
       End Set
     End Property
 

@@ -58,7 +58,7 @@ Namespace Objects.Printing
         Return m_CompressedXML
       End Get
       Set(value As Byte())
-        SetFieldValue(Of Byte())(m_CompressedXML, value, "CompressedXML", isSearchableField:=True)
+        SetFieldValue(Of Byte())(m_CompressedXML, value, "CompressedXML", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -67,7 +67,7 @@ Namespace Objects.Printing
         Return m_LastModifiedDate
       End Get
       Set(value As InsDateTime)
-        SetFieldValue(Of InsDateTime)(m_LastModifiedDate, value, "LastModifiedDate", isSearchableField:=True)
+        SetFieldValue(Of InsDateTime)(m_LastModifiedDate, value, "LastModifiedDate", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -76,7 +76,7 @@ Namespace Objects.Printing
         Return m_PCAddedDate
       End Get
       Set(value As InsDateTime)
-        SetFieldValue(Of InsDateTime)(m_PCAddedDate, value, "PCAddedDate", isSearchableField:=True)
+        SetFieldValue(Of InsDateTime)(m_PCAddedDate, value, "PCAddedDate", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -85,7 +85,7 @@ Namespace Objects.Printing
         Return m_PrintTypeId
       End Get
       Set(value As Int32)
-        SetFieldValue(Of Int32)(m_PrintTypeId, value, "PrintTypeId", isSearchableField:=True)
+        SetFieldValue(Of Int32)(m_PrintTypeId, value, "PrintTypeId", propertySetsIsChanged:=True)
       End Set
     End Property
 
@@ -94,7 +94,7 @@ Namespace Objects.Printing
         Return m_PrintXMLAgencyId
       End Get
       Set(value As Int32)
-        SetFieldValue(Of Int32)(m_PrintXMLAgencyId, value, "PrintXMLAgencyId", isSearchableField:=True)
+        SetFieldValue(Of Int32)(m_PrintXMLAgencyId, value, "PrintXMLAgencyId", propertySetsIsChanged:=True)
       End Set
     End Property
 

@@ -107,7 +107,7 @@ Partial Public Class ContactDepartment
                 ' through the Phones property, so the replacement goes through SetFieldValue.
                 If (Me.m_Children Is Nothing) Then
                     Me.m_Children = New Children(Of ContactDepartment)(MyBase.Children)
-                    Me.m_Children.Add(Of InsCollection(Of Phone))("Phones", Function(x As ContactDepartment) x.Phones.ToInsCollection(Of Phone)(), Sub(x As ContactDepartment, y As InsCollection(Of Phone))
+                    Me.m_Children.Add(Of InsCollection(Of Phone))("Phones", Function(x As ContactDepartment) x.Phones.ToInsCollection(), Sub(x As ContactDepartment, y As InsCollection(Of Phone))
                                                                                                                                                        x.Phones = y
                                                                                                                                                    End Sub)
                     End If
