@@ -133,6 +133,8 @@ Namespace Objects.ExperienceModifications
                 Return ret
             End Get
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="Records", EmitDefaultValue:=False)>
+        Protected m_Records As InsCollection(Of ExperienceModificationFileRecord)
 
         Public Shadows Property Records As InsCollection(Of ExperienceModificationFileRecord)
             Get

@@ -278,6 +278,8 @@ Partial Public Class AutoInfoTransmission
 
 #Region "AutoInfoTransmissionEnvironmentalFactorResponse Property"
 
+	<System.Runtime.Serialization.DataMember(Name:="AutoInfoTransmissionEnvironmentalFactorResponse", EmitDefaultValue:=False)>
+	Protected m_AutoInfoTransmissionEnvironmentalFactorResponse As InsCollection(Of AutoInfoTransmissionEnvironmentalFactorResponse)
 	''' <summary>
 	''' Created empty on first read, so callers can add items without a null check. The other
 	''' collection properties follow the same rule.
@@ -298,6 +300,8 @@ Partial Public Class AutoInfoTransmission
 #End Region
 
 #Region "AutoInfoTransmissionEnvironmentalFactorScore Property"
+	<System.Runtime.Serialization.DataMember(Name:="AutoInfoTransmissionEnvironmentalFactorScore", EmitDefaultValue:=False)>
+	Protected m_AutoInfoTransmissionEnvironmentalFactorScore As InsCollection(Of AutoInfoTransmissionEnvironmentalFactorScore)
 
 	Public Property AutoInfoTransmissionEnvironmentalFactorScore As InsCollection(Of AutoInfoTransmissionEnvironmentalFactorScore)
 		Get
@@ -316,6 +320,8 @@ Partial Public Class AutoInfoTransmission
 
 #Region "DriverLinks Property"
 
+	<System.Runtime.Serialization.DataMember(Name:="DriverLinks", EmitDefaultValue:=False)>
+	Protected m_DriverLinks As InsCollection(Of AutoInfoTransmissionDriverLink)
 	''' <summary>
 	''' Like the collections above, the getter never returns Nothing, but this setter goes through
 	''' SetFieldValue2 rather than SetFieldValue.
@@ -335,6 +341,8 @@ Partial Public Class AutoInfoTransmission
 #End Region
 
 #Region "ApplicantLinks Property"
+	<System.Runtime.Serialization.DataMember(Name:="ApplicantLinks", EmitDefaultValue:=False)>
+	Protected m_ApplicantLinks As InsCollection(Of AutoInfoTransmissionApplicantLink)
 
 	Public Property ApplicantLinks As InsCollection(Of AutoInfoTransmissionApplicantLink)
 		Get
@@ -351,6 +359,8 @@ Partial Public Class AutoInfoTransmission
 #End Region
 
 #Region "OperatorLinks Property"
+	<System.Runtime.Serialization.DataMember(Name:="OperatorLinks", EmitDefaultValue:=False)>
+	Protected m_OperatorLinks As InsCollection(Of AutoInfoTransmissionOperatorLink)
 
 	Public Property OperatorLinks As InsCollection(Of AutoInfoTransmissionOperatorLink)
 		Get
@@ -367,6 +377,8 @@ Partial Public Class AutoInfoTransmission
 #End Region
 
 #Region "AutoInfoTransmissionVehicleEvent Property"
+	<System.Runtime.Serialization.DataMember(Name:="AutoInfoTransmissionVehicleEvent", EmitDefaultValue:=False)>
+	Protected m_AutoInfoTransmissionVehicleEvent As InsCollection(Of AutoInfoTransmissionVehicleEvent)
 
 	Public Property AutoInfoTransmissionVehicleEvent As InsCollection(Of AutoInfoTransmissionVehicleEvent)
 		Get
@@ -384,6 +396,8 @@ Partial Public Class AutoInfoTransmission
 #End Region
 
 #Region "AutoInfoTransmissionVehicleMessage Property"
+	<System.Runtime.Serialization.DataMember(Name:="AutoInfoTransmissionVehicleMessage", EmitDefaultValue:=False)>
+	Protected m_AutoInfoTransmissionVehicleMessage As InsCollection(Of AutoInfoTransmissionVehicleMessage)
 
 	Public Property AutoInfoTransmissionVehicleMessage As InsCollection(Of AutoInfoTransmissionVehicleMessage)
 		Get
@@ -401,6 +415,8 @@ Partial Public Class AutoInfoTransmission
 #End Region
 
 #Region "MismatchIndicatorTypeLink Property"
+	<System.Runtime.Serialization.DataMember(Name:="MismatchIndicatorTypeLink", EmitDefaultValue:=False)>
+	Protected m_MismatchIndicatorTypeLink As InsCollection(Of AutoInfoTransmissionMismatchIndicatorTypeLink)
 
 	Public Property MismatchIndicatorTypeLink As InsCollection(Of AutoInfoTransmissionMismatchIndicatorTypeLink)
 		Get
@@ -417,6 +433,8 @@ Partial Public Class AutoInfoTransmission
 #End Region
 
 #Region "LicenseInformation Property"
+	<System.Runtime.Serialization.DataMember(Name:="LicenseInformation", EmitDefaultValue:=False)>
+	Protected m_LicenseInformation As InsCollection(Of AutoInfoTransmissionLicenseInformation)
 
 	Public Property LicenseInformation As InsCollection(Of AutoInfoTransmissionLicenseInformation)
 		Get

@@ -1092,6 +1092,8 @@ Namespace Objects.ThirdParty
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="CarfaxTransmissionTitleBrandComponent", EmitDefaultValue:=False)>
+        Protected m_CarfaxTransmissionTitleBrandComponent As InsCollection(Of CarfaxTransmissionTitleBrandComponent)
         ''' <summary>
         ''' The list is made on first read so callers can add to it without a null check. That
         ''' assignment goes straight to the field and does not pass through SetFieldValue. The other
@@ -1114,6 +1116,8 @@ Namespace Objects.ThirdParty
                 SetFieldValue(Of InsCollection(Of CarfaxTransmissionTitleBrandComponent))(m_CarfaxTransmissionTitleBrandComponent, value, "CarfaxTransmissionTitleBrandComponent", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="CarfaxTitleTransferDates", EmitDefaultValue:=False)>
+        Protected m_CarfaxTitleTransferDates As InsCollection(Of CarfaxTitleTransferDate)
 
         Public Property CarfaxTitleTransferDates As InsCollection(Of CarfaxTitleTransferDate)
             Get
@@ -1129,6 +1133,8 @@ Namespace Objects.ThirdParty
                 SetFieldValue(Of InsCollection(Of CarfaxTitleTransferDate))(m_CarfaxTitleTransferDates, value, "CarfaxTitleTransferDates", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="CarfaxStolenVehicles", EmitDefaultValue:=False)>
+        Protected m_CarfaxStolenVehicles As InsCollection(Of CarfaxStolenVehicle)
 
         Public Property CarfaxStolenVehicles As InsCollection(Of CarfaxStolenVehicle)
             Get
@@ -1144,6 +1150,8 @@ Namespace Objects.ThirdParty
                 SetFieldValue(Of InsCollection(Of CarfaxStolenVehicle))(m_CarfaxStolenVehicles, value, "CarfaxStolenVehicles", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="CarfaxSevereAccidents", EmitDefaultValue:=False)>
+        Protected m_CarfaxSevereAccidents As InsCollection(Of CarfaxSevereAccident)
 
         Public Property CarfaxSevereAccidents As InsCollection(Of CarfaxSevereAccident)
             Get
@@ -1159,6 +1167,8 @@ Namespace Objects.ThirdParty
                 SetFieldValue(Of InsCollection(Of CarfaxSevereAccident))(m_CarfaxSevereAccidents, value, "CarfaxSevereAccidents", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="CarfaxPotentialDamages", EmitDefaultValue:=False)>
+        Protected m_CarfaxPotentialDamages As InsCollection(Of CarfaxPotentialDamage)
 
         Public Property CarfaxPotentialDamages As InsCollection(Of CarfaxPotentialDamage)
             Get
@@ -1174,6 +1184,8 @@ Namespace Objects.ThirdParty
                 SetFieldValue(Of InsCollection(Of CarfaxPotentialDamage))(m_CarfaxPotentialDamages, value, "CarfaxPotentialDamages", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="CarfaxGovernmentOdometerReadings", EmitDefaultValue:=False)>
+        Protected m_CarfaxGovernmentOdometerReadings As InsCollection(Of CarfaxGovernmentOdometerReading)
 
         Public Property CarfaxGovernmentOdometerReadings As InsCollection(Of CarfaxGovernmentOdometerReading)
             Get

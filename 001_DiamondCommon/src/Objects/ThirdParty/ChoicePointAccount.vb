@@ -256,6 +256,8 @@ Namespace Objects.ThirdParty
                                  Me.LobId.ToString())
         End Function
 
+        <System.Runtime.Serialization.DataMember(Name:="Options", EmitDefaultValue:=False)>
+        Protected m_Options As InsCollection(Of ChoicePointAccountOptionType)
         Public ReadOnly Property Options As InsCollection(Of ChoicePointAccountOptionType)
             Get
                 ' Created on first read, so callers always get a collection, empty when no options

@@ -376,6 +376,8 @@ Namespace Objects.ThirdParty
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="ChoicePointTransmissionDriverChoicePointMismatchIndicatorTypeLinks", EmitDefaultValue:=False)>
+        Protected m_ChoicePointTransmissionDriverChoicePointMismatchIndicatorTypeLinks As InsCollection(Of ChoicePointTransmissionDriverChoicePointMismatchIndicatorTypeLink)
         Public Property ChoicePointTransmissionDriverChoicePointMismatchIndicatorTypeLinks As InsCollection(Of ChoicePointTransmissionDriverChoicePointMismatchIndicatorTypeLink)
             Get
                 ' The collection is created on first read, so this getter never returns Nothing.
@@ -388,6 +390,8 @@ Namespace Objects.ThirdParty
                 SetFieldValue(m_ChoicePointTransmissionDriverChoicePointMismatchIndicatorTypeLinks, value, "ChoicePointTransmissionDriverChoicePointMismatchIndicatorTypeLinks", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="ChoicePointTransmissionDriverLicenseInformation", EmitDefaultValue:=False)>
+        Protected m_ChoicePointTransmissionDriverLicenseInformation As InsCollection(Of ChoicePointTransmissionDriverLicenseInformation)
 
         Public Property ChoicePointTransmissionDriverLicenseInformation As InsCollection(Of ChoicePointTransmissionDriverLicenseInformation)
             Get

@@ -547,6 +547,8 @@ Partial Public Class ClaimAPlusAutoData
         End Set
     End Property
 
+    <System.Runtime.Serialization.DataMember(Name:="FeatureCloseReasons", EmitDefaultValue:=False)>
+    Protected m_FeatureCloseReasons As InsCollection(Of FeatureCloseReasons)
     ''' <summary>
     ''' The getter never returns Nothing. An empty collection is created and stored on first read,
     ''' so reading alone changes what the field holds.
@@ -599,6 +601,8 @@ Partial Public Class ClaimAPlusAutoData
         End Set
     End Property
 
+    <System.Runtime.Serialization.DataMember(Name:="Policyholders", EmitDefaultValue:=False)>
+    Protected m_Policyholders As InsCollection(Of Policyholders)
     ''' <summary>
     ''' The getter never returns Nothing. An empty collection is created and stored on first read.
     ''' </summary>

@@ -727,6 +727,8 @@ Namespace Objects.ThirdParty
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="FeatureCloseReasons", EmitDefaultValue:=False)>
+        Protected m_FeatureCloseReasons As InsCollection(Of FeatureCloseReasons)
         ''' <summary>
         ''' Never returns Nothing: the first read stores a new empty collection. Unlike the
         ''' one-to-one children, no ResetIsChanged call follows the creation.
@@ -775,6 +777,8 @@ Namespace Objects.ThirdParty
                 SetFieldValue(m_ClaimTransaction, value, "ClaimTransaction", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="Policyholders", EmitDefaultValue:=False)>
+        Protected m_Policyholders As InsCollection(Of Policyholders)
 
         Public Property Policyholders() As InsCollection(Of Policyholders)
             Get

@@ -365,6 +365,8 @@ Namespace Objects.ThirdParty
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="Subjects", EmitDefaultValue:=False)>
+        Protected m_Subjects As InsCollection(Of CS01)
         ''' <summary>
         ''' Reading creates an empty collection when none is set, so callers can Add without a null
         ''' check. Doing so also makes the member non-Nothing for serialization.

@@ -354,6 +354,8 @@ Namespace Objects.ThirdParty
                 SetFieldValue(m_ClaimFeatureCloseReasonId, value, NameOf(ClaimFeatureCloseReasonId))
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="FeatureCloseReasons", EmitDefaultValue:=False)>
+        Protected m_FeatureCloseReasons As InsCollection(Of FeatureCloseReasons)
 
         Public Property FeatureCloseReasons As InsCollection(Of FeatureCloseReasons)
             Get

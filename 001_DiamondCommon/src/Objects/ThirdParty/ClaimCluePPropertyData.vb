@@ -325,6 +325,8 @@ Partial Public Class ClaimCluePPropertyData
 		End Set
 	End Property
 
+	<System.Runtime.Serialization.DataMember(Name:="Policyholders", EmitDefaultValue:=False)>
+	Protected m_Policyholders As InsCollection(Of Policyholders)
 	''' <summary>
 	''' Created on first read so callers can add items without a null check. No ResetIsChanged call
 	''' is made here or in Mortgagee.
@@ -366,6 +368,8 @@ Partial Public Class ClaimCluePPropertyData
 			Me.SetFieldValue(m_RiskAddress, Value, "RiskAddress", False)
 		End Set
 	End Property
+	<System.Runtime.Serialization.DataMember(Name:="Mortgagee", EmitDefaultValue:=False)>
+	Protected m_Mortgagee As InsCollection(Of GetMortgageInfo)
 
 	Public Property Mortgagee As InsCollection(Of GetMortgageInfo)
 		Get

@@ -84,6 +84,8 @@ Namespace Objects.ThirdParty
                 SetFieldValue(m_InquirySection, value, "InquirySection", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="SubjectSection", EmitDefaultValue:=False)>
+        Protected m_SubjectSection As InsCollection(Of PropSubjectIdentification)
 
         Public Shadows Property SubjectSection() As InsCollection(Of PropSubjectIdentification)
             Get

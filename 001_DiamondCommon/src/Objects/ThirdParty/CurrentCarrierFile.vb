@@ -163,6 +163,8 @@ Namespace Objects.ThirdParty
 				m_FP01Record = value
 			End Set
 		End Property
+		<System.Runtime.Serialization.DataMember(Name:="SJ01Records", EmitDefaultValue:=False)>
+		Protected m_SJ01Records As InsCollection(Of CurrentCarrierSJ01)
 		Public Overloads Property SJ01Records() As InsCollection(Of CurrentCarrierSJ01)
 			Get
 				' Created on first read, so the loops in ToString always have a collection to
@@ -174,6 +176,8 @@ Namespace Objects.ThirdParty
 				SetFieldValue(m_SJ01Records, value, "SJ01Records", False)
 			End Set
 		End Property
+		<System.Runtime.Serialization.DataMember(Name:="PR01Records", EmitDefaultValue:=False)>
+		Protected m_PR01Records As InsCollection(Of CurrentCarrierPR01)
 		Public Overloads Property PR01Records() As InsCollection(Of CurrentCarrierPR01)
 			Get
 				If m_PR01Records Is Nothing Then m_PR01Records = New InsCollection(Of CurrentCarrierPR01)
@@ -191,6 +195,8 @@ Namespace Objects.ThirdParty
 				m_MR01Record = value
 			End Set
 		End Property
+		<System.Runtime.Serialization.DataMember(Name:="EliosProcesses", EmitDefaultValue:=False)>
+		Protected m_EliosProcesses As InsCollection(Of EliosProcess)
 		Public Overloads Property EliosProcesses As InsCollection(Of EliosProcess)
 			Get
 				If m_EliosProcesses Is Nothing Then m_EliosProcesses = New InsCollection(Of EliosProcess)

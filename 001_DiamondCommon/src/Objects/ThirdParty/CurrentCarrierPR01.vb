@@ -407,6 +407,8 @@ Namespace Objects.ThirdParty
                 SetFieldValue(m_OtherYear, value, "OtherYear", True)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="CurrentCarrierCoverages", EmitDefaultValue:=False)>
+        Protected m_CurrentCarrierCoverages As InsCollection(Of CurrentCarrierCoverage)
 
         Public Property CurrentCarrierCoverages As InsCollection(Of CurrentCarrierCoverage)
             Get
@@ -439,6 +441,8 @@ Namespace Objects.ThirdParty
                 m_VR01Record = value
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="FR01Records", EmitDefaultValue:=False)>
+        Protected m_FR01Records As InsCollection(Of CurrentCarrierFR01)
         Public Property FR01Records As InsCollection(Of CurrentCarrierFR01)
             Get
                 ' Created on first read, like CurrentCarrierCoverages, so callers can add FR01

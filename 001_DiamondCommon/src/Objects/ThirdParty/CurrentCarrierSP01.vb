@@ -112,6 +112,8 @@ Namespace Objects.ThirdParty
                 SetFieldValue(m_LocationNumber, Value, "LocationNumber", True)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="CurrentCarrierCoverages", EmitDefaultValue:=False)>
+        Protected m_CurrentCarrierCoverages As InsCollection(Of CurrentCarrierCoverage)
         Public Property CurrentCarrierCoverages() As InsCollection(Of CurrentCarrierCoverage)
             Get
                 ' The coverage list is created on first read, so callers and ToString never get

@@ -249,6 +249,8 @@ Namespace Objects.ThirdParty
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="DHITransmissionViolation", EmitDefaultValue:=False)>
+        Protected m_DHITransmissionViolation As InsCollection(Of DHITransmissionViolation)
         ''' <summary>Holds the errors/violations of the transaction, if there are any.</summary>
         ''' <returns>InsCollection(Of DHITransmissionViolation) object.</returns>
         Public Property DHITransmissionViolation() As InsCollection(Of DHITransmissionViolation)

@@ -155,6 +155,8 @@ Partial Public Class EagleEyeTransmission
     End Set
   End Property
 
+  <System.Runtime.Serialization.DataMember(Name:="EagleEyeTransmissionRequests", EmitDefaultValue:=False)>
+  Protected m_EagleEyeTransmissionRequest As InsCollection(Of EagleEyeTransmissionRequest)
   ''' <summary>
   ''' The getter swaps Nothing for a new empty collection, so a setter given Nothing only lasts
   ''' until the next read. The setter assigns the field directly and does not go through
@@ -170,6 +172,8 @@ Partial Public Class EagleEyeTransmission
     End Set
   End Property
 
+  <System.Runtime.Serialization.DataMember(Name:="EagleEyeTransmissionReasons", EmitDefaultValue:=False)>
+  Protected m_EagleEyeTransmissionReason As InsCollection(Of EagleEyeTransmissionReason)
   ''' <summary>
   ''' This behaves the same as EagleEyeTransmissionRequests: it is created lazily on read, and the
   ''' setter bypasses SetFieldValue.

@@ -28,6 +28,8 @@ Partial Public Class FormerAddress
 #End Region
 
 #Region "properties"
+  <System.Runtime.Serialization.DataMember(Name:="FormerAddressLocation", EmitDefaultValue:=False)>
+  Protected m_FormerAddressLocation As InsCollection(Of AddressLocationInformation)
   Public Property FormerAddressLocation As InsCollection(Of AddressLocationInformation)
     Get
       If m_FormerAddressLocation Is Nothing Then

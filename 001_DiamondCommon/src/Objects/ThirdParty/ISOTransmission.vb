@@ -328,6 +328,8 @@ Partial Public Class ISOTransmission
         End Set
     End Property
 
+    <System.Runtime.Serialization.DataMember(Name:="RCPOSScoreSection", EmitDefaultValue:=False)>
+    Protected m_RCPOSScoreSection As InsCollection(Of RCPOSScoreSection)
     ''' <summary>
     ''' Contains the lazy loaded ISOTransmission_RCPOSScoreSection child collection object for the ISOTransmission record
     ''' </summary>
@@ -362,6 +364,8 @@ Partial Public Class ISOTransmission
     End Property
 
 
+    <System.Runtime.Serialization.DataMember(Name:="RCPOSImportedDriver", EmitDefaultValue:=False)>
+    Protected m_RCPOSImportedDriver As InsCollection(Of RCPOSImportedDriver)
     ''' <summary>
     ''' Contains the lazy loaded ISOTransmission_RCPOSImportedDriver child collection object for the ISOTransmission record
     ''' </summary>
@@ -377,6 +381,8 @@ Partial Public Class ISOTransmission
         End Set
     End Property
 
+    <System.Runtime.Serialization.DataMember(Name:="RCPOSImportedVehicle", EmitDefaultValue:=False)>
+    Protected m_RCPOSImportedVehicle As InsCollection(Of RCPOSImportedVehicle)
     ''' <summary>
     ''' Contains the lazy loaded ISOTransmission_RCPOSImportedVehicle child collection object for the ISOTransmission record
     ''' </summary>

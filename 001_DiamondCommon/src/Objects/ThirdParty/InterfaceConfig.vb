@@ -181,6 +181,8 @@ Namespace Objects.ThirdParty
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="CSLs", EmitDefaultValue:=False)>
+        Protected m_InterfaceConfigCSLs As InsCollection(Of InterfaceConfigCSL)
         ''' <summary>
         ''' Contains the CSL listings
         ''' </summary>
@@ -199,6 +201,8 @@ Namespace Objects.ThirdParty
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="States", EmitDefaultValue:=False)>
+        Protected m_InterfaceConfigStates As InsCollection(Of InterfaceConfigState)
         ''' <summary>
         ''' Contains the state listings
         ''' </summary>
@@ -214,6 +218,8 @@ Namespace Objects.ThirdParty
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="Agencies", EmitDefaultValue:=False)>
+        Protected m_InterfaceConfigAgencies As InsCollection(Of InterfaceConfigAgency)
         ''' <summary>
         ''' Contains the agency listings
         ''' </summary>
@@ -230,6 +236,8 @@ Namespace Objects.ThirdParty
         End Property
 
 #Region "Setting Collections"
+        <System.Runtime.Serialization.DataMember(Name:="Settings", EmitDefaultValue:=False)>
+        Protected m_Settings As InsCollection(Of InterfaceConfigSettings)
         ''' <summary>
         ''' Contains the settings information for the configuration
         ''' </summary>
@@ -247,6 +255,8 @@ Namespace Objects.ThirdParty
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="AgencySettings", EmitDefaultValue:=False)>
+        Protected m_AgencySettings As InsCollection(Of InterfaceConfigSettingsAgencyLink)
         ''' <summary>
         ''' Contains the settings information
         ''' </summary>
@@ -264,6 +274,8 @@ Namespace Objects.ThirdParty
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="DynamicSettings", EmitDefaultValue:=False)>
+        Protected m_DynamicSettings As InsCollection(Of InterfaceConfigSettingsDynamicLink)
         ''' <summary>
         ''' Contains the settings information
         ''' </summary>

@@ -715,6 +715,8 @@ Namespace Objects.ThirdParty
 			End Set
 		End Property
 
+		<System.Runtime.Serialization.DataMember(Name:="InsuranceRiskServicesTransmissionError", EmitDefaultValue:=False)>
+		Protected m_InsuranceRiskServicesTransmissionError As InsCollection(Of InsuranceRiskServicesTransmissionError)
 		''' <summary>
 		''' Creates an empty collection on first read, so items can be added without a Nothing
 		''' check. The Children registration reads and writes through this property.

@@ -50,6 +50,8 @@ Namespace Objects.ThirdParty
         End Property
 
 
+        <System.Runtime.Serialization.DataMember(Name:="Details", EmitDefaultValue:=False)>
+        Protected m_Details As InsCollection(Of Detail)
         Public Overloads Property [Details]() As InsCollection(Of Detail)
             Get
                 ' Created on first read, so callers can add entries without a null check.

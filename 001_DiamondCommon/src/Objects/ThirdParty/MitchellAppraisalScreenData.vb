@@ -75,6 +75,8 @@ Namespace Objects.ThirdParty
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="MitchellAppraisalDetail", EmitDefaultValue:=False)>
+        Protected m_MitchellAppraisalDetail As InsCollection(Of MitchellAppraisalDetail)
         ''' <summary>
         ''' The getter never returns Nothing, because an empty collection is created on first read
         ''' without going through SetFieldValue. The setter passes False as the last SetFieldValue

@@ -211,6 +211,8 @@ Partial Public Class MitchellTransmission
 			SetFieldValue(Of String)(m_EstimateXML, value, "EstimateXML", True)
 		End Set
 	End Property
+	<System.Runtime.Serialization.DataMember(Name:="MitchellAppraiserAssignment", EmitDefaultValue:=False)>
+	Protected m_MitchellAppraiserAssignment As InsCollection(Of MitchellAppraiserAssignment)
 
 	Public Property MitchellAppraiserAssignment() As InsCollection(Of MitchellAppraiserAssignment)
 		Get
@@ -225,6 +227,8 @@ Partial Public Class MitchellTransmission
 			SetFieldValue(Of InsCollection(Of MitchellAppraiserAssignment))(m_MitchellAppraiserAssignment, value, "MitchellAppraiserAssignment", False)
 		End Set
 	End Property
+	<System.Runtime.Serialization.DataMember(Name:="MitchellAppraisalDetail", EmitDefaultValue:=False)>
+	Protected m_MitchellAppraisalDetail As InsCollection(Of MitchellAppraisalDetail)
 	Public Property MitchellAppraisalDetail() As InsCollection(Of MitchellAppraisalDetail)
 		Get
 			If m_MitchellAppraisalDetail Is Nothing Then

@@ -18,6 +18,8 @@ Partial Public Class MortgageSection
 		end if
 		return true
 	end function
+	<System.Runtime.Serialization.DataMember(Name:="MortgageInfo", EmitDefaultValue:=False)>
+	Protected m_MortgageInfo As InsCollection(Of Mortgage)
 	Public Property MortgageInfo() As InsCollection(Of Mortgage)
 		Get
 			If m_MortgageInfo Is Nothing Then

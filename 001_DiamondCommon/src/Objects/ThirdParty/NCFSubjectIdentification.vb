@@ -58,6 +58,8 @@ Namespace Objects.ThirdParty
 #End Region
 
 #Region "Public Properties"
+        <System.Runtime.Serialization.DataMember(Name:="PersonalIdentification", EmitDefaultValue:=False)>
+        Protected m_PersonalIdentification As InsCollection(Of PersonalIdentification)
         Public Overloads Property [PersonalIdentification]() As InsCollection(Of PersonalIdentification)
             Get
                 ' Created on first read so callers can add without a null check.

@@ -383,6 +383,8 @@ Namespace Objects.ThirdParty
 
 #Region "Link Properties..."
 
+        <System.Runtime.Serialization.DataMember(Name:="RCPOSScoreReason", EmitDefaultValue:=False)>
+        Protected m_RCPOSScoreReason As InsCollection(Of RCPOSScoreReason)
         <LinkTable("RCPOSImportedDriverRCPOSScoreReasonLink", New String() {"rcposimporteddriver_id", "rcposscorereason_id"}, New String() {"pcadded_date", "last_modified_date"})> _
         Public Property RCPOSScoreReason() As InsCollection(Of RCPOSScoreReason)
             Get

@@ -410,6 +410,8 @@ Namespace Objects.ThirdParty
             End Get
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="RCPOSScoreReason", EmitDefaultValue:=False)>
+        Protected m_RCPOSScoreReason As InsCollection(Of RCPOSScoreReason)
         ''' <summary>
         ''' Gets or sets the RCPOS Score Reason
         ''' </summary>

@@ -136,6 +136,8 @@ Namespace Objects.ThirdParty
 #End Region
 
 #Region "Child Collections"
+        <System.Runtime.Serialization.DataMember(Name:="RedMountainVehicles", EmitDefaultValue:=False)>
+        Protected m_RedMountainVehicles As InsCollection(Of RedMountainVehicle)
 
         Public Property RedMountainVehicles As InsCollection(Of RedMountainVehicle)
             Get
@@ -148,6 +150,8 @@ Namespace Objects.ThirdParty
                 SetFieldValue(m_RedMountainVehicles, value, "RedMountainVehicles", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="RedMountainRiskResults", EmitDefaultValue:=False)>
+        Protected m_RedMountainRiskResults As InsCollection(Of RedMountainRiskResult)
 
         Public Property RedMountainRiskResults As InsCollection(Of RedMountainRiskResult)
             Get

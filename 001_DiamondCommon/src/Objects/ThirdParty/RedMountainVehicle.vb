@@ -341,6 +341,8 @@ Namespace Objects.ThirdParty
 #End Region
 
 #Region "Child Collections"
+        <System.Runtime.Serialization.DataMember(Name:="RedMountainhistoryRecords", EmitDefaultValue:=False)>
+        Protected m_RedMountainHistoryRecords As InsCollection(Of RedMountainHistoryRecord)
         ''' <summary>
         ''' The property is spelled RedMountainhistoryRecords, while SetFieldValue and the Children
         ''' entry use the name "RedMountainHistoryRecords". The Children lambdas reach this property
@@ -356,6 +358,8 @@ Namespace Objects.ThirdParty
                 SetFieldValue(m_RedMountainHistoryRecords, value, "RedMountainHistoryRecords", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="RedMountainOwnershipActivities", EmitDefaultValue:=False)>
+        Protected m_RedMountainOwnershipActivities As InsCollection(Of RedMountainOwnershipActivity)
         ''' <summary>
         ''' Reading this property creates an empty collection if none exists, so a vehicle with no
         ''' ownership entries returns an empty list, never Nothing.

@@ -23,6 +23,8 @@ Namespace Objects.ThirdParty
             End If
             Return True
         End Function
+        <System.Runtime.Serialization.DataMember(Name:="RiskAddressLocation", EmitDefaultValue:=False)>
+        Protected m_RiskAddressLocation As InsCollection(Of Diamond.Common.Objects.AddressLocationInformation)
 
         Public Property RiskAddressLocation As InsCollection(Of Diamond.Common.Objects.AddressLocationInformation)
             Get

@@ -83,6 +83,8 @@ Namespace Objects.ThirdParty
                 Me.SetFieldValue(m_GroupSearchSec, value, "GroupSearchSec", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="SubjectSection", EmitDefaultValue:=False)>
+        Protected m_SubjectSection As InsCollection(Of AutoSubjectIdentification)
         ''' <summary>
         ''' Also never returns Nothing, but unlike the two sections above, the new collection gets
         ''' no ResetIsChanged call.

@@ -101,6 +101,8 @@ Namespace Objects.ThirdParty
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="AccidentViolations", EmitDefaultValue:=False)>
+        Protected m_AccidentViolations As InsCollection(Of AccidentViolation)
         ''' <summary>
         ''' Shadows hides any base member with the same name. Code that holds this object typed as
         ''' InsPolicyObject reaches the base member, not this one. The same applies to every Shadows
@@ -120,6 +122,8 @@ Namespace Objects.ThirdParty
                 SetFieldValue(m_AccidentViolations, value, "AccidentViolations", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="LossHistory", EmitDefaultValue:=False)>
+        Protected m_LossHistory As InsCollection(Of LossHistory)
 
         Public Shadows Property LossHistory As InsCollection(Of LossHistory)
             Get
@@ -132,6 +136,8 @@ Namespace Objects.ThirdParty
                 SetFieldValue(m_LossHistory, value, "LossHistory", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="ChoicePointTransmissions", EmitDefaultValue:=False)>
+        Protected m_ChoicePointTransmissions As InsCollection(Of ChoicePointTransmission)
 
         Public Shadows Property ChoicePointTransmissions As InsCollection(Of ChoicePointTransmission)
             Get
@@ -144,6 +150,8 @@ Namespace Objects.ThirdParty
                 SetFieldValue(m_ChoicePointTransmissions, value, "ChoicePointTransmissions", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="CreditScores", EmitDefaultValue:=False)>
+        Protected m_CreditScores As InsCollection(Of CreditScore)
 
         Public Shadows Property CreditScores As InsCollection(Of CreditScore)
             Get
@@ -179,6 +187,8 @@ Namespace Objects.ThirdParty
                 CreditScores(0) = value
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="SAQImportedDrivers", EmitDefaultValue:=False)>
+        Protected m_SAQImportedDrivers As InsCollection(Of SAQImportedDriver)
 
         Public Shadows Property SAQImportedDrivers As InsCollection(Of SAQImportedDriver)
             Get
@@ -191,6 +201,8 @@ Namespace Objects.ThirdParty
                 SetFieldValue(m_SAQImportedDrivers, value, "SAQImportedDrivers", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="SAQImportedVehicles", EmitDefaultValue:=False)>
+        Protected m_SAQImportedVehicles As InsCollection(Of SAQImportedVehicle)
 
         Public Shadows Property SAQImportedVehicles As InsCollection(Of SAQImportedVehicle)
             Get
@@ -220,6 +232,8 @@ Namespace Objects.ThirdParty
                 SetFieldValue(m_SAQImportedPolicy, value, "SAQImportedPolicies", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="DHITransmissions", EmitDefaultValue:=False)>
+        Protected m_DHITransmissions As InsCollection(Of DHITransmission)
 
         Public Shadows Property DHITransmissions As InsCollection(Of DHITransmission)
             Get
@@ -232,6 +246,8 @@ Namespace Objects.ThirdParty
                 SetFieldValue(m_DHITransmissions, value, "DHITransmissions", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="SambaSafetyTransmissions", EmitDefaultValue:=False)>
+        Protected m_SambaSafetyTransmissions As InsCollection(Of SambaSafetyTransmission)
 
         Public Shadows Property SambaSafetyTransmissions As InsCollection(Of SambaSafetyTransmission)
             Get
@@ -244,6 +260,8 @@ Namespace Objects.ThirdParty
                 SetFieldValue(m_SambaSafetyTransmissions, value, "SambaSafetyTransmissions", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="TransUnionTransmissions", EmitDefaultValue:=False)>
+        Protected m_TransUnionTransmissions As InsCollection(Of TransUnionTransmission)
 
         Public Shadows Property TransUnionTransmissions As InsCollection(Of TransUnionTransmission)
             Get
@@ -256,6 +274,8 @@ Namespace Objects.ThirdParty
                 SetFieldValue(m_TransUnionTransmissions, value, "TransUnionTransmissions", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="AddressVerificationTransmissions", EmitDefaultValue:=False)>
+        Protected m_AddressVerificationTransmissions As InsCollection(Of PitneyBowes.AddressVerificationTransmission)
 
         Public Shadows Property AddressVerificationTransmissions As InsCollection(Of PitneyBowes.AddressVerificationTransmission)
             Get
@@ -282,6 +302,8 @@ Namespace Objects.ThirdParty
                 SetFieldValue(m_RCPOSScore, value, "RCPOSScore", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="RCPOSScoreSection", EmitDefaultValue:=False)>
+        Protected m_RCPOSScoreSection As InsCollection(Of RCPOSScoreSection)
 
         Public Shadows Property RCPOSScoreSection As InsCollection(Of RCPOSScoreSection)
             Get
@@ -294,6 +316,8 @@ Namespace Objects.ThirdParty
                 SetFieldValue(m_RCPOSScoreSection, value, "RCPOSScoreSection", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="CarfaxTransmissions", EmitDefaultValue:=False)>
+        Protected m_CarfaxTransmissions As InsCollection(Of CarfaxTransmission)
 
         Public Shadows Property CarfaxTransmissions As InsCollection(Of CarfaxTransmission)
             Get
@@ -306,6 +330,8 @@ Namespace Objects.ThirdParty
                 SetFieldValue(m_CarfaxTransmissions, value, "CarfaxTransmissions", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="TransUnionTransmissionRVPImportedDrivers", EmitDefaultValue:=False)>
+        Protected m_TransUnionTransmissionRVPImportedDrivers As InsCollection(Of TransUnionTransmissionRVPImportedDriver)
 
         Public Shadows Property TransUnionTransmissionRVPImportedDrivers As InsCollection(Of TransUnionTransmissionRVPImportedDriver)
             Get
@@ -318,6 +344,8 @@ Namespace Objects.ThirdParty
                 Me.SetFieldValue(Me.m_TransUnionTransmissionRVPImportedDrivers, value, "TransUnionTransmissionRVPImportedDrivers", True)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="PropertyRiskInfoTransmissions", EmitDefaultValue:=False)>
+        Protected m_PropertyRiskInfoTransmissions As InsCollection(Of PropertyRiskInfoTransmission)
 
         Public Shadows Property PropertyRiskInfoTransmissions As InsCollection(Of PropertyRiskInfoTransmission)
             Get
@@ -330,6 +358,8 @@ Namespace Objects.ThirdParty
                 SetFieldValue(m_PropertyRiskInfoTransmissions, value, "PropertyRiskInfoTransmissions", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="AutoInfoTransmissions", EmitDefaultValue:=False)>
+        Protected m_AutoInfoTransmissions As InsCollection(Of AutoInfoTransmission)
 
         Public Shadows Property AutoInfoTransmissions As InsCollection(Of AutoInfoTransmission)
             Get
@@ -342,6 +372,8 @@ Namespace Objects.ThirdParty
                 SetFieldValue(m_AutoInfoTransmissions, value, "AutoInfoTransmissions", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="ISOTransmissions", EmitDefaultValue:=False)>
+        Protected m_ISOTransmissions As InsCollection(Of ISOTransmission)
 
         Public Shadows Property ISOTransmissions As InsCollection(Of ISOTransmission)
             Get
@@ -354,6 +386,8 @@ Namespace Objects.ThirdParty
                 SetFieldValue(m_ISOTransmissions, value, "ISOTransmissions", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="AutoDiscoveryTransmissions", EmitDefaultValue:=False)>
+        Protected m_AutoDiscoveryTransmissions As InsCollection(Of AutoDiscoveryTransmission)
 
         Public Shadows Property AutoDiscoveryTransmissions As InsCollection(Of AutoDiscoveryTransmission)
             Get

@@ -290,6 +290,8 @@ Namespace Objects.ThirdParty
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="TransUnionTransmissionMismatchAlert", EmitDefaultValue:=False)>
+        Protected m_TransUnionTransmissionMismatchAlert As InsCollection(Of TransUnionTransmissionMismatchAlert)
         Public Property TransUnionTransmissionMismatchAlert As InsCollection(Of TransUnionTransmissionMismatchAlert)
             Get
                 ' Created on first read so callers can add items without a null check; reading the
@@ -303,6 +305,8 @@ Namespace Objects.ThirdParty
                 Me.SetFieldValue(Of InsCollection(Of TransUnionTransmissionMismatchAlert))(m_TransUnionTransmissionMismatchAlert, value, "TransUnionTransmissionMismatchAlert", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="TransUnionTransmissionRVPImportedDriver", EmitDefaultValue:=False)>
+        Protected m_TransUnionTransmissionRVPImportedDriver As InsCollection(Of TransUnionTransmissionRVPImportedDriver)
         Public Property TransUnionTransmissionRVPImportedDriver As InsCollection(Of TransUnionTransmissionRVPImportedDriver)
             Get
                 If (m_TransUnionTransmissionRVPImportedDriver Is Nothing) Then m_TransUnionTransmissionRVPImportedDriver = New InsCollection(Of TransUnionTransmissionRVPImportedDriver)
@@ -312,6 +316,8 @@ Namespace Objects.ThirdParty
                 Me.SetFieldValue(Of InsCollection(Of TransUnionTransmissionRVPImportedDriver))(m_TransUnionTransmissionRVPImportedDriver, value, "TransUnionTransmissionRVPImportedDriver", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="TransUnionTransmissionRVPMessage", EmitDefaultValue:=False)>
+        Protected m_TransUnionTransmissionRVPMessage As InsCollection(Of TransUnionTransmissionRVPMessage)
         Public Property TransUnionTransmissionRVPMessage As InsCollection(Of TransUnionTransmissionRVPMessage)
             Get
                 If (m_TransUnionTransmissionRVPMessage Is Nothing) Then m_TransUnionTransmissionRVPMessage = New InsCollection(Of TransUnionTransmissionRVPMessage)
@@ -321,6 +327,8 @@ Namespace Objects.ThirdParty
                 Me.SetFieldValue(Of InsCollection(Of TransUnionTransmissionRVPMessage))(m_TransUnionTransmissionRVPMessage, value, "TransUnionTransmissionRVPMessage", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="TransUnionTransmissionScoreModel", EmitDefaultValue:=False)>
+        Protected m_TransUnionTransmissionScoreModel As InsCollection(Of TransUnionTransmissionScoreModel)
         Public Property TransUnionTransmissionScoreModel As InsCollection(Of TransUnionTransmissionScoreModel)
             Get
                 If (m_TransUnionTransmissionScoreModel Is Nothing) Then m_TransUnionTransmissionScoreModel = New InsCollection(Of TransUnionTransmissionScoreModel)

@@ -219,6 +219,8 @@ Namespace Objects.ThirdParty
 
 #Region "Child Objects"
 
+        <System.Runtime.Serialization.DataMember(Name:="WorkersCompReportingFileClaimantJurisdictionState", EmitDefaultValue:=False)>
+        Protected m_WorkersCompReportingFileClaimantJurisdictionState As InsCollection(Of WorkersCompReportingFileClaimantJurisdictionState)
         ''' <summary>
         ''' The getter creates an empty collection on first read, so a missing or unloaded child
         ''' list reads as empty, not Nothing. The setter may store Nothing, and the next read then

@@ -83,6 +83,8 @@ Namespace Objects.ThirdParty.EARS
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="ProcessConfigurations", EmitDefaultValue:=False)>
+        Protected m_ProcessConfigurations As InsCollection(Of AccountProcessConfiguration)
         Public ReadOnly Property ProcessConfigurations() As InsCollection(Of AccountProcessConfiguration)
             Get
                 ' Created on first read, so Create can add to it directly and callers never

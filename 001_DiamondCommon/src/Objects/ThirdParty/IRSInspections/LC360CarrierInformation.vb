@@ -56,6 +56,8 @@ Namespace Objects.ThirdParty.IRSInspections
                 Me.SetFieldValue(Of DiamondValidation)(Me.m_DiamondValidation, value, "DiamondValidation", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="LocationInspectionRequests", EmitDefaultValue:=False)>
+        Protected m_LocationInspectionRequests As InsCollection(Of LocationInspectionRequest)
 
         Public Property LocationInspectionRequests As InsCollection(Of LocationInspectionRequest)
             Get

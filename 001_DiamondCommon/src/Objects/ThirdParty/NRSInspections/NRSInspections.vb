@@ -48,6 +48,8 @@ Namespace Objects.ThirdParty.NRSInspections
                 Me.SetFieldValue(m_DiamondValidation, value, "DiamondValidation", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="LocationInspectionRequests", EmitDefaultValue:=False)>
+        Protected m_LocationInspectionRequests As InsCollection(Of LocationInspectionRequest)
 
         Public Property LocationInspectionRequests() As InsCollection(Of LocationInspectionRequest)
             Get

@@ -211,6 +211,8 @@ Partial Public Class AddressVerificationTransmission
         End Set
     End Property
 
+    <System.Runtime.Serialization.DataMember(Name:="AddressVerificationTransmissionResultCode", EmitDefaultValue:=False)>
+    Protected m_AddressVerificationTransmissionResultCode As InsCollection(Of AddressVerificationTransmissionResultCode)
     ''' <summary>
     ''' Created on first read, so callers can add result codes without a null check. The KnownType
     ''' attribute on the class lets the serializer accept result code objects inside this

@@ -77,6 +77,8 @@ Partial Public Class GeoTaxInfo
         End Set
     End Property
 
+    <System.Runtime.Serialization.DataMember(Name:="GeoTaxInfoDetails", EmitDefaultValue:=False)>
+    Protected m_GeoTaxInfoDetails As InsCollection(Of GeoTaxInfoDetail)
     ''' <summary>
     ''' There is no lazy creation here. The collection exists only because the constructor makes it,
     ''' and setting Nothing leaves it Nothing.

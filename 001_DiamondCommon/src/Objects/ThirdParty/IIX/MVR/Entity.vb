@@ -37,14 +37,16 @@ Namespace Objects.ThirdParty.IIX.MVR
 
 #Region " Properties "
 
+        <System.Runtime.Serialization.DataMember(Name:="AccidentViolations", EmitDefaultValue:=False)>
+        Protected m_AccidentViolations As InsCollection(Of AccidentViolation)
         ''' <summary>
-        ''' Shadows the base property. The getter creates an empty collection in the base field when
-        ''' needed, so through this type it never returns Nothing.
+        ''' The driver's violations copied for the report. The getter creates an empty collection
+        ''' when needed, so it never returns Nothing.
         ''' </summary>
-        Public Shadows Property AccidentViolations As InsCollection(Of AccidentViolation)
+        Public Property AccidentViolations As InsCollection(Of AccidentViolation)
             Get
                 If (Me.m_AccidentViolations Is Nothing) Then
-                    MyBase.m_AccidentViolations = New InsCollection(Of AccidentViolation)
+                    Me.m_AccidentViolations = New InsCollection(Of AccidentViolation)
                 End If
                 Return Me.m_AccidentViolations
             End Get

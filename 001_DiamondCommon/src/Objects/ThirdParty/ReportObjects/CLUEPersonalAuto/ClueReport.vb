@@ -546,6 +546,8 @@ Namespace Objects.ThirdParty.ReportObjects.CLUEPersonalAuto
                 SetFieldValue(m_FirstLine, value, "FirstLine", True)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="LeftColumnItems", EmitDefaultValue:=False)>
+        Protected m_LeftColumnItems As InsCollection(Of PreparedLeftColumnDataItem)
 
         Public Property LeftColumnItems As InsCollection(Of PreparedLeftColumnDataItem)
             Get
@@ -561,6 +563,8 @@ Namespace Objects.ThirdParty.ReportObjects.CLUEPersonalAuto
                 SetFieldValue(m_LeftColumnItems, value, "LeftColumnItems", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="RightColumnItems", EmitDefaultValue:=False)>
+        Protected m_RightColumnItems As InsCollection(Of PreparedRightColumnDataItem)
 
         Public Property RightColumnItems As InsCollection(Of PreparedRightColumnDataItem)
             Get

@@ -93,6 +93,8 @@ Namespace Objects.ThirdParty.ReportObjects.CLUEPersonalProperty
 
 #Region " Units "
 
+        <System.Runtime.Serialization.DataMember(Name:="RCHForRisk", EmitDefaultValue:=False)>
+        Protected m_RCHForRisk As InsCollection(Of ReportedClaimHistoryForRisk)
         ''' <summary>
         ''' Report Claim History For Risk
         ''' </summary>
@@ -109,6 +111,8 @@ Namespace Objects.ThirdParty.ReportObjects.CLUEPersonalProperty
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="RCHForSubject", EmitDefaultValue:=False)>
+        Protected m_RCHForSubject As InsCollection(Of ReportedClaimHistoryForSubject)
         ''' <summary>
         ''' Report Claim History For Subject
         ''' </summary>

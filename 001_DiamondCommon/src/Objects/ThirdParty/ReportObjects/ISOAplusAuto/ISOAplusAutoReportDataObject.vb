@@ -136,6 +136,8 @@ Namespace Objects.ThirdParty.ReportObjects.ISOAplusAuto
         Me.SetFieldValue(m_PossibleMatchesFound, value, "PossibleMatchesFound", True)
       End Set
     End Property
+    <System.Runtime.Serialization.DataMember(Name:="ISOAplusAutoClaimMatchRecords", EmitDefaultValue:=False)>
+    Protected m_ISOAplusAutoClaimMatchRecords As InsCollection(Of ISOAplusAutoClaimMatchRecord)
 
     Public Property ISOAplusAutoClaimMatchRecords As InsCollection(Of ISOAplusAutoClaimMatchRecord)
       Get
@@ -391,6 +393,8 @@ Namespace Objects.ThirdParty.ReportObjects.ISOAplusAuto
         Me.SetFieldValue(m_OriginalInceptionDate, value, "OriginalInceptionDate", True)
       End Set
     End Property
+    <System.Runtime.Serialization.DataMember(Name:="ISOAplusAutoClaimDetailRecords", EmitDefaultValue:=False)>
+    Protected m_ISOAplusAutoClaimDetailRecords As InsCollection(Of ISOAplusAutoClaimDetailRecord)
 
     Public Property ISOAplusAutoClaimDetailRecords As InsCollection(Of ISOAplusAutoClaimDetailRecord)
       Get
@@ -404,6 +408,8 @@ Namespace Objects.ThirdParty.ReportObjects.ISOAplusAuto
         Me.SetFieldValue(m_ISOAplusAutoClaimDetailRecords, value, "ISOAplusAutoClaimDetailRecords", False)
       End Set
     End Property
+    <System.Runtime.Serialization.DataMember(Name:="ISOAplusAutoClaimPartyRecords", EmitDefaultValue:=False)>
+    Protected m_ISOAplusAutoClaimPartyRecords As InsCollection(Of ISOAplusAutoClaimPartyRecord)
 
     Public Property ISOAplusAutoClaimPartyRecords As InsCollection(Of ISOAplusAutoClaimPartyRecord)
       Get
@@ -414,6 +420,8 @@ Namespace Objects.ThirdParty.ReportObjects.ISOAplusAuto
         Me.SetFieldValue(m_ISOAplusAutoClaimPartyRecords, value, "ISOAplusAutoClaimPartyRecords", False)
       End Set
     End Property
+    <System.Runtime.Serialization.DataMember(Name:="ISOAplusAutoClaimVehicleRecords", EmitDefaultValue:=False)>
+    Protected m_ISOAplusAutoClaimVehicleRecords As InsCollection(Of ISOAplusAutoClaimVehicleRecord)
 
     Public Property ISOAplusAutoClaimVehicleRecords As InsCollection(Of ISOAplusAutoClaimVehicleRecord)
       Get

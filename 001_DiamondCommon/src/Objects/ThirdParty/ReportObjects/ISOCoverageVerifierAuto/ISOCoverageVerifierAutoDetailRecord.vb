@@ -161,6 +161,8 @@ Namespace Objects.ThirdParty.ReportObjects.ISOCoverageVerifierAuto
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="ISOCoverageVerifierAutoCoverageRecords", EmitDefaultValue:=False)>
+        Protected m_ISOCoverageVerifierAutoCoverageRecords As InsCollection(Of ISOCoverageVerifierAutoCoverageRecord)
         ''' <summary>
         ''' The getter never returns Nothing. The first read of a record built or deserialized
         ''' without this list creates an empty collection and keeps it, so callers can Add without a
@@ -179,6 +181,8 @@ Namespace Objects.ThirdParty.ReportObjects.ISOCoverageVerifierAuto
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="VehicleRecords", EmitDefaultValue:=False)>
+        Protected m_VehicleRecords As InsCollection(Of VehicleRecord)
         ''' <summary>
         ''' Same lazy rule as the coverage records: a read always yields a collection, created empty
         ''' on first use.
@@ -195,6 +199,8 @@ Namespace Objects.ThirdParty.ReportObjects.ISOCoverageVerifierAuto
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="SubjectRecords", EmitDefaultValue:=False)>
+        Protected m_SubjectRecords As InsCollection(Of SubjectRecord)
         ''' <summary>
         ''' Same lazy rule: a read always yields a collection, created empty on first use.
         ''' </summary>
@@ -211,6 +217,8 @@ Namespace Objects.ThirdParty.ReportObjects.ISOCoverageVerifierAuto
         End Property
 
 
+        <System.Runtime.Serialization.DataMember(Name:="MatchRecords", EmitDefaultValue:=False)>
+        Protected m_MatchRecords As InsCollection(Of MatchRecord)
         ''' <summary>
         ''' Same lazy rule: a read always yields a collection, created empty on first use.
         ''' </summary>

@@ -106,6 +106,8 @@ Namespace Objects.ThirdParty.ReportObjects.ISOCoverageVerifierAuto
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="ISOCoverageVerifierAutoDetailRecords", EmitDefaultValue:=False)>
+        Protected m_ISOCoverageVerifierAutoDetailRecords As InsCollection(Of ISOCoverageVerifierAutoDetailRecord)
         ''' <summary>
         ''' A read never returns Nothing. A report without detail records yields an empty
         ''' collection, created on first read and kept, so a count of zero means no detail records.

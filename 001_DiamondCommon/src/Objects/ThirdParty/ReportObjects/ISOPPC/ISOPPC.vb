@@ -324,6 +324,8 @@ Namespace Objects.ThirdParty.ReportObjects.ISOPPC
                 Me.SetFieldValue(Of Decimal)(m_PredominantPPCPercentage, value, "PredominantPPCPercentage", True)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="ZipRecords", EmitDefaultValue:=False)>
+        Protected m_ZipRecords As InsCollection(Of ZipRecord)
 
 
         Public Property ZipRecords As InsCollection(Of ZipRecord)

@@ -53,6 +53,8 @@ Namespace Objects.ThirdParty.ReportObjects.MVR
 				SetFieldValue(m_MiscellaneousAndStateSpecificInfo, Value, "MiscellaneousAndStateSpecificInfo", False)
 			End Set
 		End Property
+		<System.Runtime.Serialization.DataMember(Name:="DrivingRecords", EmitDefaultValue:=False)>
+		Protected m_DrivingRecords As InsCollection(Of DrivingRecords)
 		Public Property DrivingRecords() As InsCollection(Of DrivingRecords)
 			Get
 				' An empty collection is created when the field is Nothing, including after

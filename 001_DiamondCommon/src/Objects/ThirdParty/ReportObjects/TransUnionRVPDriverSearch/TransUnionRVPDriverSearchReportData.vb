@@ -260,6 +260,8 @@ Namespace Objects.ThirdParty.ReportObjects.TransUnionRVPDriverSearch
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="AlertMessageRecords", EmitDefaultValue:=False)>
+        Protected m_AlertMessageRecords As InsCollection(Of TransUnionRVPDriverSearchMessageRecord)
         ''' <summary>
         ''' The collection of the report Alert Message Records.
         ''' </summary>
@@ -276,6 +278,8 @@ Namespace Objects.ThirdParty.ReportObjects.TransUnionRVPDriverSearch
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="InputDriverRecords", EmitDefaultValue:=False)>
+        Protected m_InputDriverRecords As InsCollection(Of TransUnionRVPDriverSearchInputDriverRecord)
         ''' <summary>
         ''' The collection of the report Input Driver Records.
         ''' </summary>
@@ -291,6 +295,8 @@ Namespace Objects.ThirdParty.ReportObjects.TransUnionRVPDriverSearch
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="AdditionalDriverRecords", EmitDefaultValue:=False)>
+        Protected m_AdditionalDriverRecords As InsCollection(Of TransUnionRVPDriverSearchAdditionalDriverRecord)
         ''' <summary>
         ''' The collection of the report Additional Driver Records.
         ''' </summary>

@@ -65,6 +65,8 @@ Namespace Objects.ThirdParty.ReportObjects.TransUnionVehicleHistory
                 Me.SetFieldValue(Of String)(m_OrderDate, value, "OrderDate", True)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="VehicleRecords", EmitDefaultValue:=False)>
+        Protected m_VehicleRecords As InsCollection(Of VehicleRecord)
 
         Public Property VehicleRecords As InsCollection(Of VehicleRecord)
             Get

@@ -282,6 +282,8 @@ Namespace Objects.ThirdParty.ReportObjects.VeriskIIXMVR
                 SetFieldValue(m_GeneralReport, value, "GeneralReport", False)
             End Set
         End Property
+        <System.Runtime.Serialization.DataMember(Name:="Violations", EmitDefaultValue:=False)>
+        Protected m_Violations As InsCollection(Of Violation)
 
         Public Property Violations() As InsCollection(Of Violation)
             Get
