@@ -7,12 +7,6 @@ Namespace Objects.Policy
 Partial Public Class PolicyLevel
     Inherits InsPolicyDetailTableObject
 
-    ''' <summary>
-    ''' The DataMember Name fixes the serialized name apart from the field name. Changing it stops
-    ''' data written under the old name from being read back into this member.
-    ''' </summary>
-    <DataMember(Name:="PersonalInlandMarine", EmitDefaultValue:=False)> _
-    Protected m_PersonalInlandMarine As PersonalInlandMarine
     Public Property PersonalInlandMarine() As PersonalInlandMarine
         Get
             ' Reading this property never returns Nothing. The first read creates an empty
@@ -51,8 +45,6 @@ Partial Public Class PolicyLevel
         End Set
     End Property
 
-    <DataMember(Name:="TaxAddress", EmitDefaultValue:=False)> _
-    Protected m_TaxAddress As Address
     Public Property TaxAddress() As Address
         Get
             ' TaxAddress is not created lazily and stays Nothing until assigned. Callers must
@@ -88,8 +80,6 @@ Partial Public Class PolicyLevel
         End Set
     End Property
 
-    <DataMember(Name:="AgentName", EmitDefaultValue:=False)> _
-    Protected m_AgentName As Name
     Public Property AgentName() As Name
         Get
             ' AgentName stays Nothing until assigned, so callers must check before using its
@@ -101,8 +91,6 @@ Partial Public Class PolicyLevel
         End Set
     End Property
 
-    <DataMember(Name:="ThirdPartyData", EmitDefaultValue:=False)> _
-    Protected m_ThirdPartyData As ThirdParty.ThirdPartyData
     Public Property ThirdPartyData() As ThirdParty.ThirdPartyData
         Get
             ' ThirdPartyData uses the same lazy pattern as PersonalInlandMarine. The first read
@@ -118,8 +106,6 @@ Partial Public Class PolicyLevel
         End Set
     End Property
 
-    <DataMember(Name:="StudentAwayData", EmitDefaultValue:=False)> _
-    Protected m_StudentAwayData As StudentAwayAtSchool
     Public Property StudentAwayData() As StudentAwayAtSchool
         Get
             ' StudentAwayData holds a single StudentAwayAtSchool in its own field, separate from
@@ -137,8 +123,6 @@ Partial Public Class PolicyLevel
         End Set
     End Property
 
-    <DataMember(Name:="PersonalUmbrella", EmitDefaultValue:=False)>
-    Protected m_PersonalUmbrella As PersonalUmbrella
     Public Property PersonalUmbrella() As PersonalUmbrella
         Get
             ' PersonalUmbrella stays Nothing until assigned. A read does not create one.
@@ -273,8 +257,6 @@ Partial Public Class PolicyLevel
         End Set
     End Property
 
-    <DataMember(Name:="OtherPolicy", EmitDefaultValue:=False)>
-    Protected m_OtherPolicy As OtherPolicy
     Public Property OtherPolicy() As OtherPolicy
         Get
             ' OtherPolicy stays Nothing until assigned, so callers must check before use.
@@ -286,8 +268,6 @@ Partial Public Class PolicyLevel
         End Set
     End Property
 
-    <DataMember(Name:="TieringInformation", EmitDefaultValue:=False)>
-    Protected m_TieringInformation As TieringInformation
     ''' <summary>
     ''' These column names are plain strings, so they are checked only at run time. Keep both arrays
     ''' in step with the PolicyLevelTieringInfoLink table, because a renamed column is not caught at
@@ -305,8 +285,6 @@ Partial Public Class PolicyLevel
         End Set
     End Property
 
-    <DataMember(Name:="RenewalOffers", EmitDefaultValue:=False)>
-    Protected m_RenewalOffers As RenewalOffer
     Public Property RenewalOffers() As RenewalOffer
         Get
             ' RenewalOffers holds one RenewalOffer object, not a collection, and stays Nothing
@@ -349,8 +327,6 @@ Partial Public Class PolicyLevel
         End Set
     End Property
 
-    <DataMember(Name:="CommissionContribution", EmitDefaultValue:=False)>
-    Protected m_CommissionContribution As CommissionContribution
     Public Property CommissionContribution() As CommissionContribution
         Get
             ' CommissionContribution is created on first read and its change state is reset. Once
@@ -434,8 +410,6 @@ Partial Public Class PolicyLevel
         End Set
     End Property
 
-    <DataMember(Name:="OtherInsurance", EmitDefaultValue:=False)> _
-    Protected m_OtherInsurance As OtherInsurance
     Public Property OtherInsurance() As OtherInsurance
         Get
             ' OtherInsurance stays Nothing until assigned, so callers must check before use.
@@ -479,8 +453,54 @@ Partial Public Class PolicyLevel
         End Set
     End Property
 
-    <DataMember(Name:="PilotHistory", EmitDefaultValue:=False)>
-    Protected m_PilotHistory As PilotHistory
+    <DataMember(Name:="AutoSymbolDescriptions", EmitDefaultValue:=False)>
+    Protected m_AutoSymbolDescriptions As InsCollection(Of AutoSymbolDescription)
+    <DataMember(Name:="AutoSymbols", EmitDefaultValue:=False)>
+    Protected m_AutoSymbols As InsCollection(Of AutoSymbol)
+    <DataMember(Name:="Breakouts", EmitDefaultValue:=False)>
+    Protected m_Breakouts As InsCollection(Of Breakout)
+    <DataMember(Name:="ClassCodes", EmitDefaultValue:=False)>
+    Protected m_ClassCodes As InsCollection(Of ClassCode)
+    <DataMember(Name:="Conditions", EmitDefaultValue:=False)>
+    Protected m_Conditions As InsCollection(Of Condition)
+    <DataMember(Name:="CoveragesIM", EmitDefaultValue:=False)>
+    Protected m_CoveragesIM As InsCollection(Of InlandMarineCoverage)
+    <DataMember(Name:="ExcessLimits", EmitDefaultValue:=False)>
+    Protected m_ExcessLimits As InsCollection(Of ExcessLimit)
+    <DataMember(Name:="ExperienceRatings", EmitDefaultValue:=False)>
+    Protected m_ExperienceRatings As InsCollection(Of ExperienceRating)
+    <DataMember(Name:="InclusionsExclusions", EmitDefaultValue:=False)>
+    Protected m_InclusionsExclusions As InsCollection(Of InclusionExclusion)
+    <DataMember(Name:="LossRatios", EmitDefaultValue:=False)>
+    Protected m_LossRatios As InsCollection(Of LossRatio)
+    <DataMember(Name:="PersonalLiabilities", EmitDefaultValue:=False)>
+    Protected m_PersonalLiabilities As InsCollection(Of PersonalLiability)
+    <DataMember(Name:="PolicyDetailFees", EmitDefaultValue:=False)>
+    Protected m_PolicyDetailFees As InsCollection(Of PolicyDetailFee)
+    <DataMember(Name:="PolicyImageAgentReview", EmitDefaultValue:=False)>
+    Protected m_PolicyImageAgentReview As InsCollection(Of PolicyImageAgentReview)
+    <DataMember(Name:="PolicyInfos", EmitDefaultValue:=False)>
+    Protected m_PolicyInfos As InsCollection(Of PolicyInfo)
+    <DataMember(Name:="PolicyModifications", EmitDefaultValue:=False)>
+    Protected m_PolicyModifications As InsCollection(Of PolicyModification)
+    <DataMember(Name:="PolicyPromos", EmitDefaultValue:=False)>
+    Protected m_PolicyPromos As InsCollection(Of PolicyPromo)
+    <DataMember(Name:="ProblemPolicyAccounts", EmitDefaultValue:=False)>
+    Protected m_ProblemPolicyAccounts As InsCollection(Of ProblemPolicyAccount)
+    <DataMember(Name:="ProfessionalLiabilities", EmitDefaultValue:=False)>
+    Protected m_ProfessionalLiabilities As InsCollection(Of ProfessionalLiability)
+    <DataMember(Name:="RequiredDocuments", EmitDefaultValue:=False)>
+    Protected m_RequiredDocuments As InsCollection(Of RequiredDocument)
+    <DataMember(Name:="ScheduledRatings", EmitDefaultValue:=False)>
+    Protected m_ScheduledRatings As InsCollection(Of ScheduledRating)
+    <DataMember(Name:="StudentsAwayAtSchool", EmitDefaultValue:=False)>
+    Protected m_StudentsAwayAtSchool As InsCollection(Of StudentAwayAtSchool)
+    <DataMember(Name:="ThirdPartyDesignees", EmitDefaultValue:=False)>
+    Protected m_ThirdPartyDesignees As InsCollection(Of ThirdPartyDesignee)
+    <DataMember(Name:="UnderlyingPolicyNumbers", EmitDefaultValue:=False)>
+    Protected m_UnderlyingPolicyNumbers As InsCollection(Of UnderlyingPolicyNumber)
+    <DataMember(Name:="ValidateAddresses", EmitDefaultValue:=False)>
+    Protected m_ValidateAddresses As InsCollection(Of Address)
     ''' <summary>
     ''' Keep these strings in step with the PolicyLevelPilotHistoryLink table. They are not checked
     ''' at compile time.

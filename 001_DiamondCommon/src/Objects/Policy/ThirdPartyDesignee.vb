@@ -29,7 +29,7 @@ Namespace Objects.Policy
         End Function
 
         Public Function ParentUnitNumFieldName() As String Implements IPDetObjWithUnitNum.ParentUnitNumFieldName
-            Return "thirdpartydesigneed_num"
+            Return "thirdpartydesignee_num"
         End Function
 
 #Region "Public Properties"
@@ -159,6 +159,10 @@ Namespace Objects.Policy
         ''' getter on first use.
         ''' </summary>
         <NonSerialized()> Private m_Children As Children(Of ThirdPartyDesignee)
+        <DataMember(Name:="Emails", EmitDefaultValue:=False)>
+        Protected m_Emails As InsCollection(Of Email)
+        <DataMember(Name:="Phones", EmitDefaultValue:=False)>
+        Protected m_Phones As InsCollection(Of Phone)
 #End Region
 
 #Region "Serialization Methods"

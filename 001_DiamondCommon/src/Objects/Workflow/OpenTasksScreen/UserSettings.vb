@@ -14,6 +14,9 @@ Namespace Objects.Workflow.OpenTasksScreen
         ''' after deserialization and is rebuilt when next read.
         ''' </summary>
         <NonSerialized()> Private m_Children As Children(Of UserSettings)
+        Private m_Columns As InsCollection(Of UserSettingsColumn)
+        Private m_FieldDefaults As InsCollection(Of FieldDefaultByUser)
+        Private m_MilestoneWorkPlanColumns As InsCollection(Of UserSettingsWorkPlanColumn)
 
         Public Property Columns As InsCollection(Of UserSettingsColumn)
             Get
@@ -91,7 +94,7 @@ Namespace Objects.Workflow.OpenTasksScreen
         Public Sub DefaultDisplaySortOrder(items As InsCollection(Of UserSettingsColumn))
             If items.SafeCount() = 0 Then Return
             Dim sortOrder As Byte = 0
-            For Each item In items
+            For Each item As UserSettingsColumn In items
                 item.DisplayOrder = sortOrder
                 sortOrder += 1
             Next
@@ -109,7 +112,7 @@ Namespace Objects.Workflow.OpenTasksScreen
         Public Sub DefaultSortOrder(items As InsCollection(Of UserSettingsColumn))
             If items.SafeCount() = 0 Then Return
             Dim sortOrder As Byte = 0
-            For Each item In items
+            For Each item As UserSettingsColumn In items
                 item.SortOrder = sortOrder
                 sortOrder += 1
             Next
@@ -125,7 +128,7 @@ Namespace Objects.Workflow.OpenTasksScreen
         Public Sub DefaultTooltipDisplayOrder(items As InsCollection(Of UserSettingsColumn))
             If items.SafeCount() = 0 Then Return
             Dim displayOrder As Byte = 0
-            For Each item In items
+            For Each item As UserSettingsColumn In items
                 item.TooltipDisplayOrder = displayOrder
                 displayOrder += 1
             Next
