@@ -318,8 +318,8 @@ Namespace Global.Diamond.Common.StaticDataManager
                 As Objects.VersionData.BusinessPropertyLimit
             Get
                 ' The lambda's parameter type is not written. It is inferred from the element type
-                ' of BusinessPropertyLimits, so item.BusinessIncomeTypeId binds to whatever that collection holds.
-                Return BusinessPropertyLimits.ItemByKey(Function(item) item.BusinessIncomeTypeId = businessPropertyLimitId)
+                ' of BusinessPropertyLimits, so item.BusinessPropertyLimitId binds to whatever that collection holds.
+                Return BusinessPropertyLimits.ItemByKey(Function(item) item.BusinessPropertyLimitId = businessPropertyLimitId)
             End Get
         End Property
 
