@@ -1,0 +1,294 @@
+Imports System.Configuration
+Imports System.Data
+Imports System.Text.RegularExpressions
+Imports System.Xml.Linq
+Imports Diamond.Common.StaticDataManager
+Imports Diamond.Common.StaticDataManager.Resolver
+Imports Diamond.Common.StaticDataManager.Resolver.Objects
+Imports SDO = Diamond.Common.StaticDataManager.Objects
+
+''' <summary>
+''' Static data containers loaded from small DataSets built here. Only the rows a test needs are
+''' given; Build adds every other table and column the loaders read, empty or zero.
+''' </summary>
+Public Class StaticDataTests
+
+    Private Const Ns As String = "http://www.ralrolor.com/common/objects/1.0"
+
+#Region " Helpers "
+
+    ''' <summary>
+    ''' Calls create until the loaders stop asking for a missing table (added empty) or a missing
+    ''' column (added as 0, or 1/1/2000 for a date column).
+    ''' </summary>
+    Private Shared Function Build(Of T)(ds As DataSet, create As Func(Of DataSet, T)) As T
+        For attempt = 1 To 5000
+            Try
+                Return create(ds)
+            Catch ex As Exception
+                Dim e = ex
+                While TypeOf e Is Reflection.TargetInvocationException AndAlso e.InnerException IsNot Nothing
+                    e = e.InnerException
+                End While
+                Dim m = Regex.Match(e.Message, "table not found for (\w+)\.")
+                If m.Success Then
+                    ds.Tables.Add(m.Groups(1).Value)
+                    Continue For
+                End If
+                m = Regex.Match(e.Message, "(?i)column '(\w+)' does not belong to (?:the )?table\W*(\w+)")
+                If Not m.Success Then Throw
+                Dim table = ds.Tables(m.Groups(2).Value)
+                Dim name = m.Groups(1).Value
+                Dim isDate = Regex.IsMatch(name, "(?i)date|effective|expiration")
+                Dim value As Object = If(isDate, CObj(#1/1/2000#), CObj(0))
+                table.Columns.Add(name, value.GetType())
+                For Each row As DataRow In table.Rows
+                    row(name) = value
+                Next
+            End Try
+        Next
+        Throw New InvalidOperationException("The loaders kept asking for more tables or columns.")
+    End Function
+
+    Private Shared Sub AddRow(ds As DataSet, tableName As String, ParamArray columnsAndValues() As Object)
+        Dim table = If(ds.Tables(tableName), ds.Tables.Add(tableName))
+        Dim row = table.NewRow()
+        For i = 0 To columnsAndValues.Length - 1 Step 2
+            Dim name = CStr(columnsAndValues(i))
+            If Not table.Columns.Contains(name) Then table.Columns.Add(name, columnsAndValues(i + 1).GetType())
+        Next
+        For i = 0 To columnsAndValues.Length - 1 Step 2
+            row(CStr(columnsAndValues(i))) = columnsAndValues(i + 1)
+        Next
+        table.Rows.Add(row)
+    End Sub
+
+    Private Shared Function NewSystemData(ds As DataSet) As SystemData
+        Return Build(ds, Function(d) New SystemData(d, 0, 1))
+    End Function
+
+    ''' <summary>Version 5 of company-state-LOB 7 (company 1, state 2, LOB 3).</summary>
+    Private Shared Function SystemDataSet() As DataSet
+        Dim ds As New DataSet
+        AddRow(ds, "Version", "version_id", 5, "companystatelob_id", 7, "company_id", 1, "state_id", 2, "lob_id", 3)
+        AddRow(ds, "CompanyStateLOB", "companystatelob_id", 7, "company_id", 1, "state_id", 2, "lob_id", 3)
+        Return ds
+    End Function
+
+    ''' <summary>
+    ''' Version data with coverage codes 10 (code version 100) and 11 (code version 110), tied to
+    ''' a SystemData that excludes code 11 for company-state-LOB 7 at policy level during 2020.
+    ''' </summary>
+    Private Shared Function CoverageVersionData(Optional userTypeRestrictedCodeVersion As Integer = 0) As VersionData
+        Dim sds = SystemDataSet()
+        AddRow(sds, "StaticDataConfigurationTypeExclusionVersion",
+               "staticdataconfigurationtypeexclusionversion_id", 1, "staticdataconfigurationtype_id", CInt(Diamond.Common.Enums.StaticDataConfigurationType.CoverageCode),
+               "staticdataconfigurationlevel_id", CInt(Diamond.Common.Enums.StaticDataConfigurationLevel.PolicyLevel), "excluded_value", 11,
+               "companystatelob_id", 7, "configuration_start_date", #1/1/2020#, "configuration_end_date", #1/1/2021#)
+        Dim sd = NewSystemData(sds)
+
+        Dim vds As New DataSet
+        AddRow(vds, "CoverageCode", "coveragecode_id", 10, "coveragecodeversion_id", 100, "coveragecode", "LIAB")
+        AddRow(vds, "CoverageCode", "coveragecode_id", 11, "coveragecodeversion_id", 110, "coveragecode", "MEDPAY")
+        If userTypeRestrictedCodeVersion <> 0 Then
+            ' UserTypeId reads -1 when no security token can be had, as in these tests.
+            AddRow(vds, "CoverageCodeUserType", "coveragecodeversion_id", userTypeRestrictedCodeVersion, "usertype_id", -1, "viewable_on_edit", False)
+        End If
+        Dim vd = Build(vds, Function(d) New VersionData(d, 5, 0, 1))
+        vd.SystemData = sd
+        Return vd
+    End Function
+
+    Private Shared Function PolicyConfiguration(effectiveDate As Date) As SDO.StaticDataConfiguration
+        Dim image As New Diamond.Common.Objects.Policy.Image
+        image.VersionId = 5
+        image.TransactionEffectiveDate = effectiveDate
+        Return New SDO.StaticDataConfiguration(image, Diamond.Common.Enums.StaticDataConfigurationLevel.PolicyLevel)
+    End Function
+
+    Private Shared Function CodeIds(codes As IEnumerable(Of SDO.VersionData.CoverageCode)) As Integer()
+        Return codes.Select(Function(c) c.CoverageCodeId).OrderBy(Function(i) i).ToArray()
+    End Function
+
+#End Region
+
+#Region " J30 load "
+
+    <Fact>
+    Public Sub SystemData_LoadsRowsIntoReadOnlyLists()
+        Dim sd = NewSystemData(SystemDataSet())
+
+        Assert.Equal(7, sd.Version(5).CompanyStateLobId)
+        Assert.False(sd.Versions.AllowNew)
+        Assert.Same(sd.Versions(0), sd.GetSystemDataTable("Version")(0))
+    End Sub
+
+    <Fact>
+    Public Sub SystemData_MissingTableThrows()
+        Dim ex = Assert.Throws(Of ApplicationException)(Sub() Call New SystemData(New DataSet, 0, 1))
+        Assert.Contains("table not found", ex.Message)
+    End Sub
+
+    <Fact>
+    Public Sub DesignerRequest_LeavesListsEditable()
+        Dim settings = ConfigurationManager.AppSettings
+        Dim readOnlyFlag = GetType(Specialized.NameObjectCollectionBase).GetProperty("IsReadOnly", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        readOnlyFlag.SetValue(settings, False)
+        settings.Set("ProductDescription", "Composer")
+        Try
+            Dim ds = SystemDataSet()
+            ds.ExtendedProperties(DataObjectBase.ComposerDesignerRequestKey) = True
+            Dim sd = NewSystemData(ds)
+
+            Assert.True(sd.Versions.AllowNew)
+            Assert.False(sd.Versions(0).IsChanged)
+        Finally
+            settings.Remove("ProductDescription")
+        End Try
+    End Sub
+
+#End Region
+
+#Region " J31 lookups "
+
+    <Fact>
+    Public Sub SystemData_LooksUpByIdAndKeys()
+        Dim sd = NewSystemData(SystemDataSet())
+
+        Assert.Equal(7, sd.CompanyStateLob(1, 2, 3).CompanyStateLobId)
+        Assert.Null(sd.CompanyStateLob(1, 2, 4))
+        Assert.Null(sd.Version(6))
+    End Sub
+
+    <Fact>
+    Public Sub UIConfig_WildcardCompanyStateLobMatches()
+        Dim ds As New DataSet
+        AddRow(ds, "UIConfigCSLPackageTypeOverride", "uiconfigcslpackagetypeoverride_id", 1, "companystatelob_id", 0, "uiconfigobjecttype_id", 4,
+               "start_date", #1/1/2020#, "end_date", #12/31/2020#)
+        AddRow(ds, "UIConfigCSLPackageTypeOverride", "uiconfigcslpackagetypeoverride_id", 2, "companystatelob_id", 8, "uiconfigobjecttype_id", 4,
+               "start_date", #1/1/2020#, "end_date", #12/31/2020#)
+        Dim ui = Build(ds, Function(d) New UIConfigData(d, 1))
+
+        Dim found = ui.UIConfigCSLPackageTypeOverridesFilteredByCSLObjectDate(7, 4, #6/1/2020#)
+
+        Assert.Equal({1}, found.Select(Function(x) x.UIConfigCSLPackageTypeOverrideId).ToArray())
+    End Sub
+
+#End Region
+
+#Region " J32 configuration filter "
+
+    <Fact>
+    Public Sub CoverageCodes_DropsCodesExcludedForThePolicy()
+        Dim vd = CoverageVersionData()
+
+        Assert.Equal({10}, CodeIds(vd.CoverageCodes(False, PolicyConfiguration(#6/1/2020#))))
+        Assert.Equal({10, 11}, CodeIds(vd.CoverageCodes(False, Nothing)))
+    End Sub
+
+    <Fact>
+    Public Sub Exclusion_EndDateIsOutsideTheWindow()
+        Dim vd = CoverageVersionData()
+
+        Assert.Equal({10}, CodeIds(vd.CoverageCodes(False, PolicyConfiguration(#1/1/2020#))))
+        Assert.Equal({10, 11}, CodeIds(vd.CoverageCodes(False, PolicyConfiguration(#1/1/2021#))))
+    End Sub
+
+    <Fact>
+    Public Sub Exclusion_AppliesOnlyWhenItsConditionsHold()
+        Dim vd = CoverageVersionData()
+        ' The exclusion now also needs user category 4.
+        Dim detailTable = vd.SystemData.StaticDataConfigurationTypeExclusionVersionDetails
+        Dim detail As New SDO.SystemData.StaticDataConfigurationTypeExclusionVersionDetail With {
+            .StaticDataConfigurationTypeExclusionVersionId = 1,
+            .FieldAliasId = CInt(Diamond.Common.Enums.FieldAlias.UserCategoryId),
+            .FieldValue = "4",
+            .StaticDataConfigurationComparisonTypeId = CInt(Diamond.Common.Enums.StaticDataConfigurationComparisonType.EqualTo)}
+        detailTable.AllowNew = True
+        detailTable.Add(detail)
+
+        ' UserCategoryId reads -1 here, so the condition fails and nothing is excluded.
+        Assert.Equal({10, 11}, CodeIds(vd.CoverageCodes(False, PolicyConfiguration(#6/1/2020#))))
+    End Sub
+
+    <Fact>
+    Public Sub EditMode_HidesCodeRestrictedForTheUserType()
+        Dim vd = CoverageVersionData(userTypeRestrictedCodeVersion:=100)
+
+        Assert.Equal({11}, CodeIds(vd.CoverageCodes(True, Nothing)))
+        Assert.Equal({10, 11}, CodeIds(vd.CoverageCodes(False, Nothing)))
+    End Sub
+
+#End Region
+
+#Region " J33 resolver "
+
+    <Fact>
+    Public Sub Resolver_AddsLookupValuesToPolicyXml()
+        Dim ds = SystemDataSet()
+        AddRow(ds, "State", "state_id", 16, "state", "OH", "statename", "Ohio")
+        Dim sd = NewSystemData(ds)
+        Dim item As New LookupItem With {.ManagerType = ManagerType.System, .XMLFieldName = "StateId",
+                                         .StaticDataCollectionName = "States", .FieldName = "StateId"}
+        item.Subitems.Add(New LookupSubItem("StateName", "StateDescription"))
+        Dim config As New ResolverConfig
+        config.LookupItems(ManagerType.NotAssigned) = New List(Of LookupItem)
+        config.LookupItems(ManagerType.System) = New List(Of LookupItem) From {item}
+        Dim doc = XDocument.Parse("<Image xmlns=""" & Ns & """><StateId>16</StateId><Location><StateId>99</StateId></Location></Image>")
+
+        Dim resolved = New StaticDataResolver().Resolve(doc, config, sd, Nothing)
+
+        Dim stateIds = resolved.Descendants(XName.Get("StateId", Ns)).ToList()
+        Assert.Equal("Ohio", CStr(stateIds(0).Attribute("StateDescription")))
+        Assert.Null(stateIds(1).Attribute("StateDescription"))
+    End Sub
+
+#End Region
+
+#Region " J34 stores and purge "
+
+    Private NotInheritable Class TableStore
+        Inherits DataTableStoreBase
+        Public Sub New(cacheManagerName As String, dataCacheKey As String)
+            MyBase.New(cacheManagerName, dataCacheKey)
+        End Sub
+        Public Function Table(name As String) As DataTable
+            Return RetrieveTable(name)
+        End Function
+    End Class
+
+    <Fact>
+    Public Sub DataTableStore_ReadsTablesOfTheCachedDataSet()
+        Dim ds As New DataSet
+        ds.Tables.Add("Lob")
+        Microsoft.Practices.EnterpriseLibrary.Caching.CacheFactory.GetCacheManager("StaticDataTests").Add("SystemDataSet", ds)
+        Dim store As New TableStore("StaticDataTests", "SystemDataSet")
+
+        Assert.Same(ds.Tables("Lob"), store.Table("Lob"))
+        Assert.Throws(Of Exception)(Function() store.Table("State"))
+    End Sub
+
+    <Fact>
+    Public Sub UserData_KeepsSettingsInItsCache()
+        Dim settings As New Diamond.Common.Objects.UserSettings With {.MaxSearchCount = 25}
+        Dim writer As New UserData("StaticDataTestsUsers")
+        writer.Settings = settings
+
+        Assert.Same(settings, New UserData("StaticDataTestsUsers").Settings)
+    End Sub
+
+    <Fact>
+    Public Sub Purge_RemovesVersionDataIdleSinceTheThreshold()
+        Dim idle As New VersionData
+        Dim recent As New VersionData
+        recent.LastDateTimeAccessed = Date.UtcNow.AddHours(1)
+        Dim items As New Diamond.Common.Objects.InsCollection(Of VersionData) From {idle, recent}
+
+        Utility.PurgeExpiredVersionData(items, True)
+
+        Assert.Equal({recent}, items.ToArray())
+    End Sub
+
+#End Region
+
+End Class
