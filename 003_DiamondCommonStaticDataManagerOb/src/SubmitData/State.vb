@@ -39,9 +39,9 @@ Namespace SubmitData
             ' The id is converted implicitly, so a DBNull state_id throws. The two text columns
             ' below become "" when null.
             StateId = dr("state_id")
-            ' ezx holds the "state" column. It is written out as the DataMember "State", so the
-            ' serialized field name does not follow the property name.
-            ezx = dr("state").ToString()
+            ' State holds the "state" column. It is written out as the DataMember "State", so the
+            ' name on the wire is the same as the property name.
+            State = dr("state").ToString()
             StateName = dr("statename").ToString()
 
         End Sub
@@ -61,7 +61,7 @@ Namespace SubmitData
         ''' Renaming this property leaves the wire format unchanged, because m_State carries the
         ''' serialized name.
         ''' </summary>
-        Public Property ezx() As String
+        Public Property State() As String
             Get
                 Return m_State
             End Get

@@ -19,7 +19,7 @@ Namespace SystemData
         Private m_Description2 As String
 
         ''' <summary>
-        ''' The wire name stays DepartmentCode even though the property reading this field is ezo.
+        ''' The wire name is DepartmentCode, the name of the property that reads this field.
         ''' Clients see only the wire name.
         ''' </summary>
         <DataMember(Name:="DepartmentCode")>
@@ -57,7 +57,7 @@ Namespace SystemData
             End Set
         End Property
 
-        Public Property ezo() As String
+        Public Property DepartmentCode() As String
             Get
                 Return m_DepartmentCode
             End Get
@@ -99,7 +99,7 @@ Namespace SystemData
             DepartmentCodeId = Convert.ToInt32(dr("departmentcode_id"))
             Description1 = Convert.ToString(dr("dscr_1"))
             Description2 = Convert.ToString(dr("dscr_2"))
-            Me.ezo = Convert.ToString(dr("department_code"))
+            Me.DepartmentCode = Convert.ToString(dr("department_code"))
             PrintCode = Convert.ToString(dr("print_code"))
         End Sub
     End Class

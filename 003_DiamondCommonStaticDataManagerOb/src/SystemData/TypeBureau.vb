@@ -26,7 +26,7 @@ Namespace SystemData
             ' CType throws InvalidCastException on a DBNull id or status, so both columns must be
             ' filled. ToString turns a null typebureau value into an empty string.
             TypeBureauId = CType(dr("typebureau_id"), Integer)
-            ezs = dr("typebureau").ToString
+            TypeBureau = dr("typebureau").ToString
             StatusId = CType(dr("status_id"), Integer)
         End Sub
 
@@ -41,7 +41,7 @@ Namespace SystemData
         End Property
 
         <DataMember(Name:="TypeBureau")> Private m_TypeBureau As String
-        Public Property ezs() As String
+        Public Property TypeBureau() As String
             Get
                 Return m_TypeBureau
             End Get

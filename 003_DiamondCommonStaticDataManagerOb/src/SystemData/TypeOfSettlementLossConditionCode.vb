@@ -58,7 +58,7 @@ Namespace SystemData
             m_TypeOfSettlementLossConditionCodeId = CType(dr("typeofsettlementlossconditioncode_id"), Integer)
             ' Converting a DBNull to String with CType throws, so the dscr column must not be null
             ' when this row is loaded.
-            m_Description = CType(dr("dscr"), String)
+            Description = CType(dr("dscr"), String)
             ' CType throws OverflowException for a column value outside 0 to 255, such as 256, and
             ' InvalidCastException for a null column.
             m_Code = CType(dr("code"), Byte)

@@ -16,7 +16,7 @@ Namespace VersionData
 #Region " Data Members "
 
         ''' <summary>
-        ''' Holds the value exposed as Id, which is the coverage code key.
+        ''' Holds CoverageCodeId, the coverage code key (IKeyField.Id).
         ''' </summary>
         <DataMember(Name:="CoverageCodeId")> Private m_CoverageCodeId As Integer
         <DataMember(Name:="BaseCoverageCodeId")> Private m_BaseCoverageCodeId As Integer
@@ -142,10 +142,10 @@ Namespace VersionData
         ''' InvalidCastException on DBNull, so those columns must be non-null.
         ''' </summary>
         Protected Overrides Sub LoadObjectSpecificFromDataRow(dr As DataRow)
-            ' coveragecode_id is the key: it sets Id, which is stored in m_CoverageCodeId and
+            ' coveragecode_id is the key: it sets CoverageCodeId (IKeyField.Id), stored in m_CoverageCodeId and
             ' serialized as CoverageCodeId. It is not the version id, which is read separately
             ' from coveragecodeversion_id.
-            Me.Id = CInt(dr("coveragecode_id"))
+            Me.CoverageCodeId = CInt(dr("coveragecode_id"))
             Me.BaseCoverageCodeId = CInt(dr("basecoveragecode_id"))
             Me.CoverageCode = dr("coveragecode").ToString
             Me.CoverageType = dr("coveragetype").ToString
@@ -257,12 +257,12 @@ Namespace VersionData
 #Region " Overridable Method "
 
         ''' <summary>
-        ''' Gives a readable identity for logs and debugging, for example Id 12, BaseCoverageCodeId
+        ''' Gives a readable identity for logs and debugging, for example CoverageCodeId 12, BaseCoverageCodeId
         ''' 3 and Description "Liability" give "CoverageCodeId(12), BaseCoverageCodeId(3)
         ''' 'Liability'".
         ''' </summary>
         Public Overrides Function ToString() As String
-            Return String.Format("CoverageCodeId({0}), BaseCoverageCodeId({1}) '{2}'", Id, BaseCoverageCodeId, Description)
+            Return String.Format("CoverageCodeId({0}), BaseCoverageCodeId({1}) '{2}'", CoverageCodeId, BaseCoverageCodeId, Description)
         End Function
 
 #End Region
@@ -273,7 +273,7 @@ Namespace VersionData
         ''' This is the IKeyField key, so lookups keyed through that interface match on the coverage
         ''' code id.
         ''' </summary>
-        Public Overloads Property Id As Integer Implements IKeyField.Id
+        Public Property CoverageCodeId As Integer Implements IKeyField.Id
             Get
                 Return m_CoverageCodeId
             End Get

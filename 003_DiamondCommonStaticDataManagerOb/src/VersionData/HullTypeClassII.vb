@@ -9,10 +9,10 @@ Namespace VersionData
       Public Sub New()
          MyBase.New()
       End Sub
-      Public Overloads Sub New(ByVal drv As DataRowView)
+      Public Sub New(ByVal drv As DataRowView)
          MyBase.New(drv)
       End Sub
-      Public Overloads Sub New(ByVal dr As DataRow)
+      Public Sub New(ByVal dr As DataRow)
          MyBase.New(dr)
       End Sub
 

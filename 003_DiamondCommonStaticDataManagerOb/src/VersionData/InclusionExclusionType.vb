@@ -2,8 +2,8 @@ Imports Diamond.Common.StaticDataManager.Objects.Interfaces
 
 Namespace VersionData
     ''' <summary>
-    ''' Inclusion/exclusion type record. It implements IKeyField, so its key is exposed as Id rather
-    ''' than as InclusionExclusionTypeId.
+    ''' Inclusion/exclusion type record. It implements IKeyField, so its key InclusionExclusionTypeId
+    ''' is also exposed as IKeyField.Id.
     ''' </summary>
     <Serializable(), _
     Runtime.Serialization.DataContract(Namespace:="http://www.vendor.example/common/objects/1.0")> _
@@ -12,7 +12,7 @@ Namespace VersionData
 
 #Region " Protected Data Members "
         ''' <summary>
-        ''' Backs Id. The wire name stays InclusionExclusionTypeId even though the property is Id.
+        ''' Backs InclusionExclusionTypeId; the wire name is the same.
         ''' These fields are Protected, so derived types can set them without going through the
         ''' setters.
         ''' </summary>
@@ -79,9 +79,8 @@ Namespace VersionData
 
 
         Protected Overrides Sub LoadObjectSpecificFromDataRow(ByVal dr As DataRow)
-            ' The key column feeds Id, the IKeyField member, rather than a property named after
-            ' the column.
-            Id = dr("inclusionexclusiontype_id")
+            ' The key column feeds InclusionExclusionTypeId, the IKeyField member.
+            InclusionExclusionTypeId = dr("inclusionexclusiontype_id")
             InclusionExclusionCategoryTypeId = dr("inclusionexclusioncategorytype_id")
             FormId = dr("form_id")
             ' Convert.ToBoolean maps a bit or numeric column to True for nonzero and False for 0,
@@ -94,7 +93,7 @@ Namespace VersionData
 
 
         ' interface implementation
-        Public Property Id() As Integer Implements Interfaces.IKeyField.Id
+        Public Property InclusionExclusionTypeId() As Integer Implements Interfaces.IKeyField.Id
             Get
                 Return Me.m_InclusionExclusionTypeId
             End Get

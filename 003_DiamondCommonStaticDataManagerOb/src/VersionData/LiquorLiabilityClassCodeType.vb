@@ -30,17 +30,17 @@ Namespace VersionData
 
 #Region " Methods "
         Protected Overrides Sub LoadObjectSpecificFromDataRow(ByVal dr As DataRow)
-            ' Assigns through Id, the only accessor for this field. A null column throws before
+            ' Assigns through LiquorLiabilityClassCodeTypeId, the only accessor for this field. A null column throws before
             ' anything is set.
-            Id = CInt(dr("liquorliabilityclasscodetype_id"))
+            LiquorLiabilityClassCodeTypeId = CInt(dr("liquorliabilityclasscodetype_id"))
         End Sub
 #End Region
 
         ''' <summary>
-        ''' The key is exposed through IKeyField as Id, but it still serializes as
+        ''' The key is also exposed as IKeyField.Id, and it serializes as
         ''' LiquorLiabilityClassCodeTypeId because the contract is on the field.
         ''' </summary>
-        Property Id() As Integer Implements IKeyField.Id
+        Property LiquorLiabilityClassCodeTypeId() As Integer Implements IKeyField.Id
             Get
                 Return m_LiquorLiabilityClassCodeTypeId
             End Get

@@ -64,7 +64,7 @@ Namespace VersionData
             End If
 
             ' These columns are required: a missing column or DBNull throws.
-            Id = CInt(dr("modifieroption_id"))
+            ModifierOptionId = CInt(dr("modifieroption_id"))
             ModifierTypeId = CInt(dr("modifiertype_id"))
             ModifierGroupId = CInt(dr("modifiergroup_id"))
             ModifierLevelId = CInt(dr("modifierlevel_id"))
@@ -94,7 +94,7 @@ Namespace VersionData
         ''' <summary>
         ''' Serialized as "ModifierOptionId", not "Id".
         ''' </summary>
-        Public Property Id As Integer Implements IKeyField.Id
+        Public Property ModifierOptionId As Integer Implements IKeyField.Id
             Get
                 Return m_ModifierOptionId
             End Get

@@ -27,14 +27,14 @@ Namespace VersionData
 
 #Region " Public Properties "
         ''' <summary>
-        ''' Id is exposed through IKeyField but travels under the contract name ModifierTypeId; keep
+        ''' ModifierTypeId is exposed as IKeyField.Id and travels under the contract name ModifierTypeId; keep
         ''' that name if the property is renamed, or existing clients lose the value.
         ''' Deserialization writes this field directly, so the setter's SetFieldValue2 call does not
         ''' run then.
         ''' </summary>
         <DataMember(Name:="ModifierTypeId")> _
         Private m_ModifierTypeId As Integer
-        Public Property Id() As Integer Implements Interfaces.IKeyField.Id
+        Public Property ModifierTypeId() As Integer Implements Interfaces.IKeyField.Id
             Get
                 Return Me.m_ModifierTypeId
             End Get
@@ -183,7 +183,7 @@ Namespace VersionData
 
             ' Each assignment goes through its property setter, so SetFieldValue2 runs once per
             ' column during the load.
-            Id = CInt(dr("modifiertype_id"))
+            ModifierTypeId = CInt(dr("modifiertype_id"))
             ModifierGroupId = CInt(dr("modifiergroup_id"))
             ModifierLevelId = CInt(dr("modifierlevel_id"))
             ParentModifierTypeId = CInt(dr("parent_modifiertype_id"))
@@ -214,12 +214,12 @@ Namespace VersionData
         End Sub
 
         ''' <summary>
-        ''' For Id 12 and ModifierLevelId 3 this gives "ModifierTypeId: 12 | &lt;description&gt; |
+        ''' For ModifierTypeId 12 and ModifierLevelId 3 this gives "ModifierTypeId: 12 | &lt;description&gt; |
         ''' Level: 3"; Level prints as the integer whether or not it names a ModifierLevel member.
         ''' </summary>
         Public Overrides Function ToString() As String
             Dim result As ModifierLevel
-            Return String.Format("ModifierTypeId: {0} | {1} | Level: {2}", Id, Description,
+            Return String.Format("ModifierTypeId: {0} | {1} | Level: {2}", ModifierTypeId, Description,
                                  If([Enum].TryParse(ModifierLevelId.ToString(), result), CInt(result), ModifierLevelId))
         End Function
 

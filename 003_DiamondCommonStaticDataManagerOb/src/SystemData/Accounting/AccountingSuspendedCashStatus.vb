@@ -9,7 +9,7 @@ Namespace SystemData.Accounting
 #Region "  Private Variables"
         ''' <summary>
         ''' Serialized as "AccountingSuspendedCashStatus" and holds the
-        ''' accountingsuspendedcashstatus_id value. The property ezn reads and writes this same
+        ''' accountingsuspendedcashstatus_id value. The property AccountingSuspendedCashStatusId reads and writes this same
         ''' field.
         ''' </summary>
         <DataMember(Name:="AccountingSuspendedCashStatus")> Private m_AccountingSuspendedCashStatus As Integer
@@ -33,13 +33,13 @@ Namespace SystemData.Accounting
         Protected Overrides Sub LoadObjectSpecificFromDataRow(ByVal dr As System.Data.DataRow)
             ' Implicit conversion to Integer, so a DBNull in the column throws
             ' InvalidCastException.
-            ezn = dr("accountingsuspendedcashstatus_id")
+            AccountingSuspendedCashStatusId = dr("accountingsuspendedcashstatus_id")
 
         End Sub
 #End Region
 
 #Region "  Public Properties"
-        Public Property ezn() As Integer
+        Public Property AccountingSuspendedCashStatusId() As Integer
             Get
                 Return m_AccountingSuspendedCashStatus
             End Get

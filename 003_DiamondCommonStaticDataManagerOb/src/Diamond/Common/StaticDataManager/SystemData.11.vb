@@ -559,7 +559,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Friend Function cgr(ByVal x As Objects.SystemData.State) As Boolean
                 ' VB string = treats Nothing and an empty string as equal, so a null cgq matches
                 ' rows whose ezr is empty.
-                Return x.CountryId = cgp AndAlso x.ezr = cgq
+                Return x.CountryId = cgp AndAlso x.State = cgq
             End Function
 
         End Class

@@ -338,7 +338,7 @@ Partial Public Class SystemData
             ' The = here is Visual Basic string comparison, so the match follows the Option
             ' Compare setting in effect for this file. Under Binary, codes that differ only in
             ' letter case do not match.
-            Return ClaimDigitalPaymentStatuses.ItemByKey(Function(x) x.PaymentStatus_Code = paymentstatus_code)
+            Return ClaimDigitalPaymentStatuses.ItemByKey(Function(x) x.Code = paymentstatus_code)
         End Get
     End Property
     Public ReadOnly Property ClaimDigitalPaymentTypes() As InsCollection(Of Objects.SystemData.ClaimDigitalPaymentType)

@@ -232,7 +232,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
         Public ReadOnly Property ClaimTransactionPayeePayToTheOrderOfItem(claimTransactionPayeePayToTheOrderOfItemId As Integer) As Objects.SystemData.ClaimTransactionPayeePayToTheOrderOfItem
             Get
-                Return Me.ClaimTransactionPayeePayToTheOrderOfItems.ItemByKey(Function(x) x.ClaimTransactionPayeePayToTheOrderOfItemId = claimTransactionPayeePayToTheOrderOfItemId)
+                Return Me.ClaimTransactionPayeePayToTheOrderOfItems.ItemByKey(Function(x) x.ClaimTransactionPayeePayToTheOrderOfItemsId = claimTransactionPayeePayToTheOrderOfItemId)
             End Get
         End Property
 

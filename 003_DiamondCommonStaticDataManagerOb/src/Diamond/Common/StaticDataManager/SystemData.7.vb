@@ -186,7 +186,7 @@ Partial Public Class SystemData
         Get
             ' This overload shares its name with the list property and is chosen by the parameter.
             ' It returns only the links for the given search type, and the result may be empty.
-            Return NameAddressSourceSearchTypeLinks.Filter((Function(item) item.SearchTypeId = searchTypeId))
+            Return NameAddressSourceSearchTypeLinks().Filter((Function(item) item.SearchTypeId = searchTypeId))
         End Get
     End Property
 
@@ -329,7 +329,7 @@ Partial Public Class SystemData
     ''' </summary>
     Public ReadOnly Property OdometerReadingTypes(ByVal odometerReadingTypeId As Integer) As Objects.SystemData.OdometerReadingType
         Get
-            Return OdometerReadingTypes.ItemByKey(Function(item) item.OdometerReadingTypeId = odometerReadingTypeId)
+            Return OdometerReadingTypes().ItemByKey(Function(item) item.OdometerReadingTypeId = odometerReadingTypeId)
         End Get
     End Property
 
@@ -365,11 +365,8 @@ Partial Public Class SystemData
     ''' </summary>
     Public ReadOnly Property PackagePartTypes(ByVal parentCompanyStateLobId As Integer) As InsCollection(Of Objects.SystemData.PackagePartType)
         Get
-            ' A part type is kept when at least one entry in its CompanyStateLobList has this id.
-            ' The same part type can appear in the results for several company/state/LOB ids.
-            Return PackagePartTypes.Filter(
-                Function(item) CType(item, Objects.SystemData.PackagePartType).CompanyStateLobList.ItemByKey(
-                Function(stateLob) CType(stateLob, Objects.SystemData.CompanyStateLOB).CompanyStateLobId = parentCompanyStateLobId) IsNot Nothing)
+            ' A part type is kept when its CompanyStateLobId is this id.
+            Return PackagePartTypes.Filter(Function(item) item.CompanyStateLobId = parentCompanyStateLobId)
         End Get
     End Property
     ''' <summary>
@@ -580,9 +577,8 @@ Partial Public Class SystemData
     Public ReadOnly Property PolicyPromoCategoriesFilterByPolicyPromoType(ByVal policyPromoTypeId As Integer, ByVal policyEffDate As InsDateTime, isNewBusiness As Boolean, ByVal companyStateLobId As Integer) As InsCollection(Of Objects.SystemData.PolicyPromoCategory)
         Get
             ' Both branches replace this empty collection. A category is kept only when its
-            ' PolicyPromoTypeId equals policyPromoTypeId and one of its
-            ' CompanyStateLOBPromotionCategories_New entries has this company/state/LOB id and a
-            ' matching date. New business needs an entry effective exactly on the policy date. Any
+            ' PolicyPromoTypeId equals policyPromoTypeId and it has this company/state/LOB id and a
+            ' matching NewEffectiveDate. New business needs an entry effective exactly on the policy date. Any
             ' other transaction accepts an entry effective on or before that date. Only the date
             ' part is compared, so the time of day never matters. Example: an entry effective one
             ' day before the policy date matches for a change but not for new business.
@@ -592,13 +588,11 @@ Partial Public Class SystemData
             If isNewBusiness Then
                 'For New Business we need to make sure that we filter with an "effective on" clause.
                 companyStateLobPromoCats = Me.PolicyPromoCategories.Filter(Function(item) item.PolicyPromoTypeId = policyPromoTypeId AndAlso
-                        item.CompanyStateLOBPromotionCategories_New.ItemByKey(Function(item2) item2.EffectiveDate.Date = policyEffDate.Date AndAlso
-                        item2.CompanyStateLobId = companyStateLobId) IsNot Nothing)
+                        item.NewEffectiveDate.Date = policyEffDate.Date AndAlso item.CompanyStateLobId = companyStateLobId)
             Else
                 'For change to policy we need to make sure that we filter with an "effective on or after" clause, so that we can get all
                 companyStateLobPromoCats = Me.PolicyPromoCategories.Filter(Function(item) item.PolicyPromoTypeId = policyPromoTypeId AndAlso
-                        item.CompanyStateLOBPromotionCategories_New.ItemByKey(Function(item2) item2.EffectiveDate.Date <= policyEffDate.Date AndAlso
-                        item2.CompanyStateLobId = companyStateLobId) IsNot Nothing)
+                        item.NewEffectiveDate.Date <= policyEffDate.Date AndAlso item.CompanyStateLobId = companyStateLobId)
             End If
 
             Return companyStateLobPromoCats

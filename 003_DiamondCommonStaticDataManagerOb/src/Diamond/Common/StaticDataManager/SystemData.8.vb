@@ -394,7 +394,7 @@ Partial Public Class SystemData
     ''' </summary>
     Public ReadOnly Property TaxMunicipalityType(taxMunicipalityTypeId As Integer) As TaxMunicipalityType
         Get
-            Return Me.TaxMunicipalityTypes.ItemByKey(Function(x) x.TaxMunicipalityTypeId = taxMunicipalityTypeId)
+            Return Me.TaxMunicipalityTypes.ItemByKey(Function(x) x.TaxMunicipalityId = taxMunicipalityTypeId)
         End Get
     End Property
 #End Region
@@ -634,11 +634,11 @@ Partial Public Class SystemData
     ''' <returns></returns>
     Public ReadOnly Property TierAdjustmentTypesFilteredByNewDate(companyStateLobId As Integer, newDate As Date) As InsCollection(Of TierAdjustmentType)
         Get
-            ' The new-business filter keeps rows whose [StartDate, EndDate) range contains
-            ' newDate. For example, a row running 1/1 to 1/1 of the next year matches on the first
+            ' The new-business filter keeps rows whose [NewEffectiveDate, NewExpirationDate) range
+            ' contains newDate. For example, a row running 1/1 to 1/1 of the next year matches on the first
             ' day but not on the last boundary date.
             Return Me.TierAdjustmentTypes.Filter(Function(x) x.CompanyStateLobId = companyStateLobId AndAlso
-                                                              newDate >= x.StartDate AndAlso newDate < x.EndDate)
+                                                              newDate >= x.NewEffectiveDate AndAlso newDate < x.NewExpirationDate)
         End Get
     End Property
 
@@ -650,10 +650,10 @@ Partial Public Class SystemData
     ''' <returns></returns>
     Public ReadOnly Property TierAdjustmentTypesFilteredByRenewalDate(companyStateLobId As Integer, renewalDate As Date) As InsCollection(Of TierAdjustmentType)
         Get
-            ' The renewal filter applies the same test as the new-business filter, only with the
-            ' renewal date. The two differ only in which transaction date the caller passes.
+            ' The renewal filter applies the same half-open test to the renewal date and the
+            ' [RenewalEffectiveDate, RenewalExpirationDate) range.
             Return Me.TierAdjustmentTypes.Filter(Function(x) x.CompanyStateLobId = companyStateLobId AndAlso
-                                                              renewalDate >= x.StartDate AndAlso renewalDate < x.EndDate)
+                                                              renewalDate >= x.RenewalEffectiveDate AndAlso renewalDate < x.RenewalExpirationDate)
         End Get
     End Property
 
@@ -694,9 +694,9 @@ Partial Public Class SystemData
     Public ReadOnly Property TierLevelsFilteredByNewDate(companyStateLobId As Integer, newDate As Date) As InsCollection(Of TierLevel)
         Get
             ' Tier levels use the same half-open date test as tier adjustment types, with newDate
-            ' inclusive at StartDate and exclusive at EndDate.
+            ' inclusive at NewEffectiveDate and exclusive at NewExpirationDate.
             Return Me.TierLevels.Filter(Function(x) x.CompanyStateLobId = companyStateLobId AndAlso
-                                                              newDate >= x.StartDate AndAlso newDate < x.EndDate)
+                                                              newDate >= x.NewEffectiveDate AndAlso newDate < x.NewExpirationDate)
         End Get
     End Property
 
@@ -708,9 +708,9 @@ Partial Public Class SystemData
     ''' <returns></returns>
     Public ReadOnly Property TierLevelsFilteredByRenewalDate(companyStateLobId As Integer, renewalDate As Date) As InsCollection(Of TierLevel)
         Get
-            ' This is the same half-open test, applied to the renewal date.
+            ' This is the same half-open test, applied to the renewal date and renewal window.
             Return Me.TierLevels.Filter(Function(x) x.CompanyStateLobId = companyStateLobId AndAlso
-                                                              renewalDate >= x.StartDate AndAlso renewalDate < x.EndDate)
+                                                              renewalDate >= x.RenewalEffectiveDate AndAlso renewalDate < x.RenewalExpirationDate)
         End Get
     End Property
 

@@ -462,10 +462,12 @@ Partial Public Class SystemData
         End Get
     End Property
 
-    Public ReadOnly Property Countries As InsCollection(Of Objects.SystemData.Country)
+    ''' <summary>
+    ''' The countries for a language (Countries_es, Countries_fr), or the base list.
+    ''' </summary>
+    Public ReadOnly Property Countries(Optional ByVal language As String = Nothing) As InsCollection(Of Objects.SystemData.Country)
         Get
-            If m_Countries Is Nothing Then m_Countries = New InsCollection(Of Objects.SystemData.Country)
-            Return m_Countries
+            Return LocalizedCollection(Of Objects.SystemData.Country)(language)
         End Get
     End Property
 

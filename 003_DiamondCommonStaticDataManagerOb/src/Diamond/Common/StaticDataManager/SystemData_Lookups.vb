@@ -165,7 +165,7 @@ Partial Public Class SystemData
         Return (From x As Objects.SystemData.NotesType In NotesTypes Where (x.Enabled OrElse x.NotesTypeId = notesTypeId)).FirstOrDefault
     End Function
     Public Function GetNotificationCategory(ByVal NotificationCategoryId As Integer) As Objects.SystemData.NotificationCategory
-        Return (From x As Objects.SystemData.NotificationCategory In NotificationCategorys Where x.NotificationCategoryId = NotificationCategoryId).FirstOrDefault
+        Return (From x As Objects.SystemData.NotificationCategory In NotificationCategories Where x.NotificationCategoryId = NotificationCategoryId).FirstOrDefault
     End Function
     Public Function GetNotificationReason(ByVal notificationReasonId As Integer) As Objects.SystemData.NotificationReason
         Return (From x As Objects.SystemData.NotificationReason In NotificationReasons Where x.NotificationReasonId = notificationReasonId).FirstOrDefault
@@ -189,10 +189,10 @@ Partial Public Class SystemData
         ' followed, so a grandchild is kept only when its direct parent carries this id. Each
         ' child costs another scan of PackagePartTypes through the PackagePartType property (in
         ' SystemData.7.vb); a part whose parent is not found is left out.
-        ' Results come back ordered by Sort.
+        ' Results come back ordered by TableOrder.
         Return (From x As Objects.SystemData.PackagePartType In PackagePartTypes
                 Where (x.CompanyStateLobId = companyStateLobId AndAlso x.ParentPackagePartTypeId = 0) OrElse If(PackagePartType(x.ParentPackagePartTypeId)?.CompanyStateLobId = companyStateLobId, False)
-                Order By x.Sort).ToList
+                Order By x.TableOrder).ToList
     End Function
     Public Function GetPayrollDeductionType(ByVal payrollDeductionTypeId As Integer) As Objects.SystemData.PayrollDeductionType
         Return (From x As Objects.SystemData.PayrollDeductionType In PayrollDeductionTypes Where x.PayrollDeductionTypeId = payrollDeductionTypeId).FirstOrDefault
@@ -201,10 +201,10 @@ Partial Public Class SystemData
         Return (From x As Objects.SystemData.PayrollDeductionType In PayrollDeductionTypes Where x.PayrollDeductionTypeId = payrollDeductionTypeId).FirstOrDefault
     End Function
     Public Function GetPDetailFieldsType(ByVal fieldName As String) As Objects.SystemData.PDetailFieldsType
-        Return (From x As Objects.SystemData.PDetailFieldsType In PDetailFieldsTypes Where x.FieldName = fieldName).FirstOrDefault
+        Return (From x As Objects.SystemData.PDetailFieldsType In PDetailFieldsType Where x.FieldName = fieldName).FirstOrDefault
     End Function
     Public Function GetPDetailTablesType(ByVal tableName As String) As Objects.SystemData.PDetailTablesType
-        Return (From x As Objects.SystemData.PDetailTablesType In PDetailTablesTypes Where x.TableName = tableName).FirstOrDefault
+        Return (From x As Objects.SystemData.PDetailTablesType In PDetailTablesType Where x.TableName = tableName).FirstOrDefault
     End Function
     Public Function GetPerilType(ByVal perilTypeId As Integer) As Objects.SystemData.PerilType
         Return (From x As Objects.SystemData.PerilType In PerilTypes Where x.PerilTypeId = perilTypeId).FirstOrDefault
@@ -221,22 +221,22 @@ Partial Public Class SystemData
     Public Function GetPolicyPromoTypeCategory(ByVal policyPromoTypeId As Integer, ByVal effectiveDate As InsDateTime, ByVal companyStateLobId As Integer) As Objects.SystemData.PolicyPromoCategory
         ' Both date bounds are inclusive. An entry with CompanyStateLobId 0 applies to every
         ' company-state-lob. When both a specific entry and a 0 entry match, the one earlier in
-        ' PolicyPromoCategorys wins, whichever is more specific.
-        Return (From x As Objects.SystemData.PolicyPromoCategory In PolicyPromoCategorys
+        ' PolicyPromoCategories wins, whichever is more specific.
+        Return (From x As Objects.SystemData.PolicyPromoCategory In PolicyPromoCategories
                 Where (x.PolicyPromoTypeId = policyPromoTypeId AndAlso x.NewEffectiveDate <= CDate(effectiveDate) AndAlso x.NewExpirationDate >= CDate(effectiveDate) AndAlso (x.CompanyStateLobId = companyStateLobId OrElse x.CompanyStateLobId = 0))).FirstOrDefault
     End Function
     Public Function GetPolicyPromoTypeCategoryRenewal(ByVal policyPromoTypeId As Integer, ByVal effectiveDate As InsDateTime, ByVal companyStateLobId As Integer) As Objects.SystemData.PolicyPromoCategory
         ' Same rule as GetPolicyPromoTypeCategory, but checked against the renewal date window.
-        Return (From x As Objects.SystemData.PolicyPromoCategory In PolicyPromoCategorys
+        Return (From x As Objects.SystemData.PolicyPromoCategory In PolicyPromoCategories
                 Where (x.PolicyPromoTypeId = policyPromoTypeId AndAlso x.RenewalEffectiveDate <= CDate(effectiveDate) AndAlso x.RenewalExpirationDate >= CDate(effectiveDate) AndAlso (x.CompanyStateLobId = companyStateLobId OrElse x.CompanyStateLobId = 0))).FirstOrDefault
     End Function
     Public Function GetPolicyPromoCategory(ByVal PolicyPromoCategoryId As Integer) As Objects.SystemData.PolicyPromoCategory
-        Return (From x As Objects.SystemData.PolicyPromoCategory In PolicyPromoCategorys Where x.PolicyPromoCategoryId = PolicyPromoCategoryId).FirstOrDefault
+        Return (From x As Objects.SystemData.PolicyPromoCategory In PolicyPromoCategories Where x.PolicyPromoCategoryId = PolicyPromoCategoryId).FirstOrDefault
     End Function
     Public Function GetPolicyPromoCategoryStatic(ByVal PolicyPromoCategoryId As Integer) As Objects.SystemData.PolicyPromoCategoryStatic
-        ' Reads PolicyPromoCategorysstatic, a separate list from PolicyPromoCategorys, and returns
+        ' Reads PolicyPromoCategoriesStatic, a separate list from PolicyPromoCategories, and returns
         ' its PolicyPromoCategoryStatic type.
-        Return (From x As Objects.SystemData.PolicyPromoCategoryStatic In PolicyPromoCategorysstatic Where x.PolicyPromoCategoryId = PolicyPromoCategoryId).FirstOrDefault
+        Return (From x As Objects.SystemData.PolicyPromoCategoryStatic In PolicyPromoCategoriesStatic Where x.PolicyPromoCategoryId = PolicyPromoCategoryId).FirstOrDefault
     End Function
     Public Function GetPolicyPromoType(ByVal PolicyPromoTypeId As Integer) As Objects.SystemData.PolicyPromoType
         Return (From x As Objects.SystemData.PolicyPromoType In PolicyPromoTypes Where x.PolicyPromoTypeId = PolicyPromoTypeId).FirstOrDefault

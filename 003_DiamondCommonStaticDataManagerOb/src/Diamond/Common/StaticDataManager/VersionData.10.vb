@@ -72,9 +72,9 @@ Partial Public Class VersionData
         Get
             Dim limits = New InsCollection(Of CoverageLimit)
             Select Case UserCategoryId
-                Case Services.UserCategory.Agency
+                Case Diamond.Common.Enums.Security.UserCategory.Agency
                     limits = m_CoverageLimits.Filter(Function(x) Not x.HideForAgencyUser)
-                Case Services.UserCategory.Company2
+                Case Diamond.Common.Enums.Security.UserCategory.Employee
                     limits = m_CoverageLimits.Filter(Function(x) Not x.HideForEmployeeUser)
                 Case Else
                     limits = m_CoverageLimits

@@ -405,7 +405,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 		Public ReadOnly Property DriverOccupationType(driverOccupationTypeId As Integer) As DriverOccupationType
 			Get
-				Return DriverOccupationTypes().ItemByKey(Function(x) x.DriverOccupationTypeId = driverOccupationTypeId)
+				Return DriverOccupationTypes().ItemByKey(Function(x) x.OccupationTypeId = driverOccupationTypeId)
 			End Get
 		End Property
 

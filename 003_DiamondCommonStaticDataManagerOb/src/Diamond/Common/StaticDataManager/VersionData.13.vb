@@ -182,7 +182,7 @@ Partial Public Class VersionData
             ' The key on each entry is named ExpRatingPeriodStatusTypeId, not
             ' ExperienceRatingPeriodStatusTypeId. The parameter name and the entry property name
             ' differ, so a rename on either side must keep this comparison aligned.
-            Return ExperienceRatingPeriodStatusTypes.ItemByKey(Function([ctype]) [ctype].ExpRatingPeriodStatusTypeId = experienceRatingPeriodStatusTypeId)
+            Return ExperienceRatingPeriodStatusTypes.ItemByKey(Function([ctype]) [ctype].ExperienceRatingPeriodStatusTypeId = experienceRatingPeriodStatusTypeId)
         End Get
     End Property
 
@@ -208,7 +208,7 @@ Partial Public Class VersionData
         Get
             ' The entry key is ExpRatingTypeId. The shorter name on the entry differs from the
             ' parameter name experienceRatingTypeId.
-            Return ExperienceRatingTypes.ItemByKey(Function([ctype]) [ctype].ExpRatingTypeId = experienceRatingTypeId)
+            Return ExperienceRatingTypes.ItemByKey(Function([ctype]) [ctype].ExperienceRatingTypeId = experienceRatingTypeId)
         End Get
     End Property
 

@@ -258,10 +258,10 @@ Namespace Global.Diamond.Common.StaticDataManager
                     ' A Nothing or empty candidate list is not searched and also ends in Return
                     ' Nothing.
                     If formversions IsNot Nothing AndAlso formversions.Count > 0 Then
-                        ' The type's FormId is compared with StaticFormVersionId, not with a form
-                        ' version's own id. If the form has no version in effect for this
-                        ' transaction type and date, there is no match.
-                        Return formversions.ItemByKey(Function(fv) fv.StaticFormVersionId = inclExclType.FormId)
+                        ' The type's FormId is compared with the form version's FormId. If the form
+                        ' has no version in effect for this transaction type and date, there is no
+                        ' match.
+                        Return formversions.ItemByKey(Function(fv) fv.FormId = inclExclType.FormId)
                     End If
                 End If
 

@@ -128,12 +128,12 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 #Region "Getters: LiabilityDetailGroupType"
         <DataMember(), CollectionCache(26)> _
-    <EntityType(GetType(LiabilityDetailGroupType), _
+    <EntityType(GetType(Objects.VersionData.LiabilityDetailGroupType), _
                 UpdateProcedureName:="spUpdateLiabilityDetailGroupType", _
                 SelectProcedureName:="spGetLiabilityDetailGroupType", _
                 AutoSupport:=True, _
                 InterfaceName:="ILiabilityDetailGroupType")> _
-    Public ReadOnly Property LiabilityDetailGroupTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of LiabilityDetailGroupType)
+    Public ReadOnly Property LiabilityDetailGroupTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.LiabilityDetailGroupType)
             Get
                 Return m_LiabilityDetailGroupTypes
             End Get
@@ -145,11 +145,11 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' argument returns the whole list. An integer passed where edit mode was meant therefore
         ''' silently becomes a category filter.
         ''' </summary>
-        Public ReadOnly Property LiabilityDetailGroupTypes(ByVal liabilityDetailCategoryTypeId As Int32) As InsCollection(Of LiabilityDetailGroupType)
+        Public ReadOnly Property LiabilityDetailGroupTypes(ByVal liabilityDetailCategoryTypeId As Int32) As InsCollection(Of Objects.VersionData.LiabilityDetailGroupType)
             Get
                 ' With no argument, this call resolves to the editMode overload, so the filter
                 ' runs over the full list.
-                Return LiabilityDetailGroupTypes.Filter(Function(x As LiabilityDetailGroupType) x.LiabilityDetailCategoryTypeId = liabilityDetailCategoryTypeId)
+                Return LiabilityDetailGroupTypes.Filter(Function(x As Objects.VersionData.LiabilityDetailGroupType) x.LiabilityDetailCategoryTypeId = liabilityDetailCategoryTypeId)
             End Get
         End Property
 
@@ -158,11 +158,11 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' Returns a collection rather than a single item, even though both the category and the
         ''' group id are fixed. Callers must handle a result with no entries or with several.
         ''' </summary>
-        Public ReadOnly Property LiabilityDetailGroupTypes(ByVal liabilityDetailCategoryTypeId As Int32, ByVal liabilityDetailGroupTypeId As Int32) As InsCollection(Of LiabilityDetailGroupType)
+        Public ReadOnly Property LiabilityDetailGroupTypes(ByVal liabilityDetailCategoryTypeId As Int32, ByVal liabilityDetailGroupTypeId As Int32) As InsCollection(Of Objects.VersionData.LiabilityDetailGroupType)
             Get
                 ' Both conditions must hold. A group id that exists under a different category is
                 ' not returned.
-                Return LiabilityDetailGroupTypes.Filter(Function(x As LiabilityDetailGroupType) x.LiabilityDetailCategoryTypeId = liabilityDetailCategoryTypeId AndAlso
+                Return LiabilityDetailGroupTypes.Filter(Function(x As Objects.VersionData.LiabilityDetailGroupType) x.LiabilityDetailCategoryTypeId = liabilityDetailCategoryTypeId AndAlso
                                                                                 x.LiabilityDetailGroupTypeId = liabilityDetailGroupTypeId)
             End Get
         End Property
@@ -548,20 +548,20 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 #Region "Getters: LocationAcreageType"
         <DataMember(), CollectionCache(117)> _
-    <EntityType(GetType(LocationAcreageType), _
+    <EntityType(GetType(Objects.VersionData.LocationAcreageType), _
                 UpdateProcedureName:="spUpdateLocationAcreageType", _
                 SelectProcedureName:="spGetLocationAcreageType", _
                 AutoSupport:=True, _
                 InterfaceName:="ILocationAcreageType")> _
-    Public ReadOnly Property LocationAcreageTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of LocationAcreageType)
+    Public ReadOnly Property LocationAcreageTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.LocationAcreageType)
             Get
                 Return m_LocationAcreageTypes
             End Get
         End Property
 
-        Public ReadOnly Property LocationAcreageType(ByVal LocationAcreageTypeId As Int32) As LocationAcreageType
+        Public ReadOnly Property LocationAcreageType(ByVal LocationAcreageTypeId As Int32) As Objects.VersionData.LocationAcreageType
             Get
-                Return LocationAcreageTypes.ItemByKey(Function(x As LocationAcreageType) x.LocationAcreageTypeId = LocationAcreageTypeId)
+                Return LocationAcreageTypes.ItemByKey(Function(x As Objects.VersionData.LocationAcreageType) x.LocationAcreageTypeId = LocationAcreageTypeId)
             End Get
         End Property
 
@@ -634,7 +634,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' Narrowing by program before the key lookup means rows from other programs are
                 ' never compared, even when they share the same form and base coverage code.
-                Return LocationDefaultsFilteredByProgramType(programTypeId).ItemByKey(Function(x As LocationDefault) x.BaseCoverageCodeTypeId = baseCoverageCodeId AndAlso
+                Return LocationDefaultsFilteredByProgramType(programTypeId).ItemByKey(Function(x As LocationDefault) x.BaseCoverageCodeID = baseCoverageCodeId AndAlso
                                                                                                   x.FormTypeId = formTypeId)
             End Get
         End Property

@@ -22,7 +22,7 @@ Partial Public Class VersionData
     ''' </summary>
     Public ReadOnly Property MasonryVeneerLimitationPercentageType(masonryVeneerLimitationPercentageTypeId As Integer) As Objects.VersionData.MasonryVeneerLimitationPercentageType
         Get
-            Return Me.MasonryVeneerLimitationPercentageTypes.ItemByKey(Function(masonryVeneerLimitationPercentageType) masonryVeneerLimitationPercentageType.MasonryVeneerLimitationPercentageTypeId = masonryVeneerLimitationPercentageTypeId)
+            Return Me.MasonryVeneerLimitationPercentageTypes.ItemByKey(Function(x) x.MasonryVeneerLimitationPercentageTypeId = masonryVeneerLimitationPercentageTypeId)
         End Get
     End Property
 
@@ -39,7 +39,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property MedicalPaymentsType(medicalPaymentsTypeId As Integer) As Objects.VersionData.MedicalPaymentsType
         Get
-            Return Me.MedicalPaymentsTypes.ItemByKey(Function(medicalPaymentsType) medicalPaymentsType.MedicalPaymentsTypeId = medicalPaymentsTypeId)
+            Return Me.MedicalPaymentsTypes.ItemByKey(Function(x) x.MedicalPaymentsTypeId = medicalPaymentsTypeId)
         End Get
     End Property
 
@@ -51,7 +51,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property MetroRequestType(metroRequestTypeId As Integer) As Objects.VersionData.MetroRequestType
         Get
-            Return Me.MetroRequestTypes.ItemByKey(Function(metroRequestType) metroRequestType.MetroRequestTypeId = metroRequestTypeId)
+            Return Me.MetroRequestTypes.ItemByKey(Function(x) x.MetroRequestTypeId = metroRequestTypeId)
         End Get
     End Property
 
@@ -73,7 +73,7 @@ Partial Public Class VersionData
     ''' </summary>
     Public ReadOnly Property MIbReportType(mibReportTypeId As Integer) As Objects.VersionData.MIBReportType
         Get
-            Return MIBReportTypes.ItemByKey(Function(mibReportType) mibReportType.MIBReportTypeId = mibReportTypeId)
+            Return MIBReportTypes.ItemByKey(Function(x) x.MIBReportTypeId = mibReportTypeId)
         End Get
     End Property
 
@@ -90,7 +90,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property MIBSupplementType(mibSupplementId As Integer) As Objects.VersionData.MIBSupplementType
         Get
-            Return MIBSupplementTypes.ItemByKey(Function(mibSupplementType) mibSupplementType.MIBSupplementTypeId = mibSupplementId)
+            Return MIBSupplementTypes.ItemByKey(Function(x) x.MIBSupplementTypeId = mibSupplementId)
         End Get
     End Property
 
@@ -102,7 +102,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property MileageRangeType(mileageRangeTypeId As Integer) As Objects.VersionData.MileageRangeType
         Get
-            Return Me.MileageRangeTypes.ItemByKey(Function(mileageRangeType) mileageRangeType.MileageRangeTypeId = mileageRangeTypeId)
+            Return Me.MileageRangeTypes.ItemByKey(Function(x) x.MileageRangeTypeId = mileageRangeTypeId)
         End Get
     End Property
 
@@ -117,7 +117,7 @@ Partial Public Class VersionData
             ' The lambda parameter shares its name with this property and hides it inside the
             ' lambda. MilitaryTypeId on the right is this property's argument, since VB does not
             ' tell the two apart by case.
-            Return Me.MilitaryTypes.ItemByKey(Function(MilitaryType) MilitaryType.MilitaryTypeId = MilitaryTypeId)
+            Return Me.MilitaryTypes.ItemByKey(Function(x) x.MilitaryTypeId = MilitaryTypeId)
         End Get
     End Property
 
@@ -144,7 +144,7 @@ Partial Public Class VersionData
             ' The id is looked up only among entries for the given coverage. An id that exists
             ' under another coverage is not found. A single Integer argument binds to the coverage
             ' overload, not the one taking editMode.
-            Return Me.MinimumPercentageRentedUsedTypes(coverageCodeId).ItemByKey(Function(minimumPercentageRentedUsedType) minimumPercentageRentedUsedType.MinimumPercentageRentedUsedTypeId = minimumPercentageRentedUsedTypeId)
+            Return Me.MinimumPercentageRentedUsedTypes(coverageCodeId).ItemByKey(Function(x) x.MinimumPercentageRentedUsedTypeId = minimumPercentageRentedUsedTypeId)
         End Get
     End Property
 
@@ -156,7 +156,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property MiningPropertiesBusinessIncomeType(miningPropertiesBusinessIncomeTypeId As Integer) As Objects.VersionData.MiningPropertiesBusinessIncomeType
         Get
-            Return Me.MiningPropertiesBusinessIncomeTypes.ItemByKey(Function(miningPropertiesBusinessIncomeType) miningPropertiesBusinessIncomeType.MiningPropertiesBusinessIncomeTypeId = miningPropertiesBusinessIncomeTypeId)
+            Return Me.MiningPropertiesBusinessIncomeTypes.ItemByKey(Function(x) x.MiningPropertiesBusinessIncomeTypeId = miningPropertiesBusinessIncomeTypeId)
         End Get
     End Property
 
@@ -168,7 +168,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property MinorSurchargeType(minorSurchargeTypeId As Integer) As Objects.VersionData.MinorSurchargeType
         Get
-            Return Me.MinorSurchargeTypes.ItemByKey(Function(minorSurchargeType) minorSurchargeType.MinorSurchargeTypeId = minorSurchargeTypeId)
+            Return Me.MinorSurchargeTypes.ItemByKey(Function(x) x.MinorSurchargeTypeId = minorSurchargeTypeId)
         End Get
     End Property
 
@@ -180,7 +180,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property MiscellaneousLiabilityType(miscLiabilityTypeId As Integer) As Objects.VersionData.MiscellaneousLiabilityType
         Get
-            Return Me.MiscellaneousLiabilityTypes.ItemByKey(Function(miscellaneousLiabilityType) miscellaneousLiabilityType.MiscellaneousLiabilityTypeId = miscLiabilityTypeId)
+            Return Me.MiscellaneousLiabilityTypes.ItemByKey(Function(x) x.MiscellaneousLiabilityTypeId = miscLiabilityTypeId)
         End Get
     End Property
 
@@ -193,7 +193,7 @@ Partial Public Class VersionData
     Public ReadOnly Property MobileFarmType(mobileFarmId As Integer) As Objects.VersionData.MobileFarmType
         Get
             ' The key compared is MobileFarmId, not a ...TypeId field as in the other lists.
-            Return Me.MobileFarmTypes.ItemByKey(Function(mobileFarmType) mobileFarmType.MobileFarmId = mobileFarmId)
+            Return Me.MobileFarmTypes.ItemByKey(Function(x) x.MobileFarmId = mobileFarmId)
         End Get
     End Property
 
@@ -205,7 +205,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property MobileHomeContentsCoverageType(mobileHomeContentsCoverageTypeId As Integer) As Objects.VersionData.MobileHomeContentsCoverageType
         Get
-            Return Me.MobileHomeContentsCoverageTypes.ItemByKey(Function(mobileHomeContentsCoverageType) mobileHomeContentsCoverageType.MobileHomeContentsCoverageTypeId = mobileHomeContentsCoverageTypeId)
+            Return Me.MobileHomeContentsCoverageTypes.ItemByKey(Function(x) x.MobileHomeContentsCoverageTypeId = mobileHomeContentsCoverageTypeId)
         End Get
     End Property
 
@@ -221,7 +221,7 @@ Partial Public Class VersionData
     ''' </summary>
     Public ReadOnly Property MobileHomeCookingLocationType(mobilehomecookinglocationTypeId As Integer) As Objects.VersionData.MobileHomeCookingLocation
         Get
-            Return Me.MobileHomeCookingLocations.ItemByKey(Function(mobileHomeCookingLocationType) mobileHomeCookingLocationType.MobileHomeCookingLocationTypeId = mobilehomecookinglocationTypeId)
+            Return Me.MobileHomeCookingLocations.ItemByKey(Function(x) x.MobileHomeCookingLocationId = mobilehomecookinglocationTypeId)
         End Get
     End Property
 
@@ -233,7 +233,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property MobileHomeExteriorConstructionType(mobilehomeexteriorconstructionTypeId As Integer) As Objects.VersionData.MobileHomeExteriorConstructionType
         Get
-            Return Me.MobileHomeExteriorConstructionTypes.ItemByKey(Function(mobileHomeExteriorConstructionType) mobileHomeExteriorConstructionType.MobileHomeExteriorConstructionTypeId = mobilehomeexteriorconstructionTypeId)
+            Return Me.MobileHomeExteriorConstructionTypes.ItemByKey(Function(x) x.MobileHomeExteriorConstructionTypeId = mobilehomeexteriorconstructionTypeId)
         End Get
     End Property
 
@@ -245,7 +245,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property MobileHomeFoundationConstructionType(mobilehomefoundationconstructionTypeId As Integer) As Objects.VersionData.MobileHomeFoundationConstructionType
         Get
-            Return Me.MobileHomeFoundationConstructionTypes.ItemByKey(Function(mobileHomeFoundationConstructionType) mobileHomeFoundationConstructionType.MobileHomeFoundationConstructionTypeId = mobilehomefoundationconstructionTypeId)
+            Return Me.MobileHomeFoundationConstructionTypes.ItemByKey(Function(x) x.MobileHomeFoundationConstructionTypeId = mobilehomefoundationconstructionTypeId)
         End Get
     End Property
 
@@ -257,7 +257,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property MobileHomeSkirtType(mobileHomeSkirtTypeId As Integer) As Objects.VersionData.MobileHomeSkirtType
         Get
-            Return Me.MobileHomeSkirtTypes.ItemByKey(Function(mobileHomeSkirtType) mobileHomeSkirtType.MobileHomeSkirtTypeId = mobileHomeSkirtTypeId)
+            Return Me.MobileHomeSkirtTypes.ItemByKey(Function(x) x.MobileHomeSkirtTypeId = mobileHomeSkirtTypeId)
         End Get
     End Property
 
@@ -269,7 +269,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property MobileHomeTieDownType(mobileHomeTieDownTypeId As Integer) As Objects.VersionData.MobileHomeTieDownType
         Get
-            Return Me.MobileHomeTieDownTypes.ItemByKey(Function(mobileHomeTieDownType) mobileHomeTieDownType.MobileHomeTieDownTypeId = mobileHomeTieDownTypeId)
+            Return Me.MobileHomeTieDownTypes.ItemByKey(Function(x) x.MobileHomeTieDownTypeId = mobileHomeTieDownTypeId)
         End Get
     End Property
 
@@ -281,7 +281,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property MobileHomeWiringType(mobileHomeWiringTypeId As Integer) As Objects.VersionData.MobileHomeWiringType
         Get
-            Return Me.MobileHomeWiringTypes.ItemByKey(Function(mobileHomeWiringType) mobileHomeWiringType.MobileHomeWiringTypeId = mobileHomeWiringTypeId)
+            Return Me.MobileHomeWiringTypes.ItemByKey(Function(x) x.MobileHomeWiringTypeId = mobileHomeWiringTypeId)
         End Get
     End Property
 
@@ -313,7 +313,7 @@ Partial Public Class VersionData
             ' The configuration is passed by name so that editMode keeps its default of False.
             ' Passed by position, it would land in the Boolean editMode slot, which Option Strict
             ' rejects.
-            Return Me.ModifierOptions(modifierGroupId, modifierLevelId, modifierTypeId, staticDataConfiguration:=staticDataConfiguration).ItemByKey(Function(modifierOption) modifierOption.ModifierOptionId = modifierOptionId)
+            Return Me.ModifierOptions(modifierGroupId, modifierLevelId, modifierTypeId, staticDataConfiguration:=staticDataConfiguration).ItemByKey(Function(x) x.ModifierOptionId = modifierOptionId)
         End Get
     End Property
 
@@ -326,7 +326,7 @@ Partial Public Class VersionData
         Get
             'If a system data object is passed into this public method retrive data for the versioned user category instead of the user category of the data object instantiating this collection. 
             ' This is needed specifically for the UIModel as this data object is instantiated with User Category of Diamond. This is NOT the case when this method is accessed through all of the composers, which all pass Nothing for the optional system data parameter. Composers simply access their data objects vs the UI Model does not
-            Dim userCategoryToRetrieveStaticDataFor As Integer = If(composerDesignerSystemData Is Nothing, UserCategoryId, composerDesignerSystemData.UserData.UserCategoryId)
+            Dim userCategoryToRetrieveStaticDataFor As Integer = If(composerDesignerSystemData Is Nothing, UserCategoryId, composerDesignerSystemData.UserCategoryId)
 
             ' The user category and the SystemData are swapped together. A composer's category is
             ' never paired with this object's SystemData, or the other way round.
@@ -358,7 +358,7 @@ Partial Public Class VersionData
             ' even when the same ModifierTypeId appears under several levels, groups or parents.
             ' The search runs over this object's user category and SystemData, because no
             ' composerDesignerSystemData is passed on.
-            Return Me.ModifierTypes(staticDataConfiguration:=staticDataConfiguration).ItemByKey(Function(modifierType) modifierType.ModifierTypeId = modifierTypeId AndAlso modifierType.ModifierLevelId = modifierLevelId AndAlso modifierType.ModifierGroupId = modifierGroupId AndAlso modifierType.ParentModifierTypeId = parentModifierTypeId)
+            Return Me.ModifierTypes(staticDataConfiguration:=staticDataConfiguration).ItemByKey(Function(x) x.ModifierTypeId = modifierTypeId AndAlso x.ModifierLevelId = modifierLevelId AndAlso x.ModifierGroupId = modifierGroupId AndAlso x.ParentModifierTypeId = parentModifierTypeId)
         End Get
     End Property
 
@@ -368,7 +368,7 @@ Partial Public Class VersionData
             ' or parent, ItemByKey decides which one comes back; use the four-key overload when
             ' the context is known. Like the overload above, it always reads with this object's
             ' user category.
-            Return Me.ModifierTypes(staticDataConfiguration:=staticDataConfiguration).ItemByKey(Function(modifierType) modifierType.ModifierTypeId = modifierTypeId)
+            Return Me.ModifierTypes(staticDataConfiguration:=staticDataConfiguration).ItemByKey(Function(x) x.ModifierTypeId = modifierTypeId)
         End Get
     End Property
 
@@ -380,7 +380,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property MonthlyPeriodType(monthlyPeriodTypeId As Integer) As Objects.VersionData.MonthlyPeriodType
         Get
-            Return Me.MonthlyPeriodTypes.ItemByKey(Function(monthlyPeriodType) monthlyPeriodType.MonthlyPeriodTypeId = monthlyPeriodTypeId)
+            Return Me.MonthlyPeriodTypes.ItemByKey(Function(x) x.MonthlyPeriodTypeId = monthlyPeriodTypeId)
         End Get
     End Property
 
@@ -392,7 +392,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property MotorType(motorTypeId As Integer) As Objects.VersionData.MotorType
         Get
-            Return Me.MotorTypes.ItemByKey(Function(motorType) motorType.MotorTypeId = motorTypeId)
+            Return Me.MotorTypes.ItemByKey(Function(x) x.MotorTypeId = motorTypeId)
         End Get
     End Property
 
@@ -404,7 +404,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property MotorUseType(motorUseTypeId As Integer) As Objects.VersionData.MotorUseType
         Get
-            Return Me.MotorUseTypes.ItemByKey(Function(motorUseType) motorUseType.MotorUseTypeId = motorUseTypeId)
+            Return Me.MotorUseTypes.ItemByKey(Function(x) x.MotorUseTypeId = motorUseTypeId)
         End Get
     End Property
 
@@ -423,7 +423,7 @@ Partial Public Class VersionData
         Get
             ' This reads the field directly rather than the property. That is the same list here,
             ' since the property returns the field unchanged.
-            Return m_MultipleInsuranceCoverageTypes.ItemByKey(Function(multipleInsuranceCoverageType) multipleInsuranceCoverageType.MultipleInsuranceCoverageTypeId =
+            Return m_MultipleInsuranceCoverageTypes.ItemByKey(Function(x) x.MultipleInsuranceCoverageTypeId =
                                                                                                       MultipleInsuranceCoverageTypeId)
         End Get
     End Property
@@ -436,7 +436,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property NamedInsuredsBusinessType(namedInsuredsBusinessTypeId As Integer) As Objects.VersionData.NamedInsuredsBusinessType
         Get
-            Return Me.NamedInsuredsBusinessTypes.ItemByKey(Function(namedInsuredsBusinessType) namedInsuredsBusinessType.NamedInsuredsBusinessTypeId = namedInsuredsBusinessTypeId)
+            Return Me.NamedInsuredsBusinessTypes.ItemByKey(Function(x) x.NamedInsuredsBusinessTypeId = namedInsuredsBusinessTypeId)
         End Get
     End Property
 
@@ -448,7 +448,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property NavigationalLimitType(navigationallimittypeId As Integer) As Objects.VersionData.NavigationalLimitType
         Get
-            Return Me.NavigationalLimitTypes.ItemByKey(Function(navigationalLimitType) navigationalLimitType.NavigationalLimitTypeId = navigationallimittypeId)
+            Return Me.NavigationalLimitTypes.ItemByKey(Function(x) x.NavigationalLimitTypeId = navigationallimittypeId)
         End Get
     End Property
 
@@ -462,7 +462,7 @@ Partial Public Class VersionData
         Get
             ' The lambda parameter NCIUAType hides this property of the same name. nCIUATypeId on
             ' the right is the argument, not a member.
-            Return Me.NCIUATypes.ItemByKey(Function(NCIUAType) NCIUAType.NCIUATypeId = nCIUATypeId)
+            Return Me.NCIUATypes.ItemByKey(Function(x) x.NCIUATypeId = nCIUATypeId)
         End Get
     End Property
 
@@ -474,7 +474,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property NonBoundError(nonBoundErrorId As Integer) As Objects.VersionData.NonBoundError
         Get
-            Return Me.NonBoundErrors.ItemByKey(Function(nonBoundError) nonBoundError.NonBoundErrorId = nonBoundErrorId)
+            Return Me.NonBoundErrors.ItemByKey(Function(x) x.NonBoundErrorId = nonBoundErrorId)
         End Get
     End Property
 
@@ -488,7 +488,7 @@ Partial Public Class VersionData
         Get
             ' As with MilitaryType, NumberInHouseholdTypeId on the right is the property's
             ' argument; the lambda parameter hides the property name.
-            Return Me.NumberInHouseholdTypes.ItemByKey(Function(NumberInHouseholdType) NumberInHouseholdType.NumberInHouseholdTypeId = NumberInHouseholdTypeId)
+            Return Me.NumberInHouseholdTypes.ItemByKey(Function(x) x.NumberInHouseholdTypeId = NumberInHouseholdTypeId)
         End Get
     End Property
 
@@ -500,7 +500,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property NumberOfChimneysType(numberOfChimneysTypeId As Integer) As Objects.VersionData.NumberOfChimneysType
         Get
-            Return Me.NumberOfChimneysTypes.ItemByKey(Function(numberOfChimneysType) numberOfChimneysType.NumberOfChimneysTypeId = numberOfChimneysTypeId)
+            Return Me.NumberOfChimneysTypes.ItemByKey(Function(x) x.NumberOfChimneysTypeId = numberOfChimneysTypeId)
         End Get
     End Property
 
@@ -512,7 +512,7 @@ Partial Public Class VersionData
 
     Public ReadOnly Property NumberOfDaysType(numberOfDaysTypeId As Integer) As Objects.VersionData.NumberOfDaysType
         Get
-            Return Me.NumberOfDaysTypes.ItemByKey(Function(numberOfDaysType) numberOfDaysType.NumberOfDaysTypeId = numberOfDaysTypeId)
+            Return Me.NumberOfDaysTypes.ItemByKey(Function(x) x.NumberOfDaysTypeId = numberOfDaysTypeId)
         End Get
     End Property
 
@@ -530,7 +530,7 @@ Partial Public Class VersionData
         Get
             ' The extra parentheses around the lambda change nothing; it is the same single-key
             ' lookup as the others.
-            Return Me.NumberOfFamiliess.ItemByKey((Function(NumberOfFamilies) NumberOfFamilies.NumberOfFamiliesId = numberOfFamiliesId))
+            Return Me.NumberOfFamiliess.ItemByKey((Function(x) x.NumberOfFamiliesId = numberOfFamiliesId))
         End Get
     End Property
 

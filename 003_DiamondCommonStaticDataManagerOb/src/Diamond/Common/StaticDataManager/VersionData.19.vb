@@ -113,7 +113,7 @@ Partial Public Class VersionData
         Get
             ' The search runs with editMode at False and matches on NumberOfUnitsId against
             ' unitsId.
-            Return NumberOfUnitss.ItemByKey(Function(item As Objects.VersionData.NumberOfUnits) item.NumberOfUnitsId = unitsId)
+            Return NumberOfUnitss.ItemByKey(Function(item As Objects.VersionData.NumberOfUnits) item.UnitsId = unitsId)
         End Get
     End Property
 
@@ -1082,9 +1082,8 @@ Partial Public Class VersionData
     ''' <remarks>null (nothing in VB) if <paramref name="policyAgencyFlagsCodeId"/> does not correspond to a PolicyAgencyFlagsCode .</remarks>
     Public ReadOnly Property PolicyAgencyFlagsCode(ByVal policyAgencyFlagsCodeId As Integer) As Objects.VersionData.PolicyAgencyFlag
         Get
-            ' The key member is PolicyAgencyFlagId, while the parameter and the property carry the
-            ' name PolicyAgencyFlagsCode. The id passed in is compared against PolicyAgencyFlagId.
-            Return PolicyAgencyFlagsCodes.ItemByKey(Function(item As Objects.VersionData.PolicyAgencyFlag) item.PolicyAgencyFlagId = policyAgencyFlagsCodeId)
+            ' The id passed in is compared against the entry's PolicyAgencyFlagsCodeId.
+            Return PolicyAgencyFlagsCodes.ItemByKey(Function(item As Objects.VersionData.PolicyAgencyFlag) item.PolicyAgencyFlagsCodeId = policyAgencyFlagsCodeId)
         End Get
     End Property
 

@@ -99,7 +99,7 @@ Partial Public Class VersionData
         Get
             ' True only when exactly one program type has this id and this category. No match
             ' gives False, and so do two or more matching rows.
-            Return Me.ProgramTypes(False).Filter(Function(i) i.ProgramTypeId = programTypeId AndAlso i.Category = categoryTypeId).Count = 1
+            Return Me.ProgramTypes(False).Filter(Function(i) i.ProgramTypeId = programTypeId AndAlso i.CategoryTypeId = categoryTypeId).Count = 1
         End Get
     End Property
 

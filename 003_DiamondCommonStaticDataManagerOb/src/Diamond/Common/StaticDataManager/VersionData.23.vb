@@ -16,7 +16,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' </summary>
         Public ReadOnly Property RecreationalVehicleType(ByVal vehicleTypeId As Integer) As Objects.VersionData.RecreationalVehicleType
             Get
-                Return Me.RecreationalVehicleTypes().ItemByKey(Function(x As Objects.VersionData.RecreationalVehicleType) x.RecreationalVehicleTypeId = vehicleTypeId)
+                Return Me.RecreationalVehicleTypes().ItemByKey(Function(x As Objects.VersionData.RecreationalVehicleType) x.RecVehicleTypeId = vehicleTypeId)
             End Get
         End Property
 
@@ -69,7 +69,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' </summary>
         Public ReadOnly Property ReinstateFeeType(ByVal reinstatementFeeTypeId As Integer) As Objects.VersionData.ReinstateFeeType
             Get
-                Return ReinstateFeeTypes.ItemByKey(Function(rftId As Objects.VersionData.ReinstateFeeType) rftId.ReinstateFeeTypeId = reinstatementFeeTypeId)
+                Return ReinstateFeeTypes.ItemByKey(Function(rftId As Objects.VersionData.ReinstateFeeType) rftId.ReinstatementFeeTypeId = reinstatementFeeTypeId)
             End Get
         End Property
 

@@ -33,7 +33,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " SeatingCapacityType "
 
-        Public ReadOnly Property SeatingCapacityTypes(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.SeatingCapacityType)
+        Public ReadOnly Property SeatingCapacityTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.SeatingCapacityType)
             Get
                 Return Me.m_SeatingCapacityTypes
             End Get
@@ -52,7 +52,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " SecondaryClassType "
 
-        Public ReadOnly Property SecondaryClassTypes(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.SecondaryClassType)
+        Public ReadOnly Property SecondaryClassTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.SecondaryClassType)
             Get
                 Return Me.m_SecondaryClassTypes
             End Get
@@ -67,7 +67,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " SecondaryClassUsageType "
 
-        Public ReadOnly Property SecondaryClassUsageTypes(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.SecondaryClassUsageType)
+        Public ReadOnly Property SecondaryClassUsageTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.SecondaryClassUsageType)
             Get
                 Return Me.m_SecondaryClassUsageTypes
             End Get
@@ -77,7 +77,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' Returns only usages that belong to the given secondary class. editMode is passed through
         ''' to the full list.
         ''' </summary>
-        Public ReadOnly Property SecondaryClassUsageTypesFilteredBySecondaryClassTypeId(ByVal secondaryClassTypeId As Integer, Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.SecondaryClassUsageType)
+        Public ReadOnly Property SecondaryClassUsageTypesFilteredBySecondaryClassTypeId(ByVal secondaryClassTypeId As Integer, Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.SecondaryClassUsageType)
             Get
                 Return Me.SecondaryClassUsageTypes(editMode).Filter(Function(i) i.SecondaryClassTypeId.Equals(secondaryClassTypeId))
             End Get
@@ -98,7 +98,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " SecondaryHeatingType "
 
-        Public ReadOnly Property SecondaryHeatingTypes(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.SecondaryHeatingType)
+        Public ReadOnly Property SecondaryHeatingTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.SecondaryHeatingType)
             Get
                 Return Me.m_SecondaryHeatingTypes
             End Get
@@ -113,7 +113,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " SecuredCommunityType "
 
-        Public ReadOnly Property SecuredCommunityTypes(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.SecuredCommunityType)
+        Public ReadOnly Property SecuredCommunityTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.SecuredCommunityType)
             Get
                 Return Me.m_SecuredCommunityTypes
             End Get
@@ -128,7 +128,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " ShutterType "
 
-        Public ReadOnly Property ShutterTypes(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.ShutterType)
+        Public ReadOnly Property ShutterTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.ShutterType)
             Get
                 Return Me.m_ShutterTypes
             End Get
@@ -143,7 +143,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " SizeType "
 
-        Public ReadOnly Property SizeTypes(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.SizeType)
+        Public ReadOnly Property SizeTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.SizeType)
             Get
                 Return Me.m_SizeTypes
             End Get
@@ -163,7 +163,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' Keeps only size types whose vehicle rating type matches. editMode is passed through to
         ''' SizeTypes.
         ''' </summary>
-        Public ReadOnly Property SizeTypesFilteredByVehicleRatingTypeId(ByVal vehicleRatingTypeId As Integer, Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.SizeType)
+        Public ReadOnly Property SizeTypesFilteredByVehicleRatingTypeId(ByVal vehicleRatingTypeId As Integer, Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.SizeType)
             Get
                 Return Me.SizeTypes(editMode).Filter(Function(i) i.VehicleRatingTypeId.Equals(vehicleRatingTypeId))
             End Get
@@ -172,7 +172,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " SnowballError "
 
-        Public ReadOnly Property SnowballErrors(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.SnowballError)
+        Public ReadOnly Property SnowballErrors(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.SnowballError)
             Get
                 Return Me.m_SnowballErrors
             End Get
@@ -187,7 +187,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " SnowplowOperationsType "
 
-        Public ReadOnly Property SnowplowOperationsTypes(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.SnowplowOperationsType)
+        Public ReadOnly Property SnowplowOperationsTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.SnowplowOperationsType)
             Get
                 Return Me.m_SnowplowOperationsTypes
             End Get
@@ -202,7 +202,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " SpaceHeaterType "
 
-        Public ReadOnly Property SpaceHeaterTypes(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.SpaceHeaterType)
+        Public ReadOnly Property SpaceHeaterTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.SpaceHeaterType)
             Get
                 Return Me.m_SpaceHeaterTypes
             End Get
@@ -217,7 +217,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " SpecialClassCodeType "
 
-        Public ReadOnly Property SpecialClassCodeTypes(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.SpecialClassCodeType)
+        Public ReadOnly Property SpecialClassCodeTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.SpecialClassCodeType)
             Get
                 Return Me.m_SpecialClassCodeTypes
             End Get
@@ -232,7 +232,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " SpeciesType "
 
-        Public ReadOnly Property SpeciesTypes(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.SpeciesType)
+        Public ReadOnly Property SpeciesTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.SpeciesType)
             Get
                 Return Me.m_SpeciesTypes
             End Get
@@ -247,7 +247,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " SpecifiedPerilsType "
 
-        Public ReadOnly Property SpecifiedPerilsTypes(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.SpecifiedPerilsType)
+        Public ReadOnly Property SpecifiedPerilsTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.SpecifiedPerilsType)
             Get
                 Return Me.m_SpecifiedPerilsTypes
             End Get
@@ -262,7 +262,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " SprinklerType "
 
-        Public ReadOnly Property SprinklerTypes(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.SprinklerType)
+        Public ReadOnly Property SprinklerTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.SprinklerType)
             Get
                 Return Me.m_SprinklerTypes
             End Get
@@ -277,7 +277,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " SR22Type "
 
-        Public ReadOnly Property SR22Types(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.SR22Type)
+        Public ReadOnly Property SR22Types(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.SR22Type)
             Get
                 Return Me.m_SR22Types
             End Get
@@ -292,7 +292,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " SR50FilingRequiredType "
 
-        Public ReadOnly Property SR50FilingRequiredTypes(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.SR50FilingRequiredType)
+        Public ReadOnly Property SR50FilingRequiredTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.SR50FilingRequiredType)
             Get
                 Return Me.m_SR50FilingRequiredTypes
             End Get
@@ -307,7 +307,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " StateActType "
 
-        Public ReadOnly Property StateActTypes(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.StateActType)
+        Public ReadOnly Property StateActTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.StateActType)
             Get
                 Return Me.m_StateActTypes
             End Get
@@ -322,7 +322,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " SteelType "
 
-        Public ReadOnly Property SteelTypes(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.SteelType)
+        Public ReadOnly Property SteelTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.SteelType)
             Get
                 Return Me.m_SteelTypes
             End Get
@@ -337,7 +337,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " StorageContainerType "
 
-        Public ReadOnly Property StorageContainerTypes(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.StorageContainerType)
+        Public ReadOnly Property StorageContainerTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.StorageContainerType)
             Get
                 Return Me.m_StorageContainerTypes
             End Get
@@ -352,7 +352,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " StorageType "
 
-        Public ReadOnly Property StorageTypes(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.StorageType)
+        Public ReadOnly Property StorageTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.StorageType)
             Get
                 Return Me.m_StorageTypes
             End Get
@@ -366,7 +366,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 #End Region
 #Region " StormShutterType "
-        Public ReadOnly Property StormShutterTypes(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.StormShutterType)
+        Public ReadOnly Property StormShutterTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.StormShutterType)
             Get
                 Return Me.m_StormShutterTypes
             End Get
@@ -383,7 +383,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " StructureType "
 
-        Public ReadOnly Property StructureTypes(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.StructureType)
+        Public ReadOnly Property StructureTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.StructureType)
             Get
                 Return Me.m_StructureTypes
             End Get
@@ -410,7 +410,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " StructureUsage "
 
-        Public ReadOnly Property StructureUsages(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.StructureUsage)
+        Public ReadOnly Property StructureUsages(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.StructureUsage)
             Get
                 Return Me.m_StructureUsages
             End Get
@@ -425,7 +425,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " StudentMiles "
 
-        Public ReadOnly Property StudentMiless(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.StudentMiles)
+        Public ReadOnly Property StudentMiless(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.StudentMiles)
             Get
                 Return Me.m_StudentMiless
             End Get
@@ -440,7 +440,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " StudentType "
 
-        Public ReadOnly Property StudentTypes(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.StudentType)
+        Public ReadOnly Property StudentTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.StudentType)
             Get
                 Return Me.m_StudentTypes
             End Get
@@ -457,7 +457,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " StabilityType "
 
-        Public ReadOnly Property StabilityTypes(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.StabilityType)
+        Public ReadOnly Property StabilityTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.StabilityType)
             Get
                 Return Me.m_StabilityTypes
             End Get
@@ -472,7 +472,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " SubLineCodeType "
 
-        Public ReadOnly Property SubLineCodeTypes(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.SubLineCodeType)
+        Public ReadOnly Property SubLineCodeTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.SubLineCodeType)
             Get
                 Return Me.m_SubLineCodeTypes
             End Get
@@ -487,7 +487,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " SubTypeType "
 
-        Public ReadOnly Property SubTypeTypes(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.SubTypeType)
+        Public ReadOnly Property SubTypeTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.SubTypeType)
             Get
                 Return Me.m_SubTypeTypes
             End Get
@@ -497,7 +497,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' Keeps only sub types whose vehicle rating type matches. editMode is passed through to
         ''' SubTypeTypes.
         ''' </summary>
-        Public ReadOnly Property SubTypeTypesFilteredByVehicleRatingType(ByVal vehicleRatingTypeId As Integer, Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.SubTypeType)
+        Public ReadOnly Property SubTypeTypesFilteredByVehicleRatingType(ByVal vehicleRatingTypeId As Integer, Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.SubTypeType)
             Get
                 Return Me.SubTypeTypes(editMode).Filter(Function(i) i.VehicleRatingTypeId.Equals(vehicleRatingTypeId))
             End Get
@@ -516,7 +516,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " SuperiorRiskType "
 
-        Public ReadOnly Property SuperiorRiskTypes(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.SuperiorRiskType)
+        Public ReadOnly Property SuperiorRiskTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.SuperiorRiskType)
             Get
                 Return Me.m_SuperiorRiskTypes
             End Get
@@ -530,7 +530,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 #End Region
 #Region " SwimmingPoolLocationType "
-        Public ReadOnly Property SwimmingPoolLocationTypes(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.SwimmingPoolLocationType)
+        Public ReadOnly Property SwimmingPoolLocationTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.SwimmingPoolLocationType)
             Get
                 Return Me.m_SwimmingPoolLocationTypes
             End Get
@@ -545,7 +545,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " TransactionReason "
 
-        Public ReadOnly Property TransactionReasons(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.TransactionReason)
+        Public ReadOnly Property TransactionReasons(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.TransactionReason)
             Get
                 Return Me.m_TransactionReasons
             End Get
@@ -554,7 +554,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' <summary>
         ''' Returns the reasons of one transaction type, taken from the list for the given editMode.
         ''' </summary>
-        Public ReadOnly Property TransactionReasons(ByVal transTypeId As Integer, Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.TransactionReason)
+        Public ReadOnly Property TransactionReasons(ByVal transTypeId As Integer, Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.TransactionReason)
             Get
                 Return Me.TransactionReasons(editMode).Filter(Function(i) i.TransTypeId.Equals(transTypeId))
             End Get
@@ -565,7 +565,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' TransactionReasons(5, True) binds to the transaction-type overload above and takes True
         ''' as editMode, never as status. Pass all three arguments to filter on status.
         ''' </summary>
-        Public ReadOnly Property TransactionReasons(ByVal transTypeId As Integer, ByVal status As Boolean, ByVal editMode As Boolean) As Objects.InsCollection(Of Objects.VersionData.TransactionReason)
+        Public ReadOnly Property TransactionReasons(ByVal transTypeId As Integer, ByVal status As Boolean, ByVal editMode As Boolean) As InsCollection(Of Objects.VersionData.TransactionReason)
             Get
                 ' Filters in two steps, by transaction type first and then by status, so only
                 ' reasons of that type whose Status equals the flag remain. editMode is handed
@@ -584,7 +584,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 #End Region
 #Region " TerritoryExposure "
-        Public ReadOnly Property TerritoryExposures(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.TerritoryExposure)
+        Public ReadOnly Property TerritoryExposures(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.TerritoryExposure)
             Get
                 Return Me.m_TerritoryExposures
             End Get
@@ -598,7 +598,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 #End Region
 #Region " TerritoryGroup "
-        Public ReadOnly Property TerritoryGroups(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.TerritoryGroup)
+        Public ReadOnly Property TerritoryGroups(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.TerritoryGroup)
             Get
                 Return Me.m_TerritoryGroups
             End Get
@@ -613,7 +613,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " TerritoryType "
 
-        Public ReadOnly Property TerritoryTypes(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.TerritoryType)
+        Public ReadOnly Property TerritoryTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.TerritoryType)
             Get
                 Return Me.m_TerritoryTypes
             End Get
@@ -628,7 +628,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " TheftInstallationType "
 
-        Public ReadOnly Property TheftInstallationTypes(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.TheftInstallationType)
+        Public ReadOnly Property TheftInstallationTypes(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.TheftInstallationType)
             Get
                 Return Me.m_TheftInstallationTypes
             End Get
@@ -646,7 +646,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 #Region " TheftLiabilityLimit "
 
-        Public ReadOnly Property TheftLiabilityLimits(Optional ByVal editMode As Boolean = False) As Objects.InsCollection(Of Objects.VersionData.TheftLiabilityLimit)
+        Public ReadOnly Property TheftLiabilityLimits(Optional ByVal editMode As Boolean = False) As InsCollection(Of Objects.VersionData.TheftLiabilityLimit)
             Get
                 Return Me.m_TheftLiabilityLimits
             End Get

@@ -146,7 +146,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' Here the parameter, typeOfStorageId, is named differently from the member it is
                 ' matched against, TypeOfStorageTypeId. The argument is still a type id.
-                Return TypeOfStorageTypes.ItemByKey(Function(piItem) piItem.TypeOfStorageTypeId = typeOfStorageId)
+                Return TypeOfStorageTypes.ItemByKey(Function(piItem) piItem.TypeOfStorageId = typeOfStorageId)
             End Get
         End Property
 

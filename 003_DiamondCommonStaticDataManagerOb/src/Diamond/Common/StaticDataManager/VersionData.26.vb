@@ -672,10 +672,9 @@ Namespace Global.Diamond.Common.StaticDataManager
 
         Public ReadOnly Property WorkLossExclusion(ByVal WorkLossExclusionId As Integer) As Objects.VersionData.WorkLossExclusion
             Get
-                ' The entry's WorkLossExclusionID and the WorkLossExclusionId parameter differ
-                ' only in case, which VB treats as one name. The x. prefix is what keeps the
-                ' entry's value apart from the argument.
-                Return Me.WorkLossExclusions.ItemByKey(Function(x As Objects.VersionData.WorkLossExclusion) x.WorkLossExclusionID = WorkLossExclusionId)
+                ' The entry's WorkLossExclusion holds its id. The x. prefix keeps the entry's
+                ' value apart from the argument.
+                Return Me.WorkLossExclusions.ItemByKey(Function(x As Objects.VersionData.WorkLossExclusion) x.WorkLossExclusion = WorkLossExclusionId)
             End Get
         End Property
 #End Region 'Method

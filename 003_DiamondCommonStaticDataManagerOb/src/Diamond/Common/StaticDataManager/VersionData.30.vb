@@ -828,7 +828,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 			' The second key is compared with the record's Id property. Like the other
 			' composite-key list methods, this gives an empty list rather than Nothing when there
 			' is no match.
-			Return InclusionExclusionTypes.Where(Function(x) x.InclusionExclusionCategoryTypeId = inclusionExclusionCategoryTypeId AndAlso x.Id = id).ToList
+			Return InclusionExclusionTypes.Where(Function(x) x.InclusionExclusionCategoryTypeId = inclusionExclusionCategoryTypeId AndAlso x.InclusionExclusionTypeId = id).ToList
 		End Function
 #End Region
 
@@ -1092,7 +1092,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 		''' <returns cref="LiabilityDetailGroupType">Returns the collection of LiabilityDetailGroupTypes</returns>
 		''' <remarks>Special Function Code</remarks>
 
-		Public Function GetLiabilityDetailGroupTypeListByLiabilityDetailCategoryType(liabilityDetailCategoryTypeId As Integer) As List(Of LiabilityDetailGroupType)
+		Public Function GetLiabilityDetailGroupTypeListByLiabilityDetailCategoryType(liabilityDetailCategoryTypeId As Integer) As List(Of Objects.VersionData.LiabilityDetailGroupType)
 			' Every group type under the detail category is returned. The result is a new list, so
 			' sorting or trimming it does not affect the cached collection.
 			Return LiabilityDetailGroupTypes.Where(Function(x) x.LiabilityDetailCategoryTypeId = liabilityDetailCategoryTypeId).ToList
@@ -1105,7 +1105,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 		''' <returns cref="LiabilityDetailGroupType">Returns the collection of LiabilityDetailGroupType</returns>
 		''' <remarks>Special Function Code</remarks>
 
-		Public Function GetLiabilityDetailGroupTypeListByLiabilityDetailCategoryType(liabilityDetailCategoryTypeId As Integer, liabilityDetailGroupTypeId As Integer) As List(Of LiabilityDetailGroupType)
+		Public Function GetLiabilityDetailGroupTypeListByLiabilityDetailCategoryType(liabilityDetailCategoryTypeId As Integer, liabilityDetailGroupTypeId As Integer) As List(Of Objects.VersionData.LiabilityDetailGroupType)
 			' Both the category and the group type id must match. A group type id that exists only
 			' under a different category gives an empty list.
 			Return LiabilityDetailGroupTypes.Where(Function(x) x.LiabilityDetailCategoryTypeId = liabilityDetailCategoryTypeId AndAlso x.LiabilityDetailGroupTypeId = liabilityDetailGroupTypeId).ToList

@@ -87,9 +87,8 @@ Partial Public Class VersionData
    End Property
    Public ReadOnly Property AirportCategoryType(ByVal airportBusinessTypeId As Integer) As Objects.VersionData.AirportCategoryType
       Get
-         ' The match is on AirportBusinessTypeId of the category entries, compared with the
-         ' parameter of the same name.
-         Return Me.m_AirportCategoryTypes.ItemByKey(Function(x) x.AirportBusinessTypeId = airportBusinessTypeId)
+         ' The match is on the category entries' AirportCategoryTypeId.
+         Return Me.m_AirportCategoryTypes.ItemByKey(Function(x) x.AirportCategoryTypeId = airportBusinessTypeId)
       End Get
    End Property
 

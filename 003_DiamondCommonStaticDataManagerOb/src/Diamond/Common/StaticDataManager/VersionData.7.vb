@@ -93,8 +93,8 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' Me.BillMethods with no arguments binds to the unfiltered overload, because its
                 ' only parameter is optional, so this call does not recurse. Matching is on
-                ' PolicyTermTypeId.
-                Return Me.BillMethods.Filter(Function(item As Objects.VersionData.BillMethod) item.PolicyTermTypeId = policyTermId)
+                ' PolicyTermId.
+                Return Me.BillMethods.Filter(Function(item As Objects.VersionData.BillMethod) item.PolicyTermId = policyTermId)
             End Get
         End Property
 
@@ -108,7 +108,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
         ''' <summary>
         ''' Bill-to entries for a policy term and bill method pair. Both codes must match on the
-        ''' same entry. For example, term 2 with method 5 keeps only items whose PolicyTermTypeId is
+        ''' same entry. For example, term 2 with method 5 keeps only items whose PolicyTermId is
         ''' 2 and whose BillMethodId is 5.
         ''' </summary>
         Public ReadOnly Property BillTos( _
@@ -119,7 +119,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' Me.BillTos(editMode) has one argument, so it binds to the unfiltered overload
                 ' and not to this one. This overload needs at least two arguments.
-                Return Me.BillTos(editMode).Filter(Function(item As Objects.VersionData.BillTo) item.PolicyTermTypeId = policyTermId AndAlso item.BillMethodId = billmethodId)
+                Return Me.BillTos(editMode).Filter(Function(item As Objects.VersionData.BillTo) item.PolicyTermId = policyTermId AndAlso item.BillMethodId = billmethodId)
             End Get
         End Property
 
@@ -522,7 +522,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         End Property
 
         ''' <summary>
-        ''' Period types whose CoverageTypeIndemnityOptionTypeId equals the given id.
+        ''' Period types whose IndemnityOptionTypeId equals the given id.
         ''' </summary>
         Public ReadOnly Property CivilAuthorityIncreasedCoveragePeriodTypesFilteredByIndemnityOptionType( _
             ByVal indemnityOptionTypeId As Integer, _
@@ -530,7 +530,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         ) As InsCollection(Of Objects.VersionData.CivilAuthorityIncreasedCoveragePeriodType)
             Get
                 Return Me.CivilAuthorityIncreasedCoveragePeriodTypes _
-                    .Filter(Function(item As Objects.VersionData.CivilAuthorityIncreasedCoveragePeriodType) item.CoverageTypeIndemnityOptionTypeId = indemnityOptionTypeId)
+                    .Filter(Function(item As Objects.VersionData.CivilAuthorityIncreasedCoveragePeriodType) item.IndemnityOptionTypeId = indemnityOptionTypeId)
             End Get
         End Property
 
@@ -717,7 +717,7 @@ Namespace Global.Diamond.Common.StaticDataManager
                 ' collection. Matching is on ClaimConditionCategoryId.
                 Return Me.ClaimConditions.Filter( _
                 Function(item) _
-                    item.ClaimConditionCategoryId = claimConditionCategoryTypeId)
+                    item.ClaimConditionCategoryTypeId = claimConditionCategoryTypeId)
             End Get
         End Property
 

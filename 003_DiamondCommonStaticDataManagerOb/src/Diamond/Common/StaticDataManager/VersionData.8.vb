@@ -242,13 +242,13 @@ Partial Public Class VersionData
     ''' <summary>
     ''' This overloads the list property of the same name. An Integer argument picks this
     ''' single-entry lookup, while no argument or a Boolean returns the whole list. The value is
-    ''' matched against ClaimTransactionCategoryVersionTypeId, whatever the parameter is called.
+    ''' matched against the entries' ClaimTransactionTypeId.
     ''' </summary>
     Public ReadOnly Property ClaimTransactionCategoryVersionTypes(ByVal claimTransactionTypeId As Integer) As ClaimTransactionCategoryVersionType
         Get
             ' This searches the backing field directly rather than calling the list overload,
             ' which avoids calling the property whose name this overload shares.
-            Return m_ClaimTransactionCategoryVersionTypes.ItemByKey(Function(type) (type.ClaimTransactionCategoryVersionTypeId = claimTransactionTypeId))
+            Return m_ClaimTransactionCategoryVersionTypes.ItemByKey(Function(type) (type.ClaimTransactionTypeId = claimTransactionTypeId))
         End Get
     End Property
     Public ReadOnly Property ClaimTransactionTrackingCodes(Optional ByVal editMode As Boolean = False) As InsCollection(Of ClaimTransactionTrackingCode)
@@ -305,7 +305,7 @@ Partial Public Class VersionData
     ''' </summary>
     Public ReadOnly Property ClassificationTypesFilteredByStartsWithAndProgramType(ByVal description As String, ByVal programTypeId As Integer) As InsCollection(Of ClassificationType)
         Get
-            Return ClassificationTypes().Filter(Function(t) t.Description.StartsWith(description) AndAlso t.ProgramTypes.Contains(programTypeId))
+            Return ClassificationTypes().Filter(Function(t) t.Description.StartsWith(description) AndAlso t.ProgramTypeId = programTypeId)
         End Get
     End Property
     Public ReadOnly Property ClassificationTypesFilteredByDescription(ByVal description As String) As InsCollection(Of ClassificationType)
@@ -320,7 +320,7 @@ Partial Public Class VersionData
         Get
             ' The equality rules match the description filter above, and the program-type test
             ' runs only for entries whose description matched.
-            Return ClassificationTypes().Filter(Function(t) t.Description = description AndAlso t.ProgramTypes.Contains(programTypeId))
+            Return ClassificationTypes().Filter(Function(t) t.Description = description AndAlso t.ProgramTypeId = programTypeId)
         End Get
     End Property
     Public ReadOnly Property ClassificationTypesFilteredByCode(ByVal code As String) As InsCollection(Of ClassificationType)
@@ -333,16 +333,16 @@ Partial Public Class VersionData
     Public ReadOnly Property ClassificationTypesFilteredByCodeAndProgramType(ByVal code As String, ByVal programTypeId As Integer) As InsCollection(Of ClassificationType)
         Get
             ' The program-type test runs only when the code already matched.
-            Return ClassificationTypes().Filter(Function(t) t.Code = code AndAlso t.ProgramTypes.Contains(programTypeId))
+            Return ClassificationTypes().Filter(Function(t) t.Code = code AndAlso t.ProgramTypeId = programTypeId)
         End Get
     End Property
     ''' <summary>
-    ''' An entry is kept when its ProgramTypes contains the id. The same test is the second
+    ''' An entry is kept when its ProgramTypeId is the id. The same test is the second
     ''' condition in each AndProgramType filter above.
     ''' </summary>
     Public ReadOnly Property ClassificationTypesFilteredByProgramType(ByVal programTypeId As Integer) As InsCollection(Of ClassificationType)
         Get
-            Return ClassificationTypes().Filter(Function(t) t.ProgramTypes.Contains(programTypeId))
+            Return ClassificationTypes().Filter(Function(t) t.ProgramTypeId = programTypeId)
         End Get
     End Property
     Public ReadOnly Property ClassificationTypesFilteredByClassificationTypeCategory(ByVal classificationTypeCategoryId As Integer) As InsCollection(Of ClassificationType)
@@ -402,7 +402,7 @@ Partial Public Class VersionData
     ''' </summary>
     Public ReadOnly Property CoinsuranceTypesFilteredByCoverageCodeId(ByVal coverageCodeId As Integer, Optional ByVal editMode As Boolean = False) As InsCollection(Of CoinsuranceType)
         Get
-            Return CoinsuranceTypes(editMode).Filter(Function(t) t.CoverageCodeIds.Contains(coverageCodeId))
+            Return CoinsuranceTypes(editMode).Filter(Function(t) t.CoverageCodeId = coverageCodeId)
         End Get
     End Property
 

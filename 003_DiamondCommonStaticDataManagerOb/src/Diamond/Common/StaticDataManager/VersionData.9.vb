@@ -280,9 +280,9 @@ Namespace Global.Diamond.Common.StaticDataManager
                 ' An empty list, not Nothing, comes back when no code matches.
                 Dim coverageCodeIdList = New List(Of Integer)
                 For Each coverageCode As Diamond.Common.StaticDataManager.Objects.VersionData.CoverageCode In CoverageCodes(editMode, staticDataConfiguration).Filter(Function(x) (coverageExposureId.Contains(x.CoverageExposureId) AndAlso coverageCodeVersionGroupingIds.Contains(x.CoverageCodeVersionGroupingId)))
-                    ' Collects each match's Id property, which is the same property
-                    ' GetCoverageCodeIdUsingBaseCoverageCode returns, not CoverageCodeId.
-                    coverageCodeIdList.Add(coverageCode.Id)
+                    ' Collects each match's CoverageCodeId, the same property
+                    ' GetCoverageCodeIdUsingBaseCoverageCode returns.
+                    coverageCodeIdList.Add(coverageCode.CoverageCodeId)
                 Next
                 Return coverageCodeIdList
             End Get
@@ -368,7 +368,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
         Public ReadOnly Property CoverageCodeIdUsingBaseCoverageCode(ByVal baseCoverageCodeId As Integer, ByVal coverageExposureIds As Integer(), ByVal coverageCodeVersionGroupingIds As Integer()) As Integer
             Get
-                Return GetCoverageCodeIdUsingBaseCoverageCode(CoverageCodes(coverageExposureIds, coverageCodeVersionGroupingIds, False, Nothing), baseCoverageCodeId)
+                Return GetCoverageCodeIdUsingBaseCoverageCode(CoverageCodes(coverageExposureIds, coverageCodeVersionGroupingIds, editMode:=False, staticDataConfiguration:=Nothing), baseCoverageCodeId)
             End Get
         End Property
 
@@ -379,7 +379,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' </summary>
         Private Function GetCoverageCodeIdUsingBaseCoverageCode(coverageCodeList As InsCollection(Of Diamond.Common.StaticDataManager.Objects.VersionData.CoverageCode), baseCoverageCodeId As Integer) As Integer
             Dim filteredCodes As InsCollection(Of Diamond.Common.StaticDataManager.Objects.VersionData.CoverageCode) = coverageCodeList.Filter(Function(x) x.BaseCoverageCodeId = baseCoverageCodeId)
-            If filteredCodes.Count = 1 Then Return filteredCodes.Item(0).Id
+            If filteredCodes.Count = 1 Then Return filteredCodes.Item(0).CoverageCodeId
             Return 0
         End Function
 

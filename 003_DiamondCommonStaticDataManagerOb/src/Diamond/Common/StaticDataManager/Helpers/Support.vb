@@ -1,4 +1,5 @@
 Imports Diamond.Common.Objects
+Imports Diamond.Common.Objects.Interfaces
 Imports Diamond.Common.Objects.Persistence
 Imports Diamond.Common.StaticDataManager.Objects
 Imports Diamond.Common.StaticDataManager.Objects.Interfaces

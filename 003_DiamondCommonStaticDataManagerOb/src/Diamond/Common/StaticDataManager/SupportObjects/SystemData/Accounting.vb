@@ -76,6 +76,17 @@ Namespace Global.Diamond.Common.StaticDataManager.SupportObjects.SystemData
         End Property
 
 
+        ''' <summary>
+        ''' Fills the accounting lists from their tables in the data set; a missing table throws.
+        ''' </summary>
+        Protected Overrides Sub LoadData(ByVal sourceData As DataSet)
+            LoadData(Of Objects.SystemData.Accounting.AccountingSuspendedCashStatus)(sourceData, "AccountingSuspendedCashStatus", Me.AccountingSuspendedCashStatus, Nothing)
+            LoadData(Of Objects.SystemData.Accounting.AgencyActivityAdjustment)(sourceData, "AgencyActivityAdjustment", Me.AgencyActivityAdjustments, Nothing)
+            LoadData(Of Objects.SystemData.Accounting.AgencyBillAdjustmentReasonType)(sourceData, "AgencyBillAdjustmentReasonType", Me.AgencyBillAdjustmentReasons, Nothing)
+            LoadData(Of Objects.SystemData.Accounting.AgencyBillAdjustmentType)(sourceData, "AgencyBillAdjustmentType", Me.AgencyBillAdjustments, Nothing)
+            LoadData(Of Objects.SystemData.Accounting.CompanyLockbox)(sourceData, "CompanyLockbox", Me.CompanyLockbox, Nothing)
+        End Sub
+
         Public ReadOnly Property AgencyActivityAdjustments As InsCollection(Of Objects.SystemData.Accounting.AgencyActivityAdjustment)
             Get
                 ' The DataContract serializer does not run constructors, so a list missing from

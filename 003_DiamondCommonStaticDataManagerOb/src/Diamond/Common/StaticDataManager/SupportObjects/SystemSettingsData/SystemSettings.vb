@@ -79,27 +79,27 @@ Namespace Global.Diamond.Common.StaticDataManager.SupportObjects.SystemSettingsD
             Dim keyVal As String
 
             'Initializing the settings with AppSettings.config file configuration.
-            keyVal = System.Configuration.ConfigurationManager.AppSettings.Item("UseWebService")
+            keyVal = ConfigurationManager.AppSettings.Item("UseWebService")
             ' A property passed ByRef is copied back through its setter after the call. A missing
             ' or empty key sets False or "", replacing the field initialiser.
             SetSetting(keyVal, Me.UseWebService)
 
             'Get the UseWindowsAuthentication from the AppSetting.config directly. 
-            keyVal = Configuration.ConfigurationManager.AppSettings.Item("UseWindowsAuthentication")
+            keyVal = ConfigurationManager.AppSettings.Item("UseWindowsAuthentication")
             SetSetting(keyVal, Me.UseWindowsAuthentication)
 
             'Get the UserDomain from the AppSetting.config directly. 
-            keyVal = Configuration.ConfigurationManager.AppSettings.Item("Domain")
+            keyVal = ConfigurationManager.AppSettings.Item("Domain")
             SetSetting(keyVal, Me.UserDomain)
 
 
             'Get the LoadLastPolicyOnDiamondLoad from the appsetting.config directly. 
-            keyVal = Configuration.ConfigurationManager.AppSettings.Item("LoadLastPolicyOnDiamondLoad")
+            keyVal = ConfigurationManager.AppSettings.Item("LoadLastPolicyOnDiamondLoad")
             SetSetting(keyVal, Me.LoadLastPolicyOnDiamondLoad)
 
             ' For Composer the table is never loaded and _SettingsDictionary stays Nothing.
             ' SystemSettingString returns the default before it searches.
-            If Configuration.ConfigurationManager.AppSettings.Get("ProductDescription") <> "Composer" Then
+            If ConfigurationManager.AppSettings.Get("ProductDescription") <> "Composer" Then
                 Me.LoadData(sourceData)
             End If
 
@@ -207,7 +207,7 @@ Namespace Global.Diamond.Common.StaticDataManager.SupportObjects.SystemSettingsD
             Dim result As String = defaultValue
 
             'return the default value if the product is Composer
-            If Configuration.ConfigurationManager.AppSettings.Get("ProductDescription") = "Composer" Then
+            If ConfigurationManager.AppSettings.Get("ProductDescription") = "Composer" Then
                 Return defaultValue
             End If
             'Search for the setting
