@@ -419,6 +419,7 @@ Namespace Objects.Web
                     configChanges.AddRange(agencyViewChanges)
                 End If
             End If
+            compChanges.AddRange(configChanges)
 
             Return compChanges
         End Function
