@@ -1,5 +1,0 @@
-''' <summary>
-''' This class has no members of its own, so it adds nothing beyond Object.
-''' </summary>
-Public Class MineSubsidenceStructure
-End Class
