@@ -14,9 +14,9 @@ Namespace Attributes
         End Sub
 
         ''' <summary>
-        ''' Constructor takes in an array of coverage exposure ids
+        ''' Constructor takes in the coverage exposure ids, as an array or one by one
         ''' </summary>
-        Public Sub New(ByVal coverageExposureIds As CoverageExposureID())
+        Public Sub New(ByVal ParamArray coverageExposureIds As CoverageExposureID())
             ' The enum ids are exposed as Integer values. A Nothing array is stored as given.
             m_CoverageExposureIds = coverageExposureIds
         End Sub
