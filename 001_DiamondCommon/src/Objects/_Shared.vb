@@ -299,7 +299,7 @@ Namespace Objects
         End Function
 
         Public Delegate Function Operation(Of T, A0, A1)(declaringType As T, arg0 As A0, arg1 As A1) As Object
-        Public Function GetPropertyInfo(Of TDeclaringType, A0, A1)([property] As Expression(Of Operation(Of TDeclaringType, A0))) As PropertyInfo
+        Public Function GetPropertyInfo(Of TDeclaringType, A0, A1)([property] As Expression(Of Operation(Of TDeclaringType, A0, A1))) As PropertyInfo
             Return DerivePropertyInfo([property])
         End Function
 
