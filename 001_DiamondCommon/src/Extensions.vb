@@ -702,9 +702,9 @@ Partial Public Module Extensions
                 ' Deleted points are skipped entirely and add no separator.
                 If point.StatusCodeId <> Common.Enums.StatusCode.Deleted Then
                     If instance.Length > 0 Then instance.Append(", &nbsp;")
-                    ' A point whose PositionNum has no configured item adds only the
+                    ' A point whose impact point type has no configured item adds only the
                     ' separator. With no config, every point is left undescribed.
-                    Dim ImpactPointItm As Claims.Configuration.Vehicle.ImpactPointItem = If(config Is Nothing, Nothing, config.Items.FirstOrDefault(Function(item) item.PositionNum = point.PositionNum))
+                    Dim ImpactPointItm As Claims.Configuration.Vehicle.ImpactPointItem = If(config Is Nothing, Nothing, config.Items.FirstOrDefault(Function(item) item.ImpactPointTypeId = point.ImpactPointTypeId))
                     If Not ImpactPointItm Is Nothing Then
                         instance.Append(ImpactPointItm.Description)
                     End If
