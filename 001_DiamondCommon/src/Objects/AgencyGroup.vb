@@ -36,6 +36,9 @@ Partial Public Class AgencyGroup
         End Set
     End Property
 
+    <DataMember(Name:="AgencyCollection", EmitDefaultValue:=False)>
+    Protected m_AgencyCollection As InsCollection(Of Policy.Agency.Agency)
+
     ''' <summary>
     ''' Created on first read, so this getter never returns Nothing.
     ''' </summary>
@@ -48,6 +51,9 @@ Partial Public Class AgencyGroup
             Me.SetFieldValue(m_AgencyCollection, value, "AgencyCollection")
         End Set
     End Property
+
+    <DataMember(Name:="AgencyGroupCollection", EmitDefaultValue:=False)>
+    Protected m_AgencyGroupCollection As InsCollection(Of AgencyGroup)
 
     ''' <summary>
     ''' Holds child groups of this same type, which gives the hierarchy its nesting.

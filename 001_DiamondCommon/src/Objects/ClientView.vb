@@ -28,6 +28,9 @@ Namespace Objects
 
 #Region "Properties"
 
+		<DataMember(Name:="Transactions", EmitDefaultValue:=False)>
+		Protected m_Transactions As InsCollection(Of ClientTransactionView)
+
 		''' <summary>
 		''' Shadows applies only through a ClientView reference; through a Client reference the base
 		''' property is used. The getter creates the collection on first read, so it never returns
@@ -70,6 +73,9 @@ Namespace Objects
 				SetFieldValue(Of String)(m_ClientName2, clientName2_trimmed, "ClientName2", True)
 			End Set
 		End Property
+
+		<DataMember(Name:="Accounts", EmitDefaultValue:=False)>
+		Protected m_Accounts As InsCollection(Of ClientInformation.AccountView)
 
 		Public Shadows Property Accounts() As InsCollection(Of ClientInformation.AccountView)
 			Get

@@ -452,6 +452,9 @@ Namespace Objects
         End Property
 
 
+        <DataMember(Name:="UserTypes", EmitDefaultValue:=False)>
+        Protected m_UserTypes As InsCollection(Of UserType)
+
         ' ************************************************************************************************
         ''' <summary>
         ''' Gets or sets the Users_UserTypes Dummy Holder collection.
@@ -515,6 +518,9 @@ Namespace Objects
                 SetFieldValue(m_UseClaimsDashboardAsStartup, value, "UseClaimsDashboardAsStartup")
             End Set
         End Property
+
+        <DataMember(Name:="Phones", EmitDefaultValue:=False)>
+        Protected m_Phones As InsCollection(Of Phone)
 
         ' ************************************************************************************************
         ''' <summary>
