@@ -100,6 +100,20 @@ Public Class CoreTests
         End Try
     End Sub
 
+    ' J3: the surrogate writes default values on request; Stream keeps bytes and position in XML.
+    <Fact>
+    Public Sub DefaultValuesAndStreamXml()
+        Dim phone As Phone = NewPhone("(317)555-0113")
+        Assert.DoesNotContain(">0</Extension>", phone.ToDataContractXML())
+        Assert.Contains(">0</Extension>", phone.ToDataContractXML(True))
+
+        Dim stream As New Objects.Stream(New Byte() {1, 2, 3, 4})
+        stream.Position = 2
+        Dim back As New Objects.Stream(stream.ToXml())
+        Assert.Equal(New Byte() {1, 2, 3, 4}, back.ToArray())
+        Assert.Equal(2, back.Position)
+    End Sub
+
     ' J3: the validation collector travels in the data contract.
     <Fact>
     Public Sub ValidationRoundTripsAndMerges()
