@@ -129,6 +129,8 @@ Namespace Objects
       End Set
     End Property
 
+    Protected m_PPCs As InsCollection(Of ISOPassportPPCEntity)
+
     <DataMember([Name]:="PPCs", EmitDefaultValue:=False)> _
     Public Overloads Property PPCs() As InsCollection(Of ISOPassportPPCEntity)
       Get
