@@ -226,7 +226,7 @@ Namespace Objects
 
 				With Me.Name
 					.BirthDate = entity.Name.BirthDate
-					.DetailStatusCode = Diamond.Common.Enums.StatusCode.New
+					.DetailStatusCode = Diamond.Common.Enums.StatusCode.Active
 					.FirstName = entity.Name.FirstName
 					.LastName = entity.Name.LastName
 					.MaritalStatusId = entity.Name.MaritalStatusId
@@ -250,7 +250,7 @@ Namespace Objects
 					.City = entity.Address.City
 					.CountryId = entity.Address.CountryId
 					.County = entity.Address.County
-					.DetailStatusCode = Diamond.Common.Enums.StatusCode.New
+					.DetailStatusCode = Diamond.Common.Enums.StatusCode.Active
 					.HouseNumber = entity.Address.HouseNumber
 					.Latitude = entity.Address.Latitude
 					.Longitude = entity.Address.Longitude
@@ -272,7 +272,7 @@ Namespace Objects
 					Dim em As New Email
 					With em
 						.Address = email.Address
-						.DetailStatusCode = Diamond.Common.Enums.StatusCode.New
+						.DetailStatusCode = Diamond.Common.Enums.StatusCode.Active
 						.NameAddressSourceId = email.NameAddressSourceId
 						' Only Business, Home and Other are carried over. Any other type leaves
 						' the new e-mail's default type in place.
@@ -293,7 +293,7 @@ Namespace Objects
 				For Each phone As Phone In entity.Phones
 					Dim ph As New Phone
 					With ph
-						.DetailStatusCode = Diamond.Common.Enums.StatusCode.New
+						.DetailStatusCode = Diamond.Common.Enums.StatusCode.Active
 						.Extension = phone.Extension
 						.NameAddressSourceId = phone.NameAddressSourceId
 						.Number = phone.Number
