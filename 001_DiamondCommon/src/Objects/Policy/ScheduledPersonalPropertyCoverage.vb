@@ -106,7 +106,7 @@ Partial Public Class ScheduledPersonalPropertyCoverage
     ''' The Coverage getter never returns Nothing, so reading this creates an empty coverage when
     ''' none is set.
     ''' </summary>
-    Public ReadOnly Property CoverageCodeId As Integer
+    Public ReadOnly Property CoverageCodeId As Integer Implements Interfaces.IPDetObjWithCoverage.CoverageCodeId
         Get
             If Coverage IsNot Nothing Then Return Coverage.CoverageCodeId
             ' Nothing returned as an Integer gives 0.
@@ -128,10 +128,10 @@ Partial Public Class ScheduledPersonalPropertyCoverage
     End Property
 
     ''' <summary>
-    ''' Implements both interface members. The tracked name and the Children key are the singular
-    ''' PeakSeasonCoverage, unlike this property's name.
+    ''' The tracked name and the Children key are the singular PeakSeasonCoverage, unlike this
+    ''' property's name.
     ''' </summary>
-    Property PeakSeasonCoverages As InsCollection(Of Coverage) Implements Interfaces.IPDetObjWithCoverageWithPeakSeasonAndEQ.PeakSeasonCoverages, Interfaces.IPDetObjWithCoverageWithPeakSeason.PeakSeasonCoverage
+    Property PeakSeasonCoverages As InsCollection(Of Coverage) Implements Interfaces.IPDetObjWithCoverageWithPeakSeasonAndEQ.PeakSeasonCoverages
         Get
             If m_PeakSeasonCoverage Is Nothing Then m_PeakSeasonCoverage = New InsCollection(Of Coverage)
             Return m_PeakSeasonCoverage

@@ -64,7 +64,7 @@ Namespace Objects.Policy
     ''' Must equal the DataMember name and the name UnitNum passes to SetFieldValue. The class name
     ''' differs from the table name, so these strings cannot be derived from it.
     ''' </summary>
-    Public Function ParentUnitNumPropertyName() As String
+    Public Function ParentUnitNumPropertyName() As String Implements IPDetObjWithCoverageWithPeakSeasonAndEQ.ParentUnitNumPropertyName
       Return "UnscheduledFarmPersonalPropertyNum"
     End Function
 
@@ -72,14 +72,17 @@ Namespace Objects.Policy
     ''' Must equal the DataField column on the key field and the key column in the Exclusions
     ''' LinkTable.
     ''' </summary>
-    Public Function ParentUnitNumFieldName() As String
+    Public Function ParentUnitNumFieldName() As String Implements IPDetObjWithCoverageWithPeakSeasonAndEQ.ParentUnitNumFieldName
       Return "unscheduledfarmpersonalproperty_num"
     End Function
+
+    Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements IPDetObjWithCoverageWithPeakSeasonAndEQ.SetParentNums
+    End Sub
 
     ''' <summary>
     ''' Exposed as UnitNum but reports changes under UnscheduledFarmPersonalPropertyNum.
     ''' </summary>
-    Public Property UnitNum() As IdValue
+    Public Property UnitNum() As IdValue Implements IPDetObjWithCoverageWithPeakSeasonAndEQ.UnitNum
       Get
         If m_UnscheduledFarmPersonalPropertyNum Is Nothing Then
           m_UnscheduledFarmPersonalPropertyNum = New IdValue
@@ -118,7 +121,7 @@ Namespace Objects.Policy
       End Set
     End Property
 
-    Public Property Coverage() As Coverage
+    Public Property Coverage() As Coverage Implements IPDetObjWithCoverageWithPeakSeasonAndEQ.Coverage
       Get
         ' A Coverage created only because this getter was read has ResetIsChanged called on it, so
         ' reading alone does not leave a changed child behind.
@@ -137,7 +140,7 @@ Namespace Objects.Policy
     ''' Reading this goes through the Coverage getter, so it creates an empty Coverage when none is
     ''' set.
     ''' </summary>
-    Public ReadOnly Property CoverageCodeId As Integer
+    Public ReadOnly Property CoverageCodeId As Integer Implements IPDetObjWithCoverageWithPeakSeasonAndEQ.CoverageCodeId
       Get
         If Coverage IsNot Nothing Then
           Return Coverage.CoverageCodeId
@@ -164,9 +167,9 @@ Namespace Objects.Policy
     ''' Exclusions
     ''' </summary>
     <LinkTable("UnscheduledFarmPersonalPropertyExclusionLink", New String() {"policy_id", "policyimage_num", "unscheduledfarmpersonalproperty_num", "exclusion_num"}, New String() {"detailstatuscode_id", "added_date", "pcadded_date", "last_modified_date", "packagepart_num"})>
-    Public Property Exclusions As InsCollection(Of Exclusion) Implements IPDetObjWithCoverageWithPeakSeasonAndEQ.Exclusions
+    Public Property Exclusions As InsCollection(Of Exclusion)
       Get
-        ' Created on first read so the interface member never returns Nothing.
+        ' Created on first read so it never returns Nothing.
         If m_Exclusions Is Nothing Then
           m_Exclusions = New InsCollection(Of Exclusion)
         End If
