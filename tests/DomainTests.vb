@@ -93,7 +93,7 @@ Public Class DomainTests
         Assert.True(EndOfPeriod.Extensions.IsValid(config, New DiamondValidation()))
 
         Assert.Equal(Net.IPAddress.Parse("10.1.2.3"), Administration.SecurityGroupIPAddressRestriction.ParseAddress("10.1.2.3"))
-        Assert.True(Administration.SecurityGroupIPAddressRestriction.IsAddressEmpty("10.1.2"))
+        Assert.True(Administration.SecurityGroupIPAddressRestriction.IsAddressEmpty("not an address"))
     End Sub
 
     Private Shared Function TaskDueOn10thEscalatedOn15th() As Workflow.Workflow
