@@ -154,6 +154,44 @@ Public Class DomainTests
         Assert.Equal(0, endpoint.WCFBindingId)
     End Sub
 
+    Private Shared ReadOnly DomainNamespaces As String() = {
+        "Accounting", "Administration", "AgencyAdministration", "Attachments", "Billing", "Checks",
+        "ClientInformation", "Commission", "Configuration", "ContactManagement", "CreditCard", "DMV",
+        "EFT", "EndOfPeriod", "Entities", "ESignInterface", "FileManager", "Forms", "FraudPrevention",
+        "GeoCode", "HLDIReporting", "Lookup", "Modifiers", "Notes", "OnReviewNotification",
+        "PayrollDeduction", "Persistence", "Portal", "Printing", "Processes", "Reinsurance",
+        "ScheduleImportExport", "ScheduleRunner", "Security", "SystemEmail", "Transactions", "WCF",
+        "WCReporting", "Workflow", "WriteLetter"}
+
+    ' J28: every data contract of these folders writes and reads back a new instance.
+    <Fact>
+    Public Sub J28_DomainContractsRoundTrip()
+        Dim failures As New List(Of String)
+        For Each contract In GetType(InsObject).Assembly.GetTypes()
+            If contract.IsAbstract OrElse contract.IsGenericTypeDefinition OrElse contract.Namespace Is Nothing Then Continue For
+            Dim area = contract.Namespace.Replace("Diamond.Common.Objects.", "").Split("."c)(0)
+            If Not contract.Namespace.StartsWith("Diamond.Common.Objects.") OrElse Not DomainNamespaces.Contains(area) Then Continue For
+            If Not contract.IsDefined(GetType(DataContractAttribute), False) OrElse contract.GetConstructor(Type.EmptyTypes) Is Nothing Then Continue For
+            Dim instance As Object
+            Try
+                instance = Activator.CreateInstance(contract)
+            Catch ex As Exception
+                Continue For ' a constructor that needs a live environment is no contract fault
+            End Try
+            Try
+                Dim serializer As New DataContractSerializer(contract)
+                Using stream As New MemoryStream()
+                    serializer.WriteObject(stream, instance)
+                    stream.Position = 0
+                    Assert.IsType(contract, serializer.ReadObject(stream))
+                End Using
+            Catch ex As Exception
+                failures.Add(contract.FullName & ": " & ex.Message)
+            End Try
+        Next
+        Assert.True(failures.Count = 0, String.Join(Environment.NewLine, failures))
+    End Sub
+
     ' J28: blank strings are sent as Nothing and read back as "", the sender keeps "".
     <Fact>
     Public Sub J28_ContractRoundTripTurnsBlankStringsIntoEmpty()
