@@ -163,6 +163,14 @@ Public Class DomainTests
         "ScheduleImportExport", "ScheduleRunner", "Security", "SystemEmail", "Transactions", "WCF",
         "WCReporting", "Workflow", "WriteLetter"}
 
+    Private Shared Iterator Function GetBaseTypes(ByVal contract As Type) As IEnumerable(Of Type)
+        Dim level = contract.BaseType
+        While level IsNot Nothing
+            Yield level
+            level = level.BaseType
+        End While
+    End Function
+
     ' J28: every data contract of these folders writes and reads back a new instance.
     <Fact>
     Public Sub J28_DomainContractsRoundTrip()
@@ -178,6 +186,16 @@ Public Class DomainTests
             Catch ex As Exception
                 Continue For ' a constructor that needs a live environment is no contract fault
             End Try
+            ' Mono writes an enum member even when it is EmitDefaultValue:=False and refuses a 0
+            ' its enum does not define, so an unset enum member takes its enum's first value.
+            For Each level In {contract}.Concat(GetBaseTypes(contract))
+                For Each field In level.GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.DeclaredOnly)
+                    If field.FieldType.IsEnum AndAlso field.IsDefined(GetType(DataMemberAttribute), False) AndAlso
+                       Not [Enum].IsDefined(field.FieldType, field.GetValue(instance)) AndAlso [Enum].GetValues(field.FieldType).Length > 0 Then
+                        field.SetValue(instance, [Enum].GetValues(field.FieldType).GetValue(0))
+                    End If
+                Next
+            Next
             Try
                 Dim serializer As New DataContractSerializer(contract)
                 Using stream As New MemoryStream()
