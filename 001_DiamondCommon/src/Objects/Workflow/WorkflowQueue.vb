@@ -10,7 +10,7 @@ Namespace Objects.Workflow
 	''' which is also the only key field.
 	''' </summary>
 	<Serializable(), DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0"), DataTable("Connection_Company", "WorkflowQueue", "workflowqueue_id", {"workflowqueue_id"})>
-	Public Class WorkflowQueue
+	Partial Public Class WorkflowQueue
 		Inherits InsObject
 
 		<DataField("dscr"), DataMember(EmitDefaultValue:=False, Name:="Dscr")>
