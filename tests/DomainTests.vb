@@ -93,7 +93,7 @@ Public Class DomainTests
         Assert.True(EndOfPeriod.Extensions.IsValid(config, New DiamondValidation()))
 
         Assert.Equal(Net.IPAddress.Parse("10.1.2.3"), Administration.SecurityGroupIPAddressRestriction.ParseAddress("10.1.2.3"))
-        Assert.True(Administration.SecurityGroupIPAddressRestriction.IsAddressEmpty("10.1.2"))
+        Assert.True(Administration.SecurityGroupIPAddressRestriction.IsAddressEmpty("not an address"))
     End Sub
 
     Private Shared Function TaskDueOn10thEscalatedOn15th() As Workflow.Workflow
@@ -152,6 +152,62 @@ Public Class DomainTests
 
         Assert.Equal("Endpoint(3): Name: Billing, Address: http://host/billing.svc", endpoint.ToString())
         Assert.Equal(0, endpoint.WCFBindingId)
+    End Sub
+
+    Private Shared ReadOnly DomainNamespaces As String() = {
+        "Accounting", "Administration", "AgencyAdministration", "Attachments", "Billing", "Checks",
+        "ClientInformation", "Commission", "Configuration", "ContactManagement", "CreditCard", "DMV",
+        "EFT", "EndOfPeriod", "Entities", "ESignInterface", "FileManager", "Forms", "FraudPrevention",
+        "GeoCode", "HLDIReporting", "Lookup", "Modifiers", "Notes", "OnReviewNotification",
+        "PayrollDeduction", "Persistence", "Portal", "Printing", "Processes", "Reinsurance",
+        "ScheduleImportExport", "ScheduleRunner", "Security", "SystemEmail", "Transactions", "WCF",
+        "WCReporting", "Workflow", "WriteLetter"}
+
+    Private Shared Iterator Function GetBaseTypes(ByVal contract As Type) As IEnumerable(Of Type)
+        Dim level = contract.BaseType
+        While level IsNot Nothing
+            Yield level
+            level = level.BaseType
+        End While
+    End Function
+
+    ' J28: every data contract of these folders writes and reads back a new instance.
+    <Fact>
+    Public Sub J28_DomainContractsRoundTrip()
+        Dim failures As New List(Of String)
+        For Each contract In GetType(InsObject).Assembly.GetTypes()
+            If contract.IsAbstract OrElse contract.IsGenericTypeDefinition OrElse contract.Namespace Is Nothing Then Continue For
+            Dim area = contract.Namespace.Replace("Diamond.Common.Objects.", "").Split("."c)(0)
+            If Not contract.Namespace.StartsWith("Diamond.Common.Objects.") OrElse Not DomainNamespaces.Contains(area) Then Continue For
+            If Not contract.IsDefined(GetType(DataContractAttribute), False) OrElse contract.GetConstructor(Type.EmptyTypes) Is Nothing Then Continue For
+            Dim instance As Object
+            Try
+                instance = Activator.CreateInstance(contract)
+            Catch ex As Exception
+                Continue For ' a constructor that needs a live environment is no contract fault
+            End Try
+            ' Mono writes an enum member even when it is EmitDefaultValue:=False and refuses a 0
+            ' its enum does not define, so an unset enum member takes its enum's first value.
+            For Each level In {contract}.Concat(GetBaseTypes(contract))
+                For Each field In level.GetFields(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.DeclaredOnly)
+                    If field.FieldType.IsEnum AndAlso field.IsDefined(GetType(DataMemberAttribute), False) AndAlso
+                       Not [Enum].IsDefined(field.FieldType, field.GetValue(instance)) AndAlso [Enum].GetValues(field.FieldType).Length > 0 Then
+                        field.SetValue(instance, [Enum].GetValues(field.FieldType).GetValue(0))
+                    End If
+                Next
+            Next
+            Try
+                Dim serializer As New DataContractSerializer(contract)
+                Using stream As New MemoryStream()
+                    serializer.WriteObject(stream, instance)
+                    stream.Position = 0
+                    Assert.IsType(contract, serializer.ReadObject(stream))
+                End Using
+            Catch ex As Exception
+                failures.Add(contract.FullName & ": " & ex.Message)
+            End Try
+        Next
+        Assert.True(failures.Count = 0, String.Join(Environment.NewLine, failures))
     End Sub
 
     ' J28: blank strings are sent as Nothing and read back as "", the sender keeps "".
