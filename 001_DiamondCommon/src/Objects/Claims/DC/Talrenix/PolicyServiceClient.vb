@@ -42,7 +42,8 @@ Public Class PolicyServiceClient
     End Function
 
     Public Function SummarySearchAsync(ByVal request As SummarySearchRequest) As Task(Of SummarySearchResponse) Implements Diamond.Common.Objects.Claims.DC.Talrenix.IPolicyService.SummarySearchAsync
-        Return MyBase.Channel.SummarySearchAsync(request)
+        ' Runs the synchronous operation on a task: Mono's client does not pair a Task method with its operation.
+        Return Task.Run(Function() MyBase.Channel.SummarySearch(request))
     End Function
 
     Public Function DetailSearch(ByVal request As DetailSearchRequest) As DetailSearchResponse Implements Diamond.Common.Objects.Claims.DC.Talrenix.IPolicyService.DetailSearch
@@ -50,7 +51,7 @@ Public Class PolicyServiceClient
     End Function
 
     Public Function DetailSearchAsync(ByVal request As DetailSearchRequest) As Task(Of DetailSearchResponse) Implements Diamond.Common.Objects.Claims.DC.Talrenix.IPolicyService.DetailSearchAsync
-        Return MyBase.Channel.DetailSearchAsync(request)
+        Return Task.Run(Function() MyBase.Channel.DetailSearch(request))
     End Function
 End Class
 End Namespace
