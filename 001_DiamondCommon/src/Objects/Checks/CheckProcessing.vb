@@ -181,6 +181,12 @@ Namespace Objects.Checks
     ''' </summary>
     <NonSerialized>
     Private m_Children As Children(Of CompanyStateLob)
+    <DataMember(Name:="Company", EmitDefaultValue:=False)>
+    Private m_Company As InsCollection(Of Company)
+    <DataMember(Name:="Lob", EmitDefaultValue:=False)>
+    Private m_Lob As InsCollection(Of Lob)
+    <DataMember(Name:="State", EmitDefaultValue:=False)>
+    Private m_State As InsCollection(Of State)
 
 #End Region
 

@@ -106,7 +106,7 @@ Namespace Objects.Policy
             Return InsObjectBase.GenerateCoverageCodeIds(Coverages)
         End Function
 
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If m_AdditionalInterestNum Is Nothing Then
                     m_AdditionalInterestNum = New IdValue()
@@ -357,6 +357,10 @@ Namespace Objects.Policy
         ''' </summary>
         <NonSerialized>
         Private m_Children As Children(Of AdditionalInterest)
+        <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+        Protected m_Coverages As InsCollection(Of Coverage)
+        <DataMember(Name:="Modifiers", EmitDefaultValue:=False)>
+        Protected m_Modifiers As InsCollection(Of Modifier)
         Public Overrides ReadOnly Property Children As Children
             Get
                 If m_Children Is Nothing Then

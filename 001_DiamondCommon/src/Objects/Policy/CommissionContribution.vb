@@ -72,6 +72,8 @@ Namespace Objects.Policy
 
 		<DataField("agencycommissiondetailtype_id"), System.Runtime.Serialization.DataMember(Name:="AgencyCommissionDetailTypeId", EmitDefaultValue:=False)> _
 		Protected m_AgencyCommissionDetailTypeId As Integer
+		<Runtime.Serialization.DataMember(Name:="AgencyCommissionInfos", EmitDefaultValue:=False)>
+		Protected m_AgencyCommissionInfos As InsCollection(Of Diamond.Common.Objects.Policy.Agency.AgencyCommissionInfo)
 
 		''' <summary>
 		''' Interface implements
@@ -104,7 +106,7 @@ Namespace Objects.Policy
 		End Sub
 
 		' moved the IdValue to the unit number
-		Public Property UnitNum As IdValue
+		Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
 			Get
 				' Created on first read, so the getter never returns Nothing and reading it alters
 				' the object. Once created, a non-null IdValue is written even if no number was

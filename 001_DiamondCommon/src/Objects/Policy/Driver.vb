@@ -1015,6 +1015,20 @@ Namespace Objects.Policy
         ''' </summary>
         <NonSerialized()>
         Private m_Children As Children(Of Driver)
+        <DataMember(Name:="AccidentViolations", EmitDefaultValue:=False)>
+        Protected m_AccidentViolations As InsCollection(Of AccidentViolation)
+        <DataMember(Name:="CoverageRatingVersions", EmitDefaultValue:=False)>
+        Protected m_CoverageRatingVersions As InsCollection(Of CoverageRatingVersion)
+        <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+        Protected m_Coverages As InsCollection(Of Coverage)
+        <DataMember(Name:="FilingHistories", EmitDefaultValue:=False)>
+        Protected m_FilingHistories As InsCollection(Of FilingHistory)
+        <DataMember(Name:="LossHistories", EmitDefaultValue:=False)>
+        Protected m_LossHistories As InsCollection(Of LossHistory)
+        <DataMember(Name:="Modifiers", EmitDefaultValue:=False)>
+        Protected m_Modifiers As InsCollection(Of Modifier)
+        <DataMember(Name:="PolicyUnderwritings", EmitDefaultValue:=False)>
+        Protected m_PolicyUnderwritings As InsCollection(Of PolicyUnderwriting)
 
         ''' <summary>
         ''' Must equal the DataMember Name on m_DriverNum, not the .NET property name. The property
@@ -1052,7 +1066,7 @@ Namespace Objects.Policy
         ''' name passed to SetFieldValue is the DataMember Name CoverageDefaultPlanApplied, as
         ''' elsewhere in this class, not the property name.
         ''' </summary>
-        Public Property Applied() As Boolean Implements ICoverageDefaultPlanRisk.Applied
+        Public Property Applied() As Boolean Implements ICoverageDefaultPlanRiskWithCoverages.Applied
             Get
                 Return Me.m_CoverageDefaultPlanApplied
             End Get
@@ -2379,7 +2393,7 @@ Namespace Objects.Policy
         ''' DriverNum. The guard covers a Driver read from a payload without DriverNum, where the
         ''' field initializer did not run.
         ''' </summary>
-        Public Overridable Property UnitNum() As IdValue
+        Public Overridable Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If Me.m_DriverNum Is Nothing Then Me.m_DriverNum = New IdValue
                 Return Me.m_DriverNum

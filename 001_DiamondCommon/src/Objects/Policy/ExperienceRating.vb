@@ -90,7 +90,7 @@ Namespace Objects.Policy
         Public Sub SetParentNums(parentDatas() As ParentData) Implements IPDetObjWithUnitNum.SetParentNums
         End Sub
 
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
 				' Created on first read, so the getter never returns Nothing.
 				If m_ExperienceRatingNum Is Nothing Then m_ExperienceRatingNum = New IdValue
@@ -220,6 +220,8 @@ Namespace Objects.Policy
 		''' Not serialized; rebuilt lazily on top of MyBase.Children so inherited entries are kept.
 		''' </summary>
 		<NonSerialized()> Private m_Children As Children(Of ExperienceRating)
+		<DataMember(Name:="ExperienceRatingPeriods", EmitDefaultValue:=False)>
+		Protected m_ExperienceRatingPeriods As InsCollection(Of ExperienceRatingPeriod)
 		Public Overrides ReadOnly Property Children() As Children
 			Get
 				If m_Children Is Nothing Then

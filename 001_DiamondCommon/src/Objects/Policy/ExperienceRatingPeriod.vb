@@ -159,7 +159,7 @@ Namespace Objects.Policy
         ''' <summary>
         ''' Returns the parent rating's number, not ExperienceRatingPeriodNum.
         ''' </summary>
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 ' Created on first read, so the getter never returns Nothing.
                 If m_ExperienceRatingNum Is Nothing Then m_ExperienceRatingNum = New IdValue
@@ -328,6 +328,8 @@ Namespace Objects.Policy
         ''' Not serialized; rebuilt on first read and layered on MyBase.Children.
         ''' </summary>
         <NonSerialized()> Private m_Children As Children(Of ExperienceRatingPeriod)
+        <DataMember(Name:="LossHistories", EmitDefaultValue:=False)>
+        Protected m_LossHistories As InsCollection(Of LossHistory)
         Public Overrides ReadOnly Property Children() As Children
             Get
                 If m_Children Is Nothing Then

@@ -41,6 +41,9 @@ Partial Public Class GLClassification
         Return "glclassification_num"
     End Function
 
+    Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+    End Sub
+
     Public Property UnitNum As IdValue _
         Implements IPDetObjWithUnitNum.UnitNum
 
@@ -442,6 +445,10 @@ Partial Public Class GLClassification
     ''' </summary>
     <NonSerialized()>
     Private m_Children As Children(Of GLClassification)
+    <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+    Protected m_Coverages As InsCollection(Of Coverage)
+    <DataMember(Name:="ScheduledCoverages", EmitDefaultValue:=False)>
+    Protected m_ScheduledCoverages As InsCollection(Of ScheduledCoverage)
 
     Public Overrides ReadOnly Property Children As Children
         Get

@@ -207,7 +207,7 @@ Namespace Objects.Policy
         ''' direct assignment, which does not go through SetFieldValue and so is not recorded as a
         ''' change. A setter call with Nothing is stored as given, and the next read replaces it.
         ''' </summary>
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If m_InclusionExclusionScheduledItemNum Is Nothing Then m_InclusionExclusionScheduledItemNum = New IdValue()
                 Return m_InclusionExclusionScheduledItemNum
@@ -529,11 +529,11 @@ Namespace Objects.Policy
         End Property
 
         Public Function ParentUnitNumFieldName() As String Implements IPDetObjWithUnitNum.ParentUnitNumFieldName
-            Return "InclusionExclusionScheduledItemNum"
+            Return "inclusionexclusionscheduleditem_num"
         End Function
 
         Public Function ParentUnitNumPropertyName() As String Implements IPDetObjWithUnitNum.ParentUnitNumPropertyName
-            Return "inclusionexclusionscheduleditem_num"
+            Return "InclusionExclusionScheduledItemNum"
         End Function
 
         Public Sub SetParentNums(parentDatas As ParentData()) Implements IPDetObjWithUnitNum.SetParentNums

@@ -62,7 +62,7 @@ Namespace Objects.Policy
 		End Function
 
 		Public Function ParentUnitNumFieldName() As String Implements Interfaces.IPDetObjWithUnitNum.ParentUnitNumFieldName
-			Return "policyinfo_num"
+			Return "otherpolicy_num"
 		End Function
 
 		Public Sub SetParentNums(parentDatas() As ParentData) Implements Interfaces.IPDetObjWithUnitNum.SetParentNums
@@ -73,7 +73,7 @@ Namespace Objects.Policy
 
 #Region "Properties"
 
-		Public Property UnitNum As IdValue
+		Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
 			Get
 				Return Me.GetIdValue(m_OtherPolicyNum)
 			End Get

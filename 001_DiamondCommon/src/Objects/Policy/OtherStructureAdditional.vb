@@ -11,7 +11,7 @@ Namespace Objects.Policy
 ''' </summary>
 <Serializable()> _
 <DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0")> _
-<DataTable("Connection_Company", "OtherStructuresAdditional", , {"policy_id",
+<DataTable("Connection_Company", "OtherStructuresAdditional", "", {"policy_id",
                                                     "policyimage_num",
                                                     "location_num",
                                                     "otherstructuresadditional_num"})> _
@@ -99,6 +99,9 @@ Public Class OtherStructureAdditional
         Return "otherstructuresadditional_num"
     End Function
 
+    Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+    End Sub
+
 #End Region
 
 #Region "Properties"
@@ -127,7 +130,7 @@ Public Class OtherStructureAdditional
         End Set
     End Property
 
-    Public Property DisplayNum() As Integer Implements Interfaces.IPDetObjWithSubUnitNum.DisplayNum
+    Public Property DisplayNum() As Integer Implements IPDetObjWithPackageUnitNum.DisplayNum
         Get
             Return m_OtherStructuresAdditionalDisplayNum
         End Get

@@ -11,7 +11,7 @@ Namespace Objects.Policy
 ''' </summary>
 <Serializable()> _
 <DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0")> _
-<DataTable("Connection_Company", "OtherStructuresRented", , {"policy_id",
+<DataTable("Connection_Company", "OtherStructuresRented", "", {"policy_id",
                                                     "policyimage_num",
                                                     "location_num",
                                                     "otherstructuresrented_num"})> _
@@ -99,6 +99,9 @@ Public Class OtherStructureRented
         Return "otherstructuresrented_num"
     End Function
 
+    Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+    End Sub
+
 #End Region
 
 #Region "Properties"
@@ -125,7 +128,7 @@ Public Class OtherStructureRented
         End Set
     End Property
 
-    Public Property DisplayNum() As Integer Implements Interfaces.IPDetObjWithSubUnitNum.DisplayNum
+    Public Property DisplayNum() As Integer Implements IPDetObjWithPackageUnitNum.DisplayNum
         Get
             Return m_OtherStructuresRentedDisplayNumber
         End Get

@@ -76,7 +76,7 @@ Partial Public Class ScheduledItem
     ''' Reading never yields Nothing. A missing number is replaced by a new IdValue directly,
     ''' without going through SetFieldValue.
     ''' </summary>
-    Public Property UnitNum As IdValue
+    Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
         Get
             If m_ScheduledItemsNum Is Nothing Then m_ScheduledItemsNum = New IdValue
             Return m_ScheduledItemsNum
@@ -265,6 +265,10 @@ Partial Public Class ScheduledItem
     ''' This is not a data member either, so after deserialization the list is rebuilt on first use.
     ''' </summary>
     <System.NonSerialized> Private m_Children As Children(Of ScheduledItem)
+    <Runtime.Serialization.DataMember(Name:="AdditionalInterests", EmitDefaultValue:=False)>
+    Protected m_AdditionalInterests As InsCollection(Of AdditionalInterest)
+    <Runtime.Serialization.DataMember(Name:="Modifiers", EmitDefaultValue:=False)>
+    Protected m_Modifiers As InsCollection(Of Modifier)
 
     ''' <summary>
     ''' With EmitDefaultValue False only Nothing is skipped, not String.Empty, so blank text is

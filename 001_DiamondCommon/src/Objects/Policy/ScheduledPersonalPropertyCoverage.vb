@@ -50,7 +50,7 @@ Partial Public Class ScheduledPersonalPropertyCoverage
     End Sub
 #End Region
 
-    Public Property UnitNum As IdValue
+    Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
         Get
             If m_ScheduledFarmPersonalPropertyNum Is Nothing Then m_ScheduledFarmPersonalPropertyNum = New IdValue
             Return m_ScheduledFarmPersonalPropertyNum
@@ -160,6 +160,8 @@ Partial Public Class ScheduledPersonalPropertyCoverage
     ''' This is not a data member, so it is rebuilt on first use after deserialization.
     ''' </summary>
     <System.NonSerialized> Private m_Children As Children(Of ScheduledPersonalPropertyCoverage)
+    <Runtime.Serialization.DataMember(Name:="PeakSeasonCoverages", EmitDefaultValue:=False)>
+    Protected m_PeakSeasonCoverage As InsCollection(Of Coverage)
 
     <System.Runtime.Serialization.OnSerializing()>
     Friend Sub OnSerializingMethod(context As System.Runtime.Serialization.StreamingContext)

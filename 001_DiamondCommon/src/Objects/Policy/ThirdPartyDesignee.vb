@@ -29,8 +29,11 @@ Namespace Objects.Policy
         End Function
 
         Public Function ParentUnitNumFieldName() As String Implements IPDetObjWithUnitNum.ParentUnitNumFieldName
-            Return "thirdpartydesigneed_num"
+            Return "thirdpartydesignee_num"
         End Function
+
+        Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+        End Sub
 
 #Region "Public Properties"
 
@@ -38,7 +41,7 @@ Namespace Objects.Policy
         ''' Backed by the thirdpartydesignee_num key field. The getter creates an IdValue on first
         ''' read, so callers never receive Nothing.
         ''' </summary>
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If (m_ThirdPartyDesigneeNum Is Nothing) Then m_ThirdPartyDesigneeNum = New IdValue
                 Return m_ThirdPartyDesigneeNum
@@ -159,6 +162,10 @@ Namespace Objects.Policy
         ''' getter on first use.
         ''' </summary>
         <NonSerialized()> Private m_Children As Children(Of ThirdPartyDesignee)
+        <DataMember(Name:="Emails", EmitDefaultValue:=False)>
+        Protected m_Emails As InsCollection(Of Email)
+        <DataMember(Name:="Phones", EmitDefaultValue:=False)>
+        Protected m_Phones As InsCollection(Of Phone)
 #End Region
 
 #Region "Serialization Methods"

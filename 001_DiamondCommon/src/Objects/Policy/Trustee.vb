@@ -48,7 +48,7 @@ Namespace Objects.Policy
         ''' The getter never returns Nothing. A missing number is replaced by a new IdValue stored
         ''' in the field, so the first read creates it.
         ''' </summary>
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If (m_TrusteeNum Is Nothing) Then
                     m_TrusteeNum = New IdValue
@@ -118,6 +118,10 @@ Namespace Objects.Policy
 
         <DataMember(Name:="Address", EmitDefaultValue:=False)>
         Protected m_Address As Address
+        <DataMember(Name:="Emails", EmitDefaultValue:=False)>
+        Protected m_Emails As InsCollection(Of Email)
+        <DataMember(Name:="Phones", EmitDefaultValue:=False)>
+        Protected m_Phones As InsCollection(Of Phone)
         <LinkTable("TrusteeAddressLink", New String() {"policy_id", "policyimage_num", "trustee_num", "address_id"}, New String() {"detailstatuscode_id", "added_date", "pcadded_date"})>
         Public Property Address As Address
             Get

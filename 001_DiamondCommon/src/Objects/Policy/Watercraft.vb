@@ -90,7 +90,7 @@ Public Class Watercraft
     <DataMember(Name:="WatercraftDisplayNum", EmitDefaultValue:=False)>
     Protected m_WatercraftDisplayNum As Integer
 
-    Public Property DisplayNum() As Integer
+    Public Property DisplayNum() As Integer Implements Interfaces.IPDetObjWithDisplayNum.DisplayNum
         Get
             Return m_WatercraftDisplayNum
         End Get
@@ -1361,7 +1361,7 @@ Public Class Watercraft
     "coverage_num", "watercraft_num"},
         New String() {"detailstatuscode_id", "coveragecode_id", "subcoveragecode_id", "added_date", "pcadded_date", "packagepart_num", "last_modified_date"})>
     <CoverageExposure(Enums.CoverageExposureID.coveredWatercraft)>
-    Public Property Coverages As InsCollection(Of Coverage)
+    Public Property Coverages As InsCollection(Of Coverage) Implements Interfaces.ICoverageDefaultPlanRiskWithCoverages.Coverages
         Get
             ' Never returns Nothing. Code that walks coverages, such as GetCoverageCodeIds, can
             ' rely on that.
@@ -1578,6 +1578,20 @@ Public Class Watercraft
     ''' </summary>
     <NonSerialized()>
     Private m_Children As Children(Of Watercraft)
+    <DataMember(Name:="AdditionalInterests", EmitDefaultValue:=False)>
+    Protected m_AdditionalInterests As InsCollection(Of AdditionalInterest)
+    <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+    Protected m_Coverages As InsCollection(Of Coverage)
+    <DataMember(Name:="Modifiers", EmitDefaultValue:=False)>
+    Protected m_Modifiers As InsCollection(Of Modifier)
+    <DataMember(Name:="Motors", EmitDefaultValue:=False)>
+    Protected m_Motor As InsCollection(Of Motor)
+    <DataMember(Name:="PolicyUnderwritings", EmitDefaultValue:=False)>
+    Protected m_PolicyUnderwritings As InsCollection(Of PolicyUnderwriting)
+    <DataMember(Name:="ScheduledItems", EmitDefaultValue:=False)>
+    Protected m_ScheduledItems As InsCollection(Of ScheduledItem)
+    <DataMember(Name:="Trailers", EmitDefaultValue:=False)>
+    Protected m_Trailer As InsCollection(Of Trailer)
 
     ''' <remarks> This is used in Children Process </remarks>
     Public Overrides ReadOnly Property Children As Children

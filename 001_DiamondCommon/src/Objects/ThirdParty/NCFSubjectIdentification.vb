@@ -58,6 +58,8 @@ Namespace Objects.ThirdParty
 #End Region
 
 #Region "Public Properties"
+        <System.Runtime.Serialization.DataMember(Name:="PersonalIdentification", EmitDefaultValue:=False)>
+        Protected m_PersonalIdentification As InsCollection(Of PersonalIdentification)
         Public Overloads Property [PersonalIdentification]() As InsCollection(Of PersonalIdentification)
             Get
                 ' Created on first read so callers can add without a null check.
@@ -121,7 +123,7 @@ Namespace Objects.ThirdParty
         ''' created, though, the spouse and address placeholders are written when serializing, since
         ''' EmitDefaultValue:=False omits only Nothing.
         ''' </summary>
-        Public Overrides ReadOnly Property Children() As Ralrolor.RuleEngine.Common.Children
+        Public Overrides ReadOnly Property Children() As Diamond.Common.Objects.Children
             Get
                 If m_Children Is Nothing Then
                     m_Children = New Children(Of NCFSubjectIdentification)(MyBase.Children)

@@ -64,7 +64,7 @@ Partial Public Class SystemData
         Return (From x As Objects.SystemData.MaritalStatusUserType In Me.MaritalStatusUserTypes Where x.MaritalStatusId = maritalStatusId AndAlso x.UserTypeId = userTypeId).FirstOrDefault
     End Function
     Public Function GetMaritalStatus(ByVal maritalStatusId As Integer) As Objects.SystemData.MaritalStatus
-        Return (From x As Objects.SystemData.MaritalStatus In MaritalStatuss Where x.MaritalStatusId = maritalStatusId).FirstOrDefault
+        Return (From x As Objects.SystemData.MaritalStatus In MaritalStatuses Where x.MaritalStatusId = maritalStatusId).FirstOrDefault
     End Function
     Public Function GetMedicalBillServiceType(ByVal medicalServiceTypeId As Integer) As Objects.SystemData.MedicalBillServiceType
         Return (From x As Objects.SystemData.MedicalBillServiceType In MedicalBillServiceTypes Where x.MedicalBillServiceTypeId = medicalServiceTypeId).FirstOrDefault
@@ -88,7 +88,7 @@ Partial Public Class SystemData
         Return (From x As Objects.SystemData.MedicareSelfInsuredType In MedicareSelfInsuredTypes Where x.MedicareSelfInsuredTypeId = medicareSelfInsuredTypeId).FirstOrDefault
     End Function
     Public Function GetMIBOrderStatus(ByVal MIBOrderStatusId As Integer) As Objects.SystemData.MIBOrderStatus
-        Return (From x As Objects.SystemData.MIBOrderStatus In MIBOrderStatuss Where x.MIBOrderStatusId = MIBOrderStatusId).FirstOrDefault
+        Return (From x As Objects.SystemData.MIBOrderStatus In MIBOrderStatuses Where x.MIBOrderStatusId = MIBOrderStatusId).FirstOrDefault
     End Function
     Public Function GetMilestoneType(ByVal milestoneTypeId As Integer) As Objects.SystemData.MilestoneType
         Return (From x As Objects.SystemData.MilestoneType In MilestoneTypes Where x.MilestoneTypeId = milestoneTypeId).FirstOrDefault
@@ -165,13 +165,13 @@ Partial Public Class SystemData
         Return (From x As Objects.SystemData.NotesType In NotesTypes Where (x.Enabled OrElse x.NotesTypeId = notesTypeId)).FirstOrDefault
     End Function
     Public Function GetNotificationCategory(ByVal NotificationCategoryId As Integer) As Objects.SystemData.NotificationCategory
-        Return (From x As Objects.SystemData.NotificationCategory In NotificationCategorys Where x.NotificationCategoryId = NotificationCategoryId).FirstOrDefault
+        Return (From x As Objects.SystemData.NotificationCategory In NotificationCategories Where x.NotificationCategoryId = NotificationCategoryId).FirstOrDefault
     End Function
     Public Function GetNotificationReason(ByVal notificationReasonId As Integer) As Objects.SystemData.NotificationReason
         Return (From x As Objects.SystemData.NotificationReason In NotificationReasons Where x.NotificationReasonId = notificationReasonId).FirstOrDefault
     End Function
     Public Function GetNotificationStatus(ByVal NotificationStatusId As Integer) As Objects.SystemData.NotificationStatus
-        Return (From x As Objects.SystemData.NotificationStatus In NotificationStatuss Where x.NotificationStatusId = NotificationStatusId).FirstOrDefault
+        Return (From x As Objects.SystemData.NotificationStatus In NotificationStatuses Where x.NotificationStatusId = NotificationStatusId).FirstOrDefault
     End Function
     Public Function GetNotificationType(ByVal NotificationTypeId As Integer) As Objects.SystemData.NotificationType
         Return (From x As Objects.SystemData.NotificationType In NotificationTypes Where x.NotificationTypeId = NotificationTypeId).FirstOrDefault
@@ -187,21 +187,13 @@ Partial Public Class SystemData
         ' Returns the top-level parts of this company-state-lob (parent id 0) plus the parts whose
         ' parent belongs to it. A child's own CompanyStateLobId is not checked. Only one level is
         ' followed, so a grandchild is kept only when its direct parent carries this id. Each
-        ' child costs another scan of PackagePartTypes through the PackagePartType property.
-        ' Results come back ordered by Sort.
+        ' child costs another scan of PackagePartTypes through the PackagePartType property (in
+        ' SystemData.7.vb); a part whose parent is not found is left out.
+        ' Results come back ordered by TableOrder.
         Return (From x As Objects.SystemData.PackagePartType In PackagePartTypes
-                Where (x.CompanyStateLobId = companyStateLobId AndAlso x.ParentPackagePartTypeId = 0) OrElse PackagePartType(x.ParentPackagePartTypeId).CompanyStateLobId = companyStateLobId
-                Order By x.Sort).ToList
+                Where (x.CompanyStateLobId = companyStateLobId AndAlso x.ParentPackagePartTypeId = 0) OrElse If(PackagePartType(x.ParentPackagePartTypeId)?.CompanyStateLobId = companyStateLobId, False)
+                Order By x.TableOrder).ToList
     End Function
-    ''' <summary>
-    ''' Read-only indexed lookup that GetPackagePartType calls for each parent. It returns Nothing
-    ''' when no entry has the id.
-    ''' </summary>
-    Public ReadOnly Property PackagePartType(ByVal packagePartTypeId As Integer) As Objects.SystemData.PackagePartType
-        Get
-            Return (From x As Objects.SystemData.PackagePartType In PackagePartTypes Where x.PackagePartTypeId = packagePartTypeId).FirstOrDefault
-        End Get
-    End Property
     Public Function GetPayrollDeductionType(ByVal payrollDeductionTypeId As Integer) As Objects.SystemData.PayrollDeductionType
         Return (From x As Objects.SystemData.PayrollDeductionType In PayrollDeductionTypes Where x.PayrollDeductionTypeId = payrollDeductionTypeId).FirstOrDefault
     End Function
@@ -209,10 +201,10 @@ Partial Public Class SystemData
         Return (From x As Objects.SystemData.PayrollDeductionType In PayrollDeductionTypes Where x.PayrollDeductionTypeId = payrollDeductionTypeId).FirstOrDefault
     End Function
     Public Function GetPDetailFieldsType(ByVal fieldName As String) As Objects.SystemData.PDetailFieldsType
-        Return (From x As Objects.SystemData.PDetailFieldsType In PDetailFieldsTypes Where x.FieldName = fieldName).FirstOrDefault
+        Return (From x As Objects.SystemData.PDetailFieldsType In PDetailFieldsType Where x.FieldName = fieldName).FirstOrDefault
     End Function
     Public Function GetPDetailTablesType(ByVal tableName As String) As Objects.SystemData.PDetailTablesType
-        Return (From x As Objects.SystemData.PDetailTablesType In PDetailTablesTypes Where x.TableName = tableName).FirstOrDefault
+        Return (From x As Objects.SystemData.PDetailTablesType In PDetailTablesType Where x.TableName = tableName).FirstOrDefault
     End Function
     Public Function GetPerilType(ByVal perilTypeId As Integer) As Objects.SystemData.PerilType
         Return (From x As Objects.SystemData.PerilType In PerilTypes Where x.PerilTypeId = perilTypeId).FirstOrDefault
@@ -229,22 +221,22 @@ Partial Public Class SystemData
     Public Function GetPolicyPromoTypeCategory(ByVal policyPromoTypeId As Integer, ByVal effectiveDate As InsDateTime, ByVal companyStateLobId As Integer) As Objects.SystemData.PolicyPromoCategory
         ' Both date bounds are inclusive. An entry with CompanyStateLobId 0 applies to every
         ' company-state-lob. When both a specific entry and a 0 entry match, the one earlier in
-        ' PolicyPromoCategorys wins, whichever is more specific.
-        Return (From x As Objects.SystemData.PolicyPromoCategory In PolicyPromoCategorys
+        ' PolicyPromoCategories wins, whichever is more specific.
+        Return (From x As Objects.SystemData.PolicyPromoCategory In PolicyPromoCategories
                 Where (x.PolicyPromoTypeId = policyPromoTypeId AndAlso x.NewEffectiveDate <= CDate(effectiveDate) AndAlso x.NewExpirationDate >= CDate(effectiveDate) AndAlso (x.CompanyStateLobId = companyStateLobId OrElse x.CompanyStateLobId = 0))).FirstOrDefault
     End Function
     Public Function GetPolicyPromoTypeCategoryRenewal(ByVal policyPromoTypeId As Integer, ByVal effectiveDate As InsDateTime, ByVal companyStateLobId As Integer) As Objects.SystemData.PolicyPromoCategory
         ' Same rule as GetPolicyPromoTypeCategory, but checked against the renewal date window.
-        Return (From x As Objects.SystemData.PolicyPromoCategory In PolicyPromoCategorys
+        Return (From x As Objects.SystemData.PolicyPromoCategory In PolicyPromoCategories
                 Where (x.PolicyPromoTypeId = policyPromoTypeId AndAlso x.RenewalEffectiveDate <= CDate(effectiveDate) AndAlso x.RenewalExpirationDate >= CDate(effectiveDate) AndAlso (x.CompanyStateLobId = companyStateLobId OrElse x.CompanyStateLobId = 0))).FirstOrDefault
     End Function
     Public Function GetPolicyPromoCategory(ByVal PolicyPromoCategoryId As Integer) As Objects.SystemData.PolicyPromoCategory
-        Return (From x As Objects.SystemData.PolicyPromoCategory In PolicyPromoCategorys Where x.PolicyPromoCategoryId = PolicyPromoCategoryId).FirstOrDefault
+        Return (From x As Objects.SystemData.PolicyPromoCategory In PolicyPromoCategories Where x.PolicyPromoCategoryId = PolicyPromoCategoryId).FirstOrDefault
     End Function
     Public Function GetPolicyPromoCategoryStatic(ByVal PolicyPromoCategoryId As Integer) As Objects.SystemData.PolicyPromoCategoryStatic
-        ' Reads PolicyPromoCategorysstatic, a separate list from PolicyPromoCategorys, and returns
+        ' Reads PolicyPromoCategoriesStatic, a separate list from PolicyPromoCategories, and returns
         ' its PolicyPromoCategoryStatic type.
-        Return (From x As Objects.SystemData.PolicyPromoCategoryStatic In PolicyPromoCategorysstatic Where x.PolicyPromoCategoryId = PolicyPromoCategoryId).FirstOrDefault
+        Return (From x As Objects.SystemData.PolicyPromoCategoryStatic In PolicyPromoCategoriesStatic Where x.PolicyPromoCategoryId = PolicyPromoCategoryId).FirstOrDefault
     End Function
     Public Function GetPolicyPromoType(ByVal PolicyPromoTypeId As Integer) As Objects.SystemData.PolicyPromoType
         Return (From x As Objects.SystemData.PolicyPromoType In PolicyPromoTypes Where x.PolicyPromoTypeId = PolicyPromoTypeId).FirstOrDefault
@@ -273,7 +265,7 @@ Partial Public Class SystemData
         Return (From x As Objects.SystemData.Prefix In Prefixes Where x.PrefixId = prefixId).FirstOrDefault
     End Function
     Public Function GetPrintExportStatus(ByVal printExportStatusId As Integer) As Objects.SystemData.PrintExportStatus
-        Return (From x As Objects.SystemData.PrintExportStatus In PrintExportStatuss Where x.PrintExportStatusId = printExportStatusId).FirstOrDefault
+        Return (From x As Objects.SystemData.PrintExportStatus In PrintExportStatusList Where x.PrintExportStatusId = printExportStatusId).FirstOrDefault
     End Function
     Public Function GetPrintFormType(ByVal printFormTypeId As Integer) As Objects.SystemData.PrintFormType
         Return (From x As Objects.SystemData.PrintFormType In PrintFormTypes Where x.PrintFormTypeId = printFormTypeId).FirstOrDefault
@@ -294,7 +286,7 @@ Partial Public Class SystemData
         Return (From x As Objects.SystemData.PrintType In PrintTypes Where x.PrintTypeId = printTypeId).FirstOrDefault
     End Function
     Public Function GetPremiumBasis(ByVal premiumBasisId As Integer) As Objects.SystemData.PremiumBasis
-        Return (From x As Objects.SystemData.PremiumBasis In PremiumBasiss Where x.PremiumBasisId = premiumBasisId).FirstOrDefault
+        Return (From x As Objects.SystemData.PremiumBasis In PremiumBases Where x.PremiumBasisId = premiumBasisId).FirstOrDefault
     End Function
 
     Public Function GetProgramTypeExcludedCoverageCodeLinks(ByVal coverageCodeId As Integer, ByVal programTypeId As Integer, formTypeId As Integer, ByVal companyStateLobId As Integer, ByVal effectiveDate As Date) As List(Of Objects.SystemData.ProgramTypeExcludedCoverageCodeLink)
