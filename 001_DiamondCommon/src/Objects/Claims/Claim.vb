@@ -8,10 +8,10 @@ Namespace Objects.Claims
     <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Claims.ClaimClaimantData))>
     <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Claims.Activity.ClaimActivity))>
     <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Claims.NotifyUnderwriting.NotifyUnderwriting))>
-    <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Vehicle))>
+    <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Claims.Vehicle))>
     <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Claims.ClaimControl.ClaimControlVehicle))>
     <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Claims.ClaimControl.ClaimControlVehicleAppraisal))>
-    <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Property))>
+    <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Claims.Property))>
     <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Claims.ClaimControl.ClaimControlProperty))>
     <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Claims.ClaimControl.ClaimControlPropertyAppraisal))>
     <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Claims.ClaimControl.ClaimControlProperty))>
@@ -56,7 +56,7 @@ Namespace Objects.Claims
         Protected m_LossNotice As Objects.Claims.LossNotice.LossNoticeData
 
         <DataMember(EmitDefaultValue:=False, Name:="Financials")>
-        Protected m_Financials As Objects.Financials
+        Protected m_Financials As Objects.Claims.Financials
 
         <DataMember(EmitDefaultValue:=False, Name:="Contact")>
         Protected m_Contact As Objects.Contact
@@ -275,11 +275,11 @@ Namespace Objects.Claims
             End Set
         End Property
 
-        Public Property Financials() As Objects.Financials
+        Public Property Financials() As Objects.Claims.Financials
             Get
                 Return m_Financials
             End Get
-            Set(value As Objects.Financials)
+            Set(value As Objects.Claims.Financials)
                 Me.SetFieldValue(m_Financials, value, "Financials", False)
             End Set
         End Property

@@ -88,9 +88,9 @@ Namespace Objects.Claims.ClaimControlInsured
     ''' </summary>
     <Serializable(), _
     DataContract(Name:="ClaimControlInsured", [Namespace]:="http://www.ralrolor.com/common/objects/1.0"), _
-    DataTable("connection_company", , , "claimcontrol_id"), _
+    DataTable("connection_company", Nothing, Nothing, "claimcontrol_id"), _
     Entity("ClaimControlNameLink", "ClaimControlAddressLink", "ClaimControlPhoneLink", "ClaimControlEmailLink", True)> _
-    Public Class ClaimControlInsured : Inherits Account.ClaimEntity
+    Public Class ClaimControlInsured : Inherits ClaimEntity
 
 #Region "Declarations"
 
@@ -153,7 +153,7 @@ Namespace Objects.Claims
     DataContract(Name:="ClaimCareProvider", [Namespace]:="http://www.ralrolor.com/common/objects/1.0"), _
     DataTable("connection_company", "ClaimCareProvider", "claimcareprovider_id", "claimcareprovider_id"), _
     Entity("ClaimCareProviderNameLink", "ClaimCareProviderAddressLink", "ClaimCareProviderPhoneLink", "ClaimCareProviderEmailLink", True)> _
-    Public Class CareProvider : Inherits Account.ClaimEntity
+    Public Class CareProvider : Inherits ClaimEntity
 
 #Region "Declarations"
 

@@ -8,7 +8,7 @@ Namespace Objects.Claims
     <Serializable,
     DataContract(Name:="ClaimFeaturePersonnelData", [Namespace]:="http://www.ralrolor.com/common/objects/1.0")>
     Public Class ClaimFeaturePersonnelData
-        Inherits Diamond.Common.ObjectAPI.InsObject
+        Inherits InsObject
 
         ''' <summary>
         ''' With EmitDefaultValue off, an unassigned adjuster is left out of the payload and reads
@@ -64,13 +64,13 @@ Namespace Objects.Claims
         ''' Excluded from serialization and built lazily, so a deserialized instance starts with
         ''' Nothing here and rebuilds the list on first access.
         ''' </summary>
-        <System.NonSerialized> Private m_Children As ObjectAPI.Children(Of ClaimFeaturePersonnelData)
-        Public Overrides ReadOnly Property Children() As ObjectAPI.Children
+        <System.NonSerialized> Private m_Children As Children(Of ClaimFeaturePersonnelData)
+        Public Overrides ReadOnly Property Children() As Children
             Get
                 If m_Children Is Nothing Then
                     ' Seeded from the base class's children so those entries stay reachable
                     ' alongside the adjusters.
-                    m_Children = New ObjectAPI.Children(Of ClaimFeaturePersonnelData)(MyBase.Children)
+                    m_Children = New Children(Of ClaimFeaturePersonnelData)(MyBase.Children)
                     ' Each name matches its property, and the setters go through the properties so
                     ' assignments still pass through SetFieldValue.
                     m_Children.Add(Of User)("InsideAdjuster", Function(x As ClaimFeaturePersonnelData) x.InsideAdjuster, Sub(x As ClaimFeaturePersonnelData, y As User) x.InsideAdjuster = y)

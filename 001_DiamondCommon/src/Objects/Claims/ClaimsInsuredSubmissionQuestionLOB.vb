@@ -64,15 +64,15 @@ Namespace Objects.Claims
         ''' </summary>
         <DataField("effectivedate")>
         <DataMember(Name:="EffectiveDate", EmitDefaultValue:=False)>
-        Protected m_EffectiveDate As [Date]
-        Public Property EffectiveDate As [Date]
+        Protected m_EffectiveDate As Date
+        Public Property EffectiveDate As Date
             Get
                 If m_EffectiveDate = Nothing Then
                     Return Nothing
                 End If
                 Return m_EffectiveDate
             End Get
-            Set(value As [Date])
+            Set(value As Date)
                 SetFieldValue(m_EffectiveDate, value, NameOf(EffectiveDate), True)
             End Set
         End Property
@@ -82,15 +82,15 @@ Namespace Objects.Claims
         ''' </summary>
         <DataField("expirationdate")>
         <DataMember(Name:="ExpirationDate", EmitDefaultValue:=False)>
-        Protected m_ExpirationDate As [Date]
-        Public Property ExpirationDate As [Date]
+        Protected m_ExpirationDate As Date
+        Public Property ExpirationDate As Date
             Get
                 If m_ExpirationDate = Nothing Then
                     Return Nothing
                 End If
                 Return m_ExpirationDate
             End Get
-            Set(value As [Date])
+            Set(value As Date)
                 SetFieldValue(m_ExpirationDate, value, NameOf(ExpirationDate), True)
             End Set
         End Property

@@ -22,7 +22,7 @@ Namespace Objects.Claims
     <DataTable("connection_company", "ClaimScheduledPaymentCycle", "claimscheduledpaymentcycle_id", New String() {"claimscheduledpaymentcycle_id"})>
     <KnownType(GetType(Transaction.Transaction))>
     <KnownType(GetType(TransactionPTTOOLink))>
-    <KnownType(GetType(Payee))>
+    <KnownType(GetType(Transaction.Payee))>
     Public Class ScheduledPaymentCycle
         Inherits InsTableObject
 

@@ -128,7 +128,7 @@ Partial Public Class CCC
     Protected m_Adjuster As User
 
     <DataMember(EmitDefaultValue:=False, Name:="ClaimantCarrier")>
-    Protected m_ClaimantCarrier As Claims.Claimant.ClaimCarrier
+    Protected m_ClaimantCarrier As Claims.ClaimCarrier
 
     <DataMember(EmitDefaultValue:=False, Name:="ClaimantCarrierAdjuster")>
     Protected m_ClaimantCarrierAdjuster As Claims.Claimant.CarrierAdjuster
@@ -527,11 +527,11 @@ Partial Public Class CCC
         End Set
     End Property
 
-    Public Property ClaimantCarrier As Claims.Claimant.ClaimCarrier
+    Public Property ClaimantCarrier As Claims.ClaimCarrier
         Get
             Return m_ClaimantCarrier
         End Get
-        Set(value As Claims.Claimant.ClaimCarrier)
+        Set(value As Claims.ClaimCarrier)
             SetFieldValue(m_ClaimantCarrier, value, "ClaimantCarrier", False)
         End Set
     End Property

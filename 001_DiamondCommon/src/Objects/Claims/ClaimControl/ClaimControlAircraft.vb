@@ -408,7 +408,7 @@ Namespace Objects.Claims.ClaimControl
     <DataTable("connection_company", "ClaimControlAircraftAI", "", {"claimcontrol_id", "claimcontrolaircraft_num", "claimcontrolaircraftai_num"})> _
     <Entity("ClaimControlAircraftAINameLink", "ClaimControlAircraftAIAddressLink", "ClaimControlAircraftAIPhoneLink", "ClaimControlAircraftAIEmailLink", True, False, False, False, False)> _
     Public Class ClaimControlAircraftAI
-        Inherits Claims.Claimant.ClaimControlAI
+        Inherits Claims.ClaimControl.ClaimControlAI
 
 #Region " Data "
 

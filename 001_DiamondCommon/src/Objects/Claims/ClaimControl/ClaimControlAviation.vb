@@ -23,7 +23,7 @@ Namespace Objects.Claims.ClaimControl
     <DataTable("connection_company", "ClaimControlAirportAI", "", {"claimcontrol_id", "claimcontrolairport_num", "claimcontrolairportai_num"})>
     <Entity("ClaimControlAirportAINameLink", "ClaimControlAirportAIAddressLink", "ClaimControlAirportAIPhoneLink", "ClaimControlAirportAIEmailLink", True, False, False, False, False)>
     Public Class ClaimControlAirportAI
-        Inherits Claims.Claimant.ClaimControlAI
+        Inherits Claims.ClaimControl.ClaimControlAI
 
 #Region " Data "
 

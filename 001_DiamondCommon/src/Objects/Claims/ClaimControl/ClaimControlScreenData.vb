@@ -114,7 +114,7 @@ Namespace Objects.Claims.ClaimControl
         <DataMember(Name:="PolicyMessagePriorityTypeId", EmitDefaultValue:=True)>
         Private m_PolicyMessagePriorityTypeId As Integer = 1
         <DataMember(Name:="ClaimControl", EmitDefaultValue:=False)>
-        Private m_ClaimControl As Objects.ClaimControl
+        Private m_ClaimControl As Claims.ClaimControl.ClaimControl
         <DataMember(Name:="LossAddress", EmitDefaultValue:=False)>
         Private m_LossAddress As Address
         <DataMember(Name:="ReportedBy", EmitDefaultValue:=False)>
@@ -482,11 +482,11 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
-        Public Property ClaimControl As Objects.ClaimControl
+        Public Property ClaimControl As Claims.ClaimControl.ClaimControl
             Get
                 Return m_ClaimControl
             End Get
-            Set(ByVal value As Objects.ClaimControl)
+            Set(ByVal value As Claims.ClaimControl.ClaimControl)
                 m_ClaimControl = value
             End Set
         End Property

@@ -164,14 +164,14 @@ Namespace Objects.Claims.ClaimControl
         ''' <summary>
         ''' Never returns Nothing. Reading it creates an empty collection when none is held.
         ''' </summary>
-        Public Property Workflow As InsCollection(Of Workflow)
+        Public Property Workflow As InsCollection(Of Objects.Workflow.Workflow)
             Get
                 If m_Workflow Is Nothing Then
-                    m_Workflow = New InsCollection(Of Workflow)
+                    m_Workflow = New InsCollection(Of Objects.Workflow.Workflow)
                 End If
                 Return m_Workflow
             End Get
-            Set(value As InsCollection(Of Workflow))
+            Set(value As InsCollection(Of Objects.Workflow.Workflow))
                 SetFieldValue(m_Workflow, value, "Workflow", False)
             End Set
         End Property

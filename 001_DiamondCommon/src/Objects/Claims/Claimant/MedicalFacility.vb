@@ -10,7 +10,7 @@ Namespace Objects.Claims.Claimant
    '''   through a medical provider.
    ''' </remarks>
    <Serializable(), DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0"),
-    DataTable("connection_company", DBTable, "medicalfacility_id", New String() {"medicalfacility_id"}),
+    DataTable("connection_company", MedicalFacility.DBTable, "medicalfacility_id", New String() {"medicalfacility_id"}),
     Entity("MedicalFacilityNameLink", "MedicalFacilityAddressLink", "MedicalFacilityPhoneLink", "MedicalFacilityEmailLink", True, False, False, False, False)>
    Public Class MedicalFacility
       Inherits ClaimEntity
@@ -20,7 +20,7 @@ Namespace Objects.Claims.Claimant
       '*  If anything changes in here, then you need to look at the   *
       '*  ClaimantInformation object and update functionality there.  *
       '****************************************************************
-      Private Const DBTable As String = "MedicalFacility"
+      Friend Const DBTable As String = "MedicalFacility"
 #End Region
 
 #Region " Data Members "

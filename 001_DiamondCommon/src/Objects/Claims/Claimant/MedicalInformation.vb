@@ -3,8 +3,8 @@ Imports Diamond.Common.Attributes
 
 Namespace Objects.Claims.Claimant
    ''' <summary>Represents the linking information for a medical provider to a claimview.</summary>
-   <Serializable(), DataContract(Name:=MedicalTable, [Namespace]:="http://www.ralrolor.com/common/objects/1.0"),
-    DataTable("connection_company", MedicalTable, "", New String() {"claimcontrol_id", "claimant_num"})>
+   <Serializable(), DataContract(Name:=Medical.MedicalTable, [Namespace]:="http://www.ralrolor.com/common/objects/1.0"),
+    DataTable("connection_company", Medical.MedicalTable, "", New String() {"claimcontrol_id", "claimant_num"})>
    Partial Public Class Medical
       Inherits InsObject
 #Region " Constants "
@@ -12,7 +12,7 @@ Namespace Objects.Claims.Claimant
       '*  If anything changes in here, then you need to look at the   *
       '*  ClaimantInformation object and update functionality there.  *
       '****************************************************************
-      Private Const MedicalTable As String = "ClaimantMedicalInfo"
+      Friend Const MedicalTable As String = "ClaimantMedicalInfo"
 #End Region
 #Region " Data Members "
       ''' <summary>

@@ -4,7 +4,7 @@ Imports Diamond.Common.Attributes
 Namespace Objects.Claims.Claimant
    ''' <summary>Represents a Medical Provider connected to a claim.</summary>
    <Serializable(), DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0"),
-    DataTable("connection_company", DBTable, "medicalprovider_id", New String() {"medicalprovider_id"}),
+    DataTable("connection_company", MedicalProvider.DBTable, "medicalprovider_id", New String() {"medicalprovider_id"}),
     Entity("MedicalProviderNameLink", "MedicalProviderAddressLink", "MedicalProviderPhoneLink", "MedicalProviderEmailLink", True, False, False, False, False)>
    Public Class MedicalProvider
       Inherits ClaimEntity
@@ -13,7 +13,7 @@ Namespace Objects.Claims.Claimant
       '*  If anything changes in here, then you need to look at the   *
       '*  ClaimantInformation object and update functionality there.  *
       '****************************************************************
-      Private Const DBTable As String = "MedicalProvider"
+      Friend Const DBTable As String = "MedicalProvider"
 #End Region
 
 #Region " Data Members "

@@ -172,7 +172,6 @@ Namespace Objects.Claims.Feature
         ''' strings are Nothing while serializing and empty afterwards.
         ''' </summary>
         <System.Runtime.Serialization.OnSerialized()>
-        <System.Runtime.Serialization.OnSerialized()>
         Friend Sub OnSerializedMethod(ByVal context As StreamingContext)
 
             'Return the empty property strings to Nothing so we don't physically

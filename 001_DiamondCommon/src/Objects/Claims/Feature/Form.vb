@@ -21,7 +21,7 @@ Namespace Objects.Claims.Feature
         <DataMember(Name:="ClaimControlId", EmitDefaultValue:=False)>
         Protected m_ClaimControlId As Integer
 
-        Public Property ClaimControlId As Integer Implements IStatusCode.ClaimControlId
+        Public Property ClaimControlId As Integer 
             Get
                 Return m_ClaimControlId
             End Get
@@ -34,7 +34,7 @@ Namespace Objects.Claims.Feature
         <DataMember(Name:="ClaimantNum", EmitDefaultValue:=False)>
         Protected m_ClaimantNum As Integer
 
-        Public Property ClaimantNum As Integer Implements IStatusCode.ClaimantNum
+        Public Property ClaimantNum As Integer 
             Get
                 Return m_ClaimantNum
             End Get
@@ -47,7 +47,7 @@ Namespace Objects.Claims.Feature
         <DataMember(Name:="ClaimFeatureNum", EmitDefaultValue:=False)>
         Protected m_ClaimFeatureNum As Integer
 
-        Public Property ClaimFeatureNum As Integer Implements IStatusCode.ClaimFeatureNum
+        Public Property ClaimFeatureNum As Integer 
             Get
                 Return m_ClaimFeatureNum
             End Get

@@ -89,7 +89,7 @@ Namespace Objects.Claims.LossNotice
         ''' StatusCode reads and writes detailstatuscode_id. It is separate from DetailStatusCode
         ''' below, which has its own storage.
         ''' </summary>
-        Public Property StatusCode As Integer
+        Public Property StatusCode As Integer Implements IStatusCode.StatusCode
             Get
                 Return m_DetailStatusCodeId
             End Get
@@ -143,9 +143,9 @@ Namespace Objects.Claims.LossNotice
         ''' These auto-properties carry neither DataField nor DataMember, so they are not stored in
         ''' a column and not sent on the data contract.
         ''' </summary>
-        Property DetailStatusCode As Integer Implements IStatusCode.DetailStatusCode
-        Property PolicyId As Integer Implements IStatusCode.PolicyId
-        Property PolicyImageNum As Integer Implements IStatusCode.PolicyImageNum
+        Property DetailStatusCode As Integer Implements IPDetObjWithUnitNum.DetailStatusCode
+        Property PolicyId As Integer Implements IPDetObjWithUnitNum.PolicyId
+        Property PolicyImageNum As Integer Implements IPDetObjWithUnitNum.PolicyImageNum
 
         ''' <summary>
         ''' Both name functions return String.Empty, so this object reports no parent unit number

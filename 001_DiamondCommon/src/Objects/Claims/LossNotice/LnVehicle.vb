@@ -289,11 +289,11 @@ Namespace Objects.Claims.LossNotice
         ''' which StatusCode maps to detailstatuscode_id. It and the two properties below have no
         ''' DataMember, so none of them is serialized.
         ''' </summary>
-        Public Property DetailStatusCode As Integer Implements Interfaces.IStatusCode.DetailStatusCode
+        Public Property DetailStatusCode As Integer Implements IPDetObjWithUnitNum.DetailStatusCode
 
-        Public Property PolicyId As Integer Implements Interfaces.IStatusCode.PolicyId
+        Public Property PolicyId As Integer Implements IPDetObjWithUnitNum.PolicyId
 
-        Public Property PolicyImageNum As Integer Implements Interfaces.IStatusCode.PolicyImageNum
+        Public Property PolicyImageNum As Integer Implements IPDetObjWithUnitNum.PolicyImageNum
 
     End Class
 

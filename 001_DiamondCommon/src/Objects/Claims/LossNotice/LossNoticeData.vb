@@ -601,22 +601,22 @@ Partial Public Class LossNoticeData
         End Set
     End Property
 
-    Public Property OnePagePolicePhones() As InsCollection(Of Claims.Phone)
+    Public Property OnePagePolicePhones() As InsCollection(Of Objects.Phone)
         Get
-            If m_OnePagePolicePhones Is Nothing Then m_OnePagePolicePhones = New InsCollection(Of Claims.Phone)
+            If m_OnePagePolicePhones Is Nothing Then m_OnePagePolicePhones = New InsCollection(Of Objects.Phone)
             Return m_OnePagePolicePhones
         End Get
-        Set(ByVal Value As InsCollection(Of Claims.Phone))
+        Set(ByVal Value As InsCollection(Of Objects.Phone))
             SetFieldValue(m_OnePagePolicePhones, Value, "OnePagePolicePhones", True)
         End Set
     End Property
 
-    Public Property OnePageFirePhones() As InsCollection(Of Claims.Phone)
+    Public Property OnePageFirePhones() As InsCollection(Of Objects.Phone)
         Get
-            If m_OnePageFirePhones Is Nothing Then m_OnePageFirePhones = New InsCollection(Of Claims.Phone)
+            If m_OnePageFirePhones Is Nothing Then m_OnePageFirePhones = New InsCollection(Of Objects.Phone)
             Return m_OnePageFirePhones
         End Get
-        Set(ByVal Value As InsCollection(Of Claims.Phone))
+        Set(ByVal Value As InsCollection(Of Objects.Phone))
             SetFieldValue(m_OnePageFirePhones, Value, "OnePageFirePhones", True)
         End Set
     End Property

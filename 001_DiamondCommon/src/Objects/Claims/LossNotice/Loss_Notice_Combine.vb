@@ -27,7 +27,7 @@ Namespace Objects.Claims.LossNotice
         ''' The last key column, held as IdValue rather than Integer and read and written only
         ''' through UnitNum.
         ''' </summary>
-        <DataField("claimlnFeature_num"), DataMember(Name:="ClaimLnFeatureNum", EmitDefaultValue:=False)> Protected m_ClaimLnFeatureNum As Interfaces.IdValue
+        <DataField("claimlnFeature_num"), DataMember(Name:="ClaimLnFeatureNum", EmitDefaultValue:=False)> Protected m_ClaimLnFeatureNum As IdValue
 
         ''' <summary>
         ''' These three child objects carry no DataField. They travel in the data contract but are
@@ -98,17 +98,17 @@ Namespace Objects.Claims.LossNotice
         ''' unit-number code sees the feature number here. There is no separate ClaimLnFeatureNum
         ''' property on this class.
         ''' </summary>
-        Public Property UnitNum() As Interfaces.IdValue Implements Interfaces.IPDetObjWithUnitNum.UnitNum
+        Public Property UnitNum() As IdValue Implements Interfaces.IPDetObjWithUnitNum.UnitNum
             Get
                 ' Creates an empty IdValue on the first read, so callers never get Nothing. The
                 ' field is assigned directly here, bypassing the SetFieldValue call that the
                 ' setter uses.
                 If (m_ClaimLnFeatureNum Is Nothing) Then
-                    m_ClaimLnFeatureNum = New Interfaces.IdValue()
+                    m_ClaimLnFeatureNum = New IdValue()
                 End If
                 Return m_ClaimLnFeatureNum
             End Get
-            Set(ByVal value As Interfaces.IdValue)
+            Set(ByVal value As IdValue)
                 SetFieldValue(m_ClaimLnFeatureNum, value, "ClaimLnFeatureNum", True)
             End Set
         End Property
@@ -118,29 +118,29 @@ Namespace Objects.Claims.LossNotice
         ''' FeatureBase reaches the base property, not this one. The backing field is declared in
         ''' the base class.
         ''' </summary>
-        Public Shadows Property SubExposures As Collections.InsCollection(Of ClaimSubExposure)
+        Public Shadows Property SubExposures As InsCollection(Of ClaimSubExposure)
             Get
                 Return m_SubExposures
             End Get
-            Set(value As Collections.InsCollection(Of ClaimSubExposure))
+            Set(value As InsCollection(Of ClaimSubExposure))
                 ' Collections and child objects pass False as the last SetFieldValue argument,
                 ' while column-backed fields pass True. New members should follow the same split.
                 SetFieldValue(m_SubExposures, value, "SubExposures", False)
             End Set
         End Property
-        Public Shadows Property Coverages As Collections.InsCollection(Of ClaimCoverage)
+        Public Shadows Property Coverages As InsCollection(Of ClaimCoverage)
             Get
                 Return m_Coverages
             End Get
-            Set(ByVal value As Collections.InsCollection(Of ClaimCoverage))
+            Set(ByVal value As InsCollection(Of ClaimCoverage))
                 SetFieldValue(m_Coverages, value, "Coverages", False)
             End Set
         End Property
-        Public Shadows Property SubCoverages As Collections.InsCollection(Of ClaimSubCoverage)
+        Public Shadows Property SubCoverages As InsCollection(Of ClaimSubCoverage)
             Get
                 Return m_SubCoverages
             End Get
-            Set(ByVal value As Collections.InsCollection(Of ClaimSubCoverage))
+            Set(ByVal value As InsCollection(Of ClaimSubCoverage))
                 SetFieldValue(m_SubCoverages, value, "SubCoverages", False)
             End Set
         End Property
@@ -331,7 +331,7 @@ Namespace Objects.Claims.LossNotice
             Return String.Empty
         End Function
 
-        Public Sub SetParentNums(parentDatas() As Services.ParentData) Implements Interfaces.IPDetObjWithUnitNum.SetParentNums
+        Public Sub SetParentNums(parentDatas() As ParentData) Implements Interfaces.IPDetObjWithUnitNum.SetParentNums
         End Sub
 
         ''' <summary>
@@ -339,9 +339,9 @@ Namespace Objects.Claims.LossNotice
         ''' and not mapped to a column, so their values do not survive a trip through the
         ''' DataContractSerializer.
         ''' </summary>
-        Public Property DetailStatusCode As Integer Implements Interfaces.IPDetailStatusCode.DetailStatusCode
-        Public Property PolicyId As Integer Implements Interfaces.IPolicyIdentifier.PolicyId
-        Public Property PolicyImageNum As Integer Implements Interfaces.IPolicyIdentifier.PolicyImageNum
+        Public Property DetailStatusCode As Integer Implements Interfaces.IPDetObjWithUnitNum.DetailStatusCode
+        Public Property PolicyId As Integer Implements Interfaces.IPDetObjWithUnitNum.PolicyId
+        Public Property PolicyImageNum As Integer Implements Interfaces.IPDetObjWithUnitNum.PolicyImageNum
 
 #End Region
 
@@ -722,19 +722,19 @@ Namespace Objects.Claims.LossNotice
         ''' IdValue, matching LnEntity rather than LnFeature, which uses a plain Integer for this
         ''' column.
         ''' </summary>
-        <DataField("claimlnmaster_id"), DataMember(Name:="ClaimLnMasterId", EmitDefaultValue:=False)> Protected m_ClaimLnMasterId As Interfaces.IdValue
+        <DataField("claimlnmaster_id"), DataMember(Name:="ClaimLnMasterId", EmitDefaultValue:=False)> Protected m_ClaimLnMasterId As IdValue
         <DataField("claimlnimage_num"), DataMember(Name:="ClaimLnImageNum", EmitDefaultValue:=False)> Protected m_ClaimLnImageNum As Integer
 #End Region
 
 #Region "Properties"
-        Public Property ClaimLnMasterId() As Interfaces.IdValue
+        Public Property ClaimLnMasterId() As IdValue
             Get
                 ' A Nothing stored by the setter is replaced with an empty IdValue on the next
                 ' read.
-                If (m_ClaimLnMasterId Is Nothing) Then m_ClaimLnMasterId = New Interfaces.IdValue()
+                If (m_ClaimLnMasterId Is Nothing) Then m_ClaimLnMasterId = New IdValue()
                 Return m_ClaimLnMasterId
             End Get
-            Set(ByVal value As Interfaces.IdValue)
+            Set(ByVal value As IdValue)
                 ' Both setters in this class assign the field directly instead of calling
                 ' SetFieldValue, unlike every other class here.
                 m_ClaimLnMasterId = value
@@ -767,20 +767,20 @@ Namespace Objects.Claims.LossNotice
         ''' for the same column.
         ''' </summary>
         <DataField("claimlnmaster_id"), DataMember(Name:="ClaimLnMasterId", EmitDefaultValue:=False)>
-        Protected m_ClaimLnMasterId As Interfaces.IdValue
+        Protected m_ClaimLnMasterId As IdValue
         <DataField("claimlnimage_num"), DataMember(Name:="ClaimLnImageNum", EmitDefaultValue:=False)>
         Protected m_ClaimLnImageNum As Integer
 
-        Public Property ClaimLnMasterId() As Interfaces.IdValue
+        Public Property ClaimLnMasterId() As IdValue
             Get
                 ' Empty IdValue on the first read, so callers never see Nothing. Setting Nothing
                 ' through the property only lasts until the next read.
                 If (m_ClaimLnMasterId Is Nothing) Then
-                    m_ClaimLnMasterId = New Interfaces.IdValue()
+                    m_ClaimLnMasterId = New IdValue()
                 End If
                 Return m_ClaimLnMasterId
             End Get
-            Set(ByVal Value As Interfaces.IdValue)
+            Set(ByVal Value As IdValue)
                 SetFieldValue(m_ClaimLnMasterId, Value, "ClaimLnMasterId", True)
             End Set
         End Property

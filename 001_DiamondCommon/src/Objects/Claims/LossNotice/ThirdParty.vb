@@ -116,8 +116,8 @@ Namespace Objects.Claims.LossNotice
         <DataField("admin_notified_date"), DataMember(Name:="AdministratorNotifiedDate", EmitDefaultValue:=False)> Protected m_AdministratorNotifiedDate As InsDateTime
         <DataField("prepared_date"), DataMember(Name:="PreparedDate", EmitDefaultValue:=False)> Protected m_PreparedDate As InsDateTime
         <DataField("wage"), DataMember(Name:="Wage", EmitDefaultValue:=False)> Protected m_Wage As [String] = [String].Empty
-        <DataMember(Name:="Employer", EmitDefaultValue:=False)> Protected m_Employer As Diamond.Common.Objects.ClaimEntity
-        <DataMember(Name:="Preparer", EmitDefaultValue:=False)> Protected m_Preparer As Diamond.Common.Objects.ClaimEntity
+        <DataMember(Name:="Employer", EmitDefaultValue:=False)> Protected m_Employer As Diamond.Common.Objects.Claims.ClaimEntity
+        <DataMember(Name:="Preparer", EmitDefaultValue:=False)> Protected m_Preparer As Diamond.Common.Objects.Claims.ClaimEntity
         <DataField("workcomp"), DataMember(Name:="WorkComp", EmitDefaultValue:=False)> Protected m_WorkComp As [Boolean]
         <DataField("contacted_date"), DataMember(Name:="ContactedDate", EmitDefaultValue:=False)> Protected m_ContactedDate As InsDateTime
         <DataField("contacted"), DataMember(Name:="Contacted", EmitDefaultValue:=False)> Protected m_Contacted As [Boolean]

@@ -93,19 +93,19 @@ Public Class TransactionData
     '''     Workflow records collection
     ''' </summary>
     ''' ------------,-----------------------------------------------------------------------------------------
-    Public Property Workflow As InsCollection(Of Workflow)
+    Public Property Workflow As InsCollection(Of Objects.Workflow.Workflow)
         Get
             If (m_Workflow Is Nothing) Then
-                m_Workflow = New InsCollection(Of Workflow)
+                m_Workflow = New InsCollection(Of Objects.Workflow.Workflow)
             End If
             Return m_Workflow
         End Get
-        Set(value As InsCollection(Of Workflow))
+        Set(value As InsCollection(Of Objects.Workflow.Workflow))
             SetFieldValue(m_Workflow, value, "Workflow", False)
         End Set
     End Property
     <NonSerialized>
-    Private m_Workflow As InsCollection(Of Workflow)
+    Private m_Workflow As InsCollection(Of Objects.Workflow.Workflow)
 
     Public Property NewTransaction As Boolean
         Get

@@ -9,7 +9,7 @@ Namespace Objects.Claims.Witness
     <Diamond.Common.Attributes.DataTableAttribute("connection_company", "ClaimWitness", "", New String() {"claimcontrol_id", "claimwitness_num"})> _
     <Diamond.Common.Attributes.EntityAttribute("ClaimWitnessNameLink", "ClaimWitnessAddressLink", "ClaimWitnessPhoneLink", "ClaimWitnessEmailLink", True, False, False, False, False)> _
     Public Class WitnessForLoad
-        Inherits Diamond.Common.Objects.ClaimEntity
+        Inherits Diamond.Common.Objects.Claims.ClaimEntity
 #Region "Member Variables"
         ''' <summary>
         ''' ClaimControlId and ClaimWitnessNum map to claimcontrol_id and claimwitness_num, the two

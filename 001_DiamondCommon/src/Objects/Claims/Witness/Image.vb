@@ -1,7 +1,3 @@
-Imports Diamond.Common.ClassGen.ClassManifest.Data
-Imports Diamond.Common.ClassGen.Common.CodeGeneration
-Imports Diamond.Common.ClassGen.Common.Shared
-Imports Diamond.Common.ClassGen.Common.Data
 Imports Diamond.Common.Objects.Hybrid
 Imports Diamond.Common.Attributes
 

@@ -1,0 +1,39 @@
+Imports System.Runtime.Serialization
+Imports Diamond.Common.Attributes
+
+Namespace Objects.Claims.ClaimControl
+    ''' <summary>
+    ''' A claim split off from (or into) this claim, listed on the claim control screen.
+    ''' </summary>
+    <Serializable()>
+    <DataContract(Name:="BifurcatedClaim", [Namespace]:="http://www.ralrolor.com/common/objects/1.0")>
+    Public Class BifurcatedClaim
+        Inherits InsObject
+
+        <DataField("claimcontrol_id")>
+        <DataMember(Name:="ClaimControlId", EmitDefaultValue:=False)>
+        Protected m_ClaimControlId As Integer
+        <DataField("claim_number")>
+        <DataMember(Name:="ClaimNumber", EmitDefaultValue:=False)>
+        Protected m_ClaimNumber As String
+
+        Public Property ClaimControlId As Integer
+            Get
+                Return m_ClaimControlId
+            End Get
+            Set(value As Integer)
+                SetFieldValue(m_ClaimControlId, value, "ClaimControlId", True)
+            End Set
+        End Property
+
+        Public Property ClaimNumber As String
+            Get
+                Return m_ClaimNumber
+            End Get
+            Set(value As String)
+                SetFieldValue(m_ClaimNumber, value, "ClaimNumber", True)
+            End Set
+        End Property
+
+    End Class
+End Namespace
