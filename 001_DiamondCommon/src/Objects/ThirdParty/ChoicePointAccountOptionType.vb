@@ -69,7 +69,7 @@ Namespace Objects.ThirdParty
             Get
                 ' Only the exact text "1" on a bit-typed option counts as enabled. "true", " 1" or
                 ' any other type give False.
-                If (Value.SafeLength() > 0) AndAlso DataTypeId = ThirdParty.DataType.IntegerBit Then
+                If (Value.SafeLength() > 0) AndAlso DataTypeId = Diamond.Common.Enums.DataType.Boolean Then
                     Select Case Value.ToLowerInvariant()
                         Case "1"
                             Return True
@@ -138,9 +138,9 @@ Namespace Objects.ThirdParty
                     ' Data types other than these two leave Value as Nothing. Value goes through
                     ' SetFieldValue, unlike m_DataTypeId.
                     Select Case newOptionType.m_DataTypeId
-                        Case ThirdParty.DataType.IntegerBit
+                        Case Diamond.Common.Enums.DataType.Boolean
                             newOptionType.Value = "0"
-                        Case ThirdParty.DataType.StringSingleLine
+                        Case Diamond.Common.Enums.DataType.VariableLengthCharacter
                             newOptionType.Value = String.Empty
                     End Select
                 End If

@@ -266,7 +266,7 @@ Namespace Objects.VehicleInfoLookup
             destination.Id = source.CustomId
             ' The custom id fills both Id and ModelISOId, so both refer to the same custom row.
             destination.ModelISOId = source.CustomId
-            destination.VehicleInfoLookupTypeId = VehicleInfoLookupTypes.Custom
+            destination.VehicleInfoLookupTypeId = Diamond.Common.Enums.VehicleInfoLookupType.VehicleInfoLookupType.Custom
             destination.Year = source.Year
             destination.Make = source.Make
 

@@ -45,7 +45,7 @@ Namespace Objects.VehicleInfoLookup
             End Get
 
             Set(value As Integer)
-                MyBase.SetFieldValue("MinYear", m_MinYear, value)
+                MyBase.SetFieldValue(m_MinYear, value, "MinYear")
             End Set
         End Property
 
@@ -55,7 +55,7 @@ Namespace Objects.VehicleInfoLookup
             End Get
 
             Set(value As Integer)
-                MyBase.SetFieldValue("MaxYear", m_MaxYear, value)
+                MyBase.SetFieldValue(m_MaxYear, value, "MaxYear")
             End Set
         End Property
 
@@ -65,7 +65,7 @@ Namespace Objects.VehicleInfoLookup
             End Get
 
             Set(value As String)
-                MyBase.SetFieldValue("Make", m_Make, value)
+                MyBase.SetFieldValue(m_Make, value, "Make")
             End Set
         End Property
 
@@ -75,7 +75,7 @@ Namespace Objects.VehicleInfoLookup
             End Get
 
             Set(value As Integer)
-                MyBase.SetFieldValue("BodyTypeId", m_BodyTypeId, value)
+                MyBase.SetFieldValue(m_BodyTypeId, value, "BodyTypeId")
             End Set
         End Property
 
@@ -85,7 +85,7 @@ Namespace Objects.VehicleInfoLookup
             End Get
 
             Set(value As String)
-                MyBase.SetFieldValue("BodyType", m_BodyType, value)
+                MyBase.SetFieldValue(m_BodyType, value, "BodyType")
             End Set
         End Property
 
@@ -112,7 +112,7 @@ Namespace Objects.VehicleInfoLookup
         Public Shared Sub ConvertToGeneric(source As Objects.VehicleInfoLookup.HLDIAuxLookup, ByRef destination As Objects.VehicleInfoLookup.VehicleInfoLookupResults)
             destination.Id = source.hldiAuxId
             destination.ModelISOId = source.hldiAuxId
-            destination.VehicleInfoLookupTypeId = VehicleInfoLookup.VehicleInfoLookupTypes.AutoAux
+            destination.VehicleInfoLookupTypeId = Diamond.Common.Enums.VehicleInfoLookupType.VehicleInfoLookupType.HLDI
             destination.MinYear = source.MinYear
             destination.MaxYear = source.MaxYear
             destination.Make = source.Make

@@ -54,7 +54,7 @@ Namespace Objects.VehicleInfoLookup
             End Get
 
             Set(value As String)
-                MyBase.SetFieldValue("Vin", m_Vin, value)
+                MyBase.SetFieldValue(m_Vin, value, "Vin")
             End Set
         End Property
 
@@ -64,7 +64,7 @@ Namespace Objects.VehicleInfoLookup
             End Get
 
             Set(value As Integer)
-                MyBase.SetFieldValue("Year", m_Year, value)
+                MyBase.SetFieldValue(m_Year, value, "Year")
             End Set
         End Property
 
@@ -74,7 +74,7 @@ Namespace Objects.VehicleInfoLookup
             End Get
 
             Set(value As String)
-                MyBase.SetFieldValue("Make", m_Make, value)
+                MyBase.SetFieldValue(m_Make, value, "Make")
             End Set
         End Property
 
@@ -84,7 +84,7 @@ Namespace Objects.VehicleInfoLookup
             End Get
 
             Set(value As String)
-                MyBase.SetFieldValue("Model", m_Model, value)
+                MyBase.SetFieldValue(m_Model, value, "Model")
             End Set
         End Property
 
@@ -94,7 +94,7 @@ Namespace Objects.VehicleInfoLookup
             End Get
 
             Set(value As String)
-                MyBase.SetFieldValue("Series", m_Series, value)
+                MyBase.SetFieldValue(m_Series, value, "Series")
             End Set
         End Property
 
@@ -104,7 +104,7 @@ Namespace Objects.VehicleInfoLookup
             End Get
 
             Set(value As Decimal)
-                MyBase.SetFieldValue("BasePrice", m_BasePrice, value)
+                MyBase.SetFieldValue(m_BasePrice, value, "BasePrice")
             End Set
         End Property
 
@@ -114,7 +114,7 @@ Namespace Objects.VehicleInfoLookup
             End Get
 
             Set(value As Boolean)
-                MyBase.SetFieldValue("IsUnacceptable", m_IsUnacceptable, value)
+                MyBase.SetFieldValue(m_IsUnacceptable, value, "IsUnacceptable")
             End Set
         End Property
 
@@ -124,7 +124,7 @@ Namespace Objects.VehicleInfoLookup
             End Get
 
             Set(value As Integer)
-                MyBase.SetFieldValue("BodyTypeId", m_BodyTypeId, value)
+                MyBase.SetFieldValue(m_BodyTypeId, value, "BodyTypeId")
             End Set
         End Property
 
@@ -134,7 +134,7 @@ Namespace Objects.VehicleInfoLookup
             End Get
 
             Set(value As String)
-                MyBase.SetFieldValue("BodyType", m_BodyType, value)
+                MyBase.SetFieldValue(m_BodyType, value, "BodyType")
             End Set
         End Property
 
@@ -161,7 +161,7 @@ Namespace Objects.VehicleInfoLookup
         Public Shared Sub ConvertToGeneric(source As VehicleInfoLookup.HLDILookup, ByRef destination As VehicleInfoLookup.VehicleInfoLookupResults)
             destination.Id = source.hldiId
             destination.ModelISOId = source.hldiId
-            destination.VehicleInfoLookupTypeId = VehicleInfoLookup.VehicleInfoLookupTypes.AutoAux
+            destination.VehicleInfoLookupTypeId = Diamond.Common.Enums.VehicleInfoLookupType.VehicleInfoLookupType.HLDI
             destination.Year = source.Year
             destination.Make = source.Make
             destination.Model = source.Model

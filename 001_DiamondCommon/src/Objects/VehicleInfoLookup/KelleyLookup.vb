@@ -110,7 +110,7 @@ Namespace Objects.VehicleInfoLookup
         ''' </summary>
         Public Shared Sub ConvertToGeneric(source As KelleyLookup, ByRef destination As VehicleInfoLookupResults)
             destination.Id = source.KelleyLookupId.Id
-            destination.VehicleInfoLookupTypeId = VehicleInfoLookupTypes.Kelly
+            destination.VehicleInfoLookupTypeId = Diamond.Common.Enums.VehicleInfoLookupType.VehicleInfoLookupType.Kelley
             destination.Year = source.Year
             destination.Make = source.Make
             destination.Model = source.Model

@@ -1145,7 +1145,7 @@ Namespace Objects.VehicleInfoLookup
 			' coming from this table, so code handling the generic results can tell the sources
 			' apart.
 			destination.Id = source.ModelISOId
-			destination.VehicleInfoLookupTypeId = VehicleInfoLookupResults.VehicleInfoLookupType.ISO
+			destination.VehicleInfoLookupTypeId = Diamond.Common.Enums.VehicleInfoLookupType.VehicleInfoLookupType.ModelISO
 			destination.ModelISOId = source.ModelISOId
 			destination.AntiLockBrakes = source.AntiLockBrakes
 			destination.AntiLockBrakesDescription = source.AntiLockBrakesDescription

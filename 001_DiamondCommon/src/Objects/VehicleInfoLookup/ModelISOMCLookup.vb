@@ -54,7 +54,7 @@ Namespace Objects.VehicleInfoLookup
             End Get
 
             Set(value As String)
-                MyBase.SetFieldValue("Vin", m_Vin, value)
+                MyBase.SetFieldValue(m_Vin, value, "Vin")
             End Set
         End Property
 
@@ -64,7 +64,7 @@ Namespace Objects.VehicleInfoLookup
             End Get
 
             Set(value As Integer)
-                MyBase.SetFieldValue("Year", m_Year, value)
+                MyBase.SetFieldValue(m_Year, value, "Year")
             End Set
         End Property
 
@@ -74,7 +74,7 @@ Namespace Objects.VehicleInfoLookup
             End Get
 
             Set(value As Integer)
-                MyBase.SetFieldValue("CircularNumber", m_CircularNumber, value)
+                MyBase.SetFieldValue(m_CircularNumber, value, "CircularNumber")
             End Set
         End Property
 
@@ -84,7 +84,7 @@ Namespace Objects.VehicleInfoLookup
             End Get
 
             Set(value As String)
-                MyBase.SetFieldValue("Model", m_Model, value)
+                MyBase.SetFieldValue(m_Model, value, "Model")
             End Set
         End Property
 
@@ -94,7 +94,7 @@ Namespace Objects.VehicleInfoLookup
             End Get
 
             Set(value As String)
-                MyBase.SetFieldValue("TrimName", m_TrimName, value)
+                MyBase.SetFieldValue(m_TrimName, value, "TrimName")
             End Set
         End Property
 
@@ -104,7 +104,7 @@ Namespace Objects.VehicleInfoLookup
             End Get
 
             Set(value As Integer)
-                MyBase.SetFieldValue("MakeId", m_MakeId, value)
+                MyBase.SetFieldValue(m_MakeId, value, "MakeId")
             End Set
         End Property
 
@@ -114,7 +114,7 @@ Namespace Objects.VehicleInfoLookup
             End Get
 
             Set(value As Integer)
-                MyBase.SetFieldValue("BodyTypeId", m_BodyTypeId, value)
+                MyBase.SetFieldValue(m_BodyTypeId, value, "BodyTypeId")
             End Set
         End Property
 
@@ -124,7 +124,7 @@ Namespace Objects.VehicleInfoLookup
             End Get
 
             Set(value As Integer)
-                MyBase.SetFieldValue("VehicleTypeId", m_VehicleTypeId, value)
+                MyBase.SetFieldValue(m_VehicleTypeId, value, "VehicleTypeId")
             End Set
         End Property
 
@@ -134,7 +134,7 @@ Namespace Objects.VehicleInfoLookup
             End Get
 
             Set(value As Integer)
-                MyBase.SetFieldValue("DetailStatusCodeId", m_DetailStatusCodeId, value)
+                MyBase.SetFieldValue(m_DetailStatusCodeId, value, "DetailStatusCodeId")
             End Set
         End Property
 
@@ -144,7 +144,7 @@ Namespace Objects.VehicleInfoLookup
             End Get
 
             Set(value As String)
-                MyBase.SetFieldValue("Make", m_Make, value)
+                MyBase.SetFieldValue(m_Make, value, "Make")
             End Set
         End Property
 
@@ -154,7 +154,7 @@ Namespace Objects.VehicleInfoLookup
             End Get
 
             Set(value As String)
-                MyBase.SetFieldValue("TypeCode", m_TypeCode, value)
+                MyBase.SetFieldValue(m_TypeCode, value, "TypeCode")
             End Set
         End Property
 
@@ -164,7 +164,7 @@ Namespace Objects.VehicleInfoLookup
             End Get
 
             Set(value As String)
-                MyBase.SetFieldValue("MSRPCode", m_MSRPCode, value)
+                MyBase.SetFieldValue(m_MSRPCode, value, "MSRPCode")
             End Set
         End Property
 
@@ -174,7 +174,7 @@ Namespace Objects.VehicleInfoLookup
             End Get
 
             Set(value As String)
-                MyBase.SetFieldValue("CCCode", m_CCCode, value)
+                MyBase.SetFieldValue(m_CCCode, value, "CCCode")
             End Set
         End Property
 #End Region
@@ -198,7 +198,7 @@ Namespace Objects.VehicleInfoLookup
         ''' </summary>
         Public Shared Sub ConvertToGeneric(source As ModelISOMCLookup, ByRef destination As VehicleInfoLookup.VehicleInfoLookupResults)
             destination.Id = source.ModelISOMCId
-            destination.VehicleInfoLookupTypeId = VehicleInfoLookup.VehicleInfoLookupTypes.Motorcycle
+            destination.VehicleInfoLookupTypeId = Diamond.Common.Enums.VehicleInfoLookupType.VehicleInfoLookupType.ModelISOMC
             destination.ModelISOId = source.ModelISOMCId
             destination.BodyTypeId = source.BodyTypeId
             destination.Make = source.Make

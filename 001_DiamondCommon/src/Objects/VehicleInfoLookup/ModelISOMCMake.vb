@@ -42,7 +42,7 @@ Namespace Objects.VehicleInfoLookup
             End Get
 
             Set(value As String)
-                MyBase.SetFieldValue("Make", m_Make, value)
+                MyBase.SetFieldValue(m_Make, value, "Make")
             End Set
         End Property
 
@@ -52,7 +52,7 @@ Namespace Objects.VehicleInfoLookup
             End Get
 
             Set(value As DateTime)
-                MyBase.SetFieldValue("PCAddedDate", m_PCAddedDate, value)
+                MyBase.SetFieldValue(m_PCAddedDate, value, "PCAddedDate")
 
             End Set
         End Property
