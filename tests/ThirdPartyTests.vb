@@ -1,8 +1,16 @@
 Imports System.IO
 Imports System.Net
 Imports System.Xml.Serialization
+Imports Diamond.Common.Objects
+Imports Diamond.Common.Objects.ExperienceModifications
 Imports Diamond.Common.Objects.PitneyBowes.PBGeocodeAddressUSAService
-Imports Diamond.Common.Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
+Imports Diamond.Common.Objects.Policy
+Imports Diamond.Common.Objects.ThirdParty
+Imports Risk = Diamond.Common.Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
+Imports Diamond.Common.Objects.VehicleInfoLookup
+Imports Diamond.Common.Enums.ThirdParty.IIX
+Imports IIXMvr = Diamond.Common.Objects.ThirdParty.IIX.MVR
+Imports ClueAuto = Diamond.Common.Objects.ThirdParty.ReportObjects.CLUEPersonalAuto
 
 Public Class ThirdPartyTests
 
@@ -10,8 +18,8 @@ Public Class ThirdPartyTests
     <Fact>
     Public Sub RiskOrderHandlerClient_AnswerCarriesBackTheOrder()
         Using server As New RiskXmlServiceStandIn()
-            Dim client As New RiskXMLOrderHandlerClient(New ServiceModel.BasicHttpBinding(), New ServiceModel.EndpointAddress(server.Url))
-            Dim order As New Request With {.TransactionDetails = New TransactionDetails With {.RuleplanId = 4711, .InquiryVersion = "2"}}
+            Dim client As New Risk.RiskXMLOrderHandlerClient(New ServiceModel.BasicHttpBinding(), New ServiceModel.EndpointAddress(server.Url))
+            Dim order As New Risk.Request With {.TransactionDetails = New Risk.TransactionDetails With {.RuleplanId = 4711, .InquiryVersion = "2"}}
             Dim answer = client.handleRequest(order)
             Assert.Equal(4711, answer.Response.TransactionDetails.RuleplanId)
             Assert.Equal(CShort(Date.Now.Year), answer.Response.TransactionDetails.DateTimeCompleted.Year)
@@ -42,15 +50,124 @@ Public Class ThirdPartyTests
     ' J29: a report contract with the service's Date type survives an XmlSerializer round trip.
     <Fact>
     Public Sub RiskXmlContract_RoundTripsThroughXmlSerializer()
-        Dim report As New MatrixCrimReportEvent With {.ArrestDate = New [Date] With {.Year = 2019, .YearSpecified = True, .Month = 7, .MonthSpecified = True}, .EventType = "ARREST"}
-        Dim serializer As New XmlSerializer(GetType(MatrixCrimReportEvent))
+        Dim report As New Risk.MatrixCrimReportEvent With {.ArrestDate = New Risk.Date With {.Year = 2019, .YearSpecified = True, .Month = 7, .MonthSpecified = True}, .EventType = "ARREST"}
+        Dim serializer As New XmlSerializer(GetType(Risk.MatrixCrimReportEvent))
         Dim text As New StringWriter()
         serializer.Serialize(text, report)
-        Dim back = CType(serializer.Deserialize(New StringReader(text.ToString())), MatrixCrimReportEvent)
+        Dim back = CType(serializer.Deserialize(New StringReader(text.ToString())), Risk.MatrixCrimReportEvent)
         Assert.Equal(CShort(2019), back.ArrestDate.Year)
         Assert.Equal(CShort(7), back.ArrestDate.Month)
         Assert.False(back.ArrestDate.DaySpecified)
         Assert.Equal("ARREST", back.EventType)
+    End Sub
+
+    ' J20: one entity per driver goes out; the answer is written back onto the driver by unit number.
+    <Fact>
+    Public Sub MvrResponse_WritesStatusDateAndLicenceBackByUnitNumber()
+        Dim driver As New Driver With {.UnitNum = New IdValue(2)}
+        Dim drivers As New InsCollection(Of Driver) From {driver}
+        Dim request = IIXMvr.RequestPacket.Create(drivers, 7)
+        Dim entity = request.Entities.Single()
+        Assert.Equal(2, entity.UnitNumber)
+        Assert.Equal(7, entity.VersionId)
+        entity.Status = MotorVehicleReportStatus.NotClear
+        entity.ReportDate = #3/1/2024#
+        entity.LicenseStatusId = 4
+        IIXMvr.ResponsePacket.Create(request.Entities).UpdateItems(drivers)
+        Assert.True(driver.Mvr)
+        Assert.True(driver.MvrDate = #3/1/2024#)
+        Assert.Equal(4, driver.LicenseStatusId)
+    End Sub
+
+    <Fact>
+    Public Sub MvrResponse_ForUnknownUnitChangesNoDriver()
+        Dim driver As New Driver With {.UnitNum = New IdValue(1), .LicenseStatusId = 1}
+        Dim drivers As New InsCollection(Of Driver) From {driver}
+        Dim stranger As New IIXMvr.Entity With {.UnitNumber = 9, .Status = MotorVehicleReportStatus.Clear, .LicenseStatusId = 5}
+        IIXMvr.ResponsePacket.Create(New InsCollection(Of IIXMvr.Entity) From {stranger}).UpdateItems(drivers)
+        Assert.False(driver.Mvr)
+        Assert.Equal(1, driver.LicenseStatusId)
+    End Sub
+
+    ' J21: the current carrier file writes its fixed-width records in file order.
+    <Fact>
+    Public Sub CurrentCarrierFile_WritesFixedWidthRecordsInOrder()
+        Dim file As New CurrentCarrierFile()
+        file.NP01Record.PolicyNumber = "HO-1"
+        file.NP01Record.ContributingCompanyAMBestNumber = "123"
+        Dim pr01 As New CurrentCarrierPR01 With {.PolicyNumber = "HO-1", .VIN = "1FT"}
+        pr01.FR01Records.Add(New CurrentCarrierFR01 With {.PolicyNumber = "HO-1", .FinanceCompanyName = "FIRST BANK", .FinanceCompanyAddressZipCode = "501"})
+        file.PR01Records.Add(pr01)
+        Dim lines = file.ToString().Split({vbCrLf}, StringSplitOptions.RemoveEmptyEntries)
+        Assert.Equal({"NP01", "PR01", "FR01"}, lines.Select(Function(l) l.Substring(0, 4)).ToArray())
+        Assert.Equal("00123HO-1" & Space(16), lines(0).Substring(4, 25))
+        Assert.Equal("FIRST BANK", lines(2).Substring(39, 40).TrimEnd())
+        Assert.Equal("00501", lines(2).Substring(136, 5))
+        Assert.Equal(469, lines(2).Length)
+    End Sub
+
+    ' J21: an experience modification file is recognised by its header and its rating records parsed.
+    <Fact>
+    Public Sub ExperienceModificationFile_ReadsRatingRecordFromFile()
+        Dim record = New String(" "c, 279).ToCharArray()
+        Dim put = Sub(at As Integer, text As String) text.CopyTo(0, record, at, text.Length)
+        put(0, "01") : put(2, "123456789") : put(11, "20240101") : put(26, "WC-77") : put(52, "20231215")
+        put(150, "00950") : put(158, "F") : put(263, "20240101") : put(271, "20250101")
+        Dim path = IO.Path.GetTempFileName()
+        IO.File.WriteAllLines(path, {"00HEADER", New String(record)})
+        Using reader As New IO.StreamReader(path)
+            Assert.True(ExperienceModificationFile.IsValidFileFormat(reader))
+            Dim parsed = ExperienceModificationFileRecord.TryParse(reader.ReadLine())
+            Assert.Equal("123456789", parsed.RiskIdentificationNumber)
+            Assert.Equal(0.95D, parsed.Factor)
+            Assert.True(parsed.RatingEffectiveDate = #1/1/2024#)
+            Assert.True(parsed.IsValid)
+        End Using
+        IO.File.Delete(path)
+    End Sub
+
+    <Fact>
+    Public Sub ExperienceModificationFile_WithoutHeaderIsRefused()
+        Using reader As New IO.StreamReader(New IO.MemoryStream(Text.Encoding.ASCII.GetBytes("01123456789" & vbCrLf)))
+            Assert.False(ExperienceModificationFile.IsValidFileFormat(reader))
+        End Using
+        Assert.Null(ExperienceModificationFileRecord.TryParse("99 not a rating record"))
+    End Sub
+
+    ' J21: a C.L.U.E. report line kept as a data item travels through the data contract; a blank one is left out.
+    <Fact>
+    Public Sub ClueAutoReportBuffers_SurviveDataContractRoundTrip()
+        Dim report As New ClueAuto.ClueAutoReportData()
+        report.PossibleAdditionalDrivers.Add(New ClueAuto.AdditionalDriver("ADD 1 SMITH, JOHN   DOB 01/02/1980"))
+        report.PossibleAdditionalDrivers.Add(New ClueAuto.AdditionalDriver("   "))
+        Dim serializer As New Runtime.Serialization.DataContractSerializer(GetType(ClueAuto.ClueAutoReportData))
+        Dim stream As New IO.MemoryStream()
+        serializer.WriteObject(stream, report)
+        stream.Position = 0
+        Dim back = CType(serializer.ReadObject(stream), ClueAuto.ClueAutoReportData)
+        Assert.Equal("ADD 1 SMITH, JOHN   DOB 01/02/1980", back.PossibleAdditionalDrivers(0).DataLine)
+        Assert.Equal("", back.PossibleAdditionalDrivers(1).DataLine)
+    End Sub
+
+    ' J22: a vendor lookup row goes to the generic result and back; the lookup type marks its source.
+    <Fact>
+    Public Sub ModelIsoLookup_NormalisesToGenericAndBack()
+        Dim row As New ModelISOLookup With {.ModelISOId = 31, .Year = "2019", .Make = "FORD", .Model = "F150"}
+        Dim generic As New VehicleInfoLookupResults()
+        ModelISOLookup.ConvertToGeneric(row, generic)
+        Assert.Equal(CInt(Enums.VehicleInfoLookupType.VehicleInfoLookupType.ModelISO), generic.VehicleInfoLookupTypeId)
+        Assert.Equal(2019, generic.Year)
+        Dim back As New ModelISOLookup()
+        ModelISOLookup.ConvertFromGeneric(generic, back)
+        Assert.Equal("2019", back.Year)
+        Assert.Equal("F150", back.Model)
+    End Sub
+
+    <Fact>
+    Public Sub ModelIsoLookup_YearThatIsNoNumberBecomesZero()
+        Dim generic As New VehicleInfoLookupResults()
+        ModelISOLookup.ConvertToGeneric(New ModelISOLookup With {.Year = "19A"}, generic)
+        Assert.Equal(0, generic.Year)
     End Sub
 
 End Class
