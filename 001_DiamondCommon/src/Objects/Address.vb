@@ -1505,6 +1505,9 @@ Namespace Objects
 			End Set
 		End Property
 
+		<DataMember(Name:="BiPerilInfo", EmitDefaultValue:=False)>
+		Protected m_BiPerilInfo As InsCollection(Of AddressPerilInfo)
+
 		Public Property BiPerilInfo() As InsCollection(Of AddressPerilInfo)
 			Get
 				If m_BiPerilInfo Is Nothing Then m_BiPerilInfo = New InsCollection(Of AddressPerilInfo)
@@ -1826,7 +1829,7 @@ Namespace Objects
 		''' Converts a State enum to its Integer value for the lookup; no Address instance is
 		''' needed.
 		''' </summary>
-		Public Shared Function GetCountryIdFromStateId(ByVal stateId As State) As Integer
+		Public Shared Function GetCountryIdFromStateId(ByVal stateId As Enums.State) As Integer
 			Return CountryData.GetCountryIdFromStateId(CType(stateId, Integer))
 		End Function
 

@@ -50,6 +50,9 @@ Namespace Objects
 
 #Region "  Public Properties -ies "
 
+		<DataMember(Name:="Emails", EmitDefaultValue:=False)>
+		Protected m_Emails As InsCollection(Of Email)
+
 		Public Property Emails() As InsCollection(Of Email)
 			Get
 				If m_Emails Is Nothing Then m_Emails = New InsCollection(Of Email)
@@ -59,6 +62,9 @@ Namespace Objects
 				SetFieldValue(m_Emails, Value, "Emails", False)
 			End Set
 		End Property
+
+		<DataMember(Name:="Phones", EmitDefaultValue:=False)>
+		Protected m_Phones As InsCollection(Of Phone)
 
 		Public Property Phones() As InsCollection(Of Phone)
 			Get
@@ -220,7 +226,7 @@ Namespace Objects
 
 				With Me.Name
 					.BirthDate = entity.Name.BirthDate
-					.DetailStatusCode = Diamond.Common.Enums.DetailStatus.Created
+					.DetailStatusCode = Diamond.Common.Enums.StatusCode.New
 					.FirstName = entity.Name.FirstName
 					.LastName = entity.Name.LastName
 					.MaritalStatusId = entity.Name.MaritalStatusId
@@ -244,7 +250,7 @@ Namespace Objects
 					.City = entity.Address.City
 					.CountryId = entity.Address.CountryId
 					.County = entity.Address.County
-					.DetailStatusCode = Diamond.Common.Enums.DetailStatus.Created
+					.DetailStatusCode = Diamond.Common.Enums.StatusCode.New
 					.HouseNumber = entity.Address.HouseNumber
 					.Latitude = entity.Address.Latitude
 					.Longitude = entity.Address.Longitude
@@ -266,7 +272,7 @@ Namespace Objects
 					Dim em As New Email
 					With em
 						.Address = email.Address
-						.DetailStatusCode = Diamond.Common.Enums.DetailStatus.Created
+						.DetailStatusCode = Diamond.Common.Enums.StatusCode.New
 						.NameAddressSourceId = email.NameAddressSourceId
 						' Only Business, Home and Other are carried over. Any other type leaves
 						' the new e-mail's default type in place.
@@ -287,7 +293,7 @@ Namespace Objects
 				For Each phone As Phone In entity.Phones
 					Dim ph As New Phone
 					With ph
-						.DetailStatusCode = Diamond.Common.Enums.DetailStatus.Created
+						.DetailStatusCode = Diamond.Common.Enums.StatusCode.New
 						.Extension = phone.Extension
 						.NameAddressSourceId = phone.NameAddressSourceId
 						.Number = phone.Number
