@@ -25,7 +25,7 @@ Namespace Objects.ThirdParty
                 Return m_FileHeaderSegment
             End Get
             Set(ByVal value As CorvelExportFileHeaderRecord)
-                SetFieldValue(m_FileHeaderSegment, value)
+                SetFieldValue2(m_FileHeaderSegment, value)
             End Set
         End Property
 
@@ -41,7 +41,7 @@ Namespace Objects.ThirdParty
                 Return m_ClaimSegment
             End Get
             Set(value As InsCollection(Of CorvelExportFileClaimRecord))
-                SetFieldValue(m_ClaimSegment, value)
+                SetFieldValue2(m_ClaimSegment, value)
             End Set
         End Property
         Protected m_ClaimSegment As InsCollection(Of CorvelExportFileClaimRecord)
@@ -52,7 +52,7 @@ Namespace Objects.ThirdParty
                 Return m_ClaimSegment2
             End Get
             Set(value As InsCollection(Of CorvelExportFileClaimRecord2))
-                SetFieldValue(m_ClaimSegment2, value)
+                SetFieldValue2(m_ClaimSegment2, value)
             End Set
         End Property
         Protected m_ClaimSegment2 As InsCollection(Of CorvelExportFileClaimRecord2)
@@ -63,7 +63,7 @@ Namespace Objects.ThirdParty
                 Return m_PatientSegment
             End Get
             Set(value As InsCollection(Of CorvelExportFilePatientRecord))
-                SetFieldValue(m_PatientSegment, value)
+                SetFieldValue2(m_PatientSegment, value)
             End Set
         End Property
         Protected m_PatientSegment As InsCollection(Of CorvelExportFilePatientRecord)
@@ -74,7 +74,7 @@ Namespace Objects.ThirdParty
                 Return m_EmployerSegment
             End Get
             Set(value As InsCollection(Of CorvelExportFileEmployerRecord))
-                SetFieldValue(m_EmployerSegment, value)
+                SetFieldValue2(m_EmployerSegment, value)
             End Set
         End Property
         Protected m_EmployerSegment As InsCollection(Of CorvelExportFileEmployerRecord)
@@ -85,7 +85,7 @@ Namespace Objects.ThirdParty
                 Return m_MSPSegment
             End Get
             Set(value As InsCollection(Of CorvelExportFileMSPRecord))
-                SetFieldValue(m_MSPSegment, value)
+                SetFieldValue2(m_MSPSegment, value)
             End Set
         End Property
         Protected m_MSPSegment As InsCollection(Of CorvelExportFileMSPRecord)
@@ -96,7 +96,7 @@ Namespace Objects.ThirdParty
                 Return m_PatientDiagnosisSegment
             End Get
             Set(value As InsCollection(Of CorvelExportFilePatientDiagnosisRecord))
-                SetFieldValue(m_PatientDiagnosisSegment, value)
+                SetFieldValue2(m_PatientDiagnosisSegment, value)
             End Set
         End Property
         Protected m_PatientDiagnosisSegment As InsCollection(Of CorvelExportFilePatientDiagnosisRecord)
@@ -111,7 +111,7 @@ Namespace Objects.ThirdParty
                 Return m_FileTrailerSegment
             End Get
             Set(ByVal value As CorvelExportFileTrailerRecord)
-                SetFieldValue(m_FileTrailerSegment, value)
+                SetFieldValue2(m_FileTrailerSegment, value)
             End Set
         End Property
 

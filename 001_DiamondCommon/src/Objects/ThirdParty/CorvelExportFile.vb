@@ -16,7 +16,7 @@ Namespace Objects.ThirdParty
                 Return m_Buffer
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_Buffer, value)
+                SetFieldValue2(m_Buffer, value)
             End Set
         End Property
 

@@ -25,7 +25,7 @@ Namespace Objects.ThirdParty
                 Return m_Field01
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_Field01, value)
+                SetFieldValue2(m_Field01, value)
             End Set
         End Property
 
@@ -37,7 +37,7 @@ Namespace Objects.ThirdParty
                 Return m_Field02
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_Field02, value)
+                SetFieldValue2(m_Field02, value)
             End Set
         End Property
 
@@ -49,7 +49,7 @@ Namespace Objects.ThirdParty
                 Return m_Field03
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_Field03, value)
+                SetFieldValue2(m_Field03, value)
             End Set
         End Property
 
@@ -61,7 +61,7 @@ Namespace Objects.ThirdParty
                 Return m_Field04
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_Field04, value)
+                SetFieldValue2(m_Field04, value)
             End Set
         End Property
 
@@ -73,7 +73,7 @@ Namespace Objects.ThirdParty
                 Return m_Field05
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_Field05, value)
+                SetFieldValue2(m_Field05, value)
             End Set
         End Property
 
@@ -85,7 +85,7 @@ Namespace Objects.ThirdParty
                 Return m_Field06
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_Field06, value)
+                SetFieldValue2(m_Field06, value)
             End Set
         End Property
 
@@ -97,7 +97,7 @@ Namespace Objects.ThirdParty
                 Return m_Field07
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_Field07, value)
+                SetFieldValue2(m_Field07, value)
             End Set
         End Property
 

@@ -24,7 +24,7 @@ Namespace Objects.ThirdParty
                 Return m_Bytes
             End Get
             Set(ByVal value As Integer)
-                SetFieldValue(m_Bytes, value)
+                SetFieldValue2(m_Bytes, value)
             End Set
         End Property
 
@@ -35,7 +35,7 @@ Namespace Objects.ThirdParty
                 Return m_DataString
             End Get
             Set(ByVal Value As String)
-                SetFieldValue(m_DataString, Value)
+                SetFieldValue2(m_DataString, Value)
             End Set
         End Property
 
@@ -46,7 +46,7 @@ Namespace Objects.ThirdParty
                 Return m_Records
             End Get
             Set(ByVal value As Integer)
-                SetFieldValue(m_Records, value)
+                SetFieldValue2(m_Records, value)
             End Set
         End Property
 

@@ -31,7 +31,7 @@ Namespace Objects.ThirdParty.Copart
                 Return m_CopartTransmissionId
             End Get
             Set(ByVal value As IdValue)
-                SetFieldValue(m_CopartTransmissionId, value)
+                SetFieldValue2(m_CopartTransmissionId, value)
             End Set
         End Property
 
@@ -47,7 +47,7 @@ Namespace Objects.ThirdParty.Copart
                 Return m_ClaimControlId
             End Get
             Set(ByVal value As Integer)
-                SetFieldValue(m_ClaimControlId, value)
+                SetFieldValue2(m_ClaimControlId, value)
             End Set
         End Property
 
@@ -59,7 +59,7 @@ Namespace Objects.ThirdParty.Copart
                 Return m_ClaimControlVehicleNum
             End Get
             Set(ByVal value As Integer)
-                SetFieldValue(m_ClaimControlVehicleNum, value)
+                SetFieldValue2(m_ClaimControlVehicleNum, value)
             End Set
         End Property
 
@@ -86,7 +86,7 @@ Namespace Objects.ThirdParty.Copart
                 Return m_ThirdPartyTypeId
             End Get
             Set(ByVal value As Integer)
-                SetFieldValue(m_ThirdPartyTypeId, value)
+                SetFieldValue2(m_ThirdPartyTypeId, value)
             End Set
         End Property
 
@@ -98,7 +98,7 @@ Namespace Objects.ThirdParty.Copart
                 Return m_ThirdPartyStatusId
             End Get
             Set(ByVal value As Integer)
-                SetFieldValue(m_ThirdPartyStatusId, value)
+                SetFieldValue2(m_ThirdPartyStatusId, value)
             End Set
         End Property
 
@@ -114,7 +114,7 @@ Namespace Objects.ThirdParty.Copart
                 Return m_ExportXML
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_ExportXML, value)
+                SetFieldValue2(m_ExportXML, value)
             End Set
         End Property
 
@@ -126,7 +126,7 @@ Namespace Objects.ThirdParty.Copart
                 Return m_ImportXML
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_ImportXML, value)
+                SetFieldValue2(m_ImportXML, value)
             End Set
         End Property
 
@@ -138,7 +138,7 @@ Namespace Objects.ThirdParty.Copart
                 Return m_CopartStatusDscr
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_CopartStatusDscr, value)
+                SetFieldValue2(m_CopartStatusDscr, value)
             End Set
         End Property
 
@@ -150,7 +150,7 @@ Namespace Objects.ThirdParty.Copart
                 Return m_CopartErrorDscr
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_CopartErrorDscr, value)
+                SetFieldValue2(m_CopartErrorDscr, value)
             End Set
         End Property
 
@@ -162,7 +162,7 @@ Namespace Objects.ThirdParty.Copart
                 Return m_CopartErrorCode
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_CopartErrorCode, value)
+                SetFieldValue2(m_CopartErrorCode, value)
             End Set
         End Property
 
@@ -175,7 +175,7 @@ Namespace Objects.ThirdParty.Copart
                 Return m_UsersId
             End Get
             Set(ByVal value As Integer)
-                SetFieldValue(m_UsersId, value)
+                SetFieldValue2(m_UsersId, value)
             End Set
         End Property
 

@@ -26,7 +26,7 @@ Namespace Objects.ThirdParty.Copart
                 Return m_CopartVehicleTypeId
             End Get
             Set(ByVal value As IdValue)
-                SetFieldValue(m_CopartVehicleTypeId, value)
+                SetFieldValue2(m_CopartVehicleTypeId, value)
             End Set
         End Property
 
@@ -42,7 +42,7 @@ Namespace Objects.ThirdParty.Copart
                 Return m_CopartCode
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_CopartCode, value)
+                SetFieldValue2(m_CopartCode, value)
             End Set
         End Property
 
@@ -58,7 +58,7 @@ Namespace Objects.ThirdParty.Copart
                 Return m_Description
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_Description, value)
+                SetFieldValue2(m_Description, value)
             End Set
         End Property
 

@@ -111,7 +111,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_MetroTransmissionId
             End Get
             Set(ByVal value As IdValue)
-                SetFieldValue(m_MetroTransmissionId, value)
+                SetFieldValue2(m_MetroTransmissionId, value)
             End Set
         End Property
 
@@ -124,7 +124,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_ClaimControlId
             End Get
             Set(value As Integer)
-                SetFieldValue(m_ClaimControlId, value)
+                SetFieldValue2(m_ClaimControlId, value)
             End Set
         End Property
 
@@ -133,7 +133,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_ThirdPartyTypeId
             End Get
             Set(value As Integer)
-                SetFieldValue(m_ThirdPartyTypeId, value)
+                SetFieldValue2(m_ThirdPartyTypeId, value)
             End Set
         End Property
 
@@ -142,7 +142,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_ThirdPartyStatusId
             End Get
             Set(value As Integer)
-                SetFieldValue(m_ThirdPartyStatusId, value)
+                SetFieldValue2(m_ThirdPartyStatusId, value)
             End Set
         End Property
 
@@ -151,7 +151,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_Request1Number
             End Get
             Set(value As String)
-                SetFieldValue(m_Request1Number, value)
+                SetFieldValue2(m_Request1Number, value)
             End Set
         End Property
 
@@ -160,7 +160,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_Request2Number
             End Get
             Set(value As String)
-                SetFieldValue(m_Request2Number, value)
+                SetFieldValue2(m_Request2Number, value)
             End Set
         End Property
 
@@ -169,7 +169,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_ExportDataRequest1XML
             End Get
             Set(value As String)
-                SetFieldValue(m_ExportDataRequest1XML, value)
+                SetFieldValue2(m_ExportDataRequest1XML, value)
             End Set
         End Property
 
@@ -178,7 +178,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_ExportDataRequest2XML
             End Get
             Set(value As String)
-                SetFieldValue(m_ExportDataRequest2XML, value)
+                SetFieldValue2(m_ExportDataRequest2XML, value)
             End Set
         End Property
 
@@ -187,7 +187,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_ImportDataAcknowledgement1XML
             End Get
             Set(value As String)
-                SetFieldValue(m_ImportDataAcknowledgement1XML, value)
+                SetFieldValue2(m_ImportDataAcknowledgement1XML, value)
             End Set
         End Property
 
@@ -196,7 +196,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_ImportDataAcknowledgement2XML
             End Get
             Set(value As String)
-                SetFieldValue(m_ImportDataAcknowledgement2XML, value)
+                SetFieldValue2(m_ImportDataAcknowledgement2XML, value)
             End Set
         End Property
 
@@ -205,7 +205,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_MetroFileError
             End Get
             Set(value As String)
-                SetFieldValue(m_MetroFileError, value)
+                SetFieldValue2(m_MetroFileError, value)
             End Set
         End Property
 
@@ -214,7 +214,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_ForcedReorderIndicator
             End Get
             Set(value As Boolean)
-                SetFieldValue(m_ForcedReorderIndicator, value)
+                SetFieldValue2(m_ForcedReorderIndicator, value)
             End Set
         End Property
 
@@ -223,7 +223,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_ExportDataRequest1DateTime
             End Get
             Set(ByVal value As InsDateTime)
-                SetFieldValue(m_ExportDataRequest1DateTime, value)
+                SetFieldValue2(m_ExportDataRequest1DateTime, value)
             End Set
         End Property
 
@@ -232,7 +232,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_ExportDataRequest2DateTime
             End Get
             Set(ByVal value As InsDateTime)
-                SetFieldValue(m_ExportDataRequest2DateTime, value)
+                SetFieldValue2(m_ExportDataRequest2DateTime, value)
             End Set
         End Property
 
@@ -241,7 +241,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_ImportDataAcknowledgement1DateTime
             End Get
             Set(ByVal value As InsDateTime)
-                SetFieldValue(m_ImportDataAcknowledgement1DateTime, value)
+                SetFieldValue2(m_ImportDataAcknowledgement1DateTime, value)
             End Set
         End Property
 
@@ -250,7 +250,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_ImportDataAcknowledgement2DateTime
             End Get
             Set(ByVal value As InsDateTime)
-                SetFieldValue(m_ImportDataAcknowledgement2DateTime, value)
+                SetFieldValue2(m_ImportDataAcknowledgement2DateTime, value)
             End Set
         End Property
 
@@ -259,7 +259,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_MetroProcessNumber
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_MetroProcessNumber, value)
+                SetFieldValue2(m_MetroProcessNumber, value)
             End Set
         End Property
 
@@ -268,7 +268,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_MetroConfirmNumber
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_MetroConfirmNumber, value)
+                SetFieldValue2(m_MetroConfirmNumber, value)
             End Set
         End Property
 
@@ -277,7 +277,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_RequesterUserId
             End Get
             Set(value As Integer)
-                SetFieldValue(m_RequesterUserId, value)
+                SetFieldValue2(m_RequesterUserId, value)
             End Set
         End Property
 
@@ -286,7 +286,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_PCAddedDate
             End Get
             Set(ByVal value As Date)
-                SetFieldValue(m_PCAddedDate, value)
+                SetFieldValue2(m_PCAddedDate, value)
             End Set
         End Property
 
@@ -295,7 +295,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_LastModifiedDate
             End Get
             Set(ByVal value As Date)
-                SetFieldValue(m_LastModifiedDate, value)
+                SetFieldValue2(m_LastModifiedDate, value)
             End Set
         End Property
 
@@ -450,7 +450,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_MetroTransmissionReportId
             End Get
             Set(ByVal value As IdValue)
-                SetFieldValue(m_MetroTransmissionReportId, value)
+                SetFieldValue2(m_MetroTransmissionReportId, value)
             End Set
         End Property
 
@@ -460,7 +460,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_MetroTransmissionId
             End Get
             Set(ByVal value As IdValue)
-                SetFieldValue(m_MetroTransmissionId, value)
+                SetFieldValue2(m_MetroTransmissionId, value)
             End Set
         End Property
 
@@ -469,7 +469,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_TransactionNumber
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_TransactionNumber, value)
+                SetFieldValue2(m_TransactionNumber, value)
             End Set
         End Property
 
@@ -478,7 +478,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_StatusDscr
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_StatusDscr, value)
+                SetFieldValue2(m_StatusDscr, value)
             End Set
         End Property
 
@@ -487,7 +487,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_UnusualStatusDescription
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_UnusualStatusDescription, value)
+                SetFieldValue2(m_UnusualStatusDescription, value)
             End Set
         End Property
 
@@ -496,7 +496,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_MetroRequestTypeId
             End Get
             Set(ByVal value As Byte)
-                SetFieldValue(m_MetroRequestTypeId, value)
+                SetFieldValue2(m_MetroRequestTypeId, value)
             End Set
         End Property
 
@@ -505,7 +505,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_CompletedDate
             End Get
             Set(ByVal value As InsDateTime)
-                SetFieldValue(m_CompletedDate, value)
+                SetFieldValue2(m_CompletedDate, value)
             End Set
         End Property
 
@@ -514,7 +514,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_MetroControlNumber
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_MetroControlNumber, value)
+                SetFieldValue2(m_MetroControlNumber, value)
             End Set
         End Property
 
@@ -523,7 +523,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_PCAddedDate
             End Get
             Set(ByVal value As Date)
-                SetFieldValue(m_PCAddedDate, value)
+                SetFieldValue2(m_PCAddedDate, value)
             End Set
         End Property
 
@@ -532,7 +532,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_LastModifiedDate
             End Get
             Set(ByVal value As Date)
-                SetFieldValue(m_LastModifiedDate, value)
+                SetFieldValue2(m_LastModifiedDate, value)
             End Set
         End Property
 
@@ -621,7 +621,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_MetroTransmissionReportId
             End Get
             Set(ByVal value As IdValue)
-                SetFieldValue(m_MetroTransmissionReportId, value)
+                SetFieldValue2(m_MetroTransmissionReportId, value)
             End Set
         End Property
 
@@ -631,7 +631,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_AttachmentId
             End Get
             Set(ByVal value As IdValue)
-                SetFieldValue(m_AttachmentId, value)
+                SetFieldValue2(m_AttachmentId, value)
             End Set
         End Property
 
@@ -640,7 +640,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_ImageLink
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_ImageLink, value)
+                SetFieldValue2(m_ImageLink, value)
             End Set
         End Property
 
@@ -649,7 +649,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_PCAddedDate
             End Get
             Set(ByVal value As Date)
-                SetFieldValue(m_PCAddedDate, value)
+                SetFieldValue2(m_PCAddedDate, value)
             End Set
         End Property
 
@@ -658,7 +658,7 @@ Namespace Objects.ThirdParty.Metro
                 Return m_LastModifiedDate
             End Get
             Set(ByVal value As Date)
-                SetFieldValue(m_LastModifiedDate, value)
+                SetFieldValue2(m_LastModifiedDate, value)
             End Set
         End Property
 
