@@ -933,7 +933,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
 
         Private parameterField() As ParameterType
 
-        Private typeField As CDFSubjectAddressTypeType
+        Private typeField As AddressTypeEnum
 
         Private refField As String
 
@@ -954,15 +954,15 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
 
         ''' <summary>
         ''' This enum attribute has no Specified flag, so it is always written. When unassigned it
-        ''' takes the first CDFSubjectAddressTypeType member. On read, an attribute value that
+        ''' takes the first AddressTypeEnum member. On read, an attribute value that
         ''' matches no member makes deserialization fail.
         ''' </summary>
         <System.Xml.Serialization.XmlAttributeAttribute()>
-        Public Property type() As CDFSubjectAddressTypeType
+        Public Property type() As AddressTypeEnum
             Get
                 Return Me.typeField
             End Get
-            Set(ByVal value As CDFSubjectAddressTypeType)
+            Set(ByVal value As AddressTypeEnum)
                 Me.typeField = value
                 Me.RaisePropertyChanged("type")
             End Set
