@@ -38,19 +38,6 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
     End Enum
 
     <Serializable(), XmlType([Namespace]:="urn:lnrisk:ws:wsinsurancerules:ruleplan@ver=1")>
-    Public Enum ClaimsHistoryEnum
-        Auto
-        [Property]
-    End Enum
-
-    <Serializable(), XmlType([Namespace]:="urn:lnrisk:ws:wsinsurancerules:ruleplan@ver=1")>
-    Public Enum ClaimRelationshipTypeEnum
-        Insured
-        Claimant
-        Other
-    End Enum
-
-    <Serializable(), XmlType([Namespace]:="urn:lnrisk:ws:wsinsurancerules:ruleplan@ver=1")>
     Public Enum ClaimPaymentDispositionEnum
         Paid
         Closed
@@ -65,32 +52,6 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
     End Enum
 
     <Serializable(), XmlType([Namespace]:="urn:lnrisk:ws:wsinsurancerules:ruleplan@ver=1")>
-    Public Enum ClaimAssociationIndicatorEnum
-        Subject
-        Risk
-        Vehicle
-    End Enum
-
-    <Serializable(), XmlType([Namespace]:="urn:lnrisk:ws:wsinsurancerules:ruleplan@ver=1")>
-    Public Enum CatastropheIndicatorEnum
-        Y
-        N
-    End Enum
-
-    <Serializable(), XmlType([Namespace]:="urn:lnrisk:ws:wsinsurancerules:ruleplan@ver=1")>
-    Public Enum ClaimMatchIndicatorEnum
-        Subject
-        Risk
-        Both
-    End Enum
-
-    <Serializable(), XmlType([Namespace]:="urn:lnrisk:ws:wsinsurancerules:ruleplan@ver=1")>
-    Public Enum ClaimAddressTypeEnum
-        Risk
-        Mailing
-    End Enum
-
-    <Serializable(), XmlType([Namespace]:="urn:lnrisk:ws:wsinsurancerules:ruleplan@ver=1")>
     Public Enum CauseOfLossEnum
         Fire
         Wind
@@ -102,12 +63,6 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
     End Enum
 
     <Serializable(), XmlType([Namespace]:="urn:lnrisk:ws:wsinsurancerules:ruleplan@ver=1")>
-    Public Enum ClassificationTypeEnum
-        Personal
-        Commercial
-    End Enum
-
-    <Serializable(), XmlType([Namespace]:="urn:lnrisk:ws:wsinsurancerules:ruleplan@ver=1")>
     Public Enum CardTypeEnum
         Revolving
         Installment
@@ -116,52 +71,10 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
     End Enum
 
     <Serializable(), XmlType([Namespace]:="urn:lnrisk:ws:wsinsurancerules:ruleplan@ver=1")>
-    Public Enum CDISAddressTypeEnum
-        Mailing
-        Risk
-        Garaging
-    End Enum
-
-    <Serializable(), XmlType([Namespace]:="urn:lnrisk:ws:wsinsurancerules:ruleplan@ver=1")>
     Public Enum CCProcessingSummaryStatus
         Complete
         [Partial]
         NotProcessed
-    End Enum
-
-    <Serializable(), XmlType([Namespace]:="urn:lnrisk:ws:wsinsurancerules:ruleplan@ver=1")>
-    Public Enum CDFPolicyStatusType
-        Active
-        Cancelled
-        Expired
-    End Enum
-
-    <Serializable(), XmlType([Namespace]:="urn:lnrisk:ws:wsinsurancerules:ruleplan@ver=1")>
-    Public Enum CCPolicyStatusType
-        Active
-        Cancelled
-        Expired
-    End Enum
-
-    <Serializable(), XmlType([Namespace]:="urn:lnrisk:ws:wsinsurancerules:ruleplan@ver=1")>
-    Public Enum CCPolicyTypeDefn
-        Auto
-        [Property]
-        Commercial
-    End Enum
-
-    <Serializable(), XmlType([Namespace]:="urn:lnrisk:ws:wsinsurancerules:ruleplan@ver=1")>
-    Public Enum CCRelationshipType
-        PolicyHolder
-        Driver
-        Other
-    End Enum
-
-    <Serializable(), XmlType([Namespace]:="urn:lnrisk:ws:wsinsurancerules:ruleplan@ver=1")>
-    Public Enum CCVehicleType
-        PrivatePassenger
-        Motorcycle
-        Other
     End Enum
 
 End Namespace

@@ -552,12 +552,12 @@ Namespace Objects.ThirdParty.LexisNexis
             ''' An enum cannot be Nothing, so TypeSpecified alone decides whether Type is written.
             ''' After reading XML that lacks the element, Type holds the enum's zero value.
             ''' </summary>
-            Private typeField As ClaimsHistoryEnum
-            Public Property Type() As ClaimsHistoryEnum
+            Private typeField As HistoryTypeEnum
+            Public Property Type() As HistoryTypeEnum
                 Get
                     Return Me.typeField
                 End Get
-                Set(value As ClaimsHistoryEnum)
+                Set(value As HistoryTypeEnum)
                     Me.typeField = value
                     Me.RaisePropertyChanged("Type")
                 End Set

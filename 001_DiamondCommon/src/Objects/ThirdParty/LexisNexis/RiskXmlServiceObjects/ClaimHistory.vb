@@ -21,7 +21,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
 
         Private claimsField() As Claim
 
-        Private typeField As ClaimsHistoryEnum
+        Private typeField As HistoryTypeEnum
 
         Private typeFieldSpecified As Boolean
 
@@ -46,12 +46,12 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
         ''' TypeSpecified.
         ''' </summary>
         <XmlElement(Order:=1)>
-        Public Property Type() As ClaimsHistoryEnum
+        Public Property Type() As HistoryTypeEnum
             Get
                 Return Me.typeField
             End Get
 
-            Set(value As ClaimsHistoryEnum)
+            Set(value As HistoryTypeEnum)
                 Me.typeField = value
                 Me.RaisePropertyChanged("Type")
             End Set

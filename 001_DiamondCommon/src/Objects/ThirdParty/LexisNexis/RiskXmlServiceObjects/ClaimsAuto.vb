@@ -400,7 +400,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
 		
 		Private genderFieldSpecified As Boolean
 		
-		Private relationshipField As ClaimRelationshipTypeEnum
+		Private relationshipField As RelationshipTypeEnum
 		
 		Private relationshipFieldSpecified As Boolean
 		
@@ -507,7 +507,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
 		End Property
 		
 		<System.Xml.Serialization.XmlElementAttribute(Order:=5)> _
-		Public Property Relationship() As ClaimRelationshipTypeEnum
+		Public Property Relationship() As RelationshipTypeEnum
 			Get
 				Return Me.relationshipField
 			End Get

@@ -97,7 +97,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
         ''' The same Specified pairing as Classification applies to this enum: it is written only
         ''' while RelationshipTypeSpecified is True.
         ''' </summary>
-        Private relationshipTypeField As ClaimRelationshipTypeEnum
+        Private relationshipTypeField As RelationshipTypeEnum
 
         Private relationshipTypeFieldSpecified As Boolean
 
@@ -444,7 +444,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
         End Property
 
         '''<remarks/>
-        Public Property RelationshipType() As ClaimRelationshipTypeEnum
+        Public Property RelationshipType() As RelationshipTypeEnum
             Get
                 Return Me.relationshipTypeField
             End Get

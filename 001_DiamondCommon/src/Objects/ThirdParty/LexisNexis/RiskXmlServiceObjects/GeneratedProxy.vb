@@ -29,7 +29,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
         
         Private scopeOfClaimFieldSpecified As Boolean
         
-        Private atFaultCatastropheIndicatorField As CatastropheIndicatorEnum
+        Private atFaultCatastropheIndicatorField As YesNo
         
         Private atFaultCatastropheIndicatorFieldSpecified As Boolean
         
@@ -47,7 +47,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
         
         Private latestPaymentDateField As Date
         
-        Private claimAssociationIndicatorField As ClaimAssociationIndicatorEnum
+        Private claimAssociationIndicatorField As NameAssociationIndicatorTypeEnum
         
         Private claimAssociationIndicatorFieldSpecified As Boolean
         
@@ -137,7 +137,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
         End Property
         
         <System.Xml.Serialization.XmlElementAttribute(Order:=1)>  _
-        Public Property AtFaultCatastropheIndicator() As CatastropheIndicatorEnum
+        Public Property AtFaultCatastropheIndicator() As YesNo
             Get
                 Return Me.atFaultCatastropheIndicatorField
             End Get
@@ -217,7 +217,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
         End Property
         
         <System.Xml.Serialization.XmlElementAttribute(Order:=6)>  _
-        Public Property ClaimAssociationIndicator() As ClaimAssociationIndicatorEnum
+        Public Property ClaimAssociationIndicator() As NameAssociationIndicatorTypeEnum
             Get
                 Return Me.claimAssociationIndicatorField
             End Get

@@ -569,7 +569,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
 
         Private claimsField() As PropertyClaim
 
-        Private typeField As ClaimsHistoryEnum
+        Private typeField As HistoryTypeEnum
 
         Private typeFieldSpecified As Boolean
 
@@ -593,7 +593,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
         ''' Type is dropped from the XML unless TypeSpecified is True. After a read, a False flag
         ''' means the element was absent and Type holds the enum's first value.
         ''' </summary>
-        Public Property Type() As ClaimsHistoryEnum
+        Public Property Type() As HistoryTypeEnum
             Get
                 Return Me.typeField
             End Get

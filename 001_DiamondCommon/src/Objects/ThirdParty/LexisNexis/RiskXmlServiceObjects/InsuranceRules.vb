@@ -378,7 +378,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
 		''' </summary>
 		Private claimsField() As ClaimsDiscovery
 		
-		Private typeField As ClaimsHistoryEnum
+		Private typeField As HistoryTypeEnum
 		
 		Private typeFieldSpecified As Boolean
 		
@@ -397,7 +397,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
 		
 		'''<remarks/>
 		<System.Xml.Serialization.XmlElementAttribute(Order:=1)>  _
-		Public Property Type() As ClaimsHistoryEnum
+		Public Property Type() As HistoryTypeEnum
 			Get
 				Return Me.typeField
 			End Get

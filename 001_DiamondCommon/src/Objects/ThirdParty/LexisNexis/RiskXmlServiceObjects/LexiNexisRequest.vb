@@ -217,7 +217,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
 
         Private provinceField As String
 
-        Private typeField As CDISAddressTypeEnum
+        Private typeField As AddressTypeEnum
 
         ''' <summary>
         ''' Address is a nested object. When it is Nothing, its element is omitted entirely.
@@ -381,11 +381,11 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
         ''' default value when Type was never set. Order 14 places it last, after Province.
         ''' </summary>
         <System.Xml.Serialization.XmlElementAttribute(Order:=14)> _
-        Public Property Type() As CDISAddressTypeEnum
+        Public Property Type() As AddressTypeEnum
             Get
                 Return Me.typeField
             End Get
-            Set(ByVal value As CDISAddressTypeEnum)
+            Set(ByVal value As AddressTypeEnum)
                 Me.typeField = value
                 Me.RaisePropertyChanged("Type")
             End Set

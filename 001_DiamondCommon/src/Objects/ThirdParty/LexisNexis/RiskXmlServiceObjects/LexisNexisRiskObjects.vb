@@ -589,7 +589,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
 
         Private idField As String
 
-        Private classificationField As ClassificationTypeEnum
+        Private classificationField As PolicyHolderClassificationEnum
 
         Private classificationFieldSpecified As Boolean
 
@@ -638,14 +638,14 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
         End Property
 
         ''' <summary>
-        ''' A text value that ClassificationTypeEnum does not define makes XmlSerializer throw while
+        ''' A text value that PolicyHolderClassificationEnum does not define makes XmlSerializer throw while
         ''' reading. The same holds for every enum-typed member in this class.
         ''' </summary>
-        Public Property Classification() As ClassificationTypeEnum
+        Public Property Classification() As PolicyHolderClassificationEnum
             Get
                 Return Me.classificationField
             End Get
-            Set(ByVal value As ClassificationTypeEnum)
+            Set(ByVal value As PolicyHolderClassificationEnum)
                 Me.classificationField = value
                 Me.RaisePropertyChanged("Classification")
             End Set

@@ -20,7 +20,7 @@ Public Class PolicyInfoType
     Inherits Object
     Implements System.ComponentModel.INotifyPropertyChanged
     
-    Private policyStatusField As CDFPolicyStatusType
+    Private policyStatusField As PolicyStatusEnum
     
     Private policyStatusFieldSpecified As Boolean
     
@@ -49,7 +49,7 @@ Public Class PolicyInfoType
     Private policyTypeField As String
     
     <XmlElement(Order:=0)>  _
-    Public Property PolicyStatus() As CDFPolicyStatusType
+    Public Property PolicyStatus() As PolicyStatusEnum
         Get
             Return Me.policyStatusField
         End Get

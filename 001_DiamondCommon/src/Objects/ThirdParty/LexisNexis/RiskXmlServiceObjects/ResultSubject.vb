@@ -69,7 +69,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
 
         Private individualAddressAssocIndicatorField As String
 
-        Private relationshipTypeField As ClaimRelationshipTypeEnum
+        Private relationshipTypeField As RelationshipTypeEnum
 
         Private relationshipTypeFieldSpecified As Boolean
 
@@ -411,12 +411,12 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
             End Set
         End Property
 
-        Public Property RelationshipType() As ClaimRelationshipTypeEnum
+        Public Property RelationshipType() As RelationshipTypeEnum
             Get
                 Return Me.relationshipTypeField
             End Get
 
-            Set(value As ClaimRelationshipTypeEnum)
+            Set(value As RelationshipTypeEnum)
                 Me.relationshipTypeField = value
                 Me.RaisePropertyChanged("RelationshipType")
             End Set

@@ -275,7 +275,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
         Inherits Object
         Implements System.ComponentModel.INotifyPropertyChanged
 
-        Private policyStatusField As CCPolicyStatusType
+        Private policyStatusField As PolicyStatusEnum
 
         Private policyStatusFieldSpecified As Boolean
 
@@ -317,12 +317,12 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
 
         Private policyNumberField As String
 
-        Private policyTypeField As CCPolicyTypeDefn
+        Private policyTypeField As PolicyTypeDefn
 
         Private policyTypeFieldSpecified As Boolean
 
         <XmlElement(Order:=0)> _
-        Public Property PolicyStatus() As CCPolicyStatusType
+        Public Property PolicyStatus() As PolicyStatusEnum
             Get
                 Return Me.policyStatusField
             End Get
@@ -585,7 +585,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
         End Property
 
         <XmlAttributeAttribute()> _
-        Public Property PolicyType() As CCPolicyTypeDefn
+        Public Property PolicyType() As PolicyTypeDefn
             Get
                 Return Me.policyTypeField
             End Get
@@ -634,7 +634,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
 
         Private policyHolderNameField As Name
 
-        Private policyHolderRelationshipField As CCRelationshipType
+        Private policyHolderRelationshipField As PolicyHolderRelationshipEnum
 
         Private policyHolderRelationshipFieldSpecified As Boolean
 
@@ -671,7 +671,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
         End Property
 
         <XmlElement(Order:=2)> _
-        Public Property PolicyHolderRelationship() As CCRelationshipType
+        Public Property PolicyHolderRelationship() As PolicyHolderRelationshipEnum
             Get
                 Return Me.policyHolderRelationshipField
             End Get
@@ -777,7 +777,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
 
         Private vehicleMakeField As String
 
-        Private vehicleTypeField As CCVehicleType
+        Private vehicleTypeField As VehicleTypeEnum
 
         Private vehicleTypeFieldSpecified As Boolean
 
@@ -827,7 +827,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
         End Property
 
         <XmlElement(Order:=3)> _
-        Public Property VehicleType() As CCVehicleType
+        Public Property VehicleType() As VehicleTypeEnum
             Get
                 Return Me.vehicleTypeField
             End Get

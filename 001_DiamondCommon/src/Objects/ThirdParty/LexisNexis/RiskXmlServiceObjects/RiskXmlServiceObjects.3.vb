@@ -310,7 +310,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
         ''' </summary>
         Private claimAddressField As AddressType
         
-        Private claimMatchIndicatorField As ClaimMatchIndicatorEnum
+        Private claimMatchIndicatorField As SearchMatchIndicatorEnum
         
         Private claimMatchIndicatorFieldSpecified As Boolean
         
@@ -331,7 +331,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
         
         Private historyFieldSpecified As Boolean
         
-        Private typeField As ClaimAddressTypeEnum
+        Private typeField As AddressTypeEnum
         
         Private typeFieldSpecified As Boolean
         
@@ -351,7 +351,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
         
         '''<remarks/>
         <System.xml.serialization.XmlElementAttribute(Order:=1)>  _
-        Public Property ClaimMatchIndicator() As ClaimMatchIndicatorEnum
+        Public Property ClaimMatchIndicator() As SearchMatchIndicatorEnum
             Get
                 Return Me.claimMatchIndicatorField
             End Get
@@ -440,7 +440,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
         
         '''<remarks/>
         <System.xml.serialization.XmlElementAttribute(Order:=5)>  _
-        Public Property Type() As ClaimAddressTypeEnum
+        Public Property Type() As AddressTypeEnum
             Get
                 Return Me.typeField
             End Get

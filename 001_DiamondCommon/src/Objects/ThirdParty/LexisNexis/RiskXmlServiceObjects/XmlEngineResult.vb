@@ -26,7 +26,7 @@ Public Class Claim
     
     Private scopeOfClaimFieldSpecified As Boolean
     
-    Private atFaultCatastropheIndicatorField As CatastropheIndicatorEnum
+    Private atFaultCatastropheIndicatorField As YesNo
     
     Private atFaultCatastropheIndicatorFieldSpecified As Boolean
     
@@ -40,7 +40,7 @@ Public Class Claim
     
     Private latestPaymentDateField As Date
     
-    Private claimAssociationIndicatorField As ClaimAssociationIndicatorEnum
+    Private claimAssociationIndicatorField As NameAssociationIndicatorTypeEnum
     
     Private claimAssociationIndicatorFieldSpecified As Boolean
     
@@ -133,7 +133,7 @@ Public Class Claim
     End Property
     
     <System.Xml.Serialization.XmlElementAttribute(Order:=1)>  _
-    Public Property AtFaultCatastropheIndicator() As CatastropheIndicatorEnum
+    Public Property AtFaultCatastropheIndicator() As YesNo
         Get
             Return Me.atFaultCatastropheIndicatorField
         End Get
@@ -218,7 +218,7 @@ Public Class Claim
     End Property
     
     <System.Xml.Serialization.XmlElementAttribute(Order:=6)>  _
-    Public Property ClaimAssociationIndicator() As ClaimAssociationIndicatorEnum
+    Public Property ClaimAssociationIndicator() As NameAssociationIndicatorTypeEnum
         Get
             Return Me.claimAssociationIndicatorField
         End Get
