@@ -11,6 +11,7 @@ Imports Diamond.Common.Objects.VehicleInfoLookup
 Imports Diamond.Common.Enums.ThirdParty.IIX
 Imports IIXMvr = Diamond.Common.Objects.ThirdParty.IIX.MVR
 Imports ClueAuto = Diamond.Common.Objects.ThirdParty.ReportObjects.CLUEPersonalAuto
+Imports Stubs
 
 Public Class ThirdPartyTests
 
