@@ -6,7 +6,7 @@ Namespace Global.Diamond.Common.Services.Interfaces
     ''' </summary>
     <System.ServiceModel.ServiceContract, System.ServiceModel.DataContractFormat> _
 Public Interface ISyncDiamondToComposer
-        Inherits Diamond.Common.Services.IServiceBaseWithIDisposable
+        Inherits Diamond.Common.Services.Interfaces.IServiceBaseWithIDisposable
 
 
         <System.ServiceModel.OperationContract()> _

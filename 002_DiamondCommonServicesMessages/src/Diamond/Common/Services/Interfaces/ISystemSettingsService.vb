@@ -8,7 +8,7 @@ Namespace Global.Diamond.Common.Services.Interfaces
     ''' </summary>
     <System.ServiceModel.ServiceContract(), System.ServiceModel.DataContractFormat()> _
     Public Interface ISystemSettingsService
-        Inherits Diamond.Common.Services.IServiceBaseWithIDisposable
+        Inherits Diamond.Common.Services.Interfaces.IServiceBaseWithIDisposable
 
 #Region "Save"
         ''' <summary>

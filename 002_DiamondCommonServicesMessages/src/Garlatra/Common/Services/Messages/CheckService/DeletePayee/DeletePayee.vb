@@ -1,11 +1,11 @@
 Imports Diamond.Common.Services.Messages
 Imports System.Runtime.Serialization
 Imports System.ServiceModel
-Imports Garlatra.Common.Objects
-Imports Garlatra.Common.Objects.Checks
+Imports Diamond.Common.Objects
+Imports Diamond.Common.Objects.Checks
 
 
-Namespace Global.Garlatra.Common.Services.Messages.CheckService.DeletePayee
+Namespace Global.Diamond.Common.Services.Messages.CheckService.DeletePayee
 
     ''' <summary>
     ''' Request for DeletePayee. It carries a name id and a collection of CheckPayee items.

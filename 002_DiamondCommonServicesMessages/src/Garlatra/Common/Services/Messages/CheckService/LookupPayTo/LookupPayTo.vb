@@ -1,13 +1,13 @@
 Imports Diamond.Common.Services.Messages
 Imports System.Runtime.Serialization
 Imports System.ServiceModel
-Imports Garlatra.Common.Enums
-Imports Garlatra.Common.Enums.Checks
-Imports Garlatra.Common.Objects
-Imports Garlatra.Common.Objects.Checks
+Imports Diamond.Common.Enums
+Imports Diamond.Common.Enums.Checks
+Imports Diamond.Common.Objects
+Imports Diamond.Common.Objects.Checks
 
 
-Namespace Global.Garlatra.Common.Services.Messages.CheckService.LookupPayTo
+Namespace Global.Diamond.Common.Services.Messages.CheckService.LookupPayTo
 
     ''' <summary>
     ''' Request for LookupPayTo. It carries a check id and a CheckPayeeLookup value.

@@ -1,11 +1,11 @@
 Imports Diamond.Common.Services.Messages
 Imports System.Runtime.Serialization
 Imports System.ServiceModel
-Imports Garlatra.Common.Objects
-Imports Garlatra.Common.Objects.Checks
+Imports Diamond.Common.Objects
+Imports Diamond.Common.Objects.Checks
 
 
-Namespace Global.Garlatra.Common.Services.Messages.CheckService.LookupPolicyPayTo
+Namespace Global.Diamond.Common.Services.Messages.CheckService.LookupPolicyPayTo
 
     ''' <summary>
     ''' Request for LookupPolicyPayTo. It identifies a policy by id and image number.

@@ -1,9 +1,9 @@
 Imports Diamond.Common.Services.Messages
 Imports System.Runtime.Serialization
 Imports System.ServiceModel
-Imports Garlatra.Common.Objects.Policy
+Imports Diamond.Common.Objects.Policy
 
-Namespace Global.Garlatra.Common.Services.Messages.CheckService.SavePayee
+Namespace Global.Diamond.Common.Services.Messages.CheckService.SavePayee
 
     ''' <summary>
     ''' Response for SavePayee. KnownType registers BillingAddressee with the serializer for this

@@ -1,10 +1,10 @@
 Imports Diamond.Common.Services.Messages
 Imports System.Runtime.Serialization
 Imports System.ServiceModel
-Imports Garlatra.Common.Objects
+Imports Diamond.Common.Objects
 
 
-Namespace Global.Garlatra.Common.Services.Messages.ClaimsConfigurationService.GetClaimAssignmentCatastropheTypes
+Namespace Global.Diamond.Common.Services.Messages.ClaimsConfigurationService.GetClaimAssignmentCatastropheTypes
 
     ''' <summary>
     ''' This request has no members of its own. Everything sent comes from RequestDataBase.

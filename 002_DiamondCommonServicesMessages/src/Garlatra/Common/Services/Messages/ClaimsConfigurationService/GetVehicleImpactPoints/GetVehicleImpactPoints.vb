@@ -1,10 +1,10 @@
 Imports Diamond.Common.Services.Messages
 Imports System.Runtime.Serialization
 Imports System.ServiceModel
-Imports Garlatra.Common.Objects.Claims.Configuration.Vehicle
+Imports Diamond.Common.Objects.Claims.Configuration.Vehicle
 
 
-Namespace Global.Garlatra.Common.Services.Messages.ClaimsConfigurationService.GetVehicleImpactPoints
+Namespace Global.Diamond.Common.Services.Messages.ClaimsConfigurationService.GetVehicleImpactPoints
 
     <DataContract>
     Public Class RequestData

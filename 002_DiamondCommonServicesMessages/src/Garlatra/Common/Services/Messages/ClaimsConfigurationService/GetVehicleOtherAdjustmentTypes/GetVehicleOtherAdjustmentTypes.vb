@@ -1,10 +1,10 @@
 Imports Diamond.Common.Services.Messages
 Imports System.Runtime.Serialization
 Imports System.ServiceModel
-Imports Garlatra.Common.Objects.Claims.Configuration.Vehicle
+Imports Diamond.Common.Objects.Claims.Configuration.Vehicle
 
 
-Namespace Global.Garlatra.Common.Services.Messages.ClaimsConfigurationService.GetVehicleOtherAdjustmentTypes
+Namespace Global.Diamond.Common.Services.Messages.ClaimsConfigurationService.GetVehicleOtherAdjustmentTypes
 
     ''' <summary>
     ''' This request has no members of its own. Everything sent comes from RequestDataBase.

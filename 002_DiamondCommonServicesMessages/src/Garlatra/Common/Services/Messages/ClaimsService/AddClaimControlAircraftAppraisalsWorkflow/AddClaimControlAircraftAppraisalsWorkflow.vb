@@ -1,11 +1,11 @@
 Imports Diamond.Common.Services.Messages
 Imports System.Runtime.Serialization
 Imports System.ServiceModel
-Imports Garlatra.Common.Objects
-Imports Garlatra.Common.Objects.Claims.ClaimControl
+Imports Diamond.Common.Objects
+Imports Diamond.Common.Objects.Claims.ClaimControl
 
 
-Namespace Global.Garlatra.Common.Services.Messages.ClaimsService.AddClaimControlAircraftAppraisalsWorkflow
+Namespace Global.Diamond.Common.Services.Messages.ClaimsService.AddClaimControlAircraftAppraisalsWorkflow
 
     ''' <summary>
     ''' Request for AddClaimControlAircraftAppraisalsWorkflow. It carries appraisals, a user and a

@@ -1,11 +1,11 @@
 Imports Diamond.Common.Services.Messages
 Imports System.Runtime.Serialization
 Imports System.ServiceModel
-Imports Garlatra.Common.Objects
-Imports Garlatra.Common.Objects.Claims.LossNotice
+Imports Diamond.Common.Objects
+Imports Diamond.Common.Objects.Claims.LossNotice
 
 
-Namespace Global.Garlatra.Common.Services.Messages.ClaimsService.AddLossNoticeAirportAppraisalsWorkflow
+Namespace Global.Diamond.Common.Services.Messages.ClaimsService.AddLossNoticeAirportAppraisalsWorkflow
 
     ''' <summary>
     ''' Request for AddLossNoticeAirportAppraisalsWorkflow. It carries loss notice appraisals, a

@@ -1,11 +1,11 @@
 Imports Diamond.Common.Services.Messages
 Imports System.Runtime.Serialization
 Imports System.ServiceModel
-Imports Garlatra.Common.Objects
-Imports Garlatra.Common.Objects.Claims
+Imports Diamond.Common.Objects
+Imports Diamond.Common.Objects.Claims
 
 
-Namespace Global.Garlatra.Common.Services.Messages.ClaimsService.AddManualCoverageIssues
+Namespace Global.Diamond.Common.Services.Messages.ClaimsService.AddManualCoverageIssues
 
     ''' <summary>
     ''' Request for AddManualCoverageIssues. It carries a claim control id and the issues to add.
