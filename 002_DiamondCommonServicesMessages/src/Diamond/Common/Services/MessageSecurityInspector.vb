@@ -277,10 +277,10 @@ Namespace Global.Diamond.Common.Services
         Private Shared Function GetPrincipalFromJWT(token As String, publicKey As String, utils As DevelopUtils) As System.Security.Claims.ClaimsPrincipal
             Try
                 Dim publicKeyBuffer = System.Convert.FromBase64String(publicKey)
-                Dim tokenHandler As New System.IdentityModel.Tokens.JwtSecurityTokenHandler()
-                Dim validationToken As System.IdentityModel.Tokens.SecurityToken = Nothing
+                Dim tokenHandler As New System.IdentityModel.Tokens.Jwt.JwtSecurityTokenHandler()
+                Dim validationToken As Microsoft.IdentityModel.Tokens.SecurityToken = Nothing
 
-                Dim validatedPrincipal = tokenHandler.ValidateToken(token, New System.IdentityModel.Tokens.TokenValidationParameters() With {.ValidIssuer = "Diamond", .ValidAudience = ConfigurationManager.AppSettings("ida:Audience"), .IssuerSigningKey = New System.IdentityModel.Tokens.X509SecurityKey(New System.Security.Cryptography.X509Certificates.X509Certificate2(publicKeyBuffer))}, validationToken)
+                Dim validatedPrincipal = tokenHandler.ValidateToken(token, New Microsoft.IdentityModel.Tokens.TokenValidationParameters() With {.ValidIssuer = "Diamond", .ValidAudience = ConfigurationManager.AppSettings("ida:Audience"), .IssuerSigningKey = New Microsoft.IdentityModel.Tokens.X509SecurityKey(New System.Security.Cryptography.X509Certificates.X509Certificate2(publicKeyBuffer))}, validationToken)
                 If validatedPrincipal Is Nothing Then
                     utils.DiamondSecurityTokenErrorMessage = "The trusted security token in the request did not contain a valid security principal."
                 End If

@@ -7,6 +7,10 @@ Partial Public Class AdministrationServiceProxy
     Inherits ProxyBase
     Implements IAdministrationService
 
+    Protected Overrides Function GetBusinessObject(ByVal methodName As String) As Object
+        Return GetBusinessObjectInternal(Of IAdministrationService)("AdministrationService", "Diamond.Services", "Diamond.Services.AdministrationService", methodName, New Type() {})
+    End Function
+
 #Region " Agency Book Transfer "
 
 #Region " Agency Book Transfer Policies "

@@ -10,6 +10,10 @@ Namespace Global.Diamond.Common.Services.Proxies
         Inherits ProxyBase
         Implements IClaimsService
 
+        Protected Overrides Function GetBusinessObject(ByVal methodName As String) As Object
+            Return GetBusinessObjectInternal(Of IClaimsService)("ClaimsService", "Diamond.Services", "Diamond.Services.ClaimsService", methodName, New Type() {})
+        End Function
+
 #Region "IClaimsService Implementation"
 
 #Region "Repair Shop"

@@ -243,8 +243,8 @@ Namespace Global.Diamond.Common.Services.Proxies
         ''' </summary>
         Private Shared Function GenerateTrustedToken(ByVal diamondSecurityToken As DiamondSecurityToken) As String
             Dim now As Date = Date.UtcNow
-            Dim tokenHandler As New IdentityModel.Tokens.JwtSecurityTokenHandler()
-            Dim securityTokenDescriptor As New SecurityTokenDescriptor
+            Dim tokenHandler As New System.IdentityModel.Tokens.Jwt.JwtSecurityTokenHandler()
+            Dim securityTokenDescriptor As New Microsoft.IdentityModel.Tokens.SecurityTokenDescriptor
 
             Dim wsFedAudience As String
             Dim audienceValue As String = ConfigurationManager.AppSettings("ida:Audience")
@@ -264,13 +264,13 @@ Namespace Global.Diamond.Common.Services.Proxies
                     New Claim("http://schemas.xmlsoap.org/ws/2005/05/identity/claims/name", If(ClaimsPrincipal.Current.Identity.Name, String.Empty)),
                     New Claim("DiamondSecurityToken", diamondSecurityToken.ToJSON())}
                 )
-                    .TokenIssuerName = "Diamond"
-                    .AppliesToAddress = wsFedAudience
+                    .Issuer = "Diamond"
+                    .Audience = wsFedAudience
                     ' Valid from 24 hours before issue to 6 days after. For example, a token
                     ' issued at noon on a Monday is valid from noon Sunday to noon the following
                     ' Sunday.
-                    .Lifetime = New IdentityModel.Protocols.WSTrust.Lifetime(now.AddHours(-24), now.AddDays(6))
-                    .SigningCredentials = New Tokens.X509SigningCredentials(digitalSigningCertificate)
+                    .NotBefore = now.AddHours(-24) : .Expires = now.AddDays(6)
+                    .SigningCredentials = New Microsoft.IdentityModel.Tokens.X509SigningCredentials(digitalSigningCertificate)
                 End With
             Else
                 ' With no Diamond token, only the name claim is written.
@@ -279,13 +279,13 @@ Namespace Global.Diamond.Common.Services.Proxies
                     .Subject = New ClaimsIdentity(New Claim() {
                     New Claim("http://schemas.xmlsoap.org/ws/2005/05/identity/claims/name", If(ClaimsPrincipal.Current.Identity.Name, String.Empty))}
                 )
-                    .TokenIssuerName = "Diamond"
-                    .AppliesToAddress = wsFedAudience
-                    .Lifetime = New IdentityModel.Protocols.WSTrust.Lifetime(now.AddHours(-24), now.AddDays(6))
-                    .SigningCredentials = New Tokens.X509SigningCredentials(digitalSigningCertificate)
+                    .Issuer = "Diamond"
+                    .Audience = wsFedAudience
+                    .NotBefore = now.AddHours(-24) : .Expires = now.AddDays(6)
+                    .SigningCredentials = New Microsoft.IdentityModel.Tokens.X509SigningCredentials(digitalSigningCertificate)
                 End With
             End If
-            Dim securityToken = CType(tokenHandler.CreateToken(securityTokenDescriptor), System.IdentityModel.Tokens.JwtSecurityToken)
+            Dim securityToken = CType(tokenHandler.CreateToken(securityTokenDescriptor), System.IdentityModel.Tokens.Jwt.JwtSecurityToken)
             Dim tokenString = tokenHandler.WriteToken(securityToken)
             Return tokenString
         End Function
@@ -405,15 +405,15 @@ Namespace Global.Diamond.Common.Services.Proxies
                 Return Nothing
             End If
 
-            Dim securityTokenHandler = New JwtSecurityTokenHandler()
-            Dim validatedSecurityToken As System.IdentityModel.Tokens.SecurityToken = Nothing
+            Dim securityTokenHandler = New System.IdentityModel.Tokens.Jwt.JwtSecurityTokenHandler()
+            Dim validatedSecurityToken As Microsoft.IdentityModel.Tokens.SecurityToken = Nothing
 
-            Dim validationParameters As IdentityModel.Tokens.TokenValidationParameters = New IdentityModel.Tokens.TokenValidationParameters()
+            Dim validationParameters As New Microsoft.IdentityModel.Tokens.TokenValidationParameters()
             validationParameters.ValidIssuer = "Diamond"
             validationParameters.ValidAudience = ConfigurationManager.AppSettings("ida:Audience")
             ' The setting holds a base64 certificate. Bad base64 throws here, outside the try
             ' below, so that error reaches the caller.
-            validationParameters.IssuerSigningKey = New System.IdentityModel.Tokens.X509SecurityKey(New Security.Cryptography.X509Certificates.X509Certificate2(Convert.FromBase64String(environmentDigitalSignatureValidationPublicKey)))
+            validationParameters.IssuerSigningKey = New Microsoft.IdentityModel.Tokens.X509SecurityKey(New Security.Cryptography.X509Certificates.X509Certificate2(Convert.FromBase64String(environmentDigitalSignatureValidationPublicKey)))
 
 
             Dim validatedClaimsPrincipal As ClaimsPrincipal = Nothing

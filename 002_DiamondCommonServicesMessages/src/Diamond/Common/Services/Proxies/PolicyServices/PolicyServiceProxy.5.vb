@@ -22,7 +22,7 @@ Namespace Global.Diamond.Common.Services.Proxies.PolicyServices
         ''' Only the synchronous form of the interface is served by this proxy. This Begin method
         ''' always throws and is hidden from editor listings.
         ''' </summary>
-        <Diagnostics.CodeAnalysis.SuppressMessage("Microsoft.Design", "CA1023")> _
+        <System.Diagnostics.CodeAnalysis.SuppressMessage("Microsoft.Design", "CA1023")> _
         <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)> _
         Public Function BeginLoadOutsideAuditorList(request As LoadOutsideAuditorList.Request, callback As System.AsyncCallback, [object] As Object) As System.IAsyncResult Implements IPolicyService.BeginLoadOutsideAuditorList
             Throw New NotImplementedException()
@@ -32,7 +32,7 @@ Namespace Global.Diamond.Common.Services.Proxies.PolicyServices
         ''' The matching End method always throws as well, so no asynchronous round trip is possible
         ''' through this class.
         ''' </summary>
-        <Diagnostics.CodeAnalysis.SuppressMessage("Microsoft.Design", "CA1023")> _
+        <System.Diagnostics.CodeAnalysis.SuppressMessage("Microsoft.Design", "CA1023")> _
         <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)> _
         Public Function EndLoadOutsideAuditorList(e As IAsyncResult) As LoadOutsideAuditorList.Response Implements IPolicyService.EndLoadOutsideAuditorList
             Throw New NotImplementedException()
