@@ -367,6 +367,11 @@ Namespace Enums
             <EnumMember(Value:="17"), Description("Agent Transaction Email")> AgentTransactionEmail = 17
             <EnumMember(Value:="18"), Description("Agent Change Password Confirmation")> AgentChangePasswordConfirmation = 18
             <EnumMember(Value:="19"), Description("Multi-factor Authentication")> MultifactorAuthentication = 19
+            <EnumMember(Value:="20")> ChangeSponsor = 20
+            <EnumMember(Value:="21")> ChangeVendorAccount = 21
+            <EnumMember(Value:="22")> ChangeVendorConnection = 22
+            <EnumMember(Value:="23")> ThirdPartyDownloadBatchFailureAlert = 23
+            <EnumMember(Value:="24")> ThirdPartyDownloadConnectorNeedsPassword = 24
         End Enum
     End Namespace
 #End Region

@@ -776,6 +776,14 @@ Namespace Objects
             End If
         End Sub
 
+        ''' <summary>
+        ''' For setters that store the field themselves: a value that differs from the old one
+        ''' raises IsChanged, as SetFieldValue does.
+        ''' </summary>
+        Protected Sub SetModified(Of T)(ByVal oldValue As T, ByVal newValue As T, ByVal propertyName As String)
+            If Not Object.Equals(oldValue, newValue) Then IsChanged = True
+        End Sub
+
         Protected Sub SetFieldValue2(Of FieldType)(ByRef field As FieldType, ByVal value As FieldType, <CallerMemberName> Optional ByVal propertyName As String = Nothing, Optional ByVal propertySetsIsChanged As Boolean = True)
             ' When propertyName is omitted, CallerMemberName fills it with the calling property's
             ' name.

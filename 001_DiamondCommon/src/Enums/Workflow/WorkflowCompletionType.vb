@@ -10,5 +10,6 @@ Namespace Enums.Workflow
         <EnumMember(Value:="0")> NotApplicable = 0
         <EnumMember(Value:="1")> Completed = 1
         <EnumMember(Value:="2")> System = 2
+        <EnumMember(Value:="3")> ExpiredCompleted = 3
     End Enum
 End Namespace
