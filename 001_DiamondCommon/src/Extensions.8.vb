@@ -61,6 +61,7 @@ Partial Public Module Extensions
     Return result
   End Function
 
+  <Runtime.CompilerServices.Extension>
   Public Function FindAssembly(domain As AppDomain, searchFunction As Func(Of Assembly, Boolean)) As Assembly
     Return Find(Of Assembly)(domain.GetAssemblies(), searchFunction)
   End Function
@@ -69,12 +70,14 @@ Partial Public Module Extensions
     Return domain.GetAssemblies().Where(searchFunction)
   End Function
 
+  <Runtime.CompilerServices.Extension>
   Public Function GetAssemblyByName(domain As AppDomain, name As String) As Assembly
     ' This is an exact, case-sensitive comparison, and the first loaded assembly that matches
     ' wins.
     Return FindAssembly(domain, Function(x As Assembly) GetFriendlyName(x) = name)
   End Function
 
+  <Runtime.CompilerServices.Extension>
   Public Function GetFriendlyName(assembly As Assembly) As String
     ' This takes the text before the first comma of FullName, so "MyLib, Culture=neutral" gives
     ' "MyLib".

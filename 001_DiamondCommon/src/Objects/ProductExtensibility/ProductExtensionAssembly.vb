@@ -75,6 +75,21 @@ Namespace Objects.ProductExtensibility
         <DataMember(Name:="Paths", EmitDefaultValue:=False)>
         Protected m_Paths As List(Of String)
 
+        <DataMember(Name:="Classes", EmitDefaultValue:=False)>
+        Protected m_Classes As InsCollection(Of ProductExtensionClass)
+
+        <DataMember(Name:="Containers", EmitDefaultValue:=False)>
+        Protected m_Containers As InsCollection(Of ProductExtensionContainer)
+
+        <DataMember(Name:="References", EmitDefaultValue:=False)>
+        Protected m_References As InsCollection(Of ProductExtensionReference)
+
+        <DataMember(Name:="ImportStatements", EmitDefaultValue:=False)>
+        Protected m_ImportStatements As InsCollection(Of ProductExtensionImport)
+
+        <DataMember(Name:="Dependencies", EmitDefaultValue:=False)>
+        Protected m_Dependencies As InsCollection(Of ProductExtensionAssembly)
+
         Private Shared ReadOnly ProductExtensions As ConcurrentDictionary(Of String,
                                                                             CompiledAssembly) =
                 New ConcurrentDictionary(Of String, CompiledAssembly)(StringComparer.OrdinalIgnoreCase)

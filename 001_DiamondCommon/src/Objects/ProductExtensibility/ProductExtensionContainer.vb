@@ -49,6 +49,12 @@ Namespace Objects.ProductExtensibility
         <DataField("comments"), DataMember(EmitDefaultValue:=False)> Public Comments As String
         <DataField("container_file_name"), DataMember(EmitDefaultValue:=False)> Public FileName As String
 
+        <DataMember(Name:="Methods", EmitDefaultValue:=False)> Private m_Methods As InsCollection(Of ProductExtensionMethod)
+        <DataMember(Name:="Members", EmitDefaultValue:=False)> Private m_Members As InsCollection(Of ProductExtensionMember)
+        <DataMember(Name:="Containers", EmitDefaultValue:=False)> Private m_Containers As InsCollection(Of ProductExtensionContainer)
+        <DataMember(Name:="ImportStatements", EmitDefaultValue:=False)> Private m_ImportStatements As InsCollection(Of ProductExtensionImport)
+        <DataMember(Name:="Attributes", EmitDefaultValue:=False)> Private m_Attributes As InsCollection(Of ProductExtensionAttribute)
+
         ''' <summary>
         ''' Clearing these fields lets the property getters create the collections on first access.
         ''' </summary>

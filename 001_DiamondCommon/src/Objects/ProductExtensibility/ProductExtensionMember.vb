@@ -28,6 +28,7 @@ Namespace Objects.ProductExtensibility
         <DataMember(EmitDefaultValue:=False), DataField("set_method_content")> Public SetMethodContent As String
         <DataField("comments"), DataMember(EmitDefaultValue:=False)> Public Comments As String
         <DataField("interfaces"), DataMember(EmitDefaultValue:=False)> Public Interfaces As String
+        <DataMember(Name:="Attributes", EmitDefaultValue:=False)> Private m_Attributes As InsCollection(Of ProductExtensionAttribute)
 
 
         Public Sub New()

@@ -329,7 +329,7 @@ Namespace Objects.ProductExtensibility.Generation
                         ' A member counts as a property when its Modifiers contain "property" in
                         ' any case. Otherwise it is an enum value inside an enumeration, or a
                         ' plain member.
-                        Dim memberType As MemberType = If(member.Modifiers.ToLowerInvariant.Contains("property"), MemberType.Property, If(IsEnum, MemberType.Enumeratiom, MemberType.Member))
+                        Dim memberType As MemberType = If(member.Modifiers.ToLowerInvariant.Contains("property"), MemberType.Property, If(IsEnum, MemberType.Enum, MemberType.Other))
 
                         If member.Attributes.SafeCount > 0 Then
                             .AppendLine(GenerateAttributes(member.Attributes))
