@@ -142,7 +142,7 @@ Public Class CoreTests
         Assert.Equal(44, entity.Phones(1).Extension)
         Assert.Equal("(317)555-0108", InsObjectBase.ParseToValue(entity, "Phones(1).Number"))
 
-        Dim made = InsObjectBase.CreateClassDynamically("Diamond.Common", "Objects.Phone", True, Nothing)
+        Dim made = InsObjectBase.CreateClassDynamically("Diamond.Common.Objects", "Phone", True, Nothing)
         Assert.IsType(Of Phone)(made)
     End Sub
 
