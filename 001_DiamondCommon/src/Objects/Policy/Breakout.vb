@@ -121,7 +121,7 @@ Namespace Objects.Policy
                 If m_Children Is Nothing Then
                     ' Built once and cached. It wraps MyBase.Children, so the base class's
                     ' children stay registered alongside BreakoutDetails.
-                    m_Children = New Common.Children(Of Breakout)(MyBase.Children)
+                    m_Children = New Children(Of Breakout)(MyBase.Children)
                     ' The getter and setter lambdas let code working through Children read or
                     ' replace the detail collection by the name "BreakoutDetails".
                     m_Children.Add(Of InsCollection(Of BreakoutDetails))( _

@@ -2646,7 +2646,7 @@ Namespace Objects.Policy
                 Return Me.m_DriverExtendedNonOwned
             End Get
             Set(ByVal Value As DriverExtendedNonOwned)
-                Me.SetFieldValue(Of DriverExtendedNonOwned)(Me.m_DriverExtendedNonOwned, Value, "DriverExtendedNonOwned", exludeFromIsChangedLogic:=False)
+                Me.SetFieldValue(Of DriverExtendedNonOwned)(Me.m_DriverExtendedNonOwned, Value, "DriverExtendedNonOwned", propertySetsIsChanged:=True)
             End Set
         End Property
 
@@ -2973,7 +2973,7 @@ Namespace Objects.Policy
                 Return Me.m_Coverages
             End Get
             Set(ByVal Value As InsCollection(Of Coverage))
-                Me.SetFieldValue(Of InsCollection(Of Coverage))(Me.m_Coverages, Value, "Coverages", exludeFromIsChangedLogic:=False)
+                Me.SetFieldValue(Of InsCollection(Of Coverage))(Me.m_Coverages, Value, "Coverages", propertySetsIsChanged:=True)
             End Set
         End Property
 
@@ -2986,7 +2986,7 @@ Namespace Objects.Policy
                 Return Me.m_Modifiers
             End Get
             Set(ByVal Value As InsCollection(Of Modifier))
-                Me.SetFieldValue(Of InsCollection(Of Modifier))(Me.m_Modifiers, Value, "Modifiers", exludeFromIsChangedLogic:=False)
+                Me.SetFieldValue(Of InsCollection(Of Modifier))(Me.m_Modifiers, Value, "Modifiers", propertySetsIsChanged:=True)
             End Set
         End Property
 
@@ -2998,7 +2998,7 @@ Namespace Objects.Policy
                 Return Me.m_FilingInformation
             End Get
             Set(ByVal Value As FilingInfo)
-                Me.SetFieldValue(Of FilingInfo)(Me.m_FilingInformation, Value, "FilingInformation", exludeFromIsChangedLogic:=False)
+                Me.SetFieldValue(Of FilingInfo)(Me.m_FilingInformation, Value, "FilingInformation", propertySetsIsChanged:=True)
             End Set
         End Property
 
@@ -3008,7 +3008,7 @@ Namespace Objects.Policy
                 Return Me.m_FilingHistories
             End Get
             Set(ByVal Value As InsCollection(Of FilingHistory))
-                Me.SetFieldValue(Of InsCollection(Of FilingHistory))(Me.m_FilingHistories, Value, "FilingHistories", exludeFromIsChangedLogic:=False)
+                Me.SetFieldValue(Of InsCollection(Of FilingHistory))(Me.m_FilingHistories, Value, "FilingHistories", propertySetsIsChanged:=True)
             End Set
         End Property
 
@@ -3018,7 +3018,7 @@ Namespace Objects.Policy
                 Return Me.m_AccidentViolations
             End Get
             Set(ByVal Value As InsCollection(Of AccidentViolation))
-                Me.SetFieldValue(Of InsCollection(Of AccidentViolation))(Me.m_AccidentViolations, Value, "AccidentViolations", exludeFromIsChangedLogic:=False)
+                Me.SetFieldValue(Of InsCollection(Of AccidentViolation))(Me.m_AccidentViolations, Value, "AccidentViolations", propertySetsIsChanged:=True)
             End Set
         End Property
 
@@ -3028,7 +3028,7 @@ Namespace Objects.Policy
                 Return Me.m_CoverageRatingVersions
             End Get
             Set(ByVal Value As InsCollection(Of CoverageRatingVersion))
-                Me.SetFieldValue(Of InsCollection(Of CoverageRatingVersion))(Me.m_CoverageRatingVersions, Value, "CoverageRatingVersions", exludeFromIsChangedLogic:=False)
+                Me.SetFieldValue(Of InsCollection(Of CoverageRatingVersion))(Me.m_CoverageRatingVersions, Value, "CoverageRatingVersions", propertySetsIsChanged:=True)
             End Set
         End Property
 
@@ -3060,7 +3060,7 @@ Namespace Objects.Policy
                 Return Me.m_PolicyUnderwritings
             End Get
             Set(ByVal Value As InsCollection(Of PolicyUnderwriting))
-                Me.SetFieldValue(Of InsCollection(Of PolicyUnderwriting))(Me.m_PolicyUnderwritings, Value, "PolicyUnderwritings", exludeFromIsChangedLogic:=False)
+                Me.SetFieldValue(Of InsCollection(Of PolicyUnderwriting))(Me.m_PolicyUnderwritings, Value, "PolicyUnderwritings", propertySetsIsChanged:=True)
             End Set
         End Property
 
@@ -3072,7 +3072,7 @@ Namespace Objects.Policy
                 Return Me.m_TieringInformation
             End Get
             Set(ByVal Value As TieringInformation)
-                Me.SetFieldValue(Of TieringInformation)(Me.m_TieringInformation, Value, "TieringInformation", exludeFromIsChangedLogic:=False)
+                Me.SetFieldValue(Of TieringInformation)(Me.m_TieringInformation, Value, "TieringInformation", propertySetsIsChanged:=True)
             End Set
         End Property
 
@@ -3084,7 +3084,7 @@ Namespace Objects.Policy
                 Return Me.m_Employment
             End Get
             Set(ByVal Value As Employment)
-                Me.SetFieldValue(Of Employment)(Me.m_Employment, Value, "Employment", exludeFromIsChangedLogic:=False)
+                Me.SetFieldValue(Of Employment)(Me.m_Employment, Value, "Employment", propertySetsIsChanged:=True)
             End Set
         End Property
 
@@ -3097,7 +3097,7 @@ Namespace Objects.Policy
                 Return Me.m_LossHistories
             End Get
             Set(ByVal Value As InsCollection(Of LossHistory))
-                Me.SetFieldValue(Of InsCollection(Of LossHistory))(Me.m_LossHistories, Value, "LossHistories", exludeFromIsChangedLogic:=False)
+                Me.SetFieldValue(Of InsCollection(Of LossHistory))(Me.m_LossHistories, Value, "LossHistories", propertySetsIsChanged:=True)
             End Set
         End Property
 
@@ -3112,7 +3112,7 @@ Namespace Objects.Policy
                 Return Me.m_ThirdPartyData
             End Get
             Set(ByVal Value As ThirdParty.ThirdPartyData)
-                Me.SetFieldValue(Of ThirdParty.ThirdPartyData)(Me.m_ThirdPartyData, Value, "ThirdPartyData", exludeFromIsChangedLogic:=False)
+                Me.SetFieldValue(Of ThirdParty.ThirdPartyData)(Me.m_ThirdPartyData, Value, "ThirdPartyData", propertySetsIsChanged:=True)
             End Set
         End Property
 

@@ -2148,7 +2148,7 @@ Namespace Objects.Policy
                         .Add(Of PolicyHolder)("PolicyHolder", Function(x) x.PolicyHolder, Sub(x, y) x.PolicyHolder = y)
                         .Add(Of PolicyHolder)("PolicyHolder2", Function(x) x.PolicyHolder2, Sub(x, y) x.PolicyHolder2 = y)
                         .Add(Of BillingAddressee)("BillingAddressee", Function(x) x.BillingAddressee, Sub(x, y) x.BillingAddressee = y)
-                        .Add(Of AgencyBookTransfer)("Agency", Function(x) x.AgencyBookTransfer, Sub(x, y) x.AgencyBookTransfer = y)
+                        .Add(Of Agency.AgencyBookTransfer)("AgencyBookTransfer", Function(x) x.AgencyBookTransfer, Sub(x, y) x.AgencyBookTransfer = y)
                         .Add(Of Agency.Agency)("Agency", Function(x) x.Agency, Sub(x, y) x.Agency = y)
                         .Add(Of Company)("Company", Function(x) x.Company, Sub(x, y) x.Company = y)
                         .Add(Of InsCollection(Of AdditionalPolicyHolder))("AdditionalPolicyHolders", Function(x) x.AdditionalPolicyHolders, Sub(x, y) x.AdditionalPolicyHolders = y)

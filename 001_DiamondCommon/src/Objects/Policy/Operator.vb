@@ -199,6 +199,10 @@ Namespace Objects.Policy
         ''' </summary>
         <NonSerialized>
         Private m_Children As Children(Of [Operator])
+        <DataMember(Name:="AccidentsViolations", EmitDefaultValue:=False)>
+        Protected m_AccidentsViolations As InsCollection(Of AccidentViolation)
+        <DataMember(Name:="LossHistories", EmitDefaultValue:=False)>
+        Protected m_LossHistories As InsCollection(Of LossHistory)
 #End Region
 
 #Region "Properties"

@@ -55,7 +55,7 @@ Namespace Objects.Policy
             Get
                 ' Created on first read so callers never get Nothing. That read assigns the field
                 ' directly, without going through SetFieldValue.
-                If m_OtherMemberNum Is Nothing Then m_OtherMemberNum = New Common.IdValue
+                If m_OtherMemberNum Is Nothing Then m_OtherMemberNum = New IdValue
                 Return m_OtherMemberNum
             End Get
             Set(ByVal value As IdValue)
@@ -81,7 +81,7 @@ Namespace Objects.Policy
         Public Property PackageUnitNum() As IdValue Implements IPDetObjWithPackageUnitNum.PackageUnitNum
             Get
                 ' Created on first read like UnitNum, so a read never returns Nothing.
-                If m_PackageUnitNum Is Nothing Then m_PackageUnitNum = New Common.IdValue
+                If m_PackageUnitNum Is Nothing Then m_PackageUnitNum = New IdValue
                 Return m_PackageUnitNum
             End Get
             Set(ByVal value As IdValue)
@@ -153,7 +153,7 @@ Namespace Objects.Policy
                     ' Built on the base class children so those stay registered alongside Name.
                     m_Children = New Children(Of OtherMembersHousehold)(MyBase.Children)
 
-                    m_Children.Add(Of Common.Name)("Name", Function(x) x.Name, Sub(x, value) x.Name = value)
+                    m_Children.Add(Of Name)("Name", Function(x) x.Name, Sub(x, value) x.Name = value)
 
                 End If
                 Return m_Children

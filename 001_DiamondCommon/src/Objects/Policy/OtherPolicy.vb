@@ -75,7 +75,8 @@ Namespace Objects.Policy
 
 		Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
 			Get
-				Return Me.GetIdValue(m_OtherPolicyNum)
+				If m_OtherPolicyNum Is Nothing Then m_OtherPolicyNum = New IdValue()
+				Return m_OtherPolicyNum
 			End Get
 			Set(ByVal value As IdValue)
 				Me.SetFieldValue(Of IdValue)(Me.m_OtherPolicyNum, value, "OtherPolicyNum")

@@ -101,7 +101,8 @@ Namespace Objects.Policy
 
 		Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
 			Get
-				Return Me.GetIdValue(m_OtherStructuresIncreasedLimitsNum)
+				If m_OtherStructuresIncreasedLimitsNum Is Nothing Then m_OtherStructuresIncreasedLimitsNum = New IdValue()
+				Return m_OtherStructuresIncreasedLimitsNum
 			End Get
 			Set(ByVal value As IdValue)
 				Me.SetFieldValue(Of IdValue)(Me.m_OtherStructuresIncreasedLimitsNum, value, "OtherStructuresIncreasedLimitsNum")
@@ -135,7 +136,8 @@ Namespace Objects.Policy
 
 		Public Property PackageUnitNum() As IdValue Implements Interfaces.IPDetObjWithPackageUnitNum.PackageUnitNum
 			Get
-				Return Me.GetIdValue(m_PackageUnitNum)
+				If m_PackageUnitNum Is Nothing Then m_PackageUnitNum = New IdValue()
+				Return m_PackageUnitNum
 			End Get
 			Set(ByVal value As IdValue)
 				Me.SetFieldValue(Of IdValue)(Me.m_PackageUnitNum, value, "PackageUnitNum")

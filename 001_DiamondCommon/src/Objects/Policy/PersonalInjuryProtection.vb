@@ -65,7 +65,7 @@ Namespace Objects.Policy
                 If m_Children Is Nothing Then
                     m_Children = New Children(Of PersonalInjuryProtection)(MyBase.Children)
 
-                    m_Children.Add(Of Common.Name)("Name", Function(x) x.Name, Sub(x, value) x.Name = value)
+                    m_Children.Add(Of Name)("Name", Function(x) x.Name, Sub(x, value) x.Name = value)
 
                 End If
                 Return m_Children

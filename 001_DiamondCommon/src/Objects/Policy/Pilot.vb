@@ -45,7 +45,7 @@ Namespace Objects.Policy
         ''' may be empty.
         ''' </summary>
         Public Function GetCoverageCodeIds() As Integer() Implements IPDetObjWithCoverages.GetCoverageCodeIds
-            Return GenerateCoverageCodeIds(Me.Coverages)
+            Return InsObjectBase.GenerateCoverageCodeIds(Me.Coverages)
         End Function
 
 #End Region

@@ -1598,7 +1598,7 @@ Namespace Objects.Policy
                         Function(x) x.BillingDecInfo,
                         Sub(x, y) x.BillingDecInfo = y)
 
-                    m_Children.Add(Of CreditCard)("CreditCardData",
+                    m_Children.Add(Of Billing.CreditCard)("CreditCardData",
                         Function(x) x.CreditCardData,
                         Sub(x, y) x.CreditCardData = y)
 

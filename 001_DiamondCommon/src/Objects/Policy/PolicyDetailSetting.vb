@@ -24,7 +24,7 @@ Namespace Objects.Policy
 #Region "Fields"
 
 		''' <summary>
-		''' Both ids are IdValue and are read through GetIdValue, unlike the plain Integer
+		''' Both ids are IdValue, created on first read, unlike the plain Integer
 		''' CompanyStateLobId.
 		''' </summary>
 		<DataField("policydetailsettings_id")> _
@@ -69,7 +69,8 @@ Namespace Objects.Policy
 
 		Public Property PolicyDetailSettingsId() As IdValue
 			Get
-				Return Me.GetIdValue(m_PolicyDetailSettingsId)
+				If m_PolicyDetailSettingsId Is Nothing Then m_PolicyDetailSettingsId = New IdValue()
+				Return m_PolicyDetailSettingsId
 			End Get
 			Set(value As IdValue)
 				Me.SetFieldValue(Of IdValue)(m_PolicyDetailSettingsId, value, "PolicyDetailSettingsId")
@@ -78,7 +79,8 @@ Namespace Objects.Policy
 
 		Public Property PolicyDetailSettingsVersionId() As IdValue
 			Get
-				Return Me.GetIdValue(m_PolicyDetailSettingsVersionId)
+				If m_PolicyDetailSettingsVersionId Is Nothing Then m_PolicyDetailSettingsVersionId = New IdValue()
+				Return m_PolicyDetailSettingsVersionId
 			End Get
 			Set(value As IdValue)
 				Me.SetFieldValue(Of IdValue)(m_PolicyDetailSettingsVersionId, value, "PolicyDetailSettingsVersionId")

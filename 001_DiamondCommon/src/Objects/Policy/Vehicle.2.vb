@@ -43,7 +43,7 @@ Partial Public Class Vehicle
   Public Function GetCoverageCodeIds() As Integer() Implements IPDetObjWithCoverages.GetCoverageCodeIds
     ' The ids are built from the Coverages collection on every call, so they reflect the coverages
     ' present at that moment.
-    Return GenerateCoverageCodeIds(Me.Coverages)
+    Return InsObjectBase.GenerateCoverageCodeIds(Me.Coverages)
   End Function
 
   Public Property Applied As Boolean Implements Interfaces.ICoverageDefaultPlanRiskWithCoverages.Applied

@@ -24,7 +24,7 @@ Namespace Objects.Policy.Agency
                 m_VersionId = Value
                 ' Every assignment sets the dirty flag, even when the new value equals the old
                 ' one.
-                Me.SetDirty(True)
+                Me.IsChanged = True
             End Set
         End Property
 
@@ -36,7 +36,7 @@ Namespace Objects.Policy.Agency
             End Get
             Set(Value As Integer)
                 m_StaticConnectionTypeId = Value
-                Me.SetDirty(True)
+                Me.IsChanged = True
             End Set
         End Property
 
@@ -48,7 +48,7 @@ Namespace Objects.Policy.Agency
             End Get
             Set(Value As Integer)
                 m_DataConnectionTypeId = Value
-                Me.SetDirty(True)
+                Me.IsChanged = True
             End Set
         End Property
 
@@ -65,7 +65,7 @@ Namespace Objects.Policy.Agency
             End Get
             Set(value As Integer)
                 m_CompanystateLobId = value
-                Me.SetDirty(True)
+                Me.IsChanged = True
             End Set
         End Property
 
