@@ -390,7 +390,7 @@ Namespace Objects.Policy
                 ' builds the empty list is not counted as an edit of ApprovalRules.
                 If m_ApprovalRules Is Nothing Then
                     m_ApprovalRules = New InsCollection(Of ApprovalRule)()
-                    m_ApprovalRules.ResetIsChanged()
+                    m_ApprovalRules.ClearIsChangedValue()
                 End If
                 Return m_ApprovalRules
             End Get
@@ -403,7 +403,7 @@ Namespace Objects.Policy
             Get
                 If m_AdditionalInterests Is Nothing Then
                     m_AdditionalInterests = New InsCollection(Of AdditionalInterest)()
-                    m_AdditionalInterests.ResetIsChanged()
+                    m_AdditionalInterests.ClearIsChangedValue()
                 End If
                 Return m_AdditionalInterests
             End Get
@@ -416,7 +416,7 @@ Namespace Objects.Policy
             Get
                 If m_InsuranceScores Is Nothing Then
                     m_InsuranceScores = New InsCollection(Of InsuranceScore)()
-                    m_InsuranceScores.ResetIsChanged()
+                    m_InsuranceScores.ClearIsChangedValue()
                 End If
                 Return m_InsuranceScores
             End Get
@@ -434,7 +434,7 @@ Namespace Objects.Policy
             Get
                 If m_Coverages Is Nothing Then
                     m_Coverages = New InsCollection(Of Coverage)()
-                    m_Coverages.ResetIsChanged()
+                    m_Coverages.ClearIsChangedValue()
                 End If
                 Return m_Coverages
             End Get
@@ -451,7 +451,7 @@ Namespace Objects.Policy
             Get
                 If m_ScheduledCoverages Is Nothing Then
                     m_ScheduledCoverages = New InsCollection(Of ScheduledCoverage)()
-                    m_ScheduledCoverages.ResetIsChanged()
+                    m_ScheduledCoverages.ClearIsChangedValue()
                 End If
                 Return m_ScheduledCoverages
             End Get
@@ -464,7 +464,7 @@ Namespace Objects.Policy
             Get
                 If m_CoverageRatingVersions Is Nothing Then
                     m_CoverageRatingVersions = New InsCollection(Of CoverageRatingVersion)()
-                    m_CoverageRatingVersions.ResetIsChanged()
+                    m_CoverageRatingVersions.ClearIsChangedValue()
                 End If
                 Return m_CoverageRatingVersions
             End Get
@@ -477,7 +477,7 @@ Namespace Objects.Policy
             Get
                 If m_HouseholdMembers Is Nothing Then
                     m_HouseholdMembers = New InsCollection(Of HouseholdMember)()
-                    m_HouseholdMembers.ResetIsChanged()
+                    m_HouseholdMembers.ClearIsChangedValue()
                 End If
                 Return m_HouseholdMembers
             End Get
@@ -490,7 +490,7 @@ Namespace Objects.Policy
             Get
                 If m_RatingComments Is Nothing Then
                     m_RatingComments = New InsCollection(Of RatingComments)()
-                    m_RatingComments.ResetIsChanged()
+                    m_RatingComments.ClearIsChangedValue()
                 End If
                 Return m_RatingComments
             End Get
@@ -506,7 +506,7 @@ Namespace Objects.Policy
             Get
                 If m_ClassificationCodes Is Nothing Then
                     m_ClassificationCodes = New InsCollection(Of ClassificationCode)()
-                    m_ClassificationCodes.ResetIsChanged()
+                    m_ClassificationCodes.ClearIsChangedValue()
                 End If
                 Return m_ClassificationCodes
             End Get
@@ -522,7 +522,7 @@ Namespace Objects.Policy
             Get
                 If m_GLClassifications Is Nothing Then
                     m_GLClassifications = New InsCollection(Of GLClassification)()
-                    m_GLClassifications.ResetIsChanged()
+                    m_GLClassifications.ClearIsChangedValue()
                 End If
                 Return m_GLClassifications
             End Get
@@ -571,7 +571,7 @@ Namespace Objects.Policy
             Get
                 If m_NoticesAndQuestionnaires Is Nothing Then
                     m_NoticesAndQuestionnaires = New InsCollection(Of NoticeAndQuestionnaire)()
-                    m_NoticesAndQuestionnaires.ResetIsChanged()
+                    m_NoticesAndQuestionnaires.ClearIsChangedValue()
                 End If
                 Return m_NoticesAndQuestionnaires
             End Get
@@ -584,7 +584,7 @@ Namespace Objects.Policy
             Get
                 If m_ScheduledPersonsADDCovs Is Nothing Then
                     m_ScheduledPersonsADDCovs = New InsCollection(Of ScheduledPersonsADDCov)()
-                    m_ScheduledPersonsADDCovs.ResetIsChanged()
+                    m_ScheduledPersonsADDCovs.ClearIsChangedValue()
                 End If
                 Return m_ScheduledPersonsADDCovs
             End Get
@@ -602,7 +602,7 @@ Namespace Objects.Policy
             Get
                 If m_Modifiers Is Nothing Then
                     m_Modifiers = New InsCollection(Of Modifier)()
-                    m_Modifiers.ResetIsChanged()
+                    m_Modifiers.ClearIsChangedValue()
                 End If
                 Return m_Modifiers
             End Get
@@ -615,7 +615,7 @@ Namespace Objects.Policy
             Get
                 If m_PolicyForms Is Nothing Then
                     m_PolicyForms = New InsCollection(Of PolicyForm)()
-                    m_PolicyForms.ResetIsChanged()
+                    m_PolicyForms.ClearIsChangedValue()
                 End If
                 Return m_PolicyForms
             End Get
@@ -628,7 +628,7 @@ Namespace Objects.Policy
             Get
                 If m_ScheduledItems Is Nothing Then
                     m_ScheduledItems = New InsCollection(Of ScheduledItem)()
-                    m_ScheduledItems.ResetIsChanged()
+                    m_ScheduledItems.ClearIsChangedValue()
                 End If
                 Return m_ScheduledItems
             End Get
@@ -644,7 +644,7 @@ Namespace Objects.Policy
             Get
                 If m_LossHistories Is Nothing Then
                     m_LossHistories = New InsCollection(Of LossHistory)()
-                    m_LossHistories.ResetIsChanged()
+                    m_LossHistories.ClearIsChangedValue()
                 End If
                 Return m_LossHistories
             End Get
@@ -660,7 +660,7 @@ Namespace Objects.Policy
             Get
                 If m_Exclusions Is Nothing Then
                     m_Exclusions = New InsCollection(Of Exclusion)()
-                    m_Exclusions.ResetIsChanged()
+                    m_Exclusions.ClearIsChangedValue()
                 End If
                 Return m_Exclusions
             End Get
@@ -673,7 +673,7 @@ Namespace Objects.Policy
             Get
                 If m_Motors Is Nothing Then
                     m_Motors = New InsCollection(Of Motor)()
-                    m_Motors.ResetIsChanged()
+                    m_Motors.ClearIsChangedValue()
                 End If
                 Return m_Motors
             End Get
@@ -686,7 +686,7 @@ Namespace Objects.Policy
             Get
                 If m_GoodStudentQuestionnaires Is Nothing Then
                     m_GoodStudentQuestionnaires = New InsCollection(Of GoodStudentQuestionnaire)()
-                    m_GoodStudentQuestionnaires.ResetIsChanged()
+                    m_GoodStudentQuestionnaires.ClearIsChangedValue()
                 End If
                 Return m_GoodStudentQuestionnaires
             End Get
@@ -734,7 +734,7 @@ Namespace Objects.Policy
             Get
                 If m_AdverseUnderwritings Is Nothing Then
                     m_AdverseUnderwritings = New InsCollection(Of AdverseUnderwriting)()
-                    m_AdverseUnderwritings.ResetIsChanged()
+                    m_AdverseUnderwritings.ClearIsChangedValue()
                 End If
                 Return m_AdverseUnderwritings
             End Get
@@ -763,7 +763,7 @@ Namespace Objects.Policy
             Get
                 If m_PolicyUnderwritings Is Nothing Then
                     m_PolicyUnderwritings = New InsCollection(Of PolicyUnderwriting)()
-                    m_PolicyUnderwritings.ResetIsChanged()
+                    m_PolicyUnderwritings.ClearIsChangedValue()
                 End If
                 Return m_PolicyUnderwritings
             End Get
@@ -776,7 +776,7 @@ Namespace Objects.Policy
             Get
                 If m_IRPM Is Nothing Then
                     m_IRPM = New InsCollection(Of IRPM)
-                    m_IRPM.ResetIsChanged()
+                    m_IRPM.ClearIsChangedValue()
                 End If
                 Return m_IRPM
             End Get
@@ -789,7 +789,7 @@ Namespace Objects.Policy
             Get
                 If m_MultipleCarriers Is Nothing Then
                     m_MultipleCarriers = New InsCollection(Of MultipleCarrier)
-                    m_MultipleCarriers.ResetIsChanged()
+                    m_MultipleCarriers.ClearIsChangedValue()
                 End If
                 Return m_MultipleCarriers
             End Get
@@ -802,7 +802,7 @@ Namespace Objects.Policy
             Get
                 If m_PolicyDocuments Is Nothing Then
                     m_PolicyDocuments = New InsCollection(Of PolicyDocument)
-                    m_PolicyDocuments.ResetIsChanged()
+                    m_PolicyDocuments.ClearIsChangedValue()
                 End If
                 Return m_PolicyDocuments
             End Get
@@ -815,7 +815,7 @@ Namespace Objects.Policy
             Get
                 If m_UnderwritingException Is Nothing Then
                     m_UnderwritingException = New InsCollection(Of UnderwritingException)
-                    m_UnderwritingException.ResetIsChanged()
+                    m_UnderwritingException.ClearIsChangedValue()
                 End If
                 Return m_UnderwritingException
             End Get
@@ -828,7 +828,7 @@ Namespace Objects.Policy
             Get
                 If m_OptionalCoverages Is Nothing Then
                     m_OptionalCoverages = New InsCollection(Of OptionalCoverage)
-                    m_OptionalCoverages.ResetIsChanged()
+                    m_OptionalCoverages.ClearIsChangedValue()
                 End If
                 Return m_OptionalCoverages
             End Get
@@ -841,7 +841,7 @@ Namespace Objects.Policy
             Get
                 If m_APlusResults Is Nothing Then
                     m_APlusResults = New InsCollection(Of APlusResults)
-                    m_APlusResults.ResetIsChanged()
+                    m_APlusResults.ClearIsChangedValue()
                 End If
                 Return m_APlusResults
             End Get
@@ -895,7 +895,7 @@ Namespace Objects.Policy
             Get
                 If m_ScheduledPersonalProperty Is Nothing Then
                     m_ScheduledPersonalProperty = New InsCollection(Of ScheduledPersonalPropertyCoverage)()
-                    m_ScheduledPersonalProperty.ResetIsChanged()
+                    m_ScheduledPersonalProperty.ClearIsChangedValue()
                 End If
                 Return m_ScheduledPersonalProperty
             End Get
