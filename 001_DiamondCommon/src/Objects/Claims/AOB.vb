@@ -85,6 +85,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="AOBContractors", EmitDefaultValue:=False)>
+        Protected m_AOBContractors As InsCollection(Of AOBContractor)
         ''' <summary>
         ''' Created empty on first read, so callers can enumerate it without a Nothing check when
         ''' there are no contractors.
@@ -391,6 +393,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="Phones", EmitDefaultValue:=False)>
+        Protected m_Phones As InsCollection(Of Phone)
         Public Property Phones As InsCollection(Of Phone)
             Get
                 Return m_Phones
@@ -400,6 +404,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="Emails", EmitDefaultValue:=False)>
+        Protected m_Emails As InsCollection(Of Email)
         Public Property Emails As InsCollection(Of Email)
             Get
                 Return m_Emails

@@ -165,7 +165,7 @@ Namespace Objects.Claims
                 Return m_ClaimAssignmentId
             End Get
             Set(value As IdValue)
-                SetFieldValue(m_ClaimAssignmentId, value)
+                SetFieldValue2(m_ClaimAssignmentId, value)
             End Set
         End Property
 
@@ -174,7 +174,7 @@ Namespace Objects.Claims
                 Return m_ClaimAssigneeTypeId
             End Get
             Set(value As ClaimAssigneeType)
-                SetFieldValue(m_ClaimAssigneeTypeId, value)
+                SetFieldValue2(m_ClaimAssigneeTypeId, value)
             End Set
         End Property
 
@@ -183,7 +183,7 @@ Namespace Objects.Claims
                 Return m_ClaimPersonnelId
             End Get
             Set(value As Int32)
-                SetFieldValue(m_ClaimPersonnelId, value)
+                SetFieldValue2(m_ClaimPersonnelId, value)
             End Set
         End Property
 
@@ -192,7 +192,7 @@ Namespace Objects.Claims
                 Return m_ClaimAppraiserId
             End Get
             Set(value As Int32)
-                SetFieldValue(m_ClaimAppraiserId, value)
+                SetFieldValue2(m_ClaimAppraiserId, value)
             End Set
         End Property
 
@@ -201,7 +201,7 @@ Namespace Objects.Claims
                 Return m_DisplayName
             End Get
             Set(value As String)
-                SetFieldValue(m_DisplayName, value)
+                SetFieldValue2(m_DisplayName, value)
             End Set
         End Property
 
@@ -210,7 +210,7 @@ Namespace Objects.Claims
                 Return m_Policies
             End Get
             Set(value As String)
-                SetFieldValue(m_Policies, value)
+                SetFieldValue2(m_Policies, value)
             End Set
         End Property
 
@@ -219,7 +219,7 @@ Namespace Objects.Claims
                 Return m_ExternalAccountTypes
             End Get
             Set(value As String)
-                SetFieldValue(m_ExternalAccountTypes, value)
+                SetFieldValue2(m_ExternalAccountTypes, value)
             End Set
         End Property
 
@@ -228,7 +228,7 @@ Namespace Objects.Claims
                 Return m_CompanyId
             End Get
             Set(value As Int32)
-                SetFieldValue(m_CompanyId, value)
+                SetFieldValue2(m_CompanyId, value)
             End Set
         End Property
 
@@ -237,7 +237,7 @@ Namespace Objects.Claims
                 Return m_CompanyLOBId
             End Get
             Set(value As Int32)
-                SetFieldValue(m_CompanyLOBId, value)
+                SetFieldValue2(m_CompanyLOBId, value)
             End Set
         End Property
 
@@ -246,7 +246,7 @@ Namespace Objects.Claims
                 Return m_MinPointValue
             End Get
             Set(value As Decimal)
-                SetFieldValue(m_MinPointValue, value)
+                SetFieldValue2(m_MinPointValue, value)
             End Set
         End Property
 
@@ -255,7 +255,7 @@ Namespace Objects.Claims
                 Return m_MaxPointValue
             End Get
             Set(value As Decimal)
-                SetFieldValue(m_MaxPointValue, value)
+                SetFieldValue2(m_MaxPointValue, value)
             End Set
         End Property
 
@@ -264,7 +264,7 @@ Namespace Objects.Claims
                 Return m_Level
             End Get
             Set(value As Int32)
-                SetFieldValue(m_Level, value)
+                SetFieldValue2(m_Level, value)
             End Set
         End Property
 
@@ -273,7 +273,7 @@ Namespace Objects.Claims
                 Return m_AnySeverity
             End Get
             Set(value As Boolean)
-                SetFieldValue(m_AnySeverity, value)
+                SetFieldValue2(m_AnySeverity, value)
             End Set
         End Property
 
@@ -282,7 +282,7 @@ Namespace Objects.Claims
                 Return m_AnyTerritory
             End Get
             Set(value As Boolean)
-                SetFieldValue(m_AnyTerritory, value)
+                SetFieldValue2(m_AnyTerritory, value)
             End Set
         End Property
 
@@ -291,7 +291,7 @@ Namespace Objects.Claims
                 Return m_AnyLoss
             End Get
             Set(value As Boolean)
-                SetFieldValue(m_AnyLoss, value)
+                SetFieldValue2(m_AnyLoss, value)
             End Set
         End Property
 
@@ -300,7 +300,7 @@ Namespace Objects.Claims
                 Return m_AnyTrackingType
             End Get
             Set(value As Boolean)
-                SetFieldValue(m_AnyTrackingType, value)
+                SetFieldValue2(m_AnyTrackingType, value)
             End Set
         End Property
 
@@ -309,7 +309,7 @@ Namespace Objects.Claims
                 Return m_AnyStructureType
             End Get
             Set(value As Boolean)
-                SetFieldValue(m_AnyStructureType, value)
+                SetFieldValue2(m_AnyStructureType, value)
             End Set
         End Property
 
@@ -318,7 +318,7 @@ Namespace Objects.Claims
                 Return m_NoTrackingType
             End Get
             Set(value As Boolean)
-                SetFieldValue(m_NoTrackingType, value)
+                SetFieldValue2(m_NoTrackingType, value)
             End Set
         End Property
 
@@ -327,7 +327,7 @@ Namespace Objects.Claims
                 Return m_AnyState
             End Get
             Set(value As Boolean)
-                SetFieldValue(m_AnyState, value)
+                SetFieldValue2(m_AnyState, value)
             End Set
         End Property
 
@@ -336,7 +336,7 @@ Namespace Objects.Claims
                 Return m_AnyCoverageCode
             End Get
             Set(value As Boolean)
-                SetFieldValue(m_AnyCoverageCode, value)
+                SetFieldValue2(m_AnyCoverageCode, value)
             End Set
         End Property
 
@@ -345,10 +345,12 @@ Namespace Objects.Claims
                 Return m_AnySubCoverageCode
             End Get
             Set(value As Boolean)
-                SetFieldValue(m_AnySubCoverageCode, value)
+                SetFieldValue2(m_AnySubCoverageCode, value)
             End Set
         End Property
 
+        <DataMember(Name:="AssignmentSeverities", EmitDefaultValue:=False)>
+        Protected m_AssignmentSeverities As InsCollection(Of AssignmentSeverity)
         Public Property AssignmentSeverities As InsCollection(Of AssignmentSeverity)
             Get
                 ' Each filter collection is created empty on first read, so callers can add to it
@@ -367,6 +369,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="AssignmentTerritories", EmitDefaultValue:=False)>
+        Protected m_AssignmentTerritories As InsCollection(Of AssignmentTerritory)
         Public Property AssignmentTerritories As InsCollection(Of AssignmentTerritory)
             Get
                 If m_AssignmentTerritories Is Nothing Then
@@ -379,6 +383,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="AssignmentLossTypes", EmitDefaultValue:=False)>
+        Protected m_AssignmentLossTypes As InsCollection(Of AssignmentLossType)
         Public Property AssignmentLossTypes As InsCollection(Of AssignmentLossType)
             Get
                 If m_AssignmentLossTypes Is Nothing Then
@@ -391,6 +397,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="AssignmentStructureTypes", EmitDefaultValue:=False)>
+        Protected m_AssignmentStructureTypes As InsCollection(Of AssignmentStructureType)
         Public Property AssignmentStructureTypes As InsCollection(Of AssignmentStructureType)
             Get
                 If m_AssignmentStructureTypes Is Nothing Then
@@ -403,6 +411,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="AssignmentTrackingTypes", EmitDefaultValue:=False)>
+        Protected m_AssignmentTrackingTypes As InsCollection(Of AssignmentTrackingType)
         Public Property AssignmentTrackingTypes As InsCollection(Of AssignmentTrackingType)
             Get
                 If m_AssignmentTrackingTypes Is Nothing Then
@@ -415,6 +425,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="AssignmentStates", EmitDefaultValue:=False)>
+        Protected m_AssignmentStates As InsCollection(Of AssignmentState)
         Public Property AssignmentStates As InsCollection(Of AssignmentState)
             Get
                 If m_AssignmentStates Is Nothing Then
@@ -427,6 +439,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="AssignmentCoverageCodes", EmitDefaultValue:=False)>
+        Protected m_AssignmentCoverageCodes As InsCollection(Of AssignmentCoverageCode)
         Public Property AssignmentCoverageCodes As InsCollection(Of AssignmentCoverageCode)
             Get
                 If m_AssignmentCoverageCodes Is Nothing Then
@@ -439,6 +453,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="AssignmentSubCoverageCodes", EmitDefaultValue:=False)>
+        Protected m_AssignmentSubCoverageCodes As InsCollection(Of AssignmentSubCoverageCode)
         Public Property AssignmentSubCoverageCodes As InsCollection(Of AssignmentSubCoverageCode)
             Get
                 If m_AssignmentSubCoverageCodes Is Nothing Then
@@ -472,7 +488,7 @@ Namespace Objects.Claims
                 Return m_AssignmentClaimCoverageIssues
             End Get
             Set(value As AssignmentCoverageIssue)
-                SetFieldValue(m_AssignmentClaimCoverageIssues, value)
+                SetFieldValue2(m_AssignmentClaimCoverageIssues, value)
             End Set
         End Property
 
@@ -481,7 +497,7 @@ Namespace Objects.Claims
                 Return m_NoFilterLosstypeCoverageAssignment
             End Get
             Set(value As Boolean)
-                SetFieldValue(m_NoFilterLosstypeCoverageAssignment, value)
+                SetFieldValue2(m_NoFilterLosstypeCoverageAssignment, value)
             End Set
         End Property
 
@@ -490,7 +506,7 @@ Namespace Objects.Claims
                 Return m_NoFilterSeverityCoverageAssignment
             End Get
             Set(value As Boolean)
-                SetFieldValue(m_NoFilterSeverityCoverageAssignment, value)
+                SetFieldValue2(m_NoFilterSeverityCoverageAssignment, value)
             End Set
         End Property
 
@@ -499,7 +515,7 @@ Namespace Objects.Claims
                 Return m_NoFilterTrackingTypeCoverageAssignment
             End Get
             Set(value As Boolean)
-                SetFieldValue(m_NoFilterTrackingTypeCoverageAssignment, value)
+                SetFieldValue2(m_NoFilterTrackingTypeCoverageAssignment, value)
             End Set
         End Property
 #End Region
@@ -582,7 +598,7 @@ Namespace Objects.Claims
                 Return m_ClaimAssignmentId
             End Get
             Set(value As Int32)
-                SetFieldValue(m_ClaimAssignmentId, value)
+                SetFieldValue2(m_ClaimAssignmentId, value)
             End Set
         End Property
 
@@ -591,7 +607,7 @@ Namespace Objects.Claims
                 Return m_ClaimSeverityId
             End Get
             Set(value As Int32)
-                SetFieldValue(m_ClaimSeverityId, value)
+                SetFieldValue2(m_ClaimSeverityId, value)
             End Set
         End Property
 
@@ -600,7 +616,7 @@ Namespace Objects.Claims
                 Return m_Description
             End Get
             Set(value As String)
-                SetFieldValue(m_Description, value)
+                SetFieldValue2(m_Description, value)
             End Set
         End Property
 #End Region
@@ -676,7 +692,7 @@ Namespace Objects.Claims
                 Return m_ClaimAssignmentId
             End Get
             Set(value As Int32)
-                SetFieldValue(m_ClaimAssignmentId, value)
+                SetFieldValue2(m_ClaimAssignmentId, value)
             End Set
         End Property
 
@@ -685,7 +701,7 @@ Namespace Objects.Claims
                 Return m_ClaimLossTypeId
             End Get
             Set(value As Int32)
-                SetFieldValue(m_ClaimLossTypeId, value)
+                SetFieldValue2(m_ClaimLossTypeId, value)
             End Set
         End Property
 
@@ -694,7 +710,7 @@ Namespace Objects.Claims
                 Return m_MaxVehicleValue
             End Get
             Set(value As Int32)
-                SetFieldValue(m_MaxVehicleValue, value)
+                SetFieldValue2(m_MaxVehicleValue, value)
             End Set
         End Property
 
@@ -703,7 +719,7 @@ Namespace Objects.Claims
                 Return m_MinVehicleValue
             End Get
             Set(value As Int32)
-                SetFieldValue(m_MinVehicleValue, value)
+                SetFieldValue2(m_MinVehicleValue, value)
             End Set
         End Property
 
@@ -712,7 +728,7 @@ Namespace Objects.Claims
                 Return m_Description
             End Get
             Set(value As String)
-                SetFieldValue(m_Description, value)
+                SetFieldValue2(m_Description, value)
             End Set
         End Property
 #End Region
@@ -783,7 +799,7 @@ Namespace Objects.Claims
                 Return m_ClaimAssignmentId
             End Get
             Set(value As Int32)
-                SetFieldValue(m_ClaimAssignmentId, value)
+                SetFieldValue2(m_ClaimAssignmentId, value)
             End Set
         End Property
 
@@ -792,7 +808,7 @@ Namespace Objects.Claims
                 Return m_StateId
             End Get
             Set(value As Int32)
-                SetFieldValue(m_StateId, value)
+                SetFieldValue2(m_StateId, value)
             End Set
         End Property
 
@@ -801,7 +817,7 @@ Namespace Objects.Claims
                 Return m_EffectiveDate
             End Get
             Set(value As InsDateTime)
-                SetFieldValue(m_EffectiveDate, value)
+                SetFieldValue2(m_EffectiveDate, value)
             End Set
         End Property
 
@@ -810,7 +826,7 @@ Namespace Objects.Claims
                 Return m_ExpirationDate
             End Get
             Set(value As InsDateTime)
-                SetFieldValue(m_ExpirationDate, value)
+                SetFieldValue2(m_ExpirationDate, value)
             End Set
         End Property
         Public Property Description As String
@@ -818,7 +834,7 @@ Namespace Objects.Claims
                 Return m_Description
             End Get
             Set(value As String)
-                SetFieldValue(m_Description, value)
+                SetFieldValue2(m_Description, value)
             End Set
         End Property
 #End Region
@@ -913,7 +929,7 @@ Namespace Objects.Claims
                 Return m_ClaimControlId
             End Get
             Set(value As Int32)
-                SetFieldValue(m_ClaimControlId, value)
+                SetFieldValue2(m_ClaimControlId, value)
             End Set
         End Property
 
@@ -922,7 +938,7 @@ Namespace Objects.Claims
                 Return m_ClaimantNum
             End Get
             Set(value As Int32)
-                SetFieldValue(m_ClaimantNum, value)
+                SetFieldValue2(m_ClaimantNum, value)
             End Set
         End Property
 
@@ -931,7 +947,7 @@ Namespace Objects.Claims
                 Return m_ClaimFeatureNum
             End Get
             Set(value As Int32)
-                SetFieldValue(m_ClaimFeatureNum, value)
+                SetFieldValue2(m_ClaimFeatureNum, value)
             End Set
         End Property
 
@@ -940,7 +956,7 @@ Namespace Objects.Claims
                 Return m_UsersId
             End Get
             Set(value As Int32)
-                SetFieldValue(m_UsersId, value)
+                SetFieldValue2(m_UsersId, value)
             End Set
         End Property
 
@@ -949,7 +965,7 @@ Namespace Objects.Claims
                 Return m_UserName
             End Get
             Set(value As Int32)
-                SetFieldValue(m_UserName, value)
+                SetFieldValue2(m_UserName, value)
             End Set
         End Property
 #End Region

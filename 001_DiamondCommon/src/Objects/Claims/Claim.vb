@@ -154,6 +154,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="Activities", EmitDefaultValue:=False)>
+        Protected m_Activities As InsCollection(Of Objects.Claims.Activity.ClaimActivity)
         Public Property Activities() As InsCollection(Of Objects.Claims.Activity.ClaimActivity)
             Get
                 ' Each collection getter creates an empty list on first read, so callers can add
@@ -169,6 +171,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="NotifyUnderwriting", EmitDefaultValue:=False)>
+        Protected m_NotifyUnderwriting As InsCollection(Of Objects.Claims.NotifyUnderwriting.NotifyUnderwriting)
         Public Property NotifyUnderwriting() As InsCollection(Of Objects.Claims.NotifyUnderwriting.NotifyUnderwriting)
             Get
                 If m_NotifyUnderwriting Is Nothing Then
@@ -181,6 +185,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="Vehicles", EmitDefaultValue:=False)>
+        Protected m_Vehicles As InsCollection(Of Diamond.Common.Objects.Claims.ClaimControl.ClaimControlVehicle)
         Public Property Vehicles() As InsCollection(Of Diamond.Common.Objects.Claims.ClaimControl.ClaimControlVehicle)
             Get
                 If m_Vehicles Is Nothing Then m_Vehicles = New InsCollection(Of Diamond.Common.Objects.Claims.ClaimControl.ClaimControlVehicle)
@@ -191,6 +197,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="VehicleAppraisals", EmitDefaultValue:=False)>
+        Protected m_VehicleAppraisals As InsCollection(Of Diamond.Common.Objects.Claims.ClaimControl.ClaimControlVehicleAppraisal)
         ''' <summary>
         ''' VehicleAppraisals and PropertyAppraisals, like ClaimControlScreenData, are not
         ''' registered in Children. Anything that walks Children does not reach them.
@@ -207,6 +215,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="Properties", EmitDefaultValue:=False)>
+        Protected m_Properties As InsCollection(Of Diamond.Common.Objects.Claims.ClaimControl.ClaimControlProperty)
         Public Property Properties() As InsCollection(Of Diamond.Common.Objects.Claims.ClaimControl.ClaimControlProperty)
             Get
                 If m_Properties Is Nothing Then m_Properties = New InsCollection(Of Objects.Claims.ClaimControl.ClaimControlProperty)
@@ -217,6 +227,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="Witnesses", EmitDefaultValue:=False)>
+        Protected m_Witnesses As InsCollection(Of Objects.Claims.Witness.Witness)
         Public Property Witnesses() As InsCollection(Of Objects.Claims.Witness.Witness)
             Get
                 If m_Witnesses Is Nothing Then m_Witnesses = New InsCollection(Of Objects.Claims.Witness.Witness)
@@ -228,6 +240,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="PropertyAppraisals", EmitDefaultValue:=False)>
+        Protected m_PropertyAppraisals As InsCollection(Of Objects.Claims.ClaimControl.ClaimControlPropertyAppraisal)
         Public Property PropertyAppraisals() As InsCollection(Of Objects.Claims.ClaimControl.ClaimControlPropertyAppraisal)
             Get
                 If m_PropertyAppraisals Is Nothing Then
@@ -265,6 +279,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="Claimants", EmitDefaultValue:=False)>
+        Protected m_Claimants As InsCollection(Of ClaimClaimantData)
         Public Property Claimants() As InsCollection(Of ClaimClaimantData)
             Get
                 If m_Claimants Is Nothing Then m_Claimants = New InsCollection(Of ClaimClaimantData)

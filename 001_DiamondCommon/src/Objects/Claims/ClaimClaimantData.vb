@@ -112,6 +112,8 @@ Partial Public Class ClaimClaimantData
 		End Set
 	End Property
 
+	<DataMember(Name:="Litigations", EmitDefaultValue:=False)>
+	Protected m_Litigations As InsCollection(Of ClaimLitigationData)
 	Public Property Litigations() As InsCollection(Of ClaimLitigationData)
 		Get
 			If m_Litigations Is Nothing Then
@@ -124,6 +126,8 @@ Partial Public Class ClaimClaimantData
 		End Set
 	End Property
 
+	<DataMember(Name:="MedicalProviders", EmitDefaultValue:=False)>
+	Protected m_MedicalProviders As InsCollection(Of MedicalProvider)
 	Public Property MedicalProviders() As InsCollection(Of MedicalProvider)
 		Get
 			If m_MedicalProviders Is Nothing Then
@@ -136,6 +140,8 @@ Partial Public Class ClaimClaimantData
 		End Set
 	End Property
 
+	<DataMember(Name:="Activity", EmitDefaultValue:=False)>
+	Protected m_Activity As InsCollection(Of ClaimActivity)
 	Public Property Activity() As InsCollection(Of ClaimActivity)
 		Get
 
@@ -149,6 +155,8 @@ Partial Public Class ClaimClaimantData
 		End Set
 	End Property
 
+	<DataMember(Name:="NotifyUnderwriting", EmitDefaultValue:=False)>
+	Protected m_NotifyUnderwriting As InsCollection(Of Diamond.Common.Objects.Claims.NotifyUnderwriting.NotifyUnderwriting)
 	Public Property NotifyUnderwriting() As InsCollection(Of Diamond.Common.Objects.Claims.NotifyUnderwriting.NotifyUnderwriting)
 		Get
 			Return m_NotifyUnderwriting
@@ -168,6 +176,8 @@ Partial Public Class ClaimClaimantData
 		End Set
 	End Property
 
+	<DataMember(Name:="Feature", EmitDefaultValue:=False)>
+	Protected m_Feature As InsCollection(Of ClaimFeatureData)
 	Public Property Feature() As InsCollection(Of ClaimFeatureData)
 		Get
 			Return m_Feature

@@ -30,6 +30,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="Activity", EmitDefaultValue:=False)>
+        Protected m_Activity As InsCollection(Of Activity.ClaimActivity)
         ''' <summary>
         ''' Activities associated to this Claim Feature
         ''' </summary>
@@ -42,6 +44,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="NotifyUnderwriting", EmitDefaultValue:=False)>
+        Protected m_NotifyUnderwriting As InsCollection(Of NotifyUnderwriting.NotifyUnderwriting)
         ''' <summary>
         ''' Notify Underwriting associated to this Claim Feature
         ''' </summary>
@@ -79,6 +83,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="Transaction", EmitDefaultValue:=False)>
+        Protected m_Transaction As InsCollection(Of ClaimTransactionData)
         ''' <summary>
         ''' Transactions associated to this Claim Feature.
         ''' </summary>

@@ -117,6 +117,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="AOBTypes", EmitDefaultValue:=False)>
+        Protected m_AOBTypes As InsCollection(Of ComboData2)
         Public Property AOBTypes() As InsCollection(Of ComboData2)
             Get
                 If m_AOBTypes Is Nothing Then

@@ -417,6 +417,8 @@ Namespace Objects.Claims
 			End Set
 		End Property
 
+		<DataMember(Name:="ClaimAdjusters", EmitDefaultValue:=False)>
+		Protected m_ClaimAdjusters As InsCollection(Of InquiryPersonnel)
 		Public Property ClaimAdjusters() As InsCollection(Of InquiryPersonnel)
 			Get
 				' Both adjuster collections are created on first read, so callers can add to the
@@ -430,6 +432,8 @@ Namespace Objects.Claims
 			End Set
 		End Property
 
+		<DataMember(Name:="FeaturesAdjusters", EmitDefaultValue:=False)>
+		Protected m_FeaturesAdjusters As InsCollection(Of InquiryPersonnel)
 		Public Property FeaturesAdjusters() As InsCollection(Of InquiryPersonnel)
 			Get
 				If m_FeaturesAdjusters Is Nothing Then m_FeaturesAdjusters = New InsCollection(Of InquiryPersonnel)

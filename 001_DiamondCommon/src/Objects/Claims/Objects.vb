@@ -231,6 +231,8 @@ Namespace Objects.Claims
                 SetFieldValue(m_UsersId, value, "UsersId", True)
             End Set
         End Property
+        <DataMember(Name:="RestrictedUsers", EmitDefaultValue:=False)>
+        Protected m_Restrict As InsCollection(Of PersonnelUserRestrict)
         ''' <summary>
         ''' The getter creates an empty collection on first read. If the field holds Nothing, a read
         ''' returns a fresh empty collection rather than Nothing, so callers and the Children

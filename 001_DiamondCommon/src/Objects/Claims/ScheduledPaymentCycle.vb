@@ -450,6 +450,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="Transactions", EmitDefaultValue:=False)>
+        Protected m_Transactions As InsCollection(Of Transaction.Transaction)
         ''' <summary>
         ''' Shadows hides the base member of the same name, so code holding this object through a
         ''' base-class reference reaches the base property, not this one. The getter creates an
@@ -488,6 +490,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="Payees", EmitDefaultValue:=False)>
+        Protected m_Payees As InsCollection(Of Transaction.Payee)
         Public Shadows Property Payees() As InsCollection(Of Transaction.Payee)
             Get
                 If (m_Payees Is Nothing) Then
@@ -500,6 +504,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="TransactionPTTOOLinks", EmitDefaultValue:=False)>
+        Protected m_PTTOOLinks As InsCollection(Of TransactionPTTOOLink)
         ''' <summary>
         ''' Backed by m_PTTOOLinks, while SetFieldValue is given the name TransactionPTTOOLinks.
         ''' Like Transactions, it is created on first read and shadows the base member.

@@ -213,6 +213,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="ClaimTrackingTypes", EmitDefaultValue:=False)>
+        Protected m_ClaimTrackingTypes As InsCollection(Of TrackingType)
         Public Property ClaimTrackingTypes As InsCollection(Of TrackingType)
             Get
                 Return m_ClaimTrackingTypes

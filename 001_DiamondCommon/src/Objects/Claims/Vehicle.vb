@@ -179,6 +179,8 @@ Namespace Objects.Claims
 
 #Region "Collections"
 
+        <DataMember(Name:="Spreadsheets", EmitDefaultValue:=False)>
+        Protected m_Spreadsheets As InsCollection(Of ClaimControl.ClaimControlVehicleSpreadsheetLink)
         ''' <summary>
         ''' Never returns Nothing. An empty collection is made on first read, and after Nothing is
         ''' assigned the next read makes a fresh one. The element type is listed in KnownType on the

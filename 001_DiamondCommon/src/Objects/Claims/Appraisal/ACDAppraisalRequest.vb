@@ -87,7 +87,7 @@ Namespace Objects.Claims.Appraisal
             Set(value As Integer)
                 ' Property setters go through SetFieldValue, while the serialization callbacks
                 ' below assign the fields directly.
-                SetFieldValue(m_ACDAppraisalRequestNum, value)
+                SetFieldValue2(m_ACDAppraisalRequestNum, value)
             End Set
         End Property
 
@@ -99,7 +99,7 @@ Namespace Objects.Claims.Appraisal
                 Return m_ACDAppraisalRequestId
             End Get
             Set(value As IdValue)
-                SetFieldValue(m_ACDAppraisalRequestId, value)
+                SetFieldValue2(m_ACDAppraisalRequestId, value)
             End Set
         End Property
 
@@ -111,7 +111,7 @@ Namespace Objects.Claims.Appraisal
                 Return m_ACDClaimTypeId
             End Get
             Set(value As Integer)
-                SetFieldValue(m_ACDClaimTypeId, value)
+                SetFieldValue2(m_ACDClaimTypeId, value)
             End Set
         End Property
 
@@ -123,7 +123,7 @@ Namespace Objects.Claims.Appraisal
                 Return m_IsDriveable
             End Get
             Set(value As Boolean)
-                SetFieldValue(m_IsDriveable, value)
+                SetFieldValue2(m_IsDriveable, value)
             End Set
         End Property
 
@@ -135,7 +135,7 @@ Namespace Objects.Claims.Appraisal
                 Return m_IsRental
             End Get
             Set(value As Boolean)
-                SetFieldValue(m_IsRental, value)
+                SetFieldValue2(m_IsRental, value)
             End Set
         End Property
 
@@ -147,7 +147,7 @@ Namespace Objects.Claims.Appraisal
                 Return m_DateTimeReported
             End Get
             Set(value As InsDateTime)
-                SetFieldValue(m_DateTimeReported, value)
+                SetFieldValue2(m_DateTimeReported, value)
             End Set
         End Property
 
@@ -159,7 +159,7 @@ Namespace Objects.Claims.Appraisal
                 Return m_DateOfLoss
             End Get
             Set(value As InsDateTime)
-                SetFieldValue(m_DateOfLoss, value)
+                SetFieldValue2(m_DateOfLoss, value)
             End Set
         End Property
 
@@ -171,7 +171,7 @@ Namespace Objects.Claims.Appraisal
                 Return m_IsCoverageConfirmed
             End Get
             Set(value As Boolean)
-                SetFieldValue(m_IsCoverageConfirmed, value)
+                SetFieldValue2(m_IsCoverageConfirmed, value)
             End Set
         End Property
 
@@ -183,7 +183,7 @@ Namespace Objects.Claims.Appraisal
                 Return m_LiabilityConfirmed
             End Get
             Set(value As String)
-                SetFieldValue(m_LiabilityConfirmed, value)
+                SetFieldValue2(m_LiabilityConfirmed, value)
             End Set
         End Property
 
@@ -195,7 +195,7 @@ Namespace Objects.Claims.Appraisal
                 Return m_EarlyTowScore
             End Get
             Set(value As String)
-                SetFieldValue(m_EarlyTowScore, value)
+                SetFieldValue2(m_EarlyTowScore, value)
             End Set
         End Property
 
@@ -207,7 +207,7 @@ Namespace Objects.Claims.Appraisal
                 Return m_WasSalvageAssignmentMade
             End Get
             Set(value As Boolean)
-                SetFieldValue(m_WasSalvageAssignmentMade, value)
+                SetFieldValue2(m_WasSalvageAssignmentMade, value)
             End Set
         End Property
 
@@ -219,7 +219,7 @@ Namespace Objects.Claims.Appraisal
                 Return m_IsPossibleLowImpact
             End Get
             Set(value As Boolean)
-                SetFieldValue(m_IsPossibleLowImpact, value)
+                SetFieldValue2(m_IsPossibleLowImpact, value)
             End Set
         End Property
 
@@ -231,7 +231,7 @@ Namespace Objects.Claims.Appraisal
                 Return m_Comments
             End Get
             Set(value As String)
-                SetFieldValue(m_Comments, value)
+                SetFieldValue2(m_Comments, value)
             End Set
         End Property
 
@@ -243,7 +243,7 @@ Namespace Objects.Claims.Appraisal
                 Return m_QuickNotes
             End Get
             Set(value As String)
-                SetFieldValue(m_QuickNotes, value)
+                SetFieldValue2(m_QuickNotes, value)
             End Set
         End Property
 
@@ -255,7 +255,7 @@ Namespace Objects.Claims.Appraisal
                 Return m_ACDClaimIdentifier
             End Get
             Set(value As Integer)
-                SetFieldValue(m_ACDClaimIdentifier, value)
+                SetFieldValue2(m_ACDClaimIdentifier, value)
             End Set
         End Property
 
@@ -267,7 +267,7 @@ Namespace Objects.Claims.Appraisal
                 Return m_PDLimit
             End Get
             Set(value As String)
-                SetFieldValue(m_PDLimit, value)
+                SetFieldValue2(m_PDLimit, value)
             End Set
         End Property
 
@@ -279,7 +279,7 @@ Namespace Objects.Claims.Appraisal
                 Return m_ACDTransmissionId
             End Get
             Set(value As Integer)
-                SetFieldValue(m_ACDTransmissionId, value)
+                SetFieldValue2(m_ACDTransmissionId, value)
             End Set
         End Property
 

@@ -72,7 +72,7 @@ Namespace Objects.Claims.Appraisal
                 Return m_ClaimControlId
             End Get
             Set(value As Integer)
-                SetFieldValue(m_ClaimControlId, value)
+                SetFieldValue2(m_ClaimControlId, value)
             End Set
         End Property
 
@@ -84,7 +84,7 @@ Namespace Objects.Claims.Appraisal
                 Return m_ClaimControlVehicleNum
             End Get
             Set(value As Integer)
-                SetFieldValue(m_ClaimControlVehicleNum, value)
+                SetFieldValue2(m_ClaimControlVehicleNum, value)
             End Set
         End Property
 
@@ -96,7 +96,7 @@ Namespace Objects.Claims.Appraisal
                 Return m_ACDAppraiserNum
             End Get
             Set(value As Integer)
-                SetFieldValue(m_ACDAppraiserNum, value)
+                SetFieldValue2(m_ACDAppraiserNum, value)
             End Set
         End Property
 
@@ -108,7 +108,7 @@ Namespace Objects.Claims.Appraisal
                 Return m_AppraiserName
             End Get
             Set(value As String)
-                SetFieldValue(m_AppraiserName, value)
+                SetFieldValue2(m_AppraiserName, value)
             End Set
         End Property
 
@@ -120,7 +120,7 @@ Namespace Objects.Claims.Appraisal
                 Return m_SupervisorName
             End Get
             Set(value As String)
-                SetFieldValue(m_SupervisorName, value)
+                SetFieldValue2(m_SupervisorName, value)
             End Set
         End Property
 
@@ -132,7 +132,7 @@ Namespace Objects.Claims.Appraisal
                 Return m_ACDAppraiserTypeId
             End Get
             Set(value As Integer)
-                SetFieldValue(m_ACDAppraiserTypeId, value)
+                SetFieldValue2(m_ACDAppraiserTypeId, value)
             End Set
         End Property
 
@@ -146,7 +146,7 @@ Namespace Objects.Claims.Appraisal
                 Return m_ACDAssignmentTypeId
             End Get
             Set(value As Integer)
-                SetFieldValue(m_ACDAssignmentTypeId, value)
+                SetFieldValue2(m_ACDAssignmentTypeId, value)
             End Set
         End Property
 
@@ -158,7 +158,7 @@ Namespace Objects.Claims.Appraisal
                 Return m_PhoneId
             End Get
             Set(value As Integer)
-                SetFieldValue(m_PhoneId, value)
+                SetFieldValue2(m_PhoneId, value)
             End Set
         End Property
 
@@ -170,7 +170,7 @@ Namespace Objects.Claims.Appraisal
                 Return m_Phone
             End Get
             Set(value As Phone)
-                SetFieldValue(m_Phone, value)
+                SetFieldValue2(m_Phone, value)
             End Set
         End Property
 
@@ -273,7 +273,7 @@ Namespace Objects.Claims.Appraisal
                 Return m_ClaimAppraiserId
             End Get
             Set(value As Integer)
-                SetFieldValue(m_ClaimAppraiserId, value)
+                SetFieldValue2(m_ClaimAppraiserId, value)
             End Set
         End Property
 
@@ -289,7 +289,7 @@ Namespace Objects.Claims.Appraisal
                 Return m_ClaimAppraiserZipId
             End Get
             Set(value As IdValue)
-                SetFieldValue(m_ClaimAppraiserZipId, value)
+                SetFieldValue2(m_ClaimAppraiserZipId, value)
             End Set
         End Property
 
@@ -301,7 +301,7 @@ Namespace Objects.Claims.Appraisal
                 Return m_Zip
             End Get
             Set(value As String)
-                SetFieldValue(m_Zip, value)
+                SetFieldValue2(m_Zip, value)
             End Set
         End Property
 
@@ -313,7 +313,7 @@ Namespace Objects.Claims.Appraisal
                 Return m_ShouldDelete
             End Get
             Set(value As Boolean)
-                SetFieldValue(m_ShouldDelete, value)
+                SetFieldValue2(m_ShouldDelete, value)
             End Set
         End Property
 

@@ -262,6 +262,8 @@ Namespace Objects.Claims.Appraisal
             End Set
         End Property
 
+        <DataMember(Name:="ZipCodes", EmitDefaultValue:=False)>
+        Protected m_ZipCodes As InsCollection(Of AppraiserZip)
         ''' <summary>
         ''' The getter never returns Nothing. A missing collection is replaced with an empty one on
         ''' first read. Assigning Nothing is therefore undone by the next read.
@@ -315,6 +317,8 @@ Namespace Objects.Claims.Appraisal
             End Set
         End Property
 
+        <DataMember(Name:="AssignedFeatures", EmitDefaultValue:=False)>
+        Protected m_AssignedFeatures As InsCollection(Of Feature.Feature)
         ''' <summary>
         ''' The getter never returns Nothing; an empty collection is created on first read.
         ''' </summary>
@@ -368,6 +372,8 @@ Namespace Objects.Claims.Appraisal
             End Set
         End Property
 
+        <DataMember(Name:="Assignments", EmitDefaultValue:=False)>
+        Protected m_Assignments As InsCollection(Of Assignment)
         ''' <summary>
         ''' Same lazy creation as AssignedFeatures: a read never yields Nothing.
         ''' </summary>
@@ -599,6 +605,8 @@ Namespace Objects.Claims.Appraisal
             End Set
         End Property
 
+        <DataMember(Name:="Contacts", EmitDefaultValue:=False)>
+        Protected m_Contacts As InsCollection(Of AppraiserContact)
         ''' <summary>
         ''' The getter never returns Nothing. The class also declares AppraiserContact as a known
         ''' type, which the data contract serializer needs to handle those items.

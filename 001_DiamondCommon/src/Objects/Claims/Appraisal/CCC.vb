@@ -794,6 +794,8 @@ Partial Public Class CCC
         End Set
     End Property
 
+    <DataMember(Name:="Events", EmitDefaultValue:=False)>
+    Protected m_Events As InsCollection(Of CCCEvent)
     Public Property Events As InsCollection(Of CCCEvent)
         Get
             ' The collection is created on first read, so callers can add events without checking

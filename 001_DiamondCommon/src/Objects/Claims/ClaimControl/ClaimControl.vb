@@ -16,7 +16,7 @@ Namespace Objects.Claims.ClaimControl
         ''' EmitDefaultValue:=False, so 0, False, 0D, Nothing and the default Date are not written.
         ''' A receiver therefore cannot tell a zero from an unset value: ClaimOfficeId = 0 is
         ''' omitted and reads back as 0. Setters pass their property name as text to
-        ''' RaiseAndSetIfChanged. The compiler does not check that text, so it must change along
+        ''' SetFieldValue. The compiler does not check that text, so it must change along
         ''' with any property rename.
         ''' </summary>
         Public Sub New()
@@ -36,7 +36,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_Original
             End Get
             Set(value As ClaimControl)
-                RaiseAndSetIfChanged(m_Original, value, "Original")
+                SetFieldValue(m_Original, value, "Original")
             End Set
         End Property
 
@@ -57,7 +57,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimControlId
             End Get
             Set(value As IdValue)
-                RaiseAndSetIfChanged(m_ClaimControlId, value, "ClaimControlId")
+                SetFieldValue(m_ClaimControlId, value, "ClaimControlId")
             End Set
         End Property
 
@@ -69,7 +69,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimOfficeId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_ClaimOfficeId, value, "ClaimOfficeId")
+                SetFieldValue(m_ClaimOfficeId, value, "ClaimOfficeId")
             End Set
         End Property
 
@@ -81,7 +81,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimLnMasterId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_ClaimLnMasterId, value, "ClaimLnMasterId")
+                SetFieldValue(m_ClaimLnMasterId, value, "ClaimLnMasterId")
             End Set
         End Property
 
@@ -93,7 +93,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimLnImageNum
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_ClaimLnImageNum, value, "ClaimLnImageNum")
+                SetFieldValue(m_ClaimLnImageNum, value, "ClaimLnImageNum")
             End Set
         End Property
 
@@ -105,7 +105,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_PackagePartNum
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_PackagePartNum, value, "PackagePartNum")
+                SetFieldValue(m_PackagePartNum, value, "PackagePartNum")
             End Set
         End Property
 
@@ -117,7 +117,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_PolicyTypeId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_PolicyTypeId, value, "PolicyTypeId")
+                SetFieldValue(m_PolicyTypeId, value, "PolicyTypeId")
             End Set
         End Property
 
@@ -129,7 +129,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClientId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_ClientId, value, "ClientId")
+                SetFieldValue(m_ClientId, value, "ClientId")
             End Set
         End Property
 
@@ -141,7 +141,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ExternalPolicySystemId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_ExternalPolicySystemId, value, "ExternalPolicySystemId")
+                SetFieldValue(m_ExternalPolicySystemId, value, "ExternalPolicySystemId")
             End Set
         End Property
 
@@ -153,7 +153,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ExternalClaimIdentifier
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_ExternalClaimIdentifier, value, "ExternalClaimIdentifier")
+                SetFieldValue(m_ExternalClaimIdentifier, value, "ExternalClaimIdentifier")
             End Set
         End Property
 
@@ -165,7 +165,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ReinsuranceClaimNumber
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_ReinsuranceClaimNumber, value, "ReinsuranceClaimNumber")
+                SetFieldValue(m_ReinsuranceClaimNumber, value, "ReinsuranceClaimNumber")
             End Set
         End Property
 
@@ -177,7 +177,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_PolicyId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_PolicyId, value, "PolicyId")
+                SetFieldValue(m_PolicyId, value, "PolicyId")
             End Set
         End Property
 
@@ -189,7 +189,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_PolicyImageNum
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_PolicyImageNum, value, "PolicyImageNum")
+                SetFieldValue(m_PolicyImageNum, value, "PolicyImageNum")
             End Set
         End Property
 
@@ -201,7 +201,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_AgencyId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_AgencyId, value, "AgencyId")
+                SetFieldValue(m_AgencyId, value, "AgencyId")
             End Set
         End Property
 
@@ -213,7 +213,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_LossAddressId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_LossAddressId, value, "LossAddressId")
+                SetFieldValue(m_LossAddressId, value, "LossAddressId")
             End Set
         End Property
 
@@ -225,7 +225,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimReportedById
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_ClaimReportedById, value, "ClaimReportedById")
+                SetFieldValue(m_ClaimReportedById, value, "ClaimReportedById")
             End Set
         End Property
 
@@ -237,7 +237,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimCatastropheId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_ClaimCatastropheId, value, "ClaimCatastropheId")
+                SetFieldValue(m_ClaimCatastropheId, value, "ClaimCatastropheId")
             End Set
         End Property
 
@@ -249,7 +249,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimCatastropheYear
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_ClaimCatastropheYear, value, "ClaimCatastropheYear")
+                SetFieldValue(m_ClaimCatastropheYear, value, "ClaimCatastropheYear")
             End Set
         End Property
 
@@ -261,7 +261,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimCatastropheCode
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_ClaimCatastropheCode, value, "ClaimCatastropheCode")
+                SetFieldValue(m_ClaimCatastropheCode, value, "ClaimCatastropheCode")
             End Set
         End Property
 
@@ -273,7 +273,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimCatastropheDescription
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_ClaimCatastropheDescription, value, "ClaimCatastropheDescription")
+                SetFieldValue(m_ClaimCatastropheDescription, value, "ClaimCatastropheDescription")
             End Set
         End Property
 
@@ -285,7 +285,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimReportedByMethodId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_ClaimReportedByMethodId, value, "ClaimReportedByMethodId")
+                SetFieldValue(m_ClaimReportedByMethodId, value, "ClaimReportedByMethodId")
             End Set
         End Property
 
@@ -297,7 +297,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimTypeId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_ClaimTypeId, value, "ClaimTypeId")
+                SetFieldValue(m_ClaimTypeId, value, "ClaimTypeId")
             End Set
         End Property
 
@@ -309,7 +309,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimSeverityId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_ClaimSeverityId, value, "ClaimSeverityId")
+                SetFieldValue(m_ClaimSeverityId, value, "ClaimSeverityId")
             End Set
         End Property
 
@@ -321,7 +321,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimControlStatusId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_ClaimControlStatusId, value, "ClaimControlStatusId")
+                SetFieldValue(m_ClaimControlStatusId, value, "ClaimControlStatusId")
             End Set
         End Property
 
@@ -333,7 +333,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimLossTypeId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_ClaimLossTypeId, value, "ClaimLossTypeId")
+                SetFieldValue(m_ClaimLossTypeId, value, "ClaimLossTypeId")
             End Set
         End Property
 
@@ -345,7 +345,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimFaultId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_ClaimFaultId, value, "ClaimFaultId")
+                SetFieldValue(m_ClaimFaultId, value, "ClaimFaultId")
             End Set
         End Property
 
@@ -357,7 +357,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimContactId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_ClaimContactId, value, "ClaimContactId")
+                SetFieldValue(m_ClaimContactId, value, "ClaimContactId")
             End Set
         End Property
 
@@ -369,10 +369,11 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimPoliceDeptId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_ClaimPoliceDeptId, value, "ClaimPoliceDeptId")
+                SetFieldValue(m_ClaimPoliceDeptId, value, "ClaimPoliceDeptId")
             End Set
         End Property
 
+        Protected m_ClaimCoveragesPrint As InsCollection(Of ClaimCoveragePrint)
         ''' <summary>
         ''' Unlike ClaimControlId and LossLocationAddress, this getter does not create the
         ''' collection on first read, so it can return Nothing. The property itself carries no
@@ -383,7 +384,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimCoveragesPrint
             End Get
             Set(value As InsCollection(Of ClaimCoveragePrint))
-                RaiseAndSetIfChanged(m_ClaimCoveragesPrint, value, "ClaimCoveragesPrint")
+                SetFieldValue(m_ClaimCoveragesPrint, value, "ClaimCoveragesPrint")
             End Set
         End Property
 
@@ -395,7 +396,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimPoliceOfficerId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_ClaimPoliceOfficerId, value, "ClaimPoliceOfficerId")
+                SetFieldValue(m_ClaimPoliceOfficerId, value, "ClaimPoliceOfficerId")
             End Set
         End Property
 
@@ -407,7 +408,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimFireDeptId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_ClaimFireDeptId, value, "ClaimFireDeptId")
+                SetFieldValue(m_ClaimFireDeptId, value, "ClaimFireDeptId")
             End Set
         End Property
 
@@ -419,7 +420,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimLossHistoryDispId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_ClaimLossHistoryDispId, value, "ClaimLossHistoryDispId")
+                SetFieldValue(m_ClaimLossHistoryDispId, value, "ClaimLossHistoryDispId")
             End Set
         End Property
 
@@ -431,7 +432,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimCloseReasonId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_ClaimCloseReasonId, value, "ClaimCloseReasonId")
+                SetFieldValue(m_ClaimCloseReasonId, value, "ClaimCloseReasonId")
             End Set
         End Property
 
@@ -443,7 +444,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimCloseIssueTypeId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_ClaimCloseIssueTypeId, value, "ClaimCloseIssueTypeId")
+                SetFieldValue(m_ClaimCloseIssueTypeId, value, "ClaimCloseIssueTypeId")
             End Set
         End Property
 
@@ -455,7 +456,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimNumber
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_ClaimNumber, value, "ClaimNumber")
+                SetFieldValue(m_ClaimNumber, value, "ClaimNumber")
             End Set
         End Property
 
@@ -467,7 +468,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_LossDate
             End Get
             Set(value As InsDateTime)
-                RaiseAndSetIfChanged(m_LossDate, value, "LossDate")
+                SetFieldValue(m_LossDate, value, "LossDate")
             End Set
         End Property
 
@@ -479,7 +480,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_LossLocation
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_LossLocation, value, "LossLocation")
+                SetFieldValue(m_LossLocation, value, "LossLocation")
             End Set
         End Property
 
@@ -507,7 +508,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ReportedDate
             End Get
             Set(value As InsDateTime)
-                RaiseAndSetIfChanged(m_ReportedDate, value, "ReportedDate")
+                SetFieldValue(m_ReportedDate, value, "ReportedDate")
             End Set
         End Property
 
@@ -519,7 +520,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_Description
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_Description, value, "Description")
+                SetFieldValue(m_Description, value, "Description")
             End Set
         End Property
 
@@ -531,7 +532,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_Added
             End Get
             Set(value As InsDateTime)
-                RaiseAndSetIfChanged(m_Added, value, "Added")
+                SetFieldValue(m_Added, value, "Added")
             End Set
         End Property
 
@@ -543,7 +544,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_LastTransactionDate
             End Get
             Set(value As InsDateTime)
-                RaiseAndSetIfChanged(m_LastTransactionDate, value, "LastTransactionDate")
+                SetFieldValue(m_LastTransactionDate, value, "LastTransactionDate")
             End Set
         End Property
 
@@ -555,7 +556,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimFinancialsNum
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_ClaimFinancialsNum, value, "ClaimFinancialsNum")
+                SetFieldValue(m_ClaimFinancialsNum, value, "ClaimFinancialsNum")
             End Set
         End Property
 
@@ -567,7 +568,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_LossTimeGiven
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_LossTimeGiven, value, "LossTimeGiven")
+                SetFieldValue(m_LossTimeGiven, value, "LossTimeGiven")
             End Set
         End Property
 
@@ -579,7 +580,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_IsConverted
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_IsConverted, value, "IsConverted")
+                SetFieldValue(m_IsConverted, value, "IsConverted")
             End Set
         End Property
 
@@ -591,7 +592,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_OfficerBadgeNumber
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_OfficerBadgeNumber, value, "OfficerBadgeNumber")
+                SetFieldValue(m_OfficerBadgeNumber, value, "OfficerBadgeNumber")
             End Set
         End Property
 
@@ -603,7 +604,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_PoliceCaseNumber
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_PoliceCaseNumber, value, "PoliceCaseNumber")
+                SetFieldValue(m_PoliceCaseNumber, value, "PoliceCaseNumber")
             End Set
         End Property
 
@@ -615,7 +616,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_PoliceNotified
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_PoliceNotified, value, "PoliceNotified")
+                SetFieldValue(m_PoliceNotified, value, "PoliceNotified")
             End Set
         End Property
 
@@ -627,7 +628,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ViolationText
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_ViolationText, value, "ViolationText")
+                SetFieldValue(m_ViolationText, value, "ViolationText")
             End Set
         End Property
 
@@ -639,7 +640,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_XReferenceClaimNumber
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_XReferenceClaimNumber, value, "XReferenceClaimNumber")
+                SetFieldValue(m_XReferenceClaimNumber, value, "XReferenceClaimNumber")
             End Set
         End Property
 
@@ -651,7 +652,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_XReferenceClaimAdjuster
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_XReferenceClaimAdjuster, value, "XReferenceClaimAdjuster")
+                SetFieldValue(m_XReferenceClaimAdjuster, value, "XReferenceClaimAdjuster")
             End Set
         End Property
 
@@ -663,7 +664,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_WaiveLossHistoryReporting
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_WaiveLossHistoryReporting, value, "WaiveLossHistoryReporting")
+                SetFieldValue(m_WaiveLossHistoryReporting, value, "WaiveLossHistoryReporting")
             End Set
         End Property
 
@@ -675,7 +676,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ReportedToISO
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_ReportedToISO, value, "ReportedToISO")
+                SetFieldValue(m_ReportedToISO, value, "ReportedToISO")
             End Set
         End Property
 
@@ -687,7 +688,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ReportedToISODate
             End Get
             Set(value As InsDateTime)
-                RaiseAndSetIfChanged(m_ReportedToISODate, value, "ReportedToISODate")
+                SetFieldValue(m_ReportedToISODate, value, "ReportedToISODate")
             End Set
         End Property
 
@@ -699,7 +700,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ReportedToNCCIDate
             End Get
             Set(value As InsDateTime)
-                RaiseAndSetIfChanged(m_ReportedToNCCIDate, value, "ReportedToNCCIDate")
+                SetFieldValue(m_ReportedToNCCIDate, value, "ReportedToNCCIDate")
             End Set
         End Property
 
@@ -711,7 +712,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_RequestClaimsDirectorSearch
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_RequestClaimsDirectorSearch, value, "RequestClaimsDirectorSearch")
+                SetFieldValue(m_RequestClaimsDirectorSearch, value, "RequestClaimsDirectorSearch")
             End Set
         End Property
 
@@ -723,7 +724,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_FraudIndicator
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_FraudIndicator, value, "FraudIndicator")
+                SetFieldValue(m_FraudIndicator, value, "FraudIndicator")
             End Set
         End Property
 
@@ -735,7 +736,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_SubmitToISO
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_SubmitToISO, value, "SubmitToISO")
+                SetFieldValue(m_SubmitToISO, value, "SubmitToISO")
             End Set
         End Property
 
@@ -747,7 +748,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_PreviouslyReported
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_PreviouslyReported, value, "PreviouslyReported")
+                SetFieldValue(m_PreviouslyReported, value, "PreviouslyReported")
             End Set
         End Property
 
@@ -763,7 +764,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimsMade
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_ClaimsMade, value, "ClaimsMade")
+                SetFieldValue(m_ClaimsMade, value, "ClaimsMade")
             End Set
         End Property
 
@@ -775,7 +776,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_PolicyNumber
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_PolicyNumber, value, "PolicyNumber")
+                SetFieldValue(m_PolicyNumber, value, "PolicyNumber")
             End Set
         End Property
 
@@ -787,7 +788,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_PolicyNumberSuffix
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_PolicyNumberSuffix, value, "PolicyNumberSuffix")
+                SetFieldValue(m_PolicyNumberSuffix, value, "PolicyNumberSuffix")
             End Set
         End Property
 
@@ -799,7 +800,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_CompanyName
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_CompanyName, value, "CompanyName")
+                SetFieldValue(m_CompanyName, value, "CompanyName")
             End Set
         End Property
 
@@ -811,7 +812,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_AgencyName
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_AgencyName, value, "AgencyName")
+                SetFieldValue(m_AgencyName, value, "AgencyName")
             End Set
         End Property
 
@@ -823,7 +824,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_AgencyProducerName
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_AgencyProducerName, value, "AgencyProducerName")
+                SetFieldValue(m_AgencyProducerName, value, "AgencyProducerName")
             End Set
         End Property
 
@@ -835,7 +836,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_InsuredName1
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_InsuredName1, value, "InsuredName1")
+                SetFieldValue(m_InsuredName1, value, "InsuredName1")
             End Set
         End Property
 
@@ -847,7 +848,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_InsuredName2
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_InsuredName2, value, "InsuredName2")
+                SetFieldValue(m_InsuredName2, value, "InsuredName2")
             End Set
         End Property
 
@@ -859,7 +860,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_PolicyVerified
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_PolicyVerified, value, "PolicyVerified")
+                SetFieldValue(m_PolicyVerified, value, "PolicyVerified")
             End Set
         End Property
 
@@ -871,7 +872,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_PreviousClaimNumber
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_PreviousClaimNumber, value, "PreviousClaimNumber")
+                SetFieldValue(m_PreviousClaimNumber, value, "PreviousClaimNumber")
             End Set
         End Property
 
@@ -888,7 +889,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_PolicyEffectiveDate
             End Get
             Set(value As Date)
-                RaiseAndSetIfChanged(m_PolicyEffectiveDate, value, "PolicyEffectiveDate")
+                SetFieldValue(m_PolicyEffectiveDate, value, "PolicyEffectiveDate")
             End Set
         End Property
 
@@ -900,7 +901,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_PolicyExpirationDate
             End Get
             Set(value As Date)
-                RaiseAndSetIfChanged(m_PolicyExpirationDate, value, "PolicyExpirationDate")
+                SetFieldValue(m_PolicyExpirationDate, value, "PolicyExpirationDate")
             End Set
         End Property
 
@@ -912,7 +913,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_TransactionTypeId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_TransactionTypeId, value, "TransactionTypeId")
+                SetFieldValue(m_TransactionTypeId, value, "TransactionTypeId")
             End Set
         End Property
 
@@ -924,7 +925,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ExternalUnderwriter
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_ExternalUnderwriter, value, "ExternalUnderwriter")
+                SetFieldValue(m_ExternalUnderwriter, value, "ExternalUnderwriter")
             End Set
         End Property
 
@@ -936,7 +937,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ExternalSubmissionNum
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_ExternalSubmissionNum, value, "ExternalSubmissionNum")
+                SetFieldValue(m_ExternalSubmissionNum, value, "ExternalSubmissionNum")
             End Set
         End Property
 
@@ -948,7 +949,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ExternalAccountType
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_ExternalAccountType, value, "ExternalAccountType")
+                SetFieldValue(m_ExternalAccountType, value, "ExternalAccountType")
             End Set
         End Property
 
@@ -960,7 +961,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ExternalCustomerAccountNumber
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_ExternalCustomerAccountNumber, value, "ExternalCustomerAccountNumber")
+                SetFieldValue(m_ExternalCustomerAccountNumber, value, "ExternalCustomerAccountNumber")
             End Set
         End Property
 
@@ -975,7 +976,7 @@ Namespace Objects.Claims.ClaimControl
                 Return If(m_ExternalPolicyURL Is Nothing, String.Empty, m_ExternalPolicyURL)
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_ExternalPolicyURL, value, "ExternalPolicyURL")
+                SetFieldValue(m_ExternalPolicyURL, value, "ExternalPolicyURL")
             End Set
         End Property
 
@@ -987,7 +988,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_DestructionDate
             End Get
             Set(value As InsDateTime)
-                RaiseAndSetIfChanged(m_DestructionDate, value, "DestructionDate")
+                SetFieldValue(m_DestructionDate, value, "DestructionDate")
             End Set
         End Property
 
@@ -1002,7 +1003,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_DestructionDateChanged
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_DestructionDateChanged, value, "DestructionDateChanged")
+                SetFieldValue(m_DestructionDateChanged, value, "DestructionDateChanged")
             End Set
         End Property
         <DataMember(Name:="SubroPotentialChanged", EmitDefaultValue:=False)>
@@ -1012,7 +1013,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_SubroPotentialChanged
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_SubroPotentialChanged, value, "SubroPotentialChanged")
+                SetFieldValue(m_SubroPotentialChanged, value, "SubroPotentialChanged")
             End Set
         End Property
         <DataField("is_external_policy")>
@@ -1023,7 +1024,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_IsExternalPolicy
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_IsExternalPolicy, value, "IsExternalPolicy")
+                SetFieldValue(m_IsExternalPolicy, value, "IsExternalPolicy")
             End Set
         End Property
 
@@ -1035,7 +1036,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_IsShellPolicy
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_IsShellPolicy, value, "IsShellPolicy")
+                SetFieldValue(m_IsShellPolicy, value, "IsShellPolicy")
             End Set
         End Property
 
@@ -1047,7 +1048,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_NotifyUnderWriterCount
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_NotifyUnderWriterCount, value, "NotifyUnderWriterCount")
+                SetFieldValue(m_NotifyUnderWriterCount, value, "NotifyUnderWriterCount")
             End Set
         End Property
 
@@ -1059,7 +1060,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_FormsCount
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_FormsCount, value, "FormsCount")
+                SetFieldValue(m_FormsCount, value, "FormsCount")
             End Set
         End Property
 
@@ -1068,7 +1069,7 @@ Namespace Objects.Claims.ClaimControl
         Private m_ISOTransmissionCount As Integer
         ''' <summary>
         ''' Unlike most setters here, this one assigns its Private field directly, so a new count
-        ''' does not go through RaiseAndSetIfChanged. Subclasses cannot reach the field, unlike the
+        ''' does not go through SetFieldValue. Subclasses cannot reach the field, unlike the
         ''' Protected fields around it.
         ''' </summary>
         Public Property ISOTransmissionCount() As Integer
@@ -1085,7 +1086,7 @@ Namespace Objects.Claims.ClaimControl
         Private m_DOICount As Integer
         ''' <summary>
         ''' As with the count above, the Private field is assigned directly, with no
-        ''' RaiseAndSetIfChanged call.
+        ''' SetFieldValue call.
         ''' </summary>
         Public Property DOICount() As Integer
             Get
@@ -1103,7 +1104,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ExternalPolicyVersionNumber
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_ExternalPolicyVersionNumber, value, "ExternalPolicyVersionNumber")
+                SetFieldValue(m_ExternalPolicyVersionNumber, value, "ExternalPolicyVersionNumber")
             End Set
         End Property
 
@@ -1116,7 +1117,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_SIU
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_SIU, value, "SIU")
+                SetFieldValue(m_SIU, value, "SIU")
             End Set
         End Property
 
@@ -1128,7 +1129,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_PreviousLossIndicator
             End Get
             Set(value As Boolean)
-                ' The setter writes the field directly rather than through RaiseAndSetIfChanged,
+                ' The setter writes the field directly rather than through SetFieldValue,
                 ' although the field is Protected and carries DataField and DataMember like its
                 ' neighbours.
                 m_PreviousLossIndicator = value
@@ -1143,7 +1144,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ProcessMedicalBill
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_ProcessMedicalBill, value, "ProcessMedicalBill")
+                SetFieldValue(m_ProcessMedicalBill, value, "ProcessMedicalBill")
             End Set
         End Property
 
@@ -1155,7 +1156,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimLiabilityDecisionTypeId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_ClaimLiabilityDecisionTypeId, value, "ClaimLiabilityDecisionTypeId")
+                SetFieldValue(m_ClaimLiabilityDecisionTypeId, value, "ClaimLiabilityDecisionTypeId")
             End Set
         End Property
 
@@ -1171,7 +1172,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimLiabilityDecisionPercentage
             End Get
             Set(value As Decimal)
-                RaiseAndSetIfChanged(m_ClaimLiabilityDecisionPercentage, value, "ClaimLiabilityDecisionPercentage")
+                SetFieldValue(m_ClaimLiabilityDecisionPercentage, value, "ClaimLiabilityDecisionPercentage")
             End Set
         End Property
 
@@ -1183,7 +1184,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimLiabilityDecisionAddedDate
             End Get
             Set(value As InsDateTime)
-                RaiseAndSetIfChanged(m_ClaimLiabilityDecisionAddedDate, value, "ClaimLiabilityDecisionAddedDate")
+                SetFieldValue(m_ClaimLiabilityDecisionAddedDate, value, "ClaimLiabilityDecisionAddedDate")
             End Set
         End Property
 
@@ -1195,13 +1196,13 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimLiabilityDecisionUserId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_ClaimLiabilityDecisionUserId, value, "ClaimLiabilityDecisionUserId")
+                SetFieldValue(m_ClaimLiabilityDecisionUserId, value, "ClaimLiabilityDecisionUserId")
             End Set
         End Property
         ''' <summary>
         ''' This auto-property has no DataMember and no DataField, so it is not part of the data
         ''' contract and reads False after a DataContractSerializer round trip. Its setter does not
-        ''' go through RaiseAndSetIfChanged.
+        ''' go through SetFieldValue.
         ''' </summary>
         Public Property IsClaimSeverityChangedToRequireReportToReinsurance As Boolean
         <DataField("has_public_adjuster")>
@@ -1212,7 +1213,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_HasPublicAdjuster
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_HasPublicAdjuster, value, "HasPublicAdjuster")
+                SetFieldValue(m_HasPublicAdjuster, value, "HasPublicAdjuster")
             End Set
         End Property
 
@@ -1224,7 +1225,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_SingleVehicleLoss
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_SingleVehicleLoss, value, "SingleVehicleLoss")
+                SetFieldValue(m_SingleVehicleLoss, value, "SingleVehicleLoss")
             End Set
         End Property
 
@@ -1236,7 +1237,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_HitAndRunLoss
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_HitAndRunLoss, value, "HitAndRunLoss")
+                SetFieldValue(m_HitAndRunLoss, value, "HitAndRunLoss")
             End Set
         End Property
 
@@ -1249,7 +1250,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimLossDescriptionTypeId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_ClaimLossDescriptionTypeId, value, "ClaimLossDescriptionTypeId")
+                SetFieldValue(m_ClaimLossDescriptionTypeId, value, "ClaimLossDescriptionTypeId")
             End Set
         End Property
 
@@ -1261,7 +1262,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimDenialReasonId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_ClaimDenialReasonId, value, "ClaimDenialReasonId")
+                SetFieldValue(m_ClaimDenialReasonId, value, "ClaimDenialReasonId")
             End Set
         End Property
 
@@ -1273,7 +1274,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimDenialUsersId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_ClaimDenialUsersId, value, "ClaimDenialUsersId")
+                SetFieldValue(m_ClaimDenialUsersId, value, "ClaimDenialUsersId")
             End Set
         End Property
 
@@ -1285,7 +1286,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimDenialReasonRemarks
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_ClaimDenialReasonRemarks, value, "ClaimDenialReasonRemarks")
+                SetFieldValue(m_ClaimDenialReasonRemarks, value, "ClaimDenialReasonRemarks")
             End Set
         End Property
 
@@ -1297,7 +1298,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimDenialDate
             End Get
             Set(value As InsDateTime)
-                RaiseAndSetIfChanged(m_ClaimDenialDate, value, "ClaimDenialDate")
+                SetFieldValue(m_ClaimDenialDate, value, "ClaimDenialDate")
             End Set
         End Property
 
@@ -1309,7 +1310,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_IsClinicNotified
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_IsClinicNotified, value, "IsClinicNotified")
+                SetFieldValue(m_IsClinicNotified, value, "IsClinicNotified")
             End Set
         End Property
 
@@ -1321,7 +1322,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_LastKnownLocation
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_LastKnownLocation, value, "LastKnownLocation")
+                SetFieldValue(m_LastKnownLocation, value, "LastKnownLocation")
             End Set
         End Property
 
@@ -1337,7 +1338,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ClaimAmountRequested
             End Get
             Set(value As Decimal)
-                RaiseAndSetIfChanged(m_ClaimAmountRequested, value, "ClaimAmountRequested")
+                SetFieldValue(m_ClaimAmountRequested, value, "ClaimAmountRequested")
             End Set
         End Property
 
@@ -1349,7 +1350,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_HasRelatedTreatments
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_HasRelatedTreatments, value, "HasRelatedTreatments")
+                SetFieldValue(m_HasRelatedTreatments, value, "HasRelatedTreatments")
             End Set
         End Property
 
@@ -1361,7 +1362,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_RelatedTreatmentDscr
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_RelatedTreatmentDscr, value, "RelatedTreatmentDscr")
+                SetFieldValue(m_RelatedTreatmentDscr, value, "RelatedTreatmentDscr")
             End Set
         End Property
 
@@ -1373,7 +1374,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_HasOtherInsurance
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_HasOtherInsurance, value, "HasOtherInsurance")
+                SetFieldValue(m_HasOtherInsurance, value, "HasOtherInsurance")
             End Set
         End Property
 
@@ -1385,7 +1386,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_OtherInsuranceDscr
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_OtherInsuranceDscr, value, "OtherInsuranceDscr")
+                SetFieldValue(m_OtherInsuranceDscr, value, "OtherInsuranceDscr")
             End Set
         End Property
 
@@ -1397,7 +1398,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_IsVacationPlanned
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_IsVacationPlanned, value, "IsVacationPlanned")
+                SetFieldValue(m_IsVacationPlanned, value, "IsVacationPlanned")
             End Set
         End Property
 
@@ -1409,7 +1410,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_IsVacationCancelled
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_IsVacationCancelled, value, "IsVacationCancelled")
+                SetFieldValue(m_IsVacationCancelled, value, "IsVacationCancelled")
             End Set
         End Property
 
@@ -1421,7 +1422,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_IsEuthanized
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_IsEuthanized, value, "IsEuthanized")
+                SetFieldValue(m_IsEuthanized, value, "IsEuthanized")
             End Set
         End Property
 
@@ -1433,7 +1434,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_IsEuthanizedVetAdvice
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_IsEuthanizedVetAdvice, value, "IsEuthanizedVetAdvice")
+                SetFieldValue(m_IsEuthanizedVetAdvice, value, "IsEuthanizedVetAdvice")
             End Set
         End Property
 
@@ -1445,7 +1446,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_HospitalAdmittanceDate
             End Get
             Set(value As InsDateTime)
-                RaiseAndSetIfChanged(m_HospitalAdmittanceDate, value, "HospitalAdmittanceDate")
+                SetFieldValue(m_HospitalAdmittanceDate, value, "HospitalAdmittanceDate")
             End Set
         End Property
 
@@ -1457,7 +1458,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_HospitalDischargeDate
             End Get
             Set(value As InsDateTime)
-                RaiseAndSetIfChanged(m_HospitalDischargeDate, value, "HospitalDischargeDate")
+                SetFieldValue(m_HospitalDischargeDate, value, "HospitalDischargeDate")
             End Set
         End Property
 
@@ -1473,7 +1474,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_HospitalDurationDays
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_HospitalDurationDays, value, "HospitalDurationDays")
+                SetFieldValue(m_HospitalDurationDays, value, "HospitalDurationDays")
             End Set
         End Property
 
@@ -1485,7 +1486,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_IllnessStartDate
             End Get
             Set(value As InsDateTime)
-                RaiseAndSetIfChanged(m_IllnessStartDate, value, "IllnessStartDate")
+                SetFieldValue(m_IllnessStartDate, value, "IllnessStartDate")
             End Set
         End Property
 
@@ -1502,7 +1503,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_CCR1Indicator
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_CCR1Indicator, value, "CCR1Indicator")
+                SetFieldValue(m_CCR1Indicator, value, "CCR1Indicator")
             End Set
         End Property
 
@@ -1514,7 +1515,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_CCR2Indicator
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_CCR2Indicator, value, "CCR2Indicator")
+                SetFieldValue(m_CCR2Indicator, value, "CCR2Indicator")
             End Set
         End Property
 
@@ -1527,7 +1528,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_OnHold
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_OnHold, value, "OnHold")
+                SetFieldValue(m_OnHold, value, "OnHold")
             End Set
         End Property
 
@@ -1539,7 +1540,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_DUIInsured
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_DUIInsured, value, "DUIInsured")
+                SetFieldValue(m_DUIInsured, value, "DUIInsured")
             End Set
         End Property
 
@@ -1557,7 +1558,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_DUIInsuredChangedd
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_DUIInsuredChangedd, value, "DUIInsuredChanged")
+                SetFieldValue(m_DUIInsuredChangedd, value, "DUIInsuredChanged")
             End Set
         End Property
 
@@ -1570,7 +1571,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ISOStopCMSQuery
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_ISOStopCMSQuery, value, "ISOStopCMSQuery")
+                SetFieldValue(m_ISOStopCMSQuery, value, "ISOStopCMSQuery")
             End Set
         End Property
 
@@ -1582,7 +1583,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_LossDateTimeAdjusted
             End Get
             Set(value As InsDateTime)
-                RaiseAndSetIfChanged(m_LossDateTimeAdjusted, value, "LossDateTimeAdjusted")
+                SetFieldValue(m_LossDateTimeAdjusted, value, "LossDateTimeAdjusted")
             End Set
         End Property
 
@@ -1594,7 +1595,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_LossDateTimeAdjustedOffSet
             End Get
             Set(value As Decimal)
-                RaiseAndSetIfChanged(m_LossDateTimeAdjustedOffSet, value, "LossDateTimeAdjustedOffSet")
+                SetFieldValue(m_LossDateTimeAdjustedOffSet, value, "LossDateTimeAdjustedOffSet")
             End Set
         End Property
 
@@ -1607,7 +1608,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_LossDateTimeuserEntered
             End Get
             Set(value As InsDateTime)
-                RaiseAndSetIfChanged(m_LossDateTimeuserEntered, value, "LossDateTimeuserEntered")
+                SetFieldValue(m_LossDateTimeuserEntered, value, "LossDateTimeuserEntered")
             End Set
         End Property
         <DataField("loss_datetime_user_entered_offset")>
@@ -1618,7 +1619,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_LossDateTimeUserEnteredOffSet
             End Get
             Set(value As Decimal)
-                RaiseAndSetIfChanged(m_LossDateTimeUserEnteredOffSet, value, "LossDateTimeUserEnteredOffSet")
+                SetFieldValue(m_LossDateTimeUserEnteredOffSet, value, "LossDateTimeUserEnteredOffSet")
             End Set
         End Property
 
@@ -1630,7 +1631,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_LossDateTimeSystemOffSet
             End Get
             Set(value As Decimal)
-                RaiseAndSetIfChanged(m_LossDateTimeSystemOffSet, value, "LossDateTimeSystemOffSet")
+                SetFieldValue(m_LossDateTimeSystemOffSet, value, "LossDateTimeSystemOffSet")
             End Set
         End Property
 
@@ -1642,7 +1643,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_PolicyLocationCodeLinkId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_PolicyLocationCodeLinkId, value, "PolicyLocationCodeLinkId")
+                SetFieldValue(m_PolicyLocationCodeLinkId, value, "PolicyLocationCodeLinkId")
             End Set
         End Property
 
@@ -1654,7 +1655,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_PolicyDepartmentCodeLinkId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_PolicyDepartmentCodeLinkId, value, "PolicyDepartmentCodeLinkId")
+                SetFieldValue(m_PolicyDepartmentCodeLinkId, value, "PolicyDepartmentCodeLinkId")
             End Set
         End Property
 
@@ -1669,7 +1670,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_DaysWithoutActivity
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_DaysWithoutActivity, value, "DaysWithoutActivity")
+                SetFieldValue(m_DaysWithoutActivity, value, "DaysWithoutActivity")
             End Set
         End Property
 
@@ -1681,7 +1682,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_PackagePartTypeId
             End Get
             Set(value As Integer)
-                RaiseAndSetIfChanged(m_PackagePartTypeId, value, "PackagePartTypeId")
+                SetFieldValue(m_PackagePartTypeId, value, "PackagePartTypeId")
             End Set
         End Property
 
@@ -1693,7 +1694,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_ExternalIsPackagePolicy
             End Get
             Set(value As Boolean)
-                RaiseAndSetIfChanged(m_ExternalIsPackagePolicy, value, "ExternalIsPackagePolicy")
+                SetFieldValue(m_ExternalIsPackagePolicy, value, "ExternalIsPackagePolicy")
             End Set
         End Property
 
@@ -1711,7 +1712,7 @@ Namespace Objects.Claims.ClaimControl
                 Return m_CorvelBusinessUnitCompanyCode
             End Get
             Set(value As String)
-                RaiseAndSetIfChanged(m_CorvelBusinessUnitCompanyCode, value, "CorvelBusinessUnitCompanyCode")
+                SetFieldValue(m_CorvelBusinessUnitCompanyCode, value, "CorvelBusinessUnitCompanyCode")
             End Set
         End Property
         '' DIAM-394 END

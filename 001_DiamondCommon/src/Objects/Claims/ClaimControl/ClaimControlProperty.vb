@@ -80,6 +80,8 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
+        <DataMember(Name:="ClaimAIs", EmitDefaultValue:=False)>
+        Protected m_ClaimAIs As InsCollection(Of ClaimControlPropertyAI)
         ''' <summary>
         ''' The getter never returns Nothing. Setting Nothing is allowed, and the next read puts a
         ''' new empty collection in its place. The setter assigns the field directly and does not
@@ -95,6 +97,8 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
+        <DataMember(Name:="XactwareAppraisalEstimates", EmitDefaultValue:=False)>
+        Protected m_XactwareAppraisalEstimates As InsCollection(Of XactwareAppraisalEstimate)
         ''' <summary>
         ''' This works like ClaimAIs: the collection is created on first read and can be replaced
         ''' without calling SetFieldValue.

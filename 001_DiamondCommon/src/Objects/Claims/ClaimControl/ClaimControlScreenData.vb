@@ -554,6 +554,8 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
+        <DataMember(Name:="TrackingTypes", EmitDefaultValue:=False)>
+        Protected m_TrackingTypes As InsCollection(Of TrackingType)
         Public Property TrackingTypes As InsCollection(Of TrackingType)
             Get
                 Return m_TrackingTypes
@@ -563,6 +565,8 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
+        <DataMember(Name:="Vehicles", EmitDefaultValue:=False)>
+        Protected m_Vehicles As InsCollection(Of ClaimControlVehicle)
         Public Property Vehicles As InsCollection(Of ClaimControlVehicle)
             Get
                 Return m_Vehicles
@@ -572,6 +576,8 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
+        <DataMember(Name:="Aircrafts", EmitDefaultValue:=False)>
+        Protected m_Aircrafts As InsCollection(Of ClaimControlAircraft)
         Public Property Aircrafts As InsCollection(Of ClaimControlAircraft)
             Get
                 Return m_Aircrafts
@@ -581,6 +587,8 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
+        <DataMember(Name:="Properties", EmitDefaultValue:=False)>
+        Protected m_Properties As InsCollection(Of ClaimControlProperty)
         Public Property Properties As InsCollection(Of ClaimControlProperty)
             Get
                 Return m_Properties
@@ -590,6 +598,8 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
+        <DataMember(Name:="Airports", EmitDefaultValue:=False)>
+        Protected m_Airports As InsCollection(Of ClaimControlAirport)
         Public Property Airports As InsCollection(Of ClaimControlAirport)
             Get
                 Return m_Airports
@@ -599,6 +609,8 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
+        <DataMember(Name:="CCCAppraisals", EmitDefaultValue:=False)>
+        Protected m_CCCAppraisals As InsCollection(Of CCC)
         Public Property CCCAppraisals As InsCollection(Of CCC)
             Get
                 Return m_CCCAppraisals
@@ -608,6 +620,8 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
+        <DataMember(Name:="XactwareAppraisals", EmitDefaultValue:=False)>
+        Protected m_XactwareAppraisals As InsCollection(Of XactwareAppraisalEstimate)
         Public Property XactwareAppraisals As InsCollection(Of XactwareAppraisalEstimate)
             Get
                 Return m_XactwareAppraisals
@@ -617,6 +631,8 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
+        <DataMember(Name:="VehicleAppraisals", EmitDefaultValue:=False)>
+        Protected m_VehicleAppraisals As InsCollection(Of ClaimControlVehicleAppraisal)
         Public Property VehicleAppraisals As InsCollection(Of ClaimControlVehicleAppraisal)
             Get
                 Return m_VehicleAppraisals
@@ -626,6 +642,8 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
+        <DataMember(Name:="AircraftAppraisals", EmitDefaultValue:=False)>
+        Protected m_AircraftAppraisals As InsCollection(Of ClaimControlAircraftAppraisal)
         Public Property AircraftAppraisals As InsCollection(Of ClaimControlAircraftAppraisal)
             Get
                 Return m_AircraftAppraisals
@@ -635,6 +653,8 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
+        <DataMember(Name:="PropertyAppraisals", EmitDefaultValue:=False)>
+        Protected m_PropertyAppraisals As InsCollection(Of ClaimControlPropertyAppraisal)
         Public Property PropertyAppraisals As InsCollection(Of ClaimControlPropertyAppraisal)
             Get
                 Return m_PropertyAppraisals
@@ -644,6 +664,8 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
+        <DataMember(Name:="AirportAppraisals", EmitDefaultValue:=False)>
+        Protected m_AirportAppraisals As InsCollection(Of ClaimControlAirportAppraisal)
         Public Property AirportAppraisals As InsCollection(Of ClaimControlAirportAppraisal)
             Get
                 Return m_AirportAppraisals
@@ -653,6 +675,8 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
+        <DataMember(Name:="Witnesses", EmitDefaultValue:=False)>
+        Protected m_Witnesses As InsCollection(Of WitnessList)
         Public Property Witnesses As InsCollection(Of WitnessList)
             Get
                 Return m_Witnesses
@@ -662,6 +686,8 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
+        <DataMember(Name:="Attachments", EmitDefaultValue:=False)>
+        Protected m_Attachments As InsCollection(Of AttachListItem)
         Public Property Attachments As InsCollection(Of AttachListItem)
             Set(ByVal value As InsCollection(Of AttachListItem))
                 m_Attachments = value
@@ -695,6 +721,8 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
+        <DataMember(Name:="BifurcatedClaimsList", EmitDefaultValue:=False)>
+        Protected m_BifurcatedClaimsList As InsCollection(Of BifurcatedClaim)
         Public Property BifurcatedClaimsList As InsCollection(Of BifurcatedClaim)
             Get
                 Return m_BifurcatedClaimsList
@@ -938,6 +966,8 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
+        <DataMember(Name:="Activities", EmitDefaultValue:=False)>
+        Protected m_Activities As InsCollection(Of ClaimActivity)
         Public Property Activities As InsCollection(Of ClaimActivity)
             Set(ByVal value As InsCollection(Of ClaimActivity))
                 m_Activities = value
@@ -1020,6 +1050,8 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
+        <DataMember(Name:="CoverageIssues", EmitDefaultValue:=False)>
+        Protected m_CoverageIssues As InsCollection(Of ClaimCoverageIssue)
         Public Property CoverageIssues As InsCollection(Of ClaimCoverageIssue)
             Get
                 Return m_CoverageIssues
@@ -1056,6 +1088,8 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
+        <DataMember(Name:="ClaimFirstpartySubrogations", EmitDefaultValue:=False)>
+        Protected m_ClaimFirstPartySubrogations As InsCollection(Of FirstPartySubrogation)
         Public Property ClaimFirstpartySubrogations As InsCollection(Of FirstPartySubrogation)
             Get
                 ' Creates and keeps an empty collection on first read, so the getter never returns

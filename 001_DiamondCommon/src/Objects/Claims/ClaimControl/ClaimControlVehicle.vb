@@ -147,6 +147,8 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
+        <DataMember(Name:="ClaimAIs", EmitDefaultValue:=False)>
+        Protected m_ClaimAIs As InsCollection(Of ClaimControlVehicleAI)
         Public Overloads Property ClaimAIs As InsCollection(Of ClaimControlVehicleAI)
             Get
                 If m_ClaimAIs Is Nothing Then m_ClaimAIs = New InsCollection(Of ClaimControlVehicleAI)
@@ -157,6 +159,8 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
+        <DataMember(Name:="ClaimControlVehicleAnswers", EmitDefaultValue:=False)>
+        Protected m_ClaimControlVehicleAnswers As InsCollection(Of ClaimControlVehicleLossAnswer)
         Public Overloads Property ClaimControlVehicleAnswers As InsCollection(Of ClaimControlVehicleLossAnswer)
             Get
                 If m_ClaimControlVehicleAnswers Is Nothing Then m_ClaimControlVehicleAnswers = New InsCollection(Of ClaimControlVehicleLossAnswer)
@@ -243,6 +247,8 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
+        <DataMember(Name:="ACDAppraisalEstimates", EmitDefaultValue:=False)>
+        Protected m_ACDAppraisalEstimates As InsCollection(Of Appraisal.ACDAppraisalEstimate)
         ''' <summary>
         ''' Unlike most collections here, assigning this goes through SetFieldValue. The getter
         ''' still creates an empty collection when the field is Nothing.

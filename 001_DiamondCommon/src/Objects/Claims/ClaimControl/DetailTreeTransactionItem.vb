@@ -161,6 +161,8 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
+        <DataMember(Name:="Workflow", EmitDefaultValue:=False)>
+        Protected m_Workflow As InsCollection(Of Objects.Workflow.Workflow)
         ''' <summary>
         ''' Never returns Nothing. Reading it creates an empty collection when none is held.
         ''' </summary>

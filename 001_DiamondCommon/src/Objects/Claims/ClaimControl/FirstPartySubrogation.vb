@@ -249,6 +249,8 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
+        <DataMember(Name:="SelectedFeatures", EmitDefaultValue:=False)>
+        Protected m_SelectedFeatures As InsCollection(Of ClaimFirstPartySubroFeatureLink)
         ''' <summary>
         ''' Already Selected Features When we open subro
         ''' </summary>

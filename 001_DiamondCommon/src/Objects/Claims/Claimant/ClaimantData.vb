@@ -245,6 +245,8 @@ Namespace Objects.Claims.Claimant
 			End Set
 		End Property
 
+		<DataMember(Name:="Vehicles", EmitDefaultValue:=False)>
+		Protected m_Vehicles As InsCollection(Of VehicleName)
 		Public Property Vehicles As InsCollection(Of VehicleName)
 			Get
 				If m_Vehicles Is Nothing Then
@@ -256,6 +258,8 @@ Namespace Objects.Claims.Claimant
 				SetFieldValue(m_Vehicles, value, NameOf(Vehicles), False)
 			End Set
 		End Property
+		<DataMember(Name:="Properties", EmitDefaultValue:=False)>
+		Protected m_Properties As InsCollection(Of PropertyName)
 		Public Property Properties As InsCollection(Of PropertyName)
 			Get
 				If m_Properties Is Nothing Then
@@ -268,6 +272,8 @@ Namespace Objects.Claims.Claimant
 			End Set
 		End Property
 
+		<DataMember(Name:="Activities", EmitDefaultValue:=False)>
+		Protected m_Activities As InsCollection(Of Activity.ClaimantActivity)
 		Public Property Activities As InsCollection(Of Activity.ClaimantActivity)
 			Get
 				Return m_Activities
@@ -277,6 +283,8 @@ Namespace Objects.Claims.Claimant
 			End Set
 		End Property
 
+		<DataMember(Name:="Visits", EmitDefaultValue:=False)>
+		Protected m_Visits As InsCollection(Of ClaimantVisit)
 		Public Property Visits As InsCollection(Of ClaimantVisit)
 			Get
 				If m_Visits Is Nothing Then

@@ -1222,6 +1222,8 @@ Namespace Objects.Claims.Claimant
 
 #Region " BudgetTasks "
 
+        <DataMember(Name:="BudgetTasks", EmitDefaultValue:=False)>
+        Protected m_BudgetTasks As InsCollection(Of LitigationBudgetTask)
         ''' <summary>
         ''' The getter never returns Nothing. If the field is unset, or was last set to Nothing, the
         ''' next read creates an empty collection, stores it and returns it. A check for "no tasks"

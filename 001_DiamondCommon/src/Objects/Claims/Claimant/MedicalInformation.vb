@@ -70,6 +70,8 @@ Namespace Objects.Claims.Claimant
          End Set
       End Property
 
+      <DataMember(Name:="MedicalTreatments", EmitDefaultValue:=False)>
+      Protected m_MedicalTreatments As InsCollection(Of MedicalTreatment)
       ''' <summary>Gets or sets the collection of <see cref="MedicalTreatment" /> which are linked to this claimant.</summary>
       ''' <value>An <see cref="InsCollection(Of MedicalTreatment)" /> of <see cref="MedicalTreatment" /> items.</value>
       Public Property MedicalTreatments As InsCollection(Of MedicalTreatment)

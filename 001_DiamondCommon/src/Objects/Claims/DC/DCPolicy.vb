@@ -652,6 +652,8 @@ Namespace Objects.Claims.DC
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="AdditionalPolicyholders", EmitDefaultValue:=False)>
+        Protected m_AdditionalPolicyholders As InsCollection(Of ClaimEntity)
         Public Property AdditionalPolicyholders As InsCollection(Of ClaimEntity)
             Get
                 ' Collections are created on first read like the child objects, but no
@@ -695,6 +697,8 @@ Namespace Objects.Claims.DC
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="DriverApplicants", EmitDefaultValue:=False)>
+        Protected m_DriverApplicants As InsCollection(Of DCDriverApplicant)
         Public Property DriverApplicants As InsCollection(Of DCDriverApplicant)
             Get
                 If m_DriverApplicants Is Nothing Then m_DriverApplicants = New InsCollection(Of DCDriverApplicant)
@@ -706,6 +710,8 @@ Namespace Objects.Claims.DC
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="Vehicles", EmitDefaultValue:=False)>
+        Protected m_Vehicles As InsCollection(Of DCVehicle)
         Public Property Vehicles As InsCollection(Of DCVehicle)
             Get
                 If m_Vehicles Is Nothing Then m_Vehicles = New InsCollection(Of DCVehicle)
@@ -717,6 +723,8 @@ Namespace Objects.Claims.DC
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="Properties", EmitDefaultValue:=False)>
+        Protected m_Properties As InsCollection(Of DCProperty)
         Public Property Properties As InsCollection(Of DCProperty)
             Get
                 If m_Properties Is Nothing Then m_Properties = New InsCollection(Of DCProperty)
@@ -744,6 +752,8 @@ Namespace Objects.Claims.DC
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="ClaimSummaries", EmitDefaultValue:=False)>
+        Protected m_ClaimSummaries As InsCollection(Of DCClaimSummary)
         Public Property ClaimSummaries As InsCollection(Of DCClaimSummary)
             Get
                 If m_ClaimSummaries Is Nothing Then m_ClaimSummaries = New InsCollection(Of DCClaimSummary)

@@ -7,6 +7,8 @@ Namespace Objects.Claims.DC
 Partial Public Class DCPolicyCoverage
     Inherits InsObject
 
+    <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+    Protected m_Coverages As InsCollection(Of DCCoverage)
     ''' <summary>
     ''' Created on first read, so this getter never returns Nothing. That creation does not pass
     ''' through SetFieldValue.

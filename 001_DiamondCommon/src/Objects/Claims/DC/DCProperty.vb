@@ -42,6 +42,8 @@ Partial Public Class DCProperty
         End Set
     End Property
 
+    <DataMember(Name:="AdditionalInterests", EmitDefaultValue:=False)>
+    Protected m_AdditionalInterests As InsCollection(Of DCAdditionalInterest)
     ''' <summary>
     ''' Created on first read like address, but no ResetIsChanged is called on the new collection.
     ''' </summary>

@@ -216,6 +216,8 @@ Partial Public Class DCVehicle
     End Property
 
 
+    <DataMember(Name:="AdditionalInterests", EmitDefaultValue:=False)>
+    Protected m_AdditionalInterests As InsCollection(Of DCAdditionalInterest)
     ''' <summary>
     ''' The getter creates an empty collection on first read, so it never returns Nothing. That
     ''' creation does not pass through SetFieldValue.

@@ -332,6 +332,8 @@ Namespace Objects.Claims.Feature
       End Set
     End Property
 
+    <DataMember(Name:="AggravatorMitigatorTypeLinks", EmitDefaultValue:=False)>
+    Protected m_AggravatorMitigatorTypeLinks As InsCollection(Of EvaluationAggravatorMitigatorTypeLink)
     Public Property AggravatorMitigatorTypeLinks As InsCollection(Of EvaluationAggravatorMitigatorTypeLink)
       Get
         Return m_AggravatorMitigatorTypeLinks
@@ -343,6 +345,8 @@ Namespace Objects.Claims.Feature
       End Set
     End Property
 
+    <DataMember(Name:="PayeeLinks", EmitDefaultValue:=False)>
+    Protected m_PayeeLinks As InsCollection(Of EvaluationPayeeLink)
     Public Property PayeeLinks As InsCollection(Of EvaluationPayeeLink)
       Get
         Return m_PayeeLinks

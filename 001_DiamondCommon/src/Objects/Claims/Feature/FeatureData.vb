@@ -80,6 +80,8 @@ Namespace Objects.Claims.Feature
             End Set
         End Property
 
+        <DataMember(Name:="Exposures", EmitDefaultValue:=False)>
+        Protected m_Exposures As InsCollection(Of ClaimExposure)
         Public Property Exposures As InsCollection(Of ClaimExposure)
             Get
                 ' No lazy creation here. This returns Nothing when no exposures were loaded or
@@ -181,6 +183,8 @@ Namespace Objects.Claims.Feature
             End Set
         End Property
 
+        <DataMember(Name:="FeatureDefaults", EmitDefaultValue:=False)>
+        Protected m_FeatureDefaults As InsCollection(Of ComboData2)
         Public Property FeatureDefaults As InsCollection(Of ComboData2)
             Get
                 ' Created on read so it never returns Nothing. Unlike the other lazy getters,
@@ -293,6 +297,8 @@ Namespace Objects.Claims.Feature
             End Set
         End Property
 
+        <DataMember(Name:="Activities", EmitDefaultValue:=False)>
+        Protected m_Activities As InsCollection(Of FeatureActivity)
         Public Property Activities As InsCollection(Of FeatureActivity)
             Get
                 ' Plain getter and setter: may return Nothing, and assignment skips SetFieldValue.
@@ -331,6 +337,8 @@ Namespace Objects.Claims.Feature
             End Set
         End Property
 
+        <DataMember(Name:="ExplanationOfBenefitsCollection", EmitDefaultValue:=False)>
+        Protected m_ExplanationOfBenefitsCollection As InsCollection(Of ExplanationOfBenefits)
         Public Property ExplanationOfBenefitsCollection As InsCollection(Of ExplanationOfBenefits)
             Get
                 Return m_ExplanationOfBenefitsCollection
@@ -340,6 +348,8 @@ Namespace Objects.Claims.Feature
             End Set
         End Property
 
+        <DataMember(Name:="NegotiaitonCollection", EmitDefaultValue:=False)>
+        Protected m_NegotiationCollection As InsCollection(Of ClaimNegotiation)
         Public Property NegotiaitonCollection As InsCollection(Of ClaimNegotiation)
             Get
                 Return m_NegotiationCollection
@@ -349,6 +359,8 @@ Namespace Objects.Claims.Feature
             End Set
         End Property
 
+        <DataMember(Name:="PIPNegotiationCollection", EmitDefaultValue:=False)>
+        Protected m_PIPNegotiationCollection As InsCollection(Of ClaimPIPNegotiation)
         Public Property PIPNegotiationCollection As InsCollection(Of ClaimPIPNegotiation)
             Get
                 Return m_PIPNegotiationCollection

@@ -178,6 +178,8 @@ Namespace Objects.Claims.LossNotice
             End Set
         End Property
 
+        <DataMember(Name:="LnAIs", EmitDefaultValue:=False)>
+        Protected m_LnAIs As InsCollection(Of LnAircraftAI)
         ''' <summary>
         ''' Shadows the base LnAIs with a typed collection over the same m_LnAIs field. Code holding
         ''' this object as Aircraft calls the base property. An empty collection is created on first

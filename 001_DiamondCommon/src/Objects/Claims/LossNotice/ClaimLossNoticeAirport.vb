@@ -111,6 +111,8 @@ Namespace Objects.Claims.LossNotice
             End Set
         End Property
 
+        <DataMember(Name:="LnAIs", EmitDefaultValue:=False)>
+        Protected m_LnAIs As InsCollection(Of LnAirportAI)
         ''' <summary>
         ''' Shadows the base LnAIs with a typed collection over the same m_LnAIs field. Code holding
         ''' this object as Airport calls the base property instead. An empty collection is created

@@ -105,6 +105,8 @@ Namespace Objects.Claims.LossNotice
                 m_ClaimPayeeId = value
             End Set
         End Property
+        <DataMember(Name:="LnAIs", EmitDefaultValue:=False)>
+        Protected m_LnAIs As InsCollection(Of LnPropertyAI)
         ''' <summary>
         ''' The getter returns an empty collection rather than Nothing. Assigning Nothing is
         ''' allowed, and the next read replaces it with a new empty collection.

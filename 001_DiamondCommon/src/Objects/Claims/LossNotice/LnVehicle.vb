@@ -209,6 +209,8 @@ Namespace Objects.Claims.LossNotice
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="LnAIs", EmitDefaultValue:=False)>
+        Protected m_LnAIs As InsCollection(Of LnVehicleAI)
         ''' <summary>
         ''' Overloads hides the base member by name and exposes a collection typed to LnVehicleAI.
         ''' </summary>
@@ -222,6 +224,8 @@ Namespace Objects.Claims.LossNotice
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="LnVehicleLossAnswers", EmitDefaultValue:=False)>
+        Protected m_LnVehicleLossAnswers As InsCollection(Of LnVehicleLossAnswer)
         Public Property LnVehicleLossAnswers As InsCollection(Of LnVehicleLossAnswer)
             Get
                 If m_LnVehicleLossAnswers Is Nothing Then m_LnVehicleLossAnswers = New InsCollection(Of LnVehicleLossAnswer)

@@ -256,6 +256,8 @@ Partial Public Class LossNoticeData
     End Property
 
 
+    <DataMember(Name:="Vehicles", EmitDefaultValue:=False)>
+    Protected m_Vehicles As InsCollection(Of LnVehicle)
     ''' <summary>
     ''' The collection getters follow the same rule: an unset list reads as a new empty collection,
     ''' and this object then keeps that collection.
@@ -270,6 +272,8 @@ Partial Public Class LossNoticeData
         End Set
     End Property
 
+    <DataMember(Name:="Properties", EmitDefaultValue:=False)>
+    Protected m_Properties As InsCollection(Of LnProperty)
     Public Property Properties() As InsCollection(Of LnProperty)
         Get
             If m_Properties Is Nothing Then m_Properties = New InsCollection(Of LnProperty)
@@ -280,6 +284,8 @@ Partial Public Class LossNoticeData
         End Set
     End Property
 
+    <DataMember(Name:="Aircrafts", EmitDefaultValue:=False)>
+    Protected m_Aircrafts As InsCollection(Of LnAircraft)
     Public Property Aircrafts() As InsCollection(Of LnAircraft)
         Get
             If m_Aircrafts Is Nothing Then m_Aircrafts = New InsCollection(Of LnAircraft)
@@ -290,6 +296,8 @@ Partial Public Class LossNoticeData
         End Set
     End Property
 
+    <DataMember(Name:="Airports", EmitDefaultValue:=False)>
+    Protected m_Airports As InsCollection(Of LnAirport)
     Public Property Airports() As InsCollection(Of LnAirport)
         Get
             If m_Airports Is Nothing Then m_Airports = New InsCollection(Of LnAirport)
@@ -300,6 +308,8 @@ Partial Public Class LossNoticeData
         End Set
     End Property
 
+    <DataMember(Name:="Parties", EmitDefaultValue:=False)>
+    Protected m_Parties As InsCollection(Of ThirdParty)
     Public Property Parties() As InsCollection(Of ThirdParty)
         Get
             If m_Parties Is Nothing Then m_Parties = New InsCollection(Of ThirdParty)
@@ -310,6 +320,8 @@ Partial Public Class LossNoticeData
         End Set
     End Property
 
+    <DataMember(Name:="VehicleAppraisals", EmitDefaultValue:=False)>
+    Protected m_VehicleAppraisals As InsCollection(Of LnVehicleAppraisal)
     Public Property VehicleAppraisals() As InsCollection(Of LnVehicleAppraisal)
         Get
             If m_VehicleAppraisals Is Nothing Then m_VehicleAppraisals = New InsCollection(Of LnVehicleAppraisal)
@@ -320,6 +332,8 @@ Partial Public Class LossNoticeData
         End Set
     End Property
 
+    <DataMember(Name:="PropertyAppraisals", EmitDefaultValue:=False)>
+    Protected m_PropertyAppraisals As InsCollection(Of LnPropertyAppraisal)
     Public Property PropertyAppraisals() As InsCollection(Of LnPropertyAppraisal)
         Get
             If m_PropertyAppraisals Is Nothing Then m_PropertyAppraisals = New InsCollection(Of LnPropertyAppraisal)
@@ -330,6 +344,8 @@ Partial Public Class LossNoticeData
         End Set
     End Property
 
+    <DataMember(Name:="AircraftAppraisals", EmitDefaultValue:=False)>
+    Protected m_AircraftAppraisals As InsCollection(Of LnAircraftAppraisal)
     Public Property AircraftAppraisals() As InsCollection(Of LnAircraftAppraisal)
         Get
             If m_AircraftAppraisals Is Nothing Then m_AircraftAppraisals = New InsCollection(Of LnAircraftAppraisal)
@@ -340,6 +356,8 @@ Partial Public Class LossNoticeData
         End Set
     End Property
 
+    <DataMember(Name:="AirportAppraisals", EmitDefaultValue:=False)>
+    Protected m_AirportAppraisals As InsCollection(Of LnAirportAppraisal)
     Public Property AirportAppraisals() As InsCollection(Of LnAirportAppraisal)
         Get
             If m_AirportAppraisals Is Nothing Then m_AirportAppraisals = New InsCollection(Of LnAirportAppraisal)
@@ -385,6 +403,8 @@ Partial Public Class LossNoticeData
         End Set
     End Property
 
+    <DataMember(Name:="Witnesses", EmitDefaultValue:=False)>
+    Protected m_Witnesses As InsCollection(Of Witness)
     Public Property Witnesses() As InsCollection(Of Witness)
         Get
             If m_Witnesses Is Nothing Then m_Witnesses = New InsCollection(Of Witness)
@@ -601,6 +621,8 @@ Partial Public Class LossNoticeData
         End Set
     End Property
 
+    <DataMember(Name:="OnePagePolicePhones", EmitDefaultValue:=False)>
+    Protected m_OnePagePolicePhones As InsCollection(Of Objects.Phone)
     Public Property OnePagePolicePhones() As InsCollection(Of Objects.Phone)
         Get
             If m_OnePagePolicePhones Is Nothing Then m_OnePagePolicePhones = New InsCollection(Of Objects.Phone)
@@ -611,6 +633,8 @@ Partial Public Class LossNoticeData
         End Set
     End Property
 
+    <DataMember(Name:="OnePageFirePhones", EmitDefaultValue:=False)>
+    Protected m_OnePageFirePhones As InsCollection(Of Objects.Phone)
     Public Property OnePageFirePhones() As InsCollection(Of Objects.Phone)
         Get
             If m_OnePageFirePhones Is Nothing Then m_OnePageFirePhones = New InsCollection(Of Objects.Phone)
@@ -667,6 +691,8 @@ Partial Public Class LossNoticeData
         End Set
     End Property
 
+    <DataMember(Name:="Attachments", EmitDefaultValue:=False)>
+    Protected m_Attachments As InsCollection(Of AttachListItem)
     Public Property Attachments() As InsCollection(Of AttachListItem)
         Get
             If m_Attachments Is Nothing Then m_Attachments = New InsCollection(Of AttachListItem)
@@ -677,6 +703,8 @@ Partial Public Class LossNoticeData
         End Set
     End Property
 
+    <DataMember(Name:="TrackingTypeList", EmitDefaultValue:=False)>
+    Protected m_TrackingTypeList As InsCollection(Of TrackingType)
     Public Property TrackingTypeList() As InsCollection(Of TrackingType)
         Get
             If m_TrackingTypeList Is Nothing Then m_TrackingTypeList = New InsCollection(Of TrackingType)
@@ -718,6 +746,8 @@ Partial Public Class LossNoticeData
         End Set
     End Property
 
+    <DataMember(Name:="WitnessList", EmitDefaultValue:=False)>
+    Protected m_WitnessList As InsCollection(Of WitnessList)
     Public Property WitnessList() As InsCollection(Of WitnessList)
         Get
             ' Can return Nothing. Unlike Witnesses, no empty collection is created on read.
@@ -728,6 +758,8 @@ Partial Public Class LossNoticeData
         End Set
     End Property
 
+    <DataMember(Name:="CatastropheComboList", EmitDefaultValue:=False)>
+    Protected m_CatastropheComboList As InsCollection(Of ComboData2)
     Public Property CatastropheComboList() As InsCollection(Of ComboData2)
         Get
             ' Can return Nothing, because no empty collection is created on read.
@@ -756,6 +788,8 @@ Partial Public Class LossNoticeData
         End Set
     End Property
 
+    <DataMember(Name:="Exposures", EmitDefaultValue:=False)>
+    Protected m_Exposures As InsCollection(Of ClaimExposure)
     Public Property Exposures() As InsCollection(Of ClaimExposure)
         Get
             ' Can return Nothing, because no empty collection is created on read.
@@ -766,6 +800,8 @@ Partial Public Class LossNoticeData
         End Set
     End Property
 
+    <DataMember(Name:="PolicyHolderEFTAccountList", EmitDefaultValue:=False)>
+    Protected m_PolicyHolderEFTAccountList As InsCollection(Of EftAccountPolicyHolder)
     ''' <summary>
     '''PolicyHolderEFTAccountList
     ''' </summary>

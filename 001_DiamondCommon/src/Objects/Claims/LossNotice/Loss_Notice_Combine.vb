@@ -113,6 +113,8 @@ Namespace Objects.Claims.LossNotice
             End Set
         End Property
 
+        <DataMember(Name:="SubExposures", EmitDefaultValue:=False)>
+        Protected m_SubExposures As InsCollection(Of ClaimSubExposure)
         ''' <summary>
         ''' Shadows hides the FeatureBase member of the same name. Code holding this object as
         ''' FeatureBase reaches the base property, not this one. The backing field is declared in
@@ -128,6 +130,8 @@ Namespace Objects.Claims.LossNotice
                 SetFieldValue(m_SubExposures, value, "SubExposures", False)
             End Set
         End Property
+        <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+        Protected m_Coverages As InsCollection(Of ClaimCoverage)
         Public Shadows Property Coverages As InsCollection(Of ClaimCoverage)
             Get
                 Return m_Coverages
@@ -136,6 +140,8 @@ Namespace Objects.Claims.LossNotice
                 SetFieldValue(m_Coverages, value, "Coverages", False)
             End Set
         End Property
+        <DataMember(Name:="SubCoverages", EmitDefaultValue:=False)>
+        Protected m_SubCoverages As InsCollection(Of ClaimSubCoverage)
         Public Shadows Property SubCoverages As InsCollection(Of ClaimSubCoverage)
             Get
                 Return m_SubCoverages

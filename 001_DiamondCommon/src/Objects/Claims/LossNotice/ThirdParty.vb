@@ -272,6 +272,8 @@ Namespace Objects.Claims.LossNotice
             End Set
         End Property
 
+        <DataMember(Name:="Vehicles", EmitDefaultValue:=False)>
+        Protected m_Vehicles As InsCollection(Of LnVehicle)
         ''' <summary>
         ''' The collection getters below never return Nothing. On the first read each one stores a
         ''' new empty collection directly in its field, without SetFieldValue.
@@ -285,6 +287,8 @@ Namespace Objects.Claims.LossNotice
                 SetFieldValue(m_Vehicles, value, "Vehicles", False)
             End Set
         End Property
+        <DataMember(Name:="Properties", EmitDefaultValue:=False)>
+        Protected m_Properties As InsCollection(Of LnProperty)
         Public Property Properties() As InsCollection(Of LnProperty)
             Get
                 If m_Properties Is Nothing Then m_Properties = New InsCollection(Of LnProperty)
@@ -294,6 +298,8 @@ Namespace Objects.Claims.LossNotice
                 SetFieldValue(m_Properties, value, "Properties", False)
             End Set
         End Property
+        <DataMember(Name:="Aircrafts", EmitDefaultValue:=False)>
+        Protected m_Aircrafts As InsCollection(Of LnAircraft)
         Public Property Aircrafts() As InsCollection(Of LnAircraft)
             Get
                 If m_Aircrafts Is Nothing Then m_Aircrafts = New InsCollection(Of LnAircraft)
@@ -304,6 +310,8 @@ Namespace Objects.Claims.LossNotice
             End Set
         End Property
 
+        <DataMember(Name:="Airports", EmitDefaultValue:=False)>
+        Protected m_Airports As InsCollection(Of LnAirport)
         Public Property Airports() As InsCollection(Of LnAirport)
             Get
                 If m_Airports Is Nothing Then m_Airports = New InsCollection(Of LnAirport)
@@ -869,6 +877,8 @@ Namespace Objects.Claims.LossNotice
             End Set
         End Property
 
+        <DataMember(Name:="Features", EmitDefaultValue:=False)>
+        Protected m_Features As InsCollection(Of LnFeature)
         Public Property Features() As InsCollection(Of LnFeature)
             Get
                 If m_Features Is Nothing Then
@@ -967,6 +977,8 @@ Namespace Objects.Claims.LossNotice
             End Set
         End Property
 
+        <DataMember(Name:="DigitalPayments", EmitDefaultValue:=False)>
+        Protected m_DigitalPayments As InsCollection(Of ThirdPartyDigitalPayment)
         Public Property DigitalPayments() As InsCollection(Of ThirdPartyDigitalPayment)
             Get
                 If m_DigitalPayments Is Nothing Then m_DigitalPayments = New InsCollection(Of ThirdPartyDigitalPayment)

@@ -198,6 +198,8 @@ Namespace Objects.Claims.NotifyUnderwriting
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="Users", EmitDefaultValue:=False)>
+        Protected m_Users As InsCollection(Of Diamond.Common.Objects.Claims.NotifyUnderwriting.User)
         ''' <summary>
         ''' A Collection of ClaimNotifyUwUsers objects related to this Claim NotifyUw
         ''' </summary>
@@ -215,6 +217,8 @@ Namespace Objects.Claims.NotifyUnderwriting
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="Queues", EmitDefaultValue:=False)>
+        Protected m_Queues As InsCollection(Of Diamond.Common.Objects.Claims.NotifyUnderwriting.WorkflowQueue)
         ''' <summary>
         ''' A Collection of ClaimNotifyUwWorkflowQueue objects related to this Claim NotifyUw
         ''' </summary>
@@ -230,6 +234,8 @@ Namespace Objects.Claims.NotifyUnderwriting
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="Items", EmitDefaultValue:=False)>
+        Protected m_Items As InsCollection(Of Diamond.Common.Objects.Claims.NotifyUnderwriting.Item)
         ''' <summary>
         ''' A Collection of claim Notify Uw Item objects related to this Claim NotifyUw
         ''' </summary>

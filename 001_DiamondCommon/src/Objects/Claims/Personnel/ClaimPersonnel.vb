@@ -340,6 +340,8 @@ Namespace Objects.Claims.Personnel
                 SetFieldValue(m_AssignedOpenClaims, value, NameOf(AssignedOpenClaims), True)
             End Set
         End Property
+        <DataMember(Name:="AssignedFeatures", EmitDefaultValue:=False)>
+        Protected m_AssignedFeatures As InsCollection(Of Feature.Feature)
         ''' <summary>
         ''' Created on first read. The setter stores the reference directly, bypassing
         ''' SetFieldValue. Assigning Nothing makes the next read create a new empty collection.
@@ -379,6 +381,8 @@ Namespace Objects.Claims.Personnel
                 SetFieldValue(m_LoginDomain, value, NameOf(LoginDomain), True)
             End Set
         End Property
+        <DataMember(Name:="Phones", EmitDefaultValue:=False)>
+        Protected m_Phones As InsCollection(Of Phone)
         ''' <summary>
         ''' Created on first read so callers never get Nothing. Unlike AssignedFeatures and
         ''' Assignments, the setter goes through SetFieldValue.
@@ -490,6 +494,8 @@ Namespace Objects.Claims.Personnel
                 SetFieldValue(m_OutOfOfficeEndDate, value, NameOf(OutOfOfficeEndDate), True)
             End Set
         End Property
+        <DataMember(Name:="Assignments", EmitDefaultValue:=False)>
+        Protected m_Assignments As InsCollection(Of Assignment)
         ''' <summary>
         ''' Created on first read. The setter stores the reference directly, so assigning Nothing
         ''' makes the next read return a new empty collection.

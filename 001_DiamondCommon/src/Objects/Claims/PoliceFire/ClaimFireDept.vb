@@ -49,7 +49,7 @@ Namespace Objects.Claims.PoliceFire
                 Return m_ClaimFireDeptId
             End Get
             Set(ByVal Value As IdValue)
-                SetFieldValue(m_ClaimFireDeptId, Value)
+                SetFieldValue2(m_ClaimFireDeptId, Value)
             End Set
         End Property
 
@@ -61,7 +61,7 @@ Namespace Objects.Claims.PoliceFire
                 Return m_ClaimPayeeId
             End Get
             Set(ByVal Value As Integer)
-                SetFieldValue(m_ClaimPayeeId, Value)
+                SetFieldValue2(m_ClaimPayeeId, Value)
             End Set
         End Property
 
@@ -73,7 +73,7 @@ Namespace Objects.Claims.PoliceFire
                 Return m_Enabled
             End Get
             Set(ByVal Value As Boolean)
-                SetFieldValue(m_Enabled, Value)
+                SetFieldValue2(m_Enabled, Value)
             End Set
         End Property
 

@@ -463,6 +463,8 @@ Namespace Objects.Claims.Salvage
             End Set
         End Property
 
+        <DataMember(Name:="AttachmentLinks", EmitDefaultValue:=False)>
+        Protected m_AttachmentLinks As InsCollection(Of SalvageAuctionAttachmentLink)
         ''' <summary>
         ''' The getter never returns Nothing; the first read creates an empty collection. The setter
         ''' stores the value directly rather than through SetFieldValue. That differs from
@@ -1147,6 +1149,8 @@ Namespace Objects.Claims.Salvage
             End Set
         End Property
 
+        <DataMember(Name:="LotStatuses", EmitDefaultValue:=False)>
+        Protected m_LotStatuses As InsCollection(Of SalvageAuctionLotStatusLog)
         ''' <summary>
         ''' The first read creates an empty collection, so callers can add items without a Nothing
         ''' check. The setter goes through SetFieldValue, as do the other collection setters below.
@@ -1161,6 +1165,8 @@ Namespace Objects.Claims.Salvage
             End Set
         End Property
 
+        <DataMember(Name:="SalvageAuctionTitles", EmitDefaultValue:=False)>
+        Protected m_SalvageAuctionTitles As InsCollection(Of SalvageAuctionTitle)
         Public Property SalvageAuctionTitles As InsCollection(Of SalvageAuctionTitle)
             Get
                 If m_SalvageAuctionTitles Is Nothing Then m_SalvageAuctionTitles = New InsCollection(Of SalvageAuctionTitle)
@@ -1171,6 +1177,8 @@ Namespace Objects.Claims.Salvage
             End Set
         End Property
 
+        <DataMember(Name:="SalvageAuctionTitleProblems", EmitDefaultValue:=False)>
+        Protected m_SalvageAuctionTitleProblems As InsCollection(Of SalvageAuctionTitleProblem)
         Public Property SalvageAuctionTitleProblems As InsCollection(Of SalvageAuctionTitleProblem)
             Get
                 If m_SalvageAuctionTitleProblems Is Nothing Then m_SalvageAuctionTitleProblems = New InsCollection(Of SalvageAuctionTitleProblem)
@@ -1181,6 +1189,8 @@ Namespace Objects.Claims.Salvage
             End Set
         End Property
 
+        <DataMember(Name:="SalvageAuctionReleaseProblems", EmitDefaultValue:=False)>
+        Protected m_SalvageAuctionReleaseProblems As InsCollection(Of SalvageAuctionReleaseProblem)
         Public Property SalvageAuctionReleaseProblems As InsCollection(Of SalvageAuctionReleaseProblem)
             Get
                 If m_SalvageAuctionReleaseProblems Is Nothing Then m_SalvageAuctionReleaseProblems = New InsCollection(Of SalvageAuctionReleaseProblem)
@@ -1191,6 +1201,8 @@ Namespace Objects.Claims.Salvage
             End Set
         End Property
 
+        <DataMember(Name:="SalvageAuctionComments", EmitDefaultValue:=False)>
+        Protected m_SalvageAuctionComments As InsCollection(Of SalvageAuctionComment)
         Public Property SalvageAuctionComments As InsCollection(Of SalvageAuctionComment)
             Get
                 If m_SalvageAuctionComments Is Nothing Then m_SalvageAuctionComments = New InsCollection(Of SalvageAuctionComment)
@@ -1201,6 +1213,8 @@ Namespace Objects.Claims.Salvage
             End Set
         End Property
 
+        <DataMember(Name:="SalvageAuctionEnhancements", EmitDefaultValue:=False)>
+        Protected m_SalvageAuctionEnhancements As InsCollection(Of SalvageAuctionEnhancement)
         Public Property SalvageAuctionEnhancements As InsCollection(Of SalvageAuctionEnhancement)
             Get
                 If m_SalvageAuctionEnhancements Is Nothing Then m_SalvageAuctionEnhancements = New InsCollection(Of SalvageAuctionEnhancement)

@@ -97,7 +97,7 @@ Public Class SalvageAuctionComment
             Return m_CommentIdentifier
         End Get
         Set(ByVal value As Int32)
-            SetFieldValue(m_CommentIdentifier, value)
+            SetFieldValue2(m_CommentIdentifier, value)
         End Set
     End Property
 
@@ -109,7 +109,7 @@ Public Class SalvageAuctionComment
             Return m_CommentDate
         End Get
         Set(ByVal value As InsDateTime)
-            SetFieldValue(m_CommentDate, value)
+            SetFieldValue2(m_CommentDate, value)
         End Set
     End Property
 
@@ -118,7 +118,7 @@ Public Class SalvageAuctionComment
             Return m_Category
         End Get
         Set(ByVal value As String)
-            SetFieldValue(m_Category, value)
+            SetFieldValue2(m_Category, value)
         End Set
     End Property
 
@@ -130,7 +130,7 @@ Public Class SalvageAuctionComment
             Return m_Author
         End Get
         Set(ByVal value As String)
-            SetFieldValue(m_Author, value)
+            SetFieldValue2(m_Author, value)
         End Set
     End Property
 
@@ -139,7 +139,7 @@ Public Class SalvageAuctionComment
             Return m_Comment
         End Get
         Set(ByVal value As String)
-            SetFieldValue(m_Comment, value)
+            SetFieldValue2(m_Comment, value)
         End Set
     End Property
 

@@ -90,7 +90,7 @@ Public Class SalvageAuctionEnhancement
             Return m_Code
         End Get
         Set(ByVal value As String)
-            SetFieldValue(m_Code, value)
+            SetFieldValue2(m_Code, value)
         End Set
     End Property
 
@@ -99,7 +99,7 @@ Public Class SalvageAuctionEnhancement
             Return m_Description
         End Get
         Set(ByVal value As String)
-            SetFieldValue(m_Description, value)
+            SetFieldValue2(m_Description, value)
         End Set
     End Property
 
@@ -108,7 +108,7 @@ Public Class SalvageAuctionEnhancement
             Return m_RequestDate
         End Get
         Set(ByVal value As InsDateTime)
-            SetFieldValue(m_RequestDate, value)
+            SetFieldValue2(m_RequestDate, value)
         End Set
     End Property
 
@@ -117,7 +117,7 @@ Public Class SalvageAuctionEnhancement
             Return m_CompletedDate
         End Get
         Set(ByVal value As InsDateTime)
-            SetFieldValue(m_CompletedDate, value)
+            SetFieldValue2(m_CompletedDate, value)
         End Set
     End Property
 

@@ -90,7 +90,7 @@ Public Class SalvageAuctionReleaseProblem
             Return m_Code
         End Get
         Set(ByVal value As String)
-            SetFieldValue(m_Code, value)
+            SetFieldValue2(m_Code, value)
         End Set
     End Property
 
@@ -99,7 +99,7 @@ Public Class SalvageAuctionReleaseProblem
             Return m_Description
         End Get
         Set(ByVal value As String)
-            SetFieldValue(m_Description, value)
+            SetFieldValue2(m_Description, value)
         End Set
     End Property
 
@@ -108,7 +108,7 @@ Public Class SalvageAuctionReleaseProblem
             Return m_OpenDate
         End Get
         Set(ByVal value As InsDateTime)
-            SetFieldValue(m_OpenDate, value)
+            SetFieldValue2(m_OpenDate, value)
         End Set
     End Property
 
@@ -117,7 +117,7 @@ Public Class SalvageAuctionReleaseProblem
             Return m_ResolvedDate
         End Get
         Set(ByVal value As InsDateTime)
-            SetFieldValue(m_ResolvedDate, value)
+            SetFieldValue2(m_ResolvedDate, value)
         End Set
     End Property
 

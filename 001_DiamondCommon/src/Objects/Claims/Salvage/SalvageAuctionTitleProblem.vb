@@ -102,7 +102,7 @@ Public Class SalvageAuctionTitleProblem
             Return m_TitleProblemIdentifier
         End Get
         Set(ByVal value As Int32)
-            SetFieldValue(m_TitleProblemIdentifier, value)
+            SetFieldValue2(m_TitleProblemIdentifier, value)
         End Set
     End Property
 
@@ -111,7 +111,7 @@ Public Class SalvageAuctionTitleProblem
             Return m_Description
         End Get
         Set(ByVal value As String)
-            SetFieldValue(m_Description, value)
+            SetFieldValue2(m_Description, value)
         End Set
     End Property
 
@@ -120,7 +120,7 @@ Public Class SalvageAuctionTitleProblem
             Return m_SolutionDescription
         End Get
         Set(ByVal value As String)
-            SetFieldValue(m_SolutionDescription, value)
+            SetFieldValue2(m_SolutionDescription, value)
         End Set
     End Property
 
@@ -129,7 +129,7 @@ Public Class SalvageAuctionTitleProblem
             Return m_OpenDate
         End Get
         Set(ByVal value As InsDateTime)
-            SetFieldValue(m_OpenDate, value)
+            SetFieldValue2(m_OpenDate, value)
         End Set
     End Property
 
@@ -138,7 +138,7 @@ Public Class SalvageAuctionTitleProblem
             Return m_ResolvedDate
         End Get
         Set(ByVal value As InsDateTime)
-            SetFieldValue(m_ResolvedDate, value)
+            SetFieldValue2(m_ResolvedDate, value)
         End Set
     End Property
 
@@ -147,7 +147,7 @@ Public Class SalvageAuctionTitleProblem
             Return m_ResponsibleParty
         End Get
         Set(ByVal value As String)
-            SetFieldValue(m_ResponsibleParty, value)
+            SetFieldValue2(m_ResponsibleParty, value)
         End Set
     End Property
 

@@ -293,6 +293,8 @@ Namespace Objects.Claims.Salvage
             End Set
         End Property
 
+        <DataMember(Name:="SalvageAuctions", EmitDefaultValue:=False)>
+        Protected m_SalvageAuctions As InsCollection(Of SalvageAuction)
         Public Property SalvageAuctions() As InsCollection(Of SalvageAuction)
             Get
                 ' Created empty on first read. The setter bypasses SetFieldValue and accepts

@@ -267,6 +267,8 @@ Namespace Objects.Claims.Salvage
             End Set
         End Property
 
+        <DataMember(Name:="SalvageAuctions", EmitDefaultValue:=False)>
+        Protected m_SalvageAuctions As InsCollection(Of SalvageAuction)
         Public Property SalvageAuctions As InsCollection(Of SalvageAuction)
             Get
                 ' The collection is created on first read. Assigning Nothing is allowed, and the

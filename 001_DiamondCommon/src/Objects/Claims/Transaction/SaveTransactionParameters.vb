@@ -142,6 +142,8 @@ Namespace Objects.Claims.Transaction
             End Set
         End Property
 
+        <DataMember(Name:="FeatureInfo", EmitDefaultValue:=False)>
+        Protected m_FeatureInfo As InsCollection(Of Feature.Feature)
         ''' <summary>
         ''' Same lazy creation as ClaimTransactionData, but without a ResetIsChanged call.
         ''' </summary>
@@ -169,6 +171,8 @@ Namespace Objects.Claims.Transaction
             End Set
         End Property
 
+        <DataMember(Name:="ClaimFeatureFinancials", EmitDefaultValue:=False)>
+        Protected m_ClaimFeatureFinancials As InsCollection(Of Financials)
         Public Property ClaimFeatureFinancials() As InsCollection(Of Financials)
             Get
                 If m_ClaimFeatureFinancials Is Nothing Then
@@ -181,6 +185,8 @@ Namespace Objects.Claims.Transaction
             End Set
         End Property
 
+        <DataMember(Name:="NewClaimFeatureFinancials", EmitDefaultValue:=False)>
+        Protected m_NewClaimFeatureFinancials As InsCollection(Of Financials)
         Public Property NewClaimFeatureFinancials() As InsCollection(Of Financials)
             Get
                 If m_NewClaimFeatureFinancials Is Nothing Then

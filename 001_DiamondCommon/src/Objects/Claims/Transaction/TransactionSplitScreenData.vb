@@ -25,6 +25,8 @@ Partial Public Class TransactionSplitScreenData
 		<DataMember(Name:="Attempt", EmitDefaultValue:=False)> Protected m_Attempt As SaveAttempt
 #End Region
 #Region " Public Properties "
+        <DataMember(Name:="Transactions", EmitDefaultValue:=False)>
+        Protected m_Transactions As InsCollection(Of Transaction)
         ''' Transactions
         Public Property Transactions() As InsCollection(Of Transaction)
             Get
