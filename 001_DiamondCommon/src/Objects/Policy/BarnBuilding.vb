@@ -592,7 +592,7 @@ Public Class BarnBuilding
             Me.SetFieldValue(m_WatchmanServiceTypeId, Value, "WatchmanServiceTypeId", True)
         End Set
     End Property
-    Public Property ProtectionClass() As String Implements IPDetObjWithProtectionClass.ProtectionClass
+    Public Property ProtectionClass() As String
         Get
             Return m_ProtectionClass
         End Get

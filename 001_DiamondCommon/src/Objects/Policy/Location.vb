@@ -69,7 +69,7 @@ Namespace Objects.Policy
     <Entity("LocationNameLink", "LocationAddressLink", "", "", False, True, True, True, True)>
     Partial Public Class Location
         Inherits InsPolicyEntity
-        Implements Interfaces.IPDetObjWithModifiers, Interfaces.IPDetObjWithDisplayableQualities, Interfaces.IPDetObjWithPackageUnitNum, Interfaces.IPDetObjWithCoverages, Interfaces.IPDetObjWithTerritory2Num, Interfaces.IPDetObjWithProtectionClass, Interfaces.IPDetObjWithFireInfo, Interfaces.IObjWithLinkNumber, Interfaces.IPDetObjWithAddedDeletedImageNum, Interfaces.ICoverageDefaultPlanRiskWithCoverages
+        Implements Interfaces.IPDetObjWithModifiers, Interfaces.IPDetObjWithDisplayableQualities, Interfaces.IPDetObjWithPackageUnitNum, Interfaces.IPDetObjWithCoverages, Interfaces.IPDetObjWithTerritory2Num, Interfaces.IPDetObjWithProtectionClass, Interfaces.IPDetObjWithFireInfo, Interfaces.IObjWithLinkNumber, Interfaces.IPDetObjWithAddedDeletedImageNum, Interfaces.ICoverageDefaultPlanRiskWithCoverages, CoverageReference.ICoverageDefaultPlanRisk
 
 #Region "Fields"
 
