@@ -4,6 +4,7 @@ Imports Diamond.Common.Objects
 Imports Diamond.Common.Objects.Interfaces
 Imports Diamond.Common.Objects.Policy
 Imports Diamond.Common.Objects.Policy.Agency
+Imports Diamond.Common.Objects.Policy.PolicyForms
 Imports AgencyGroup = Diamond.Common.Objects.Policy.Agency.AgencyGroup
 Imports PolicyObject = Diamond.Common.Objects.Policy.Policy
 Imports SRAccount = Diamond.Common.Objects.Process.SR2226
@@ -53,7 +54,8 @@ Public Class PolicyTests
     ' J28: the copy is a new, unprocessed form with its own additional-info rows.
     <Fact>
     Public Sub CopyToNewFormViewStartsAnUnsavedForm()
-        Dim source As New PolicyFormView With {.Description = "Declarations", .PolicyFormNum = 5, .Processed = True}
+        Dim source As New PolicyFormView With {.Description = "Declarations", .PolicyFormNum = 5, .Processed = True,
+            .PolicyFormAdditionalInfo = New InsCollection(Of PolicyFormAdditionalInfo)}
         source.PolicyFormAdditionalInfo.Add(New PolicyFormAdditionalInfo With {.PolicyFormNum = 5, .PolicyFormAdditionalInfoNum = 2, .AddInfo = "x"})
 
         Dim copy As PolicyFormView = PolicyFormView.CopyToNewFormView(source, 42)
