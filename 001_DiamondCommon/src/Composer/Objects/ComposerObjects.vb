@@ -143,6 +143,9 @@ Namespace Composer.Objects
         <DataMember(Name:="ModuleId", EmitDefaultValue:=False)>
         Protected m_ModuleId As Short
 
+        <DataMember(Name:="ComposerAuthorityGroups", EmitDefaultValue:=False)>
+        Protected m_ComposerAuthorityGroups As InsCollection(Of ComposerAuthorityGroup)
+
         ''' <summary>
         ''' Initializes a new instance of the ModuleComposerAuthorityGroup class.
         ''' </summary>

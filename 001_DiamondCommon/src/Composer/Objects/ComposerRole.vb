@@ -45,6 +45,9 @@ Namespace Composer.Objects
         <DataMember(Name:="Description", EmitDefaultValue:=False)>
         Protected m_Description As String
 
+        <DataMember(Name:="Authorities", EmitDefaultValue:=False)>
+        Protected m_Authorities As InsCollection(Of ComposerAuthority)
+
 #End Region
 
 #Region "Properties"

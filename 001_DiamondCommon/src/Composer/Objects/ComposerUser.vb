@@ -29,6 +29,9 @@ Public Class ComposerUser
     <DataMember(Name:="PrimaryCustomerId", EmitDefaultValue:=False), DataField("primary_customer_id")> _
     Protected m_PrimaryCustomerId As Short
 
+    <DataMember(Name:="Roles", EmitDefaultValue:=False)> _
+    Protected m_Roles As InsCollection(Of ComposerRole)
+
 #End Region
 
 #Region "Properties"

@@ -269,10 +269,10 @@ Namespace Composer.Objects
                 If .Table.Columns.Contains("home_page_configuration_name") Then Me.HomePageConfigName = .Field(Of String)("home_page_configuration_name")
                 If .Table.Columns.Contains("company_id") Then Me.CompanyId = .Field(Of Int32)("company_id")
                 If .Table.Columns.Contains("use_legacy_master_page") Then Me.UseLegacyMasterPage = .Field(Of Boolean)("use_legacy_master_page")
-                ' Field unboxes the stored value into Enums.Web.RouteType without converting. The
+                ' Field unboxes the stored value into Common.Enums.Web.RouteType without converting. The
                 ' column type must therefore match the enum's underlying type, otherwise it
                 ' throws. A number with no named member still loads.
-                If .Table.Columns.Contains("sitetype_id") Then Me.SiteTypeId = .Field(Of Enums.Web.RouteType)("sitetype_id")
+                If .Table.Columns.Contains("sitetype_id") Then Me.SiteTypeId = .Field(Of Common.Enums.Web.RouteType)("sitetype_id")
                 If .Table.Columns.Contains("session_timeout") Then Me.SessionTimeout = .Field(Of Int32)("session_timeout")
                 If .Table.Columns.Contains("show_additional_transaction_info") Then Me.ShowAdditionalTransactionInfo = .Field(Of Boolean)("show_additional_transaction_info")
                 If .Table.Columns.Contains("additional_transaction_info_label_text") Then Me.AdditionalTransactionInfoLabelText = .Field(Of String)("additional_transaction_info_label_text")

@@ -179,6 +179,9 @@ Namespace Composer.Objects
       End Set
     End Property
 
+    <DataMember(Name:="WebVersions", EmitDefaultValue:=False)>
+    Private m_WebVersions As InsCollection(Of WebVersion)
+
     ''' <summary>
     ''' The getter never returns Nothing. A Nothing field, including one set through the setter, is
     ''' replaced by a new empty collection on the next read. The other collection properties below
@@ -197,6 +200,9 @@ Namespace Composer.Objects
       End Set
     End Property
 
+    <DataMember(Name:="RatingVersions", EmitDefaultValue:=False)>
+    Private m_RatingVersions As InsCollection(Of RatingVersion)
+
     Public Overloads Property RatingVersions() As InsCollection(Of RatingVersion)
       Get
         If m_RatingVersions Is Nothing Then
@@ -210,6 +216,9 @@ Namespace Composer.Objects
       End Set
     End Property
 
+    <DataMember(Name:="AddFormsVersions", EmitDefaultValue:=False)>
+    Private m_AddFormsVersions As InsCollection(Of AddFormsVersion.AddFormsVersion)
+
     Public Overloads Property AddFormsVersions() As InsCollection(Of AddFormsVersion.AddFormsVersion)
       Get
         If m_AddFormsVersions Is Nothing Then
@@ -222,6 +231,9 @@ Namespace Composer.Objects
         m_AddFormsVersions = value
       End Set
     End Property
+
+    <DataMember(Name:="UnderwritingVersions", EmitDefaultValue:=False)>
+    Private m_UnderwritingVersions As InsCollection(Of UnderwritingVersion.UnderwritingVersion)
 
     Public Overloads Property UnderwritingVersions() As InsCollection(Of UnderwritingVersion.UnderwritingVersion)
       Get
@@ -304,6 +316,10 @@ Namespace Composer.Objects
     ''' Nothing. A Nothing list is omitted from the payload. Each Tuple holds two Integer values.
     ''' </summary>
     <DataMember(EmitDefaultValue:=False)> Public Property FormVersionKeys As List(Of Tuple(Of Integer, Integer))
+
+    <DataMember(Name:="Environments", EmitDefaultValue:=False)>
+    Private m_Environments As InsCollection(Of CustomerEnvironment)
+
     Public Overloads Property Environments() As InsCollection(Of CustomerEnvironment)
       Get
         If m_Environments Is Nothing Then
@@ -333,6 +349,10 @@ Namespace Composer.Objects
         m_ChangeDisplay = value
       End Set
     End Property
+
+    <DataMember(Name:="FormVersions", EmitDefaultValue:=False)>
+    Private m_FormVersions As InsCollection(Of Form.FormVersion)
+
     Public Overloads Property FormVersions() As InsCollection(Of Form.FormVersion)
       Get
         If m_FormVersions Is Nothing Then
@@ -345,6 +365,9 @@ Namespace Composer.Objects
         m_FormVersions = value
       End Set
     End Property
+    <DataMember(Name:="Versions", EmitDefaultValue:=False)>
+    Private m_Versions As InsCollection(Of CustomerVersion)
+
     Public Overloads Property Versions() As InsCollection(Of CustomerVersion)
       Get
         If m_Versions Is Nothing Then
@@ -357,6 +380,9 @@ Namespace Composer.Objects
         m_Versions = Value
       End Set
     End Property
+    <DataMember(Name:="Controls", EmitDefaultValue:=False)>
+    Private m_Controls As InsCollection(Of WebControl)
+
     Public Overloads Property Controls() As InsCollection(Of WebControl)
       Get
         If m_Controls Is Nothing Then
@@ -369,6 +395,9 @@ Namespace Composer.Objects
         m_Controls = Value
       End Set
     End Property
+    <DataMember(Name:="WebWorkflows", EmitDefaultValue:=False)>
+    Private m_WebWorkflows As InsCollection(Of WebWorkflow)
+
     Public Overloads Property WebWorkflows() As InsCollection(Of WebWorkflow)
       Get
         If m_WebWorkflows Is Nothing Then

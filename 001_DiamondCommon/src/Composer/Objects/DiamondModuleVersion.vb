@@ -42,6 +42,17 @@ Namespace Composer.Objects
         <DataField("ModuleIgnore")>
         <DataMember(Name:="DiamondModule", EmitDefaultValue:=False)>
         Protected m_DiamondModule As DiamondModule
+        <DataField("ModuleVersionsIgnore")>
+        <DataMember(Name:="DiamondModuleVersions", EmitDefaultValue:=False)>
+        Protected m_DiamondModuleVersions As InsCollection(Of DiamondModuleVersionNoChildren)
+
+        <DataField("CustomerVersionsIgnore")>
+        <DataMember(Name:="CustomerVersions", EmitDefaultValue:=False)>
+        Protected m_CustomerVersions As InsCollection(Of CustomerVersion)
+
+        <DataField("WebVersionsIgnore")>
+        <DataMember(Name:="WebVersions", EmitDefaultValue:=False)>
+        Protected m_WebVersions As InsCollection(Of Web.WebVersion)
 #End Region
 
 #Region " Property Definitions "

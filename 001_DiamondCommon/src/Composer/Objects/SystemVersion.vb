@@ -22,6 +22,8 @@ Partial Public Class SystemVersion
 #End Region
 
 #Region "Child Objects"
+    Private _CustomerSites As InsCollection(Of CustomerSite)
+
     ''' <summary>
     ''' There is no lazy creation here, so the getter can return Nothing, and a Nothing collection
     ''' is left out of the serialized data.

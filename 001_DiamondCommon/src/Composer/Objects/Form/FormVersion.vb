@@ -27,6 +27,8 @@ Namespace Composer.Objects.Form
 			Protected m_RulesVersionNum As Integer
 		<Attributes.DataField("changed_by_users_id"), DataMember(Name:="LastModifiedByUsersId", EmitDefaultValue:=False)> _
 			Protected m_LastModifiedByUsersId As Integer
+		<DataMember(Name:="FormVersionRulesLinks", EmitDefaultValue:=False)> _
+			Protected m_FormVersionRulesLinks As InsCollection(Of FormVersionRulesLinkComponent)
 
 		Public Sub New()
 
@@ -262,7 +264,7 @@ Namespace Composer.Objects.Form
 			If Me.PrintTypeId <> otherFormVersion.PrintTypeId Then
 				' Enum.GetName returns Nothing for an id that is not defined in PrintType. The
 				' message then ends with an empty name.
-				Dim printTypeName = System.Enum.GetName(GetType(Enums.Printing.PrintType), Me.PrintTypeId)
+				Dim printTypeName = System.Enum.GetName(GetType(Common.Enums.Printing.PrintType), Me.PrintTypeId)
 				Ralrolor.RuleEngine.Common.Common.AddComponentChangesToList(changesList, "Print type has been changed to " & printTypeName, "Print Type", printTypeName, 7, Nothing, 0)
 			End If
 
