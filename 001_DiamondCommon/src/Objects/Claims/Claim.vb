@@ -344,7 +344,7 @@ Namespace Objects.Claims
                     m_Children.Add(Of ClaimPersonnelData)("Personnel", Function(x) x.Personnel, Sub(x, y) x.Personnel = y)
                     m_Children.Add(Of Objects.Claims.LossNotice.LossNoticeData)("LossNotice", Function(x) x.LossNotice, Sub(x, y) x.LossNotice = y)
                     m_Children.Add(Of InsCollection(Of ClaimClaimantData))("Claimants", Function(x) x.Claimants, Sub(x, y) x.Claimants = y)
-                    m_Children.Add(Of Objects.Financials)("Financials", Function(x) x.Financials, Sub(x, y) x.Financials = y)
+                    m_Children.Add(Of Objects.Claims.Financials)("Financials", Function(x) x.Financials, Sub(x, y) x.Financials = y)
                     m_Children.Add(Of Objects.Contact)("Contact", Function(x) x.Contact, Sub(x, y) x.Contact = y)
                 End If
                 Return m_Children

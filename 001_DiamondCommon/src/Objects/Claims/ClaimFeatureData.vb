@@ -104,7 +104,7 @@ Namespace Objects.Claims
                 If m_Children Is Nothing Then
                     ' Built once per instance and excluded from serialization, so it is rebuilt on
                     ' first access after deserialization.
-                    m_Children = New ObjectAPI.Children(Of ClaimFeatureData)(MyBase.Children)
+                    m_Children = New Children(Of ClaimFeatureData)(MyBase.Children)
                     m_Children.Add(Of Feature.FeatureData)("Feature", Function(x As ClaimFeatureData) x.Feature, Sub(x As ClaimFeatureData, y As Feature.FeatureData) x.Feature = y)
                     m_Children.Add(Of InsCollection(Of Activity.ClaimActivity))("Activity", Function(x As ClaimFeatureData) x.Activity, Sub(x As ClaimFeatureData, y As InsCollection(Of Activity.ClaimActivity)) x.Activity = y)
                     m_Children.Add(Of InsCollection(Of NotifyUnderwriting.NotifyUnderwriting))("NotifyUnderwriting", Function(x As ClaimFeatureData) x.NotifyUnderwriting, Sub(x As ClaimFeatureData, y As InsCollection(Of NotifyUnderwriting.NotifyUnderwriting)) x.NotifyUnderwriting = y)

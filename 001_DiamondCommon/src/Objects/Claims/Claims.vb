@@ -510,6 +510,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="Spreadsheets", EmitDefaultValue:=False)>
+        Protected m_Spreadsheets As InsCollection(Of ClaimControl.ClaimControlPropertySpreadsheetLink)
         Public Property Spreadsheets As InsCollection(Of ClaimControl.ClaimControlPropertySpreadsheetLink)
             Get
                 ' This creates and stores an empty collection on first read, so the getter never

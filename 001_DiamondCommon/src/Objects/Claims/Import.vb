@@ -189,7 +189,7 @@ Namespace Objects.Claims
                 ' Each setter passes its own property name to SetFieldValue as a string literal.
                 ' The compiler does not check that literal, so renaming a property means updating
                 ' it by hand.
-                SetFieldValue(m_ClaimImportId, value, "ClaimImportId", , True)
+                SetFieldValue(m_ClaimImportId, value, "ClaimImportId", True)
             End Set
         End Property
         Public Property ClaimControlId() As Integer
@@ -197,7 +197,7 @@ Namespace Objects.Claims
                 Return m_ClaimControlId
             End Get
             Set(ByVal value As Integer)
-                SetFieldValue(m_ClaimControlId, value, "ClaimControlId", , True)
+                SetFieldValue(m_ClaimControlId, value, "ClaimControlId", True)
             End Set
         End Property
         Public Property ClaimNumber() As String
@@ -205,7 +205,7 @@ Namespace Objects.Claims
                 Return m_ClaimNumber
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_ClaimNumber, value, "ClaimNumber", , True)
+                SetFieldValue(m_ClaimNumber, value, "ClaimNumber", True)
             End Set
         End Property
         Public Property ClaimantNum() As Integer
@@ -213,7 +213,7 @@ Namespace Objects.Claims
                 Return m_ClaimantNum
             End Get
             Set(ByVal value As Integer)
-                SetFieldValue(m_ClaimantNum, value, "ClaimantNum", , True)
+                SetFieldValue(m_ClaimantNum, value, "ClaimantNum", True)
             End Set
         End Property
         Public Property ClaimFeatureNum() As Integer
@@ -221,7 +221,7 @@ Namespace Objects.Claims
                 Return m_ClaimFeatureNum
             End Get
             Set(ByVal value As Integer)
-                SetFieldValue(m_ClaimFeatureNum, value, "ClaimFeatureNum", , True)
+                SetFieldValue(m_ClaimFeatureNum, value, "ClaimFeatureNum", True)
             End Set
         End Property
         Public Property ClaimTransactionNum() As Integer
@@ -229,7 +229,7 @@ Namespace Objects.Claims
                 Return m_ClaimTransactionNum
             End Get
             Set(ByVal value As Integer)
-                SetFieldValue(m_ClaimTransactionNum, value, "ClaimTransactionNum", , True)
+                SetFieldValue(m_ClaimTransactionNum, value, "ClaimTransactionNum", True)
             End Set
         End Property
         Public Property Policy() As String
@@ -237,7 +237,7 @@ Namespace Objects.Claims
                 Return m_Policy
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_Policy, value, "Policy", , True)
+                SetFieldValue(m_Policy, value, "Policy", True)
             End Set
         End Property
         Public Property InsuredDL() As String
@@ -245,7 +245,7 @@ Namespace Objects.Claims
                 Return m_InsuredDL
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_InsuredDL, value, "InsuredDL", , True)
+                SetFieldValue(m_InsuredDL, value, "InsuredDL", True)
             End Set
         End Property
         Public Property ReceivedDate() As InsDateTime
@@ -253,7 +253,7 @@ Namespace Objects.Claims
                 Return m_ReceivedDate
             End Get
             Set(ByVal value As InsDateTime)
-                SetFieldValue(m_ReceivedDate, value, "ReceivedDate", , True)
+                SetFieldValue(m_ReceivedDate, value, "ReceivedDate", True)
             End Set
         End Property
         Public Property ReportedDate() As InsDateTime
@@ -261,7 +261,7 @@ Namespace Objects.Claims
                 Return m_ReportedDate
             End Get
             Set(ByVal value As InsDateTime)
-                SetFieldValue(m_ReportedDate, value, "ReportedDate", , True)
+                SetFieldValue(m_ReportedDate, value, "ReportedDate", True)
             End Set
         End Property
         Public Property LossDate() As InsDateTime
@@ -269,7 +269,7 @@ Namespace Objects.Claims
                 Return m_LossDate
             End Get
             Set(ByVal value As InsDateTime)
-                SetFieldValue(m_LossDate, value, "LossDate", , True)
+                SetFieldValue(m_LossDate, value, "LossDate", True)
             End Set
         End Property
         Public Property PolicyId() As Integer
@@ -277,7 +277,7 @@ Namespace Objects.Claims
                 Return m_PolicyId
             End Get
             Set(ByVal value As Integer)
-                SetFieldValue(m_PolicyId, value, "PolicyId", , True)
+                SetFieldValue(m_PolicyId, value, "PolicyId", True)
             End Set
         End Property
         Public Property PolicyImageNum() As Integer
@@ -285,7 +285,7 @@ Namespace Objects.Claims
                 Return m_PolicyImageNum
             End Get
             Set(ByVal value As Integer)
-                SetFieldValue(m_PolicyImageNum, value, "PolicyImageNum", , True)
+                SetFieldValue(m_PolicyImageNum, value, "PolicyImageNum", True)
             End Set
         End Property
         Public Property ClaimType() As String
@@ -293,7 +293,7 @@ Namespace Objects.Claims
                 Return m_ClaimType
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_ClaimType, value, "ClaimType", , True)
+                SetFieldValue(m_ClaimType, value, "ClaimType", True)
             End Set
         End Property
         Public Property ClaimStatus() As String
@@ -301,7 +301,7 @@ Namespace Objects.Claims
                 Return m_ClaimStatus
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_ClaimStatus, value, "ClaimStatus", , True)
+                SetFieldValue(m_ClaimStatus, value, "ClaimStatus", True)
             End Set
         End Property
         Public Property CloseDate() As InsDateTime
@@ -309,7 +309,7 @@ Namespace Objects.Claims
                 Return m_CloseDate
             End Get
             Set(ByVal value As InsDateTime)
-                SetFieldValue(m_CloseDate, value, "CloseDate", , True)
+                SetFieldValue(m_CloseDate, value, "CloseDate", True)
             End Set
         End Property
         Public Property AccidentCity() As String
@@ -317,7 +317,7 @@ Namespace Objects.Claims
                 Return m_AccidentCity
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_AccidentCity, value, "AccidentCity", , True)
+                SetFieldValue(m_AccidentCity, value, "AccidentCity", True)
             End Set
         End Property
         Public Property AccidentState() As String
@@ -325,7 +325,7 @@ Namespace Objects.Claims
                 Return m_AccidentState
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_AccidentState, value, "AccidentState", , True)
+                SetFieldValue(m_AccidentState, value, "AccidentState", True)
             End Set
         End Property
         Public Property ClaimantFirstName() As String
@@ -333,7 +333,7 @@ Namespace Objects.Claims
                 Return m_ClaimantFirstName
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_ClaimantFirstName, value, "ClaimantFirstName", , True)
+                SetFieldValue(m_ClaimantFirstName, value, "ClaimantFirstName", True)
             End Set
         End Property
         Public Property ClaimantMiddleName() As String
@@ -341,7 +341,7 @@ Namespace Objects.Claims
                 Return m_ClaimantMiddleName
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_ClaimantMiddleName, value, "ClaimantMiddleName", , True)
+                SetFieldValue(m_ClaimantMiddleName, value, "ClaimantMiddleName", True)
             End Set
         End Property
         Public Property ClaimantLastName() As String
@@ -349,7 +349,7 @@ Namespace Objects.Claims
                 Return m_ClaimantLastName
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_ClaimantLastName, value, "ClaimantLastName", , True)
+                SetFieldValue(m_ClaimantLastName, value, "ClaimantLastName", True)
             End Set
         End Property
         Public Property VehicleId() As Integer
@@ -357,7 +357,7 @@ Namespace Objects.Claims
                 Return m_VehicleId
             End Get
             Set(ByVal value As Integer)
-                SetFieldValue(m_VehicleId, value, "VehicleId", , True)
+                SetFieldValue(m_VehicleId, value, "VehicleId", True)
             End Set
         End Property
         Public Property VehicleNum() As Integer
@@ -365,7 +365,7 @@ Namespace Objects.Claims
                 Return m_VehicleNum
             End Get
             Set(ByVal value As Integer)
-                SetFieldValue(m_VehicleNum, value, "VehicleNum", , True)
+                SetFieldValue(m_VehicleNum, value, "VehicleNum", True)
             End Set
         End Property
         Public Property VehicleVIN() As String
@@ -373,7 +373,7 @@ Namespace Objects.Claims
                 Return m_VehicleVIN
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_VehicleVIN, value, "VehicleVIN", , True)
+                SetFieldValue(m_VehicleVIN, value, "VehicleVIN", True)
             End Set
         End Property
         Public Property VehicleYear() As Integer
@@ -381,7 +381,7 @@ Namespace Objects.Claims
                 Return m_VehicleYear
             End Get
             Set(ByVal value As Integer)
-                SetFieldValue(m_VehicleYear, value, "VehicleYear", , True)
+                SetFieldValue(m_VehicleYear, value, "VehicleYear", True)
             End Set
         End Property
         Public Property VehicleMake() As String
@@ -389,7 +389,7 @@ Namespace Objects.Claims
                 Return m_VehicleMake
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_VehicleMake, value, "VehicleMake", , True)
+                SetFieldValue(m_VehicleMake, value, "VehicleMake", True)
             End Set
         End Property
         Public Property VehicleModel() As String
@@ -397,7 +397,7 @@ Namespace Objects.Claims
                 Return m_VehicleModel
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_VehicleModel, value, "VehicleModel", , True)
+                SetFieldValue(m_VehicleModel, value, "VehicleModel", True)
             End Set
         End Property
         Public Property VehicleType() As String
@@ -405,7 +405,7 @@ Namespace Objects.Claims
                 Return m_VehicleType
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_VehicleType, value, "VehicleType", , True)
+                SetFieldValue(m_VehicleType, value, "VehicleType", True)
             End Set
         End Property
         Public Property ReserveAdjustmentAdmount() As Double
@@ -413,7 +413,7 @@ Namespace Objects.Claims
                 Return m_ReserveAdjustmentAdmount
             End Get
             Set(ByVal value As Double)
-                SetFieldValue(m_ReserveAdjustmentAdmount, value, "ReserveAdjustmentAdmount", , True)
+                SetFieldValue(m_ReserveAdjustmentAdmount, value, "ReserveAdjustmentAdmount", True)
             End Set
         End Property
         Public Property PartialPaymentAmount() As Double
@@ -421,7 +421,7 @@ Namespace Objects.Claims
                 Return m_PartialPaymentAmount
             End Get
             Set(ByVal value As Double)
-                SetFieldValue(m_PartialPaymentAmount, value, "PartialPaymentAmount", , True)
+                SetFieldValue(m_PartialPaymentAmount, value, "PartialPaymentAmount", True)
             End Set
         End Property
         Public Property FinalPaymentAmount() As Double
@@ -429,7 +429,7 @@ Namespace Objects.Claims
                 Return m_FinalPaymentAmount
             End Get
             Set(ByVal value As Double)
-                SetFieldValue(m_FinalPaymentAmount, value, "FinalPaymentAmount", , True)
+                SetFieldValue(m_FinalPaymentAmount, value, "FinalPaymentAmount", True)
             End Set
         End Property
         Public Property AdditionalPaymentAmount() As Double
@@ -437,7 +437,7 @@ Namespace Objects.Claims
                 Return m_AdditionalPaymentAmount
             End Get
             Set(ByVal value As Double)
-                SetFieldValue(m_AdditionalPaymentAmount, value, "AdditionalPaymentAmount", , True)
+                SetFieldValue(m_AdditionalPaymentAmount, value, "AdditionalPaymentAmount", True)
             End Set
         End Property
         Public Property LegalExpenseAmount() As Double
@@ -445,7 +445,7 @@ Namespace Objects.Claims
                 Return m_LegalExpenseAmount
             End Get
             Set(ByVal value As Double)
-                SetFieldValue(m_LegalExpenseAmount, value, "LegalExpenseAmount", , True)
+                SetFieldValue(m_LegalExpenseAmount, value, "LegalExpenseAmount", True)
             End Set
         End Property
         Public Property AdjustExpenseAmount() As Double
@@ -453,7 +453,7 @@ Namespace Objects.Claims
                 Return m_AdjustExpenseAmount
             End Get
             Set(ByVal value As Double)
-                SetFieldValue(m_AdjustExpenseAmount, value, "AdjustExpenseAmount", , True)
+                SetFieldValue(m_AdjustExpenseAmount, value, "AdjustExpenseAmount", True)
             End Set
         End Property
         Public Property MedicalExpenseAmount() As Double
@@ -461,7 +461,7 @@ Namespace Objects.Claims
                 Return m_MedicalExpenseAmount
             End Get
             Set(ByVal value As Double)
-                SetFieldValue(m_MedicalExpenseAmount, value, "MedicalExpenseAmount", , True)
+                SetFieldValue(m_MedicalExpenseAmount, value, "MedicalExpenseAmount", True)
             End Set
         End Property
         Public Property AppExpenseAmount() As Double
@@ -469,7 +469,7 @@ Namespace Objects.Claims
                 Return m_AppExpenseAmount
             End Get
             Set(ByVal value As Double)
-                SetFieldValue(m_AppExpenseAmount, value, "AppExpenseAmount", , True)
+                SetFieldValue(m_AppExpenseAmount, value, "AppExpenseAmount", True)
             End Set
         End Property
         Public Property SubroAmount() As Double
@@ -477,7 +477,7 @@ Namespace Objects.Claims
                 Return m_SubroAmount
             End Get
             Set(ByVal value As Double)
-                SetFieldValue(m_SubroAmount, value, "SubroAmount", , True)
+                SetFieldValue(m_SubroAmount, value, "SubroAmount", True)
             End Set
         End Property
         Public Property SalvageAmount() As Double
@@ -485,7 +485,7 @@ Namespace Objects.Claims
                 Return m_SalvageAmount
             End Get
             Set(ByVal value As Double)
-                SetFieldValue(m_SalvageAmount, value, "SalvageAmount", , True)
+                SetFieldValue(m_SalvageAmount, value, "SalvageAmount", True)
             End Set
         End Property
         Public Property ImportClaim() As Boolean
@@ -493,7 +493,7 @@ Namespace Objects.Claims
                 Return m_ImportClaim
             End Get
             Set(ByVal value As Boolean)
-                SetFieldValue(m_ImportClaim, value, "ImportClaim", , True)
+                SetFieldValue(m_ImportClaim, value, "ImportClaim", True)
             End Set
         End Property
         Public Property UpdateClaim() As Boolean
@@ -501,7 +501,7 @@ Namespace Objects.Claims
                 Return m_UpdateClaim
             End Get
             Set(ByVal value As Boolean)
-                SetFieldValue(m_UpdateClaim, value, "UpdateClaim", , True)
+                SetFieldValue(m_UpdateClaim, value, "UpdateClaim", True)
             End Set
         End Property
         Public Property TransactionDate() As InsDateTime
@@ -509,7 +509,7 @@ Namespace Objects.Claims
                 Return m_TransactionDate
             End Get
             Set(ByVal value As InsDateTime)
-                SetFieldValue(m_TransactionDate, value, "TransactionDate", , True)
+                SetFieldValue(m_TransactionDate, value, "TransactionDate", True)
             End Set
         End Property
         Public Property CoverageCodeId() As Integer
@@ -517,7 +517,7 @@ Namespace Objects.Claims
                 Return m_CoverageCodeId
             End Get
             Set(ByVal value As Integer)
-                SetFieldValue(m_CoverageCodeId, value, "CoverageCodeId", , True)
+                SetFieldValue(m_CoverageCodeId, value, "CoverageCodeId", True)
             End Set
         End Property
         Public Property CoverageNum() As Integer
@@ -525,7 +525,7 @@ Namespace Objects.Claims
                 Return m_CoverageNum
             End Get
             Set(ByVal value As Integer)
-                SetFieldValue(m_CoverageNum, value, "CoverageNum", , True)
+                SetFieldValue(m_CoverageNum, value, "CoverageNum", True)
             End Set
         End Property
         Public Property VersionId() As Integer
@@ -533,7 +533,7 @@ Namespace Objects.Claims
                 Return m_VersionId
             End Get
             Set(ByVal value As Integer)
-                SetFieldValue(m_VersionId, value, "VersionId", , True)
+                SetFieldValue(m_VersionId, value, "VersionId", True)
             End Set
         End Property
         Public Property SubCoverageCodeId() As Integer
@@ -541,7 +541,7 @@ Namespace Objects.Claims
                 Return m_SubCoverageCodeId
             End Get
             Set(ByVal value As Integer)
-                SetFieldValue(m_SubCoverageCodeId, value, "SubCoverageCodeId", , True)
+                SetFieldValue(m_SubCoverageCodeId, value, "SubCoverageCodeId", True)
             End Set
         End Property
 #End Region

@@ -49,7 +49,7 @@ Namespace Objects.Claims
                 Return m_ClaimControlId
             End Get
             Set(ByVal value As Integer)
-                SetFieldValue(m_ClaimControlId, value, "ClaimControlId", , True)
+                SetFieldValue(m_ClaimControlId, value, "ClaimControlId", True)
             End Set
         End Property
         Public Property ClaimLimitNum() As Integer
@@ -57,7 +57,7 @@ Namespace Objects.Claims
                 Return m_ClaimLimitNum
             End Get
             Set(ByVal value As Integer)
-                SetFieldValue(m_ClaimLimitNum, value, "ClaimLimitNum", , True)
+                SetFieldValue(m_ClaimLimitNum, value, "ClaimLimitNum", True)
             End Set
         End Property
         Public Property AggregateCode() As String
@@ -65,7 +65,7 @@ Namespace Objects.Claims
                 Return m_AggregateCode
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_AggregateCode, value, "AggregateCode", , True)
+                SetFieldValue(m_AggregateCode, value, "AggregateCode", True)
             End Set
         End Property
         Public Property CoverageLevelId() As Integer
@@ -73,7 +73,7 @@ Namespace Objects.Claims
                 Return m_CoverageLevelId
             End Get
             Set(ByVal value As Integer)
-                SetFieldValue(m_CoverageLevelId, value, "CoverageLevelId", , True)
+                SetFieldValue(m_CoverageLevelId, value, "CoverageLevelId", True)
             End Set
         End Property
         Public Property LimitAmount() As Double
@@ -81,7 +81,7 @@ Namespace Objects.Claims
                 Return m_LimitAmount
             End Get
             Set(ByVal value As Double)
-                SetFieldValue(m_LimitAmount, value, "LimitAmount", , True)
+                SetFieldValue(m_LimitAmount, value, "LimitAmount", True)
             End Set
         End Property
 #End Region

@@ -216,6 +216,8 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
+        <DataMember(Name:="Attachments", EmitDefaultValue:=False)>
+        Protected m_Attachments As InsCollection(Of Attachments.AttachListItem)
         ''' <summary>
         ''' Shadows hides the base Attachments behind this typed collection. The setter passes False
         ''' as the last SetFieldValue argument, where the ACD members pass True.

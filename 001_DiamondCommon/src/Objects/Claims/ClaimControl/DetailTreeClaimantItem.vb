@@ -390,6 +390,8 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
+        <DataMember(Name:="Features", EmitDefaultValue:=False)>
+        Protected m_Features As InsCollection(Of DetailTreeFeatureItem)
         ''' <summary>
         ''' Created on first read, so this getter never returns Nothing. Assigning Nothing only
         ''' clears it until the next read.
@@ -408,6 +410,8 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
+        <DataMember(Name:="Phones", EmitDefaultValue:=False)>
+        Protected m_Phones As InsCollection(Of DetailTreeClaimantPhoneItem)
         ''' <summary>
         ''' Same lazy creation as Features. A read after assigning Nothing yields a new empty
         ''' collection, not the earlier one.

@@ -114,6 +114,8 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
+        <DataMember(Name:="Claimants", EmitDefaultValue:=False)>
+        Protected m_Claimants As InsCollection(Of DetailTreeClaimantItem)
         ''' <summary>
         ''' Created on first read, so callers can add claimants without checking for Nothing.
         ''' </summary>

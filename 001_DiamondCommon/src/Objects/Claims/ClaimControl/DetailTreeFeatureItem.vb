@@ -166,6 +166,8 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
+        <DataMember(Name:="Transactions", EmitDefaultValue:=False)>
+        Protected m_Transactions As InsCollection(Of DetailTreeTransactionItem)
         ''' <summary>
         ''' Never returns Nothing. A missing collection is created on read, including one passed as
         ''' Nothing to the constructor.

@@ -587,6 +587,8 @@ Namespace Objects.Claims.Claimant
             End Set
         End Property
 
+        <DataMember(Name:="ClaimantFirms", EmitDefaultValue:=False)>
+        Protected m_ClaimantFirms As InsCollection(Of ClaimantFirm)
         Public Property [ClaimantFirms] As InsCollection(Of ClaimantFirm)
             Get
                 ' Created on first read so callers never get Nothing. The empty collection is

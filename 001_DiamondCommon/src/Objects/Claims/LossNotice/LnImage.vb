@@ -178,7 +178,7 @@ Namespace Objects.Claims.LossNotice
                 ' SetFieldValue rather than assigning the field. The name is plain text, so
                 ' nothing at compile time keeps it in step with the property when one of them is
                 ' renamed.
-                SetFieldValue("ClaimLnMasterId", m_ClaimLnMasterId, value)
+                SetFieldValue(m_ClaimLnMasterId, value, "ClaimLnMasterId")
             End Set
         End Property
 
@@ -187,7 +187,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_ClaimLnImageNum
             End Get
             Set(value As Integer)
-                SetFieldValue("ClaimLnImageNum", m_ClaimLnImageNum, value)
+                SetFieldValue(m_ClaimLnImageNum, value, "ClaimLnImageNum")
             End Set
         End Property
 
@@ -196,7 +196,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_PackagePartNum
             End Get
             Set(value As Integer)
-                SetFieldValue("PackagePartNum", m_PackagePartNum, value)
+                SetFieldValue(m_PackagePartNum, value, "PackagePartNum")
             End Set
         End Property
 
@@ -205,7 +205,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_PolicyTypeId
             End Get
             Set(value As Integer)
-                SetFieldValue("PolicyTypeId", m_PolicyTypeId, value)
+                SetFieldValue(m_PolicyTypeId, value, "PolicyTypeId")
             End Set
         End Property
 
@@ -214,7 +214,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_Num
             End Get
             Set(value As String)
-                SetFieldValue("Num", m_Num, value)
+                SetFieldValue(m_Num, value, "Num")
             End Set
         End Property
 
@@ -223,7 +223,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_ClaimNumber
             End Get
             Set(value As String)
-                SetFieldValue("ClaimNumber", m_ClaimNumber, value)
+                SetFieldValue(m_ClaimNumber, value, "ClaimNumber")
             End Set
         End Property
 
@@ -232,7 +232,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_PolicyNumber
             End Get
             Set(value As String)
-                SetFieldValue("PolicyNumber", m_PolicyNumber, value)
+                SetFieldValue(m_PolicyNumber, value, "PolicyNumber")
             End Set
         End Property
 
@@ -241,7 +241,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_ExternalPolicySystemId
             End Get
             Set(value As Integer)
-                SetFieldValue("ExternalPolicySystemId", m_ExternalPolicySystemId, value)
+                SetFieldValue(m_ExternalPolicySystemId, value, "ExternalPolicySystemId")
             End Set
         End Property
 
@@ -250,7 +250,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_PolicyId
             End Get
             Set(value As Integer)
-                SetFieldValue("PolicyId", m_PolicyId, value)
+                SetFieldValue(m_PolicyId, value, "PolicyId")
             End Set
         End Property
 
@@ -259,7 +259,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_PolicyImageNum
             End Get
             Set(value As Integer)
-                SetFieldValue("PolicyImageNum", m_PolicyImageNum, value)
+                SetFieldValue(m_PolicyImageNum, value, "PolicyImageNum")
             End Set
         End Property
 
@@ -268,7 +268,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_NAICCode
             End Get
             Set(value As String)
-                SetFieldValue("NAICCode", m_NAICCode, value)
+                SetFieldValue(m_NAICCode, value, "NAICCode")
             End Set
         End Property
 
@@ -277,7 +277,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_MiscellaneousInformation
             End Get
             Set(value As String)
-                SetFieldValue("MiscellaneousInformation", m_MiscellaneousInformation, value)
+                SetFieldValue(m_MiscellaneousInformation, value, "MiscellaneousInformation")
             End Set
         End Property
 
@@ -286,7 +286,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_ReferenceNumber
             End Get
             Set(value As String)
-                SetFieldValue("ReferenceNumber", m_ReferenceNumber, value)
+                SetFieldValue(m_ReferenceNumber, value, "ReferenceNumber")
             End Set
         End Property
 
@@ -295,7 +295,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_ClaimCatastropheId
             End Get
             Set(value As Integer)
-                SetFieldValue("ClaimCatastropheId", m_ClaimCatastropheId, value)
+                SetFieldValue(m_ClaimCatastropheId, value, "ClaimCatastropheId")
             End Set
         End Property
 
@@ -304,7 +304,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_CompanyId
             End Get
             Set(value As Integer)
-                SetFieldValue("CompanyId", m_CompanyId, value)
+                SetFieldValue(m_CompanyId, value, "CompanyId")
             End Set
         End Property
 
@@ -313,7 +313,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_AgencyId
             End Get
             Set(value As Integer)
-                SetFieldValue("AgencyId", m_AgencyId, value)
+                SetFieldValue(m_AgencyId, value, "AgencyId")
             End Set
         End Property
 
@@ -322,7 +322,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_AgencyProducerId
             End Get
             Set(value As Integer)
-                SetFieldValue("AgencyProducerId", m_AgencyProducerId, value)
+                SetFieldValue(m_AgencyProducerId, value, "AgencyProducerId")
             End Set
         End Property
 
@@ -331,7 +331,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_VersionId
             End Get
             Set(value As Integer)
-                SetFieldValue("VersionId", m_VersionId, value)
+                SetFieldValue(m_VersionId, value, "VersionId")
             End Set
         End Property
 
@@ -340,7 +340,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_EffectiveDate
             End Get
             Set(value As InsDateTime)
-                SetFieldValue("EffectiveDate", m_EffectiveDate, value)
+                SetFieldValue(m_EffectiveDate, value, "EffectiveDate")
             End Set
         End Property
 
@@ -349,7 +349,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_ExpirationDate
             End Get
             Set(value As InsDateTime)
-                SetFieldValue("ExpirationDate", m_ExpirationDate, value)
+                SetFieldValue(m_ExpirationDate, value, "ExpirationDate")
             End Set
         End Property
 
@@ -358,7 +358,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_TEffectiveDate
             End Get
             Set(value As InsDateTime)
-                SetFieldValue("TEffectiveDate", m_TEffectiveDate, value)
+                SetFieldValue(m_TEffectiveDate, value, "TEffectiveDate")
             End Set
         End Property
 
@@ -367,7 +367,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_TExpirationDate
             End Get
             Set(value As InsDateTime)
-                SetFieldValue("TExpirationDate", m_TExpirationDate, value)
+                SetFieldValue(m_TExpirationDate, value, "TExpirationDate")
             End Set
         End Property
 
@@ -376,7 +376,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_LossDate
             End Get
             Set(value As InsDateTime)
-                SetFieldValue("LossDate", m_LossDate, value)
+                SetFieldValue(m_LossDate, value, "LossDate")
             End Set
         End Property
 
@@ -385,7 +385,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_PreviouslyReported
             End Get
             Set(value As Boolean)
-                SetFieldValue("PreviouslyReported", m_PreviouslyReported, value)
+                SetFieldValue(m_PreviouslyReported, value, "PreviouslyReported")
             End Set
         End Property
 
@@ -394,7 +394,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_ClaimsMade
             End Get
             Set(value As Boolean)
-                SetFieldValue("ClaimsMade", m_ClaimsMade, value)
+                SetFieldValue(m_ClaimsMade, value, "ClaimsMade")
             End Set
         End Property
 
@@ -403,7 +403,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_ReportedDate
             End Get
             Set(value As InsDateTime)
-                SetFieldValue("ReportedDate", m_ReportedDate, value)
+                SetFieldValue(m_ReportedDate, value, "ReportedDate")
             End Set
         End Property
 
@@ -412,7 +412,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_LnPoliceDepartmentId
             End Get
             Set(value As Integer)
-                SetFieldValue("LnPoliceDepartmentId", m_LnPoliceDepartmentId, value)
+                SetFieldValue(m_LnPoliceDepartmentId, value, "LnPoliceDepartmentId")
             End Set
         End Property
 
@@ -421,7 +421,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_LnPoliceOfficerId
             End Get
             Set(value As Integer)
-                SetFieldValue("LnPoliceOfficerId", m_LnPoliceOfficerId, value)
+                SetFieldValue(m_LnPoliceOfficerId, value, "LnPoliceOfficerId")
             End Set
         End Property
 
@@ -430,7 +430,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_Notes
             End Get
             Set(value As String)
-                SetFieldValue("Notes", m_Notes, value)
+                SetFieldValue(m_Notes, value, "Notes")
             End Set
         End Property
 
@@ -439,7 +439,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_NoteTitle
             End Get
             Set(value As String)
-                SetFieldValue("NoteTitle", m_NoteTitle, value)
+                SetFieldValue(m_NoteTitle, value, "NoteTitle")
             End Set
         End Property
 
@@ -448,7 +448,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_NotesTypeId
             End Get
             Set(value As Integer)
-                SetFieldValue("NotesTypeId", m_NotesTypeId, value)
+                SetFieldValue(m_NotesTypeId, value, "NotesTypeId")
             End Set
         End Property
 
@@ -457,7 +457,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_ClaimTypeId
             End Get
             Set(value As Integer)
-                SetFieldValue("ClaimTypeId", m_ClaimTypeId, value)
+                SetFieldValue(m_ClaimTypeId, value, "ClaimTypeId")
             End Set
         End Property
 
@@ -466,7 +466,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_ClaimSeverityId
             End Get
             Set(value As Integer)
-                SetFieldValue("ClaimSeverityId", m_ClaimSeverityId, value)
+                SetFieldValue(m_ClaimSeverityId, value, "ClaimSeverityId")
             End Set
         End Property
 
@@ -475,7 +475,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_LossTimeGiven
             End Get
             Set(value As Boolean)
-                SetFieldValue("LossTimeGiven", m_LossTimeGiven, value)
+                SetFieldValue(m_LossTimeGiven, value, "LossTimeGiven")
             End Set
         End Property
 
@@ -484,7 +484,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_ClaimContactId
             End Get
             Set(value As Integer)
-                SetFieldValue("ClaimContactId", m_ClaimContactId, value)
+                SetFieldValue(m_ClaimContactId, value, "ClaimContactId")
             End Set
         End Property
 
@@ -493,7 +493,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_ClaimPoliceDepartmentId
             End Get
             Set(value As Integer)
-                SetFieldValue("ClaimPoliceDepartmentId", m_ClaimPoliceDepartmentId, value)
+                SetFieldValue(m_ClaimPoliceDepartmentId, value, "ClaimPoliceDepartmentId")
             End Set
         End Property
 
@@ -502,7 +502,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_ClaimPoliceOfficerId
             End Get
             Set(value As Integer)
-                SetFieldValue("ClaimPoliceOfficerId", m_ClaimPoliceOfficerId, value)
+                SetFieldValue(m_ClaimPoliceOfficerId, value, "ClaimPoliceOfficerId")
             End Set
         End Property
 
@@ -511,7 +511,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_ClaimFireDepartmentId
             End Get
             Set(value As Integer)
-                SetFieldValue("ClaimFireDepartmentId", m_ClaimFireDepartmentId, value)
+                SetFieldValue(m_ClaimFireDepartmentId, value, "ClaimFireDepartmentId")
             End Set
         End Property
 
@@ -520,7 +520,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_OfficerBadgeNumber
             End Get
             Set(value As String)
-                SetFieldValue("OfficerBadgeNumber", m_OfficerBadgeNumber, value)
+                SetFieldValue(m_OfficerBadgeNumber, value, "OfficerBadgeNumber")
             End Set
         End Property
 
@@ -529,7 +529,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_PoliceCaseNumber
             End Get
             Set(value As String)
-                SetFieldValue("PoliceCaseNumber", m_PoliceCaseNumber, value)
+                SetFieldValue(m_PoliceCaseNumber, value, "PoliceCaseNumber")
             End Set
         End Property
 
@@ -538,7 +538,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_PoliceNotified
             End Get
             Set(value As Boolean)
-                SetFieldValue("PoliceNotified", m_PoliceNotified, value)
+                SetFieldValue(m_PoliceNotified, value, "PoliceNotified")
             End Set
         End Property
 
@@ -547,7 +547,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_ViolationText
             End Get
             Set(value As String)
-                SetFieldValue("ViolationText", m_ViolationText, value)
+                SetFieldValue(m_ViolationText, value, "ViolationText")
             End Set
         End Property
 
@@ -556,7 +556,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_ClaimReportedById
             End Get
             Set(value As Integer)
-                SetFieldValue("ClaimReportedById", m_ClaimReportedById, value)
+                SetFieldValue(m_ClaimReportedById, value, "ClaimReportedById")
             End Set
         End Property
 
@@ -565,7 +565,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_ClaimReportedByMethodId
             End Get
             Set(value As Integer)
-                SetFieldValue("ClaimReportedByMethodId", m_ClaimReportedByMethodId, value)
+                SetFieldValue(m_ClaimReportedByMethodId, value, "ClaimReportedByMethodId")
             End Set
         End Property
 
@@ -574,7 +574,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_ReviewAgain
             End Get
             Set(value As Boolean)
-                SetFieldValue("ReviewAgain", m_ReviewAgain, value)
+                SetFieldValue(m_ReviewAgain, value, "ReviewAgain")
             End Set
         End Property
 
@@ -583,7 +583,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_ReviewDate
             End Get
             Set(value As InsDateTime)
-                SetFieldValue("ReviewDate", m_ReviewDate, value)
+                SetFieldValue(m_ReviewDate, value, "ReviewDate")
             End Set
         End Property
 
@@ -592,7 +592,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_ReviewEvery
             End Get
             Set(value As Boolean)
-                SetFieldValue("ReviewEvery", m_ReviewEvery, value)
+                SetFieldValue(m_ReviewEvery, value, "ReviewEvery")
             End Set
         End Property
 
@@ -601,7 +601,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_ReviewDays
             End Get
             Set(value As Integer)
-                SetFieldValue("ReviewDays", m_ReviewDays, value)
+                SetFieldValue(m_ReviewDays, value, "ReviewDays")
             End Set
         End Property
 
@@ -610,7 +610,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_ClaimLossHistoryDispId
             End Get
             Set(value As Integer)
-                SetFieldValue("ClaimLossHistoryDispId", m_ClaimLossHistoryDispId, value)
+                SetFieldValue(m_ClaimLossHistoryDispId, value, "ClaimLossHistoryDispId")
             End Set
         End Property
 
@@ -628,7 +628,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_HasPublicAdjuster
             End Get
             Set(value As Boolean)
-                SetFieldValue("HasPublicAdjuster", m_HasPublicAdjuster, value)
+                SetFieldValue(m_HasPublicAdjuster, value, "HasPublicAdjuster")
             End Set
         End Property
 
@@ -637,7 +637,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_IsClinicNotified
             End Get
             Set(value As Boolean)
-                SetFieldValue("IsClinicNotified", m_IsClinicNotified, value)
+                SetFieldValue(m_IsClinicNotified, value, "IsClinicNotified")
             End Set
         End Property
 
@@ -646,7 +646,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_LastKnownLocation
             End Get
             Set(value As String)
-                SetFieldValue("LastKnownLocation", m_LastKnownLocation, value)
+                SetFieldValue(m_LastKnownLocation, value, "LastKnownLocation")
             End Set
         End Property
 
@@ -655,7 +655,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_ClaimAmountRequested
             End Get
             Set(value As Decimal)
-                SetFieldValue("ClaimAmountRequested", m_ClaimAmountRequested, value)
+                SetFieldValue(m_ClaimAmountRequested, value, "ClaimAmountRequested")
             End Set
         End Property
 
@@ -664,7 +664,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_HasRelatedTreatments
             End Get
             Set(value As Boolean)
-                SetFieldValue("HasRelatedTreatments", m_HasRelatedTreatments, value)
+                SetFieldValue(m_HasRelatedTreatments, value, "HasRelatedTreatments")
             End Set
         End Property
 
@@ -673,7 +673,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_RelatedTreatmentDscr
             End Get
             Set(value As String)
-                SetFieldValue("RelatedTreatmentDscr", m_RelatedTreatmentDscr, value)
+                SetFieldValue(m_RelatedTreatmentDscr, value, "RelatedTreatmentDscr")
             End Set
         End Property
 
@@ -682,7 +682,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_HasOtherInsurance
             End Get
             Set(value As Boolean)
-                SetFieldValue("HasOtherInsurance", m_HasOtherInsurance, value)
+                SetFieldValue(m_HasOtherInsurance, value, "HasOtherInsurance")
             End Set
         End Property
 
@@ -691,7 +691,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_OtherInsuranceDscr
             End Get
             Set(value As String)
-                SetFieldValue("OtherInsuranceDscr", m_OtherInsuranceDscr, value)
+                SetFieldValue(m_OtherInsuranceDscr, value, "OtherInsuranceDscr")
             End Set
         End Property
 
@@ -700,7 +700,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_IsVacationPlanned
             End Get
             Set(value As Boolean)
-                SetFieldValue("IsVacationPlanned", m_IsVacationPlanned, value)
+                SetFieldValue(m_IsVacationPlanned, value, "IsVacationPlanned")
             End Set
         End Property
 
@@ -709,7 +709,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_IsVacationCancelled
             End Get
             Set(value As Boolean)
-                SetFieldValue("IsVacationCancelled", m_IsVacationCancelled, value)
+                SetFieldValue(m_IsVacationCancelled, value, "IsVacationCancelled")
             End Set
         End Property
 
@@ -718,7 +718,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_IsEuthanized
             End Get
             Set(value As Boolean)
-                SetFieldValue("IsEuthanized", m_IsEuthanized, value)
+                SetFieldValue(m_IsEuthanized, value, "IsEuthanized")
             End Set
         End Property
 
@@ -727,7 +727,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_IsEuthanizedVetAdvice
             End Get
             Set(value As Boolean)
-                SetFieldValue("IsEuthanizedVetAdvice", m_IsEuthanizedVetAdvice, value)
+                SetFieldValue(m_IsEuthanizedVetAdvice, value, "IsEuthanizedVetAdvice")
             End Set
         End Property
 
@@ -736,7 +736,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_HospitalAdmittanceDate
             End Get
             Set(value As InsDateTime)
-                SetFieldValue("HospitalAdmittanceDate", m_HospitalAdmittanceDate, value)
+                SetFieldValue(m_HospitalAdmittanceDate, value, "HospitalAdmittanceDate")
             End Set
         End Property
 
@@ -745,7 +745,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_HospitalDischargeDate
             End Get
             Set(value As InsDateTime)
-                SetFieldValue("HospitalDischargeDate", m_HospitalDischargeDate, value)
+                SetFieldValue(m_HospitalDischargeDate, value, "HospitalDischargeDate")
             End Set
         End Property
 
@@ -754,7 +754,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_HospitalDurationDays
             End Get
             Set(value As Integer)
-                SetFieldValue("HospitalDurationDays", m_HospitalDurationDays, value)
+                SetFieldValue(m_HospitalDurationDays, value, "HospitalDurationDays")
             End Set
         End Property
 
@@ -763,7 +763,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_IllnessStartDate
             End Get
             Set(value As InsDateTime)
-                SetFieldValue("IllnessStartDate", m_IllnessStartDate, value)
+                SetFieldValue(m_IllnessStartDate, value, "IllnessStartDate")
             End Set
         End Property
 
@@ -772,7 +772,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_PolicyVerified
             End Get
             Set(value As Boolean)
-                SetFieldValue("PolicyVerified", m_PolicyVerified, value)
+                SetFieldValue(m_PolicyVerified, value, "PolicyVerified")
             End Set
         End Property
 
@@ -781,7 +781,7 @@ Namespace Objects.Claims.LossNotice
                 Return m_CorvelBusinessUnitCompanyCode
             End Get
             Set(value As String)
-                SetFieldValue("CorvelBusinessUnitCompanyCode", m_CorvelBusinessUnitCompanyCode, value)
+                SetFieldValue(m_CorvelBusinessUnitCompanyCode, value, "CorvelBusinessUnitCompanyCode")
             End Set
         End Property
 
