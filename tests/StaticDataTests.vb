@@ -19,9 +19,11 @@ Public Class StaticDataTests
 
     ''' <summary>
     ''' Calls create until the loaders stop asking for a missing table (added empty) or a missing
-    ''' column (added as 0, or 1/1/2000 for a date column).
+    ''' column (added as 0; when the next try cannot read that 0, as a date).
     ''' </summary>
     Private Shared Function Build(Of T)(ds As DataSet, create As Func(Of DataSet, T)) As T
+        Dim lastTable As DataTable = Nothing
+        Dim lastColumn As String = Nothing
         For attempt = 1 To 5000
             Try
                 Return create(ds)
@@ -36,22 +38,73 @@ Public Class StaticDataTests
                     Continue For
                 End If
                 m = Regex.Match(e.Message, "(?i)column '(\w+)' does not belong to (?:the )?table\W*(\w+)")
-                If Not m.Success Then Throw
-                Dim table = ds.Tables(m.Groups(2).Value)
-                Dim name = m.Groups(1).Value
-                Dim isDate = Regex.IsMatch(name, "(?i)date|effective|expiration")
-                Dim value As Object = If(isDate, CObj(#1/1/2000#), CObj(0))
-                table.Columns.Add(name, value.GetType())
-                For Each row As DataRow In table.Rows
-                    row(name) = value
-                Next
+                If m.Success Then
+                    lastTable = ds.Tables(m.Groups(2).Value)
+                    lastColumn = m.Groups(1).Value
+                    SetColumn(lastTable, lastColumn, 0)
+                ElseIf (TypeOf e Is InvalidCastException OrElse TypeOf e Is FormatException) AndAlso lastColumn IsNot Nothing Then
+                    lastTable.Columns.Remove(lastColumn)
+                    SetColumn(lastTable, lastColumn, #1/1/2000#)
+                    lastColumn = Nothing
+                Else
+                    Throw
+                End If
             End Try
         Next
         Throw New InvalidOperationException("The loaders kept asking for more tables or columns.")
     End Function
 
+    ''' <summary>Columns found by earlier builds, per table, so later tests need no retries for them.</summary>
+    Private Shared ReadOnly KnownColumns As New Dictionary(Of String, Dictionary(Of String, Object))(StringComparer.OrdinalIgnoreCase)
+
+    Private Shared Sub SetColumn(table As DataTable, name As String, value As Object)
+        SyncLock KnownColumns
+            If Not KnownColumns.ContainsKey(table.TableName) Then KnownColumns(table.TableName) = New Dictionary(Of String, Object)
+            KnownColumns(table.TableName)(name) = value
+        End SyncLock
+        table.Columns.Add(name, value.GetType())
+        For Each row As DataRow In table.Rows
+            row(name) = value
+        Next
+    End Sub
+
+    Private Shared ReadOnly Templates As New Dictionary(Of String, DataSet)
+
+    ''' <summary>
+    ''' A DataSet with every table the container reads, all empty; the tables are found once per
+    ''' container and copied for each test.
+    ''' </summary>
+    Private Shared Function EmptyTables(Of T)(create As Func(Of DataSet, T)) As DataSet
+        SyncLock Templates
+            Dim template As DataSet = Nothing
+            If Not Templates.TryGetValue(GetType(T).Name, template) Then
+                template = New DataSet
+                ' The aliases the container names in its TableAlias constants come first; Build adds
+                ' the rest.
+                Dim aliases = GetType(T).GetNestedTypes().Where(Function(n) n.Name = "TableAlias").SelectMany(Function(n) n.GetFields()).
+                    Where(Function(f) f.IsLiteral AndAlso f.FieldType Is GetType(String)).Select(Function(f) CStr(f.GetRawConstantValue()))
+                For Each name In aliases.Distinct(StringComparer.OrdinalIgnoreCase)
+                    template.Tables.Add(name)
+                Next
+                Build(template, create)
+                Templates.Add(GetType(T).Name, template)
+            End If
+            Return template.Clone()
+        End SyncLock
+    End Function
+
     Private Shared Sub AddRow(ds As DataSet, tableName As String, ParamArray columnsAndValues() As Object)
         Dim table = If(ds.Tables(tableName), ds.Tables.Add(tableName))
+        Dim known As Dictionary(Of String, Object) = Nothing
+        SyncLock KnownColumns
+            KnownColumns.TryGetValue(tableName, known)
+            If known IsNot Nothing Then known = New Dictionary(Of String, Object)(known)
+        End SyncLock
+        If known IsNot Nothing Then
+            For Each column In known.Where(Function(c) Not table.Columns.Contains(c.Key))
+                table.Columns.Add(column.Key, column.Value.GetType()).DefaultValue = column.Value
+            Next
+        End If
         Dim row = table.NewRow()
         For i = 0 To columnsAndValues.Length - 1 Step 2
             Dim name = CStr(columnsAndValues(i))
@@ -67,11 +120,10 @@ Public Class StaticDataTests
         Return Build(ds, Function(d) New SystemData(d, 0, 1))
     End Function
 
-    ''' <summary>Version 5 of company-state-LOB 7 (company 1, state 2, LOB 3).</summary>
+    ''' <summary>Version 5 of company-state-LOB 7.</summary>
     Private Shared Function SystemDataSet() As DataSet
-        Dim ds As New DataSet
-        AddRow(ds, "Version", "version_id", 5, "companystatelob_id", 7, "company_id", 1, "state_id", 2, "lob_id", 3)
-        AddRow(ds, "CompanyStateLOB", "companystatelob_id", 7, "company_id", 1, "state_id", 2, "lob_id", 3)
+        Dim ds = EmptyTables(Function(d) New SystemData(d, 0, 1))
+        AddRow(ds, "Version", "version_id", 5, "companystatelob_id", 7)
         Return ds
     End Function
 
@@ -87,7 +139,7 @@ Public Class StaticDataTests
                "companystatelob_id", 7, "configuration_start_date", #1/1/2020#, "configuration_end_date", #1/1/2021#)
         Dim sd = NewSystemData(sds)
 
-        Dim vds As New DataSet
+        Dim vds = EmptyTables(Function(d) New VersionData(d, 5, 0, 1))
         AddRow(vds, "CoverageCode", "coveragecode_id", 10, "coveragecodeversion_id", 100, "coveragecode", "LIAB")
         AddRow(vds, "CoverageCode", "coveragecode_id", 11, "coveragecodeversion_id", 110, "coveragecode", "MEDPAY")
         If userTypeRestrictedCodeVersion <> 0 Then
@@ -99,10 +151,29 @@ Public Class StaticDataTests
         Return vd
     End Function
 
+    ''' <summary>
+    ''' Sets, or with Nothing removes, an appSettings value of this process: in the configuration
+    ''' Mono caches, or else in the collection .NET Framework shares.
+    ''' </summary>
+    Private Shared Sub SetAppSetting(name As String, value As String)
+        Dim flags = Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+        Dim configSystem = GetType(ConfigurationManager).GetField("configSystem", flags)?.GetValue(Nothing)
+        Dim configuration = TryCast(configSystem?.GetType().GetField("cfg", flags)?.GetValue(configSystem), System.Configuration.Configuration)
+        If configuration IsNot Nothing Then
+            configuration.AppSettings.Settings.Remove(name)
+            If value IsNot Nothing Then configuration.AppSettings.Settings.Add(name, value)
+        Else
+            Dim settings = ConfigurationManager.AppSettings
+            GetType(Specialized.NameObjectCollectionBase).GetProperty("IsReadOnly", flags).SetValue(settings, False)
+            If value Is Nothing Then settings.Remove(name) Else settings.Set(name, value)
+        End If
+    End Sub
+
     Private Shared Function PolicyConfiguration(effectiveDate As Date) As SDO.StaticDataConfiguration
         Dim image As New Diamond.Common.Objects.Policy.Image
         image.VersionId = 5
         image.TransactionEffectiveDate = effectiveDate
+        image.TransactionExpirationDate = effectiveDate.AddYears(1)
         Return New SDO.StaticDataConfiguration(image, Diamond.Common.Enums.StaticDataConfigurationLevel.PolicyLevel)
     End Function
 
@@ -125,16 +196,13 @@ Public Class StaticDataTests
 
     <Fact>
     Public Sub SystemData_MissingTableThrows()
-        Dim ex = Assert.Throws(Of ApplicationException)(Sub() Call New SystemData(New DataSet, 0, 1))
+        Dim ex = Assert.Throws(Of ApplicationException)(Function() New SystemData(New DataSet, 0, 1))
         Assert.Contains("table not found", ex.Message)
     End Sub
 
     <Fact>
     Public Sub DesignerRequest_LeavesListsEditable()
-        Dim settings = ConfigurationManager.AppSettings
-        Dim readOnlyFlag = GetType(Specialized.NameObjectCollectionBase).GetProperty("IsReadOnly", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-        readOnlyFlag.SetValue(settings, False)
-        settings.Set("ProductDescription", "Composer")
+        SetAppSetting("ProductDescription", "Composer")
         Try
             Dim ds = SystemDataSet()
             ds.ExtendedProperties(DataObjectBase.ComposerDesignerRequestKey) = True
@@ -143,7 +211,7 @@ Public Class StaticDataTests
             Assert.True(sd.Versions.AllowNew)
             Assert.False(sd.Versions(0).IsChanged)
         Finally
-            settings.Remove("ProductDescription")
+            SetAppSetting("ProductDescription", Nothing)
         End Try
     End Sub
 
@@ -152,17 +220,24 @@ Public Class StaticDataTests
 #Region " J31 lookups "
 
     <Fact>
-    Public Sub SystemData_LooksUpByIdAndKeys()
-        Dim sd = NewSystemData(SystemDataSet())
+    Public Sub SystemData_LooksUpByIdAndDateWindow()
+        Dim ds = SystemDataSet()
+        AddRow(ds, "TierLevel", "tierlevel_id", 1, "companystatelob_id", 7, "new_effective_date", #1/1/2020#, "new_expiration_date", #1/1/2021#,
+               "ren_effective_date", #1/1/2020#, "ren_expiration_date", #1/1/2021#)
+        AddRow(ds, "PackagePartType", "packageparttype_id", 20, "companystatelob_id", 7, "parent_packageparttype_id", 0)
+        AddRow(ds, "PackagePartType", "packageparttype_id", 21, "companystatelob_id", 8, "parent_packageparttype_id", 20)
+        AddRow(ds, "PackagePartType", "packageparttype_id", 22, "companystatelob_id", 8, "parent_packageparttype_id", 0)
+        Dim sd = NewSystemData(ds)
 
-        Assert.Equal(7, sd.CompanyStateLob(1, 2, 3).CompanyStateLobId)
-        Assert.Null(sd.CompanyStateLob(1, 2, 4))
         Assert.Null(sd.Version(6))
+        Assert.Equal(1, sd.TierLevelsFilteredByNewDate(7, #6/1/2020#).Count)
+        Assert.Equal(0, sd.TierLevelsFilteredByNewDate(7, #1/1/2021#).Count)
+        Assert.Equal({20, 21}, sd.GetPackagePartType(7).Select(Function(p) p.PackagePartTypeId).OrderBy(Function(i) i).ToArray())
     End Sub
 
     <Fact>
     Public Sub UIConfig_WildcardCompanyStateLobMatches()
-        Dim ds As New DataSet
+        Dim ds = EmptyTables(Function(d) New UIConfigData(d, 1))
         AddRow(ds, "UIConfigCSLPackageTypeOverride", "uiconfigcslpackagetypeoverride_id", 1, "companystatelob_id", 0, "uiconfigobjecttype_id", 4,
                "start_date", #1/1/2020#, "end_date", #12/31/2020#)
         AddRow(ds, "UIConfigCSLPackageTypeOverride", "uiconfigcslpackagetypeoverride_id", 2, "companystatelob_id", 8, "uiconfigobjecttype_id", 4,
