@@ -22,6 +22,15 @@ Partial Public Module Extensions
     Return props
   End Function
 
+  Private Function IsIntegerType(t As Type) As Boolean
+    Return t Is GetType(Byte) OrElse t Is GetType(SByte) OrElse t Is GetType(Short) OrElse t Is GetType(UShort) OrElse
+           t Is GetType(Integer) OrElse t Is GetType(UInteger) OrElse t Is GetType(Long) OrElse t Is GetType(ULong)
+  End Function
+
+  Private Function IsFloatType(t As Type) As Boolean
+    Return t Is GetType(Single) OrElse t Is GetType(Double) OrElse t Is GetType(Decimal)
+  End Function
+
   ''' <summary>
   ''' ByRef lets a Nothing collection be replaced in the caller's own variable.
   ''' </summary>
@@ -52,6 +61,7 @@ Partial Public Module Extensions
     Return result
   End Function
 
+  <Runtime.CompilerServices.Extension>
   Public Function FindAssembly(domain As AppDomain, searchFunction As Func(Of Assembly, Boolean)) As Assembly
     Return Find(Of Assembly)(domain.GetAssemblies(), searchFunction)
   End Function
@@ -60,12 +70,14 @@ Partial Public Module Extensions
     Return domain.GetAssemblies().Where(searchFunction)
   End Function
 
+  <Runtime.CompilerServices.Extension>
   Public Function GetAssemblyByName(domain As AppDomain, name As String) As Assembly
     ' This is an exact, case-sensitive comparison, and the first loaded assembly that matches
     ' wins.
     Return FindAssembly(domain, Function(x As Assembly) GetFriendlyName(x) = name)
   End Function
 
+  <Runtime.CompilerServices.Extension>
   Public Function GetFriendlyName(assembly As Assembly) As String
     ' This takes the text before the first comma of FullName, so "MyLib, Culture=neutral" gives
     ' "MyLib".
@@ -109,11 +121,5 @@ Partial Public Module Extensions
       Yield New KeyValuePair(Of Integer, String)(Convert.ToInt32(value), GetDescription(value, enumType))
     Next
   End Function
-
-  Public Enum ForEachChildPredicateResult
-    Done = 0
-    Proceed = 1
-    Remove = 2
-  End Enum
 
 End Module

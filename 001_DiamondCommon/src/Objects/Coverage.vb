@@ -15,7 +15,7 @@ Namespace Objects
     <DataTable("Connection_Company", "Coverage", "", {"policy_id", "policyimage_num", "coverage_num"})>
     Public Class Coverage
         Inherits PremiumAndLimitBearingObject
-        Implements IPDetObjWithDisplayNum, IPDetObjWithAddedDeletedImageNum
+        Implements IPDetObjWithDisplayNum, IPDetObjWithAddedDeletedImageNum, IHasRatingVersion
 
         ''' <summary>
         ''' Rows are keyed by policy_id, policyimage_num and coverage_num. The text fields below are
@@ -264,6 +264,9 @@ Namespace Objects
             End Set
         End Property
 
+        <DataMember(Name:="ScheduledTextCollection", EmitDefaultValue:=False)>
+        Protected m_ScheduledTextCollection As InsCollection(Of ScheduledText)
+
         Public Property ScheduledTextCollection As InsCollection(Of ScheduledText)
             Get
                 Return m_ScheduledTextCollection
@@ -272,6 +275,9 @@ Namespace Objects
                 SetFieldValue(m_ScheduledTextCollection, value, "ScheduledTextCollection", False)
             End Set
         End Property
+
+        <DataMember(Name:="CoverageAdditionalInfoCollection", EmitDefaultValue:=False)>
+        Protected m_CoverageAdditionalInfoCollection As InsCollection(Of CoverageAdditionalInfo)
 
         Public Property CoverageAdditionalInfoCollection As InsCollection(Of CoverageAdditionalInfo)
             Get
@@ -334,6 +340,9 @@ Namespace Objects
                 SetFieldValue(m_MissingInfoType, value, "MissingInfoType", True)
             End Set
         End Property
+
+        <DataMember(Name:="AdditionalInterests", EmitDefaultValue:=False)>
+        Protected m_AdditionalInterests As InsCollection(Of AdditionalInterest)
 
         ''' <summary>
         ''' The link row is keyed by coverage_num plus additionalinterest_num within a policy image.
@@ -435,7 +444,7 @@ Namespace Objects
                    $"Increased({ManualLimitIncreased}), Total({ManualLimitAmount}), FullTerm({FullTermPremium})"
         End Function
 
-        Public Overrides ReadOnly Property PremiumValue(premType As PremiumType) As Decimal
+        Public Overrides Property PremiumValue(premType As PremiumType) As Decimal
             Get
                 ' Only the manual premium comes from CoverageDetail. It is 0 when there is no
                 ' detail, even if the base class holds a value for that type.
@@ -450,6 +459,10 @@ Namespace Objects
                     Return MyBase.PremiumValue(premType)
                 End If
             End Get
+            Set(value As Decimal)
+                ' Writes of every premium type, the manual one too, go to the base class.
+                MyBase.PremiumValue(premType) = value
+            End Set
         End Property
 
 #Region "Private Fields"

@@ -80,7 +80,7 @@ Namespace Objects
         ''' Data persistence of InsObject can be handled on its own or through a Transaction Controller
         ''' which handles Transactions by adding an InsTransactionManager or implementing IInsTransactionManager.
         ''' </summary>
-        Public Overridable ReadOnly Property TransactionManager As IInsTransactionManager(Of IInsObject)
+        Public Overridable ReadOnly Property TransactionManager As IInsTransactionManager(Of IInsObject) Implements IInsObject.TransactionManager
             Get
                 ' The manager is created on first access. When the current manager's Current is
                 ' Nothing, a new manager is built around the old one and replaces it, so
@@ -100,7 +100,7 @@ Namespace Objects
         ''' <summary>
         ''' Indicates whether this object supports transactions.
         ''' </summary>
-        Public Property SupportTransaction() As Boolean
+        Public Property SupportTransaction() As Boolean Implements IInsObject.SupportTransaction
             Get
                 Return Me(InsObjectFlags.SupportTransaction)
             End Get
@@ -719,7 +719,7 @@ Namespace Objects
         ''' <remarks>
         ''' One interesting use for this is like in Less Terms Saving or UpdateViaProperty.
         ''' </remarks>
-        Public Event HasChanged As IBindableObject.HasChangedEventHandler
+        Public Event HasChanged As IBindableObject.HasChangedEventHandler Implements IBindableObject.HasChanged
 
         Public Property IsChanged() As Boolean
             Get
@@ -774,6 +774,14 @@ Namespace Objects
                 If propertySetsIsChanged Then IsChanged = True
                 field = value
             End If
+        End Sub
+
+        ''' <summary>
+        ''' For setters that store the field themselves: a value that differs from the old one
+        ''' raises IsChanged, as SetFieldValue does.
+        ''' </summary>
+        Protected Sub SetModified(Of T)(ByVal oldValue As T, ByVal newValue As T, ByVal propertyName As String)
+            If Not Object.Equals(oldValue, newValue) Then IsChanged = True
         End Sub
 
         Protected Sub SetFieldValue2(Of FieldType)(ByRef field As FieldType, ByVal value As FieldType, <CallerMemberName> Optional ByVal propertyName As String = Nothing, Optional ByVal propertySetsIsChanged As Boolean = True)

@@ -222,7 +222,7 @@ Namespace Objects.Policy
         ''' <summary>
         '''     Unit Number Property.
         ''' </summary>
-        Public Property UnitNum() As IdValue
+        Public Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 ' The first read allocates an IdValue, so callers never get Nothing. After that
                 ' read the field is no longer Nothing, and EmitDefaultValue:=False no longer omits
@@ -483,11 +483,11 @@ Namespace Objects.Policy
         ''' <summary>
         '''     Aircraft make and model.
         ''' </summary>
-        Public Property AircraftMakeModel() As policy.AircraftMakeModel
+        Public Property AircraftMakeModel() As AircraftMakeModel
             Get
                 Return m_AircraftMakeModel
             End Get
-            Set(value As policy.AircraftMakeModel)
+            Set(value As AircraftMakeModel)
                 SetFieldValue(m_AircraftMakeModel, value, "AircraftMakeModel", False)
             End Set
         End Property
@@ -709,6 +709,16 @@ Namespace Objects.Policy
 
         <NonSerialized()>
         Private m_Children As Children(Of Aircraft)
+        <DataMember(Name:="AdditionalInterests", EmitDefaultValue:=False)>
+        Protected m_AdditionalInterests As InsCollection(Of AdditionalInterest)
+        <DataMember(Name:="AircraftUses", EmitDefaultValue:=False)>
+        Protected m_AircraftUses As InsCollection(Of AircraftUse)
+        <DataMember(Name:="Conditions", EmitDefaultValue:=False)>
+        Protected m_Conditions As InsCollection(Of Condition)
+        <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+        Protected m_Coverages As InsCollection(Of Coverage)
+        <DataMember(Name:="Modifiers", EmitDefaultValue:=False)>
+        Protected m_Modifiers As InsCollection(Of Modifier)
 
 #Region "Serialization"
 

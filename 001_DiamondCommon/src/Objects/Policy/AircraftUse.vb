@@ -109,7 +109,7 @@ Partial Public Class AircraftUse
     ''' The getter always returns Nothing and the setter discards its value, so UnitNum cannot
     ''' identify this row.
     ''' </summary>
-    Public Property UnitNum() As IdValue
+    Public Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
         Get
             Return Nothing
         End Get
@@ -141,6 +141,8 @@ Partial Public Class AircraftUse
     ''' Nothing and is rebuilt on first read.
     ''' </summary>
     <NonSerialized()> Private m_Children As Children(Of AircraftUse)
+    <DataMember(Name:="Conditions", EmitDefaultValue:=False)>
+    Protected m_Conditions As InsCollection(Of Condition)
     Public Overrides ReadOnly Property Children As Children
         Get
             If m_Children Is Nothing Then

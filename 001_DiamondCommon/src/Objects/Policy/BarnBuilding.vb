@@ -3,7 +3,6 @@
 Imports System.Runtime.Serialization
 Imports Diamond.Common.Attributes
 Imports Diamond.Common.ErrorHandling
-Imports Diamond.Common.Objects.Operation
 Imports Diamond.Common.Enums
 Imports Diamond.Common.Objects.ReplacementCost
 Imports Diamond.Common.Objects.Interfaces
@@ -31,7 +30,6 @@ Public Class BarnBuilding
     Implements IPDetObjWithCoverages
     Implements IPDetObjWithDisplayNum
     Implements IPDetObjWithProtectionClass
-    Implements IPDetObjWithFireInfo
     Implements IPDetObjWithConstructionType
     Implements IPDetObjWithAddedDeletedImageNum
 #Region "Variables Declarations"
@@ -164,6 +162,9 @@ Public Class BarnBuilding
     Public Function ParentUnitNumFieldName() As String Implements IObjWithUnitNum.ParentUnitNumFieldName
         Return "farmbarnbuilding_num"
     End Function
+
+    Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+    End Sub
     ''' <summary>
     ''' DisplayNum is the interface name. The value is stored and reported as
     ''' FarmBarnBuildingDisplayNum, matching its DataMember.
@@ -288,7 +289,7 @@ Public Class BarnBuilding
     ''' FarmProtectionClassTypeId. This integer id is kept apart from the string ProtectionClass,
     ''' which is the member IPDetObjWithProtectionClass uses.
     ''' </summary>
-    Public Property ProtectionClassId() As Integer
+    Public Property ProtectionClassId() As Integer Implements Interfaces.IPDetObjWithProtectionClass.ProtectionClassId
         Get
             Return m_FarmProtectionClassTypeId
         End Get
@@ -1053,6 +1054,24 @@ Public Class BarnBuilding
     ''' </summary>
     <NonSerialized()>
     Private m_Children As Children(Of BarnBuilding)
+    <DataMember(Name:="AdditionalInterests", EmitDefaultValue:=False)>
+    Protected m_AdditionalInterests As InsCollection(Of AdditionalInterest)
+    <DataMember(Name:="ClassificationCodes", EmitDefaultValue:=False)>
+    Protected m_ClassificationCodes As InsCollection(Of ClassificationCode)
+    <DataMember(Name:="Classifications", EmitDefaultValue:=False)>
+    Protected m_Classifications As InsCollection(Of Classification)
+    <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+    Protected m_Coverages As InsCollection(Of Coverage)
+    <DataMember(Name:="GLClassifications", EmitDefaultValue:=False)>
+    Protected m_GLClassifications As InsCollection(Of GLClassification)
+    <DataMember(Name:="InclusionsExclusions", EmitDefaultValue:=False)>
+    Protected m_InclusionsExclusions As InsCollection(Of InclusionExclusion)
+    <DataMember(Name:="Modifiers", EmitDefaultValue:=False)>
+    Protected m_Modifiers As InsCollection(Of Modifier)
+    <DataMember(Name:="OptionalCoverageEs", EmitDefaultValue:=False)>
+    Protected m_OptionalCoverageEs As InsCollection(Of OptionalCoverageE)
+    <DataMember(Name:="ScheduledCoverages", EmitDefaultValue:=False)>
+    Protected m_ScheduledCoverages As InsCollection(Of ScheduledCoverage)
     ''' <summary>
     ''' Registry of this entity's child objects by name, each paired with a getter and a setter
     ''' delegate. It is built on first read and cached for the life of the instance. It starts from

@@ -1015,6 +1015,20 @@ Namespace Objects.Policy
         ''' </summary>
         <NonSerialized()>
         Private m_Children As Children(Of Driver)
+        <DataMember(Name:="AccidentViolations", EmitDefaultValue:=False)>
+        Protected m_AccidentViolations As InsCollection(Of AccidentViolation)
+        <DataMember(Name:="CoverageRatingVersions", EmitDefaultValue:=False)>
+        Protected m_CoverageRatingVersions As InsCollection(Of CoverageRatingVersion)
+        <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+        Protected m_Coverages As InsCollection(Of Coverage)
+        <DataMember(Name:="FilingHistories", EmitDefaultValue:=False)>
+        Protected m_FilingHistories As InsCollection(Of FilingHistory)
+        <DataMember(Name:="LossHistories", EmitDefaultValue:=False)>
+        Protected m_LossHistories As InsCollection(Of LossHistory)
+        <DataMember(Name:="Modifiers", EmitDefaultValue:=False)>
+        Protected m_Modifiers As InsCollection(Of Modifier)
+        <DataMember(Name:="PolicyUnderwritings", EmitDefaultValue:=False)>
+        Protected m_PolicyUnderwritings As InsCollection(Of PolicyUnderwriting)
 
         ''' <summary>
         ''' Must equal the DataMember Name on m_DriverNum, not the .NET property name. The property
@@ -1052,7 +1066,7 @@ Namespace Objects.Policy
         ''' name passed to SetFieldValue is the DataMember Name CoverageDefaultPlanApplied, as
         ''' elsewhere in this class, not the property name.
         ''' </summary>
-        Public Property Applied() As Boolean Implements ICoverageDefaultPlanRisk.Applied
+        Public Property Applied() As Boolean Implements ICoverageDefaultPlanRiskWithCoverages.Applied
             Get
                 Return Me.m_CoverageDefaultPlanApplied
             End Get
@@ -2379,7 +2393,7 @@ Namespace Objects.Policy
         ''' DriverNum. The guard covers a Driver read from a payload without DriverNum, where the
         ''' field initializer did not run.
         ''' </summary>
-        Public Overridable Property UnitNum() As IdValue
+        Public Overridable Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
             Get
                 If Me.m_DriverNum Is Nothing Then Me.m_DriverNum = New IdValue
                 Return Me.m_DriverNum
@@ -2632,7 +2646,7 @@ Namespace Objects.Policy
                 Return Me.m_DriverExtendedNonOwned
             End Get
             Set(ByVal Value As DriverExtendedNonOwned)
-                Me.SetFieldValue(Of DriverExtendedNonOwned)(Me.m_DriverExtendedNonOwned, Value, "DriverExtendedNonOwned", exludeFromIsChangedLogic:=False)
+                Me.SetFieldValue(Of DriverExtendedNonOwned)(Me.m_DriverExtendedNonOwned, Value, "DriverExtendedNonOwned", propertySetsIsChanged:=True)
             End Set
         End Property
 
@@ -2959,7 +2973,7 @@ Namespace Objects.Policy
                 Return Me.m_Coverages
             End Get
             Set(ByVal Value As InsCollection(Of Coverage))
-                Me.SetFieldValue(Of InsCollection(Of Coverage))(Me.m_Coverages, Value, "Coverages", exludeFromIsChangedLogic:=False)
+                Me.SetFieldValue(Of InsCollection(Of Coverage))(Me.m_Coverages, Value, "Coverages", propertySetsIsChanged:=True)
             End Set
         End Property
 
@@ -2972,7 +2986,7 @@ Namespace Objects.Policy
                 Return Me.m_Modifiers
             End Get
             Set(ByVal Value As InsCollection(Of Modifier))
-                Me.SetFieldValue(Of InsCollection(Of Modifier))(Me.m_Modifiers, Value, "Modifiers", exludeFromIsChangedLogic:=False)
+                Me.SetFieldValue(Of InsCollection(Of Modifier))(Me.m_Modifiers, Value, "Modifiers", propertySetsIsChanged:=True)
             End Set
         End Property
 
@@ -2984,7 +2998,7 @@ Namespace Objects.Policy
                 Return Me.m_FilingInformation
             End Get
             Set(ByVal Value As FilingInfo)
-                Me.SetFieldValue(Of FilingInfo)(Me.m_FilingInformation, Value, "FilingInformation", exludeFromIsChangedLogic:=False)
+                Me.SetFieldValue(Of FilingInfo)(Me.m_FilingInformation, Value, "FilingInformation", propertySetsIsChanged:=True)
             End Set
         End Property
 
@@ -2994,7 +3008,7 @@ Namespace Objects.Policy
                 Return Me.m_FilingHistories
             End Get
             Set(ByVal Value As InsCollection(Of FilingHistory))
-                Me.SetFieldValue(Of InsCollection(Of FilingHistory))(Me.m_FilingHistories, Value, "FilingHistories", exludeFromIsChangedLogic:=False)
+                Me.SetFieldValue(Of InsCollection(Of FilingHistory))(Me.m_FilingHistories, Value, "FilingHistories", propertySetsIsChanged:=True)
             End Set
         End Property
 
@@ -3004,7 +3018,7 @@ Namespace Objects.Policy
                 Return Me.m_AccidentViolations
             End Get
             Set(ByVal Value As InsCollection(Of AccidentViolation))
-                Me.SetFieldValue(Of InsCollection(Of AccidentViolation))(Me.m_AccidentViolations, Value, "AccidentViolations", exludeFromIsChangedLogic:=False)
+                Me.SetFieldValue(Of InsCollection(Of AccidentViolation))(Me.m_AccidentViolations, Value, "AccidentViolations", propertySetsIsChanged:=True)
             End Set
         End Property
 
@@ -3014,7 +3028,7 @@ Namespace Objects.Policy
                 Return Me.m_CoverageRatingVersions
             End Get
             Set(ByVal Value As InsCollection(Of CoverageRatingVersion))
-                Me.SetFieldValue(Of InsCollection(Of CoverageRatingVersion))(Me.m_CoverageRatingVersions, Value, "CoverageRatingVersions", exludeFromIsChangedLogic:=False)
+                Me.SetFieldValue(Of InsCollection(Of CoverageRatingVersion))(Me.m_CoverageRatingVersions, Value, "CoverageRatingVersions", propertySetsIsChanged:=True)
             End Set
         End Property
 
@@ -3046,7 +3060,7 @@ Namespace Objects.Policy
                 Return Me.m_PolicyUnderwritings
             End Get
             Set(ByVal Value As InsCollection(Of PolicyUnderwriting))
-                Me.SetFieldValue(Of InsCollection(Of PolicyUnderwriting))(Me.m_PolicyUnderwritings, Value, "PolicyUnderwritings", exludeFromIsChangedLogic:=False)
+                Me.SetFieldValue(Of InsCollection(Of PolicyUnderwriting))(Me.m_PolicyUnderwritings, Value, "PolicyUnderwritings", propertySetsIsChanged:=True)
             End Set
         End Property
 
@@ -3058,7 +3072,7 @@ Namespace Objects.Policy
                 Return Me.m_TieringInformation
             End Get
             Set(ByVal Value As TieringInformation)
-                Me.SetFieldValue(Of TieringInformation)(Me.m_TieringInformation, Value, "TieringInformation", exludeFromIsChangedLogic:=False)
+                Me.SetFieldValue(Of TieringInformation)(Me.m_TieringInformation, Value, "TieringInformation", propertySetsIsChanged:=True)
             End Set
         End Property
 
@@ -3070,7 +3084,7 @@ Namespace Objects.Policy
                 Return Me.m_Employment
             End Get
             Set(ByVal Value As Employment)
-                Me.SetFieldValue(Of Employment)(Me.m_Employment, Value, "Employment", exludeFromIsChangedLogic:=False)
+                Me.SetFieldValue(Of Employment)(Me.m_Employment, Value, "Employment", propertySetsIsChanged:=True)
             End Set
         End Property
 
@@ -3083,7 +3097,7 @@ Namespace Objects.Policy
                 Return Me.m_LossHistories
             End Get
             Set(ByVal Value As InsCollection(Of LossHistory))
-                Me.SetFieldValue(Of InsCollection(Of LossHistory))(Me.m_LossHistories, Value, "LossHistories", exludeFromIsChangedLogic:=False)
+                Me.SetFieldValue(Of InsCollection(Of LossHistory))(Me.m_LossHistories, Value, "LossHistories", propertySetsIsChanged:=True)
             End Set
         End Property
 
@@ -3098,7 +3112,7 @@ Namespace Objects.Policy
                 Return Me.m_ThirdPartyData
             End Get
             Set(ByVal Value As ThirdParty.ThirdPartyData)
-                Me.SetFieldValue(Of ThirdParty.ThirdPartyData)(Me.m_ThirdPartyData, Value, "ThirdPartyData", exludeFromIsChangedLogic:=False)
+                Me.SetFieldValue(Of ThirdParty.ThirdPartyData)(Me.m_ThirdPartyData, Value, "ThirdPartyData", propertySetsIsChanged:=True)
             End Set
         End Property
 

@@ -104,6 +104,10 @@ Namespace Objects.Policy
         ''' </summary>
         <NonSerialized>
         Private m_Children As Children(Of FarmStructure)
+        <DataMember(Name:="AdditionalInterests", EmitDefaultValue:=False)>
+        Protected m_AdditionalInterests As InsCollection(Of AdditionalInterest)
+        <DataMember(Name:="FarmStructureOtherStructures", EmitDefaultValue:=False)>
+        Protected m_FarmStructureOtherStructures As InsCollection(Of FarmStructuresOtherStructure)
 
 
 #End Region
@@ -129,6 +133,9 @@ Namespace Objects.Policy
             Return "farmstructures_num"
         End Function
 
+        Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+        End Sub
+
         Public Property LocationNum As Integer
             Get
                 Return m_LocationNum
@@ -151,7 +158,7 @@ Namespace Objects.Policy
         End Property
 
 
-        Public Property DisplayNum As Integer Implements IPDetObjWithUnitNum.DisplayNum
+        Public Property DisplayNum As Integer Implements Interfaces.IPDetObjWithDisplayNum.DisplayNum
             Get
                 Return m_FarmStructuresDisplayNum
             End Get
@@ -495,6 +502,8 @@ Namespace Objects.Policy
 
         <NonSerialized>
         Private m_Children As Children(Of FarmStructuresOtherStructure)
+        <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+        Protected m_Coverages As InsCollection(Of Coverage)
 
 
 #End Region
@@ -520,6 +529,9 @@ Namespace Objects.Policy
             Return "farmstructures_num"
         End Function
 
+        Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+        End Sub
+
         Public Property FarmStructuresNum As Integer
             Get
                 Return m_FarmStructuresNum
@@ -542,7 +554,7 @@ Namespace Objects.Policy
         End Property
 
 
-        Public Property DisplayNum As Integer Implements IPDetObjWithUnitNum.DisplayNum
+        Public Property DisplayNum As Integer Implements Interfaces.IPDetObjWithDisplayNum.DisplayNum
             Get
                 Return m_FarmStructuresOtherStructuresDisplayNum
             End Get

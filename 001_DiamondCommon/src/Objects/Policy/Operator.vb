@@ -199,6 +199,10 @@ Namespace Objects.Policy
         ''' </summary>
         <NonSerialized>
         Private m_Children As Children(Of [Operator])
+        <DataMember(Name:="AccidentsViolations", EmitDefaultValue:=False)>
+        Protected m_AccidentsViolations As InsCollection(Of AccidentViolation)
+        <DataMember(Name:="LossHistories", EmitDefaultValue:=False)>
+        Protected m_LossHistories As InsCollection(Of LossHistory)
 #End Region
 
 #Region "Properties"
@@ -227,7 +231,7 @@ Namespace Objects.Policy
         ''' hold Nothing here, because the initializer on the field does not run, so the getter
         ''' creates a new IdValue and never returns Nothing.
         ''' </summary>
-        Public Property UnitNum As IdValue
+        Public Property UnitNum As IdValue Implements IPDetObjWithPackageUnitNum.UnitNum
             Get
                 If m_OperatorNum Is Nothing Then
                     m_OperatorNum = New IdValue

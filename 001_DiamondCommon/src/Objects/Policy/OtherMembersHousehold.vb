@@ -48,18 +48,21 @@ Namespace Objects.Policy
             Return "othermember_num"
         End Function
 
-        Public Property UnitNum() As IdValue Implements IPDetObjWithPackageUnitNum.UnitNum, IOrderedUnitNum.UnitNum
+        Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+        End Sub
+
+        Public Property UnitNum() As IdValue Implements IPDetObjWithPackageUnitNum.UnitNum
             Get
                 ' Created on first read so callers never get Nothing. That read assigns the field
                 ' directly, without going through SetFieldValue.
-                If m_OtherMemberNum Is Nothing Then m_OtherMemberNum = New Common.IdValue
+                If m_OtherMemberNum Is Nothing Then m_OtherMemberNum = New IdValue
                 Return m_OtherMemberNum
             End Get
             Set(ByVal value As IdValue)
                 SetFieldValue(m_OtherMemberNum, value, "OtherMemberNum", True)
             End Set
         End Property
-        Public Property DisplayNum() As Integer Implements IPDetObjWithPackageUnitNum.DisplayNum, IOrderedUnitNum.DisplayNum
+        Public Property DisplayNum() As Integer Implements IPDetObjWithPackageUnitNum.DisplayNum
             Get
                 Return m_OtherMemberDisplayNum
             End Get
@@ -78,7 +81,7 @@ Namespace Objects.Policy
         Public Property PackageUnitNum() As IdValue Implements IPDetObjWithPackageUnitNum.PackageUnitNum
             Get
                 ' Created on first read like UnitNum, so a read never returns Nothing.
-                If m_PackageUnitNum Is Nothing Then m_PackageUnitNum = New Common.IdValue
+                If m_PackageUnitNum Is Nothing Then m_PackageUnitNum = New IdValue
                 Return m_PackageUnitNum
             End Get
             Set(ByVal value As IdValue)
@@ -150,7 +153,7 @@ Namespace Objects.Policy
                     ' Built on the base class children so those stay registered alongside Name.
                     m_Children = New Children(Of OtherMembersHousehold)(MyBase.Children)
 
-                    m_Children.Add(Of Common.Name)("Name", Function(x) x.Name, Sub(x, value) x.Name = value)
+                    m_Children.Add(Of Name)("Name", Function(x) x.Name, Sub(x, value) x.Name = value)
 
                 End If
                 Return m_Children

@@ -62,7 +62,7 @@ Namespace Objects.Policy
 		End Function
 
 		Public Function ParentUnitNumFieldName() As String Implements Interfaces.IPDetObjWithUnitNum.ParentUnitNumFieldName
-			Return "policyinfo_num"
+			Return "otherpolicy_num"
 		End Function
 
 		Public Sub SetParentNums(parentDatas() As ParentData) Implements Interfaces.IPDetObjWithUnitNum.SetParentNums
@@ -73,9 +73,10 @@ Namespace Objects.Policy
 
 #Region "Properties"
 
-		Public Property UnitNum As IdValue
+		Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
 			Get
-				Return Me.GetIdValue(m_OtherPolicyNum)
+				If m_OtherPolicyNum Is Nothing Then m_OtherPolicyNum = New IdValue()
+				Return m_OtherPolicyNum
 			End Get
 			Set(ByVal value As IdValue)
 				Me.SetFieldValue(Of IdValue)(Me.m_OtherPolicyNum, value, "OtherPolicyNum")

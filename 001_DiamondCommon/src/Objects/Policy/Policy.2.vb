@@ -1476,13 +1476,13 @@ Namespace Objects.Policy
         End Property
 
         <DataMember(Name:="CreditCardData", EmitDefaultValue:=False)>
-        Protected m_CreditCardData As CreditCard
-        Public Property CreditCardData As CreditCard
+        Protected m_CreditCardData As Billing.CreditCard
+        Public Property CreditCardData As Billing.CreditCard
             Get
                 ' Can be Nothing and is then omitted when serialized.
                 Return m_CreditCardData
             End Get
-            Set(value As CreditCard)
+            Set(value As Billing.CreditCard)
                 SetFieldValue(m_CreditCardData, value, "CreditCardData", False)
             End Set
         End Property
@@ -1500,6 +1500,28 @@ Namespace Objects.Policy
 
         <NonSerialized()>
         Private m_Children As Children(Of Policy)
+        <DataMember(Name:="AccountHistories", EmitDefaultValue:=False)>
+        Protected m_AccountHistories As InsCollection(Of History)
+        <DataMember(Name:="BillingInvoiceData", EmitDefaultValue:=False)>
+        Protected m_BillingInvoiceData As InsCollection(Of BillingInvoiceData)
+        <DataMember(Name:="Claim", EmitDefaultValue:=False)>
+        Protected m_Claims As InsCollection(Of Claims.Claim)
+        <DataMember(Name:="ClaimsList", EmitDefaultValue:=False)>
+        Protected m_ClaimsList As InsCollection(Of Claims.List.ClaimListData)
+        <DataMember(Name:="ExperienceModications", EmitDefaultValue:=False)>
+        Protected m_ExperienceMods As InsCollection(Of ExperienceModification)
+        <DataMember(Name:="FutureEvents", EmitDefaultValue:=False)>
+        Protected m_FutureEvents As InsCollection(Of FutureEvent)
+        <DataMember(Name:="Histories", EmitDefaultValue:=False)>
+        Protected m_Histories As InsCollection(Of History)
+        <DataMember(Name:="PolicyChecklistItems", EmitDefaultValue:=False)>
+        Protected m_PolicyChecklistItems As InsCollection(Of PolicyChecklistItem)
+        <DataMember(Name:="PrintProcess", EmitDefaultValue:=False)>
+        Protected m_PrintProcess As InsCollection(Of PrintProcess)
+        <DataMember(Name:="PrintProcessBillingInformation", EmitDefaultValue:=False)>
+        Protected m_PrintProcessBillingInfo As InsCollection(Of PrintProcessBillingInformation)
+        <DataMember(Name:="PrintProcessReceiptInformation", EmitDefaultValue:=False)>
+        Protected m_PrintProcessReceiptInformation As InsCollection(Of PrintProcessReceiptInformation)
         ''' <summary>
         ''' Built once per instance and then cached. It wraps the base class's set, so base
         ''' registrations are kept alongside the ones added here. The field is NonSerialized, so a
@@ -1576,7 +1598,7 @@ Namespace Objects.Policy
                         Function(x) x.BillingDecInfo,
                         Sub(x, y) x.BillingDecInfo = y)
 
-                    m_Children.Add(Of CreditCard)("CreditCardData",
+                    m_Children.Add(Of Billing.CreditCard)("CreditCardData",
                         Function(x) x.CreditCardData,
                         Sub(x, y) x.CreditCardData = y)
 

@@ -40,7 +40,7 @@ Namespace Objects.Policy
     Public Sub SetParentNums(parentDatas As ParentData()) Implements IPDetObjWithUnitNum.SetParentNums
       Throw New NotImplementedException()
     End Sub
-    Public Overridable Property UnitNum As Diamond.Common.Objects.IdValue
+    Public Overridable Property UnitNum As Diamond.Common.Objects.IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
       Get
         ' Reading UnitNum creates an empty IdValue on first use, so it never returns Nothing. Once
         ' it has been read, the member is no longer null and EmitDefaultValue:=False no longer
@@ -85,7 +85,7 @@ Namespace Objects.Policy
       End Set
     End Property
 
-    Public Property Name As Diamond.Common.Objects.Policy.Name
+    Public Property Name As Diamond.Common.Objects.Name
       Get
         ' Unlike the id getters, this one creates no default, so Name can be Nothing. It carries
         ' no DataField, so it is not mapped to a LocationResidentNameLink column and is reached
@@ -158,7 +158,7 @@ Namespace Objects.Policy
       Throw New NotImplementedException()
     End Sub
 
-    Public Property UnitNum As Diamond.Common.Objects.IdValue
+    Public Property UnitNum As Diamond.Common.Objects.IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
       Get
         If Me.m_RVWatercraftEquipmentNum Is Nothing Then
           Me.m_RVWatercraftEquipmentNum = New IdValue()
@@ -289,6 +289,8 @@ Namespace Objects.Policy
       End Get
     End Property
     <NonSerialized> Private m_Children As Children(Of RvWatercraftEquipment)
+    <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+    Protected m_Coverages As InsCollection(Of Coverage)
     ''' <summary>
     ''' Runs just before the serializer reads the fields. Blank or whitespace-only text is set to
     ''' Nothing so that EmitDefaultValue:=False leaves the member out of the payload. For example, a
@@ -378,7 +380,7 @@ Namespace Objects.Policy
     End Function
 
     Public Function ParentUnitNumFieldName() As String Implements IPDetObjWithPackageUnitNum.ParentUnitNumFieldName
-      Return "m_SafeDepositBoxNumber"
+      Return "safedepositbox_num"
     End Function
 
     Public Sub SetParentNums(parentDatas() As ParentData) Implements IPDetObjWithPackageUnitNum.SetParentNums
@@ -397,7 +399,7 @@ Namespace Objects.Policy
     ''' The change is recorded under "SafeDepositBoxNumber", the data member name, which is also
     ''' what ParentUnitNumPropertyName returns.
     ''' </summary>
-    Public Property UnitNum As IdValue
+    Public Property UnitNum As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
       Get
         If Me.m_SafeDepositBoxNumber Is Nothing Then
           Me.m_SafeDepositBoxNumber = New IdValue()

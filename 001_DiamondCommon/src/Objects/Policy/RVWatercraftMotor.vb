@@ -96,7 +96,10 @@ Partial Public Class RvWatercraftMotor
         Return "rvwatercraftmotor_num"
     End Function
 
-    Public Property UnitNum() As IdValue
+    Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+    End Sub
+
+    Public Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
         Get
             ' Created on first read, so callers never get Nothing, even when the member was left
             ' out of the payload.
@@ -280,6 +283,8 @@ Partial Public Class RvWatercraftMotor
     ''' after a copy it is Nothing and is rebuilt on first use of Children.
     ''' </summary>
     <NonSerialized()> Private m_Children As Children(Of RvWatercraftMotor)
+    <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+    Protected m_Coverages As InsCollection(Of Coverage)
     Public Overrides ReadOnly Property Children() As Children
         Get
             If m_Children Is Nothing Then
@@ -439,7 +444,10 @@ Partial Public Class RvWatercraftTrailer
         Return "rvwatercrafttrailer_num"
     End Function
 
-    Public Property UnitNum() As IdValue
+    Public Sub SetParentNums(ByVal parentDatas() As ParentData) Implements Interfaces.IObjWithParentUnitNum.SetParentNums
+    End Sub
+
+    Public Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
         Get
             ' Created on first read, so a member missing from the payload still reads as an
             ' IdValue and never as Nothing.
@@ -605,6 +613,8 @@ Partial Public Class RvWatercraftTrailer
     ''' use of Children.
     ''' </summary>
     <NonSerialized()> Private m_Children As Children(Of RvWatercraftTrailer)
+    <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+    Protected m_Coverages As InsCollection(Of Coverage)
     Public Overrides ReadOnly Property Children() As Children
         Get
             If m_Children Is Nothing Then

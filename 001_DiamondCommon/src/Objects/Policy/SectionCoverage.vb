@@ -21,7 +21,6 @@ Public Class SectionCoverage
     Inherits InsPolicyEntity
     Implements IPDetObjWithSubCoverages
     Implements IPDetObjWithPackageUnitNum
-    Implements IPDetObjWithAdditionalInterests
     Implements IPDetObjWithAddedDeletedImageNum
     Implements ICoverageDefaultPlanRiskWithCoverages
 
@@ -177,7 +176,7 @@ Public Class SectionCoverage
     ''' coming just before sectioncoverage_num in the table key. An empty array throws before
     ''' anything is assigned.
     ''' </summary>
-    Public Sub SetParentNums(ByVal parentDatas As Common.ParentData()) Implements IPDetObjWithSubCoverages.SetParentNums
+    Public Sub SetParentNums(ByVal parentDatas As ParentData()) Implements IPDetObjWithSubCoverages.SetParentNums
         LocationNum = CType(parentDatas(0).ParentNum, IdValue)
     End Sub
 
@@ -210,7 +209,7 @@ Public Class SectionCoverage
     ''' the field initializer, is replaced by a new IdValue. That default is assigned directly, not
     ''' through SetFieldValue.
     ''' </summary>
-    Public Overloads Property UnitNum() As IdValue
+    Public Overloads Property UnitNum() As IdValue Implements Interfaces.IObjWithUnitNum.UnitNum
         Get
             If m_SectionCoverageNum Is Nothing Then m_SectionCoverageNum = New IdValue
             Return m_SectionCoverageNum
@@ -949,7 +948,7 @@ Public Class SectionCoverage
     ''' extra columns on the link row. The attribute order must match the DataTable key.
     ''' </summary>
     <LinkTable("SectionCoverageCoverageLink", {"policy_id", "policyimage_num", "location_num", "sectioncoverage_num", "coverage_num"}, {"detailstatuscode_id", "added_date", "pcadded_date", "last_modified_date", "packagepart_num"})>
-   Public Overloads Property Coverages() As InsCollection(Of Coverage)
+   Public Overloads Property Coverages() As InsCollection(Of Coverage) Implements Interfaces.IPDetObjWithSubCoverages.Coverages, Interfaces.ICoverageDefaultPlanRiskWithCoverages.Coverages
       Get
          ' The getter creates an empty collection when none is set, so callers and
          ' GetCoverageCodeIds never get Nothing.
@@ -1013,11 +1012,15 @@ Public Class SectionCoverage
    ''' first use.
    ''' </summary>
    <NonSerialized()> Dim m_Children As Children(Of SectionCoverage)
+   <DataMember(Name:="AdditionalInterests", EmitDefaultValue:=False)>
+   Protected m_AdditionalInterests As InsCollection(Of AdditionalInterest)
+   <DataMember(Name:="Coverages", EmitDefaultValue:=False)>
+   Protected m_Coverages As InsCollection(Of Coverage)
     ''' <summary>
     ''' Built once, on first access. It wraps the base class children and adds this type's
     ''' collections. Each entry's name must match the property it reads and writes.
     ''' </summary>
-    Public Overrides ReadOnly Property Children() As Common.Children
+    Public Overrides ReadOnly Property Children() As Children
         Get
             If m_Children Is Nothing Then
                 m_Children = New Children(Of SectionCoverage)(MyBase.Children)

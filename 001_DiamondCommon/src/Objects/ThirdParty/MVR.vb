@@ -50,6 +50,8 @@ Namespace Objects.ThirdParty
         End Property
 
 
+        <System.Runtime.Serialization.DataMember(Name:="Details", EmitDefaultValue:=False)>
+        Protected m_Details As InsCollection(Of Detail)
         Public Overloads Property [Details]() As InsCollection(Of Detail)
             Get
                 ' Created on first read, so callers can add entries without a null check.
@@ -71,7 +73,7 @@ Namespace Objects.ThirdParty
         ''' children creates both when absent. IsEmpty still returns True for those placeholders,
         ''' but a created Header is then written on serialization because only Nothing is omitted.
         ''' </summary>
-        Public Overrides ReadOnly Property Children() As Ralrolor.RuleEngine.Common.Children
+        Public Overrides ReadOnly Property Children() As Diamond.Common.Objects.Children
             Get
                 If m_Children Is Nothing Then
                     m_Children = New Children(Of MVR)(MyBase.Children)

@@ -56,6 +56,8 @@ Namespace Objects.Web
         <DataMember(Name:="WebTabType", EmitDefaultValue:=False)> Protected m_WebTabType As Enums.Web.WebTabType
         <DataMember(Name:="ExcludeItemCountInTreeView", EmitDefaultValue:=False)> Protected m_ExcludeItemCountInTreeView As Boolean
         <DataMember(Name:="ShouldEvaluateNavigationActionOnTabChange", EmitDefaultValue:=False)> Private m_ShouldEvaluateNavigationActionOnTabChange As Boolean
+        <DataMember(Name:="WebControls", EmitDefaultValue:=False)> Protected m_WebControls As InsCollection(Of WebControl)
+        <DataMember(Name:="WebTriggers", EmitDefaultValue:=False)> Protected m_WebTriggers As InsCollection(Of WebTrigger)
 
 #End Region
 
@@ -271,8 +273,8 @@ Namespace Objects.Web
                     ' NonSerialized, a deserialized copy rebuilds it on first access.
                     m_Children = New Children(Of WebTab)(MyBase.Children)
                     ' Attributes are exposed to the child walk as an InsCollection, or Nothing
-                    ' when absent. The setter casts back to WebAttributeDictionary, so any
-                    ' collection handed back must be one.
+                    ' when absent. A collection handed back is turned into a
+                    ' WebAttributeDictionary keyed by attribute name.
                     m_Children.Add(Of InsCollection(Of WebAttribute))("Attributes", Function(x) If(x.Attributes IsNot Nothing, x.Attributes.ToInsCollection(), Nothing), Sub(x, y) x.Attributes = CType(y, WebAttributeDictionary))
                     m_Children.Add(Of InsCollection(Of WebControl))("WebControls", Function(x) x.WebControls, Sub(x, y) x.WebControls = y)
                     m_Children.Add(Of InsCollection(Of WebTrigger))("WebTriggers", Function(x) x.WebTriggers, Sub(x, y) x.WebTriggers = y)
@@ -463,7 +465,6 @@ Namespace Objects.Web
                 _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.NavigationActionTypeId, webAttributes)
                 _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.ExpandTab, webAttributes)
                 _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.SupportsNestedWorkflows, webAttributes)
-                _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.ExcludeChildRisksFromTreeView, webAttributes)
                 returnValue.AddAttributesWithBlankValues(webAttributes, Nothing)
             Else
                 returnValue.AddAttributes(Me.Attributes, Nothing)

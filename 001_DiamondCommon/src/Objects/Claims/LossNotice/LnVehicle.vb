@@ -209,6 +209,8 @@ Namespace Objects.Claims.LossNotice
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="LnAIs", EmitDefaultValue:=False)>
+        Protected m_LnAIs As InsCollection(Of LnVehicleAI)
         ''' <summary>
         ''' Overloads hides the base member by name and exposes a collection typed to LnVehicleAI.
         ''' </summary>
@@ -222,6 +224,8 @@ Namespace Objects.Claims.LossNotice
             End Set
         End Property
 
+        <System.Runtime.Serialization.DataMember(Name:="LnVehicleLossAnswers", EmitDefaultValue:=False)>
+        Protected m_LnVehicleLossAnswers As InsCollection(Of LnVehicleLossAnswer)
         Public Property LnVehicleLossAnswers As InsCollection(Of LnVehicleLossAnswer)
             Get
                 If m_LnVehicleLossAnswers Is Nothing Then m_LnVehicleLossAnswers = New InsCollection(Of LnVehicleLossAnswer)
@@ -289,11 +293,11 @@ Namespace Objects.Claims.LossNotice
         ''' which StatusCode maps to detailstatuscode_id. It and the two properties below have no
         ''' DataMember, so none of them is serialized.
         ''' </summary>
-        Public Property DetailStatusCode As Integer Implements Interfaces.IStatusCode.DetailStatusCode
+        Public Property DetailStatusCode As Integer Implements IPDetObjWithUnitNum.DetailStatusCode
 
-        Public Property PolicyId As Integer Implements Interfaces.IStatusCode.PolicyId
+        Public Property PolicyId As Integer Implements IPDetObjWithUnitNum.PolicyId
 
-        Public Property PolicyImageNum As Integer Implements Interfaces.IStatusCode.PolicyImageNum
+        Public Property PolicyImageNum As Integer Implements IPDetObjWithUnitNum.PolicyImageNum
 
     End Class
 

@@ -116,8 +116,8 @@ Namespace Objects.Claims.LossNotice
         <DataField("admin_notified_date"), DataMember(Name:="AdministratorNotifiedDate", EmitDefaultValue:=False)> Protected m_AdministratorNotifiedDate As InsDateTime
         <DataField("prepared_date"), DataMember(Name:="PreparedDate", EmitDefaultValue:=False)> Protected m_PreparedDate As InsDateTime
         <DataField("wage"), DataMember(Name:="Wage", EmitDefaultValue:=False)> Protected m_Wage As [String] = [String].Empty
-        <DataMember(Name:="Employer", EmitDefaultValue:=False)> Protected m_Employer As Diamond.Common.Objects.ClaimEntity
-        <DataMember(Name:="Preparer", EmitDefaultValue:=False)> Protected m_Preparer As Diamond.Common.Objects.ClaimEntity
+        <DataMember(Name:="Employer", EmitDefaultValue:=False)> Protected m_Employer As Diamond.Common.Objects.Claims.ClaimEntity
+        <DataMember(Name:="Preparer", EmitDefaultValue:=False)> Protected m_Preparer As Diamond.Common.Objects.Claims.ClaimEntity
         <DataField("workcomp"), DataMember(Name:="WorkComp", EmitDefaultValue:=False)> Protected m_WorkComp As [Boolean]
         <DataField("contacted_date"), DataMember(Name:="ContactedDate", EmitDefaultValue:=False)> Protected m_ContactedDate As InsDateTime
         <DataField("contacted"), DataMember(Name:="Contacted", EmitDefaultValue:=False)> Protected m_Contacted As [Boolean]
@@ -272,6 +272,8 @@ Namespace Objects.Claims.LossNotice
             End Set
         End Property
 
+        <DataMember(Name:="Vehicles", EmitDefaultValue:=False)>
+        Protected m_Vehicles As InsCollection(Of LnVehicle)
         ''' <summary>
         ''' The collection getters below never return Nothing. On the first read each one stores a
         ''' new empty collection directly in its field, without SetFieldValue.
@@ -285,6 +287,8 @@ Namespace Objects.Claims.LossNotice
                 SetFieldValue(m_Vehicles, value, "Vehicles", False)
             End Set
         End Property
+        <DataMember(Name:="Properties", EmitDefaultValue:=False)>
+        Protected m_Properties As InsCollection(Of LnProperty)
         Public Property Properties() As InsCollection(Of LnProperty)
             Get
                 If m_Properties Is Nothing Then m_Properties = New InsCollection(Of LnProperty)
@@ -294,6 +298,8 @@ Namespace Objects.Claims.LossNotice
                 SetFieldValue(m_Properties, value, "Properties", False)
             End Set
         End Property
+        <DataMember(Name:="Aircrafts", EmitDefaultValue:=False)>
+        Protected m_Aircrafts As InsCollection(Of LnAircraft)
         Public Property Aircrafts() As InsCollection(Of LnAircraft)
             Get
                 If m_Aircrafts Is Nothing Then m_Aircrafts = New InsCollection(Of LnAircraft)
@@ -304,6 +310,8 @@ Namespace Objects.Claims.LossNotice
             End Set
         End Property
 
+        <DataMember(Name:="Airports", EmitDefaultValue:=False)>
+        Protected m_Airports As InsCollection(Of LnAirport)
         Public Property Airports() As InsCollection(Of LnAirport)
             Get
                 If m_Airports Is Nothing Then m_Airports = New InsCollection(Of LnAirport)
@@ -869,6 +877,8 @@ Namespace Objects.Claims.LossNotice
             End Set
         End Property
 
+        <DataMember(Name:="Features", EmitDefaultValue:=False)>
+        Protected m_Features As InsCollection(Of LnFeature)
         Public Property Features() As InsCollection(Of LnFeature)
             Get
                 If m_Features Is Nothing Then
@@ -967,6 +977,8 @@ Namespace Objects.Claims.LossNotice
             End Set
         End Property
 
+        <DataMember(Name:="DigitalPayments", EmitDefaultValue:=False)>
+        Protected m_DigitalPayments As InsCollection(Of ThirdPartyDigitalPayment)
         Public Property DigitalPayments() As InsCollection(Of ThirdPartyDigitalPayment)
             Get
                 If m_DigitalPayments Is Nothing Then m_DigitalPayments = New InsCollection(Of ThirdPartyDigitalPayment)

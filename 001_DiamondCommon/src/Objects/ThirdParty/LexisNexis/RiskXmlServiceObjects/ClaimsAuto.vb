@@ -400,7 +400,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
 		
 		Private genderFieldSpecified As Boolean
 		
-		Private relationshipField As ClaimRelationshipTypeEnum
+		Private relationshipField As RelationshipTypeEnum
 		
 		Private relationshipFieldSpecified As Boolean
 		
@@ -420,7 +420,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
 		
 		Private driversLicenseTypeField() As CDISDriversLicenseType
 		
-		Private vehicleOperatorIndicatorField As CDISVehicleOperatorIndicatorEnum
+		Private vehicleOperatorIndicatorField As VehicleOperatorIndicatorEnum
 		
 		Private vehicleOperatorIndicatorFieldSpecified As Boolean
 		
@@ -507,7 +507,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
 		End Property
 		
 		<System.Xml.Serialization.XmlElementAttribute(Order:=5)> _
-		Public Property Relationship() As ClaimRelationshipTypeEnum
+		Public Property Relationship() As RelationshipTypeEnum
 			Get
 				Return Me.relationshipField
 			End Get
@@ -625,7 +625,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
 		End Property
 		
 		<System.Xml.Serialization.XmlElementAttribute(Order:=14)> _
-		Public Property VehicleOperatorIndicator() As CDISVehicleOperatorIndicatorEnum
+		Public Property VehicleOperatorIndicator() As VehicleOperatorIndicatorEnum
 			Get
 				Return Me.vehicleOperatorIndicatorField
 			End Get

@@ -111,9 +111,9 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
 
         Private carrierPolicyField As CarrierPolicyType
 
-        Private subjectsField() As Claims.ClaimSubjectType
+        Private subjectsField() As ClaimSubjectType
 
-        Private vehicleField As Claims.ClaimVehicleType
+        Private vehicleField As ClaimVehicleType
 
         ''' <summary>
         ''' Date is a value type with no Specified flag, so this element is always written. Left
@@ -194,22 +194,22 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
         ''' rather than written as nil.
         ''' </summary>
         <System.Xml.Serialization.XmlArrayAttribute(Order:=6), System.Xml.Serialization.XmlArrayItemAttribute("Subject", IsNullable:=False)>
-        Public Property Subjects() As Claims.ClaimSubjectType()
+        Public Property Subjects() As ClaimSubjectType()
             Get
                 Return Me.subjectsField
             End Get
-            Set(ByVal value As Claims.ClaimSubjectType())
+            Set(ByVal value As ClaimSubjectType())
                 Me.subjectsField = value
                 Me.RaisePropertyChanged("Subjects")
             End Set
         End Property
 
         <System.Xml.Serialization.XmlElementAttribute(Order:=7)>
-        Public Property Vehicle() As Claims.ClaimVehicleType
+        Public Property Vehicle() As ClaimVehicleType
             Get
                 Return Me.vehicleField
             End Get
-            Set(ByVal value As Claims.ClaimVehicleType)
+            Set(ByVal value As ClaimVehicleType)
                 Me.vehicleField = value
                 Me.RaisePropertyChanged("Vehicle")
             End Set
@@ -933,7 +933,7 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
 
         Private parameterField() As ParameterType
 
-        Private typeField As CDFSubjectAddressTypeType
+        Private typeField As AddressTypeEnum
 
         Private refField As String
 
@@ -954,15 +954,15 @@ Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
 
         ''' <summary>
         ''' This enum attribute has no Specified flag, so it is always written. When unassigned it
-        ''' takes the first CDFSubjectAddressTypeType member. On read, an attribute value that
+        ''' takes the first AddressTypeEnum member. On read, an attribute value that
         ''' matches no member makes deserialization fail.
         ''' </summary>
         <System.Xml.Serialization.XmlAttributeAttribute()>
-        Public Property type() As CDFSubjectAddressTypeType
+        Public Property type() As AddressTypeEnum
             Get
                 Return Me.typeField
             End Get
-            Set(ByVal value As CDFSubjectAddressTypeType)
+            Set(ByVal value As AddressTypeEnum)
                 Me.typeField = value
                 Me.RaisePropertyChanged("type")
             End Set
