@@ -36,7 +36,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' pattern spGet&lt;Type&gt;, spUpdate&lt;Type&gt; and I&lt;Type&gt;. The CollectionCache
         ''' number differs for every list in this file.
         ''' </summary>
-        <DataMember(), CollectionCache(22)> _
+        <CollectionCache(22)> _
     <EntityType(GetType(IssueStatus), _
                 UpdateProcedureName:="spUpdateIssueStatus", _
                 SelectProcedureName:="spGetIssueStatus", _
@@ -62,7 +62,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 
 #Region "Getters: KeroseneHeaterType"
-        <DataMember(), CollectionCache(23)> _
+        <CollectionCache(23)> _
     <EntityType(GetType(KeroseneHeaterType), _
                 UpdateProcedureName:="spUpdateKeroseneHeaterType", _
                 SelectProcedureName:="spGetKeroseneHeaterType", _
@@ -84,7 +84,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 
 #Region "Getters: LengthType"
-        <DataMember(), CollectionCache(24)> _
+        <CollectionCache(24)> _
     <EntityType(GetType(LengthType), _
                 UpdateProcedureName:="spUpdateLengthType", _
                 SelectProcedureName:="spGetLengthType", _
@@ -105,7 +105,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 
 #Region "Getters: LessorsLiabilityType"
-        <DataMember(), CollectionCache(25)> _
+        <CollectionCache(25)> _
     <EntityType(GetType(LessorsLiabilityType), _
                 UpdateProcedureName:="spUpdateLessorsLiabilityType", _
                 SelectProcedureName:="spGetLessorsLiabilityType", _
@@ -127,7 +127,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 
 #Region "Getters: LiabilityDetailGroupType"
-        <DataMember(), CollectionCache(26)> _
+        <CollectionCache(26)> _
     <EntityType(GetType(Objects.VersionData.LiabilityDetailGroupType), _
                 UpdateProcedureName:="spUpdateLiabilityDetailGroupType", _
                 SelectProcedureName:="spGetLiabilityDetailGroupType", _
@@ -169,7 +169,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 #End Region
 
 #Region "Getters: LiabilityDetailOptionType"
-        <DataMember(), CollectionCache(27)> _
+        <CollectionCache(27)> _
     <EntityType(GetType(LiabilityDetailOptionType), _
                 UpdateProcedureName:="spUpdateLiabilityDetailOptionType", _
                 SelectProcedureName:="spGetLiabilityDetailOptionType", _
@@ -221,7 +221,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 
 #Region "Getters: LiabilityLimit"
-        <DataMember(), CollectionCache(28)> _
+        <CollectionCache(28)> _
     <EntityType(GetType(LiabilityLimit), _
                 UpdateProcedureName:="spUpdateLiabilityLimit", _
                 SelectProcedureName:="spGetLiabilityLimit", _
@@ -243,7 +243,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 
 #Region "Getters: LiabilityOption"
-        <DataMember(), CollectionCache(29)> _
+        <CollectionCache(29)> _
     <EntityType(GetType(LiabilityOption), _
                 UpdateProcedureName:="spUpdateLiabilityOption", _
                 SelectProcedureName:="spGetLiabilityOption", _
@@ -269,7 +269,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' and the interface all use LiabilitySurchargeGroup. The single-item getter below is named
         ''' after the element type.
         ''' </summary>
-        <DataMember(), CollectionCache(30)> _
+        <CollectionCache(30)> _
     <EntityType(GetType(LiabilitySurchargeGroup), _
                 UpdateProcedureName:="spUpdateLiabilitySurchargeGroup", _
                 SelectProcedureName:="spGetLiabilitySurchargeGroup", _
@@ -299,7 +299,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' LicenseStatuses below uses 31, so the number cannot be inferred from neighbouring
         ''' entries.
         ''' </summary>
-        <DataMember(), CollectionCache(32)> _
+        <CollectionCache(32)> _
         <EntityType(GetType(LiabilityType), _
                     UpdateProcedureName:="spUpdateLiabilityType", _
                     SelectProcedureName:="spGetLiabilityType", _
@@ -325,7 +325,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' No single-item getter exists for license statuses, so callers search this list
         ''' themselves.
         ''' </summary>
-        <DataMember(), CollectionCache(31)> _
+        <CollectionCache(31)> _
             <EntityType(GetType(LicenseStatus), _
                         UpdateProcedureName:="spUpdateLicenseStatus", _
                         SelectProcedureName:="spGetLicenseStatus", _
@@ -344,7 +344,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' <summary>
         ''' No single-item getter exists for license types. Callers search the returned list.
         ''' </summary>
-        <DataMember(), CollectionCache(33)> _
+        <CollectionCache(33)> _
             <EntityType(GetType(LicenseType), _
                         UpdateProcedureName:="spUpdateLicenseType", _
                         SelectProcedureName:="spGetLicenseType", _
@@ -360,7 +360,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 
 #Region "Getters: LimitType"
-        <DataMember(), CollectionCache(34)> _
+        <CollectionCache(34)> _
     <EntityType(GetType(LimitType), _
                 UpdateProcedureName:="spUpdateLimitType", _
                 SelectProcedureName:="spGetLimitType", _
@@ -393,7 +393,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' its Objects.VersionData qualifier in the property, the lookup and the lambda, which ties
         ''' all three to that namespace.
         ''' </summary>
-        <DataMember(), CollectionCache(42)> _
+        <CollectionCache(42)> _
     <EntityType(GetType(LimitedPerilsCategoryType), _
                 UpdateProcedureName:="spUpdateLimitedPerilsCategoryType", _
                 SelectProcedureName:="spGetLimitedPerilsCategoryType", _
@@ -419,7 +419,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 
 #Region "Getters: LimitsOnLossPaymentsType"
-        <DataMember(), CollectionCache(35)> _
+        <CollectionCache(35)> _
     <EntityType(GetType(LimitsOnLossPaymentsType), _
                 UpdateProcedureName:="spUpdateLimitsOnLossPaymentsType", _
                 SelectProcedureName:="spGetLimitsOnLossPaymentsType", _
@@ -446,7 +446,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' Location and Loss lists below. This list is also the only one in the file whose getter
         ''' goes through the static data configuration helper.
         ''' </summary>
-        <DataMember(), CollectionCache(114, False)>
+        <CollectionCache(114, False)>
         <EntityType(GetType(LiquorLiabilityClassCodeType),
                     UpdateProcedureName:="spUpdateLiquorLiabilityClassCodeType",
                     SelectProcedureName:="spGetLiquorLiabilityClassCodeType",
@@ -481,7 +481,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 
 #Region "Getters: LivestockType"
-        <DataMember(), CollectionCache(115, False)>
+        <CollectionCache(115, False)>
     <EntityType(GetType(LivestockType), _
                 UpdateProcedureName:="spUpdateLivestockType", _
                 SelectProcedureName:="spGetLivestockType", _
@@ -503,7 +503,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 
 #Region "Getters: LoadingChargeType"
-        <DataMember(), CollectionCache(116, False)>
+        <CollectionCache(116, False)>
     <EntityType(GetType(LoadingChargeType), _
                 UpdateProcedureName:="spUpdateLoadingChargeType", _
                 SelectProcedureName:="spGetLoadingChargeType", _
@@ -525,7 +525,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 
 #Region "Getters: LocationAcreageCountyType"
-        <DataMember(), CollectionCache(118, False)>
+        <CollectionCache(118, False)>
     <EntityType(GetType(LocationAcreageCountyType), _
                 UpdateProcedureName:="spUpdateLocationAcreageCountyType", _
                 SelectProcedureName:="spGetLocationAcreageCountyType", _
@@ -547,7 +547,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 
 #Region "Getters: LocationAcreageType"
-        <DataMember(), CollectionCache(117)> _
+        <CollectionCache(117)> _
     <EntityType(GetType(Objects.VersionData.LocationAcreageType), _
                 UpdateProcedureName:="spUpdateLocationAcreageType", _
                 SelectProcedureName:="spGetLocationAcreageType", _
@@ -573,7 +573,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' No single-item getter exists for cost estimator sources. Callers search the returned
         ''' list.
         ''' </summary>
-        <DataMember(), CollectionCache(119, False)>
+        <CollectionCache(119, False)>
     <EntityType(GetType(LocationCostEstimatorSourceType), _
                 UpdateProcedureName:="spUpdateLocationCostEstimatorSourceType", _
                 SelectProcedureName:="spGetLocationCostEstimatorSourceType", _
@@ -589,7 +589,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 
 #Region "Getters: LocationDefault"
-        <DataMember(), CollectionCache(121, False)>
+        <CollectionCache(121, False)>
     <EntityType(GetType(LocationDefault), _
                 UpdateProcedureName:="spUpdateLocationDefault", _
                 SelectProcedureName:="spGetLocationDefault", _
@@ -643,7 +643,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 
 #Region "Getters: LocationType"
-        <DataMember(), CollectionCache(120, False)>
+        <CollectionCache(120, False)>
     <EntityType(GetType(LocationType), _
                 UpdateProcedureName:="spUpdateLocationType", _
                 SelectProcedureName:="spGetLocationType", _
@@ -665,7 +665,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 
 #Region "Getters: LocationUnderwritingCode"
-        <DataMember(), CollectionCache(122, False)>
+        <CollectionCache(122, False)>
     <EntityType(GetType(LocationUnderwritingCode), _
                 UpdateProcedureName:="spUpdateLocationUnderwritingCode", _
                 SelectProcedureName:="spGetLocationUnderwritingCode", _
@@ -687,7 +687,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 
 #Region "Getters: LossCreditDebitType"
-        <DataMember(), CollectionCache(123)> _
+        <CollectionCache(123)> _
     <EntityType(GetType(LossCreditDebitType), _
                 UpdateProcedureName:="spUpdateLossCreditDebitType", _
                 SelectProcedureName:="spGetLossCreditDebitType", _
@@ -709,7 +709,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 
 #Region "Getters: LossDevelopmentFactorType"
-        <DataMember(), CollectionCache(124, False)>
+        <CollectionCache(124, False)>
     <EntityType(GetType(LossDevelopmentFactorType), _
                 UpdateProcedureName:="spUpdateLossDevelopmentFactorType", _
                 SelectProcedureName:="spGetLossDevelopmentFactorType", _
@@ -731,7 +731,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 
 #Region "Getters: LossDevelopmentType"
-        <DataMember(), CollectionCache(125, False)>
+        <CollectionCache(125, False)>
     <EntityType(GetType(LossDevelopmentType), _
                 UpdateProcedureName:="spUpdateLossDevelopmentType", _
                 SelectProcedureName:="spGetLossDevelopmentType", _
@@ -756,7 +756,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' <summary>
         ''' No single-item getter exists for loss-free types. Callers search the returned list.
         ''' </summary>
-        <DataMember(), CollectionCache(37)> _
+        <CollectionCache(37)> _
     <EntityType(GetType(LossFreeType), _
                 UpdateProcedureName:="spUpdateLossFreeType", _
                 SelectProcedureName:="spGetLossFreeType", _
@@ -772,7 +772,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 
 #Region "Getters: LossHistoryComboAdditionType"
-        <DataMember(), CollectionCache(38)> _
+        <CollectionCache(38)> _
     <EntityType(GetType(LossHistoryComboAdditionType), _
                 UpdateProcedureName:="spUpdateLossHistoryComboAdditionType", _
                 SelectProcedureName:="spGetLossHistoryComboAdditionType", _
@@ -794,7 +794,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 
 #Region "Getters: LossHistoryLocationType"
-        <DataMember(), CollectionCache(39)> _
+        <CollectionCache(39)> _
     <EntityType(GetType(LossHistoryLocationType), _
                 UpdateProcedureName:="spUpdateLossHistoryLocationType", _
                 SelectProcedureName:="spGetLossHistoryLocationType", _
@@ -816,7 +816,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 
 #Region "Getters: LossHistoryRequired"
-        <DataMember(), CollectionCache(40)> _
+        <CollectionCache(40)> _
     <EntityType(GetType(LossHistoryRequired), _
                 UpdateProcedureName:="spUpdateLossHistoryRequired", _
                 SelectProcedureName:="spGetLossHistoryRequired", _
@@ -838,7 +838,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 
 #Region "Getters: LossHistorySource"
-        <DataMember(), CollectionCache(41)> _
+        <CollectionCache(41)> _
     <EntityType(GetType(LossHistorySource), _
                 UpdateProcedureName:="spUpdateLossHistorySource", _
                 SelectProcedureName:="spGetLossHistorySource", _
@@ -860,7 +860,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 
 #Region "Getters: LossHistoryStatusType"
-        <DataMember(), CollectionCache(43)> _
+        <CollectionCache(43)> _
     <EntityType(GetType(LossHistoryStatusType), _
                 UpdateProcedureName:="spUpdateLossHistoryStatusType", _
                 SelectProcedureName:="spGetLossHistoryStatusType", _
@@ -882,7 +882,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 
 #Region "Getters: LossHistorySurcharge"
-        <DataMember(), CollectionCache(44)> _
+        <CollectionCache(44)> _
     <EntityType(GetType(LossHistorySurcharge), _
                 UpdateProcedureName:="spUpdateLossHistorySurcharge", _
                 SelectProcedureName:="spGetLossHistorySurcharge", _
@@ -904,7 +904,7 @@ Namespace Global.Diamond.Common.StaticDataManager
 
 
 #Region "Getters: LossHistoryTypeOfLoss"
-        <DataMember(), CollectionCache(45)> _
+        <CollectionCache(45)> _
         <EntityType(GetType(LossHistoryTypeOfLoss), _
                     UpdateProcedureName:="spUpdateLossHistoryTypeOfLoss", _
                     SelectProcedureName:="spGetLossHistoryTypeOfLoss", _
@@ -934,7 +934,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' This list uses cache number 16, well below the numbers around it. The numbers are not
         ''' grouped by name.
         ''' </summary>
-        <DataMember(), CollectionCache(16)> _
+        <CollectionCache(16)> _
   <EntityType(GetType(LossHistoryViolationClassType), _
               UpdateProcedureName:="spUpdateLossHistoryViolationClassType", _
               SelectProcedureName:="spGetLossHistoryViolationClassType", _
@@ -958,7 +958,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' <summary>
         ''' No single-item getter exists for violation code types. Callers search the returned list.
         ''' </summary>
-        <DataMember(), CollectionCache(46)> _
+        <CollectionCache(46)> _
         <EntityType(GetType(LossHistoryViolationCodeType), _
                     UpdateProcedureName:="spUpdateLossHistoryViolationCodeType", _
                     SelectProcedureName:="spGetLossHistoryViolationCodeType", _
