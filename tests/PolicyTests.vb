@@ -51,6 +51,28 @@ Public Class PolicyTests
         Assert.Equal(16, back.StateId)
     End Sub
 
+    ' J28, rule: every policy data contract (each member named once) writes and reads back.
+    <Fact>
+    Public Sub EveryPolicyContractRoundTrips()
+        Dim failures As New List(Of String)
+        For Each contractType In GetType(Location).Assembly.GetTypes().Where(
+                Function(t) t.Namespace IsNot Nothing AndAlso (t.Namespace.StartsWith("Diamond.Common.Objects.Policy") OrElse t.Namespace.StartsWith("Diamond.Common.Objects.Process")) AndAlso
+                    Not t.IsAbstract AndAlso Not t.IsGenericTypeDefinition AndAlso t.IsDefined(GetType(Runtime.Serialization.DataContractAttribute), False) AndAlso
+                    t.GetConstructor(Type.EmptyTypes) IsNot Nothing)
+            Try
+                Dim serializer As New Runtime.Serialization.DataContractSerializer(contractType)
+                Using stream As New IO.MemoryStream
+                    serializer.WriteObject(stream, Activator.CreateInstance(contractType))
+                    stream.Position = 0
+                    serializer.ReadObject(stream)
+                End Using
+            Catch ex As Exception
+                failures.Add(contractType.FullName & ": " & If(ex.InnerException, ex).Message)
+            End Try
+        Next
+        Assert.True(failures.Count = 0, String.Join(Environment.NewLine, failures))
+    End Sub
+
     ' J28: the copy is a new, unprocessed form with its own additional-info rows.
     <Fact>
     Public Sub CopyToNewFormViewStartsAnUnsavedForm()

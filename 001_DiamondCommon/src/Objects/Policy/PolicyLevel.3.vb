@@ -14,7 +14,6 @@ Namespace Objects.Policy
         ''' SetFieldValue instead of assigning the field itself. That is how the level tracks its
         ''' changes for saving, so a new property should follow the same pattern.
         ''' </summary>
-        <DataMember()>
         Public Property OverrideFilingLimit As Boolean
             Set(ByVal Value As Boolean)
                 SetFieldValue(m_OverrideFilingLimit, Value, "OverrideFilingLimit")
@@ -28,7 +27,6 @@ Namespace Objects.Policy
         ''' The id is a Short, so values outside -32768 to 32767 cannot be stored. CShort(40000)
         ''' throws OverflowException.
         ''' </summary>
-        <DataMember()>
         Public Property RatingSourceTypeId As Short
             Set(ByVal value As Short)
                 SetFieldValue(m_RatingSourceTypeId, value, "RatingSourceTypeID")
@@ -42,7 +40,7 @@ Namespace Objects.Policy
         ''' The score is a Byte, so only 0 to 255 can be stored. Converting 256 with CByte throws
         ''' OverflowException.
         ''' </summary>
-        <DataMember()> Public Property AveragePolicyScore() As Byte
+        Public Property AveragePolicyScore() As Byte
             Set(value As Byte)
                 SetFieldValue(m_AveragePolicyScore, value, "AveragePolicyScore")
             End Set
@@ -54,7 +52,7 @@ Namespace Objects.Policy
         ''' <summary>
         ''' The id is a Byte, so only ids from 0 to 255 fit.
         ''' </summary>
-        <DataMember()> Public Property CatastropheExposureTypeId() As Byte
+        Public Property CatastropheExposureTypeId() As Byte
             Set(value As Byte)
                 SetFieldValue(m_CatastropheExposureTypeId, value, "CatastropheExposureTypeId")
             End Set
@@ -66,7 +64,7 @@ Namespace Objects.Policy
         ''' <summary>
         ''' The id is a Byte, so only ids from 0 to 255 fit.
         ''' </summary>
-        <DataMember()> Public Property ReferralApprovedById As Byte
+        Public Property ReferralApprovedById As Byte
             Set(value As Byte)
                 SetFieldValue(m_ReferralApprovedById, value, "ReferralApprovedById")
             End Set
@@ -78,7 +76,7 @@ Namespace Objects.Policy
         ''' <summary>
         ''' The id is a Byte, so only ids from 0 to 255 fit.
         ''' </summary>
-        <DataMember()> Public Property ReferralReasonTypeId As Byte
+        Public Property ReferralReasonTypeId As Byte
             Set(value As Byte)
                 SetFieldValue(m_ReferralReasonTypeId, value, "ReferralReasonTypeId")
             End Set
@@ -87,7 +85,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Property ReferralNeeded As Boolean
+        Public Property ReferralNeeded As Boolean
             Set(value As Boolean)
                 SetFieldValue(m_ReferralNeeded, value, "ReferralNeeded")
             End Set
@@ -96,7 +94,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Property ConsentToOrderNCF As Boolean
+        Public Property ConsentToOrderNCF As Boolean
             Set(value As Boolean)
                 SetFieldValue(m_ConsentToOrderNCF, value, "ConsentToOrderNCF")
             End Set
@@ -105,7 +103,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Property FigaTwelve As Boolean
+        Public Property FigaTwelve As Boolean
             Set(value As Boolean)
                 SetFieldValue(m_FigaTwelve, value, "FigaTwelve")
             End Set
@@ -114,7 +112,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Property DrivecamContractTypeId As Integer
+        Public Property DrivecamContractTypeId As Integer
             Set(value As Integer)
                 SetFieldValue(m_DrivecamContractTypeId, value, "DrivecamContractTypeId")
             End Set
@@ -123,7 +121,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Property DrivecamContractEffectiveDate() As InsDateTime
+        Public Property DrivecamContractEffectiveDate() As InsDateTime
             Set(value As InsDateTime)
                 SetFieldValue(m_DrivecamContractEffectiveDate, value, "DrivecamContractEffectiveDate")
             End Set
@@ -132,7 +130,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Property CurrentScheduledItemCategory As Integer
+        Public Property CurrentScheduledItemCategory As Integer
             Set(value As Integer)
                 SetFieldValue(m_CurrentScheduledItemCategory, value, "CurrentScheduledItemCategory")
             End Set
@@ -146,7 +144,7 @@ Namespace Objects.Policy
         ''' Decimal fields. None of these setters derives one from another, so a caller that changes
         ''' one must update any related field itself.
         ''' </summary>
-        <DataMember()> Public Property WindPremium() As Decimal
+        Public Property WindPremium() As Decimal
             Set(Value As Decimal)
                 SetFieldValue(m_WindPremium, Value, "WindPremium")
             End Set
@@ -155,7 +153,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Property NonWindPremium() As Decimal
+        Public Property NonWindPremium() As Decimal
             Set(Value As Decimal)
                 SetFieldValue(m_NonWindPremium, Value, "NonWindPremium")
             End Set
@@ -164,7 +162,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Property HurricanePremium() As Decimal
+        Public Property HurricanePremium() As Decimal
             Set(Value As Decimal)
                 SetFieldValue(m_HurricanePremium, Value, "HurricanePremium")
             End Set
@@ -173,7 +171,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Property NonHurricanePremium() As Decimal
+        Public Property NonHurricanePremium() As Decimal
             Set(Value As Decimal)
                 SetFieldValue(m_NonHurricanePremium, Value, "NonHurricanePremium")
             End Set
@@ -185,7 +183,7 @@ Namespace Objects.Policy
         ''' <summary>
         ''' The score is a Short, so it is limited to -32768 to 32767.
         ''' </summary>
-        <DataMember()> Public Property PredictiveScore As Short
+        Public Property PredictiveScore As Short
             Set(value As Short)
                 SetFieldValue(m_PredictiveScore, value, "PredictiveScore")
             End Set
@@ -194,7 +192,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Property PredictiveScoreGroupTypeId As Integer
+        Public Property PredictiveScoreGroupTypeId As Integer
             Set(value As Integer)
                 SetFieldValue(m_PredictiveScoreGroupTypeId, value, "PredictiveScoreGroupTypeId")
             End Set
@@ -223,7 +221,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Property CompanionPolicyNumber As String
+        Public Property CompanionPolicyNumber As String
             Set(value As String)
                 SetFieldValue(m_CompanionPolicyNumber, value, "CompanionPolicyNumber")
             End Set
@@ -233,7 +231,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Property HasPhysicalAddress As Boolean
+        Public Property HasPhysicalAddress As Boolean
             Set(ByVal value As Boolean)
                 SetFieldValue(Of Boolean)(m_HasPhysicalAddress, value, "HasPhysicalAddress")
             End Set
@@ -242,7 +240,6 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()>
         Public Property IsFleetRateOverridden() As Boolean
             Set(ByVal Value As Boolean)
                 SetFieldValue(Of Boolean)(m_IsFleetRateOverridden, Value, "IsFleetRateOverridden")
@@ -252,7 +249,6 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()>
         Public Property PayrollAmount As Decimal
             Set(ByVal Value As Decimal)
                 SetFieldValue(Of Decimal)(m_PayrollAmount, Value, "PayrollAmount")
@@ -266,7 +262,7 @@ Namespace Objects.Policy
         ''' Unlike the collections, this getter does not create a default, so PersonalAuto stays
         ''' Nothing until it is set. Callers must check for Nothing before using it.
         ''' </summary>
-        <DataMember()> Public Overloads Property PersonalAuto As PersonalAuto
+        Public Overloads Property PersonalAuto As PersonalAuto
             Set(ByVal Value As PersonalAuto)
                 SetFieldValue(Of PersonalAuto)(m_PersonalAuto, Value, "PersonalAuto", False)
             End Set
@@ -275,7 +271,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Overloads Property NumberOfSelfPropelledAutos As Integer
+        Public Overloads Property NumberOfSelfPropelledAutos As Integer
             Set(ByVal Value As Integer)
                 SetFieldValue(Of Integer)(m_NumberOfSelfPropelledAutos, Value, "NumberOfSelfPropelledAutos")
             End Set
@@ -287,7 +283,7 @@ Namespace Objects.Policy
         ''' <summary>
         ''' There is no lazy default here. PersonalFarm can be Nothing.
         ''' </summary>
-        <DataMember()> Public Overloads Property PersonalFarm() As PersonalFarm
+        Public Overloads Property PersonalFarm() As PersonalFarm
             Set(ByVal Value As PersonalFarm)
                 SetFieldValue(m_PersonalFarm, Value, "PersonalFarm", False)
             End Set
@@ -299,7 +295,7 @@ Namespace Objects.Policy
         ''' <summary>
         ''' There is no lazy default here. ResidenceInfo can be Nothing.
         ''' </summary>
-        <DataMember()> Public Overloads Property ResidenceInfo() As ResidenceInfo
+        Public Overloads Property ResidenceInfo() As ResidenceInfo
             Set(ByVal Value As ResidenceInfo)
                 SetFieldValue(m_ResidenceInfo, Value, "ResidenceInfo", False)
             End Set
@@ -311,7 +307,7 @@ Namespace Objects.Policy
         ''' <summary>
         ''' There is no lazy default here. PriorCarrier can be Nothing.
         ''' </summary>
-        <DataMember()> Public Overloads Property PriorCarrier() As PriorCarrier
+        Public Overloads Property PriorCarrier() As PriorCarrier
             Set(ByVal Value As PriorCarrier)
                 SetFieldValue(m_PriorCarrier, Value, "PriorCarrier", False)
             End Set
@@ -323,7 +319,7 @@ Namespace Objects.Policy
         ''' <summary>
         ''' There is no lazy default here. BlanketRating can be Nothing.
         ''' </summary>
-        <DataMember()> Public Overloads Property BlanketRating() As BlanketRating
+        Public Overloads Property BlanketRating() As BlanketRating
             Set(ByVal Value As BlanketRating)
                 SetFieldValue(m_BlanketRating, Value, "BlanketRating", False)
             End Set
@@ -335,7 +331,7 @@ Namespace Objects.Policy
         ''' <summary>
         ''' There is no lazy default here. The getter returns Nothing until a value is set.
         ''' </summary>
-        <DataMember()> Public Overloads Property WorkersCompensationForResidenceEmployees As WorkersCompensationForResidenceEmployees
+        Public Overloads Property WorkersCompensationForResidenceEmployees As WorkersCompensationForResidenceEmployees
             Set(value As WorkersCompensationForResidenceEmployees)
                 SetFieldValue(Of WorkersCompensationForResidenceEmployees)(m_WorkersCompensationForResidenceEmployees, value, "WorkersCompensationForResidenceEmployees", False)
             End Set
@@ -345,7 +341,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Overloads Property RateNoReports As Boolean
+        Public Overloads Property RateNoReports As Boolean
             Set(value As Boolean)
                 ' This call passes True as the last SetFieldValue argument, like CreditScore,
                 ' unlike the other flags, which omit it.
@@ -361,7 +357,7 @@ Namespace Objects.Policy
         ''' number). The second array is the extra columns stored on each link row. Both must match
         ''' the PolicyLevelCreditScoreLink table.
         ''' </summary>
-        <LinkTable("PolicyLevelCreditScoreLink", New String() {"policy_id", "policyimage_num", "policylevel_num", "creditscore_num"}, New String() {"detailstatuscode_id", "added_date", "pcadded_date", "packagepart_num", "last_modified_date"}), DataMember()> Public Overloads Property CreditScore() As CreditScore
+        <LinkTable("PolicyLevelCreditScoreLink", New String() {"policy_id", "policyimage_num", "policylevel_num", "creditscore_num"}, New String() {"detailstatuscode_id", "added_date", "pcadded_date", "packagepart_num", "last_modified_date"})> Public Overloads Property CreditScore() As CreditScore
             Set(value As CreditScore)
                 ' This call passes True as the last SetFieldValue argument, while the nested
                 ' objects and collections pass False. Changing the flag changes how SetFieldValue
@@ -555,7 +551,7 @@ Namespace Objects.Policy
         ''' <summary>
         ''' There is no lazy default here. PrintingControl can be Nothing.
         ''' </summary>
-        <DataMember()> Public Overloads Property PrintingControl() As PrintingControl
+        Public Overloads Property PrintingControl() As PrintingControl
             Set(value As PrintingControl)
                 SetFieldValue(Of PrintingControl)(m_PrintingControl, value, "PrintingControl", False)
             End Set
@@ -704,7 +700,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Overloads Property ImportantNotice() As ImportantNoticePrimary
+        Public Overloads Property ImportantNotice() As ImportantNoticePrimary
             Set(value As ImportantNoticePrimary)
                 ' This setter assigns the field directly and does not call SetFieldValue. Whatever
                 ' SetFieldValue does when a value changes therefore never happens for
@@ -716,7 +712,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Overloads Property PersonalInjuryProtection() As PersonalInjuryProtection
+        Public Overloads Property PersonalInjuryProtection() As PersonalInjuryProtection
             Set(value As PersonalInjuryProtection)
                 ' This setter assigns the field directly and does not call SetFieldValue, so a
                 ' change to PersonalInjuryProtection gets none of SetFieldValue's handling.
@@ -850,7 +846,7 @@ Namespace Objects.Policy
         ''' <summary>
         ''' There is no lazy default here. FairCredit can be Nothing.
         ''' </summary>
-        <DataMember()> Public Overloads Property FairCredit() As FairCredit
+        Public Overloads Property FairCredit() As FairCredit
             Set(value As FairCredit)
                 SetFieldValue(m_FairCredit, value, "FairCredit", False)
             End Set
@@ -862,7 +858,7 @@ Namespace Objects.Policy
         ''' <summary>
         ''' There is no lazy default here. UnderwriterReview can be Nothing.
         ''' </summary>
-        <DataMember()> Public Overloads Property UnderwriterReview() As UnderwriterReview
+        Public Overloads Property UnderwriterReview() As UnderwriterReview
             Set(value As UnderwriterReview)
                 SetFieldValue(m_UnderwriterReview, value, "UnderwriterReview", False)
             End Set
