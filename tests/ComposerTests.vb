@@ -141,8 +141,9 @@ Public Class ComposerTests
     <Fact>
     Public Sub AddNewRowAndDeleteRowToggleStatus()
         Dim types As New CodeTypes()
-        Dim row As DataRow = types.AddNewRow(2, 9, defaultTypeKey:=False)
+        Dim row As DataRow = types.AddNewRow(2, 9)
         Assert.Equal(-5, row("workspace_key"))
+        Assert.Equal("-5", row("type_code"))
         TypeDefinitionBase.DeleteRow(row)
         Assert.Equal(CInt(Diamond.Common.Enums.StatusCode.Deleted), CInt(row("statuscode_id")))
     End Sub
