@@ -105,6 +105,20 @@ Public Class ComposerTests
     End Sub
 
     <Fact>
+    Public Sub MergeEntryRecordsCompareText()
+        Dim changes = New Forms() With {.FormId = 3, .FormNumber = "B-2"}.Compare(New Forms() With {.FormId = 3, .FormNumber = "B-1"})
+        Dim entry As New RevisionLogEntry() With {.CheckInComment = "renumber", .RevisionLogId = 4}
+
+        Dim merged = entry.AddMergeRevisionEntry(New ComponentCanMergeToVersion("Version 2", 12, "Form", 3, 1, "B-2") With {.ChangesBetweenVersions = changes})
+
+        Assert.Same(merged, entry.MergeEntries.Single())
+        Assert.Equal(12, merged.ProductTypeVersionId)
+        Assert.Equal(0, merged.RevisionLogId)
+        Assert.Equal("renumber", merged.CheckInComment)
+        Assert.Contains("Form number has been changed to B-2", merged.CompareChanges)
+    End Sub
+
+    <Fact>
     Public Sub MergeCopiesNewRowIntoTarget()
         Dim source As New CodeTypes()
         source.AddRow("A", "Alpha", False)
