@@ -85,6 +85,15 @@ Public Class ComposerTests
     End Sub
 
     <Fact>
+    Public Sub CheckedOutItemsListOtherUsersHold()
+        Dim form As New Forms() With {.FormId = 3, .CheckedOutUsersId = 5, .IsCheckedOut = True}
+        Assert.Equal(0, form.CreateCheckedOutItemsTable(5).Rows.Count)
+        Dim held As DataRow = form.CreateCheckedOutItemsTable(6).Rows.Cast(Of DataRow).Single()
+        Assert.Equal(5, held("users_id"))
+        Assert.Equal(3, held("component_id"))
+    End Sub
+
+    <Fact>
     Public Sub CompareFormsGivesChangeRecords()
         Dim older As New Forms() With {.FormId = 3, .FormNumber = "B-1"}
         Dim newer As New Forms() With {.FormId = 3, .FormNumber = "B-2"}
