@@ -5,7 +5,6 @@ Namespace Objects.Interfaces
     Public Interface IPDetObjWithProtectionClass
         Inherits IInsPolicyDetailObject
 
-        Property ProtectionClass As String
         Property ProtectionClassId As Integer
     End Interface
 End Namespace
