@@ -525,7 +525,7 @@ Namespace Objects.ProductExtensibility
                     ' A solution file is written only when more than one project is exported.
                     If assemblies.SafeCount() > 1 Then
                         zipEntry = z.CreateEntry("Solution.sln", CompressionLevel.Optimal)
-                        Using s As Stream = zipEntry.Open()
+                        Using s As IO.Stream = zipEntry.Open()
                             Using streamWriter As New StreamWriter(s)
                                 streamWriter.Write(ExtensionProjectGenerator.GetSolution(projects, True, String.Empty))
                                 streamWriter.Flush()

@@ -130,7 +130,7 @@ Namespace Objects.ProductExtensibility.Generation
                 ' reading and updating.
                 Dim entry = archive.Entries.FirstOrDefault(Function(x) x.FullName = fullname)
                 If entry Is Nothing Then entry = archive.CreateEntry(fullname, System.IO.Compression.CompressionLevel.Optimal)
-                Using f As Stream = entry.Open
+                Using f As IO.Stream = entry.Open
                     ' Truncating first keeps shorter content from leaving old bytes at the end of
                     ' a reused entry.
                     f.SetLength(0)
