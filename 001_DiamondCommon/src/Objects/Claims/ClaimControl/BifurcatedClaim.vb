@@ -13,9 +13,12 @@ Namespace Objects.Claims.ClaimControl
         <DataField("claimcontrol_id")>
         <DataMember(Name:="ClaimControlId", EmitDefaultValue:=False)>
         Protected m_ClaimControlId As Integer
-        <DataField("claim_number")>
-        <DataMember(Name:="ClaimNumber", EmitDefaultValue:=False)>
-        Protected m_ClaimNumber As String
+        <DataField("bifurcated_claimcontrol_id")>
+        <DataMember(Name:="BifurcatedClaimControlId", EmitDefaultValue:=False)>
+        Protected m_BifurcatedClaimControlId As Integer
+        <DataField("bifurcated_claim_number")>
+        <DataMember(Name:="BifurcatedClaimNumber", EmitDefaultValue:=False)>
+        Protected m_BifurcatedClaimNumber As String
 
         Public Property ClaimControlId As Integer
             Get
@@ -26,12 +29,21 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
-        Public Property ClaimNumber As String
+        Public Property BifurcatedClaimControlId As Integer
             Get
-                Return m_ClaimNumber
+                Return m_BifurcatedClaimControlId
+            End Get
+            Set(value As Integer)
+                SetFieldValue(m_BifurcatedClaimControlId, value, "BifurcatedClaimControlId", True)
+            End Set
+        End Property
+
+        Public Property BifurcatedClaimNumber As String
+            Get
+                Return m_BifurcatedClaimNumber
             End Get
             Set(value As String)
-                SetFieldValue(m_ClaimNumber, value, "ClaimNumber", True)
+                SetFieldValue(m_BifurcatedClaimNumber, value, "BifurcatedClaimNumber", True)
             End Set
         End Property
 

@@ -7,7 +7,7 @@ Namespace Objects.Claims.Claimant
     ''' </summary>
     <Serializable()>
     <DataContract(Name:="ClaimantMedicalTreatment", [Namespace]:="http://www.ralrolor.com/common/objects/1.0")>
-    <DataTable("connection_company", "ClaimantMedicalTreatment", "", "claimcontrol_id", "claimant_num", "claimantmedicaltreatment_num")>
+    <DataTable("connection_company", "ClaimantMedicalTreatment", "", "claimcontrol_id", "claimant_num", "medicaltreatment_num")>
     Public Class MedicalTreatment
         Inherits InsObject
 
@@ -17,9 +17,9 @@ Namespace Objects.Claims.Claimant
         <DataField("claimant_num")>
         <DataMember(Name:="ClaimantNum", EmitDefaultValue:=False)>
         Protected m_ClaimantNum As Integer
-        <DataField("claimantmedicaltreatment_num")>
-        <DataMember(Name:="ClaimantMedicalTreatmentNum", EmitDefaultValue:=False)>
-        Protected m_ClaimantMedicalTreatmentNum As Integer
+        <DataField("medicaltreatment_num")>
+        <DataMember(Name:="MedicalTreatmentNum", EmitDefaultValue:=False)>
+        Protected m_MedicalTreatmentNum As Integer
         <DataField("treatment_date")>
         <DataMember(Name:="TreatmentDate", EmitDefaultValue:=False)>
         Protected m_TreatmentDate As InsDateTime
@@ -48,12 +48,12 @@ Namespace Objects.Claims.Claimant
             End Set
         End Property
 
-        Public Property ClaimantMedicalTreatmentNum As Integer
+        Public Property MedicalTreatmentNum As Integer
             Get
-                Return m_ClaimantMedicalTreatmentNum
+                Return m_MedicalTreatmentNum
             End Get
             Set(value As Integer)
-                SetFieldValue(m_ClaimantMedicalTreatmentNum, value, "ClaimantMedicalTreatmentNum", True)
+                SetFieldValue(m_MedicalTreatmentNum, value, "MedicalTreatmentNum", True)
             End Set
         End Property
 
