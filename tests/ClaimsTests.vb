@@ -126,5 +126,11 @@ Public Class ClaimsTests
         Dim copied = copy.Claimants.Single()
         Assert.Equal(1, copied.ClaimantNum)
         Assert.Equal({"Feature 1", "Feature 2"}, copied.Feature.Select(Function(f) f.Feature.Feature.Description).ToArray())
+
+        ' Fill copies the read claim into a fresh one, children included.
+        Dim filled As New Claim
+        filled.Fill(copy, True)
+        Assert.Equal(41, filled.ClaimControlId)
+        Assert.Equal(2, filled.Claimants.Single().Feature.Count)
     End Sub
 End Class
