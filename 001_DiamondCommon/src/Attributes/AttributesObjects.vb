@@ -221,6 +221,7 @@ Namespace Attributes
 
         Public ReadOnly Property FieldName As String ' Name used in the table
         Public ReadOnly Property LoadOnly As Boolean ' Only load from database, do not save
+        Public Property IsMasterEntity As Boolean ' The column belongs to the master entity the row links to
 
         ''' <summary>
         ''' This property is private and referenced by name from the DebuggerDisplay attribute,
