@@ -67,7 +67,7 @@ Namespace Objects.ThirdParty.IIX.MVR
 		''' </summary>
 		Public Sub UpdateItems(ByRef drivers As InsCollection(Of Driver))
 			If Me.Entities.SafeCount() > 0 AndAlso drivers.SafeCount() > 0 Then
-				For Each item In Me.Entities
+				For Each item As Entity In Me.Entities
 					Dim unitNumber As Integer = item.UnitNumber
 					Dim driver = drivers.FirstOrDefault(Function(x) x.UnitNum = unitNumber)
 					UpdateItem(driver, item)
