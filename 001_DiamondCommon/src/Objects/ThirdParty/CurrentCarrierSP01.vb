@@ -131,11 +131,11 @@ Namespace Objects.ThirdParty
         ''' This is not serialized, so after deserialization it is Nothing and is rebuilt on first
         ''' access.
         ''' </summary>
-        <NonSerialized()> Private m_Children As Children(Of CurrentCarrierPR01)
+        <NonSerialized()> Private m_Children As Children(Of CurrentCarrierSP01)
         Public Overrides ReadOnly Property Children() As Objects.Children
             Get
                 If m_Children Is Nothing Then
-                    m_Children = New Children(Of CurrentCarrierPR01)(MyBase.Children)
+                    m_Children = New Children(Of CurrentCarrierSP01)(MyBase.Children)
                     m_Children.Add("CurrentCarrierCoverages", Function(x) x.CurrentCarrierCoverages, Sub(x, y) x.CurrentCarrierCoverages = y)
                 End If
 

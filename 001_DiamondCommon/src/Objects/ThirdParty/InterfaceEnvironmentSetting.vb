@@ -185,13 +185,13 @@ Namespace Objects.ThirdParty
         ''' it.
         ''' </summary>
         <NonSerialized()>
-        Private m_Children As Children(Of InterfaceConfigSettings)
+        Private m_Children As Children(Of InterfaceConfigSettingsAgencyLink)
         Public Overrides ReadOnly Property Children As Children
             Get
                 ' The list is built once per instance from MyBase.Children. SettingDetail is
                 ' registered by name with delegates that read and assign the property.
                 If m_Children Is Nothing Then
-                    m_Children = New Children(Of InterfaceConfigSettings)(MyBase.Children)
+                    m_Children = New Children(Of InterfaceConfigSettingsAgencyLink)(MyBase.Children)
                     m_Children.Add(Of InterfaceSetting)("SettingDetail", Function(x) x.SettingDetail, Sub(x, y) x.SettingDetail = y)
                 End If
                 Return m_Children
@@ -388,11 +388,11 @@ Namespace Objects.ThirdParty
         ''' This is excluded from both serializers and is rebuilt lazily after deserialization.
         ''' </summary>
         <NonSerialized()>
-        Private m_Children As Children(Of InterfaceConfigSettings)
+        Private m_Children As Children(Of InterfaceConfigSettingsDynamicLink)
         Public Overrides ReadOnly Property Children As Children
             Get
                 If m_Children Is Nothing Then
-                    m_Children = New Children(Of InterfaceConfigSettings)(MyBase.Children)
+                    m_Children = New Children(Of InterfaceConfigSettingsDynamicLink)(MyBase.Children)
                     m_Children.Add(Of InterfaceSetting)("SettingDetail", Function(x) x.SettingDetail, Sub(x, y) x.SettingDetail = y)
                 End If
                 Return m_Children

@@ -403,13 +403,13 @@ Namespace Objects.ThirdParty
         ''' Nothing and is rebuilt on the next read.
         ''' </summary>
         <NonSerialized()> _
-        Private m_Children As Children(Of RCPOSImportedVehicle) = Nothing
+        Private m_Children As Children(Of RCPOSImportedDriver) = Nothing
         Public Overrides ReadOnly Property Children() As Children
             Get
                 ' This is built once per instance and cached. Later reads return the same object.
                 If m_Children Is Nothing Then
-                    m_Children = New Children(Of RCPOSImportedVehicle)(MyBase.Children)
-                    m_Children.Add("RCPOSScoreReason", Function(x As RCPOSImportedVehicle) (x.RCPOSScoreReason), Sub(x As RCPOSImportedVehicle, y As InsCollection(Of RCPOSScoreReason)) x.RCPOSScoreReason = y)
+                    m_Children = New Children(Of RCPOSImportedDriver)(MyBase.Children)
+                    m_Children.Add("RCPOSScoreReason", Function(x As RCPOSImportedDriver) (x.RCPOSScoreReason), Sub(x As RCPOSImportedDriver, y As InsCollection(Of RCPOSScoreReason)) x.RCPOSScoreReason = y)
                 End If
                 Return m_Children
             End Get
