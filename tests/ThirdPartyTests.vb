@@ -104,7 +104,7 @@ Public Class ThirdPartyTests
         Assert.Equal("00123HO-1" & Space(16), lines(0).Substring(4, 25))
         Assert.Equal("FIRST BANK", lines(2).Substring(39, 40).TrimEnd())
         Assert.Equal("00501", lines(2).Substring(136, 5))
-        Assert.Equal(469, lines(2).Length)
+        Assert.Equal(999, lines(2).Length)
     End Sub
 
     ' J21: an experience modification file is recognised by its header and its rating records parsed.

@@ -9,7 +9,8 @@ Namespace Objects.ThirdParty
     ''' its PR01 describes. It carries the record key of the other records (AM Best number, policy
     ''' number, insurance type, change date) and then the finance company's fields, in the same
     ''' fixed-width style: text is cut to its width and padded right, numbers are zero-filled on
-    ''' the left, and the record is 469 characters long, ending with CR LF.
+    ''' the left, and the record is 999 characters long, like the NP01 or MR01 record, ending with
+    ''' CR LF.
     ''' </summary>
     <Serializable()>
     <DataContract(Namespace:="http://www.ralrolor.com/common/objects/1.0")>
@@ -41,7 +42,7 @@ Namespace Objects.ThirdParty
             builder.Append(Left(FinanceCompanyAddressZipCode4.SafeValue.Trim, 4).PadLeft(4, "0"c))     '142-145
             builder.Append(Left(FinanceCompanyLoanNumber.SafeValue.Trim, 20).PadRight(20, " "c))       '146-165
             builder.Append(Left(FinanceCompanyPremiumAmountDue.SafeValue.Trim, 7).PadLeft(7, "0"c))    '166-172
-            builder.Append(Space(297) & vbCrLf)                                                         '173-469
+            builder.Append(Space(827) & vbCrLf)                                                         '173-999
 
             Return builder.ToString
         End Function
