@@ -30,22 +30,28 @@ Public Class ThirdPartyTests
     ' J25: the SOAP geocoding client sends its Basic authorization to the stand-in at its Url.
     <Fact>
     Public Sub GeocodeClient_SendsBasicAuthorizationAndReadsTheAddress()
-        Using server As New GeocodeServiceStandIn("user", "secret")
-            Dim client As New GeocodeAddressUSA With {.Url = server.Url, .Credentials = New NetworkCredential("user", "secret")}
-            Dim input = {New InputAddress With {.AddressLine1 = " 1 main st ", .City = "springfield", .StateProvince = "il", .PostalCode = "62701-1234"}}
-            Dim result = client.CallGeocodeAddressUSA(New options(), input)
-            Assert.Equal("1 MAIN ST", result(0).AddressLine1)
-            Assert.Equal("1234", result(0).PostalCodeAddOn)
-        End Using
+        KeepingAppSettings(
+            Sub()
+                Using server As New GeocodeServiceStandIn("user", "secret")
+                    Dim client As New GeocodeAddressUSA With {.Url = server.Url, .Credentials = New NetworkCredential("user", "secret")}
+                    Dim input = {New InputAddress With {.AddressLine1 = " 1 main st ", .City = "springfield", .StateProvince = "il", .PostalCode = "62701-1234"}}
+                    Dim result = client.CallGeocodeAddressUSA(New options(), input)
+                    Assert.Equal("1 MAIN ST", result(0).AddressLine1)
+                    Assert.Equal("1234", result(0).PostalCodeAddOn)
+                End Using
+            End Sub)
     End Sub
 
     <Fact>
     Public Sub GeocodeClient_WrongCredentialsAreRefused()
-        Using server As New GeocodeServiceStandIn("user", "secret")
-            Dim client As New GeocodeAddressUSA With {.Url = server.Url, .Credentials = New NetworkCredential("user", "wrong")}
-            Dim ex = Assert.Throws(Of WebException)(Sub() client.CallGeocodeAddressUSA(New options(), {New InputAddress()}))
-            Assert.Equal(HttpStatusCode.Unauthorized, CType(ex.Response, HttpWebResponse).StatusCode)
-        End Using
+        KeepingAppSettings(
+            Sub()
+                Using server As New GeocodeServiceStandIn("user", "secret")
+                    Dim client As New GeocodeAddressUSA With {.Url = server.Url, .Credentials = New NetworkCredential("user", "wrong")}
+                    Dim ex = Assert.Throws(Of WebException)(Sub() client.CallGeocodeAddressUSA(New options(), {New InputAddress()}))
+                    Assert.Equal(HttpStatusCode.Unauthorized, CType(ex.Response, HttpWebResponse).StatusCode)
+                End Using
+            End Sub)
     End Sub
 
     ' J29: a report contract with the service's Date type survives an XmlSerializer round trip.
@@ -169,6 +175,20 @@ Public Class ThirdPartyTests
         Dim generic As New VehicleInfoLookupResults()
         ModelISOLookup.ConvertToGeneric(New ModelISOLookup With {.Year = "19A"}, generic)
         Assert.Equal(0, generic.Year)
+    End Sub
+
+    ''' <summary>
+    ''' Under Mono the first SOAP client puts the web configuration system in place, which hides
+    ''' this process's appSettings from every later test; the one in use before is put back.
+    ''' </summary>
+    Private Shared Sub KeepingAppSettings(test As Action)
+        Dim field = GetType(System.Configuration.ConfigurationManager).GetField("configSystem", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic)
+        Dim configSystem = field?.GetValue(Nothing)
+        Try
+            test()
+        Finally
+            If configSystem IsNot Nothing Then field.SetValue(Nothing, configSystem)
+        End Try
     End Sub
 
 End Class
