@@ -56,11 +56,6 @@ Namespace DeleteCompanySettingsCompanyLink
     Public Class Request
         Inherits RequestBase(Of RequestData)
     End Class
-
-    <MessageContract(WrapperName:="SaveCompanySettingsCompanyLink.Response")>
-    Public Class Response
-        Inherits ResponseBase(Of ResponseData)
-    End Class
 End Namespace
 
 End Namespace

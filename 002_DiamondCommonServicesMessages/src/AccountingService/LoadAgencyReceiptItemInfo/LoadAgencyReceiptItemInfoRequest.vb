@@ -12,7 +12,7 @@ Public Class Request
 
 End Class
 
-Public Class RequestData
+Partial Public Class RequestData
 	Inherits RequestDataBase
 End Class
 End Namespace

@@ -4,7 +4,7 @@ Imports Diamond.Common.Objects.Accounting
 Namespace AccountingService.LoadAgencyReceiptItemInfo
 
     <DataContract()>
-    Public Class RequestData
+    Partial Public Class RequestData
         Inherits RequestDataBase
 
         ''' <summary>

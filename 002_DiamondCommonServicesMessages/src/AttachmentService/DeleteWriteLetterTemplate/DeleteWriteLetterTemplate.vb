@@ -51,4 +51,9 @@ Namespace AttachmentService.DeleteWriteLetterTemplate
 		Inherits RequestBase(Of RequestData)
 
 	End Class
+
+	<MessageContract(WrapperName:="DeleteWriteLetterTemplate.Response")> _
+	Public Class Response
+		Inherits ResponseBase(Of ResponseData)
+	End Class
 End Namespace

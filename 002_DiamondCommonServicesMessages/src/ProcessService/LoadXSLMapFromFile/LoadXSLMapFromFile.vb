@@ -91,32 +91,6 @@ Public Class ResponseData
 
 End Class
 
-''' <summary>
-''' Declares no members. The request carries only RequestDataBase content.
-''' </summary>
-<DataContract()>
-Public Class RequestData
-    Inherits RequestDataBase
-
-
-#Region " Data Elements "
-
-#End Region
-
-#Region " Property Routines "
-
-
-#End Region
-
-#Region "On Serial OnDeSerial "
-
-
-#End Region
-
-
-End Class
-
-
 <MessageContract(WrapperName:="LoadXSLMapFromFile.Request")>
 Public Class Request
     Inherits RequestBase(Of RequestData)

@@ -80,7 +80,7 @@ Namespace SupportService.PolicyPurge
 
     <MessageContract()>
     Public Class ResponseBase(Of T As {ResponseDataBase, New})
-        Inherits Diamond.Common.Services.Messages.ResponseBase(Of ResponseDataBase)
+        Inherits Diamond.Common.Services.Messages.ResponseBase(Of T)
     End Class
 
     <DataContract()>

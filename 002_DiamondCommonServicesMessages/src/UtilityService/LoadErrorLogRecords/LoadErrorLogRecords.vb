@@ -42,7 +42,7 @@ Public Class RequestData
     <DataMember(EmitDefaultValue:=False)> Public Property FilterTypeId() As ErrorLogFilterType
     <DataMember(EmitDefaultValue:=False)> Public Property ErrorSeverityId() As ErrorSeverity
     <DataMember(EmitDefaultValue:=False)> Public Property ErrorCategoryTypeId() As ErrorCategory
-    <DataMember(EmitDefaultValue:=False)> Public Property ErrorTypeId() As ErrorType
+    <DataMember(EmitDefaultValue:=False)> Public Property ErrorTypeId() As ErrorLog.ErrorType
 
 #End Region
 
