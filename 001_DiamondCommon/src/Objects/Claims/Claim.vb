@@ -8,10 +8,10 @@ Namespace Objects.Claims
     <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Claims.ClaimClaimantData))>
     <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Claims.Activity.ClaimActivity))>
     <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Claims.NotifyUnderwriting.NotifyUnderwriting))>
-    <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Vehicle))>
+    <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Claims.Vehicle))>
     <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Claims.ClaimControl.ClaimControlVehicle))>
     <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Claims.ClaimControl.ClaimControlVehicleAppraisal))>
-    <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Property))>
+    <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Claims.Property))>
     <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Claims.ClaimControl.ClaimControlProperty))>
     <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Claims.ClaimControl.ClaimControlPropertyAppraisal))>
     <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Claims.ClaimControl.ClaimControlProperty))>
@@ -56,7 +56,7 @@ Namespace Objects.Claims
         Protected m_LossNotice As Objects.Claims.LossNotice.LossNoticeData
 
         <DataMember(EmitDefaultValue:=False, Name:="Financials")>
-        Protected m_Financials As Objects.Financials
+        Protected m_Financials As Objects.Claims.Financials
 
         <DataMember(EmitDefaultValue:=False, Name:="Contact")>
         Protected m_Contact As Objects.Contact
@@ -154,6 +154,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="Activities", EmitDefaultValue:=False)>
+        Protected m_Activities As InsCollection(Of Objects.Claims.Activity.ClaimActivity)
         Public Property Activities() As InsCollection(Of Objects.Claims.Activity.ClaimActivity)
             Get
                 ' Each collection getter creates an empty list on first read, so callers can add
@@ -169,6 +171,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="NotifyUnderwriting", EmitDefaultValue:=False)>
+        Protected m_NotifyUnderwriting As InsCollection(Of Objects.Claims.NotifyUnderwriting.NotifyUnderwriting)
         Public Property NotifyUnderwriting() As InsCollection(Of Objects.Claims.NotifyUnderwriting.NotifyUnderwriting)
             Get
                 If m_NotifyUnderwriting Is Nothing Then
@@ -181,6 +185,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="Vehicles", EmitDefaultValue:=False)>
+        Protected m_Vehicles As InsCollection(Of Diamond.Common.Objects.Claims.ClaimControl.ClaimControlVehicle)
         Public Property Vehicles() As InsCollection(Of Diamond.Common.Objects.Claims.ClaimControl.ClaimControlVehicle)
             Get
                 If m_Vehicles Is Nothing Then m_Vehicles = New InsCollection(Of Diamond.Common.Objects.Claims.ClaimControl.ClaimControlVehicle)
@@ -191,6 +197,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="VehicleAppraisals", EmitDefaultValue:=False)>
+        Protected m_VehicleAppraisals As InsCollection(Of Diamond.Common.Objects.Claims.ClaimControl.ClaimControlVehicleAppraisal)
         ''' <summary>
         ''' VehicleAppraisals and PropertyAppraisals, like ClaimControlScreenData, are not
         ''' registered in Children. Anything that walks Children does not reach them.
@@ -207,6 +215,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="Properties", EmitDefaultValue:=False)>
+        Protected m_Properties As InsCollection(Of Diamond.Common.Objects.Claims.ClaimControl.ClaimControlProperty)
         Public Property Properties() As InsCollection(Of Diamond.Common.Objects.Claims.ClaimControl.ClaimControlProperty)
             Get
                 If m_Properties Is Nothing Then m_Properties = New InsCollection(Of Objects.Claims.ClaimControl.ClaimControlProperty)
@@ -217,6 +227,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="Witnesses", EmitDefaultValue:=False)>
+        Protected m_Witnesses As InsCollection(Of Objects.Claims.Witness.Witness)
         Public Property Witnesses() As InsCollection(Of Objects.Claims.Witness.Witness)
             Get
                 If m_Witnesses Is Nothing Then m_Witnesses = New InsCollection(Of Objects.Claims.Witness.Witness)
@@ -228,6 +240,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="PropertyAppraisals", EmitDefaultValue:=False)>
+        Protected m_PropertyAppraisals As InsCollection(Of Objects.Claims.ClaimControl.ClaimControlPropertyAppraisal)
         Public Property PropertyAppraisals() As InsCollection(Of Objects.Claims.ClaimControl.ClaimControlPropertyAppraisal)
             Get
                 If m_PropertyAppraisals Is Nothing Then
@@ -265,6 +279,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="Claimants", EmitDefaultValue:=False)>
+        Protected m_Claimants As InsCollection(Of ClaimClaimantData)
         Public Property Claimants() As InsCollection(Of ClaimClaimantData)
             Get
                 If m_Claimants Is Nothing Then m_Claimants = New InsCollection(Of ClaimClaimantData)
@@ -275,11 +291,11 @@ Namespace Objects.Claims
             End Set
         End Property
 
-        Public Property Financials() As Objects.Financials
+        Public Property Financials() As Objects.Claims.Financials
             Get
                 Return m_Financials
             End Get
-            Set(value As Objects.Financials)
+            Set(value As Objects.Claims.Financials)
                 Me.SetFieldValue(m_Financials, value, "Financials", False)
             End Set
         End Property
@@ -328,7 +344,7 @@ Namespace Objects.Claims
                     m_Children.Add(Of ClaimPersonnelData)("Personnel", Function(x) x.Personnel, Sub(x, y) x.Personnel = y)
                     m_Children.Add(Of Objects.Claims.LossNotice.LossNoticeData)("LossNotice", Function(x) x.LossNotice, Sub(x, y) x.LossNotice = y)
                     m_Children.Add(Of InsCollection(Of ClaimClaimantData))("Claimants", Function(x) x.Claimants, Sub(x, y) x.Claimants = y)
-                    m_Children.Add(Of Objects.Financials)("Financials", Function(x) x.Financials, Sub(x, y) x.Financials = y)
+                    m_Children.Add(Of Objects.Claims.Financials)("Financials", Function(x) x.Financials, Sub(x, y) x.Financials = y)
                     m_Children.Add(Of Objects.Contact)("Contact", Function(x) x.Contact, Sub(x, y) x.Contact = y)
                 End If
                 Return m_Children

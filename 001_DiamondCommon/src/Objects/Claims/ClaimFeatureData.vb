@@ -30,6 +30,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="Activity", EmitDefaultValue:=False)>
+        Protected m_Activity As InsCollection(Of Activity.ClaimActivity)
         ''' <summary>
         ''' Activities associated to this Claim Feature
         ''' </summary>
@@ -42,6 +44,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="NotifyUnderwriting", EmitDefaultValue:=False)>
+        Protected m_NotifyUnderwriting As InsCollection(Of NotifyUnderwriting.NotifyUnderwriting)
         ''' <summary>
         ''' Notify Underwriting associated to this Claim Feature
         ''' </summary>
@@ -79,6 +83,8 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="Transaction", EmitDefaultValue:=False)>
+        Protected m_Transaction As InsCollection(Of ClaimTransactionData)
         ''' <summary>
         ''' Transactions associated to this Claim Feature.
         ''' </summary>
@@ -98,7 +104,7 @@ Namespace Objects.Claims
                 If m_Children Is Nothing Then
                     ' Built once per instance and excluded from serialization, so it is rebuilt on
                     ' first access after deserialization.
-                    m_Children = New ObjectAPI.Children(Of ClaimFeatureData)(MyBase.Children)
+                    m_Children = New Children(Of ClaimFeatureData)(MyBase.Children)
                     m_Children.Add(Of Feature.FeatureData)("Feature", Function(x As ClaimFeatureData) x.Feature, Sub(x As ClaimFeatureData, y As Feature.FeatureData) x.Feature = y)
                     m_Children.Add(Of InsCollection(Of Activity.ClaimActivity))("Activity", Function(x As ClaimFeatureData) x.Activity, Sub(x As ClaimFeatureData, y As InsCollection(Of Activity.ClaimActivity)) x.Activity = y)
                     m_Children.Add(Of InsCollection(Of NotifyUnderwriting.NotifyUnderwriting))("NotifyUnderwriting", Function(x As ClaimFeatureData) x.NotifyUnderwriting, Sub(x As ClaimFeatureData, y As InsCollection(Of NotifyUnderwriting.NotifyUnderwriting)) x.NotifyUnderwriting = y)

@@ -14,7 +14,6 @@ Namespace Objects.Policy
         ''' SetFieldValue instead of assigning the field itself. That is how the level tracks its
         ''' changes for saving, so a new property should follow the same pattern.
         ''' </summary>
-        <DataMember()>
         Public Property OverrideFilingLimit As Boolean
             Set(ByVal Value As Boolean)
                 SetFieldValue(m_OverrideFilingLimit, Value, "OverrideFilingLimit")
@@ -28,7 +27,6 @@ Namespace Objects.Policy
         ''' The id is a Short, so values outside -32768 to 32767 cannot be stored. CShort(40000)
         ''' throws OverflowException.
         ''' </summary>
-        <DataMember()>
         Public Property RatingSourceTypeId As Short
             Set(ByVal value As Short)
                 SetFieldValue(m_RatingSourceTypeId, value, "RatingSourceTypeID")
@@ -42,7 +40,7 @@ Namespace Objects.Policy
         ''' The score is a Byte, so only 0 to 255 can be stored. Converting 256 with CByte throws
         ''' OverflowException.
         ''' </summary>
-        <DataMember()> Public Property AveragePolicyScore() As Byte
+        Public Property AveragePolicyScore() As Byte
             Set(value As Byte)
                 SetFieldValue(m_AveragePolicyScore, value, "AveragePolicyScore")
             End Set
@@ -54,7 +52,7 @@ Namespace Objects.Policy
         ''' <summary>
         ''' The id is a Byte, so only ids from 0 to 255 fit.
         ''' </summary>
-        <DataMember()> Public Property CatastropheExposureTypeId() As Byte
+        Public Property CatastropheExposureTypeId() As Byte
             Set(value As Byte)
                 SetFieldValue(m_CatastropheExposureTypeId, value, "CatastropheExposureTypeId")
             End Set
@@ -66,7 +64,7 @@ Namespace Objects.Policy
         ''' <summary>
         ''' The id is a Byte, so only ids from 0 to 255 fit.
         ''' </summary>
-        <DataMember()> Public Property ReferralApprovedById As Byte
+        Public Property ReferralApprovedById As Byte
             Set(value As Byte)
                 SetFieldValue(m_ReferralApprovedById, value, "ReferralApprovedById")
             End Set
@@ -78,7 +76,7 @@ Namespace Objects.Policy
         ''' <summary>
         ''' The id is a Byte, so only ids from 0 to 255 fit.
         ''' </summary>
-        <DataMember()> Public Property ReferralReasonTypeId As Byte
+        Public Property ReferralReasonTypeId As Byte
             Set(value As Byte)
                 SetFieldValue(m_ReferralReasonTypeId, value, "ReferralReasonTypeId")
             End Set
@@ -87,7 +85,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Property ReferralNeeded As Boolean
+        Public Property ReferralNeeded As Boolean
             Set(value As Boolean)
                 SetFieldValue(m_ReferralNeeded, value, "ReferralNeeded")
             End Set
@@ -96,7 +94,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Property ConsentToOrderNCF As Boolean
+        Public Property ConsentToOrderNCF As Boolean
             Set(value As Boolean)
                 SetFieldValue(m_ConsentToOrderNCF, value, "ConsentToOrderNCF")
             End Set
@@ -105,7 +103,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Property FigaTwelve As Boolean
+        Public Property FigaTwelve As Boolean
             Set(value As Boolean)
                 SetFieldValue(m_FigaTwelve, value, "FigaTwelve")
             End Set
@@ -114,7 +112,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Property DrivecamContractTypeId As Integer
+        Public Property DrivecamContractTypeId As Integer
             Set(value As Integer)
                 SetFieldValue(m_DrivecamContractTypeId, value, "DrivecamContractTypeId")
             End Set
@@ -123,7 +121,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Property DrivecamContractEffectiveDate() As InsDateTime
+        Public Property DrivecamContractEffectiveDate() As InsDateTime
             Set(value As InsDateTime)
                 SetFieldValue(m_DrivecamContractEffectiveDate, value, "DrivecamContractEffectiveDate")
             End Set
@@ -132,7 +130,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Property CurrentScheduledItemCategory As Integer
+        Public Property CurrentScheduledItemCategory As Integer
             Set(value As Integer)
                 SetFieldValue(m_CurrentScheduledItemCategory, value, "CurrentScheduledItemCategory")
             End Set
@@ -146,7 +144,7 @@ Namespace Objects.Policy
         ''' Decimal fields. None of these setters derives one from another, so a caller that changes
         ''' one must update any related field itself.
         ''' </summary>
-        <DataMember()> Public Property WindPremium() As Decimal
+        Public Property WindPremium() As Decimal
             Set(Value As Decimal)
                 SetFieldValue(m_WindPremium, Value, "WindPremium")
             End Set
@@ -155,7 +153,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Property NonWindPremium() As Decimal
+        Public Property NonWindPremium() As Decimal
             Set(Value As Decimal)
                 SetFieldValue(m_NonWindPremium, Value, "NonWindPremium")
             End Set
@@ -164,7 +162,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Property HurricanePremium() As Decimal
+        Public Property HurricanePremium() As Decimal
             Set(Value As Decimal)
                 SetFieldValue(m_HurricanePremium, Value, "HurricanePremium")
             End Set
@@ -173,7 +171,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Property NonHurricanePremium() As Decimal
+        Public Property NonHurricanePremium() As Decimal
             Set(Value As Decimal)
                 SetFieldValue(m_NonHurricanePremium, Value, "NonHurricanePremium")
             End Set
@@ -185,7 +183,7 @@ Namespace Objects.Policy
         ''' <summary>
         ''' The score is a Short, so it is limited to -32768 to 32767.
         ''' </summary>
-        <DataMember()> Public Property PredictiveScore As Short
+        Public Property PredictiveScore As Short
             Set(value As Short)
                 SetFieldValue(m_PredictiveScore, value, "PredictiveScore")
             End Set
@@ -194,7 +192,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Property PredictiveScoreGroupTypeId As Integer
+        Public Property PredictiveScoreGroupTypeId As Integer
             Set(value As Integer)
                 SetFieldValue(m_PredictiveScoreGroupTypeId, value, "PredictiveScoreGroupTypeId")
             End Set
@@ -223,7 +221,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Property CompanionPolicyNumber As String
+        Public Property CompanionPolicyNumber As String
             Set(value As String)
                 SetFieldValue(m_CompanionPolicyNumber, value, "CompanionPolicyNumber")
             End Set
@@ -233,7 +231,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Property HasPhysicalAddress As Boolean
+        Public Property HasPhysicalAddress As Boolean
             Set(ByVal value As Boolean)
                 SetFieldValue(Of Boolean)(m_HasPhysicalAddress, value, "HasPhysicalAddress")
             End Set
@@ -242,7 +240,6 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()>
         Public Property IsFleetRateOverridden() As Boolean
             Set(ByVal Value As Boolean)
                 SetFieldValue(Of Boolean)(m_IsFleetRateOverridden, Value, "IsFleetRateOverridden")
@@ -252,7 +249,6 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()>
         Public Property PayrollAmount As Decimal
             Set(ByVal Value As Decimal)
                 SetFieldValue(Of Decimal)(m_PayrollAmount, Value, "PayrollAmount")
@@ -266,7 +262,7 @@ Namespace Objects.Policy
         ''' Unlike the collections, this getter does not create a default, so PersonalAuto stays
         ''' Nothing until it is set. Callers must check for Nothing before using it.
         ''' </summary>
-        <DataMember()> Public Overloads Property PersonalAuto As PersonalAuto
+        Public Overloads Property PersonalAuto As PersonalAuto
             Set(ByVal Value As PersonalAuto)
                 SetFieldValue(Of PersonalAuto)(m_PersonalAuto, Value, "PersonalAuto", False)
             End Set
@@ -275,7 +271,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Overloads Property NumberOfSelfPropelledAutos As Integer
+        Public Overloads Property NumberOfSelfPropelledAutos As Integer
             Set(ByVal Value As Integer)
                 SetFieldValue(Of Integer)(m_NumberOfSelfPropelledAutos, Value, "NumberOfSelfPropelledAutos")
             End Set
@@ -287,7 +283,7 @@ Namespace Objects.Policy
         ''' <summary>
         ''' There is no lazy default here. PersonalFarm can be Nothing.
         ''' </summary>
-        <DataMember()> Public Overloads Property PersonalFarm() As PersonalFarm
+        Public Overloads Property PersonalFarm() As PersonalFarm
             Set(ByVal Value As PersonalFarm)
                 SetFieldValue(m_PersonalFarm, Value, "PersonalFarm", False)
             End Set
@@ -299,7 +295,7 @@ Namespace Objects.Policy
         ''' <summary>
         ''' There is no lazy default here. ResidenceInfo can be Nothing.
         ''' </summary>
-        <DataMember()> Public Overloads Property ResidenceInfo() As ResidenceInfo
+        Public Overloads Property ResidenceInfo() As ResidenceInfo
             Set(ByVal Value As ResidenceInfo)
                 SetFieldValue(m_ResidenceInfo, Value, "ResidenceInfo", False)
             End Set
@@ -311,7 +307,7 @@ Namespace Objects.Policy
         ''' <summary>
         ''' There is no lazy default here. PriorCarrier can be Nothing.
         ''' </summary>
-        <DataMember()> Public Overloads Property PriorCarrier() As PriorCarrier
+        Public Overloads Property PriorCarrier() As PriorCarrier
             Set(ByVal Value As PriorCarrier)
                 SetFieldValue(m_PriorCarrier, Value, "PriorCarrier", False)
             End Set
@@ -323,7 +319,7 @@ Namespace Objects.Policy
         ''' <summary>
         ''' There is no lazy default here. BlanketRating can be Nothing.
         ''' </summary>
-        <DataMember()> Public Overloads Property BlanketRating() As BlanketRating
+        Public Overloads Property BlanketRating() As BlanketRating
             Set(ByVal Value As BlanketRating)
                 SetFieldValue(m_BlanketRating, Value, "BlanketRating", False)
             End Set
@@ -335,7 +331,7 @@ Namespace Objects.Policy
         ''' <summary>
         ''' There is no lazy default here. The getter returns Nothing until a value is set.
         ''' </summary>
-        <DataMember()> Public Overloads Property WorkersCompensationForResidenceEmployees As WorkersCompensationForResidenceEmployees
+        Public Overloads Property WorkersCompensationForResidenceEmployees As WorkersCompensationForResidenceEmployees
             Set(value As WorkersCompensationForResidenceEmployees)
                 SetFieldValue(Of WorkersCompensationForResidenceEmployees)(m_WorkersCompensationForResidenceEmployees, value, "WorkersCompensationForResidenceEmployees", False)
             End Set
@@ -345,7 +341,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Overloads Property RateNoReports As Boolean
+        Public Overloads Property RateNoReports As Boolean
             Set(value As Boolean)
                 ' This call passes True as the last SetFieldValue argument, like CreditScore,
                 ' unlike the other flags, which omit it.
@@ -361,7 +357,7 @@ Namespace Objects.Policy
         ''' number). The second array is the extra columns stored on each link row. Both must match
         ''' the PolicyLevelCreditScoreLink table.
         ''' </summary>
-        <LinkTable("PolicyLevelCreditScoreLink", New String() {"policy_id", "policyimage_num", "policylevel_num", "creditscore_num"}, New String() {"detailstatuscode_id", "added_date", "pcadded_date", "packagepart_num", "last_modified_date"}), DataMember()> Public Overloads Property CreditScore() As CreditScore
+        <LinkTable("PolicyLevelCreditScoreLink", New String() {"policy_id", "policyimage_num", "policylevel_num", "creditscore_num"}, New String() {"detailstatuscode_id", "added_date", "pcadded_date", "packagepart_num", "last_modified_date"})> Public Overloads Property CreditScore() As CreditScore
             Set(value As CreditScore)
                 ' This call passes True as the last SetFieldValue argument, while the nested
                 ' objects and collections pass False. Changing the flag changes how SetFieldValue
@@ -390,7 +386,7 @@ Namespace Objects.Policy
                 ' builds the empty list is not counted as an edit of ApprovalRules.
                 If m_ApprovalRules Is Nothing Then
                     m_ApprovalRules = New InsCollection(Of ApprovalRule)()
-                    m_ApprovalRules.ResetIsChanged()
+                    m_ApprovalRules.ClearIsChangedValue()
                 End If
                 Return m_ApprovalRules
             End Get
@@ -403,7 +399,7 @@ Namespace Objects.Policy
             Get
                 If m_AdditionalInterests Is Nothing Then
                     m_AdditionalInterests = New InsCollection(Of AdditionalInterest)()
-                    m_AdditionalInterests.ResetIsChanged()
+                    m_AdditionalInterests.ClearIsChangedValue()
                 End If
                 Return m_AdditionalInterests
             End Get
@@ -416,7 +412,7 @@ Namespace Objects.Policy
             Get
                 If m_InsuranceScores Is Nothing Then
                     m_InsuranceScores = New InsCollection(Of InsuranceScore)()
-                    m_InsuranceScores.ResetIsChanged()
+                    m_InsuranceScores.ClearIsChangedValue()
                 End If
                 Return m_InsuranceScores
             End Get
@@ -434,7 +430,7 @@ Namespace Objects.Policy
             Get
                 If m_Coverages Is Nothing Then
                     m_Coverages = New InsCollection(Of Coverage)()
-                    m_Coverages.ResetIsChanged()
+                    m_Coverages.ClearIsChangedValue()
                 End If
                 Return m_Coverages
             End Get
@@ -451,7 +447,7 @@ Namespace Objects.Policy
             Get
                 If m_ScheduledCoverages Is Nothing Then
                     m_ScheduledCoverages = New InsCollection(Of ScheduledCoverage)()
-                    m_ScheduledCoverages.ResetIsChanged()
+                    m_ScheduledCoverages.ClearIsChangedValue()
                 End If
                 Return m_ScheduledCoverages
             End Get
@@ -464,7 +460,7 @@ Namespace Objects.Policy
             Get
                 If m_CoverageRatingVersions Is Nothing Then
                     m_CoverageRatingVersions = New InsCollection(Of CoverageRatingVersion)()
-                    m_CoverageRatingVersions.ResetIsChanged()
+                    m_CoverageRatingVersions.ClearIsChangedValue()
                 End If
                 Return m_CoverageRatingVersions
             End Get
@@ -477,7 +473,7 @@ Namespace Objects.Policy
             Get
                 If m_HouseholdMembers Is Nothing Then
                     m_HouseholdMembers = New InsCollection(Of HouseholdMember)()
-                    m_HouseholdMembers.ResetIsChanged()
+                    m_HouseholdMembers.ClearIsChangedValue()
                 End If
                 Return m_HouseholdMembers
             End Get
@@ -490,7 +486,7 @@ Namespace Objects.Policy
             Get
                 If m_RatingComments Is Nothing Then
                     m_RatingComments = New InsCollection(Of RatingComments)()
-                    m_RatingComments.ResetIsChanged()
+                    m_RatingComments.ClearIsChangedValue()
                 End If
                 Return m_RatingComments
             End Get
@@ -506,7 +502,7 @@ Namespace Objects.Policy
             Get
                 If m_ClassificationCodes Is Nothing Then
                     m_ClassificationCodes = New InsCollection(Of ClassificationCode)()
-                    m_ClassificationCodes.ResetIsChanged()
+                    m_ClassificationCodes.ClearIsChangedValue()
                 End If
                 Return m_ClassificationCodes
             End Get
@@ -522,7 +518,7 @@ Namespace Objects.Policy
             Get
                 If m_GLClassifications Is Nothing Then
                     m_GLClassifications = New InsCollection(Of GLClassification)()
-                    m_GLClassifications.ResetIsChanged()
+                    m_GLClassifications.ClearIsChangedValue()
                 End If
                 Return m_GLClassifications
             End Get
@@ -555,7 +551,7 @@ Namespace Objects.Policy
         ''' <summary>
         ''' There is no lazy default here. PrintingControl can be Nothing.
         ''' </summary>
-        <DataMember()> Public Overloads Property PrintingControl() As PrintingControl
+        Public Overloads Property PrintingControl() As PrintingControl
             Set(value As PrintingControl)
                 SetFieldValue(Of PrintingControl)(m_PrintingControl, value, "PrintingControl", False)
             End Set
@@ -571,7 +567,7 @@ Namespace Objects.Policy
             Get
                 If m_NoticesAndQuestionnaires Is Nothing Then
                     m_NoticesAndQuestionnaires = New InsCollection(Of NoticeAndQuestionnaire)()
-                    m_NoticesAndQuestionnaires.ResetIsChanged()
+                    m_NoticesAndQuestionnaires.ClearIsChangedValue()
                 End If
                 Return m_NoticesAndQuestionnaires
             End Get
@@ -584,7 +580,7 @@ Namespace Objects.Policy
             Get
                 If m_ScheduledPersonsADDCovs Is Nothing Then
                     m_ScheduledPersonsADDCovs = New InsCollection(Of ScheduledPersonsADDCov)()
-                    m_ScheduledPersonsADDCovs.ResetIsChanged()
+                    m_ScheduledPersonsADDCovs.ClearIsChangedValue()
                 End If
                 Return m_ScheduledPersonsADDCovs
             End Get
@@ -602,7 +598,7 @@ Namespace Objects.Policy
             Get
                 If m_Modifiers Is Nothing Then
                     m_Modifiers = New InsCollection(Of Modifier)()
-                    m_Modifiers.ResetIsChanged()
+                    m_Modifiers.ClearIsChangedValue()
                 End If
                 Return m_Modifiers
             End Get
@@ -615,7 +611,7 @@ Namespace Objects.Policy
             Get
                 If m_PolicyForms Is Nothing Then
                     m_PolicyForms = New InsCollection(Of PolicyForm)()
-                    m_PolicyForms.ResetIsChanged()
+                    m_PolicyForms.ClearIsChangedValue()
                 End If
                 Return m_PolicyForms
             End Get
@@ -628,7 +624,7 @@ Namespace Objects.Policy
             Get
                 If m_ScheduledItems Is Nothing Then
                     m_ScheduledItems = New InsCollection(Of ScheduledItem)()
-                    m_ScheduledItems.ResetIsChanged()
+                    m_ScheduledItems.ClearIsChangedValue()
                 End If
                 Return m_ScheduledItems
             End Get
@@ -644,7 +640,7 @@ Namespace Objects.Policy
             Get
                 If m_LossHistories Is Nothing Then
                     m_LossHistories = New InsCollection(Of LossHistory)()
-                    m_LossHistories.ResetIsChanged()
+                    m_LossHistories.ClearIsChangedValue()
                 End If
                 Return m_LossHistories
             End Get
@@ -660,7 +656,7 @@ Namespace Objects.Policy
             Get
                 If m_Exclusions Is Nothing Then
                     m_Exclusions = New InsCollection(Of Exclusion)()
-                    m_Exclusions.ResetIsChanged()
+                    m_Exclusions.ClearIsChangedValue()
                 End If
                 Return m_Exclusions
             End Get
@@ -673,7 +669,7 @@ Namespace Objects.Policy
             Get
                 If m_Motors Is Nothing Then
                     m_Motors = New InsCollection(Of Motor)()
-                    m_Motors.ResetIsChanged()
+                    m_Motors.ClearIsChangedValue()
                 End If
                 Return m_Motors
             End Get
@@ -686,7 +682,7 @@ Namespace Objects.Policy
             Get
                 If m_GoodStudentQuestionnaires Is Nothing Then
                     m_GoodStudentQuestionnaires = New InsCollection(Of GoodStudentQuestionnaire)()
-                    m_GoodStudentQuestionnaires.ResetIsChanged()
+                    m_GoodStudentQuestionnaires.ClearIsChangedValue()
                 End If
                 Return m_GoodStudentQuestionnaires
             End Get
@@ -704,7 +700,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Overloads Property ImportantNotice() As ImportantNoticePrimary
+        Public Overloads Property ImportantNotice() As ImportantNoticePrimary
             Set(value As ImportantNoticePrimary)
                 ' This setter assigns the field directly and does not call SetFieldValue. Whatever
                 ' SetFieldValue does when a value changes therefore never happens for
@@ -716,7 +712,7 @@ Namespace Objects.Policy
             End Get
         End Property
 
-        <DataMember()> Public Overloads Property PersonalInjuryProtection() As PersonalInjuryProtection
+        Public Overloads Property PersonalInjuryProtection() As PersonalInjuryProtection
             Set(value As PersonalInjuryProtection)
                 ' This setter assigns the field directly and does not call SetFieldValue, so a
                 ' change to PersonalInjuryProtection gets none of SetFieldValue's handling.
@@ -734,7 +730,7 @@ Namespace Objects.Policy
             Get
                 If m_AdverseUnderwritings Is Nothing Then
                     m_AdverseUnderwritings = New InsCollection(Of AdverseUnderwriting)()
-                    m_AdverseUnderwritings.ResetIsChanged()
+                    m_AdverseUnderwritings.ClearIsChangedValue()
                 End If
                 Return m_AdverseUnderwritings
             End Get
@@ -763,7 +759,7 @@ Namespace Objects.Policy
             Get
                 If m_PolicyUnderwritings Is Nothing Then
                     m_PolicyUnderwritings = New InsCollection(Of PolicyUnderwriting)()
-                    m_PolicyUnderwritings.ResetIsChanged()
+                    m_PolicyUnderwritings.ClearIsChangedValue()
                 End If
                 Return m_PolicyUnderwritings
             End Get
@@ -776,7 +772,7 @@ Namespace Objects.Policy
             Get
                 If m_IRPM Is Nothing Then
                     m_IRPM = New InsCollection(Of IRPM)
-                    m_IRPM.ResetIsChanged()
+                    m_IRPM.ClearIsChangedValue()
                 End If
                 Return m_IRPM
             End Get
@@ -789,7 +785,7 @@ Namespace Objects.Policy
             Get
                 If m_MultipleCarriers Is Nothing Then
                     m_MultipleCarriers = New InsCollection(Of MultipleCarrier)
-                    m_MultipleCarriers.ResetIsChanged()
+                    m_MultipleCarriers.ClearIsChangedValue()
                 End If
                 Return m_MultipleCarriers
             End Get
@@ -802,7 +798,7 @@ Namespace Objects.Policy
             Get
                 If m_PolicyDocuments Is Nothing Then
                     m_PolicyDocuments = New InsCollection(Of PolicyDocument)
-                    m_PolicyDocuments.ResetIsChanged()
+                    m_PolicyDocuments.ClearIsChangedValue()
                 End If
                 Return m_PolicyDocuments
             End Get
@@ -815,7 +811,7 @@ Namespace Objects.Policy
             Get
                 If m_UnderwritingException Is Nothing Then
                     m_UnderwritingException = New InsCollection(Of UnderwritingException)
-                    m_UnderwritingException.ResetIsChanged()
+                    m_UnderwritingException.ClearIsChangedValue()
                 End If
                 Return m_UnderwritingException
             End Get
@@ -828,7 +824,7 @@ Namespace Objects.Policy
             Get
                 If m_OptionalCoverages Is Nothing Then
                     m_OptionalCoverages = New InsCollection(Of OptionalCoverage)
-                    m_OptionalCoverages.ResetIsChanged()
+                    m_OptionalCoverages.ClearIsChangedValue()
                 End If
                 Return m_OptionalCoverages
             End Get
@@ -841,7 +837,7 @@ Namespace Objects.Policy
             Get
                 If m_APlusResults Is Nothing Then
                     m_APlusResults = New InsCollection(Of APlusResults)
-                    m_APlusResults.ResetIsChanged()
+                    m_APlusResults.ClearIsChangedValue()
                 End If
                 Return m_APlusResults
             End Get
@@ -850,7 +846,7 @@ Namespace Objects.Policy
         ''' <summary>
         ''' There is no lazy default here. FairCredit can be Nothing.
         ''' </summary>
-        <DataMember()> Public Overloads Property FairCredit() As FairCredit
+        Public Overloads Property FairCredit() As FairCredit
             Set(value As FairCredit)
                 SetFieldValue(m_FairCredit, value, "FairCredit", False)
             End Set
@@ -862,7 +858,7 @@ Namespace Objects.Policy
         ''' <summary>
         ''' There is no lazy default here. UnderwriterReview can be Nothing.
         ''' </summary>
-        <DataMember()> Public Overloads Property UnderwriterReview() As UnderwriterReview
+        Public Overloads Property UnderwriterReview() As UnderwriterReview
             Set(value As UnderwriterReview)
                 SetFieldValue(m_UnderwriterReview, value, "UnderwriterReview", False)
             End Set
@@ -895,7 +891,7 @@ Namespace Objects.Policy
             Get
                 If m_ScheduledPersonalProperty Is Nothing Then
                     m_ScheduledPersonalProperty = New InsCollection(Of ScheduledPersonalPropertyCoverage)()
-                    m_ScheduledPersonalProperty.ResetIsChanged()
+                    m_ScheduledPersonalProperty.ClearIsChangedValue()
                 End If
                 Return m_ScheduledPersonalProperty
             End Get

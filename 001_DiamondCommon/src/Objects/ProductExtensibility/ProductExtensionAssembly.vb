@@ -75,6 +75,21 @@ Namespace Objects.ProductExtensibility
         <DataMember(Name:="Paths", EmitDefaultValue:=False)>
         Protected m_Paths As List(Of String)
 
+        <DataMember(Name:="Classes", EmitDefaultValue:=False)>
+        Protected m_Classes As InsCollection(Of ProductExtensionClass)
+
+        <DataMember(Name:="Containers", EmitDefaultValue:=False)>
+        Protected m_Containers As InsCollection(Of ProductExtensionContainer)
+
+        <DataMember(Name:="References", EmitDefaultValue:=False)>
+        Protected m_References As InsCollection(Of ProductExtensionReference)
+
+        <DataMember(Name:="ImportStatements", EmitDefaultValue:=False)>
+        Protected m_ImportStatements As InsCollection(Of ProductExtensionImport)
+
+        <DataMember(Name:="Dependencies", EmitDefaultValue:=False)>
+        Protected m_Dependencies As InsCollection(Of ProductExtensionAssembly)
+
         Private Shared ReadOnly ProductExtensions As ConcurrentDictionary(Of String,
                                                                             CompiledAssembly) =
                 New ConcurrentDictionary(Of String, CompiledAssembly)(StringComparer.OrdinalIgnoreCase)
@@ -510,7 +525,7 @@ Namespace Objects.ProductExtensibility
                     ' A solution file is written only when more than one project is exported.
                     If assemblies.SafeCount() > 1 Then
                         zipEntry = z.CreateEntry("Solution.sln", CompressionLevel.Optimal)
-                        Using s As Stream = zipEntry.Open()
+                        Using s As IO.Stream = zipEntry.Open()
                             Using streamWriter As New StreamWriter(s)
                                 streamWriter.Write(ExtensionProjectGenerator.GetSolution(projects, True, String.Empty))
                                 streamWriter.Flush()
