@@ -203,8 +203,8 @@ Public Class DiamondSecurityToken
   ''' <param name="userTypeId"></param>
   ''' <param name="userCategoryId"></param>
   Public Sub New(ByVal id As String, ByVal diamUserId As Integer, ByVal userTypeId As Integer, ByVal userCategoryId As Integer, ByVal validFrom As DateTime, ByVal validTo As DateTime)
-    ' No source interface is given, so BusinessInterfaceSourceType.None is recorded.
-    Me.New(id, diamUserId, userTypeId, userCategoryId, validFrom, validTo, Enums.Security.BusinessInterfaceSourceType.None)
+    ' No source interface is given, so BusinessInterfaceSourceType.NotAssigned is recorded.
+    Me.New(id, diamUserId, userTypeId, userCategoryId, validFrom, validTo, Enums.Security.BusinessInterfaceSourceType.NotAssigned)
 
   End Sub
 
@@ -217,7 +217,7 @@ Public Class DiamondSecurityToken
   Public Sub New(ByVal id As String, ByVal diamUserId As Integer, ByVal userTypeId As Integer, ByVal validFrom As DateTime, ByVal validTo As DateTime)
     ' Without a category, this chain ends with UserCategoryId 0, a value EmitDefaultValue leaves
     ' out when serializing.
-    Me.New(id, diamUserId, userTypeId, validFrom, validTo, Enums.Security.BusinessInterfaceSourceType.None)
+    Me.New(id, diamUserId, userTypeId, validFrom, validTo, Enums.Security.BusinessInterfaceSourceType.NotAssigned)
 
   End Sub
 

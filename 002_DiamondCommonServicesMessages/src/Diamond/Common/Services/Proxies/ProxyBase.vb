@@ -254,11 +254,11 @@ Namespace Global.Diamond.Common.Services.Proxies
 						Dim defaultEndPointAddress As EndpointAddress = factory.Endpoint.Address
 						Try
 							Dim requestHashCode As String = String.Empty
-							If Web.HttpContext.Current IsNot Nothing AndAlso Web.HttpContext.Current.Session IsNot Nothing AndAlso ProxyUtility.AddRequestHashCodeToServiceUrl Then
+							If System.Web.HttpContext.Current IsNot Nothing AndAlso System.Web.HttpContext.Current.Session IsNot Nothing AndAlso ProxyUtility.AddRequestHashCodeToServiceUrl Then
 								' Example: "<endpoint>?id=12345-Method=UpdateWebUser"; without a
 								' session or the setting it becomes
 								' "<endpoint>?-Method=UpdateWebUser".
-								requestHashCode = "id=" + CStr(Web.HttpContext.Current.Request.GetHashCode)
+								requestHashCode = "id=" + CStr(System.Web.HttpContext.Current.Request.GetHashCode)
 							End If
 							'Send the method name on the Uri, it will increase visibility on the server side when logging requests from Fiddler.
 							factory.Endpoint.Address = New EndpointAddress(String.Format("{0}?{1}-Method={2}", defaultEndPointAddress.Uri.ToString, requestHashCode, methodName))

@@ -187,7 +187,7 @@ Namespace Global.Diamond.Common.Services.Proxies
             Dim certificateFileContents(-1) As Byte
 
             If assembly IsNot Nothing Then
-                Dim certificateFile As Stream = assembly.GetManifestResourceStream(DiamondCommonServices & ".DiamondDTST.pfx")
+                Dim certificateFile As System.IO.Stream = assembly.GetManifestResourceStream(DiamondCommonServices & ".DiamondDTST.pfx")
                 If certificateFile IsNot Nothing Then
                     ReDim certificateFileContents(certificateFile.Length)
                     certificateFile.Read(certificateFileContents, 0, certificateFile.Length)
@@ -413,7 +413,7 @@ Namespace Global.Diamond.Common.Services.Proxies
             validationParameters.ValidAudience = ConfigurationManager.AppSettings("ida:Audience")
             ' The setting holds a base64 certificate. Bad base64 throws here, outside the try
             ' below, so that error reaches the caller.
-            validationParameters.IssuerSigningKey = New Microsoft.IdentityModel.Tokens.X509SecurityKey(New Security.Cryptography.X509Certificates.X509Certificate2(Convert.FromBase64String(environmentDigitalSignatureValidationPublicKey)))
+            validationParameters.IssuerSigningKey = New Microsoft.IdentityModel.Tokens.X509SecurityKey(New System.Security.Cryptography.X509Certificates.X509Certificate2(Convert.FromBase64String(environmentDigitalSignatureValidationPublicKey)))
 
 
             Dim validatedClaimsPrincipal As ClaimsPrincipal = Nothing

@@ -78,7 +78,7 @@ Namespace Global.Diamond.Common.Services.Proxies.Utility
         ''' Execute to return a response whose ResponseData is set. A missing response or missing
         ''' ResponseData raises NullReferenceException here rather than returning a default date.
         ''' </summary>
-        Public Function GetSystemDate() As DateTime Implements IUtilityService.GetSystemDate
+        Public Function GetSystemDate() As DateTime
             Dim request As New GetSystemDate.Request
             Dim response As GetSystemDate.Response = Nothing
 
@@ -99,7 +99,7 @@ Namespace Global.Diamond.Common.Services.Proxies.Utility
         ''' Although it is ByRef, the reference is never reassigned; results are merged into the
         ''' object the caller passed.
         ''' </summary>
-        Public Sub SetSystemDate(systemDate As String, ByRef diamondValidation As Objects.DiamondValidation) Implements IUtilityService.SetSystemDate
+        Public Sub SetSystemDate(systemDate As String, ByRef diamondValidation As Objects.DiamondValidation)
             Dim request As New SetSystemDate.Request
             Dim response As SetSystemDate.Response = Nothing
 
@@ -125,7 +125,7 @@ Namespace Global.Diamond.Common.Services.Proxies.Utility
         ''' Convenience overload that returns the time alone. Like GetSystemDate, it sends an empty
         ''' request and reads ResponseData without a null check.
         ''' </summary>
-        Public Function GetSystemTime() As TimeSpan Implements IUtilityService.GetSystemTime
+        Public Function GetSystemTime() As TimeSpan
             Dim request As New GetSystemTime.Request
             Dim response As GetSystemTime.Response = Nothing
 
@@ -254,6 +254,322 @@ Namespace Global.Diamond.Common.Services.Proxies.Utility
         End Function
         Public Function LoadPhoneCarriers(request As LoadPhoneCarriers.Request) As LoadPhoneCarriers.Response Implements IUtilityService.LoadPhoneCarriers
             Return Me.Execute(Of LoadPhoneCarriers.Request, LoadPhoneCarriers.Response)(request, "LoadPhoneCarriers")
+        End Function
+
+        ' The contract's Begin/End pairs: not offered by this proxy, as in the other proxies.
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginLookupGeoInfo(request As LookupGeoInfo.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginLookupGeoInfo
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndLookupGeoInfo(e As IAsyncResult) As LookupGeoInfo.Response Implements IUtilityService.EndLookupGeoInfo
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginTaxCodeFilterLookup(request As TaxCodeFilterLookup.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginTaxCodeFilterLookup
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndTaxCodeFilterLookup(e As IAsyncResult) As TaxCodeFilterLookup.Response Implements IUtilityService.EndTaxCodeFilterLookup
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginAddTaxCodeToLocation(request As AddTaxCodeToLocation.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginAddTaxCodeToLocation
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndAddTaxCodeToLocation(e As IAsyncResult) As AddTaxCodeToLocation.Response Implements IUtilityService.EndAddTaxCodeToLocation
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginTaxCodeLookupWithParse(request As TaxCodeLookupWithParse.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginTaxCodeLookupWithParse
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndTaxCodeLookupWithParse(e As IAsyncResult) As TaxCodeLookupWithParse.Response Implements IUtilityService.EndTaxCodeLookupWithParse
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginParseAddress(request As ParseAddress.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginParseAddress
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndParseAddress(e As IAsyncResult) As ParseAddress.Response Implements IUtilityService.EndParseAddress
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginTaxCodeLookup(request As TaxCodeLookup.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginTaxCodeLookup
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndTaxCodeLookup(e As IAsyncResult) As TaxCodeLookup.Response Implements IUtilityService.EndTaxCodeLookup
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginTaxCodeLookupExtended(request As TaxCodeLookupExtended.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginTaxCodeLookupExtended
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndTaxCodeLookupExtended(e As IAsyncResult) As TaxCodeLookupExtended.Response Implements IUtilityService.EndTaxCodeLookupExtended
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginGetProximityTypes(request As GetProximityTypes.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginGetProximityTypes
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndGetProximityTypes(e As IAsyncResult) As GetProximityTypes.Response Implements IUtilityService.EndGetProximityTypes
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginGetWindPools(request As GetWindPools.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginGetWindPools
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndGetWindPools(e As IAsyncResult) As GetWindPools.Response Implements IUtilityService.EndGetWindPools
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginGetUserOverrideEnables(request As GetUserOverrideEnables.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginGetUserOverrideEnables
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndGetUserOverrideEnables(e As IAsyncResult) As GetUserOverrideEnables.Response Implements IUtilityService.EndGetUserOverrideEnables
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginGetServerName(request As GetServerName.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginGetServerName
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndGetServerName(e As IAsyncResult) As GetServerName.Response Implements IUtilityService.EndGetServerName
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginGetSystemDate(request As GetSystemDate.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginGetSystemDate
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndGetSystemDate(e As IAsyncResult) As GetSystemDate.Response Implements IUtilityService.EndGetSystemDate
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginSetSystemDate(request As SetSystemDate.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginSetSystemDate
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndSetSystemDate(e As IAsyncResult) As SetSystemDate.Response Implements IUtilityService.EndSetSystemDate
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginGetSystemTime(request As GetSystemTime.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginGetSystemTime
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndGetSystemTime(e As IAsyncResult) As GetSystemTime.Response Implements IUtilityService.EndGetSystemTime
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginLoadServerData(request As LoadServerData.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginLoadServerData
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndLoadServerData(e As IAsyncResult) As LoadServerData.Response Implements IUtilityService.EndLoadServerData
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginVerifyAddress(request As VerifyAddress.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginVerifyAddress
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndVerifyAddress(e As IAsyncResult) As VerifyAddress.Response Implements IUtilityService.EndVerifyAddress
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginAgencyTaxCodeSCLookup(request As AgencyTaxCodeSCLookup.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginAgencyTaxCodeSCLookup
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndAgencyTaxCodeSCLookup(e As IAsyncResult) As AgencyTaxCodeSCLookup.Response Implements IUtilityService.EndAgencyTaxCodeSCLookup
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginLoadErrorLogRecords(request As LoadErrorLogRecords.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginLoadErrorLogRecords
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndLoadErrorLogRecords(e As IAsyncResult) As LoadErrorLogRecords.Response Implements IUtilityService.EndLoadErrorLogRecords
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginGetGenericProcessStatus(request As GetGenericProcessStatus.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginGetGenericProcessStatus
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndGetGenericProcessStatus(e As IAsyncResult) As GetGenericProcessStatus.Response Implements IUtilityService.EndGetGenericProcessStatus
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginGenerateTestError(request As GenerateTestError.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginGenerateTestError
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndGenerateTestError(e As IAsyncResult) As GenerateTestError.Response Implements IUtilityService.EndGenerateTestError
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginLogException(request As LogException.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginLogException
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndLogException(e As IAsyncResult) As LogException.Response Implements IUtilityService.EndLogException
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginValidateCityStateZipCounty(request As ValidateCityStateZipCounty.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginValidateCityStateZipCounty
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndValidateCityStateZipCounty(e As IAsyncResult) As ValidateCityStateZipCounty.Response Implements IUtilityService.EndValidateCityStateZipCounty
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginSendText(request As SendText.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginSendText
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndSendText(e As IAsyncResult) As SendText.Response Implements IUtilityService.EndSendText
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginSendEmail(request As SendEmail.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginSendEmail
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndSendEmail(e As IAsyncResult) As SendEmail.Response Implements IUtilityService.EndSendEmail
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginSendSystemEmail(request As SendSystemEmail.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginSendSystemEmail
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndSendSystemEmail(e As IAsyncResult) As SendSystemEmail.Response Implements IUtilityService.EndSendSystemEmail
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginSaveEndpoint(request As SaveEndpoint.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginSaveEndpoint
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndSaveEndpoint(e As IAsyncResult) As SaveEndpoint.Response Implements IUtilityService.EndSaveEndpoint
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginLoadEndpoints(request As LoadEndpoints.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginLoadEndpoints
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndLoadEndpoints(e As IAsyncResult) As LoadEndpoints.Response Implements IUtilityService.EndLoadEndpoints
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginSendPolicyNotification(request As SendPolicyNotification.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginSendPolicyNotification
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndSendPolicyNotification(e As IAsyncResult) As SendPolicyNotification.Response Implements IUtilityService.EndSendPolicyNotification
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginLoadSystemEmailKey(request As LoadSystemEmailKey.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginLoadSystemEmailKey
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndLoadSystemEmailKey(e As IAsyncResult) As LoadSystemEmailKey.Response Implements IUtilityService.EndLoadSystemEmailKey
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginSaveSystemEmailKey(request As SaveSystemEmailKey.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginSaveSystemEmailKey
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndSaveSystemEmailKey(e As IAsyncResult) As SaveSystemEmailKey.Response Implements IUtilityService.EndSaveSystemEmailKey
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginProcessMigration(request As ProcessMigration.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginProcessMigration
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndProcessMigration(e As IAsyncResult) As ProcessMigration.Response Implements IUtilityService.EndProcessMigration
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginCountProcessedRecords(request As CountProcessedRecords.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginCountProcessedRecords
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndCountProcessedRecords(e As IAsyncResult) As CountProcessedRecords.Response Implements IUtilityService.EndCountProcessedRecords
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginCountRemainingRecordsToProcess(request As CountRemainingRecordsToProcess.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginCountRemainingRecordsToProcess
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndCountRemainingRecordsToProcess(e As IAsyncResult) As CountRemainingRecordsToProcess.Response Implements IUtilityService.EndCountRemainingRecordsToProcess
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginIsMigrationProcessRunning(request As IsMigrationProcessRunning.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginIsMigrationProcessRunning
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndIsMigrationProcessRunning(e As IAsyncResult) As IsMigrationProcessRunning.Response Implements IUtilityService.EndIsMigrationProcessRunning
+            Throw New NotImplementedException()
+        End Function
+
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginUpdateMigrationProcess(request As UpdateMigrationProcess.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IUtilityService.BeginUpdateMigrationProcess
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndUpdateMigrationProcess(e As IAsyncResult) As UpdateMigrationProcess.Response Implements IUtilityService.EndUpdateMigrationProcess
+            Throw New NotImplementedException()
         End Function
     End Class
 
