@@ -11,6 +11,7 @@ Public Class ComposerExternalUpdateService
     ''' <summary>Logs the deployment of a customer's machine; a deployment without an id is refused.</summary>
     Public Function LogDeployment(ByVal request As LogDeployment.Request) As LogDeployment.Response Implements IComposerExternalUpdateServiceHost.LogDeployment
         Dim response As New LogDeployment.Response
+        If Not ServiceCall.IsAuthorized(response.DiamondValidation) Then Return response
         With request.RequestData
             If .DeploymentId <= 0 Then
                 response.DiamondValidation.AddError("A deployment id is required.")

@@ -106,6 +106,11 @@ Namespace Global.Diamond.Common.Services.Proxies
 					' GetMethod returns Nothing when the name is not found and throws if the name
 					' is overloaded.
 					Dim mi As System.Reflection.MethodInfo = obj.GetType.GetMethod(methodName)
+					' A channel's own type need not show the contract's methods (under Mono it is an
+					' IClientChannel proxy), so the method is then taken from the proxy's contract.
+					If mi Is Nothing AndAlso TypeOf obj Is IClientChannel Then
+						mi = (From contract In Me.GetType.GetInterfaces Where contract.IsInstanceOfType(obj) Select contract.GetMethod(methodName)).FirstOrDefault(Function(m) m IsNot Nothing)
+					End If
 
 					' Applies process-wide to ServicePointManager on every call; values other than
 					' ssl, tls1.0, tls1.1 and tls1.2 leave the protocol unchanged.
