@@ -1,0 +1,343 @@
+Imports System.Configuration
+Imports System.Net
+Imports System.Reflection
+Imports System.Security.Cryptography.X509Certificates
+Imports System.Security.Principal
+Imports System.ServiceModel
+Imports System.Web
+Imports Diamond.Common.Objects.WCF
+Imports Diamond.Common.Services
+Imports Diamond.Common.Services.Interfaces
+Imports Diamond.Common.Services.Messages
+Imports Diamond.Common.Services.Proxies
+Imports Diamond.Common.Services.Proxies.ConfigurableProxy
+
+''' <summary>
+''' Starts the stand-in services (stubs/DiamondServices) on a loopback ServiceHost with the security
+''' inspector, and gives the proxies a signing certificate made here at run time (no key is kept).
+''' </summary>
+Public Class ProxyHostFixture
+    Implements IDisposable
+
+    Public Const BaseAddress As String = "http://127.0.0.1:48731/"
+    Public ReadOnly Certificate As X509Certificate2
+    Private ReadOnly m_Hosts As New List(Of ServiceHost)
+
+    Public Sub New()
+        ' Mono's System.Web puts in its web configuration system the first time it is used; with no
+        ' web application here that one fails, so the process keeps its own.
+        Dim configSystem = GetType(ConfigurationManager).GetField("configSystem", BindingFlags.Static Or BindingFlags.NonPublic)
+        Dim ownSystem = configSystem?.GetValue(Nothing)
+        ProxyTests.NewHttpContext()
+        configSystem?.SetValue(Nothing, ownSystem)
+        Certificate = ProxyTests.MakeCertificate()
+        ' The proxies keep the signing certificate they found; Mono's machine store keeps no private
+        ' key, so the certificate goes straight where ProxyUtility holds it.
+        GetType(ProxyUtility).GetField("digitalSigningCertificate", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, Certificate)
+        ProxyTests.SetAppSetting("EnvironmentDigitalSignatureValidationPublicKey", Convert.ToBase64String(Certificate.Export(X509ContentType.Cert)))
+        Host(GetType(Global.Diamond.Services.LoginService), GetType(Global.Diamond.Services.ILoginServiceHost), "LoginService")
+        Host(GetType(Global.Diamond.Services.ComposerExternalUpdateService), GetType(Global.Diamond.Services.IComposerExternalUpdateServiceHost), "ComposerExternalUpdateService")
+    End Sub
+
+    Private Sub Host(serviceType As Type, contract As Type, name As String)
+        Dim h As New ServiceHost(serviceType, New Uri(BaseAddress & name))
+        h.AddServiceEndpoint(contract, New BasicHttpBinding(), "")
+        h.Description.Behaviors.Add(New SecurityInspectorBehavior())
+        h.Open()
+        m_Hosts.Add(h)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each h In m_Hosts
+            h.Close()
+        Next
+    End Sub
+End Class
+
+Public Class ProxyTests
+    Implements IClassFixture(Of ProxyHostFixture)
+
+    Private Const PolicyAction As String = "Diamond Common Exception Policy.PostHandlingAction"
+    Private ReadOnly m_Fixture As ProxyHostFixture
+
+    Public Sub New(fixture As ProxyHostFixture)
+        m_Fixture = fixture
+        SetAppSetting("UseWCF", "false")
+        SetAppSetting("DiamondLoginCredentials", Nothing)
+        ProxyBase.SecurityTokenProvider = Nothing
+        ProxyBase.SetDiamondTokens(Nothing, Nothing)
+        HttpContext.Current = Nothing
+    End Sub
+
+#Region " Helpers "
+
+    ''' <summary>
+    ''' Sets an appSetting for the running process: .NET keeps one settings collection, Mono builds a
+    ''' new one from the cached section on every read, so the section is changed too.
+    ''' </summary>
+    Friend Shared Sub SetAppSetting(key As String, value As String)
+        Dim settings = ConfigurationManager.AppSettings
+        GetType(Specialized.NameObjectCollectionBase).GetProperty("IsReadOnly", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(settings, False)
+        If value Is Nothing Then settings.Remove(key) Else settings.Set(key, value)
+        Dim system = GetType(ConfigurationManager).GetField("configSystem", BindingFlags.Static Or BindingFlags.NonPublic)?.GetValue(Nothing)
+        Dim configProperty = system?.GetType().GetProperty("Configuration", BindingFlags.Instance Or BindingFlags.NonPublic)
+        If configProperty Is Nothing Then Return
+        Dim section = CType(CType(configProperty.GetValue(system), Configuration).GetSection("appSettings"), AppSettingsSection)
+        section.Settings.Remove(key)
+        If value IsNot Nothing Then section.Settings.Add(key, value)
+    End Sub
+
+    ''' <summary>A self-signed RSA certificate for CN=tokensigning.example with its private key.</summary>
+    Friend Shared Function MakeCertificate() As X509Certificate2
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "proxytests-" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(dir)
+        Try
+            Openssl(dir, "req -x509 -newkey rsa:2048 -nodes -keyout k.pem -out c.pem -days 2 -subj /CN=tokensigning.example")
+            Openssl(dir, "pkcs12 -export -inkey k.pem -in c.pem -out c.pfx -passout pass:p -keypbe PBE-SHA1-3DES -certpbe PBE-SHA1-3DES -macalg sha1")
+            Return New X509Certificate2(IO.File.ReadAllBytes(IO.Path.Combine(dir, "c.pfx")), "p", X509KeyStorageFlags.Exportable)
+        Finally
+            IO.Directory.Delete(dir, True)
+        End Try
+    End Function
+
+    Private Shared Sub Openssl(dir As String, args As String)
+        Using p = Process.Start(New ProcessStartInfo("openssl", args) With {.WorkingDirectory = dir, .UseShellExecute = False, .RedirectStandardError = True})
+            p.StandardError.ReadToEnd()
+            p.WaitForExit()
+        End Using
+    End Sub
+
+    Private Shared Function NewToken(userId As Integer) As DiamondSecurityToken
+        Return New DiamondSecurityToken("t" & userId, userId, 1, 2, Date.Now.AddHours(-1), Date.Now.AddHours(1))
+    End Function
+
+    Private Shared Function PasswordLogin(name As String) As LoginService.GetDiamTokenForUsernamePassword.Request
+        Dim request As New LoginService.GetDiamTokenForUsernamePassword.Request
+        request.RequestData.LoginName = name
+        request.RequestData.Password = "secret"
+        Return request
+    End Function
+
+    Private Shared Function DomainLogin(domain As String, name As String) As Integer
+        Dim request As New LoginService.GetDiamTokenForDomainUsername.Request
+        request.RequestData.LoginDomain = domain
+        request.RequestData.LoginName = name
+        Return New LoginServiceProxy().GetDiamTokenForDomainUsername(request).ResponseData.diamondSecurityToken.DiamUserId
+    End Function
+
+    Friend Shared Function NewHttpContext() As HttpContext
+        Dim context As New HttpContext(New HttpRequest("", "http://localhost/", ""), New HttpResponse(New IO.StringWriter()))
+        SessionState.SessionStateUtility.AddHttpSessionStateToContext(context, New SessionState.HttpSessionStateContainer("s", New SessionState.SessionStateItemCollection(), New HttpStaticObjectsCollection(), 10, True, HttpCookieMode.UseCookies, SessionState.SessionStateMode.InProc, False))
+        Return context
+    End Function
+
+    Private Shared Function Deployment(id As Integer) As ComposerUpdateService.LogDeployment.Request
+        Dim request As New ComposerUpdateService.LogDeployment.Request
+        request.RequestData.DeploymentId = id
+        request.RequestData.CustomerId = 3
+        request.RequestData.MachineName = "build-1"
+        Return request
+    End Function
+
+#End Region
+
+#Region " J39-J41 calls through the proxies "
+
+    <Fact>
+    Public Sub TypedProxy_InProcessAndOverWcf_GiveTheSameAnswer()
+        Dim inProcess = New LoginServiceProxy().GetDiamTokenForUsernamePassword(PasswordLogin("dave"))
+        SetAppSetting("UseWCF", "true")
+        Dim overWcf = New LoginServiceProxy().GetDiamTokenForUsernamePassword(PasswordLogin("Dave"))
+
+        Assert.True(inProcess.ResponseData.DiamondSecurityToken.DiamUserId > 0)
+        Assert.Equal(inProcess.ResponseData.DiamondSecurityToken.DiamUserId, overWcf.ResponseData.DiamondSecurityToken.DiamUserId)
+    End Sub
+
+    <Fact>
+    Public Sub TypedProxy_UnknownOperation_ReturnsNothing()
+        ' The stand-in service has no GetDiamTokenForUsersId.
+        Assert.Null(New LoginServiceProxy().GetDiamTokenForUsersId(New LoginService.GetDiamTokenForUsersId.Request))
+    End Sub
+
+    <Fact>
+    Public Sub TypedProxy_Exception_RethrownWrappedOrSwallowedByPolicy()
+        Dim ex = Assert.Throws(Of Exception)(Function() New LoginServiceProxy().GetDiamTokenForUsernamePassword(Nothing))
+        Assert.IsType(Of NullReferenceException)(ex.InnerException)
+
+        SetAppSetting(PolicyAction, "None")
+        Try
+            Assert.Null(New LoginServiceProxy().GetDiamTokenForUsernamePassword(Nothing))
+        Finally
+            SetAppSetting(PolicyAction, Nothing)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ChannelFactory_ClosedOne_IsReplaced()
+        Dim proxy As New LoginServiceProxy()
+        Dim first = proxy.channelFactory(Of ILoginService)("LoginService")
+        first.Abort()
+        Dim second = proxy.channelFactory(Of ILoginService)("LoginService")
+
+        Assert.NotSame(first, second)
+        Assert.Equal(CommunicationState.Created, second.State)
+    End Sub
+
+    <Fact>
+    Public Sub GenericProxy_CallAndBeginEndPair_InProcess()
+        Dim service = Proxy(Of ILoginService).Create()
+        Dim direct = service.GetDiamTokenForUsernamePassword(PasswordLogin("hank"))
+        Dim ar = service.BeginGetDiamTokenForUsernamePassword(PasswordLogin("hank"), Nothing, Nothing)
+        Dim ended = service.EndGetDiamTokenForUsernamePassword(ar)
+
+        Assert.True(direct.ResponseData.DiamondSecurityToken.DiamUserId > 0)
+        Assert.Equal(direct.ResponseData.DiamondSecurityToken.DiamUserId, ended.ResponseData.DiamondSecurityToken.DiamUserId)
+    End Sub
+
+    <Fact>
+    Public Sub ProxyWrapper_OverWcf_ReachesTheHost()
+        Dim expected = DomainLogin("CORP", "erin")
+        SetAppSetting("UseWCF", "true")
+        Dim request As New LoginService.GetDiamTokenForDomainUsername.Request
+        request.RequestData.LoginDomain = "corp"
+        request.RequestData.LoginName = "ERIN"
+        Using wrapper As New ProxyWrapper(Of ILoginService)()
+            Assert.Equal(expected, wrapper.Service.GetDiamTokenForDomainUsername(request).ResponseData.diamondSecurityToken.DiamUserId)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ConfigurableProxy_CallsTheEndpointTheCallerBuilt()
+        ProxyBase.DiamondSecurityToken = NewToken(5)
+        Dim endpoint As New WCFClientEndpoint With {.Address = ProxyHostFixture.BaseAddress & "ComposerExternalUpdateService", .Binding = New WCFBinding With {.SendTimeout = TimeSpan.FromSeconds(30)}}
+
+        Dim response = New ConfigurableComposerExternalUpdateServiceProxy(endpoint).LogDeployment(Deployment(7))
+
+        Assert.True(response.ResponseData.Success, response.DiamondValidation.ToString())
+    End Sub
+
+#End Region
+
+#Region " J44-J47 security tokens "
+
+    <Fact>
+    Public Sub CreateDiamondSecurityToken_ByLoginCredentialsMode()
+        Dim expected = DomainLogin("CORP", "frank")
+        Dim previous = Threading.Thread.CurrentPrincipal
+        Threading.Thread.CurrentPrincipal = New GenericPrincipal(New GenericIdentity("CORP\frank"), New String() {})
+        Try
+            SetAppSetting("DiamondLoginCredentials", "WindowsDomain")
+            Assert.Equal(expected, ProxyUtility.CreateDiamondSecurityToken(New LoginService.GetDiamTokenForUsersId.Request).DiamUserId)
+
+            SetAppSetting("DiamondLoginCredentials", "UsernamePassword")
+            Assert.Null(ProxyUtility.CreateDiamondSecurityToken(New LoginService.GetDiamTokenForUsersId.Request))
+        Finally
+            Threading.Thread.CurrentPrincipal = previous
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TrustedToken_SignedAndVerified_OnlyWithItsKeyAndAudience()
+        Dim jwt = ProxyUtility.CreateTokenWithX509SigningCredentials(NewToken(42))
+        Dim back = ProxyUtility.VerifyTrustedSecurityToken(jwt)
+        Assert.Equal(42, back.DiamUserId)
+        Assert.Equal(2, back.UserCategoryId)
+
+        SetAppSetting("ida:Audience", "urn:someone-else")
+        Try
+            Assert.Null(ProxyUtility.VerifyTrustedSecurityToken(jwt))
+        Finally
+            SetAppSetting("ida:Audience", "urn:diamond-proxy-tests")
+        End Try
+
+        Dim publicKey = ConfigurationManager.AppSettings("EnvironmentDigitalSignatureValidationPublicKey")
+        SetAppSetting("EnvironmentDigitalSignatureValidationPublicKey", Convert.ToBase64String(MakeCertificate().Export(X509ContentType.Cert)))
+        Try
+            Assert.Null(ProxyUtility.VerifyTrustedSecurityToken(jwt))
+        Finally
+            SetAppSetting("EnvironmentDigitalSignatureValidationPublicKey", publicKey)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TlsProvider_HttpItemsElseCallContext()
+        Dim provider As New TLSStorageSecurityTokenProvider()
+        Dim withoutRequest = NewToken(1), withRequest = NewToken(2)
+        provider.DiamondSecurityToken = withoutRequest
+
+        Dim context = NewHttpContext()
+        HttpContext.Current = context
+        provider.DiamondSecurityToken = withRequest
+        Assert.Same(withRequest, context.Items("SecurityToken"))
+
+        HttpContext.Current = Nothing
+        Assert.Same(withoutRequest, provider.DiamondSecurityToken)
+    End Sub
+
+    <Fact>
+    Public Sub SessionProvider_SessionKeys_ComposerKeysForComposer()
+        Dim provider As New SessionStorageSecurityTokenProvider()
+        Dim context = NewHttpContext()
+        HttpContext.Current = context
+        Try
+            provider.DiamondSecurityToken = NewToken(3)
+            Assert.Equal(3, CType(context.Session("diamondSecurityToken"), DiamondSecurityToken).DiamUserId)
+
+            SetAppSetting("ProductDescription", "Composer")
+            provider.DiamondSecurityToken = NewToken(4)
+            Assert.Equal(4, CType(context.Session("diamondSecurityTokenComposer"), DiamondSecurityToken).DiamUserId)
+            Assert.Equal(4, provider.DiamondSecurityToken.DiamUserId)
+        Finally
+            SetAppSetting("ProductDescription", Nothing)
+            HttpContext.Current = Nothing
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub StaticProvider_ChosenBySettings_SignsOnThroughSignOnUrl()
+        Dim expected = DomainLogin("TESTNET", "gina")
+        Using listener As New HttpListener()
+            listener.Prefixes.Add("http://127.0.0.1:48732/signon/")
+            listener.Start()
+            listener.BeginGetContext(Sub(ar)
+                                         Dim ctx = listener.EndGetContext(ar)
+                                         ctx.Response.AppendHeader("Set-Cookie", "LoginName=gina; Path=/")
+                                         ctx.Response.Close()
+                                     End Sub, Nothing)
+            SetAppSetting("SignOnURL", "http://127.0.0.1:48732/signon/")
+            SetAppSetting("ProxyHost", "")
+            SetAppSetting("NetworkOrigin", "TESTNET")
+            SetAppSetting("SecurityTokenProviderAssemblyName", "Diamond.Common.Services")
+            SetAppSetting("SecurityTokenProviderClassName", "Diamond.Common.Services.StaticStorageSecurityTokenProvider")
+            SetAppSetting("DiamondLoginCredentials", "EncryptedCookie")
+            ProxyBase.SecurityTokenProvider = Nothing
+            Try
+                Assert.IsType(Of StaticStorageSecurityTokenProvider)(ProxyBase.SecurityTokenProvider)
+                Dim token = ProxyUtility.CreateDiamondSecurityToken(New LoginService.GetDiamTokenForUsersId.Request)
+                Assert.Equal(expected, token.DiamUserId)
+
+                ProxyBase.SecurityTokenProvider.DiamondSecurityToken = token
+                Assert.Same(token, New StaticStorageSecurityTokenProvider().DiamondSecurityToken)
+            Finally
+                ProxyBase.SecurityTokenProvider.DiamondSecurityToken = Nothing
+                ProxyBase.SecurityTokenProvider = Nothing
+                SetAppSetting("SecurityTokenProviderClassName", Nothing)
+                SetAppSetting("SecurityTokenProviderAssemblyName", Nothing)
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Host_AcceptsASignedToken_RefusesABadOne()
+        SetAppSetting("UseWCF", "true")
+        ProxyBase.DiamondSecurityToken = NewToken(8)
+        Assert.True(New ComposerExternalUpdateServiceProxy().LogDeployment(Deployment(8)).ResponseData.Success)
+
+        ProxyBase.SetDiamondTokens(NewToken(8), "not-a-signed-token")
+        Dim refused = New ComposerExternalUpdateServiceProxy().LogDeployment(Deployment(9))
+        Assert.False(refused.ResponseData.Success)
+    End Sub
+
+#End Region
+
+End Class
