@@ -35,6 +35,13 @@ Public Class ProxyHostFixture
         ' key, so the certificate goes straight where ProxyUtility holds it.
         GetType(ProxyUtility).GetField("digitalSigningCertificate", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, Certificate)
         ProxyTests.SetAppSetting("EnvironmentDigitalSignatureValidationPublicKey", Convert.ToBase64String(Certificate.Export(X509ContentType.Cert)))
+        ' The host warms up after its first reply: one policy version and one rating book to load.
+        For Each setting In {"WarmUpSDMOnInitialize", "WarmUpRatingOnInitialize", "PreCompileAllAssemblies"}
+            ProxyTests.SetAppSetting(setting, "true")
+        Next
+        Global.Diamond.Business.StaticDataManager.SystemDataManager.Data.Versions.Add(New Global.Diamond.Common.StaticDataManager.Objects.SystemData.Version With {.VersionId = 12, .Active = True, .EndDate = Date.Today.AddYears(1)})
+        Global.Diamond.Business.ConfigurableBookManager.Manager.Books(1) = New List(Of ConfigurableBookService.LoadAvailableVersions.AvailableVersionItem) From {
+            New ConfigurableBookService.LoadAvailableVersions.AvailableVersionItem With {.VersionId = 30, .EndDate = Date.Today.AddYears(1)}}
         Host(GetType(Global.Diamond.Services.LoginService), GetType(Global.Diamond.Services.ILoginServiceHost), "LoginService")
         Host(GetType(Global.Diamond.Services.ComposerExternalUpdateService), GetType(Global.Diamond.Services.IComposerExternalUpdateServiceHost), "ComposerExternalUpdateService")
     End Sub
@@ -336,6 +343,21 @@ Public Class ProxyTests
         ProxyBase.SetDiamondTokens(NewToken(8), "not-a-signed-token")
         Dim refused = New ComposerExternalUpdateServiceProxy().LogDeployment(Deployment(9))
         Assert.False(refused.ResponseData.Success)
+    End Sub
+
+    <Fact>
+    Public Sub WarmUp_AfterTheHostsFirstReply_LoadsVersionsAndBooks()
+        SetAppSetting("UseWCF", "true")
+        Call New LoginServiceProxy().GetDiamTokenForUsernamePassword(PasswordLogin("ivy"))
+
+        Dim warmedUp = Function() Global.Diamond.Business.StaticDataManager.VersionDataManager.Loaded.Contains(12) AndAlso
+                                  Global.Diamond.C0036.Business.Company.BackOffice.Transformed.Contains(12) AndAlso
+                                  Global.Diamond.Business.ConfigurableBookManager.Manager.WarmedUp.Contains("1:30")
+        Dim deadline = Date.Now.AddSeconds(30)
+        While Not warmedUp() AndAlso Date.Now < deadline
+            Threading.Thread.Sleep(50)
+        End While
+        Assert.True(warmedUp())
     End Sub
 
 #End Region
