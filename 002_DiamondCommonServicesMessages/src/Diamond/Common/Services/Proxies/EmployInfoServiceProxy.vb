@@ -33,14 +33,14 @@ Namespace Global.Diamond.Common.Services.Proxies
         ''' This is hidden from IntelliSense. It always throws, as does EndLoadAll.
         ''' </summary>
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function BeginLoadAll(request As LoadAll.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult
+        Public Shadows Function BeginLoadAll(request As LoadAll.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IEmployInfoService.BeginLoadAll
 
             Throw New NotImplementedException()
 
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function EndLoadAll(e As IAsyncResult) As LoadAll.Response
+        Public Shadows Function EndLoadAll(e As IAsyncResult) As LoadAll.Response Implements IEmployInfoService.EndLoadAll
 
             Throw New NotImplementedException()
 

@@ -132,7 +132,7 @@ Namespace Global.Diamond.Common.Services.Proxies.ConfigurableBookService
         ''' Alias for ValidateBook. Calls made through Validate reach Execute under the name
         ''' "ValidateBook", never "Validate".
         ''' </summary>
-        Public Function Validate(request As ValidateBook.Request) As ValidateBook.Response Implements IConfigurableBookService.Validate
+        Public Function Validate(request As ValidateBook.Request) As ValidateBook.Response
             ' The call stays synchronous, and both interface members share one request and
             ' response type.
             Return ValidateBook(request)
@@ -142,7 +142,7 @@ Namespace Global.Diamond.Common.Services.Proxies.ConfigurableBookService
         ''' Forwards to BeginValidateBook, which always throws, so this member throws as well.
         ''' </summary>
         <EditorBrowsableAttribute(EditorBrowsableState.Never)>
-        Public Function BeginValidate(request As ValidateBook.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IConfigurableBookService.BeginValidate
+        Public Function BeginValidate(request As ValidateBook.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult
             Return BeginValidateBook(request, callback, [object])
         End Function
 
@@ -151,7 +151,7 @@ Namespace Global.Diamond.Common.Services.Proxies.ConfigurableBookService
         ''' and ValidateBook pairs in step.
         ''' </summary>
         <EditorBrowsableAttribute(EditorBrowsableState.Never)>
-        Public Function EndValidate(e As IAsyncResult) As ValidateBook.Response Implements IConfigurableBookService.EndValidate
+        Public Function EndValidate(e As IAsyncResult) As ValidateBook.Response
             Return EndValidateBook(e)
         End Function
 
