@@ -26,10 +26,11 @@ Public Class ProxyHostFixture
     Public Sub New()
         ' Mono's System.Web puts in its web configuration system the first time it is used; with no
         ' web application here that one fails, so the process keeps its own.
-        Dim configSystem = GetType(ConfigurationManager).GetField("configSystem", BindingFlags.Static Or BindingFlags.NonPublic)
-        Dim ownSystem = configSystem?.GetValue(Nothing)
         ProxyTests.NewHttpContext()
-        configSystem?.SetValue(Nothing, ownSystem)
+        Dim configSystem = GetType(ConfigurationManager).GetField("configSystem", BindingFlags.Static Or BindingFlags.NonPublic)
+        If configSystem IsNot Nothing AndAlso configSystem.GetValue(Nothing).GetType().Name = "HttpConfigurationSystem" Then
+            configSystem.SetValue(Nothing, Activator.CreateInstance(GetType(ConfigurationManager).Assembly.GetType("System.Configuration.ClientConfigurationSystem"), True))
+        End If
         Certificate = ProxyTests.MakeCertificate()
         ' The proxies keep the signing certificate they found; Mono's machine store keeps no private
         ' key, so the certificate goes straight where ProxyUtility holds it.
