@@ -195,6 +195,21 @@ Public Class StaticDataTests
     End Sub
 
     <Fact>
+    Public Sub SystemData_LanguageLoadFillsTheLanguageLists()
+        Dim ds As New DataSet
+        AddRow(ds, "State_fr", "state_id", 16, "state", "OH", "statename", "Ohio")
+
+        Dim sd = Build(ds, Function(d)
+                               Dim data As New SystemData
+                               data.LoadData(d, "fr")
+                               Return data
+                           End Function)
+
+        Assert.Equal("Ohio", sd.States("fr").Single().StateName)
+        Assert.Empty(sd.States())
+    End Sub
+
+    <Fact>
     Public Sub SystemData_MissingTableThrows()
         Dim ex = Assert.Throws(Of ApplicationException)(Function() New SystemData(New DataSet, 0, 1))
         Assert.Contains("table not found", ex.Message)

@@ -1108,10 +1108,12 @@ Partial Public Class SystemData
         End Get
     End Property
 
-    Public ReadOnly Property RelationshipTypes As InsCollection(Of Objects.SystemData.RelationshipType)
+    ''' <summary>
+    ''' The relationshiptypes for a language (RelationshipTypes_es, RelationshipTypes_fr), or the base list.
+    ''' </summary>
+    Public ReadOnly Property RelationshipTypes(Optional ByVal language As String = Nothing) As InsCollection(Of Objects.SystemData.RelationshipType)
         Get
-            If m_RelationshipTypes Is Nothing Then m_RelationshipTypes = New InsCollection(Of Objects.SystemData.RelationshipType)
-            Return m_RelationshipTypes
+            Return LocalizedCollection(Of Objects.SystemData.RelationshipType)(language)
         End Get
     End Property
 
@@ -1248,10 +1250,12 @@ Partial Public Class SystemData
         End Get
     End Property
 
-    Public ReadOnly Property States As InsCollection(Of Objects.SystemData.State)
+    ''' <summary>
+    ''' The states for a language (States_es, States_fr), or the base list.
+    ''' </summary>
+    Public ReadOnly Property States(Optional ByVal language As String = Nothing) As InsCollection(Of Objects.SystemData.State)
         Get
-            If m_States Is Nothing Then m_States = New InsCollection(Of Objects.SystemData.State)
-            Return m_States
+            Return LocalizedCollection(Of Objects.SystemData.State)(language)
         End Get
     End Property
 

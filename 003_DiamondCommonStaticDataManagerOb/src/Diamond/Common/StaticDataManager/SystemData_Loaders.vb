@@ -165,8 +165,8 @@ Partial Public Class SystemData
     ''' the list kept for that language.
     ''' </summary>
     Protected Sub LoadData_R_Z(ByVal sourceData As DataSet, ByVal language As String)
-        LoadData(Of Objects.SystemData.RelationshipType)(sourceData, "RelationshipType", LocalizedCollection(Of Objects.SystemData.RelationshipType)(language), language)
-        LoadData(Of Objects.SystemData.State)(sourceData, "State", LocalizedCollection(Of Objects.SystemData.State)(language), language)
+        LoadData(Of Objects.SystemData.RelationshipType)(sourceData, "RelationshipType", RelationshipTypes(language), language)
+        LoadData(Of Objects.SystemData.State)(sourceData, "State", States(language), language)
     End Sub
 
     ''' <summary>
