@@ -264,6 +264,31 @@ Public Class StaticDataTests
         Assert.Equal({1}, found.Select(Function(x) x.UIConfigCSLPackageTypeOverrideId).ToArray())
     End Sub
 
+    <Fact>
+    Public Sub SubmitData_ListsStatesAndLobsOfACompany()
+        Dim ds = EmptyTables(Function(d) New SubmitData(d, 1))
+        AddRow(ds, "State", "state_id", 16, "state", "OH")
+        AddRow(ds, "State", "state_id", 17, "state", "IN")
+        AddRow(ds, "CompanyState", "companystate_id", 1, "company_id", 1, "state_id", 16, "active", True)
+        AddRow(ds, "Lob", "lob_id", 2, "lobname", "Auto")
+        AddRow(ds, "Lob", "lob_id", 3, "lobname", "Home")
+        AddRow(ds, "CompanyStateLob", "companystatelob_id", 7, "company_id", 1, "state_id", 16, "lob_id", 2)
+        Dim submit = Build(ds, Function(d) New SubmitData(d, 1))
+
+        Assert.Equal({16}, submit.States(1).Select(Function(x) x.StateId).ToArray())
+        Assert.Equal({2}, submit.Lobs(1, 16).Select(Function(x) x.LobId).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub SystemSettings_ReadsTypedValuesWithDefaults()
+        Dim ds As New DataSet
+        AddRow(ds, "Settings", "parent_path", "Policy", "value_name", "MaxDays", "value_data", "30")
+        Dim data = Build(ds, Function(d) New SystemSettingsData(d))
+
+        Assert.Equal(30, data.Settings.SystemSettingInteger("Policy", "MaxDays"))
+        Assert.Equal(5, data.Settings.SystemSettingInteger("Policy", "MinDays", 5))
+    End Sub
+
 #End Region
 
 #Region " J32 configuration filter "
