@@ -74,7 +74,7 @@ Partial Public Class SystemData
     ' Tables beginning with B.
     LoadData(Of BankAccountType)(sourceData, "BankAccountType", BankAccountTypes, Nothing)
     LoadData(Of BaseFormCategoryType)(sourceData, "BaseFormCategoryType", BaseFormCategoryTypes, Nothing)
-    LoadData(Of BaseValidationTypeLevel)(sourceData, "BaseValidationTypeLevel", BaseValidationTypeLevels, Nothing)
+    LoadData(Of Objects.SystemData.BaseValidationTypeLevel)(sourceData, "BaseValidationTypeLevel", BaseValidationTypeLevels, Nothing)
     LoadData(Of BenefitOffsetCode)(sourceData, "BenefitOffsetCode", BenefitOffsetCodes, Nothing)
     LoadData(Of BenefitPaymentToType)(sourceData, "BenefitPaymentToType", BenefitPaymentToTypes, Nothing)
     ' The type is qualified because BillingInformationSettings is also the name of the target
@@ -195,10 +195,10 @@ Partial Public Class SystemData
     ' The type is qualified because Company, a singular name, is also the member that receives
     ' these rows.
     LoadData(Of Objects.SystemData.Company)(sourceData, "Company", Company, Nothing)
-    LoadData(Of CompanyLOB)(sourceData, "CompanyLOB", CompanyLOBs, Nothing)
+    LoadData(Of Objects.SystemData.CompanyLOB)(sourceData, "CompanyLOB", CompanyLOBs, Nothing)
     ' CompanyStatelobs binds to the member of that name in any letter casing, since Visual Basic
     ' identifiers ignore case. The table read is "CompanyStateLOB".
-    LoadData(Of CompanyStateLOB)(sourceData, "CompanyStateLOB", CompanyStatelobs, Nothing)
+    LoadData(Of Objects.SystemData.CompanyStateLOB)(sourceData, "CompanyStateLOB", CompanyStatelobs, Nothing)
     LoadData(Of CompanyState)(sourceData, "CompanyState", CompanyStates, Nothing)
     LoadData(Of ComparativeRaterType)(sourceData, "ComparativeRaterType", ComparativeRaterTypes, Nothing)
     LoadData(Of ConnectionType)(sourceData, "ConnectionType", ConnectionTypes, Nothing)
@@ -209,7 +209,7 @@ Partial Public Class SystemData
     LoadData(Of CoverageCodeControlTypeLink)(sourceData, "CoverageCodeControlTypeLink", CoverageCodeControlTypeLinks, Nothing)
     LoadData(Of CoverageExposure)(sourceData, "CoverageExposure", CoverageExposures, Nothing)
     LoadData(Of CreditCardType)(sourceData, "CreditCardType", CreditCardTypes, Nothing)
-    LoadData(Of CustomerValidationTypeLevel)(sourceData, "CustomerValidationTypeLevel", CustomerValidationTypeLevels, Nothing)
+    LoadData(Of Objects.SystemData.CustomerValidationTypeLevel)(sourceData, "CustomerValidationTypeLevel", CustomerValidationTypeLevels, Nothing)
 
     End Sub
 End Class

@@ -588,11 +588,11 @@ Partial Public Class SystemData
             If isNewBusiness Then
                 'For New Business we need to make sure that we filter with an "effective on" clause.
                 companyStateLobPromoCats = Me.PolicyPromoCategories.Filter(Function(item) item.PolicyPromoTypeId = policyPromoTypeId AndAlso
-                        item.NewEffectiveDate.Date = policyEffDate.Date AndAlso item.CompanyStateLobId = companyStateLobId)
+                        item.NewEffectiveDate.Date = policyEffDate.DateTime.Date AndAlso item.CompanyStateLobId = companyStateLobId)
             Else
                 'For change to policy we need to make sure that we filter with an "effective on or after" clause, so that we can get all
                 companyStateLobPromoCats = Me.PolicyPromoCategories.Filter(Function(item) item.PolicyPromoTypeId = policyPromoTypeId AndAlso
-                        item.NewEffectiveDate.Date <= policyEffDate.Date AndAlso item.CompanyStateLobId = companyStateLobId)
+                        item.NewEffectiveDate.Date <= policyEffDate.DateTime.Date AndAlso item.CompanyStateLobId = companyStateLobId)
             End If
 
             Return companyStateLobPromoCats

@@ -23,7 +23,7 @@ Partial Public Class SystemData
     ''' </summary>
     ''' <param name="image"></param>
     ''' <returns></returns>
-    Public ReadOnly Property StaticDataConfigurationTypeExclusionVersions(image As Policy.Image) As InsCollection(Of StaticDataConfigurationTypeExclusionVersion)
+    Public ReadOnly Property StaticDataConfigurationTypeExclusionVersions(image As Diamond.Common.Objects.Policy.Image) As InsCollection(Of StaticDataConfigurationTypeExclusionVersion)
         Get
             ' A missing image or one without a saved version (VersionId <= 0) yields an empty
             ' collection rather than Nothing, so callers can enumerate or count the result without
@@ -66,7 +66,7 @@ Partial Public Class SystemData
     ''' get list of StaticDataConfigurationTypeExclusionVersion of a specific config type id and config level Id based on the companyStateLobId, startDate, endDate
     ''' </summary>
     ''' <returns></returns>
-    Public ReadOnly Property StaticDataConfigurationTypeExclusionVersions(staticDataConfigurationTypeId As Integer, staticDataConfigurationLevelId As Integer, image As Policy.Image) As InsCollection(Of StaticDataConfigurationTypeExclusionVersion)
+    Public ReadOnly Property StaticDataConfigurationTypeExclusionVersions(staticDataConfigurationTypeId As Integer, staticDataConfigurationLevelId As Integer, image As Diamond.Common.Objects.Policy.Image) As InsCollection(Of StaticDataConfigurationTypeExclusionVersion)
         Get
             ' This is the same guard and package-part rule as the Image overload without type and
             ' level. Keep the three image-based overloads in step so that they resolve the same
@@ -86,7 +86,7 @@ Partial Public Class SystemData
     ''' get list of StaticDataConfigurationTypeExclusionVersion of a specific config type id and config level Id based on the companyStateLobId, startDate, endDate
     ''' </summary>
     ''' <returns></returns>
-    Public ReadOnly Property StaticDataConfigurationTypeExclusionVersions(staticDataConfigurationTypeId As Integer, staticDataConfigurationLevelId As Integer, image As Policy.ReadOnlyImage) As InsCollection(Of StaticDataConfigurationTypeExclusionVersion)
+    Public ReadOnly Property StaticDataConfigurationTypeExclusionVersions(staticDataConfigurationTypeId As Integer, staticDataConfigurationLevelId As Integer, image As Diamond.Common.Objects.Policy.ReadOnlyImage) As InsCollection(Of StaticDataConfigurationTypeExclusionVersion)
         Get
             ' This ReadOnlyImage overload repeats the Image overload exactly. A change to how the
             ' company/state/LOB is chosen has to be made in both.

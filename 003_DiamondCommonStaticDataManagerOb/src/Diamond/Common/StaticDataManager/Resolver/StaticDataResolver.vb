@@ -38,7 +38,7 @@ Namespace Global.Diamond.Common.StaticDataManager.Resolver
 
             ' The XmlDocument overload converts to an XDocument, resolves that, and converts the
             ' result back.
-            Return Resolve(xmlDoc.ToXDocument(), config, systemData, versionDatas).ToXmlDocument()
+            Return ToXmlDocument(Resolve(ToXDocument(xmlDoc), config, systemData, versionDatas))
         End Function
 
         ''' <summary>
