@@ -399,7 +399,7 @@ Public Class StaticDataTests
         recent.LastDateTimeAccessed = Date.UtcNow.AddHours(1)
         Dim items As New Diamond.Common.Objects.InsCollection(Of VersionData) From {idle, recent}
 
-        Utility.PurgeExpiredVersionData(items, True)
+        Diamond.Common.StaticDataManager.Utility.PurgeExpiredVersionData(items, True)
 
         Assert.Equal({recent}, items.ToArray())
     End Sub
