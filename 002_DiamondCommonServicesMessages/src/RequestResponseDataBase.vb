@@ -135,7 +135,7 @@ Public Class RequestResponseDataBase
 
     <EditorBrowsable(EditorBrowsableState.Never)>
     Public Shadows Function MakeCopy(Optional ByVal retType As Type = Nothing) As Object
-        Return MyBase.MakeCopy(retType)
+        Return MyBase.CopyObjectByType(retType)
     End Function
 
     <EditorBrowsable(EditorBrowsableState.Never)>
