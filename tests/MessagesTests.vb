@@ -1,0 +1,71 @@
+Imports System.IO
+Imports System.Runtime.Serialization
+Imports System.ServiceModel
+Imports System.ServiceModel.Description
+Imports Diamond.Common.Objects
+Imports Diamond.Common.Services.Interfaces
+Imports Msg = Diamond.Common.Services.Messages
+
+''' <summary>
+''' Service messages and contracts: the wire form of a request and its response, the requests
+''' that validate themselves, the helpers inside messages and the contracts as WCF sees them.
+''' </summary>
+Public Class MessagesTests
+
+    ''' <summary>
+    ''' Writes a message to XML with the DataContractSerializer and reads it back.
+    ''' </summary>
+    Private Shared Function RoundTrip(Of T)(value As T) As T
+        Dim serializer As New DataContractSerializer(GetType(T))
+        Using stream As New MemoryStream()
+            serializer.WriteObject(stream, value)
+            stream.Position = 0
+            Return DirectCast(serializer.ReadObject(stream), T)
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub RequestAndResponseRoundTripWithBlankStringAndValidation()
+        Dim request As New Msg.AgencyAdministrationService.SaveCoveragePlan.Request()
+        request.RequestData.AgencyID = 7
+        request.RequestData.Description = "   "
+        request.DiamondValidation.AddWarning("check the plan")
+
+        Dim sent = RoundTrip(request)
+        Assert.Equal(7, sent.RequestData.AgencyID)
+        Assert.Equal("", sent.RequestData.Description)
+        Assert.Equal("check the plan", sent.DiamondValidation.ValidationItems.Single().Message)
+
+        Dim response As New Msg.AgencyAdministrationService.SaveCoveragePlan.Response()
+        response.ResponseData.OperationSuccessful = True
+        response.ProcessTime = 12
+        response.DiamondValidation.AddError("plan exists")
+
+        Dim back = RoundTrip(response)
+        Assert.True(back.ResponseData.OperationSuccessful)
+        Assert.Equal(12L, back.ProcessTime)
+        Assert.Equal("plan exists", back.DiamondValidation.ValidationItems.Single().Message)
+    End Sub
+
+    <Fact>
+    Public Sub PolicyPurgeByPercentRefusesZeroAndAcceptsFifty()
+        Dim request As New Msg.SupportService.PolicyPurgeByPercent.Request()
+        request.RequestData.ActionTypeId = Msg.SupportService.PolicyPurge.ActionType.Evaluate
+
+        request.RequestData.Percent = 0
+        Assert.False(request.Validate())
+        Assert.Equal(1, request.DiamondValidation.ValidationItems.Count)
+
+        request.RequestData.Percent = 50
+        Assert.True(request.Validate())
+        Assert.Equal(0, request.DiamondValidation.ValidationItems.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ContractsDescribeTheirOperations()
+        Dim contract = ContractDescription.GetContract(GetType(ISupportService))
+        Assert.Contains(contract.Operations, Function(o) o.Name = "PolicyPurgeByPercent" AndAlso o.BeginMethod IsNot Nothing)
+        Assert.DoesNotContain(contract.Operations, Function(o) o.Name = "Dispose")
+    End Sub
+
+End Class
