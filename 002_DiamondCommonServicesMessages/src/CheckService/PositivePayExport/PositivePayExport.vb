@@ -12,7 +12,7 @@ Namespace CheckService.PositivePayExport
 	''' KnownType registers the element types of the two check collections with the serializer.
 	''' </summary>
 	<DataContract()>
-	<KnownType(GetType(Checks.Checks))>
+	<KnownType(GetType(Diamond.Common.Objects.Checks.Checks))>
 	<KnownType(GetType(CheckInfo))>
 	Public Class RequestData
 		Inherits RequestDataBase
@@ -31,7 +31,7 @@ Namespace CheckService.PositivePayExport
 		''' omitted one stays Nothing.
 		''' </summary>
 		<DataMember(Name:="ChecksArray", EmitDefaultValue:=False)>
-		Private m_ChecksArray As InsCollection(Of Checks.Checks)
+		Private m_ChecksArray As InsCollection(Of Diamond.Common.Objects.Checks.Checks)
 
 		<DataMember(Name:="CheckInfoArray", EmitDefaultValue:=False)>
 		Private m_CheckInfoArray As InsCollection(Of CheckInfo)
@@ -70,11 +70,11 @@ Namespace CheckService.PositivePayExport
 			End Set
 		End Property
 
-		Public Property ChecksArray As InsCollection(Of Checks.Checks)
+		Public Property ChecksArray As InsCollection(Of Diamond.Common.Objects.Checks.Checks)
 			Get
 				Return Me.m_ChecksArray
 			End Get
-			Set(value As InsCollection(Of Checks.Checks))
+			Set(value As InsCollection(Of Diamond.Common.Objects.Checks.Checks))
 				Me.m_ChecksArray = value
 			End Set
 		End Property

@@ -9,15 +9,15 @@ Imports Diamond.Common.Objects.Checks
 Namespace CheckService.PostChecks
 
 	''' <summary>
-	''' KnownType registers Checks.Checks with the serializer for ChecksArray.
+	''' KnownType registers Diamond.Common.Objects.Checks.Checks with the serializer for ChecksArray.
 	''' </summary>
 	<DataContract()>
-	<KnownType(GetType(Checks.Checks))>
+	<KnownType(GetType(Diamond.Common.Objects.Checks.Checks))>
 	Public Class RequestData
 		Inherits RequestDataBase
 
 		<DataMember(Name:="ChecksArray", EmitDefaultValue:=False)>
-		Private m_ChecksArray As InsCollection(Of Checks.Checks)
+		Private m_ChecksArray As InsCollection(Of Diamond.Common.Objects.Checks.Checks)
 
 		''' <summary>
 		''' An enum value of 0 is not sent, and the receiver reads 0 back.
@@ -32,15 +32,15 @@ Namespace CheckService.PostChecks
 		''' Creates an empty collection on first read, so callers can Add without a null check;
 		''' setting Nothing only lasts until the next read.
 		''' </summary>
-		Public Property ChecksArray As InsCollection(Of Checks.Checks)
+		Public Property ChecksArray As InsCollection(Of Diamond.Common.Objects.Checks.Checks)
 			Get
 				If (Me.m_ChecksArray Is Nothing) Then
-					Me.m_ChecksArray = New InsCollection(Of Checks.Checks)()
+					Me.m_ChecksArray = New InsCollection(Of Diamond.Common.Objects.Checks.Checks)()
 				End If
 
 				Return Me.m_ChecksArray
 			End Get
-			Set(value As InsCollection(Of Checks.Checks))
+			Set(value As InsCollection(Of Diamond.Common.Objects.Checks.Checks))
 				Me.m_ChecksArray = value
 			End Set
 		End Property

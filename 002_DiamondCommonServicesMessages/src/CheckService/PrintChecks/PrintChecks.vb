@@ -9,28 +9,28 @@ Imports Diamond.Common.Objects.Checks
 Namespace CheckService.PrintChecks
 
 	''' <summary>
-	''' KnownType registers Checks.Checks with the serializer for ChecksArray.
+	''' KnownType registers Diamond.Common.Objects.Checks.Checks with the serializer for ChecksArray.
 	''' </summary>
 	<DataContract()>
-	<KnownType(GetType(Checks.Checks))>
+	<KnownType(GetType(Diamond.Common.Objects.Checks.Checks))>
 	Public Class RequestData
 		Inherits RequestDataBase
 
 		<DataMember(Name:="ChecksArray", EmitDefaultValue:=False)>
-		Private m_ChecksArray As InsCollection(Of Checks.Checks)
+		Private m_ChecksArray As InsCollection(Of Diamond.Common.Objects.Checks.Checks)
 
-		Public Property ChecksArray As InsCollection(Of Checks.Checks)
+		Public Property ChecksArray As InsCollection(Of Diamond.Common.Objects.Checks.Checks)
 			Get
 				' Lazily creates an empty collection so the property never returns Nothing. A
 				' collection never read and never set stays Nothing and is left out of the
 				' message.
 				If (Me.m_ChecksArray Is Nothing) Then
-					Me.m_ChecksArray = New InsCollection(Of Checks.Checks)()
+					Me.m_ChecksArray = New InsCollection(Of Diamond.Common.Objects.Checks.Checks)()
 				End If
 
 				Return Me.m_ChecksArray
 			End Get
-			Set(value As InsCollection(Of Checks.Checks))
+			Set(value As InsCollection(Of Diamond.Common.Objects.Checks.Checks))
 				Me.m_ChecksArray = value
 			End Set
 		End Property

@@ -9,10 +9,10 @@ Imports Diamond.Common.Objects.Checks
 Namespace CheckService.RemoveChecks
 
 	''' <summary>
-	''' KnownType registers Checks.Checks with the serializer for ChecksArray.
+	''' KnownType registers Diamond.Common.Objects.Checks.Checks with the serializer for ChecksArray.
 	''' </summary>
 	<DataContract()>
-	<KnownType(GetType(Checks.Checks))>
+	<KnownType(GetType(Diamond.Common.Objects.Checks.Checks))>
 	Public Class RequestData
 		Inherits RequestDataBase
 
@@ -23,7 +23,7 @@ Namespace CheckService.RemoveChecks
 		Private m_CheckType As CheckType
 
 		<DataMember(Name:="ChecksArray", EmitDefaultValue:=False)>
-		Private m_ChecksArray As InsCollection(Of Checks.Checks)
+		Private m_ChecksArray As InsCollection(Of Diamond.Common.Objects.Checks.Checks)
 
 		Public Property CheckType As CheckType
 			Get
@@ -34,17 +34,17 @@ Namespace CheckService.RemoveChecks
 			End Set
 		End Property
 
-		Public Property ChecksArray As InsCollection(Of Checks.Checks)
+		Public Property ChecksArray As InsCollection(Of Diamond.Common.Objects.Checks.Checks)
 			Get
 				' Created on first read, so an omitted collection arrives as Nothing in the field
 				' but reads as empty through the property.
 				If (Me.m_ChecksArray Is Nothing) Then
-					Me.m_ChecksArray = New InsCollection(Of Checks.Checks)()
+					Me.m_ChecksArray = New InsCollection(Of Diamond.Common.Objects.Checks.Checks)()
 				End If
 
 				Return Me.m_ChecksArray
 			End Get
-			Set(value As InsCollection(Of Checks.Checks))
+			Set(value As InsCollection(Of Diamond.Common.Objects.Checks.Checks))
 				Me.m_ChecksArray = value
 			End Set
 		End Property

@@ -9,12 +9,12 @@ Imports Diamond.Common.Objects.Checks
 Namespace CheckService.RenumberChecks
 
 	<DataContract()>
-	<KnownType(GetType(Checks.Checks))>
+	<KnownType(GetType(Diamond.Common.Objects.Checks.Checks))>
 	Public Class RequestData
 		Inherits RequestDataBase
 
 		<DataMember(Name:="ChecksArray", EmitDefaultValue:=False)>
-		Private m_ChecksArray As InsCollection(Of Checks.Checks)
+		Private m_ChecksArray As InsCollection(Of Diamond.Common.Objects.Checks.Checks)
 
 		<DataMember(Name:="CheckType", EmitDefaultValue:=False)>
 		Private m_CheckType As CheckType
@@ -22,16 +22,16 @@ Namespace CheckService.RenumberChecks
 		<DataMember(Name:="StartNumber", EmitDefaultValue:=False)>
 		Private m_StartNumber As String = String.Empty
 
-		Public Property ChecksArray As InsCollection(Of Checks.Checks)
+		Public Property ChecksArray As InsCollection(Of Diamond.Common.Objects.Checks.Checks)
 			Get
 				' Created on first read so the property never returns Nothing.
 				If (Me.m_ChecksArray Is Nothing) Then
-					Me.m_ChecksArray = New InsCollection(Of Checks.Checks)()
+					Me.m_ChecksArray = New InsCollection(Of Diamond.Common.Objects.Checks.Checks)()
 				End If
 
 				Return Me.m_ChecksArray
 			End Get
-			Set(value As InsCollection(Of Checks.Checks))
+			Set(value As InsCollection(Of Diamond.Common.Objects.Checks.Checks))
 				Me.m_ChecksArray = value
 			End Set
 		End Property

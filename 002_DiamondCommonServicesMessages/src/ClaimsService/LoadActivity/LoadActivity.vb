@@ -306,7 +306,7 @@ Namespace ClaimsService.LoadActivity
     ''' </summary>
     <MessageContract(WrapperName:="LoadActivity.Request")>
     Public Class Request
-        Inherits Common.RequestBase(Of RequestData)
+        Inherits RequestBase(Of RequestData)
     End Class
 
     ''' <summary>
@@ -314,7 +314,7 @@ Namespace ClaimsService.LoadActivity
     ''' </summary>
     <MessageContract(WrapperName:="LoadActivity.Response")>
     Public Class Response
-        Inherits Common.ResponseBase(Of ResponseData)
+        Inherits ResponseBase(Of ResponseData)
     End Class
 
 End Namespace

@@ -104,7 +104,7 @@ Namespace ClaimsService.LoadClaimFirmAttorney
     ''' </summary>
     <MessageContract(WrapperName:="LoadClaimFirmAttorney.Request")>
     Public Class Request
-        Inherits Common.RequestBase(Of RequestData)
+        Inherits RequestBase(Of RequestData)
     End Class
 
     ''' <summary>
@@ -112,7 +112,7 @@ Namespace ClaimsService.LoadClaimFirmAttorney
     ''' </summary>
     <MessageContract(WrapperName:="LoadClaimFirmAttorney.Response")>
     Public Class Response
-        Inherits Common.ResponseBase(Of ResponseData)
+        Inherits ResponseBase(Of ResponseData)
     End Class
 
 End Namespace

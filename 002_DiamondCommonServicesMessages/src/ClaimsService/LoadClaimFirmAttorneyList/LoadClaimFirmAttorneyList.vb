@@ -111,7 +111,7 @@ Namespace ClaimsService.LoadClaimFirmAttorneyList
     ''' </summary>
     <MessageContract(WrapperName:="LoadClaimFirmAttorneyList.Request")>
     Public Class Request
-        Inherits Common.RequestBase(Of RequestData)
+        Inherits RequestBase(Of RequestData)
     End Class
 
     ''' <summary>
@@ -119,7 +119,7 @@ Namespace ClaimsService.LoadClaimFirmAttorneyList
     ''' </summary>
     <MessageContract(WrapperName:="LoadClaimFirmAttorneyList.Response")>
     Public Class Response
-        Inherits Common.ResponseBase(Of ResponseData)
+        Inherits ResponseBase(Of ResponseData)
     End Class
 
 End Namespace

@@ -90,7 +90,7 @@ Namespace ClaimsService.LoadClaimFirmInfo
     ''' </summary>
     <MessageContract(WrapperName:="LoadClaimFirmInfo.Request")>
     Public Class Request
-        Inherits Common.RequestBase(Of RequestData)
+        Inherits RequestBase(Of RequestData)
     End Class
 
     ''' <summary>
@@ -98,7 +98,7 @@ Namespace ClaimsService.LoadClaimFirmInfo
     ''' </summary>
     <MessageContract(WrapperName:="LoadClaimFirmInfo.Response")>
     Public Class Response
-        Inherits Common.ResponseBase(Of ResponseData)
+        Inherits ResponseBase(Of ResponseData)
     End Class
 
 End Namespace

@@ -98,7 +98,7 @@ Namespace ClaimsService.LoadClaimFirmList
     ''' </summary>
     <MessageContract(WrapperName:="LoadClaimFirmList.Request")>
     Public Class Request
-        Inherits Common.RequestBase(Of RequestData)
+        Inherits RequestBase(Of RequestData)
     End Class
 
     ''' <summary>
@@ -106,7 +106,7 @@ Namespace ClaimsService.LoadClaimFirmList
     ''' </summary>
     <MessageContract(WrapperName:="LoadClaimFirmList.Response")>
     Public Class Response
-        Inherits Common.ResponseBase(Of ResponseData)
+        Inherits ResponseBase(Of ResponseData)
     End Class
 
 End Namespace

@@ -87,7 +87,7 @@ Namespace ClaimsService.LoadClaimPersonnelDisplay
     ''' </summary>
     <MessageContract(WrapperName:="LoadClaimPersonnelDisplay.Request")>
     Public Class Request
-        Inherits Common.RequestBase(Of RequestData)
+        Inherits RequestBase(Of RequestData)
     End Class
 
     ''' <summary>
@@ -95,7 +95,7 @@ Namespace ClaimsService.LoadClaimPersonnelDisplay
     ''' </summary>
     <MessageContract(WrapperName:="LoadClaimPersonnelDisplay.Response")>
     Public Class Response
-        Inherits Common.ResponseBase(Of ResponseData)
+        Inherits ResponseBase(Of ResponseData)
     End Class
 
 End Namespace

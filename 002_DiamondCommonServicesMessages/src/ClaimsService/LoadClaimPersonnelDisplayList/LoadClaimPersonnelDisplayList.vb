@@ -61,7 +61,7 @@ Namespace ClaimsService.LoadClaimPersonnelDisplayList
     ''' </summary>
     <MessageContract(WrapperName:="LoadClaimPersonnelDisplayList.Request")>
     Public Class Request
-        Inherits Common.RequestBase(Of RequestData)
+        Inherits RequestBase(Of RequestData)
     End Class
 
     ''' <summary>
@@ -69,7 +69,7 @@ Namespace ClaimsService.LoadClaimPersonnelDisplayList
     ''' </summary>
     <MessageContract(WrapperName:="LoadClaimPersonnelDisplayList.Response")>
     Public Class Response
-        Inherits Common.ResponseBase(Of ResponseData)
+        Inherits ResponseBase(Of ResponseData)
     End Class
 
 End Namespace

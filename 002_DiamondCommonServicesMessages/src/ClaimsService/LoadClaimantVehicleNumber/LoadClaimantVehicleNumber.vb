@@ -113,7 +113,7 @@ Namespace ClaimsService.LoadClaimantVehicleNumber
     ''' </summary>
     <MessageContract(WrapperName:="LoadClaimantVehicleNumber.Request")>
     Public Class Request
-        Inherits Common.RequestBase(Of RequestData)
+        Inherits RequestBase(Of RequestData)
     End Class
 
     ''' <summary>
@@ -121,7 +121,7 @@ Namespace ClaimsService.LoadClaimantVehicleNumber
     ''' </summary>
     <MessageContract(WrapperName:="LoadClaimantVehicleNumber.Response")>
     Public Class Response
-        Inherits Common.ResponseBase(Of ResponseData)
+        Inherits ResponseBase(Of ResponseData)
     End Class
 
 End Namespace

@@ -296,12 +296,12 @@ Namespace ClaimsService.LoadCloseClaimSummary
 
     <System.ServiceModel.MessageContract(WrapperName:="LoadCloseClaimSummary.Request")>
     Public Class Request
-        Inherits Common.RequestBase(Of RequestData)
+        Inherits RequestBase(Of RequestData)
     End Class
 
     <System.ServiceModel.MessageContract(WrapperName:="LoadCloseClaimSummary.Response")>
     Public Class Response
-        Inherits Common.ResponseBase(Of ResponseData)
+        Inherits ResponseBase(Of ResponseData)
     End Class
 
 End Namespace

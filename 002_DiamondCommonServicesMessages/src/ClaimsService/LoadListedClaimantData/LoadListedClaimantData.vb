@@ -103,7 +103,7 @@ Namespace ClaimsService.LoadListedClaimantData
     ''' </summary>
     <MessageContract(WrapperName:="LoadListedClaimantData.Request")>
     Public Class Request
-        Inherits Common.RequestBase(Of RequestData)
+        Inherits RequestBase(Of RequestData)
     End Class
 
     ''' <summary>
@@ -111,7 +111,7 @@ Namespace ClaimsService.LoadListedClaimantData
     ''' </summary>
     <MessageContract(WrapperName:="LoadListedClaimantData.Response")>
     Public Class Response
-        Inherits Common.ResponseBase(Of ResponseData)
+        Inherits ResponseBase(Of ResponseData)
     End Class
 
 End Namespace

@@ -128,7 +128,7 @@ Namespace ClaimsService.LoadRentalCoverage
     ''' </summary>
     <MessageContract(WrapperName:="LoadRentalCoverage.Request")>
     Public Class Request
-        Inherits Common.RequestBase(Of RequestData)
+        Inherits RequestBase(Of RequestData)
     End Class
 
     ''' <summary>
@@ -136,7 +136,7 @@ Namespace ClaimsService.LoadRentalCoverage
     ''' </summary>
     <MessageContract(WrapperName:="LoadRentalCoverage.Response")>
     Public Class Response
-        Inherits Common.ResponseBase(Of ResponseData)
+        Inherits ResponseBase(Of ResponseData)
     End Class
 
 End Namespace

@@ -82,12 +82,12 @@ Namespace ClaimsService.LoadRepairShopDetails
 
     <System.ServiceModel.MessageContract(WrapperName:="LoadRepairShopDetails.Request")>
     Public Class Request
-        Inherits Common.RequestBase(Of RequestData)
+        Inherits RequestBase(Of RequestData)
     End Class
 
     <System.ServiceModel.MessageContract(WrapperName:="LoadRepairShopDetails.Response")>
     Public Class Response
-        Inherits Common.ResponseBase(Of ResponseData)
+        Inherits ResponseBase(Of ResponseData)
     End Class
 
 End Namespace
