@@ -219,9 +219,12 @@ Namespace Global.Diamond.Common.StaticDataManager.SupportObjects.SystemSettingsD
                 ' Errors raised during the validation check or the message box are ignored, so the
                 ' caller still gets the default.
                 On Error Resume Next
-                ' A warning needs both "Validate System Settings" and "DataFill" to be true.
-                ' AndAlso skips the DataFill lookup when validation is off.
-                If Me.SystemSettingBool("Diamond", "Validate System Settings") AndAlso Me.SystemSettingBool("Diamond", "DataFill") Then
+                ' A warning needs both "Validate System Settings" and "DataFill" to be true. They
+                ' are read from the dictionary directly: reading them through SystemSettingBool
+                ' would come back here, without end, whenever one of them is missing.
+                Dim validateSettings = Me.DictionarySearch("Diamond", "Validate System Settings")
+                Dim dataFill = Me.DictionarySearch("Diamond", "DataFill")
+                If validateSettings IsNot Nothing AndAlso Me.IsTrue(validateSettings.ValueData) AndAlso dataFill IsNot Nothing AndAlso Me.IsTrue(dataFill.ValueData) Then
 
                     'show the message box only in interactive mode.
                     If Environment.UserInteractive Then 'prevents windows services from locking on this message (pop-up)
