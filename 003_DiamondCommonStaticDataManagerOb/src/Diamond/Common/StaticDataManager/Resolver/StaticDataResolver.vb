@@ -68,11 +68,13 @@ Namespace Global.Diamond.Common.StaticDataManager.Resolver
         Protected Sub ProcessItemsSystem(doc As XDocument, config As Objects.ResolverConfig, _
                                          systemData As SystemData, ns As XNamespace)
             Try
-                ' TryCast gives Nothing when the class cannot be cast; ResolveNonStaticData then
-                ' returns at once, so user and claim personnel items are skipped silently.
-                Dim services As IStaticDataResolverSupport = TryCast(_Shared.CreateClassDynamically( _
-                                                    "Diamond.Common.Services", "StaticDataResolverSupport"), _
-                                                    IStaticDataResolverSupport)
+                ' The services support class is loaded by name only when there are user or claim
+                ' personnel items to resolve. TryCast gives Nothing when the class cannot be cast;
+                ' ResolveNonStaticData then returns at once, so those items are skipped silently.
+                Dim services As IStaticDataResolverSupport = Nothing
+                If config.LookupItems(Objects.ManagerType.NotAssigned).Count > 0 Then
+                    services = TryCast(_Shared.CreateClassDynamically("Diamond.Common.Services", "StaticDataResolverSupport"), IStaticDataResolverSupport)
+                End If
 
                 ' Process items that come from Diamond users and claim personnel
                 For Each item In config.LookupItems(Objects.ManagerType.NotAssigned)
