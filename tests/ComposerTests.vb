@@ -85,6 +85,15 @@ Public Class ComposerTests
     End Sub
 
     <Fact>
+    Public Sub CheckedOutItemsListOtherUsersHold()
+        Dim form As New Forms() With {.FormId = 3, .CheckedOutUsersId = 5, .IsCheckedOut = True}
+        Assert.Equal(0, form.CreateCheckedOutItemsTable(5).Rows.Count)
+        Dim held As DataRow = form.CreateCheckedOutItemsTable(6).Rows.Cast(Of DataRow).Single()
+        Assert.Equal(5, held("users_id"))
+        Assert.Equal(3, held("component_id"))
+    End Sub
+
+    <Fact>
     Public Sub CompareFormsGivesChangeRecords()
         Dim older As New Forms() With {.FormId = 3, .FormNumber = "B-1"}
         Dim newer As New Forms() With {.FormId = 3, .FormNumber = "B-2"}
@@ -102,6 +111,20 @@ Public Class ComposerTests
     Public Sub CompareNewFormIsCreation()
         Dim changes = New Forms() With {.FormId = 3}.Compare(Nothing)
         Assert.Equal("Created", changes.Single().NewValue)
+    End Sub
+
+    <Fact>
+    Public Sub MergeEntryRecordsCompareText()
+        Dim changes = New Forms() With {.FormId = 3, .FormNumber = "B-2"}.Compare(New Forms() With {.FormId = 3, .FormNumber = "B-1"})
+        Dim entry As New RevisionLogEntry() With {.CheckInComment = "renumber", .RevisionLogId = 4}
+
+        Dim merged = entry.AddMergeRevisionEntry(New ComponentCanMergeToVersion("Version 2", 12, "Form", 3, 1, "B-2") With {.ChangesBetweenVersions = changes})
+
+        Assert.Same(merged, entry.MergeEntries.Single())
+        Assert.Equal(12, merged.ProductTypeVersionId)
+        Assert.Equal(0, merged.RevisionLogId)
+        Assert.Equal("renumber", merged.CheckInComment)
+        Assert.Contains("Form number has been changed to B-2", merged.CompareChanges)
     End Sub
 
     <Fact>
@@ -141,8 +164,9 @@ Public Class ComposerTests
     <Fact>
     Public Sub AddNewRowAndDeleteRowToggleStatus()
         Dim types As New CodeTypes()
-        Dim row As DataRow = types.AddNewRow(2, 9, defaultTypeKey:=False)
+        Dim row As DataRow = types.AddNewRow(2, 9)
         Assert.Equal(-5, row("workspace_key"))
+        Assert.Equal("-5", row("type_code"))
         TypeDefinitionBase.DeleteRow(row)
         Assert.Equal(CInt(Diamond.Common.Enums.StatusCode.Deleted), CInt(row("statuscode_id")))
     End Sub

@@ -106,6 +106,11 @@ Namespace Global.Diamond.Common.Services.Proxies
 					' GetMethod returns Nothing when the name is not found and throws if the name
 					' is overloaded.
 					Dim mi As System.Reflection.MethodInfo = obj.GetType.GetMethod(methodName)
+					' A channel's own type need not show the contract's methods (under Mono it is an
+					' IClientChannel proxy), so the method is then taken from the proxy's contract.
+					If mi Is Nothing AndAlso TypeOf obj Is IClientChannel Then
+						mi = (From contract In Me.GetType.GetInterfaces Where contract.IsInstanceOfType(obj) Select contract.GetMethod(methodName)).FirstOrDefault(Function(m) m IsNot Nothing)
+					End If
 
 					' Applies process-wide to ServicePointManager on every call; values other than
 					' ssl, tls1.0, tls1.1 and tls1.2 leave the protocol unchanged.
@@ -254,11 +259,11 @@ Namespace Global.Diamond.Common.Services.Proxies
 						Dim defaultEndPointAddress As EndpointAddress = factory.Endpoint.Address
 						Try
 							Dim requestHashCode As String = String.Empty
-							If Web.HttpContext.Current IsNot Nothing AndAlso Web.HttpContext.Current.Session IsNot Nothing AndAlso ProxyUtility.AddRequestHashCodeToServiceUrl Then
+							If System.Web.HttpContext.Current IsNot Nothing AndAlso System.Web.HttpContext.Current.Session IsNot Nothing AndAlso ProxyUtility.AddRequestHashCodeToServiceUrl Then
 								' Example: "<endpoint>?id=12345-Method=UpdateWebUser"; without a
 								' session or the setting it becomes
 								' "<endpoint>?-Method=UpdateWebUser".
-								requestHashCode = "id=" + CStr(Web.HttpContext.Current.Request.GetHashCode)
+								requestHashCode = "id=" + CStr(System.Web.HttpContext.Current.Request.GetHashCode)
 							End If
 							'Send the method name on the Uri, it will increase visibility on the server side when logging requests from Fiddler.
 							factory.Endpoint.Address = New EndpointAddress(String.Format("{0}?{1}-Method={2}", defaultEndPointAddress.Uri.ToString, requestHashCode, methodName))
