@@ -7,7 +7,7 @@ Namespace AdministrationService.GetAgencyBalance
 #Region  "Request/Response Data"
 	<DataContract()>
 	Public Class RequestData
-		Inherits Services.Objects.RequestDataBase
+		Inherits RequestDataBase
 #Region  "Private Member Variables"
 		''' <summary>
 		''' A zero agency id is not written and arrives as zero.
@@ -48,7 +48,7 @@ Namespace AdministrationService.GetAgencyBalance
 
 	<DataContract()>
 	Public Class ResponseData
-		Inherits Services.Objects.ResponseDataBase
+		Inherits ResponseDataBase
 
 #Region  "Private Member Variables"
 		''' <summary>
@@ -109,13 +109,13 @@ Namespace AdministrationService.GetAgencyBalance
 	''' </summary>
 	<MessageContract(WrapperName:="GetAgencyBalance.Request")> _
 	Public Class Request
-		Inherits Services.Objects.RequestBase(Of RequestData)
+		Inherits RequestBase(Of RequestData)
 	End Class
 	''' <summary>
 	''' This class holds the Response Message for the GetAgencyBalance API Service.
 	''' </summary>
 	<MessageContract(WrapperName:="GetAgencyBalance.Response")> _
 	Public Class Response
-		Inherits Services.Objects.ResponseBase(Of ResponseData)
+		Inherits ResponseBase(Of ResponseData)
 	End Class
 End Namespace

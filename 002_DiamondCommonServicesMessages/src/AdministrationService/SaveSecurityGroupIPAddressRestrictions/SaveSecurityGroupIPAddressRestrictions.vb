@@ -12,7 +12,7 @@ Namespace AdministrationService.SaveSecurityGroupIPAddressRestrictions
 	''' </summary>
 	<DataContract()> <KnownType(GetType(SecurityGroupIPAddressRestriction))>
 	Public Class RequestData
-		Inherits Services.Objects.RequestDataBase
+		Inherits RequestDataBase
 
 #Region " Exposed Methods and Functions "
 

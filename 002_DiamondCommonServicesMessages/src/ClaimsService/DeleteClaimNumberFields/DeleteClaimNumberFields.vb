@@ -8,7 +8,7 @@ Namespace ClaimsService.DeleteClaimNumberFields
     End Class
     <MessageContract(WrapperName:="DeleteClaimNumberFields.Response")>
     Public Class Response
-        Inherits Common.Services.ResponseBase(Of ResponseData)
+        Inherits ResponseBase(Of ResponseData)
     End Class
     ''' <summary>
     ''' A ClaimNumberFieldId of 0 is left out of the message and arrives as 0.

@@ -19,7 +19,7 @@ Namespace ClaimsService.LoadClaimInquiry
 	<DataContract()> _
 	<KnownType(GetType(Claim))> _
 Public Class ResponseData
-	Inherits Diamond.Common.Services.ResponseDataBase
+	Inherits ResponseDataBase
 
 #Region "Member Definitions"
 

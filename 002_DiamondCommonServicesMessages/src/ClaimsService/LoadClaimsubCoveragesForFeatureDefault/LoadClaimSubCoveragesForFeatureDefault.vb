@@ -10,7 +10,7 @@ Namespace ClaimsService.LoadClaimsubCoveragesForFeatureDefault
 #Region " Request Data "
 	<DataContract()> _
 	Public Class RequestData
-		Inherits Diamond.Common.Services.RequestDataBase
+		Inherits RequestDataBase
 
 #Region "Member Definitions"
 		''' <summary>
@@ -40,7 +40,7 @@ Namespace ClaimsService.LoadClaimsubCoveragesForFeatureDefault
 	<DataContract()> _
 	<KnownType(GetType(VersionSetup))> _
 	Public Class ResponseData
-		Inherits Diamond.Common.Services.ResponseDataBase
+		Inherits ResponseDataBase
 
 #Region "Member Definitions"
 		''' <summary>

@@ -14,7 +14,7 @@ Namespace ClaimsService.LoadCompanyStateLOBs
 	''' </summary>
 	<DataContract()> _
 	Public Class RequestData
-		Inherits Diamond.Common.Services.RequestDataBase
+		Inherits RequestDataBase
 
 
 #Region "Properties"
@@ -26,7 +26,7 @@ Namespace ClaimsService.LoadCompanyStateLOBs
 	<DataContract()> _
 	<KnownType(GetType(VersionSetup))> _
 	Public Class ResponseData
-		Inherits Diamond.Common.Services.ResponseDataBase
+		Inherits ResponseDataBase
 
 
 #Region "Member Definitions"
