@@ -29,7 +29,7 @@ Public Class RequestData
 End Class
 
 <System.Runtime.Serialization.DataContract()> _
-<System.Runtime.Serialization.KnownType(GetType(Objects.DocumentItemList))> _
+<System.Runtime.Serialization.KnownType(GetType(DocumentService.DocumentItemList))> _
 Public Class ResponseData
     Inherits Diamond.Common.Services.Messages.ResponseDataBase
 
@@ -39,23 +39,23 @@ Public Class ResponseData
     ''' omitted, and the receiver's getter then yields an empty collection.
     ''' </summary>
     <System.Runtime.Serialization.DataMember(Name:="DocumentItemList", EmitDefaultValue:=False)> _
-    Private m_DocumentItemList As InsCollection(Of Objects.DocumentItemList)
+    Private m_DocumentItemList As InsCollection(Of DocumentService.DocumentItemList)
 
 #End Region
 
 
 #Region "Public Properties"
 
-    Public Property DocumentItemList() As Objects.InsCollection(Of Objects.DocumentItemList)
+    Public Property DocumentItemList() As Objects.InsCollection(Of DocumentService.DocumentItemList)
         Get
             ' Lazy creation means the getter never returns Nothing, so callers can Add without a
             ' null check.
             If m_DocumentItemList Is Nothing Then
-                m_DocumentItemList = New Objects.InsCollection(Of Objects.DocumentItemList)
+                m_DocumentItemList = New Objects.InsCollection(Of DocumentService.DocumentItemList)
             End If
             Return m_DocumentItemList
         End Get
-        Set(ByVal value As Objects.InsCollection(Of Objects.DocumentItemList))
+        Set(ByVal value As Objects.InsCollection(Of DocumentService.DocumentItemList))
             m_DocumentItemList = value
         End Set
     End Property

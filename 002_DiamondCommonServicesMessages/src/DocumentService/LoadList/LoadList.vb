@@ -58,28 +58,28 @@ Public Class ResponseData
 
 #Region "Public Properties"
 
-    Public Property Categories() As Objects.InsCollection(Of Objects.DocumentCategoryItem)
+    Public Property Categories() As Objects.InsCollection(Of DocumentService.DocumentCategoryItem)
         Get
             ' None of the three getters returns Nothing, so callers can append to Categories,
             ' Documents or SortTypeItems directly.
             If m_Categories Is Nothing Then
-                m_Categories = New Objects.InsCollection(Of Objects.DocumentCategoryItem)
+                m_Categories = New Objects.InsCollection(Of DocumentService.DocumentCategoryItem)
             End If
             Return m_Categories
         End Get
-        Set(ByVal value As Objects.InsCollection(Of Objects.DocumentCategoryItem))
+        Set(ByVal value As Objects.InsCollection(Of DocumentService.DocumentCategoryItem))
             m_Categories = value
         End Set
     End Property
 
-    Public Property Documents() As Objects.InsCollection(Of Objects.DocumentItem)
+    Public Property Documents() As Objects.InsCollection(Of DocumentService.DocumentItem)
         Get
             If m_Documents Is Nothing Then
-                m_Documents = New Objects.InsCollection(Of Objects.DocumentItem)
+                m_Documents = New Objects.InsCollection(Of DocumentService.DocumentItem)
             End If
             Return m_Documents
         End Get
-        Set(ByVal value As Objects.InsCollection(Of Objects.DocumentItem))
+        Set(ByVal value As Objects.InsCollection(Of DocumentService.DocumentItem))
             m_Documents = value
         End Set
     End Property
