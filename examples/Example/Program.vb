@@ -1,7 +1,11 @@
 ' A short example of the libraries, used as a caller would: reads a policy image saved as
-' DataContract XML, copies it, changes the copy and writes it back as XML and JSON.
+' DataContract XML, copies it, changes the copy and writes it back as XML and JSON; looks up
+' a marital status in system data read from a DataSet's XML; and signs on through the login
+' service's proxy, in process.
 Imports System.IO
 Imports Diamond.Common.Objects
+Imports Diamond.Common.Services.Messages
+Imports Diamond.Common.Services.Proxies
 
 Module Program
 
@@ -34,6 +38,24 @@ Module Program
         copy.DumpToFile(outName & ".xml")
         File.WriteAllText(outName & ".json", copy.ToJSON())
         Console.WriteLine("Copy written to    " & outName & ".xml and .json")
+
+        Dim staticDataFile As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "SampleSystemData.xml")
+        Dim systemData As Diamond.Common.StaticDataManager.SystemData
+        Try
+            Dim ds As New Data.DataSet
+            ds.ReadXml(staticDataFile)
+            systemData = New Diamond.Common.StaticDataManager.SystemData(ds, 0, 1)
+        Catch ex As Exception
+            Console.Error.WriteLine("Example: cannot read system data from " & staticDataFile & ": " & ex.Message)
+            Return 1
+        End Try
+        Console.WriteLine("Marital status 2:  " & systemData.GetMaritalStatus(2).Description)
+
+        Dim login As New LoginService.GetDiamTokenForUsernamePassword.Request
+        login.RequestData.LoginName = "example"
+        login.RequestData.Password = "example"
+        Dim answer = New LoginServiceProxy().GetDiamTokenForUsernamePassword(login)
+        Console.WriteLine("Login service:     user id " & answer.ResponseData.DiamondSecurityToken.DiamUserId)
         Return 0
     End Function
 
