@@ -20,7 +20,7 @@ Namespace AdministrationService.LoadAgencyGroupSetup
 	''' KnownType lets AgencyGroup items in the collection be serialized.
 	''' </summary>
 	<DataContract()>
-	<KnownType(GetType(AgencyGroup))>
+	<KnownType(GetType(Global.Diamond.Common.Objects.Policy.Agency.AgencyGroup))>
 	Public Class ResponseData
 
 		Inherits ResponseDataBase
@@ -31,12 +31,12 @@ Namespace AdministrationService.LoadAgencyGroupSetup
 		''' and arrives as Nothing.
 		''' </summary>
 		<DataMember(Name:="LoadAgencyGroupSetup", EmitDefaultValue:=False)>
-		Private m_AgencyGroupsCollection As InsCollection(Of AgencyGroup)
-		Public Property LoadAgencyGroupSetup() As InsCollection(Of AgencyGroup)
+		Private m_AgencyGroupsCollection As InsCollection(Of Global.Diamond.Common.Objects.Policy.Agency.AgencyGroup)
+		Public Property LoadAgencyGroupSetup() As InsCollection(Of Global.Diamond.Common.Objects.Policy.Agency.AgencyGroup)
 			Get
 				Return m_AgencyGroupsCollection
 			End Get
-			Set(ByVal value As InsCollection(Of AgencyGroup))
+			Set(ByVal value As InsCollection(Of Global.Diamond.Common.Objects.Policy.Agency.AgencyGroup))
 				m_AgencyGroupsCollection = value
 			End Set
 		End Property

@@ -18,7 +18,7 @@ Namespace AdministrationService.LoadAgencyGroups
 
     End Class
 
-    <DataContract(), KnownType(GetType(AgencyGroup))>
+    <DataContract(), KnownType(GetType(Global.Diamond.Common.Objects.Policy.Agency.AgencyGroup))>
     Public Class ResponseData
         Inherits ResponseDataBase
 
@@ -26,7 +26,7 @@ Namespace AdministrationService.LoadAgencyGroups
         ''' Renaming either property changes the element name on the wire.
         ''' </summary>
         <DataMember(EmitDefaultValue:=False)>
-        Public Property AgencyGroups As InsCollection(Of AgencyGroup)
+        Public Property AgencyGroups As InsCollection(Of Global.Diamond.Common.Objects.Policy.Agency.AgencyGroup)
 
 
         ''' <summary>

@@ -17,7 +17,7 @@ Namespace AdministrationService.LoadAllCompany
     End Class
 
     <DataContract()>
-    <KnownType(GetType(Company))>
+    <KnownType(GetType(Global.Diamond.Common.Objects.Administration.Company))>
     Public Class ResponseData
         Inherits ResponseDataBase
 
@@ -30,13 +30,13 @@ Namespace AdministrationService.LoadAllCompany
         ''' so a received object holds Nothing here if the member was absent.
         ''' </summary>
         <DataMember(Name:="AllCompanyRecords", EmitDefaultValue:=False)>
-        Private m_AllCompanyRecords As New InsCollection(Of Company)
-        Public Property AllCompanyRecords() As InsCollection(Of Company)
+        Private m_AllCompanyRecords As New InsCollection(Of Global.Diamond.Common.Objects.Administration.Company)
+        Public Property AllCompanyRecords() As InsCollection(Of Global.Diamond.Common.Objects.Administration.Company)
             Get
                 Return m_AllCompanyRecords
             End Get
 
-            Set(ByVal value As InsCollection(Of Company))
+            Set(ByVal value As InsCollection(Of Global.Diamond.Common.Objects.Administration.Company))
                 m_AllCompanyRecords = value
             End Set
         End Property

@@ -39,7 +39,7 @@ Namespace AdministrationService.LoadAllUserTypes
 
     End Class
 
-    <DataContract(), KnownType(GetType(UserType))>
+    <DataContract(), KnownType(GetType(Global.Diamond.Common.Objects.Administration.UserType))>
     Public Class ResponseData
         Inherits ResponseDataBase
 
@@ -49,13 +49,13 @@ Namespace AdministrationService.LoadAllUserTypes
         ''' the sender's was empty.
         ''' </summary>
         <DataMember(Name:="AllUserTypesRecords", EmitDefaultValue:=False)>
-        Private m_AllUserTypesRecords As InsCollection(Of UserType) = New InsCollection(Of UserType)()
+        Private m_AllUserTypesRecords As InsCollection(Of Global.Diamond.Common.Objects.Administration.UserType) = New InsCollection(Of UserType)()
 
-        Public Property AllUserTypesRecords As InsCollection(Of UserType)
+        Public Property AllUserTypesRecords As InsCollection(Of Global.Diamond.Common.Objects.Administration.UserType)
             Get
                 Return m_AllUserTypesRecords
             End Get
-            Set(ByVal value As InsCollection(Of UserType))
+            Set(ByVal value As InsCollection(Of Global.Diamond.Common.Objects.Administration.UserType))
                 m_AllUserTypesRecords = value
             End Set
         End Property

@@ -7,7 +7,7 @@ Namespace AdministrationService.LoadHurricaneBlackoutDates
     ''' <summary>
     ''' KnownType is needed so HurricaneBlackout items in the list deserialize.
     ''' </summary>
-    <DataContract(), KnownType(GetType(HurricaneBlackout))> _
+    <DataContract(), KnownType(GetType(Global.Diamond.Common.Objects.Administration.HurricaneBlackout))> _
     Public Class ResponseData
         Inherits ResponseDataBase
 
@@ -15,13 +15,13 @@ Namespace AdministrationService.LoadHurricaneBlackoutDates
         ''' Left out when Nothing. An empty collection is still sent.
         ''' </summary>
         <DataMember(Name:="HurricaneBlackoutDates", EmitDefaultValue:=False)> _
-        Private m_HurricaneBlackoutDates As InsCollection(Of HurricaneBlackout)
+        Private m_HurricaneBlackoutDates As InsCollection(Of Global.Diamond.Common.Objects.Administration.HurricaneBlackout)
 
-        Public Property HurricaneBlackoutDates() As InsCollection(Of HurricaneBlackout)
+        Public Property HurricaneBlackoutDates() As InsCollection(Of Global.Diamond.Common.Objects.Administration.HurricaneBlackout)
             Get
                 Return Me.m_HurricaneBlackoutDates
             End Get
-            Set(ByVal value As InsCollection(Of HurricaneBlackout))
+            Set(ByVal value As InsCollection(Of Global.Diamond.Common.Objects.Administration.HurricaneBlackout))
                 Me.m_HurricaneBlackoutDates = value
             End Set
         End Property

@@ -9,7 +9,7 @@ Namespace AdministrationService.SaveCompany
     ''' The RequestData for SaveCompany request
     ''' </summary>
     <DataContract()>
-    <KnownType(GetType(Company))>
+    <KnownType(GetType(Global.Diamond.Common.Objects.Administration.Company))>
     Public Class RequestData
 
         Inherits RequestDataBase
@@ -20,7 +20,7 @@ Namespace AdministrationService.SaveCompany
         ''' This member goes on the wire as "Company". When it is Nothing it is omitted, and the
         ''' service then receives Nothing.
         ''' </summary>
-        <DataMember(Name:="Company", EmitDefaultValue:=False)> Private m_Company As Company
+        <DataMember(Name:="Company", EmitDefaultValue:=False)> Private m_Company As Global.Diamond.Common.Objects.Administration.Company
 #End Region
 
 
@@ -28,11 +28,11 @@ Namespace AdministrationService.SaveCompany
         ''' The serializer bypasses this property and uses m_Company, so setter logic does not run
         ''' on deserialization.
         ''' </summary>
-        Public Property Company() As Company
+        Public Property Company() As Global.Diamond.Common.Objects.Administration.Company
             Get
                 Return m_Company
             End Get
-            Set(ByVal Value As Company)
+            Set(ByVal Value As Global.Diamond.Common.Objects.Administration.Company)
                 m_Company = Value
 
             End Set

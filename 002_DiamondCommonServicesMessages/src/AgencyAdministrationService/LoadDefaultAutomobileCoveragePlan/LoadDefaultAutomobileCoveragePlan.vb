@@ -22,7 +22,7 @@ Namespace AgencyAdministrationService.LoadDefaultAutomobileCoveragePlan
     ''' skips constructors and initializers, so an omitted PolicyImage deserializes as Nothing.
     ''' </summary>
     <DataMember(Name:="PolicyImage", EmitDefaultValue:=False)>
-    Private m_Image As New Policy.Image
+    Private m_Image As New Global.Diamond.Common.Objects.Policy.Image
 
     Public Property CoveragePlanID() As Integer
       Get
@@ -45,11 +45,11 @@ Namespace AgencyAdministrationService.LoadDefaultAutomobileCoveragePlan
     ''' <summary>
     ''' Policy Image containing data
     ''' </summary>
-    Public Property PolicyImage() As Policy.Image
+    Public Property PolicyImage() As Global.Diamond.Common.Objects.Policy.Image
       Get
         Return m_Image
       End Get
-      Set(ByVal value As Policy.Image)
+      Set(ByVal value As Global.Diamond.Common.Objects.Policy.Image)
         m_Image = value
       End Set
     End Property
@@ -65,13 +65,13 @@ Namespace AgencyAdministrationService.LoadDefaultAutomobileCoveragePlan
     ''' If the member is absent, the receiver gets Nothing, not an empty Image.
     ''' </summary>
     <DataMember(Name:="PolicyImage", EmitDefaultValue:=False)>
-    Private m_Image As New Policy.Image
+    Private m_Image As New Global.Diamond.Common.Objects.Policy.Image
 
-    Public Property PolicyImage() As Policy.Image
+    Public Property PolicyImage() As Global.Diamond.Common.Objects.Policy.Image
       Get
         Return m_Image
       End Get
-      Set(ByVal value As Policy.Image)
+      Set(ByVal value As Global.Diamond.Common.Objects.Policy.Image)
         m_Image = value
       End Set
     End Property

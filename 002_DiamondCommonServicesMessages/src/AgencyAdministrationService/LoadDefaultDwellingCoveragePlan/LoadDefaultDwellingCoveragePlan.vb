@@ -35,7 +35,7 @@ Namespace AgencyAdministrationService.LoadDefaultDwellingCoveragePlan
     ''' This initializer is not run on deserialization, so an omitted image arrives as Nothing.
     ''' </summary>
     <DataMember(Name:="PolicyImage", EmitDefaultValue:=False)>
-    Private m_Image As New Policy.Image
+    Private m_Image As New Global.Diamond.Common.Objects.Policy.Image
 
 
     Public Property CoveragePlanID() As Integer
@@ -77,11 +77,11 @@ Namespace AgencyAdministrationService.LoadDefaultDwellingCoveragePlan
     ''' <summary>
     ''' Policy Image containing data
     ''' </summary>
-    Public Property PolicyImage() As Policy.Image
+    Public Property PolicyImage() As Global.Diamond.Common.Objects.Policy.Image
       Get
         Return m_Image
       End Get
-      Set(ByVal value As Policy.Image)
+      Set(ByVal value As Global.Diamond.Common.Objects.Policy.Image)
         m_Image = value
       End Set
     End Property
@@ -132,16 +132,16 @@ Namespace AgencyAdministrationService.LoadDefaultDwellingCoveragePlan
     ''' If the member is absent on the wire, this property is Nothing after deserialization.
     ''' </summary>
     <DataMember(Name:="PolicyImage", EmitDefaultValue:=False)>
-    Private m_Image As New Policy.Image
+    Private m_Image As New Global.Diamond.Common.Objects.Policy.Image
 
     ''' <summary>
     ''' Policy Image containing data
     ''' </summary>
-    Public Property PolicyImage() As Policy.Image
+    Public Property PolicyImage() As Global.Diamond.Common.Objects.Policy.Image
       Get
         Return m_Image
       End Get
-      Set(ByVal value As Policy.Image)
+      Set(ByVal value As Global.Diamond.Common.Objects.Policy.Image)
         m_Image = value
       End Set
     End Property

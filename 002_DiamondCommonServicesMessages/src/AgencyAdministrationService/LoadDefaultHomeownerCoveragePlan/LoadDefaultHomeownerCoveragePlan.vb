@@ -23,7 +23,7 @@ Namespace AgencyAdministrationService.LoadDefaultHomeownerCoveragePlan
     ''' deserializes as Nothing.
     ''' </summary>
     <DataMember(Name:="PolicyImage", EmitDefaultValue:=False)>
-    Private m_Image As New Policy.Image
+    Private m_Image As New Global.Diamond.Common.Objects.Policy.Image
 
     Public Property CoveragePlanID() As Integer
       Get
@@ -46,11 +46,11 @@ Namespace AgencyAdministrationService.LoadDefaultHomeownerCoveragePlan
     ''' <summary>
     ''' Policy Image containing data
     ''' </summary>
-    Public Property PolicyImage() As Policy.Image
+    Public Property PolicyImage() As Global.Diamond.Common.Objects.Policy.Image
       Get
         Return m_Image
       End Get
-      Set(ByVal value As Policy.Image)
+      Set(ByVal value As Global.Diamond.Common.Objects.Policy.Image)
         m_Image = value
       End Set
     End Property
@@ -65,13 +65,13 @@ Namespace AgencyAdministrationService.LoadDefaultHomeownerCoveragePlan
     ''' An absent image yields Nothing, because the serializer does not run this initializer.
     ''' </summary>
     <DataMember(Name:="PolicyImage", EmitDefaultValue:=False)>
-    Private m_Image As New Policy.Image
+    Private m_Image As New Global.Diamond.Common.Objects.Policy.Image
 
-    Public Property PolicyImage() As Policy.Image
+    Public Property PolicyImage() As Global.Diamond.Common.Objects.Policy.Image
       Get
         Return m_Image
       End Get
-      Set(ByVal value As Policy.Image)
+      Set(ByVal value As Global.Diamond.Common.Objects.Policy.Image)
         m_Image = value
       End Set
     End Property

@@ -35,7 +35,7 @@ Namespace AgencyAdministrationService.LoadDefaultWatercraftCoveragePlan
     ''' Not applied when deserializing, so a missing image comes back as Nothing.
     ''' </summary>
     <DataMember(Name:="PolicyImage", EmitDefaultValue:=False)>
-    Private m_Image As New Policy.Image
+    Private m_Image As New Global.Diamond.Common.Objects.Policy.Image
 
     Public Property CoveragePlanID() As Integer
       Get
@@ -77,11 +77,11 @@ Namespace AgencyAdministrationService.LoadDefaultWatercraftCoveragePlan
     ''' <summary>
     ''' Policy Image containing data
     ''' </summary>
-    Public Property PolicyImage() As Policy.Image
+    Public Property PolicyImage() As Global.Diamond.Common.Objects.Policy.Image
       Get
         Return m_Image
       End Get
-      Set(ByVal value As Policy.Image)
+      Set(ByVal value As Global.Diamond.Common.Objects.Policy.Image)
         m_Image = value
       End Set
     End Property
@@ -131,16 +131,16 @@ Namespace AgencyAdministrationService.LoadDefaultWatercraftCoveragePlan
     ''' Nothing after deserialization when the response omits the image.
     ''' </summary>
     <DataMember(Name:="PolicyImage", EmitDefaultValue:=False)>
-    Private m_Image As New Policy.Image
+    Private m_Image As New Global.Diamond.Common.Objects.Policy.Image
 
     ''' <summary>
     ''' Policy Image containing data
     ''' </summary>
-    Public Property PolicyImage() As Policy.Image
+    Public Property PolicyImage() As Global.Diamond.Common.Objects.Policy.Image
       Get
         Return m_Image
       End Get
-      Set(ByVal value As Policy.Image)
+      Set(ByVal value As Global.Diamond.Common.Objects.Policy.Image)
         m_Image = value
       End Set
     End Property

@@ -33,18 +33,18 @@ Namespace AttachmentService.LoadClaimAttachmentList
     <DataContract(), KnownType(GetType(AttachListItem))> Public Class ResponseData
 		Inherits ResponseDataBase
 
-        <DataMember(Name:="Attachments", EmitDefaultValue:=False)> Private m_Attachments As InsCollection(Of Attachment)
+        <DataMember(Name:="Attachments", EmitDefaultValue:=False)> Private m_Attachments As InsCollection(Of Global.Diamond.Common.Objects.Attachments.Attachment)
 
 		''' <summary>
 		''' Never returns Nothing. Setting Nothing is allowed: the collection is then left off the
 		''' wire, and the next get creates a new empty one.
 		''' </summary>
-		Public Property Attachments() As InsCollection(Of Attachment)
+		Public Property Attachments() As InsCollection(Of Global.Diamond.Common.Objects.Attachments.Attachment)
 			Get
 				If (Me.m_Attachments Is Nothing) Then Me.m_Attachments = New InsCollection(Of Attachment)
 				Return Me.m_Attachments
 			End Get
-            Set(ByVal Value As InsCollection(Of Attachment))
+            Set(ByVal Value As InsCollection(Of Global.Diamond.Common.Objects.Attachments.Attachment))
                 Me.m_Attachments = Value
 			End Set
 		End Property

@@ -184,17 +184,17 @@ Namespace BillingService.GetBillingPayPlansForPolicy
         ''' Nothing rather than an empty collection, so check before iterating.
         ''' </summary>
         <DataMember(Name:="BillingPayPlans", EmitDefaultValue:=False)> _
-        Private m_BillingPayPlans As InsCollection(Of StaticDataManager.Objects.SystemData.Billing.BillingPayPlan)
+        Private m_BillingPayPlans As InsCollection(Of Global.Diamond.Common.StaticDataManager.Objects.SystemData.Billing.BillingPayPlan)
         ''' <summary>
         ''' Fill in the BillingPayPlans property
         ''' </summary>
         ''' <value>Returns a list of Billing PayPlan objects</value>
         ''' <returns>A collection of Billing PayPlan objects</returns>
-        Public Property BillingPayPlans() As InsCollection(Of StaticDataManager.Objects.SystemData.Billing.BillingPayPlan)
+        Public Property BillingPayPlans() As InsCollection(Of Global.Diamond.Common.StaticDataManager.Objects.SystemData.Billing.BillingPayPlan)
             Get
                 Return m_BillingPayPlans
             End Get
-            Set(ByVal Value As InsCollection(Of StaticDataManager.Objects.SystemData.Billing.BillingPayPlan))
+            Set(ByVal Value As InsCollection(Of Global.Diamond.Common.StaticDataManager.Objects.SystemData.Billing.BillingPayPlan))
                 m_BillingPayPlans = Value
             End Set
         End Property

@@ -92,9 +92,9 @@ Namespace BillingService.LoadWebUIAdjustments
     Inherits ResponseDataBase
 
     <DataMember(Name:="Adjustments", EmitDefaultValue:=False)>
-    Private m_Adjustments As New InsCollection(Of Adjustment)
+    Private m_Adjustments As New InsCollection(Of Global.Diamond.Common.StaticDataManager.Objects.SystemData.Billing.Adjustment)
 
-    Public Property Adjustments As InsCollection(Of Adjustment)
+    Public Property Adjustments As InsCollection(Of Global.Diamond.Common.StaticDataManager.Objects.SystemData.Billing.Adjustment)
       Get
         ' Deserialization skips the field initializer, so the field is Nothing when Adjustments
         ' was omitted. The getter replaces it with an empty collection so callers can always
@@ -104,7 +104,7 @@ Namespace BillingService.LoadWebUIAdjustments
         End If
         Return (Me.m_Adjustments)
       End Get
-      Set(value As InsCollection(Of Adjustment))
+      Set(value As InsCollection(Of Global.Diamond.Common.StaticDataManager.Objects.SystemData.Billing.Adjustment))
         Me.m_Adjustments = Value
       End Set
     End Property

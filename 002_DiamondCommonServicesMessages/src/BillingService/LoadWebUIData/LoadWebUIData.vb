@@ -31,7 +31,7 @@ Namespace BillingService.LoadWebUIData
 		''' Nothing.
 		''' </summary>
 		<DataMember(Name:="Policy", EmitDefaultValue:=False)> _
-		Private m_Policy As Policy.Policy
+		Private m_Policy As Global.Diamond.Common.Objects.Policy.Policy
 
 		<DataMember(Name:="VersionId", EmitDefaultValue:=False)> _
 		Private m_VersionId As Integer
@@ -81,11 +81,11 @@ Namespace BillingService.LoadWebUIData
 			End Set
 		End Property
 
-		Public Property Policy() As Policy.Policy
+		Public Property Policy() As Global.Diamond.Common.Objects.Policy.Policy
 			Get
 				Return m_Policy
 			End Get
-			Set(value As Policy.Policy)
+			Set(value As Global.Diamond.Common.Objects.Policy.Policy)
 				m_Policy = value
 			End Set
 		End Property
@@ -122,7 +122,7 @@ Namespace BillingService.LoadWebUIData
 	''' <summary>
 	''' KnownType entries register these types with the serializer for this response.
 	''' </summary>
-	<DataContract()> <KnownType(GetType(Billing.Data))> <KnownType(GetType(Adjustment))> <KnownType(GetType(TransactionType))> _
+	<DataContract()> <KnownType(GetType(Billing.Data))> <KnownType(GetType(Global.Diamond.Common.StaticDataManager.Objects.SystemData.Billing.Adjustment))> <KnownType(GetType(TransactionType))> _
   Public Class ResponseData
 
 		Inherits ResponseDataBase

@@ -5,11 +5,11 @@ Namespace BillingService.ValidateApplyCash
     ''' <summary>
     ''' ApplyCash is declared as a known type so the serializer accepts it in this contract.
     ''' </summary>
-    <DataContract(), KnownType(GetType(ApplyCash))>
+    <DataContract(), KnownType(GetType(Global.Diamond.Common.Objects.Billing.ApplyCash))>
     Public Class RequestData : Inherits RequestDataBase
 
-        <DataMember(Name:="ApplyCash", EmitDefaultValue:=False)> Private m_ApplyCash As ApplyCash
-        Public Property ApplyCash As ApplyCash
+        <DataMember(Name:="ApplyCash", EmitDefaultValue:=False)> Private m_ApplyCash As Global.Diamond.Common.Objects.Billing.ApplyCash
+        Public Property ApplyCash As Global.Diamond.Common.Objects.Billing.ApplyCash
             Get
                 ' The getter never returns Nothing, and an empty ApplyCash it creates is sent with
                 ' the request.
@@ -17,7 +17,7 @@ Namespace BillingService.ValidateApplyCash
                 Return Me.m_ApplyCash
             End Get
 
-            Set(ByVal value As ApplyCash)
+            Set(ByVal value As Global.Diamond.Common.Objects.Billing.ApplyCash)
                 Me.m_ApplyCash = Value
             End Set
         End Property

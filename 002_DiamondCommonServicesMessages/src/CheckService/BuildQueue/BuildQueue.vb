@@ -10,12 +10,12 @@ Namespace CheckService.BuildQueue
     ''' default, so the receiver cannot tell an unset field from one set to that default.
     ''' </summary>
     <DataContract>
-    <KnownType(GetType(CompanyStateLob))>
+    <KnownType(GetType(Global.Diamond.Common.Objects.Checks.CompanyStateLob))>
     Public Class RequestData
         Inherits RequestDataBase
 
         <DataMember(Name:="CompanyStateLob", EmitDefaultValue:=False)>
-        Dim m_CompanyStateLob As CompanyStateLob
+        Dim m_CompanyStateLob As Global.Diamond.Common.Objects.Checks.CompanyStateLob
         ''' <summary>
         ''' A CheckType equal to the enum's zero value is left out of the message and reads back as
         ''' zero.
@@ -31,11 +31,11 @@ Namespace CheckService.BuildQueue
         <DataMember(Name:="EndOfDay", EmitDefaultValue:=False)>
         Dim m_EndOfDay As Boolean
 
-        Public Property CompanyStateLob As CompanyStateLob
+        Public Property CompanyStateLob As Global.Diamond.Common.Objects.Checks.CompanyStateLob
             Get
                 Return m_CompanyStateLob
             End Get
-            Set(value As CompanyStateLob)
+            Set(value As Global.Diamond.Common.Objects.Checks.CompanyStateLob)
                 m_CompanyStateLob = value
             End Set
         End Property

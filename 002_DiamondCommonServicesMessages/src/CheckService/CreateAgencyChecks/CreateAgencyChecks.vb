@@ -9,12 +9,12 @@ Namespace CheckService.CreateAgencyChecks
     ''' accounting date.
     ''' </summary>
     <DataContract>
-    <KnownType(GetType(CompanyStateLob))>
+    <KnownType(GetType(Global.Diamond.Common.Objects.Checks.CompanyStateLob))>
     Public Class RequestData
         Inherits RequestDataBase
 
         <DataMember(Name:="CompanyStateLobArray", EmitDefaultValue:=False)>
-        Dim m_CompanyStateLobArray As InsCollection(Of CompanyStateLob)
+        Dim m_CompanyStateLobArray As InsCollection(Of Global.Diamond.Common.Objects.Checks.CompanyStateLob)
         ''' <summary>
         ''' Left out of the message when it holds the default for InsDateTime, and the receiver then
         ''' sees that default.
@@ -26,14 +26,14 @@ Namespace CheckService.CreateAgencyChecks
         ''' Created lazily on first read, so callers can Add without a null check. An untouched
         ''' field stays Nothing and is omitted.
         ''' </summary>
-        Public Property CompanyStateLobArray As InsCollection(Of CompanyStateLob)
+        Public Property CompanyStateLobArray As InsCollection(Of Global.Diamond.Common.Objects.Checks.CompanyStateLob)
             Get
                 If m_CompanyStateLobArray Is Nothing Then
                     m_CompanyStateLobArray = New InsCollection(Of CompanyStateLob)
                 End If
                 Return m_CompanyStateLobArray
             End Get
-            Set(value As InsCollection(Of CompanyStateLob))
+            Set(value As InsCollection(Of Global.Diamond.Common.Objects.Checks.CompanyStateLob))
                 m_CompanyStateLobArray = value
             End Set
         End Property
@@ -68,25 +68,25 @@ Namespace CheckService.CreateAgencyChecks
     ''' The response returns a CompanyStateLob collection of the same type as the request.
     ''' </summary>
     <DataContract>
-    <KnownType(GetType(CompanyStateLob))>
+    <KnownType(GetType(Global.Diamond.Common.Objects.Checks.CompanyStateLob))>
     Public Class ResponseData
         Inherits ResponseDataBase
 
         <DataMember(Name:="CompanyStateLobArray", EmitDefaultValue:=False)>
-        Dim m_CompanyStateLobArray As InsCollection(Of CompanyStateLob)
+        Dim m_CompanyStateLobArray As InsCollection(Of Global.Diamond.Common.Objects.Checks.CompanyStateLob)
 
         ''' <summary>
         ''' A response with no CompanyStateLobArray element still yields an empty collection here.
         ''' Deserialization leaves the field Nothing, and the getter fills it on first read.
         ''' </summary>
-        Public Property CompanyStateLobArray As InsCollection(Of CompanyStateLob)
+        Public Property CompanyStateLobArray As InsCollection(Of Global.Diamond.Common.Objects.Checks.CompanyStateLob)
             Get
                 If m_CompanyStateLobArray Is Nothing Then
                     m_CompanyStateLobArray = New InsCollection(Of CompanyStateLob)
                 End If
                 Return m_CompanyStateLobArray
             End Get
-            Set(value As InsCollection(Of CompanyStateLob))
+            Set(value As InsCollection(Of Global.Diamond.Common.Objects.Checks.CompanyStateLob))
                 m_CompanyStateLobArray = value
             End Set
         End Property

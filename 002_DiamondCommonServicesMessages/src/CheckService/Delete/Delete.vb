@@ -35,13 +35,13 @@ Namespace CheckService.Delete
         ''' zero value.
         ''' </summary>
         <DataMember(Name:="UpdateCheckStatus", EmitDefaultValue:=False)>
-        Dim m_UpdateCheckStatus As UpdateCheckStatus
+        Dim m_UpdateCheckStatus As Global.Diamond.Common.Enums.Checks.UpdateCheckStatus
 
-        Public Property UpdateCheckStatus As UpdateCheckStatus
+        Public Property UpdateCheckStatus As Global.Diamond.Common.Enums.Checks.UpdateCheckStatus
             Get
                 Return m_UpdateCheckStatus
             End Get
-            Set(value As UpdateCheckStatus)
+            Set(value As Global.Diamond.Common.Enums.Checks.UpdateCheckStatus)
                 m_UpdateCheckStatus = value
             End Set
         End Property

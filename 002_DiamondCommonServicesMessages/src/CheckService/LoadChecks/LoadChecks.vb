@@ -17,7 +17,7 @@ Namespace CheckService.LoadChecks
         ''' Nothing is omitted from the message and arrives as Nothing.
         ''' </summary>
         <DataMember(Name:="CompanyStateLob", EmitDefaultValue:=False)>
-        Dim m_CompanyStateLob As CompanyStateLob
+        Dim m_CompanyStateLob As Global.Diamond.Common.Objects.Checks.CompanyStateLob
         <DataMember(Name:="SuspenseAccountId", EmitDefaultValue:=False)>
         Dim m_SuspenseAccountId As Integer
         ''' <summary>
@@ -26,11 +26,11 @@ Namespace CheckService.LoadChecks
         <DataMember(Name:="CheckType", EmitDefaultValue:=False)>
         Dim m_CheckType As CheckType
 
-        Public Property CompanyStateLob As CompanyStateLob
+        Public Property CompanyStateLob As Global.Diamond.Common.Objects.Checks.CompanyStateLob
             Get
                 Return m_CompanyStateLob
             End Get
-            Set(value As CompanyStateLob)
+            Set(value As Global.Diamond.Common.Objects.Checks.CompanyStateLob)
                 m_CompanyStateLob = value
             End Set
         End Property

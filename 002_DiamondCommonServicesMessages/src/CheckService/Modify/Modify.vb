@@ -72,13 +72,13 @@ Namespace CheckService.Modify
 		Inherits ResponseDataBase
 
 		<DataMember(Name:="UpdateCheckStatus", EmitDefaultValue:=False)>
-		Private m_UpdateCheckStatus As UpdateCheckStatus
+		Private m_UpdateCheckStatus As Global.Diamond.Common.Enums.Checks.UpdateCheckStatus
 
-		Public Property UpdateCheckStatus As UpdateCheckStatus
+		Public Property UpdateCheckStatus As Global.Diamond.Common.Enums.Checks.UpdateCheckStatus
 			Get
 				Return Me.m_UpdateCheckStatus
 			End Get
-			Set(value As UpdateCheckStatus)
+			Set(value As Global.Diamond.Common.Enums.Checks.UpdateCheckStatus)
 				Me.m_UpdateCheckStatus = value
 			End Set
 		End Property

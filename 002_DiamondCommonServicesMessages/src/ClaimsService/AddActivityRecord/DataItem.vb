@@ -13,7 +13,7 @@ Namespace ClaimsService.AddActivityRecord
 #Region " Private Members "
 
   <DataMember(Name:="FeatureData", EmitDefaultValue:=False)> _
-  Private m_FeatureData As Feature.Feature
+  Private m_FeatureData As Global.Diamond.Common.Objects.Claims.Feature.Feature
 
   ''' <summary>
   ''' Omitted when Nothing, and no default is created on read.
@@ -25,11 +25,11 @@ Namespace ClaimsService.AddActivityRecord
 
 #Region " Public Properties "
 
-  Public Property FeatureData() As Feature.Feature
+  Public Property FeatureData() As Global.Diamond.Common.Objects.Claims.Feature.Feature
     Get
       Return Me.m_FeatureData
     End Get
-    Set(ByVal value As Feature.Feature)
+    Set(ByVal value As Global.Diamond.Common.Objects.Claims.Feature.Feature)
       Me.m_FeatureData = value
     End Set
   End Property

@@ -7,7 +7,7 @@ Namespace ClaimsService.AddClaimantActivities
  ''' The known types let the serializer resolve these types when they appear where a base or Object
  ''' member is declared.
  ''' </summary>
- <DataContract(Name:="RequestData", [Namespace]:=InsConstants.Ralrolor), KnownType(GetType(ClaimActivity)), KnownType(GetType(ClaimantActivity)), KnownType(GetType(FeatureActivity)), KnownType(GetType(ClaimControl.Personnel))> _
+ <DataContract(Name:="RequestData", [Namespace]:=InsConstants.Ralrolor), KnownType(GetType(ClaimActivity)), KnownType(GetType(ClaimantActivity)), KnownType(GetType(FeatureActivity)), KnownType(GetType(Global.Diamond.Common.Objects.Claims.ClaimControl.Personnel))> _
  Public Class RequestData
   Inherits RequestDataBase
 

@@ -26,7 +26,7 @@ Namespace ClaimsService.AddClaimantActivities
   ''' <summary>
   ''' Created on first read; callers fill the collection but cannot replace it.
   ''' </summary>
-  Public ReadOnly Property ClaimControlPersonnels() As InsCollection(Of ClaimControl.Personnel)
+  Public ReadOnly Property ClaimControlPersonnels() As InsCollection(Of Global.Diamond.Common.Objects.Claims.ClaimControl.Personnel)
     Get
       If Me.m_ClaimControlPersonnels Is Nothing Then Me.m_ClaimControlPersonnels = New InsCollection(Of ClaimControl.Personnel)
       Return Me.m_ClaimControlPersonnels

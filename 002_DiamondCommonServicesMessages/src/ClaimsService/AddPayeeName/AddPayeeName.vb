@@ -137,7 +137,7 @@ Namespace ClaimsService.AddPayeeName
             Get
                 Return m_EFTAccountPolicyHolder
             End Get
-            Set(ByVal value As EFT.EftAccountPolicyHolder)
+            Set(ByVal value As Global.Diamond.Common.Objects.EFT.EftAccountPolicyHolder)
                 SetFieldValue(m_EFTAccountPolicyHolder, value, NameOf(EFTAccountPolicyHolder), True)
             End Set
         End Property

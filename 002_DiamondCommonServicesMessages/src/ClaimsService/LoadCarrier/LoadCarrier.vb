@@ -29,7 +29,7 @@ Namespace ClaimsService.LoadCarrier
         Inherits ResponseDataBase
 
         <DataMember(Name:="ClaimCarrier", EmitDefaultValue:=False)>
-        Private m_Carrier As ClaimCarrier
+        Private m_Carrier As Global.Diamond.Common.Objects.Claims.ClaimCarrier
 
         ''' <summary>
         ''' Replies built in code start with an empty carrier. A deserialized reply gets Nothing
@@ -38,11 +38,11 @@ Namespace ClaimsService.LoadCarrier
         Public Sub New()
             m_Carrier = New ClaimCarrier
         End Sub
-        Public Property Carrier() As ClaimCarrier
+        Public Property Carrier() As Global.Diamond.Common.Objects.Claims.ClaimCarrier
             Get
                 Return m_Carrier
             End Get
-            Set(ByVal Value As ClaimCarrier)
+            Set(ByVal Value As Global.Diamond.Common.Objects.Claims.ClaimCarrier)
                 m_Carrier = Value
             End Set
         End Property

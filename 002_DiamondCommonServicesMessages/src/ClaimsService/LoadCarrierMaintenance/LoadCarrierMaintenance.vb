@@ -15,7 +15,7 @@ Namespace ClaimsService.LoadCarrierMaintenance
     End Class
 
     <DataContract()>
-    <KnownType(GetType(ClaimCarrier))>
+    <KnownType(GetType(Global.Diamond.Common.Objects.Claims.ClaimCarrier))>
     Public Class ResponseData
         Inherits ResponseDataBase
 
@@ -24,16 +24,16 @@ Namespace ClaimsService.LoadCarrierMaintenance
         ''' message, so clients must match it exactly.
         ''' </summary>
         <DataMember(Name:="Claimcarriers", EmitDefaultValue:=False)>
-        Private m_ClaimCarriers As InsCollection(Of ClaimCarrier)
+        Private m_ClaimCarriers As InsCollection(Of Global.Diamond.Common.Objects.Claims.ClaimCarrier)
 
         Public Sub New()
             m_ClaimCarriers = New InsCollection(Of ClaimCarrier)
         End Sub
-        Public Property ClaimCarriers() As InsCollection(Of ClaimCarrier)
+        Public Property ClaimCarriers() As InsCollection(Of Global.Diamond.Common.Objects.Claims.ClaimCarrier)
             Get
                 Return m_ClaimCarriers
             End Get
-            Set(ByVal Value As InsCollection(Of ClaimCarrier))
+            Set(ByVal Value As InsCollection(Of Global.Diamond.Common.Objects.Claims.ClaimCarrier))
                 m_ClaimCarriers = Value
             End Set
         End Property

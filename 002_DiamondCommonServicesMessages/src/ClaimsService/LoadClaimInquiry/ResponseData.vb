@@ -32,7 +32,7 @@ Public Class ResponseData
 	<DataMember(Name:="Inquiry", EmitDefaultValue:=False)> _
 	Private m_Inquiry As Inquiry
 	<DataMember(Name:="PolicyImage", EmitDefaultValue:=False)> _
-	Private m_PolicyImage As Policy.Image
+	Private m_PolicyImage As Global.Diamond.Common.Objects.Policy.Image
 
 #End Region
 
@@ -70,11 +70,11 @@ Public Class ResponseData
 	''' Unlike Claims and Inquiry, this is not created on read, so callers get Nothing when no image
 	''' was set or sent.
 	''' </summary>
-	Public Property PolicyImage() As Policy.Image
+	Public Property PolicyImage() As Global.Diamond.Common.Objects.Policy.Image
 		Get
 			Return m_PolicyImage
 		End Get
-		Set(ByVal value As Policy.Image)
+		Set(ByVal value As Global.Diamond.Common.Objects.Policy.Image)
 			m_PolicyImage = value
 		End Set
 	End Property

@@ -22,16 +22,16 @@ Namespace ClaimsService.LoadRandomPolicyImage
 
 #Region " Response Data "
 	<DataContract()> _
-	<KnownType(GetType(Policy.Image))> _
+	<KnownType(GetType(Global.Diamond.Common.Objects.Policy.Image))> _
 	Public Class ResponseData
 		Inherits ResponseDataBase
 
 #Region "Member Definitions"
 		<DataMember(Name:="PolicyImage", EmitDefaultValue:=False)> _
-		Private m_PolicyImage As Policy.Image
+		Private m_PolicyImage As Global.Diamond.Common.Objects.Policy.Image
 #End Region
 #Region "Properties"
-		Public Property PolicyImage() As Policy.Image
+		Public Property PolicyImage() As Global.Diamond.Common.Objects.Policy.Image
 			Get
 				' Returns a new, empty Image when none was set or received. A Nothing check
 				' therefore cannot tell a missing image from a blank one.
@@ -40,7 +40,7 @@ Namespace ClaimsService.LoadRandomPolicyImage
 				End If
 				Return m_PolicyImage
 			End Get
-			Set(ByVal Value As Policy.Image)
+			Set(ByVal Value As Global.Diamond.Common.Objects.Policy.Image)
 				m_PolicyImage = Value
 			End Set
 		End Property

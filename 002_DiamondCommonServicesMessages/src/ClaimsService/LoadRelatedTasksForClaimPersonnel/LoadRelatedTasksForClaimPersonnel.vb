@@ -68,15 +68,15 @@ Namespace ClaimsService.LoadRelatedTasksForClaimPersonnel
         ''' whose sender set Nothing keeps Nothing.
         ''' </summary>
         <DataMember(Name:="AssignedTasks", EmitDefaultValue:=False)>
-        Private m_AssignedTasks As InsCollection(Of Workflow.Workflow) 'list of workflows
+        Private m_AssignedTasks As InsCollection(Of Global.Diamond.Common.Objects.Workflow.Workflow) 'list of workflows
 
 #Region "Public Properties"
 
-        Public Property AssignedTasks As InsCollection(Of Workflow.Workflow)
+        Public Property AssignedTasks As InsCollection(Of Global.Diamond.Common.Objects.Workflow.Workflow)
             Get
                 Return m_AssignedTasks
             End Get
-            Set(value As InsCollection(Of Workflow.Workflow))
+            Set(value As InsCollection(Of Global.Diamond.Common.Objects.Workflow.Workflow))
                 m_AssignedTasks = value
             End Set
         End Property

@@ -12,8 +12,8 @@ Namespace ClaimsService.SaveCarrier
         ''' so an omitted ClaimCarrier arrives as Nothing.
         ''' </summary>
         <DataMember(Name:="ClaimCarrier", EmitDefaultValue:=False)>
-        Private m_ClaimCarrier As New ClaimCarrier
-        Public Property ClaimCarrier() As ClaimCarrier
+        Private m_ClaimCarrier As New Global.Diamond.Common.Objects.Claims.ClaimCarrier
+        Public Property ClaimCarrier() As Global.Diamond.Common.Objects.Claims.ClaimCarrier
             Get
                 Return m_ClaimCarrier
             End Get

@@ -17,7 +17,7 @@ Namespace ClaimsService.SaveClaimFirstPartySubrogations
         Inherits RequestDataBase
 
         <DataMember(Name:="FirstPartySubrogations", EmitDefaultValue:=False)> _
-        Public Property FirstPartySubrogations As InsCollection(Of FirstPartySubrogation)
+        Public Property FirstPartySubrogations As InsCollection(Of Global.Diamond.Common.Objects.Claims.ClaimControl.FirstPartySubrogation)
 
         <DataMember(Name:="Features", EmitDefaultValue:=False)> _
         Public Property Features As InsCollection(Of Feature)
@@ -33,7 +33,7 @@ Namespace ClaimsService.SaveClaimFirstPartySubrogations
         Public Property Success As Boolean
 
         <DataMember(Name:="FirstPartySubrogations", EmitDefaultValue:=False)> _
-        Public Property FirstPartySubrogations As InsCollection(Of FirstPartySubrogation)
+        Public Property FirstPartySubrogations As InsCollection(Of Global.Diamond.Common.Objects.Claims.ClaimControl.FirstPartySubrogation)
 
     End Class
 

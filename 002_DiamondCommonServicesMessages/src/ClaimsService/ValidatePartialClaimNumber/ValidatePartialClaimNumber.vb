@@ -77,12 +77,12 @@ Namespace ClaimsService.ValidatePartialClaimNumber
     End Class
 
     <DataContract()>
-    <KnownType(GetType(QuickLookup))>
+    <KnownType(GetType(Global.Diamond.Common.Objects.Claims.QuickLookup))>
     Public Class ResponseData : Inherits ResponseDataBase
 
 
         <DataMember(Name:="ClaimNumbers", EmitDefaultValue:=False)>
-        Private m_ClaimNumbers As InsCollection(Of QuickLookup)
+        Private m_ClaimNumbers As InsCollection(Of Global.Diamond.Common.Objects.Claims.QuickLookup)
 
 
         ''' <summary>
@@ -93,11 +93,11 @@ Namespace ClaimsService.ValidatePartialClaimNumber
 
 #Region "Public Properties"
 
-        Public Property ClaimNumbers As InsCollection(Of QuickLookup)
+        Public Property ClaimNumbers As InsCollection(Of Global.Diamond.Common.Objects.Claims.QuickLookup)
             Get
                 Return m_ClaimNumbers
             End Get
-            Set(value As InsCollection(Of QuickLookup))
+            Set(value As InsCollection(Of Global.Diamond.Common.Objects.Claims.QuickLookup))
                 m_ClaimNumbers = value
             End Set
         End Property

@@ -46,7 +46,7 @@ Namespace DiamondComposerService.RuleEngineLoadRulesForCompare
         ''' Nothing is omitted, but an empty list is still written.
         ''' </summary>
         <DataMember(EmitDefaultValue:=False)>
-        Public Property CanMergeToVersion As List(Of ComponentCanMergeToVersion) = Nothing
+        Public Property CanMergeToVersion As List(Of Global.Diamond.Common.Composer.Objects.ComponentCanMergeToVersion) = Nothing
 
         <DataMember(EmitDefaultValue:=False)>
         Public Property IsSystemLevelRule As Boolean
@@ -59,7 +59,7 @@ Namespace DiamondComposerService.RuleEngineLoadRulesForCompare
         <DataMember(EmitDefaultValue:=False)>
         Public Property RuleBase As RuleBase
         <DataMember(EmitDefaultValue:=False)>
-        Public Property CanMergeToVersion As List(Of ComponentCanMergeToVersion) = Nothing
+        Public Property CanMergeToVersion As List(Of Global.Diamond.Common.Composer.Objects.ComponentCanMergeToVersion) = Nothing
 
     End Class
 
