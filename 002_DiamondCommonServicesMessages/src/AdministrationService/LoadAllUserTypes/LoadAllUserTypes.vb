@@ -49,7 +49,7 @@ Namespace AdministrationService.LoadAllUserTypes
         ''' the sender's was empty.
         ''' </summary>
         <DataMember(Name:="AllUserTypesRecords", EmitDefaultValue:=False)>
-        Private m_AllUserTypesRecords As InsCollection(Of Global.Diamond.Common.Objects.Administration.UserType) = New InsCollection(Of UserType)()
+        Private m_AllUserTypesRecords As InsCollection(Of Global.Diamond.Common.Objects.Administration.UserType) = New InsCollection(Of Global.Diamond.Common.Objects.Administration.UserType)()
 
         Public Property AllUserTypesRecords As InsCollection(Of Global.Diamond.Common.Objects.Administration.UserType)
             Get

@@ -41,7 +41,7 @@ Namespace AttachmentService.LoadClaimAttachmentList
 		''' </summary>
 		Public Property Attachments() As InsCollection(Of Global.Diamond.Common.Objects.Attachments.Attachment)
 			Get
-				If (Me.m_Attachments Is Nothing) Then Me.m_Attachments = New InsCollection(Of Attachment)
+				If (Me.m_Attachments Is Nothing) Then Me.m_Attachments = New InsCollection(Of Global.Diamond.Common.Objects.Attachments.Attachment)
 				Return Me.m_Attachments
 			End Get
             Set(ByVal Value As InsCollection(Of Global.Diamond.Common.Objects.Attachments.Attachment))

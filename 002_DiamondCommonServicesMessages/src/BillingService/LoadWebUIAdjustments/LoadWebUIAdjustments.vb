@@ -100,7 +100,7 @@ Namespace BillingService.LoadWebUIAdjustments
         ' was omitted. The getter replaces it with an empty collection so callers can always
         ' iterate.
         If Me.m_Adjustments Is Nothing Then
-          Me.m_Adjustments = New InsCollection(Of Adjustment)
+          Me.m_Adjustments = New InsCollection(Of Global.Diamond.Common.StaticDataManager.Objects.SystemData.Billing.Adjustment)
         End If
         Return (Me.m_Adjustments)
       End Get

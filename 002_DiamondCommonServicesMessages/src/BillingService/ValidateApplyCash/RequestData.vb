@@ -13,7 +13,7 @@ Namespace BillingService.ValidateApplyCash
             Get
                 ' The getter never returns Nothing, and an empty ApplyCash it creates is sent with
                 ' the request.
-                If Me.m_ApplyCash Is Nothing Then Me.m_ApplyCash = New ApplyCash
+                If Me.m_ApplyCash Is Nothing Then Me.m_ApplyCash = New Global.Diamond.Common.Objects.Billing.ApplyCash
                 Return Me.m_ApplyCash
             End Get
 

@@ -29,7 +29,7 @@ Namespace CheckService.CreateAgencyChecks
         Public Property CompanyStateLobArray As InsCollection(Of Global.Diamond.Common.Objects.Checks.CompanyStateLob)
             Get
                 If m_CompanyStateLobArray Is Nothing Then
-                    m_CompanyStateLobArray = New InsCollection(Of CompanyStateLob)
+                    m_CompanyStateLobArray = New InsCollection(Of Global.Diamond.Common.Objects.Checks.CompanyStateLob)
                 End If
                 Return m_CompanyStateLobArray
             End Get
@@ -82,7 +82,7 @@ Namespace CheckService.CreateAgencyChecks
         Public Property CompanyStateLobArray As InsCollection(Of Global.Diamond.Common.Objects.Checks.CompanyStateLob)
             Get
                 If m_CompanyStateLobArray Is Nothing Then
-                    m_CompanyStateLobArray = New InsCollection(Of CompanyStateLob)
+                    m_CompanyStateLobArray = New InsCollection(Of Global.Diamond.Common.Objects.Checks.CompanyStateLob)
                 End If
                 Return m_CompanyStateLobArray
             End Get

@@ -28,7 +28,7 @@ Namespace ClaimsService.AddClaimantActivities
   ''' </summary>
   Public ReadOnly Property ClaimControlPersonnels() As InsCollection(Of Global.Diamond.Common.Objects.Claims.ClaimControl.Personnel)
     Get
-      If Me.m_ClaimControlPersonnels Is Nothing Then Me.m_ClaimControlPersonnels = New InsCollection(Of ClaimControl.Personnel)
+      If Me.m_ClaimControlPersonnels Is Nothing Then Me.m_ClaimControlPersonnels = New InsCollection(Of Global.Diamond.Common.Objects.Claims.ClaimControl.Personnel)
       Return Me.m_ClaimControlPersonnels
     End Get
   End Property

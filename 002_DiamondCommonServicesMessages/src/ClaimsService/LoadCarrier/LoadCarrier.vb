@@ -36,7 +36,7 @@ Namespace ClaimsService.LoadCarrier
         ''' when ClaimCarrier was not sent, because the constructor is skipped.
         ''' </summary>
         Public Sub New()
-            m_Carrier = New ClaimCarrier
+            m_Carrier = New Global.Diamond.Common.Objects.Claims.ClaimCarrier
         End Sub
         Public Property Carrier() As Global.Diamond.Common.Objects.Claims.ClaimCarrier
             Get

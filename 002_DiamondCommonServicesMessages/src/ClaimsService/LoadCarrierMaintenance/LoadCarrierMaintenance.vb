@@ -27,7 +27,7 @@ Namespace ClaimsService.LoadCarrierMaintenance
         Private m_ClaimCarriers As InsCollection(Of Global.Diamond.Common.Objects.Claims.ClaimCarrier)
 
         Public Sub New()
-            m_ClaimCarriers = New InsCollection(Of ClaimCarrier)
+            m_ClaimCarriers = New InsCollection(Of Global.Diamond.Common.Objects.Claims.ClaimCarrier)
         End Sub
         Public Property ClaimCarriers() As InsCollection(Of Global.Diamond.Common.Objects.Claims.ClaimCarrier)
             Get

@@ -36,7 +36,7 @@ Namespace ClaimsService.LoadRandomPolicyImage
 				' Returns a new, empty Image when none was set or received. A Nothing check
 				' therefore cannot tell a missing image from a blank one.
 				If m_PolicyImage Is Nothing Then
-					m_PolicyImage = New Policy.Image
+					m_PolicyImage = New Global.Diamond.Common.Objects.Policy.Image
 				End If
 				Return m_PolicyImage
 			End Get

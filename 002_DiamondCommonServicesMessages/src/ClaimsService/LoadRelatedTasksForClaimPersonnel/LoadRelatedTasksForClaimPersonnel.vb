@@ -87,7 +87,7 @@ Namespace ClaimsService.LoadRelatedTasksForClaimPersonnel
 
         Sub New()
             'initialize to prevent nulls
-            m_AssignedTasks = New InsCollection(Of Workflow.Workflow)
+            m_AssignedTasks = New InsCollection(Of Global.Diamond.Common.Objects.Workflow.Workflow)
 
         End Sub
 

@@ -122,7 +122,7 @@ Namespace ClaimsService.ValidatePartialClaimNumber
         Public Sub New()
 
             'initialize to prevent nulls
-            m_ClaimNumbers = New InsCollection(Of QuickLookup)
+            m_ClaimNumbers = New InsCollection(Of Global.Diamond.Common.Objects.Claims.QuickLookup)
 
         End Sub
 
