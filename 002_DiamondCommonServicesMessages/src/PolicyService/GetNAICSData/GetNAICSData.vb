@@ -89,12 +89,12 @@ Namespace PolicyService.GetNAICSData
         ''' This is omitted when Nothing and arrives as Nothing; no hook replaces it.
         ''' </summary>
         <DataMember(Name:="NAICSTypes", EmitDefaultValue:=False)> _
-            Private m_NAICSTypes As Objects.InsCollection(Of StaticDataManager.Objects.SystemData.NAICSType)
-        Public Property NAICSTypes As Objects.InsCollection(Of StaticDataManager.Objects.SystemData.NAICSType)
+            Private m_NAICSTypes As Objects.InsCollection(Of Global.Diamond.Common.StaticDataManager.Objects.SystemData.NAICSType)
+        Public Property NAICSTypes As Objects.InsCollection(Of Global.Diamond.Common.StaticDataManager.Objects.SystemData.NAICSType)
             Get
                 Return m_NAICSTypes
             End Get
-            Set(ByVal Value As Objects.InsCollection(Of StaticDataManager.Objects.SystemData.NAICSType))
+            Set(ByVal Value As Objects.InsCollection(Of Global.Diamond.Common.StaticDataManager.Objects.SystemData.NAICSType))
                 m_NAICSTypes = Value
             End Set
         End Property
@@ -103,12 +103,12 @@ Namespace PolicyService.GetNAICSData
         ''' This is omitted when Nothing and arrives as Nothing; no hook replaces it.
         ''' </summary>
         <DataMember(Name:="SICTypes", EmitDefaultValue:=False)> _
-            Private m_SICTypes As Objects.InsCollection(Of StaticDataManager.Objects.SystemData.SICType)
-        Public Property SICTypes As Objects.InsCollection(Of StaticDataManager.Objects.SystemData.SICType)
+            Private m_SICTypes As Objects.InsCollection(Of Global.Diamond.Common.StaticDataManager.Objects.SystemData.SICType)
+        Public Property SICTypes As Objects.InsCollection(Of Global.Diamond.Common.StaticDataManager.Objects.SystemData.SICType)
             Get
                 Return m_SICTypes
             End Get
-            Set(ByVal Value As Objects.InsCollection(Of StaticDataManager.Objects.SystemData.SICType))
+            Set(ByVal Value As Objects.InsCollection(Of Global.Diamond.Common.StaticDataManager.Objects.SystemData.SICType))
                 m_SICTypes = Value
             End Set
         End Property

@@ -70,17 +70,17 @@ Namespace PolicyService.GetPolicyIdAndNumForPolicyNumber
     ''' Nothing, since the empty callbacks below do not replace it.
     ''' </summary>
     <DataContract()>
-    <KnownType(GetType(QuickLookup))>
+    <KnownType(GetType(Global.Diamond.Common.Objects.Policy.QuickLookup))>
     Public Class ResponseData
         Inherits ResponseDataBase
 
         <DataMember(Name:="Policies", EmitDefaultValue:=False)>
-        Private m_Policies As InsCollection(Of QuickLookup)
-        Public Property Policies() As InsCollection(Of QuickLookup)
+        Private m_Policies As InsCollection(Of Global.Diamond.Common.Objects.Policy.QuickLookup)
+        Public Property Policies() As InsCollection(Of Global.Diamond.Common.Objects.Policy.QuickLookup)
             Get
                 Return Me.m_Policies
             End Get
-            Set(value As InsCollection(Of QuickLookup))
+            Set(value As InsCollection(Of Global.Diamond.Common.Objects.Policy.QuickLookup))
                 Me.m_Policies = value
             End Set
         End Property

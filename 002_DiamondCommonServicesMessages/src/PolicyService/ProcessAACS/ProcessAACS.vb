@@ -10,18 +10,18 @@ Public Class RequestData
     Inherits RequestDataBase
 
     <DataMember(Name:="PolicyImage", EmitDefaultValue:=False)>
-    Private m_PolicyImage As Policy.Image
+    Private m_PolicyImage As Global.Diamond.Common.Objects.Policy.Image
     ''' <summary>
     ''' IsRating is written only when True. A missing element reads back as False.
     ''' </summary>
     <DataMember(Name:="IsRating", EmitDefaultValue:=False)>
     Private m_IsRating As Boolean
 
-    Public Property PolicyImage As Policy.Image
+    Public Property PolicyImage As Global.Diamond.Common.Objects.Policy.Image
         Get
             Return m_PolicyImage
         End Get
-        Set(value As Policy.Image)
+        Set(value As Global.Diamond.Common.Objects.Policy.Image)
             m_PolicyImage = value
         End Set
     End Property
@@ -37,7 +37,7 @@ Public Class RequestData
 End Class
 
 <DataContract()>
-<KnownType(GetType(Policy.Image))>
+<KnownType(GetType(Global.Diamond.Common.Objects.Policy.Image))>
 Public Class ResponseData
     Inherits ResponseDataBase
 
@@ -53,18 +53,18 @@ Public Class ResponseData
     ''' The wire name is PolicyImage even though the field is m_Image.
     ''' </summary>
     <DataMember(Name:="PolicyImage", EmitDefaultValue:=False)>
-    Private m_Image As Policy.Image
+    Private m_Image As Global.Diamond.Common.Objects.Policy.Image
     ''' <summary>
     ''' Left Nothing, DiamondValidation is not written and reads back as Nothing.
     ''' </summary>
     <DataMember(Name:="DiamondValidation", EmitDefaultValue:=False)>
     Private m_DiamondValidation As DiamondValidation
 
-    Public Property PolicyImage As Policy.Image
+    Public Property PolicyImage As Global.Diamond.Common.Objects.Policy.Image
         Get
             Return m_Image
         End Get
-        Set(value As Policy.Image)
+        Set(value As Global.Diamond.Common.Objects.Policy.Image)
             m_Image = value
         End Set
     End Property

@@ -55,7 +55,7 @@ Public Class RequestData
 End Class
 
 <DataContract()>
-<KnownType(GetType(Policy.PolicySearchResult))>
+<KnownType(GetType(Global.Diamond.Common.Objects.Policy.PolicySearchResult))>
 Public Class ResponseData
     Inherits PolicySearch.ResponseDataBase
 

@@ -58,7 +58,7 @@ Namespace PolicyService.SearchByEmailAddress
     End Class
 
     <DataContract()>
-    <KnownType(GetType(Objects.Policy.PolicySearchResult))>
+    <KnownType(GetType(Global.Diamond.Common.Objects.Policy.PolicySearchResult))>
     Public Class ResponseData
         Inherits PolicySearch.ResponseDataBase
     End Class

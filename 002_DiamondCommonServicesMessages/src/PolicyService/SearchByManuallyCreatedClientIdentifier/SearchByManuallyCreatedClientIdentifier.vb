@@ -49,7 +49,7 @@ Namespace PolicyService.SearchByManuallyCreatedClientIdentifier
     ''' appears in this response.
     ''' </summary>
     <System.Runtime.Serialization.DataContract()> _
-    <System.Runtime.Serialization.KnownType(GetType(Objects.Policy.PolicySearchResult))> _
+    <System.Runtime.Serialization.KnownType(GetType(Global.Diamond.Common.Objects.Policy.PolicySearchResult))> _
     Public Class ResponseData
         Inherits Messages.PolicyService.PolicySearch.ResponseDataBase
 

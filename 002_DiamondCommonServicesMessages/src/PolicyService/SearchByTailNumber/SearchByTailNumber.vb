@@ -70,7 +70,7 @@ Namespace PolicyService.SearchByTailNumber
     End Class
 
     <DataContract()>
-    <KnownType(GetType(Objects.Policy.PolicySearchResult))>
+    <KnownType(GetType(Global.Diamond.Common.Objects.Policy.PolicySearchResult))>
     Public Class ResponseData
         Inherits PolicySearch.ResponseDataBase
     End Class

@@ -18,7 +18,7 @@ Namespace PolicyService.SmallLoad
     <DataContract()>
     <KnownType(GetType(InsCollection(Of InsObject)))>
     <KnownType(GetType(LoadProcessingData))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.Acreage)))>
+    <KnownType(GetType(InsCollection(Of PolicyObjects.InsAcreage)))>
     <KnownType(GetType(InsCollection(Of PolicyObjects.AdditionalDwelling)))>
     <KnownType(GetType(InsCollection(Of PolicyObjects.Aircraft)))>
     <KnownType(GetType(InsCollection(Of PolicyObjects.Airport)))>

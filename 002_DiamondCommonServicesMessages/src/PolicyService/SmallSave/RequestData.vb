@@ -15,7 +15,7 @@ Namespace PolicyService.SmallSave
     <DataContract()>
     <KnownType(GetType(SaveProcessingData))>
     <KnownType(GetType(InsCollection(Of InsObject)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.Acreage)))>
+    <KnownType(GetType(InsCollection(Of PolicyObjects.InsAcreage)))>
     <KnownType(GetType(InsCollection(Of PolicyObjects.AdditionalDwelling)))>
     <KnownType(GetType(InsCollection(Of PolicyObjects.Aircraft)))>
     <KnownType(GetType(InsCollection(Of PolicyObjects.Airport)))>

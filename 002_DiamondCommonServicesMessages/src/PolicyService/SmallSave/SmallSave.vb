@@ -13,7 +13,7 @@ Namespace PolicyService.SmallSave
     ''' </summary>
     <DataContract()> _
     <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.InsObject)))> _
-    <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.Policy.Acreage)))> _
+    <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.Policy.InsAcreage)))> _
     <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.Policy.AdditionalDwelling)))> _
     <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.Policy.Aircraft)))> _
     <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.Policy.Airport)))> _

@@ -91,13 +91,13 @@ Public Class RequestData
     End Property
 
     <DataMember(Name:="PrintEvent", EmitDefaultValue:=False)> _
-    Private m_PrintEvent As PrintEvent
+    Private m_PrintEvent As Global.Diamond.Common.Enums.Printing.PrintEvent
 
-    Public Property PrintEvent As PrintEvent
+    Public Property PrintEvent As Global.Diamond.Common.Enums.Printing.PrintEvent
         Get
             Return m_PrintEvent
         End Get
-        Set(value As PrintEvent)
+        Set(value As Global.Diamond.Common.Enums.Printing.PrintEvent)
             m_PrintEvent = value
         End Set
     End Property

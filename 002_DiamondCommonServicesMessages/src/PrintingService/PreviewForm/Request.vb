@@ -55,13 +55,13 @@ Public Class RequestData
     ''' The form version is sent as a whole object, not as an id. A Nothing value is omitted.
     ''' </summary>
     <DataMember(Name:="FormVersion", EmitDefaultValue:=False)> _
-    Protected m_FormVersion As StaticDataManager.Objects.SystemData.FormVersion
+    Protected m_FormVersion As Global.Diamond.Common.StaticDataManager.Objects.SystemData.FormVersion
 
-    Public Property FormVersion As StaticDataManager.Objects.SystemData.FormVersion
+    Public Property FormVersion As Global.Diamond.Common.StaticDataManager.Objects.SystemData.FormVersion
         Get
             Return m_FormVersion
         End Get
-        Set(value As StaticDataManager.Objects.SystemData.FormVersion)
+        Set(value As Global.Diamond.Common.StaticDataManager.Objects.SystemData.FormVersion)
             m_FormVersion = value
         End Set
     End Property

@@ -34,12 +34,12 @@ Public Class RequestData
     End Property
 
 	<DataMember(Name:="PrintRecipient", EmitDefaultValue:=False)> _
-	Private m_PrintRecipient As PrintRecipient
-	Public Property PrintRecipient() As PrintRecipient
+	Private m_PrintRecipient As Global.Diamond.Common.Enums.Printing.PrintRecipient
+	Public Property PrintRecipient() As Global.Diamond.Common.Enums.Printing.PrintRecipient
 		Get
 			Return m_PrintRecipient
 		End Get
-		Set(Value As PrintRecipient)
+		Set(Value As Global.Diamond.Common.Enums.Printing.PrintRecipient)
 			m_PrintRecipient = Value
 		End Set
 	End Property

@@ -20,7 +20,7 @@ Namespace RuleEngineService.CallCustomBillingRule
     <KnownType(GetType(GaragedAddress))>
     <KnownType(GetType(ResidenceInfo))>
     <KnownType(GetType(AccidentViolation))>
-    <KnownType(GetType(Acreage))>
+    <KnownType(GetType(InsAcreage))>
     <KnownType(GetType(AdditionalInsured))>
     <KnownType(GetType(AdditionalInterest))>
     <KnownType(GetType(BarnBuilding))>

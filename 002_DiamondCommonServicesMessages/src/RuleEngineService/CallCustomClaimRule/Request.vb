@@ -21,7 +21,7 @@ Namespace RuleEngineService.CallCustomClaimRule
   <KnownType(GetType(Diamond.Common.Objects.Policy.GaragedAddress))>
   <KnownType(GetType(Diamond.Common.Objects.Policy.ResidenceInfo))>
   <KnownType(GetType(Diamond.Common.Objects.Policy.AccidentViolation))>
-  <KnownType(GetType(Diamond.Common.Objects.Policy.Acreage))>
+  <KnownType(GetType(Diamond.Common.Objects.Policy.InsAcreage))>
   <KnownType(GetType(Diamond.Common.Objects.Policy.AdditionalInsured))>
   <KnownType(GetType(Diamond.Common.Objects.Policy.AdditionalInterest))>
   <KnownType(GetType(Diamond.Common.Objects.Policy.BarnBuilding))>
@@ -136,7 +136,7 @@ Namespace RuleEngineService.CallCustomClaimRule
   <KnownType(GetType(Diamond.Common.Objects.Policy.GaragedAddress))>
   <KnownType(GetType(Diamond.Common.Objects.Policy.ResidenceInfo))>
   <KnownType(GetType(Diamond.Common.Objects.Policy.AccidentViolation))>
-  <KnownType(GetType(Diamond.Common.Objects.Policy.Acreage))>
+  <KnownType(GetType(Diamond.Common.Objects.Policy.InsAcreage))>
   <KnownType(GetType(Diamond.Common.Objects.Policy.AdditionalInsured))>
   <KnownType(GetType(Diamond.Common.Objects.Policy.AdditionalInterest))>
   <KnownType(GetType(Diamond.Common.Objects.Policy.BarnBuilding))>

@@ -23,7 +23,7 @@ Namespace RuleEngineService.EvaluateClaimRules
   <KnownType(GetType(Diamond.Common.Objects.Policy.GaragedAddress))>
   <KnownType(GetType(Diamond.Common.Objects.Policy.ResidenceInfo))>
   <KnownType(GetType(Diamond.Common.Objects.Policy.AccidentViolation))>
-  <KnownType(GetType(Diamond.Common.Objects.Policy.Acreage))>
+  <KnownType(GetType(Diamond.Common.Objects.Policy.InsAcreage))>
   <KnownType(GetType(Diamond.Common.Objects.Policy.AdditionalInsured))>
   <KnownType(GetType(Diamond.Common.Objects.Policy.AdditionalInterest))>
   <KnownType(GetType(Diamond.Common.Objects.Policy.BarnBuilding))>
@@ -210,7 +210,7 @@ Namespace RuleEngineService.EvaluateClaimRules
   <KnownType(GetType(Diamond.Common.Objects.Policy.GaragedAddress))>
   <KnownType(GetType(Diamond.Common.Objects.Policy.ResidenceInfo))>
   <KnownType(GetType(Diamond.Common.Objects.Policy.AccidentViolation))>
-  <KnownType(GetType(Diamond.Common.Objects.Policy.Acreage))>
+  <KnownType(GetType(Diamond.Common.Objects.Policy.InsAcreage))>
   <KnownType(GetType(Diamond.Common.Objects.Policy.AdditionalInsured))>
   <KnownType(GetType(Diamond.Common.Objects.Policy.AdditionalInterest))>
   <KnownType(GetType(Diamond.Common.Objects.Policy.BarnBuilding))>

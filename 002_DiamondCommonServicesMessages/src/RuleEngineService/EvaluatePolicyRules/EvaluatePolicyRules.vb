@@ -206,7 +206,7 @@ Namespace RuleEngineService.EvaluatePolicyRules
     <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Policy.GaragedAddress))>
     <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Policy.ResidenceInfo))>
     <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Policy.AccidentViolation))>
-    <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Policy.Acreage))>
+    <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Policy.InsAcreage))>
     <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Policy.AdditionalInsured))>
     <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Policy.AdditionalInterest))>
     <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Policy.BarnBuilding))>
@@ -391,7 +391,7 @@ Namespace RuleEngineService.EvaluatePolicyRules
     <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Policy.GaragedAddress))>
     <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Policy.ResidenceInfo))>
     <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Policy.AccidentViolation))>
-    <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Policy.Acreage))>
+    <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Policy.InsAcreage))>
     <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Policy.AdditionalInsured))>
     <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Policy.AdditionalInterest))>
     <System.Runtime.Serialization.KnownType(GetType(Diamond.Common.Objects.Policy.BarnBuilding))>

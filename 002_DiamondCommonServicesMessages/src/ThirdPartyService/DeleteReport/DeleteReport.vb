@@ -7,7 +7,7 @@ Namespace ThirdPartyService.DeleteReport
 
     <DataContract()>
     Public Class RequestData
-        Inherits Diamond.Common.Services.Messages.ThirdPartyService.RequestDataBase
+        Inherits Diamond.Common.Services.Messages.RequestDataBase
 
         ''' <summary>
         ''' The wire name is "QuoteBack_guid" whatever the field is called. Changing the Name
@@ -81,7 +81,7 @@ Namespace ThirdPartyService.DeleteReport
 
     <MessageContract(WrapperName:="DeleteReport.Request")>
     Public Class Request
-        Inherits Diamond.Common.Services.Messages.ThirdPartyService.RequestBase(Of DeleteReport.RequestData)
+        Inherits Diamond.Common.Services.Messages.RequestBase(Of DeleteReport.RequestData)
 
     End Class
 
@@ -91,7 +91,7 @@ Namespace ThirdPartyService.DeleteReport
 
     <DataContract()>
     Public Class ResponseData
-        Inherits Diamond.Common.Services.Messages.ThirdPartyService.ResponseDataBase
+        Inherits Diamond.Common.Services.Messages.ResponseDataBase
 
         ''' <summary>
         ''' False is never written. A receiver reads False for an explicit False and also when the
@@ -111,7 +111,7 @@ Namespace ThirdPartyService.DeleteReport
 
     <MessageContract(WrapperName:="DeleteReport.Response")>
     Public Class Response
-        Inherits Diamond.Common.Services.Messages.ThirdPartyService.ResponseBase(Of DeleteReport.ResponseData)
+        Inherits Diamond.Common.Services.Messages.ResponseBase(Of DeleteReport.ResponseData)
 
     End Class
 

@@ -7,7 +7,7 @@ Namespace ThirdPartyService.InteractiveRequest
 
     <DataContract()>
     Public Class RequestData
-        Inherits Diamond.Common.Services.Messages.ThirdPartyService.RequestDataBase
+        Inherits Diamond.Common.Services.Messages.RequestDataBase
 
         ''' <summary>
         ''' DriverNum starts at 1 only for objects built in code. Deserialization does not call
@@ -86,7 +86,7 @@ Namespace ThirdPartyService.InteractiveRequest
 
     <MessageContract(WrapperName:="InteractiveRequest.Request")>
     Public Class Request
-        Inherits Diamond.Common.Services.Messages.ThirdPartyService.RequestBase(Of InteractiveRequest.RequestData)
+        Inherits Diamond.Common.Services.Messages.RequestBase(Of InteractiveRequest.RequestData)
 
     End Class
 
@@ -99,13 +99,13 @@ Namespace ThirdPartyService.InteractiveRequest
     ''' </summary>
     <DataContract()>
     Public Class ResponseData
-        Inherits Diamond.Common.Services.Messages.ThirdPartyService.ResponseDataBase
+        Inherits Diamond.Common.Services.Messages.ResponseDataBase
 
     End Class
 
     <MessageContract(WrapperName:="InteractiveRequest.Response")>
     Public Class Response
-        Inherits Diamond.Common.Services.Messages.ThirdPartyService.ResponseBase(Of InteractiveRequest.ResponseData)
+        Inherits Diamond.Common.Services.Messages.ResponseBase(Of InteractiveRequest.ResponseData)
 
     End Class
 

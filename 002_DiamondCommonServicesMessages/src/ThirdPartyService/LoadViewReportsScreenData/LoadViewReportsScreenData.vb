@@ -7,7 +7,7 @@ Namespace ThirdPartyService.LoadViewReportsScreenData
 
     <DataContract()>
     Public Class RequestData
-        Inherits Diamond.Common.Services.Messages.ThirdPartyService.RequestDataBase
+        Inherits Diamond.Common.Services.Messages.RequestDataBase
 
         ''' <summary>
         ''' A PolicyImage of Nothing is omitted and arrives as Nothing; this getter creates no
@@ -48,7 +48,7 @@ Namespace ThirdPartyService.LoadViewReportsScreenData
     ''' </summary>
     <DataContract(), KnownType(GetType(Services.Messages.ThirdPartyService.ReportsScreen.ReportItem))>
     Public Class ResponseData
-        Inherits Diamond.Common.Services.Messages.ThirdPartyService.ResponseDataBase
+        Inherits Diamond.Common.Services.Messages.ResponseDataBase
 
         <DataMember(Name:="ReportItems", EmitDefaultValue:=False)> Private m_ReportItems As Objects.InsCollection(Of Services.Messages.ThirdPartyService.ReportsScreen.ReportItem)
 
@@ -86,7 +86,7 @@ Namespace ThirdPartyService.LoadViewReportsScreenData
 
     <MessageContract(WrapperName:="LoadViewReportsScreenData.Request")>
     Public Class Request
-        Inherits Diamond.Common.Services.Messages.ThirdPartyService.RequestBase(Of LoadViewReportsScreenData.RequestData)
+        Inherits Diamond.Common.Services.Messages.RequestBase(Of LoadViewReportsScreenData.RequestData)
 
     End Class
 
@@ -96,7 +96,7 @@ Namespace ThirdPartyService.LoadViewReportsScreenData
     ''' </summary>
     <MessageContract(WrapperName:="LoadViewReportsScreenData.Response")>
     Public Class Response
-        Inherits Diamond.Common.Services.Messages.ThirdPartyService.ResponseBase(Of LoadViewReportsScreenData.ResponseData)
+        Inherits Diamond.Common.Services.Messages.ResponseBase(Of LoadViewReportsScreenData.ResponseData)
 
     End Class
 

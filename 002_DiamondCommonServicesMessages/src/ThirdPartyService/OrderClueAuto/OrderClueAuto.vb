@@ -11,7 +11,7 @@ Namespace ThirdPartyService.OrderClueAuto
     ''' </summary>
     <DataContract()>
     Public Class RequestData
-        Inherits Diamond.Common.Services.Messages.ThirdPartyService.RequestDataBase
+        Inherits Diamond.Common.Services.Messages.RequestDataBase
 
         ''' <summary>
         ''' Zero is already the Integer default. With EmitDefaultValue False, a PackagePartNum of 0
@@ -173,7 +173,7 @@ Namespace ThirdPartyService.OrderClueAuto
     ''' </summary>
     <DataContract()>
     Public Class ResponseData
-        Inherits Diamond.Common.Services.Messages.ThirdPartyService.ResponseDataBase
+        Inherits Diamond.Common.Services.Messages.ResponseDataBase
 
         <DataMember(Name:="Image", EmitDefaultValue:=False)> Private m_Image As Objects.Policy.Image
         <DataMember(Name:="ThirdPartyData", EmitDefaultValue:=False)> Private m_ThirdPartyData As Objects.ThirdParty.ThirdPartyData
@@ -208,7 +208,7 @@ Namespace ThirdPartyService.OrderClueAuto
     ''' </summary>
     <MessageContract(WrapperName:="OrderClueAuto.Request")>
     Public Class Request
-        Inherits Diamond.Common.Services.Messages.ThirdPartyService.RequestBase(Of OrderClueAuto.RequestData)
+        Inherits Diamond.Common.Services.Messages.RequestBase(Of OrderClueAuto.RequestData)
 
     End Class
 
@@ -217,7 +217,7 @@ Namespace ThirdPartyService.OrderClueAuto
     ''' </summary>
     <MessageContract(WrapperName:="OrderClueAuto.Response")>
     Public Class Response
-        Inherits Diamond.Common.Services.Messages.ThirdPartyService.ResponseBase(Of OrderClueAuto.ResponseData)
+        Inherits Diamond.Common.Services.Messages.ResponseBase(Of OrderClueAuto.ResponseData)
 
     End Class
 

@@ -7,7 +7,7 @@ Namespace ThirdPartyService.OrderCreditReport
 
     <DataContract()>
     Public Class RequestData
-        Inherits Diamond.Common.Services.Messages.ThirdPartyService.RequestDataBase
+        Inherits Diamond.Common.Services.Messages.RequestDataBase
 
         ''' <summary>
         ''' Sets values only for objects built in code. Both match the type defaults, and
@@ -126,7 +126,7 @@ Namespace ThirdPartyService.OrderCreditReport
     ''' </summary>
     <DataContract(), KnownType(GetType(Objects.ThirdParty.CreditScoreReason))>
     Public Class ResponseData
-        Inherits Diamond.Common.Services.Messages.ThirdPartyService.ResponseDataBase
+        Inherits Diamond.Common.Services.Messages.ResponseDataBase
 
         <DataMember(Name:="DeleteMe", EmitDefaultValue:=False)> Private m_DeleteMe As Integer
         ''' <summary>
@@ -217,13 +217,13 @@ Namespace ThirdPartyService.OrderCreditReport
 
     <MessageContract(WrapperName:="OrderCreditReport.Request")>
     Public Class Request
-        Inherits Diamond.Common.Services.Messages.ThirdPartyService.RequestBase(Of OrderCreditReport.RequestData)
+        Inherits Diamond.Common.Services.Messages.RequestBase(Of OrderCreditReport.RequestData)
 
     End Class
 
     <MessageContract(WrapperName:="OrderCreditReport.Response")>
     Public Class Response
-        Inherits Diamond.Common.Services.Messages.ThirdPartyService.ResponseBase(Of OrderCreditReport.ResponseData)
+        Inherits Diamond.Common.Services.Messages.ResponseBase(Of OrderCreditReport.ResponseData)
 
     End Class
 

@@ -7,7 +7,7 @@ Namespace ThirdPartyService.OrderMvr
 
     <DataContract()>
     Public Class RequestData
-        Inherits Diamond.Common.Services.Messages.ThirdPartyService.RequestDataBase
+        Inherits Diamond.Common.Services.Messages.RequestDataBase
 
         ''' <summary>
         ''' Starts DriverNums as an empty list only for objects built in code. Deserialization skips
@@ -184,7 +184,7 @@ Namespace ThirdPartyService.OrderMvr
 
     <DataContract()>
     Public Class ResponseData
-        Inherits Diamond.Common.Services.Messages.ThirdPartyService.ResponseDataBase
+        Inherits Diamond.Common.Services.Messages.ResponseDataBase
 
         <DataMember(Name:="ThirdPartyData", EmitDefaultValue:=False)> Private m_ThirdPartyData As Objects.ThirdParty.ThirdPartyData
         ''' <summary>
@@ -254,13 +254,13 @@ Namespace ThirdPartyService.OrderMvr
     ''' </summary>
     <MessageContract(WrapperName:="OrderMvr.Request")>
     Public Class Request
-        Inherits Diamond.Common.Services.Messages.ThirdPartyService.RequestBase(Of OrderMvr.RequestData)
+        Inherits Diamond.Common.Services.Messages.RequestBase(Of OrderMvr.RequestData)
 
     End Class
 
     <MessageContract(WrapperName:="OrderMvr.Response")>
     Public Class Response
-        Inherits Diamond.Common.Services.Messages.ThirdPartyService.ResponseBase(Of OrderMvr.ResponseData)
+        Inherits Diamond.Common.Services.Messages.ResponseBase(Of OrderMvr.ResponseData)
 
     End Class
 

@@ -19,7 +19,7 @@ Namespace ThirdPartyService.OrderPropertyRiskInfo
     <KnownType(GetType(Objects.Policy.Location))> _
     <KnownType(GetType(PropertyRiskInfoTransmission))> _
     <KnownType(GetType(RouteType))> _
-    <KnownType(GetType(InterfaceType))> _
+    <KnownType(GetType(Global.Diamond.Common.Enums.Interface.InterfaceType))> _
     <KnownType(GetType(SelectedRiskAddressType))> _
     Public Class RequestData
         Inherits RequestDataBase
@@ -431,7 +431,7 @@ Namespace ThirdPartyService.OrderPropertyRiskInfo
 #Region " Member Variables "
 
         <DataMember(Name:="PropertyRiskInfoTransmissions", EmitDefaultValue:=False)> Private m_PropertyRiskInfoTransmissions As InsCollection(Of Objects.ThirdParty.PropertyRiskInfoTransmission)
-        <DataMember(Name:="Location", EmitDefaultValue:=False)> Private m_Location As Policy.Location
+        <DataMember(Name:="Location", EmitDefaultValue:=False)> Private m_Location As Global.Diamond.Common.Objects.Policy.Location
         ''' <summary>
         ''' Unlike the collections, this and the other single-object members are not created on read
         ''' and may be Nothing.
@@ -441,7 +441,7 @@ Namespace ThirdPartyService.OrderPropertyRiskInfo
         ''' Omitted when False, so a missing element means no failure was reported.
         ''' </summary>
         <DataMember(Name:="ServiceFailure", EmitDefaultValue:=False)> Private m_ServiceFailure As Boolean
-        <DataMember(Name:="PolicyImage", EmitDefaultValue:=False)> Private m_PolicyImage As Policy.Image
+        <DataMember(Name:="PolicyImage", EmitDefaultValue:=False)> Private m_PolicyImage As Global.Diamond.Common.Objects.Policy.Image
         <DataMember(Name:="LossHistory", EmitDefaultValue:=False)> Private m_LossHistory As InsCollection(Of LossHistory)
 #End Region 'Member Variables
 
@@ -459,11 +459,11 @@ Namespace ThirdPartyService.OrderPropertyRiskInfo
             End Set
         End Property
 
-        Public Property Location() As Policy.Location
+        Public Property Location() As Global.Diamond.Common.Objects.Policy.Location
             Get
                 Return m_Location
             End Get
-            Set(ByVal value As Policy.Location)
+            Set(ByVal value As Global.Diamond.Common.Objects.Policy.Location)
                 m_Location = value
             End Set
         End Property
@@ -486,11 +486,11 @@ Namespace ThirdPartyService.OrderPropertyRiskInfo
             End Set
         End Property
 
-        Public Property PolicyImage() As Policy.Image
+        Public Property PolicyImage() As Global.Diamond.Common.Objects.Policy.Image
             Get
                 Return m_PolicyImage
             End Get
-            Set(ByVal value As Policy.Image)
+            Set(ByVal value As Global.Diamond.Common.Objects.Policy.Image)
                 m_PolicyImage = value
             End Set
         End Property

@@ -11,7 +11,7 @@ Namespace ThirdPartyService.ProcessNCF
     ''' </summary>
     <DataContract()>
     Public Class RequestData
-        Inherits Diamond.Common.Services.Messages.ThirdPartyService.RequestDataBase
+        Inherits Diamond.Common.Services.Messages.RequestDataBase
 
         ''' <summary>
         ''' The serialization hooks below turn blank text into Nothing so that EmitDefaultValue
@@ -96,7 +96,7 @@ Namespace ThirdPartyService.ProcessNCF
 
     <MessageContract(WrapperName:="ProcessNCF.Request")>
     Public Class Request
-        Inherits Diamond.Common.Services.Messages.ThirdPartyService.RequestBase(Of ProcessNCF.RequestData)
+        Inherits Diamond.Common.Services.Messages.RequestBase(Of ProcessNCF.RequestData)
 
     End Class
 
@@ -106,7 +106,7 @@ Namespace ThirdPartyService.ProcessNCF
 
     <DataContract()>
     Public Class ResponseData
-        Inherits Diamond.Common.Services.Messages.ThirdPartyService.ResponseDataBase
+        Inherits Diamond.Common.Services.Messages.ResponseDataBase
 
         <DataMember(Name:="ReportData", EmitDefaultValue:=False)> Private m_ReportData As Objects.ThirdParty.ReportObjects.NCF.RecordGroup
         Public Property ReportData As Objects.ThirdParty.ReportObjects.NCF.RecordGroup
@@ -122,7 +122,7 @@ Namespace ThirdPartyService.ProcessNCF
 
     <MessageContract(WrapperName:="ProcessNCF.Response")>
     Public Class Response
-        Inherits Diamond.Common.Services.Messages.ThirdPartyService.ResponseBase(Of ProcessNCF.ResponseData)
+        Inherits Diamond.Common.Services.Messages.ResponseBase(Of ProcessNCF.ResponseData)
 
     End Class
 

@@ -55,7 +55,7 @@ Namespace VinService.GetVehicleInfoLookupMappings
     ''' either can stop the serializer from resolving items of that runtime type.
     ''' </summary>
     <DataContract()>
-    <KnownType(GetType(VehicleInfoLookup.VehicleInfoLookupMapping))>
+    <KnownType(GetType(Global.Diamond.Common.Objects.VehicleInfoLookup.VehicleInfoLookupMapping))>
     <KnownType(GetType(MappingItem))>
     Public Class ResponseData
         Inherits ResponseDataBase

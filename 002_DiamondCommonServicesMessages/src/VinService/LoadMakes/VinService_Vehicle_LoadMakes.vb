@@ -126,7 +126,7 @@ Namespace VinService.LoadMakes
     ''' items of that runtime type.
     ''' </summary>
     <DataContract()>
-    <KnownType(GetType(Policy.ModelISOMake))>
+    <KnownType(GetType(Global.Diamond.Common.Objects.Policy.ModelISOMake))>
     <KnownType(GetType(Make))>
     Public Class ResponseData
         Inherits ResponseDataBase

@@ -20,7 +20,7 @@ Namespace VinService.LoadVehicleInfoLookupTypes
 
 
     <DataContract()>
-    <KnownType(GetType(Policy.ModelISOMake))>
+    <KnownType(GetType(Global.Diamond.Common.Objects.Policy.ModelISOMake))>
     <KnownType(GetType(StaticDataManager.Objects.VersionData.VehicleInfoLookupType))>
     Public Class ResponseData
         Inherits ResponseDataBase

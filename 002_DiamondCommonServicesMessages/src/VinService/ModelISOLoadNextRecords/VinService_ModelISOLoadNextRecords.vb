@@ -51,20 +51,20 @@ Namespace VinService.ModelISOLoadNextRecords
 
 
     <DataContract()>
-    <KnownType(GetType(VehicleInfoLookup.ModelISOLookup))>
+    <KnownType(GetType(Global.Diamond.Common.Objects.VehicleInfoLookup.ModelISOLookup))>
     Public Class ResponseData
         Inherits ResponseDataBase
         <DataMember(Name:="ModelISO", EmitDefaultValue:=False)>
-        Private m_ModelISO As InsCollection(Of VehicleInfoLookup.ModelISOLookup)
+        Private m_ModelISO As InsCollection(Of Global.Diamond.Common.Objects.VehicleInfoLookup.ModelISOLookup)
 
         ''' <summary>
         ''' Can be Nothing after deserialization, because the getter does no lazy creation.
         ''' </summary>
-        Public Property ModelISO() As InsCollection(Of VehicleInfoLookup.ModelISOLookup)
+        Public Property ModelISO() As InsCollection(Of Global.Diamond.Common.Objects.VehicleInfoLookup.ModelISOLookup)
             Get
                 Return m_ModelISO
             End Get
-            Set(ByVal value As InsCollection(Of VehicleInfoLookup.ModelISOLookup))
+            Set(ByVal value As InsCollection(Of Global.Diamond.Common.Objects.VehicleInfoLookup.ModelISOLookup))
                 m_ModelISO = value
             End Set
         End Property

@@ -14,13 +14,13 @@ Namespace VinService.ModelISOSave
         ''' Nothing.
         ''' </summary>
         <DataMember(Name:="ModelISOSave", EmitDefaultValue:=False)>
-        Private m_ModelISOSave As VehicleInfoLookup.ModelISOLookup
+        Private m_ModelISOSave As Global.Diamond.Common.Objects.VehicleInfoLookup.ModelISOLookup
 
-        Public Property ModelISOSave() As VehicleInfoLookup.ModelISOLookup
+        Public Property ModelISOSave() As Global.Diamond.Common.Objects.VehicleInfoLookup.ModelISOLookup
             Get
                 Return m_ModelISOSave
             End Get
-            Set(ByVal value As VehicleInfoLookup.ModelISOLookup)
+            Set(ByVal value As Global.Diamond.Common.Objects.VehicleInfoLookup.ModelISOLookup)
                 m_ModelISOSave = value
             End Set
         End Property

@@ -82,7 +82,7 @@ Namespace VinService.VehicleInfoLookupResultsLoad
     ''' this response. Removing it can make deserialization fail.
     ''' </summary>
     <DataContract()>
-    <KnownType(GetType(VehicleInfoLookup.VehicleInfoLookupResults))>
+    <KnownType(GetType(Global.Diamond.Common.Objects.VehicleInfoLookup.VehicleInfoLookupResults))>
     Public Class ResponseData
         Inherits ResponseDataBase
         ''' <summary>
@@ -90,13 +90,13 @@ Namespace VinService.VehicleInfoLookupResultsLoad
         ''' callers must check for Nothing.
         ''' </summary>
         <DataMember(Name:="VehicleInfoLookupResults", EmitDefaultValue:=False)>
-        Private m_VehicleInfoLookupResults As VehicleInfoLookup.VehicleInfoLookupResults
+        Private m_VehicleInfoLookupResults As Global.Diamond.Common.Objects.VehicleInfoLookup.VehicleInfoLookupResults
 
-        Public Property VehicleInfoLookupResults() As VehicleInfoLookup.VehicleInfoLookupResults
+        Public Property VehicleInfoLookupResults() As Global.Diamond.Common.Objects.VehicleInfoLookup.VehicleInfoLookupResults
             Get
                 Return m_VehicleInfoLookupResults
             End Get
-            Set(ByVal value As VehicleInfoLookup.VehicleInfoLookupResults)
+            Set(ByVal value As Global.Diamond.Common.Objects.VehicleInfoLookup.VehicleInfoLookupResults)
                 m_VehicleInfoLookupResults = value
             End Set
         End Property
@@ -202,13 +202,13 @@ Namespace VinService.EditISOModel
         ''' service receives Nothing.
         ''' </summary>
         <DataMember(Name:="ModelIso", EmitDefaultValue:=False)>
-        Private m_ModelIso As VehicleInfoLookup.ModelISOLookup
+        Private m_ModelIso As Global.Diamond.Common.Objects.VehicleInfoLookup.ModelISOLookup
 
-        Public Property ModelIso() As VehicleInfoLookup.ModelISOLookup
+        Public Property ModelIso() As Global.Diamond.Common.Objects.VehicleInfoLookup.ModelISOLookup
             Get
                 Return m_ModelIso
             End Get
-            Set(ByVal value As VehicleInfoLookup.ModelISOLookup)
+            Set(ByVal value As Global.Diamond.Common.Objects.VehicleInfoLookup.ModelISOLookup)
                 m_ModelIso = value
             End Set
         End Property

@@ -111,7 +111,7 @@ Namespace VisualTreeService.GetNextClientRecordsByName
     ''' response is read.
     ''' </summary>
     <DataContract()>
-    <KnownType(GetType(ClientDetail))>
+    <KnownType(GetType(Global.Diamond.Common.Objects.Lookup.ClientDetail))>
     Public Class ResponseData
         Inherits ResponseDataBase
 
@@ -133,15 +133,15 @@ Namespace VisualTreeService.GetNextClientRecordsByName
         ''' getter. Read that way, it may still be Nothing.
         ''' </summary>
         <DataMember(Name:="ClientDetails", EmitDefaultValue:=False)>
-        Protected m_ClientDetails As InsCollection(Of ClientDetail)
-        Public Property ClientDetails As InsCollection(Of ClientDetail)
+        Protected m_ClientDetails As InsCollection(Of Global.Diamond.Common.Objects.Lookup.ClientDetail)
+        Public Property ClientDetails As InsCollection(Of Global.Diamond.Common.Objects.Lookup.ClientDetail)
             Get
                 If m_ClientDetails Is Nothing Then
                     m_ClientDetails = New InsCollection(Of ClientDetail)
                 End If
                 Return m_ClientDetails
             End Get
-            Set(ByVal Value As InsCollection(Of ClientDetail))
+            Set(ByVal Value As InsCollection(Of Global.Diamond.Common.Objects.Lookup.ClientDetail))
                 m_ClientDetails = Value
             End Set
         End Property
