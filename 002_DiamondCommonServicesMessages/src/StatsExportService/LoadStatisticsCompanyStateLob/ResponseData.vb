@@ -7,14 +7,14 @@ Namespace StatsExportService.LoadStatisticsCompanyStateLob
 	''' KnownType lets the serializer accept CompanyStateLob items inside the collection.
 	''' </summary>
 	<DataContract()> _
-	<KnownType(GetType(CompanyStateLob))> _
+	<KnownType(GetType(Global.Diamond.Common.Objects.Statistics.CompanyStateLob))> _
 	Public Class ResponseData
 		Inherits ResponseDataBase
 
 #Region "Fields"
 
 		<DataMember(Name:="CompanyStateLob", EmitDefaultValue:=False)> _
-		Private m_CompanyStateLob As InsCollection(Of CompanyStateLob)
+		Private m_CompanyStateLob As InsCollection(Of Global.Diamond.Common.Objects.Statistics.CompanyStateLob)
 
 #End Region
 
@@ -23,11 +23,11 @@ Namespace StatsExportService.LoadStatisticsCompanyStateLob
 		''' <summary>
 		''' Not created on read, so this is Nothing when the reply carried no collection.
 		''' </summary>
-		Public Property CompanyStateLob() As InsCollection(Of CompanyStateLob)
+		Public Property CompanyStateLob() As InsCollection(Of Global.Diamond.Common.Objects.Statistics.CompanyStateLob)
 			Get
 				Return Me.m_CompanyStateLob
 			End Get
-			Set(ByVal value As InsCollection(Of CompanyStateLob))
+			Set(ByVal value As InsCollection(Of Global.Diamond.Common.Objects.Statistics.CompanyStateLob))
 				Me.m_CompanyStateLob = value
 			End Set
 		End Property
