@@ -21,7 +21,7 @@ Namespace VinService.LoadVehicleInfoLookupTypes
 
     <DataContract()>
     <KnownType(GetType(Global.Diamond.Common.Objects.Policy.ModelISOMake))>
-    <KnownType(GetType(StaticDataManager.Objects.VersionData.VehicleInfoLookupType))>
+    <KnownType(GetType(Global.Diamond.Common.StaticDataManager.Objects.VersionData.VehicleInfoLookupType))>
     Public Class ResponseData
         Inherits ResponseDataBase
         ''' <summary>
