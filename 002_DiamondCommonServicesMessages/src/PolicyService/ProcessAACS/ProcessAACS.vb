@@ -46,7 +46,7 @@ Public Class ResponseData
     ''' no PolicyImage element arrives with PolicyImage as Nothing.
     ''' </summary>
     Public Sub New()
-        m_Image = New Policy.Image()
+        m_Image = New Global.Diamond.Common.Objects.Policy.Image()
     End Sub
 
     ''' <summary>
