@@ -20,8 +20,8 @@ Namespace VinService.LoadVehicleInfoLookupTypes
 
 
     <DataContract()>
-    <KnownType(GetType(Policy.ModelISOMake))>
-    <KnownType(GetType(StaticDataManager.Objects.VersionData.VehicleInfoLookupType))>
+    <KnownType(GetType(Global.Diamond.Common.Objects.Policy.ModelISOMake))>
+    <KnownType(GetType(Global.Diamond.Common.StaticDataManager.Objects.VersionData.VehicleInfoLookupType))>
     Public Class ResponseData
         Inherits ResponseDataBase
         ''' <summary>
