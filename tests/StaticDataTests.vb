@@ -151,24 +151,6 @@ Public Class StaticDataTests
         Return vd
     End Function
 
-    ''' <summary>
-    ''' Sets, or with Nothing removes, an appSettings value of this process: in the configuration
-    ''' Mono caches, or else in the collection .NET Framework shares.
-    ''' </summary>
-    Private Shared Sub SetAppSetting(name As String, value As String)
-        Dim flags = Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-        Dim configSystem = GetType(ConfigurationManager).GetField("configSystem", flags)?.GetValue(Nothing)
-        Dim configuration = TryCast(configSystem?.GetType().GetField("cfg", flags)?.GetValue(configSystem), System.Configuration.Configuration)
-        If configuration IsNot Nothing Then
-            configuration.AppSettings.Settings.Remove(name)
-            If value IsNot Nothing Then configuration.AppSettings.Settings.Add(name, value)
-        Else
-            Dim settings = ConfigurationManager.AppSettings
-            GetType(Specialized.NameObjectCollectionBase).GetProperty("IsReadOnly", flags).SetValue(settings, False)
-            If value Is Nothing Then settings.Remove(name) Else settings.Set(name, value)
-        End If
-    End Sub
-
     Private Shared Function PolicyConfiguration(effectiveDate As Date) As SDO.StaticDataConfiguration
         Dim image As New Diamond.Common.Objects.Policy.Image
         image.VersionId = 5
@@ -217,7 +199,7 @@ Public Class StaticDataTests
 
     <Fact>
     Public Sub DesignerRequest_LeavesListsEditable()
-        SetAppSetting("ProductDescription", "Composer")
+        ProxyTests.SetAppSetting("ProductDescription", "Composer")
         Try
             Dim ds = SystemDataSet()
             ds.ExtendedProperties(DataObjectBase.ComposerDesignerRequestKey) = True
@@ -226,7 +208,7 @@ Public Class StaticDataTests
             Assert.True(sd.Versions.AllowNew)
             Assert.False(sd.Versions(0).IsChanged)
         Finally
-            SetAppSetting("ProductDescription", Nothing)
+            ProxyTests.SetAppSetting("ProductDescription", Nothing)
         End Try
     End Sub
 
