@@ -181,7 +181,7 @@ Namespace LookupService.LookupByCriteria
     ''' </summary>
     ''' <remarks></remarks>
     <DataContract()>
-    <KnownType(GetType(Objects.Lookup.Advanced.Result))>
+    <KnownType(GetType(Objects.Lookup.Advanced.DetailResult))>
     Public Class ResponseData
         Inherits ResponseDataBase
 
@@ -189,7 +189,7 @@ Namespace LookupService.LookupByCriteria
         ''' Only Nothing is omitted. An empty collection is sent and arrives empty, so an empty
         ''' result list and a missing one stay distinct.
         ''' </summary>
-        <DataMember(Name:="Results", EmitDefaultValue:=False)> Private m_Results As Objects.InsCollection(Of Objects.Lookup.Advanced.Result)
+        <DataMember(Name:="Results", EmitDefaultValue:=False)> Private m_Results As Objects.InsCollection(Of Objects.Lookup.Advanced.DetailResult)
 
         ''' <summary>
         ''' Results property
@@ -197,11 +197,11 @@ Namespace LookupService.LookupByCriteria
         ''' <value>Results object</value>
         ''' <returns></returns>
         ''' <remarks>A bit unusual, but it will work</remarks>
-        Public Property Results() As Objects.InsCollection(Of Objects.Lookup.Advanced.Result)
+        Public Property Results() As Objects.InsCollection(Of Objects.Lookup.Advanced.DetailResult)
             Get
                 Return m_Results
             End Get
-            Set(ByVal value As Objects.InsCollection(Of Objects.Lookup.Advanced.Result))
+            Set(ByVal value As Objects.InsCollection(Of Objects.Lookup.Advanced.DetailResult))
                 m_Results = value
             End Set
         End Property

@@ -137,7 +137,7 @@ Namespace VisualTreeService.GetNextClientRecordsByName
         Public Property ClientDetails As InsCollection(Of Global.Diamond.Common.Objects.Lookup.ClientDetail)
             Get
                 If m_ClientDetails Is Nothing Then
-                    m_ClientDetails = New InsCollection(Of ClientDetail)
+                    m_ClientDetails = New InsCollection(Of Global.Diamond.Common.Objects.Lookup.ClientDetail)
                 End If
                 Return m_ClientDetails
             End Get

@@ -37,14 +37,14 @@ Namespace PortalService.Article.LoadArticlesByType
         ''' False.
         ''' </summary>
         <DataMember(Name:="Articles")>
-        Private m_Articles As Diamond.Common.Objects.InsCollection(Of Article)
+        Private m_Articles As Diamond.Common.Objects.InsCollection(Of Diamond.Common.Objects.Portal.Articles.Article)
       
 
-        Public Property Articles() As Diamond.Common.Objects.InsCollection(Of Article)
+        Public Property Articles() As Diamond.Common.Objects.InsCollection(Of Diamond.Common.Objects.Portal.Articles.Article)
             Get
                 Return m_Articles
             End Get
-            Set(ByVal value As Diamond.Common.Objects.InsCollection(Of Article))
+            Set(ByVal value As Diamond.Common.Objects.InsCollection(Of Diamond.Common.Objects.Portal.Articles.Article))
                 m_Articles = value
 
             End Set

@@ -39,14 +39,14 @@ Namespace Global.Diamond.Common.Services.Proxies
         ''' always throws, so only the synchronous call works.
         ''' </summary>
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function BeginSavePolicyEftInfo(request As SavePolicyEftInfo.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult
+        Public Shadows Function BeginSavePolicyEftInfo(request As SavePolicyEftInfo.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IEFTService.BeginSavePolicyEftInfo
 
             Throw New NotImplementedException()
 
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function EndSavePolicyEftInfo(e As IAsyncResult) As SavePolicyEftInfo.Response
+        Public Shadows Function EndSavePolicyEftInfo(e As IAsyncResult) As SavePolicyEftInfo.Response Implements IEFTService.EndSavePolicyEftInfo
 
             Throw New NotImplementedException()
 
@@ -59,14 +59,14 @@ Namespace Global.Diamond.Common.Services.Proxies
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function BeginSavePolicyHolderEftInfo(request As SavePolicyHolderEftInfo.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult
+        Public Shadows Function BeginSavePolicyHolderEftInfo(request As SavePolicyHolderEftInfo.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IEFTService.BeginSavePolicyHolderEftInfo
 
             Throw New NotImplementedException()
 
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function EndSavePolicyHolderEftInfo(e As IAsyncResult) As SavePolicyHolderEftInfo.Response
+        Public Shadows Function EndSavePolicyHolderEftInfo(e As IAsyncResult) As SavePolicyHolderEftInfo.Response Implements IEFTService.EndSavePolicyHolderEftInfo
 
             Throw New NotImplementedException()
 
@@ -82,14 +82,14 @@ Namespace Global.Diamond.Common.Services.Proxies
 
         End Function
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function BeginProcessEFTReturnFile(request As ProcessEFTReturnFile.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult
+        Public Shadows Function BeginProcessEFTReturnFile(request As ProcessEFTReturnFile.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IEFTService.BeginProcessEFTReturnFile
 
             Throw New NotImplementedException()
 
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function EndProcessEFTReturnFile(e As IAsyncResult) As ProcessEFTReturnFile.Response
+        Public Shadows Function EndProcessEFTReturnFile(e As IAsyncResult) As ProcessEFTReturnFile.Response Implements IEFTService.EndProcessEFTReturnFile
 
             Throw New NotImplementedException()
 
@@ -104,14 +104,14 @@ Namespace Global.Diamond.Common.Services.Proxies
 
         End Function
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function BeginCreateEFTFile(request As CreateEFTFile.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult
+        Public Shadows Function BeginCreateEFTFile(request As CreateEFTFile.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IEFTService.BeginCreateEFTFile
 
             Throw New NotImplementedException()
 
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function EndCreateEFTFile(e As IAsyncResult) As CreateEFTFile.Response
+        Public Shadows Function EndCreateEFTFile(e As IAsyncResult) As CreateEFTFile.Response Implements IEFTService.EndCreateEFTFile
 
             Throw New NotImplementedException()
 
@@ -134,14 +134,14 @@ Namespace Global.Diamond.Common.Services.Proxies
         ''' it always throws.
         ''' </summary>
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function BeginBeginEFTFileProcessing(request As BeginEFTFileProcessing.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult
+        Public Shadows Function BeginBeginEFTFileProcessing(request As BeginEFTFileProcessing.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IEFTService.BeginBeginEFTFileProcessing
 
             Throw New NotImplementedException()
 
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function EndBeginEFTFileProcessing(e As IAsyncResult) As BeginEFTFileProcessing.Response
+        Public Shadows Function EndBeginEFTFileProcessing(e As IAsyncResult) As BeginEFTFileProcessing.Response Implements IEFTService.EndBeginEFTFileProcessing
 
             Throw New NotImplementedException()
 
@@ -156,14 +156,14 @@ Namespace Global.Diamond.Common.Services.Proxies
 
         End Function
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function BeginLoadAllEFTGroups(request As LoadAllEFTGroups.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult
+        Public Shadows Function BeginLoadAllEFTGroups(request As LoadAllEFTGroups.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IEFTService.BeginLoadAllEFTGroups
 
             Throw New NotImplementedException()
 
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function EndLoadAllEFTGroups(e As IAsyncResult) As LoadAllEFTGroups.Response
+        Public Shadows Function EndLoadAllEFTGroups(e As IAsyncResult) As LoadAllEFTGroups.Response Implements IEFTService.EndLoadAllEFTGroups
 
             Throw New NotImplementedException()
 
@@ -178,14 +178,14 @@ Namespace Global.Diamond.Common.Services.Proxies
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function BeginDeleteEFTGroup(request As DeleteEFTGroup.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult
+        Public Shadows Function BeginDeleteEFTGroup(request As DeleteEFTGroup.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IEFTService.BeginDeleteEFTGroup
 
             Throw New NotImplementedException()
 
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function EndDeleteEFTGroup(e As IAsyncResult) As DeleteEFTGroup.Response
+        Public Shadows Function EndDeleteEFTGroup(e As IAsyncResult) As DeleteEFTGroup.Response Implements IEFTService.EndDeleteEFTGroup
 
             Throw New NotImplementedException()
 
@@ -198,14 +198,14 @@ Namespace Global.Diamond.Common.Services.Proxies
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function BeginLoadEFTGroup(request As LoadEFTGroup.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult
+        Public Shadows Function BeginLoadEFTGroup(request As LoadEFTGroup.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IEFTService.BeginLoadEFTGroup
 
             Throw New NotImplementedException()
 
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function EndLoadEFTGroup(e As IAsyncResult) As LoadEFTGroup.Response
+        Public Shadows Function EndLoadEFTGroup(e As IAsyncResult) As LoadEFTGroup.Response Implements IEFTService.EndLoadEFTGroup
 
             Throw New NotImplementedException()
 
@@ -217,14 +217,14 @@ Namespace Global.Diamond.Common.Services.Proxies
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function BeginLoadSetupInfo(request As LoadSetupInfo.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult
+        Public Shadows Function BeginLoadSetupInfo(request As LoadSetupInfo.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IEFTService.BeginLoadSetupInfo
 
             Throw New NotImplementedException()
 
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function EndLoadSetupInfo(e As IAsyncResult) As LoadSetupInfo.Response
+        Public Shadows Function EndLoadSetupInfo(e As IAsyncResult) As LoadSetupInfo.Response Implements IEFTService.EndLoadSetupInfo
 
             Throw New NotImplementedException()
 
@@ -236,14 +236,14 @@ Namespace Global.Diamond.Common.Services.Proxies
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function BeginSaveEFTGroupInfo(request As SaveEFTGroupInfo.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult
+        Public Shadows Function BeginSaveEFTGroupInfo(request As SaveEFTGroupInfo.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IEFTService.BeginSaveEFTGroupInfo
 
             Throw New NotImplementedException()
 
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function EndSaveEFTGroupInfo(e As IAsyncResult) As SaveEFTGroupInfo.Response
+        Public Shadows Function EndSaveEFTGroupInfo(e As IAsyncResult) As SaveEFTGroupInfo.Response Implements IEFTService.EndSaveEFTGroupInfo
 
             Throw New NotImplementedException()
 
@@ -259,14 +259,14 @@ Namespace Global.Diamond.Common.Services.Proxies
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function BeginValidateRoutingNumberAgainstList(request As ValidateRoutingNumberAgainstList.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult
+        Public Shadows Function BeginValidateRoutingNumberAgainstList(request As ValidateRoutingNumberAgainstList.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IEFTService.BeginValidateRoutingNumberAgainstList
 
             Throw New NotImplementedException()
 
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function EndValidateRoutingNumberAgainstList(e As IAsyncResult) As ValidateRoutingNumberAgainstList.Response
+        Public Shadows Function EndValidateRoutingNumberAgainstList(e As IAsyncResult) As ValidateRoutingNumberAgainstList.Response Implements IEFTService.EndValidateRoutingNumberAgainstList
 
             Throw New NotImplementedException()
 
@@ -283,14 +283,14 @@ Namespace Global.Diamond.Common.Services.Proxies
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function BeginLoadCustomerAndPaymentProfiles(request As LoadCustomerAndPaymentProfiles.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult
+        Public Shadows Function BeginLoadCustomerAndPaymentProfiles(request As LoadCustomerAndPaymentProfiles.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IEFTService.BeginLoadCustomerAndPaymentProfiles
 
             Throw New NotImplementedException()
 
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function EndLoadCustomerAndPaymentProfiles(e As IAsyncResult) As LoadCustomerAndPaymentProfiles.Response
+        Public Shadows Function EndLoadCustomerAndPaymentProfiles(e As IAsyncResult) As LoadCustomerAndPaymentProfiles.Response Implements IEFTService.EndLoadCustomerAndPaymentProfiles
 
             Throw New NotImplementedException()
 
@@ -303,14 +303,14 @@ Namespace Global.Diamond.Common.Services.Proxies
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function BeginSaveCustomerAndPaymentProfiles(request As SaveCustomerAndPaymentProfiles.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult
+        Public Shadows Function BeginSaveCustomerAndPaymentProfiles(request As SaveCustomerAndPaymentProfiles.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IEFTService.BeginSaveCustomerAndPaymentProfiles
 
             Throw New NotImplementedException()
 
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function EndSaveCustomerAndPaymentProfiles(e As IAsyncResult) As SaveCustomerAndPaymentProfiles.Response
+        Public Shadows Function EndSaveCustomerAndPaymentProfiles(e As IAsyncResult) As SaveCustomerAndPaymentProfiles.Response Implements IEFTService.EndSaveCustomerAndPaymentProfiles
 
             Throw New NotImplementedException()
 
@@ -326,14 +326,14 @@ Namespace Global.Diamond.Common.Services.Proxies
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function BeginDeletePaymentProfile(request As DeletePaymentProfile.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult
+        Public Shadows Function BeginDeletePaymentProfile(request As DeletePaymentProfile.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IEFTService.BeginDeletePaymentProfile
 
             Throw New NotImplementedException()
 
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function EndDeletePaymentProfile(e As IAsyncResult) As DeletePaymentProfile.Response
+        Public Shadows Function EndDeletePaymentProfile(e As IAsyncResult) As DeletePaymentProfile.Response Implements IEFTService.EndDeletePaymentProfile
 
             Throw New NotImplementedException()
 
@@ -350,14 +350,14 @@ Namespace Global.Diamond.Common.Services.Proxies
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function BeginProcessEFTReturn(request As ProcessEFTReturn.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult
+        Public Shadows Function BeginProcessEFTReturn(request As ProcessEFTReturn.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IEFTService.BeginProcessEFTReturn
 
             Throw New NotImplementedException()
 
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function EndProcessEFTReturn(e As IAsyncResult) As ProcessEFTReturn.Response
+        Public Shadows Function EndProcessEFTReturn(e As IAsyncResult) As ProcessEFTReturn.Response Implements IEFTService.EndProcessEFTReturn
 
             Throw New NotImplementedException()
 
@@ -373,14 +373,14 @@ Namespace Global.Diamond.Common.Services.Proxies
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function BeginSetDefaultToken(request As SetDefaultToken.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult
+        Public Shadows Function BeginSetDefaultToken(request As SetDefaultToken.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IEFTService.BeginSetDefaultToken
 
             Throw New NotImplementedException()
 
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function EndSetDefaultToken(e As IAsyncResult) As SetDefaultToken.Response
+        Public Shadows Function EndSetDefaultToken(e As IAsyncResult) As SetDefaultToken.Response Implements IEFTService.EndSetDefaultToken
 
             Throw New NotImplementedException()
 
@@ -424,7 +424,7 @@ Namespace Global.Diamond.Common.Services.Proxies
         ''' Unlike the other Begin/End pairs, this one has neither the EditorBrowsable attribute nor
         ''' Shadows, so it shows in IntelliSense. It still always throws.
         ''' </summary>
-        Public Function BeginSaveEFTToken(request As SaveEFTToken.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult
+        Public Function BeginSaveEFTToken(request As SaveEFTToken.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IEFTService.BeginSaveEFTToken
 
             Throw New NotImplementedException()
 
@@ -434,7 +434,7 @@ Namespace Global.Diamond.Common.Services.Proxies
         ''' This is visible in IntelliSense like BeginSaveEFTToken, and it always throws. Use the
         ''' synchronous SaveEFTToken instead.
         ''' </summary>
-        Public Function EndSaveEFTToken(e As IAsyncResult) As SaveEFTToken.Response
+        Public Function EndSaveEFTToken(e As IAsyncResult) As SaveEFTToken.Response Implements IEFTService.EndSaveEFTToken
 
             Throw New NotImplementedException()
 
