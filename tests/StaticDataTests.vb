@@ -342,6 +342,34 @@ Public Class StaticDataTests
 
 #End Region
 
+#Region " J43 resolver support "
+
+    <Fact>
+    Public Sub Resolver_NamesTheUserThroughTheServicesSupport()
+        Dim signOn As New Diamond.Common.Services.Messages.LoginService.GetDiamTokenForUsernamePassword.Request
+        signOn.RequestData.LoginName = "resolver.user"
+        signOn.RequestData.Password = "secret"
+        Dim token = New Diamond.Common.Services.Proxies.LoginServiceProxy().GetDiamTokenForUsernamePassword(signOn).ResponseData.DiamondSecurityToken
+        ' The session keeps the signed-on tokens; the in-process stand-in checks no signature.
+        Diamond.Common.Services.Proxies.ProxyBase.SetDiamondTokens(token, "session")
+        Try
+            Dim item As New LookupItem With {.ManagerType = ManagerType.NotAssigned, .NonstaticCategoryId = NonstaticCategory.DiamondUser, .XMLFieldName = "AddedUsersId"}
+            item.Subitems.Add(New LookupSubItem("LoginName", "AddedUserLogin"))
+            Dim config As New ResolverConfig
+            config.LookupItems(ManagerType.NotAssigned) = New List(Of LookupItem) From {item}
+            config.LookupItems(ManagerType.System) = New List(Of LookupItem)
+            Dim doc = XDocument.Parse("<Image xmlns=""" & Ns & """><AddedUsersId>" & token.DiamUserId & "</AddedUsersId></Image>")
+
+            Dim resolved = New StaticDataResolver().Resolve(doc, config, NewSystemData(SystemDataSet()), Nothing)
+
+            Assert.Equal("resolver.user", CStr(resolved.Root.Element(XName.Get("AddedUsersId", Ns)).Attribute("AddedUserLogin")))
+        Finally
+            Diamond.Common.Services.Proxies.ProxyBase.SetDiamondTokens(Nothing, Nothing)
+        End Try
+    End Sub
+
+#End Region
+
 #Region " J34 stores and purge "
 
     Private NotInheritable Class TableStore
