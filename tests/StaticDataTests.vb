@@ -345,7 +345,7 @@ Public Class StaticDataTests
 #Region " J43 resolver support "
 
     <Fact>
-    Public Sub Resolver_NamesTheUserThroughTheServicesSupport()
+    Public Sub Resolver_NamesUserAndAdjusterThroughTheServicesSupport()
         Dim signOn As New Diamond.Common.Services.Messages.LoginService.GetDiamTokenForUsernamePassword.Request
         signOn.RequestData.LoginName = "resolver.user"
         signOn.RequestData.Password = "secret"
@@ -355,14 +355,17 @@ Public Class StaticDataTests
         Try
             Dim item As New LookupItem With {.ManagerType = ManagerType.NotAssigned, .NonstaticCategoryId = NonstaticCategory.DiamondUser, .XMLFieldName = "AddedUsersId"}
             item.Subitems.Add(New LookupSubItem("LoginName", "AddedUserLogin"))
+            Dim adjuster As New LookupItem With {.ManagerType = ManagerType.NotAssigned, .NonstaticCategoryId = NonstaticCategory.ClaimPersonnel, .XMLFieldName = "AdjusterId"}
+            adjuster.Subitems.Add(New LookupSubItem("DisplayName", "AdjusterName"))
             Dim config As New ResolverConfig
-            config.LookupItems(ManagerType.NotAssigned) = New List(Of LookupItem) From {item}
+            config.LookupItems(ManagerType.NotAssigned) = New List(Of LookupItem) From {item, adjuster}
             config.LookupItems(ManagerType.System) = New List(Of LookupItem)
-            Dim doc = XDocument.Parse("<Image xmlns=""" & Ns & """><AddedUsersId>" & token.DiamUserId & "</AddedUsersId></Image>")
+            Dim doc = XDocument.Parse("<Image xmlns=""" & Ns & """><AddedUsersId>" & token.DiamUserId & "</AddedUsersId><AdjusterId>4</AdjusterId></Image>")
 
             Dim resolved = New StaticDataResolver().Resolve(doc, config, NewSystemData(SystemDataSet()), Nothing)
 
             Assert.Equal("resolver.user", CStr(resolved.Root.Element(XName.Get("AddedUsersId", Ns)).Attribute("AddedUserLogin")))
+            Assert.Equal("Adjuster 4", CStr(resolved.Root.Element(XName.Get("AdjusterId", Ns)).Attribute("AdjusterName")))
         Finally
             Diamond.Common.Services.Proxies.ProxyBase.SetDiamondTokens(Nothing, Nothing)
         End Try
