@@ -31,6 +31,12 @@ Namespace Enums
         <EnumMember(Value:="19")> RatingAudit
         <EnumMember(Value:="20")> Expired
         <EnumMember(Value:="21")> StartingAudit
+        <EnumMember(Value:="22")> Page2PageArchived
+        <EnumMember(Value:="23")> IssuedOutOfSequence
+        <EnumMember(Value:="24")> IssuedPostCancelActivity
+        <EnumMember(Value:="25")> PostRenewActivity
+        <EnumMember(Value:="26")> AuditedIssueRateMachine
+        <EnumMember(Value:="27")> RLIUnderWriteUpDown
     End Enum
 
 End Namespace

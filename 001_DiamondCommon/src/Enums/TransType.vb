@@ -35,5 +35,6 @@ Public Enum TransType
     <EnumMember(Value:="8"), [Description]("Renewal Underwriting")> RenewalUnderwriting = 8
     <EnumMember(Value:="6"), [Description]("Rewrite Full")> Rewrite = 6
     <EnumMember(Value:="14"), [Description]("Rewrite ProRata")> Rewrite_ProRata = 14
+    <EnumMember(Value:="18")> AuditBilling = 18
 End Enum
 End Namespace

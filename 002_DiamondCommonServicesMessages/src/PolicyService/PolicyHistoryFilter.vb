@@ -101,21 +101,21 @@ Namespace PolicyService
                 ' PostRenewActivity row give QuoteCount 2, ArchivedQuoteCount 1 and
                 ' OutOfSequenceActivityCount 1.
                 Select Case item.PolicyStatusCodeId
-                    Case Objects.PolicyStatusCode.Page2PageArchived
+                    Case Enums.PolicyStatusCode.Page2PageArchived
                         Me.m_HasArchivedQuotes = True
                         Me.m_ArchivedQuoteCount += 1
 
                     ' These three status codes form one bucket. Items groups the same three codes
                     ' under showOutOfSequenceActivity, so keep both lists alike.
-                    Case Objects.PolicyStatusCode.IssuedOutOfSequence, Objects.PolicyStatusCode.IssuedPostCancelActivity, Objects.PolicyStatusCode.PostRenewActivity
+                    Case Enums.PolicyStatusCode.IssuedOutOfSequence, Enums.PolicyStatusCode.IssuedPostCancelActivity, Enums.PolicyStatusCode.PostRenewActivity
                         Me.m_HasOutOfSequenceActivity = True
                         Me.m_OutOfSequenceActivityCount += 1
 
-                    Case Objects.PolicyStatusCode.Quote
+                    Case Enums.PolicyStatusCode.Quote
                         Me.m_HasQuotes = True
                         Me.m_QuoteCount += 1
 
-                    Case Objects.PolicyStatusCode.AuditedIssueRateMachine
+                    Case Enums.PolicyStatusCode.AuditedIssueRateMachine
                         Me.m_HasRatingAuditActivity = True
                         Me.m_RatingAuditActivityCount += 1
                 End Select
@@ -123,14 +123,14 @@ Namespace PolicyService
                 ' This check is independent of the status check above, so one row can count in a
                 ' status bucket and in the audit bucket at once.
                 Select Case item.TransTypeId
-                    Case Objects.TransactionType.AuditBilling
+                    Case Enums.TransType.AuditBilling
                         Me.m_HasAuditActivity = True
                         Me.m_AuditActivityCount += 1
 
-                    Case Objects.TransactionType.Cancellation
+                    Case Enums.TransType.Cancel
                         ' Only cancellations with the CancellationCorrection reason are counted.
                         ' Other cancellations add nothing.
-                        If (item.TransactionReasonId = Objects.TransactionReason.CancellationCorrection) Then
+                        If (item.TransactionReasonId = Enums.BaseTransReason.CancellationCorrection) Then
                             Me.m_CancellationCorrectionReinstatementCount += 1
                         End If
                 End Select
@@ -229,23 +229,23 @@ Namespace PolicyService
                     show = True
 
                     Select Case item.PolicyStatusCodeId
-                        Case Objects.PolicyStatusCode.Page2PageArchived
+                        Case Enums.PolicyStatusCode.Page2PageArchived
                             If (Not showArchivedQuotes) Then
                                 show = False
                             End If
-                        Case Objects.PolicyStatusCode.IssuedOutOfSequence, Objects.PolicyStatusCode.IssuedPostCancelActivity, Objects.PolicyStatusCode.PostRenewActivity
+                        Case Enums.PolicyStatusCode.IssuedOutOfSequence, Enums.PolicyStatusCode.IssuedPostCancelActivity, Enums.PolicyStatusCode.PostRenewActivity
                             If (Not showOutOfSequenceActivity) Then
                                 show = False
                             End If
-                        Case Objects.PolicyStatusCode.Quote
+                        Case Enums.PolicyStatusCode.Quote
                             If (Not showActiveQuotes) Then
                                 show = False
                             End If
-                        Case Objects.PolicyStatusCode.AuditedIssueRateMachine
+                        Case Enums.PolicyStatusCode.AuditedIssueRateMachine
                             If (Not showAuditRatingImages) Then
                                 show = False
                             End If
-                        Case Objects.PolicyStatusCode.RLIUnderWriteUpDown
+                        Case Enums.PolicyStatusCode.RLIUnderWriteUpDown
                             If (Not showRenewalUnderwritingImages) Then
                                 show = False
                             End If
@@ -256,8 +256,8 @@ Namespace PolicyService
                     ' showCancellationCorrectionReinstatementImages alone. For example, a Quote
                     ' row with showActiveQuotes False and this flag True is shown.
                     Select Case item.TransTypeId
-                        Case Objects.TransactionType.Cancellation
-                            If item.TransactionReasonId = Objects.TransactionReason.CancellationCorrection Then
+                        Case Enums.TransType.Cancel
+                            If item.TransactionReasonId = Enums.BaseTransReason.CancellationCorrection Then
                                 show = showCancellationCorrectionReinstatementImages
                             End If
                         Case Else

@@ -163,7 +163,7 @@ Namespace Global.Diamond.Common.Services.Proxies
             Catch ex As Exception
                 ' When the policy does not ask for a rethrow, the error is swallowed and Nothing
                 ' is returned.
-                If Utility.ExceptionManagement.Utility.HandleException(ex, DiamondCommonExceptionPolicy) Then
+                If Global.Diamond.Common.Utility.ExceptionManagement.Utility.HandleException(ex, DiamondCommonExceptionPolicy) Then
                     Throw New System.Exception(ex.Message, ex)
                 End If
             End Try

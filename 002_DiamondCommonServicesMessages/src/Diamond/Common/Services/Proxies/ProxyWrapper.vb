@@ -211,7 +211,7 @@ Public NotInheritable Class ProxyWrapper( _
       If Not String.IsNullOrWhiteSpace(ProxyUtility.SecurityTokenProviderClassName) Then
 
         ' DirectCast throws if the configured class does not implement ISecurityTokenProvider.
-        tokenProvider = DirectCast(Utility.ObjectCreator.CreateClassDynamically(
+        tokenProvider = DirectCast(Global.Diamond.Common.Utility.ObjectCreator.CreateClassDynamically(
             ProxyUtility.SecurityTokenProviderAssemblyName,
             ProxyUtility.SecurityTokenProviderClassName, False), ISecurityTokenProvider)
 
@@ -226,7 +226,7 @@ Public NotInheritable Class ProxyWrapper( _
     'Sets the token. All this does is set an internal object reference to the token object.
     If tokenProvider IsNot Nothing Then
 
-      Dim devUtils = New Utility.DevelopUtils()
+      Dim devUtils = New Global.Diamond.Common.Utility.DevelopUtils()
 
       With devUtils
         .DiamondSecurityToken = tokenProvider.DiamondSecurityToken

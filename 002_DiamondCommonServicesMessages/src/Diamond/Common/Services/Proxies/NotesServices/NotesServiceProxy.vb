@@ -55,7 +55,7 @@ Namespace Global.Diamond.Common.Services.Proxies.NotesServices
 		''' The Boolean is only ResponseData.Success. Validation messages from the service reach the
 		''' caller only through diamondValidation.
 		''' </summary>
-		Public Function AssignOwnership(NoteID As Integer, UserID As Integer, ByRef diamondValidation As DiamondValidation) As Boolean Implements INotesService.AssignOwnership
+		Public Function AssignOwnership(NoteID As Integer, UserID As Integer, ByRef diamondValidation As DiamondValidation) As Boolean
 
 			Dim request As New AssignOwnershipMessages.Request()
 			request.RequestData.NoteId = NoteID
@@ -93,7 +93,7 @@ Namespace Global.Diamond.Common.Services.Proxies.NotesServices
 		''' Only the Success flag comes back. This overload does not pass on the response's
 		''' DiamondValidation.
 		''' </summary>
-		Public Function CanEditNote(NoteID As Integer) As Boolean Implements INotesService.CanEditNote
+		Public Function CanEditNote(NoteID As Integer) As Boolean
 
 			Dim request As New CanEditNoteMessages.Request()
 			request.RequestData.NoteId = NoteID
@@ -126,7 +126,7 @@ Namespace Global.Diamond.Common.Services.Proxies.NotesServices
 		''' NoteStruct goes into the request as given and is not reassigned from the response. Only
 		''' the Success flag is returned.
 		''' </summary>
-		Public Function CreateNote(ByRef NoteStruct As NoteKeyStruct) As Boolean Implements INotesService.CreateNote
+		Public Function CreateNote(ByRef NoteStruct As NoteKeyStruct) As Boolean
 
 			Dim request As New CreateNoteMessages.Request()
 			request.RequestData.NoteStruct = NoteStruct
@@ -159,7 +159,7 @@ Namespace Global.Diamond.Common.Services.Proxies.NotesServices
 		''' As with CanEditNote, only Success is returned and the response's validation is not
 		''' passed back.
 		''' </summary>
-		Public Function DeleteNote(NoteID As Integer) As Boolean Implements INotesService.DeleteNote
+		Public Function DeleteNote(NoteID As Integer) As Boolean
 
 			Dim request As New DeleteNoteMessages.Request()
 			request.RequestData.NoteId = NoteID
@@ -187,7 +187,7 @@ Namespace Global.Diamond.Common.Services.Proxies.NotesServices
 		''' <summary>Loads the note data for the given note ID</summary>
 		''' <param name="noteId">Note ID</param>
 		''' <returns>The Note object</returns>
-		Public Function LoadNote(noteId As Integer) As Note Implements INotesService.LoadNote
+		Public Function LoadNote(noteId As Integer) As Note
 
 			Dim request As New LoadNoteMessages.Request()
 			request.RequestData.NoteId = noteId
@@ -228,7 +228,7 @@ Namespace Global.Diamond.Common.Services.Proxies.NotesServices
 		''' Unlike the other convenience overloads, this one returns the whole response, so callers
 		''' read the keys from it themselves.
 		''' </summary>
-		Public Function LoadKeys(ByRef nKeysFound As Integer, InitialLevelNoteKeyStruct As NoteKeyStruct) As LoadKeysMessages.Response Implements INotesService.LoadKeys
+		Public Function LoadKeys(ByRef nKeysFound As Integer, InitialLevelNoteKeyStruct As NoteKeyStruct) As LoadKeysMessages.Response
 
 			Dim request As New LoadKeysMessages.Request()
 			request.RequestData.KeysFound = nKeysFound
@@ -264,7 +264,7 @@ Namespace Global.Diamond.Common.Services.Proxies.NotesServices
 		''' notesFound is an input to the service as well as the place the result lands. The value
 		''' passed in is sent with the request and then replaced by the count from the response.
 		''' </summary>
-		Public Function LoadNotes(ByRef notesFound As Integer, loadStruct As LoadNoteStruct, includeSystemGeneratedNotes As Boolean) As InsCollection(Of NoteKeyStruct) Implements INotesService.LoadNotes
+		Public Function LoadNotes(ByRef notesFound As Integer, loadStruct As LoadNoteStruct, includeSystemGeneratedNotes As Boolean) As InsCollection(Of NoteKeyStruct)
 
 			Dim request As New LoadNotesMessages.Request()
 			request.RequestData.NotesFound = notesFound
@@ -282,7 +282,7 @@ Namespace Global.Diamond.Common.Services.Proxies.NotesServices
 		''' This overload leaves IncludeSystemGeneratedNotes unset, so the request data's own
 		''' default is sent. Use the three-argument overload to choose it explicitly.
 		''' </summary>
-		Public Function LoadNotes(ByRef nNotesFound As Integer, LoadStruct As LoadNoteStruct) As InsCollection(Of NoteKeyStruct) Implements INotesService.LoadNotes
+		Public Function LoadNotes(ByRef nNotesFound As Integer, LoadStruct As LoadNoteStruct) As InsCollection(Of NoteKeyStruct)
 
 			Dim request As New LoadNotesMessages.Request()
 			request.RequestData.NotesFound = nNotesFound
@@ -317,7 +317,7 @@ Namespace Global.Diamond.Common.Services.Proxies.NotesServices
 		''' notesFound is handled in and out the same way as in LoadNotes, but against the
 		''' LoadNotesAtThisLevel operation.
 		''' </summary>
-		Public Function LoadNotesAtThisLevel(ByRef notesFound As Integer, loadStruct As LoadNoteStruct, includeSystemGeneratedNotes As Boolean) As InsCollection(Of NoteKeyStruct) Implements INotesService.LoadNotesAtThisLevel
+		Public Function LoadNotesAtThisLevel(ByRef notesFound As Integer, loadStruct As LoadNoteStruct, includeSystemGeneratedNotes As Boolean) As InsCollection(Of NoteKeyStruct)
 
 			Dim request As New LoadNotesAtThisLevelMessages.Request()
 			request.RequestData.NotesFound = notesFound
@@ -335,7 +335,7 @@ Namespace Global.Diamond.Common.Services.Proxies.NotesServices
 		''' <param name="nNotesFound">Receives the number of notes found</param>
 		''' <param name="LoadStruct">Presort values</param>
 		''' <returns>A collection of note keys</returns>
-		Public Function LoadNotesAtThisLevel(ByRef nNotesFound As Integer, LoadStruct As LoadNoteStruct) As InsCollection(Of NoteKeyStruct) Implements INotesService.LoadNotesAtThisLevel
+		Public Function LoadNotesAtThisLevel(ByRef nNotesFound As Integer, LoadStruct As LoadNoteStruct) As InsCollection(Of NoteKeyStruct)
 
 			Dim request As New LoadNotesAtThisLevelMessages.Request()
 			request.RequestData.NotesFound = nNotesFound
@@ -370,7 +370,7 @@ Namespace Global.Diamond.Common.Services.Proxies.NotesServices
 		''' noteStruct is sent as given and is not reassigned from the response. Validation and the
 		''' success flag come back as in AssignOwnership.
 		''' </summary>
-		Public Function SaveNote(ByRef noteStruct As NoteKeyStruct, ByRef diamondValidation As DiamondValidation) As Boolean Implements INotesService.SaveNote
+		Public Function SaveNote(ByRef noteStruct As NoteKeyStruct, ByRef diamondValidation As DiamondValidation) As Boolean
 
 			Dim request As New SaveNoteMessages.Request()
 			request.RequestData.NoteStruct = noteStruct

@@ -475,7 +475,7 @@ Implements Interfaces.IPolicyService.EndGetPolicyMessage
         End Function
 
         '****************************************************************************************************
-        Public Function GetNewPolicyLinkNumber(ByVal policyId As Integer, ByVal policyTypeId As Integer) As String Implements Interfaces.IPolicyService.GetNewPolicyLinkNumber
+        Public Function GetNewPolicyLinkNumber(ByVal policyId As Integer, ByVal policyTypeId As Integer) As String
             ' This is a convenience overload for callers that hold only the two ids. It relies on
             ' the Request constructor having created RequestData, since the fields are set on it
             ' directly. The ids are not checked, so zero or negative values are sent as given.
@@ -613,6 +613,337 @@ Implements Interfaces.IPolicyService.EndGetPolicyMessage
         <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
         Public Function BeginGetAddress(ByVal request As GetAddress.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult _
       Implements Interfaces.IPolicyService.BeginGetAddress
+            Throw New NotImplementedException()
+        End Function
+
+
+        ' The contract's Begin/End pairs that the parts above leave out: not offered by this proxy, as in the other proxies.
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginCreateNewPackageParts(ByVal request As Messages.PolicyService.CreateNewPackageParts.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginCreateNewPackageParts
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndCreateNewPackageParts(ByVal e As System.IAsyncResult) As Messages.PolicyService.CreateNewPackageParts.Response Implements Interfaces.IPolicyService.EndCreateNewPackageParts
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginDeleteClient(ByVal request As Messages.PolicyService.DeleteClient.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginDeleteClient
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndDeleteClient(ByVal e As System.IAsyncResult) As Messages.PolicyService.DeleteClient.Response Implements Interfaces.IPolicyService.EndDeleteClient
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndGetAddress(ByVal e As System.IAsyncResult) As Messages.PolicyService.GetAddress.Response Implements Interfaces.IPolicyService.EndGetAddress
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginGetClientPolicies(ByVal request As Messages.PolicyService.GetClientPolicies.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginGetClientPolicies
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndGetClientPolicies(ByVal e As System.IAsyncResult) As Messages.PolicyService.GetClientPolicies.Response Implements Interfaces.IPolicyService.EndGetClientPolicies
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginGetPendingOrQuoteImageByPolicyIdAndOrImageNum(ByVal request As Messages.PolicyService.GetPendingOrQuoteImageByPolicyIdAndOrImageNum.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginGetPendingOrQuoteImageByPolicyIdAndOrImageNum
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndGetPendingOrQuoteImageByPolicyIdAndOrImageNum(ByVal e As System.IAsyncResult) As Messages.PolicyService.GetPendingOrQuoteImageByPolicyIdAndOrImageNum.Response Implements Interfaces.IPolicyService.EndGetPendingOrQuoteImageByPolicyIdAndOrImageNum
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginGetValidPackagePartTypes(ByVal request As Messages.PolicyService.GetValidPackagePartTypes.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginGetValidPackagePartTypes
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndGetValidPackagePartTypes(ByVal e As System.IAsyncResult) As Messages.PolicyService.GetValidPackagePartTypes.Response Implements Interfaces.IPolicyService.EndGetValidPackagePartTypes
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginGetVersionIdForPackagePart(ByVal request As Messages.PolicyService.GetVersionIdForPackagePart.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginGetVersionIdForPackagePart
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndGetVersionIdForPackagePart(ByVal e As System.IAsyncResult) As Messages.PolicyService.GetVersionIdForPackagePart.Response Implements Interfaces.IPolicyService.EndGetVersionIdForPackagePart
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginGetVersionToSubmit(ByVal request As Messages.PolicyService.GetVersionToSubmit.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginGetVersionToSubmit
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndGetVersionToSubmit(ByVal e As System.IAsyncResult) As Messages.PolicyService.GetVersionToSubmit.Response Implements Interfaces.IPolicyService.EndGetVersionToSubmit
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginHasPendingOrQuoteImageByPolicyId(ByVal request As Messages.PolicyService.HasPendingOrQuoteImageByPolicyId.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginHasPendingOrQuoteImageByPolicyId
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndHasPendingOrQuoteImageByPolicyId(ByVal e As System.IAsyncResult) As Messages.PolicyService.HasPendingOrQuoteImageByPolicyId.Response Implements Interfaces.IPolicyService.EndHasPendingOrQuoteImageByPolicyId
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginImportUnderlyingPolicies(ByVal request As Messages.PolicyService.ImportUnderlyingPolicies.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginImportUnderlyingPolicies
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndImportUnderlyingPolicies(ByVal e As System.IAsyncResult) As Messages.PolicyService.ImportUnderlyingPolicies.Response Implements Interfaces.IPolicyService.EndImportUnderlyingPolicies
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginLoadDetail(ByVal request As Messages.PolicyService.LoadDetail.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginLoadDetail
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndLoadDetail(ByVal e As System.IAsyncResult) As Messages.PolicyService.LoadDetail.Response Implements Interfaces.IPolicyService.EndLoadDetail
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginLoadExperienceModification(ByVal request As Messages.PolicyService.LoadExperienceModification.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginLoadExperienceModification
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndLoadExperienceModification(ByVal e As System.IAsyncResult) As Messages.PolicyService.LoadExperienceModification.Response Implements Interfaces.IPolicyService.EndLoadExperienceModification
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginLoadImagesByPolicyNumber(ByVal request As Messages.PolicyService.LoadImagesByPolicyNumber.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginLoadImagesByPolicyNumber
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndLoadImagesByPolicyNumber(ByVal e As System.IAsyncResult) As Messages.PolicyService.LoadImagesByPolicyNumber.Response Implements Interfaces.IPolicyService.EndLoadImagesByPolicyNumber
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginLoadInspection(ByVal request As Messages.PolicyService.LoadInspection.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginLoadInspection
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndLoadInspection(ByVal e As System.IAsyncResult) As Messages.PolicyService.LoadInspection.Response Implements Interfaces.IPolicyService.EndLoadInspection
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginLoadMIBInspections(ByVal request As Messages.PolicyService.LoadMIBInspections.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginLoadMIBInspections
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndLoadMIBInspections(ByVal e As System.IAsyncResult) As Messages.PolicyService.LoadMIBInspections.Response Implements Interfaces.IPolicyService.EndLoadMIBInspections
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginLoadPackagePartList(ByVal request As Messages.PolicyService.LoadPackagePartList.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginLoadPackagePartList
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndLoadPackagePartList(ByVal e As System.IAsyncResult) As Messages.PolicyService.LoadPackagePartList.Response Implements Interfaces.IPolicyService.EndLoadPackagePartList
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginLoadPolicyAuditList(ByVal request As Messages.PolicyService.LoadPolicyAuditList.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginLoadPolicyAuditList
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndLoadPolicyAuditList(ByVal e As System.IAsyncResult) As Messages.PolicyService.LoadPolicyAuditList.Response Implements Interfaces.IPolicyService.EndLoadPolicyAuditList
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginLoadPolicyAudits(ByVal request As Messages.PolicyService.LoadPolicyAudits.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginLoadPolicyAudits
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndLoadPolicyAudits(ByVal e As System.IAsyncResult) As Messages.PolicyService.LoadPolicyAudits.Response Implements Interfaces.IPolicyService.EndLoadPolicyAudits
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginLoadProblemPolicyAccounts(ByVal request As Messages.PolicyService.LoadProblemPolicyAccounts.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginLoadProblemPolicyAccounts
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndLoadProblemPolicyAccounts(ByVal e As System.IAsyncResult) As Messages.PolicyService.LoadProblemPolicyAccounts.Response Implements Interfaces.IPolicyService.EndLoadProblemPolicyAccounts
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginLoadRenewalUnderwriting(ByVal request As Messages.PolicyService.LoadRenewalUnderwriting.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginLoadRenewalUnderwriting
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndLoadRenewalUnderwriting(ByVal e As System.IAsyncResult) As Messages.PolicyService.LoadRenewalUnderwriting.Response Implements Interfaces.IPolicyService.EndLoadRenewalUnderwriting
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginLoadSummaryOfChanges(ByVal request As Messages.PolicyService.LoadSummaryOfChanges.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginLoadSummaryOfChanges
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndLoadSummaryOfChanges(ByVal e As System.IAsyncResult) As Messages.PolicyService.LoadSummaryOfChanges.Response Implements Interfaces.IPolicyService.EndLoadSummaryOfChanges
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginLoadThirdPartyDesignee(ByVal request As Messages.PolicyService.LoadThirdPartyDesignee.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginLoadThirdPartyDesignee
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndLoadThirdPartyDesignee(ByVal e As System.IAsyncResult) As Messages.PolicyService.LoadThirdPartyDesignee.Response Implements Interfaces.IPolicyService.EndLoadThirdPartyDesignee
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginLoadTransactions(ByVal request As Messages.PolicyService.LoadTransactions.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginLoadTransactions
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndLoadTransactions(ByVal e As System.IAsyncResult) As Messages.PolicyService.LoadTransactions.Response Implements Interfaces.IPolicyService.EndLoadTransactions
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginLoadValidation(ByVal request As Messages.PolicyService.LoadValidation.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginLoadValidation
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndLoadValidation(ByVal e As System.IAsyncResult) As Messages.PolicyService.LoadValidation.Response Implements Interfaces.IPolicyService.EndLoadValidation
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginLogClientRulesActivity(ByVal request As Messages.PolicyService.LogClientRulesActivity.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginLogClientRulesActivity
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndLogClientRulesActivity(ByVal e As System.IAsyncResult) As Messages.PolicyService.LogClientRulesActivity.Response Implements Interfaces.IPolicyService.EndLogClientRulesActivity
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginLookupUnderlyingPolicies(ByVal request As Messages.PolicyService.LookupUnderlyingPolicies.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginLookupUnderlyingPolicies
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndLookupUnderlyingPolicies(ByVal e As System.IAsyncResult) As Messages.PolicyService.LookupUnderlyingPolicies.Response Implements Interfaces.IPolicyService.EndLookupUnderlyingPolicies
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginPolicyImageCompare(ByVal request As Messages.PolicyService.PolicyImageCompare.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginPolicyImageCompare
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndPolicyImageCompare(ByVal e As System.IAsyncResult) As Messages.PolicyService.PolicyImageCompare.Response Implements Interfaces.IPolicyService.EndPolicyImageCompare
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginProcessAACS(ByVal request As Messages.PolicyService.ProcessAACS.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginProcessAACS
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndProcessAACS(ByVal e As System.IAsyncResult) As Messages.PolicyService.ProcessAACS.Response Implements Interfaces.IPolicyService.EndProcessAACS
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginRate(ByVal request As Messages.PolicyService.Rate.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginRate
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndRate(ByVal e As System.IAsyncResult) As Messages.PolicyService.Rate.Response Implements Interfaces.IPolicyService.EndRate
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginRateOnly(ByVal request As Messages.PolicyService.RateOnly.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginRateOnly
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndRateOnly(ByVal e As System.IAsyncResult) As Messages.PolicyService.RateOnly.Response Implements Interfaces.IPolicyService.EndRateOnly
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginSaveClientInfo(ByVal request As Messages.PolicyService.SaveClientInfo.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginSaveClientInfo
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndSaveClientInfo(ByVal e As System.IAsyncResult) As Messages.PolicyService.SaveClientInfo.Response Implements Interfaces.IPolicyService.EndSaveClientInfo
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginSaveExperienceModification(ByVal request As Messages.PolicyService.SaveExperienceModification.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginSaveExperienceModification
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndSaveExperienceModification(ByVal e As System.IAsyncResult) As Messages.PolicyService.SaveExperienceModification.Response Implements Interfaces.IPolicyService.EndSaveExperienceModification
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginSaveInspection(ByVal request As Messages.PolicyService.SaveInspection.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginSaveInspection
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndSaveInspection(ByVal e As System.IAsyncResult) As Messages.PolicyService.SaveInspection.Response Implements Interfaces.IPolicyService.EndSaveInspection
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginSavePolicyAudits(ByVal request As Messages.PolicyService.SavePolicyAudits.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginSavePolicyAudits
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndSavePolicyAudits(ByVal e As System.IAsyncResult) As Messages.PolicyService.SavePolicyAudits.Response Implements Interfaces.IPolicyService.EndSavePolicyAudits
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginSaveProblemPolicyAccounts(ByVal request As Messages.PolicyService.SaveProblemPolicyAccounts.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginSaveProblemPolicyAccounts
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndSaveProblemPolicyAccounts(ByVal e As System.IAsyncResult) As Messages.PolicyService.SaveProblemPolicyAccounts.Response Implements Interfaces.IPolicyService.EndSaveProblemPolicyAccounts
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginSaveThirdPartyDesignee(ByVal request As Messages.PolicyService.SaveThirdPartyDesignee.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginSaveThirdPartyDesignee
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndSaveThirdPartyDesignee(ByVal e As System.IAsyncResult) As Messages.PolicyService.SaveThirdPartyDesignee.Response Implements Interfaces.IPolicyService.EndSaveThirdPartyDesignee
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginSubmitApplication(ByVal request As Messages.PolicyService.SubmitApplication.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginSubmitApplication
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndSubmitApplication(ByVal e As System.IAsyncResult) As Messages.PolicyService.SubmitApplication.Response Implements Interfaces.IPolicyService.EndSubmitApplication
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginSubmitRate(ByVal request As Messages.PolicyService.SubmitRate.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginSubmitRate
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndSubmitRate(ByVal e As System.IAsyncResult) As Messages.PolicyService.SubmitRate.Response Implements Interfaces.IPolicyService.EndSubmitRate
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginTransferPolicyToClient(ByVal request As Messages.PolicyService.TransferPolicyToClient.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginTransferPolicyToClient
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndTransferPolicyToClient(ByVal e As System.IAsyncResult) As Messages.PolicyService.TransferPolicyToClient.Response Implements Interfaces.IPolicyService.EndTransferPolicyToClient
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginUpdateAgencyOnPolicy(ByVal request As Messages.PolicyService.UpdateAgencyOnPolicy.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginUpdateAgencyOnPolicy
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndUpdateAgencyOnPolicy(ByVal e As System.IAsyncResult) As Messages.PolicyService.UpdateAgencyOnPolicy.Response Implements Interfaces.IPolicyService.EndUpdateAgencyOnPolicy
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginUpdatePolicyHolderNameAndAddress(ByVal request As Messages.PolicyService.UpdatePolicyHolderNameAndAddress.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginUpdatePolicyHolderNameAndAddress
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginValidateApplication(ByVal request As Messages.PolicyService.ValidateApplication.Request, ByVal callback As System.AsyncCallback, ByVal [object] As Object) As System.IAsyncResult Implements Interfaces.IPolicyService.BeginValidateApplication
+            Throw New NotImplementedException()
+        End Function
+        <System.ComponentModel.EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndValidateApplication(ByVal e As System.IAsyncResult) As Messages.PolicyService.ValidateApplication.Response Implements Interfaces.IPolicyService.EndValidateApplication
             Throw New NotImplementedException()
         End Function
 

@@ -106,7 +106,7 @@ Namespace Global.Diamond.Common.Services.Proxies.PolicyServices
         ''' is False, so a caller holding the old collection or its items sees none of the service's
         ''' changes.
         ''' </summary>
-        Public Function SmallSave(Of insObjectType As {InsObject, Objects.Interfaces.IPDetObjWithUnitNum, Objects.Interfaces.IInsPolicyDetailObject, New})(ByRef insObjects As InsCollection(Of insObjectType), ByVal processingData As Objects.Interfaces.ISaveProcessingData, parentDataValues As Integer(), reload As Boolean, shallowSave As Boolean) As Boolean Implements Interfaces.IPolicyService.SmallSave
+        Public Function SmallSave(Of insObjectType As {InsObject, Objects.Interfaces.IPDetObjWithUnitNum, Objects.Interfaces.IInsPolicyDetailObject, New})(ByRef insObjects As InsCollection(Of insObjectType), ByVal processingData As Objects.Interfaces.ISaveProcessingData, parentDataValues As Integer(), reload As Boolean, shallowSave As Boolean) As Boolean
             Dim insObjectsNew = New InsCollection(Of InsObject)
             Dim insObjects2 = New InsCollection(Of insObjectType)
             Dim request = New SmallSave.Request
@@ -152,13 +152,13 @@ Namespace Global.Diamond.Common.Services.Proxies.PolicyServices
         ''' Only drivers is replaced from the response. Vehicles go to the service as processing
         ''' data alongside the image and validation.
         ''' </summary>
-        Public Function SaveDriver(ByRef drivers As InsCollection(Of Objects.Policy.Driver), image As Objects.Policy.Image, ByRef vehicles As InsCollection(Of Objects.Policy.Vehicle), diamondValidation As DiamondValidation, Optional reload As Boolean = True, Optional shallowSave As Boolean = False) As Boolean Implements Interfaces.IPolicyService.SaveDriver
+        Public Function SaveDriver(ByRef drivers As InsCollection(Of Objects.Policy.Driver), image As Objects.Policy.Image, ByRef vehicles As InsCollection(Of Objects.Policy.Vehicle), diamondValidation As DiamondValidation, Optional reload As Boolean = True, Optional shallowSave As Boolean = False) As Boolean
             Dim saveProcessingData As New SaveProcessingData(image, diamondValidation)
             saveProcessingData.Vehicles = vehicles
             Return SmallSave(drivers, saveProcessingData, {}, reload, shallowSave)
         End Function
 
-        Public Function SaveVehicle(ByRef vehicles As InsCollection(Of Objects.Policy.Vehicle), image As Objects.Policy.Image, diamondValidation As DiamondValidation, Optional reload As Boolean = True, Optional shallowSave As Boolean = False) As Boolean Implements Interfaces.IPolicyService.SaveVehicle
+        Public Function SaveVehicle(ByRef vehicles As InsCollection(Of Objects.Policy.Vehicle), image As Objects.Policy.Image, diamondValidation As DiamondValidation, Optional reload As Boolean = True, Optional shallowSave As Boolean = False) As Boolean
             Dim saveProcessingData As New SaveProcessingData(image, diamondValidation)
             Return SmallSave(vehicles, saveProcessingData, {}, reload, shallowSave)
         End Function
@@ -167,7 +167,7 @@ Namespace Global.Diamond.Common.Services.Proxies.PolicyServices
         ''' Operators go as processing data only. The returned collection replaces rvWatercrafts
         ''' alone.
         ''' </summary>
-        Public Function SaveRvWatecraft(ByRef rvWatercrafts As InsCollection(Of Objects.Policy.RvWatercraft), image As Objects.Policy.Image, operators As InsCollection(Of Objects.Policy.Operator), diamondValidation As DiamondValidation, Optional reload As Boolean = True, Optional shallowSave As Boolean = False) As Boolean Implements Interfaces.IPolicyService.SaveRvWatecraft
+        Public Function SaveRvWatecraft(ByRef rvWatercrafts As InsCollection(Of Objects.Policy.RvWatercraft), image As Objects.Policy.Image, operators As InsCollection(Of Objects.Policy.Operator), diamondValidation As DiamondValidation, Optional reload As Boolean = True, Optional shallowSave As Boolean = False) As Boolean
             Dim savedProcessingData As New SaveProcessingData(image, diamondValidation)
             savedProcessingData.Operators = operators
             Return SmallSave(rvWatercrafts, savedProcessingData, {}, reload, shallowSave)
@@ -178,7 +178,7 @@ Namespace Global.Diamond.Common.Services.Proxies.PolicyServices
         ''' Afterwards policyLevel is the first item the service returned, or Nothing if it returned
         ''' none.
         ''' </summary>
-        Public Function SavePolicyLevel(ByRef policyLevel As Objects.Policy.PolicyLevel, image As Objects.Policy.Image, diamondValidation As DiamondValidation, Optional reload As Boolean = True, Optional shallowSave As Boolean = False) As Boolean Implements Interfaces.IPolicyService.SavePolicyLevel
+        Public Function SavePolicyLevel(ByRef policyLevel As Objects.Policy.PolicyLevel, image As Objects.Policy.Image, diamondValidation As DiamondValidation, Optional reload As Boolean = True, Optional shallowSave As Boolean = False) As Boolean
             Dim saveProcessingData As New SaveProcessingData(image, diamondValidation)
             Dim policyLevels As New InsCollection(Of Objects.Policy.PolicyLevel)
             policyLevels.Add(policyLevel)
@@ -197,7 +197,7 @@ Namespace Global.Diamond.Common.Services.Proxies.PolicyServices
             Return retVal
         End Function
 
-        Public Function SaveApplicant(ByRef applicants As InsCollection(Of Objects.Policy.Applicant), image As Objects.Policy.Image, diamondValidation As DiamondValidation, Optional reload As Boolean = True, Optional shallowSave As Boolean = False) As Boolean Implements Interfaces.IPolicyService.SaveApplicant
+        Public Function SaveApplicant(ByRef applicants As InsCollection(Of Objects.Policy.Applicant), image As Objects.Policy.Image, diamondValidation As DiamondValidation, Optional reload As Boolean = True, Optional shallowSave As Boolean = False) As Boolean
             Dim saveProcessingData As New SaveProcessingData(image, diamondValidation)
             Return SmallSave(applicants, saveProcessingData, {}, reload, shallowSave)
         End Function
@@ -206,7 +206,7 @@ Namespace Global.Diamond.Common.Services.Proxies.PolicyServices
         ''' Locations are passed as context for the operator save. Only operators is replaced from
         ''' the response.
         ''' </summary>
-        Public Function SaveOperator(ByRef operators As InsCollection(Of Objects.Policy.Operator), image As Objects.Policy.Image, locations As InsCollection(Of Objects.Policy.Location), diamondValidation As DiamondValidation, Optional reload As Boolean = True, Optional shallowSave As Boolean = False) As Boolean Implements Interfaces.IPolicyService.SaveOperator
+        Public Function SaveOperator(ByRef operators As InsCollection(Of Objects.Policy.Operator), image As Objects.Policy.Image, locations As InsCollection(Of Objects.Policy.Location), diamondValidation As DiamondValidation, Optional reload As Boolean = True, Optional shallowSave As Boolean = False) As Boolean
             Dim saveProcessingData As New SaveProcessingData(image, diamondValidation)
             saveProcessingData.Locations = locations
             Return SmallSave(operators, saveProcessingData, {}, reload, shallowSave)
@@ -216,7 +216,7 @@ Namespace Global.Diamond.Common.Services.Proxies.PolicyServices
         ''' Operators are passed as context for the location save. Only locations is replaced from
         ''' the response.
         ''' </summary>
-        Public Function SaveLocation(ByRef locations As InsCollection(Of Objects.Policy.Location), image As Objects.Policy.Image, operators As InsCollection(Of Objects.Policy.Operator), diamondValidation As DiamondValidation, Optional reload As Boolean = True, Optional shallowSave As Boolean = False) As Boolean Implements Interfaces.IPolicyService.SaveLocation
+        Public Function SaveLocation(ByRef locations As InsCollection(Of Objects.Policy.Location), image As Objects.Policy.Image, operators As InsCollection(Of Objects.Policy.Operator), diamondValidation As DiamondValidation, Optional reload As Boolean = True, Optional shallowSave As Boolean = False) As Boolean
             Dim saveProcessingData As New SaveProcessingData(image, diamondValidation)
             saveProcessingData.Operators = operators
             Return SmallSave(locations, saveProcessingData, {}, reload, shallowSave)
@@ -226,7 +226,7 @@ Namespace Global.Diamond.Common.Services.Proxies.PolicyServices
         ''' locationNum goes as the only parent data value, which scopes the coverages to one
         ''' location. The other Save methods send an empty array.
         ''' </summary>
-        Public Function SaveSectionCoverage(ByRef sectionCoverages As InsCollection(Of Objects.Policy.SectionCoverage), image As Objects.Policy.Image, locationNum As Integer, diamondValidation As DiamondValidation, Optional reload As Boolean = True, Optional shallowSave As Boolean = False) As Boolean Implements Interfaces.IPolicyService.SaveSectionCoverage
+        Public Function SaveSectionCoverage(ByRef sectionCoverages As InsCollection(Of Objects.Policy.SectionCoverage), image As Objects.Policy.Image, locationNum As Integer, diamondValidation As DiamondValidation, Optional reload As Boolean = True, Optional shallowSave As Boolean = False) As Boolean
             Dim saveProcessingData As New SaveProcessingData(image, diamondValidation)
             ' The array has exactly one element, the location number. Adding or reordering values
             ' changes what the service receives as parent data.
@@ -265,7 +265,7 @@ Namespace Global.Diamond.Common.Services.Proxies.PolicyServices
         ''' and returns them in a new typed collection. An empty response gives an empty collection,
         ''' never Nothing.
         ''' </summary>
-        Public Function SmallLoad(Of insObjectType As {InsObject, Objects.Interfaces.IPDetObjWithUnitNum, Objects.Interfaces.IInsPolicyDetailObject, New})(ByVal processingData As Objects.Interfaces.ILoadProcessingData, parentDataValues As Integer(), shallowLoad As Boolean) As InsCollection(Of insObjectType) Implements Interfaces.IPolicyService.SmallLoad
+        Public Function SmallLoad(Of insObjectType As {InsObject, Objects.Interfaces.IPDetObjWithUnitNum, Objects.Interfaces.IInsPolicyDetailObject, New})(ByVal processingData As Objects.Interfaces.ILoadProcessingData, parentDataValues As Integer(), shallowLoad As Boolean) As InsCollection(Of insObjectType)
             Dim insObjects = New InsCollection(Of insObjectType)
             Dim request = New SmallLoad.Request
             Dim response = New SmallLoad.Response
@@ -290,12 +290,12 @@ Namespace Global.Diamond.Common.Services.Proxies.PolicyServices
             Return insObjects
         End Function
 
-        Public Function LoadDriver(image As Objects.Policy.Image, diamondValidation As DiamondValidation, Optional shallowLoad As Boolean = False) As InsCollection(Of Objects.Policy.Driver) Implements Interfaces.IPolicyService.LoadDriver
+        Public Function LoadDriver(image As Objects.Policy.Image, diamondValidation As DiamondValidation, Optional shallowLoad As Boolean = False) As InsCollection(Of Objects.Policy.Driver)
             Dim loadProcessingData As New LoadProcessingData(image, diamondValidation)
             Return SmallLoad(Of Objects.Policy.Driver)(loadProcessingData, {}, shallowLoad)
         End Function
 
-        Public Function LoadVehicle(image As Objects.Policy.Image, diamondValidation As DiamondValidation, Optional shallowLoad As Boolean = False) As InsCollection(Of Objects.Policy.Vehicle) Implements Interfaces.IPolicyService.LoadVehicle
+        Public Function LoadVehicle(image As Objects.Policy.Image, diamondValidation As DiamondValidation, Optional shallowLoad As Boolean = False) As InsCollection(Of Objects.Policy.Vehicle)
             Dim loadProcessingData As New LoadProcessingData(image, diamondValidation)
             Return SmallLoad(Of Objects.Policy.Vehicle)(loadProcessingData, {}, shallowLoad)
         End Function
@@ -304,7 +304,7 @@ Namespace Global.Diamond.Common.Services.Proxies.PolicyServices
         ''' Operators are sent as load context with the image. They are not filled or returned by
         ''' this call.
         ''' </summary>
-        Public Function LoadRvWatercraft(image As Objects.Policy.Image, operators As InsCollection(Of Objects.Policy.Operator), diamondValidation As DiamondValidation, Optional shallowLoad As Boolean = False) As InsCollection(Of Objects.Policy.RvWatercraft) Implements Interfaces.IPolicyService.LoadRvWatercraft
+        Public Function LoadRvWatercraft(image As Objects.Policy.Image, operators As InsCollection(Of Objects.Policy.Operator), diamondValidation As DiamondValidation, Optional shallowLoad As Boolean = False) As InsCollection(Of Objects.Policy.RvWatercraft)
             Dim loadProcessingData As New LoadProcessingData(image, diamondValidation)
             loadProcessingData.Operators = operators
             Return SmallLoad(Of Objects.Policy.RvWatercraft)(loadProcessingData, {}, shallowLoad)
@@ -314,7 +314,7 @@ Namespace Global.Diamond.Common.Services.Proxies.PolicyServices
         ''' Returns only the first policy level the service sends, or Nothing when it sends none.
         ''' Any further items are dropped.
         ''' </summary>
-        Public Function LoadPolicyLevel(image As Objects.Policy.Image, diamondValidation As DiamondValidation, Optional shallowLoad As Boolean = False) As Objects.Policy.PolicyLevel Implements Interfaces.IPolicyService.LoadPolicyLevel
+        Public Function LoadPolicyLevel(image As Objects.Policy.Image, diamondValidation As DiamondValidation, Optional shallowLoad As Boolean = False) As Objects.Policy.PolicyLevel
             Dim policyLevels As InsCollection(Of Objects.Policy.PolicyLevel) = Nothing
             Dim loadProcessingData As New LoadProcessingData(image, diamondValidation)
             policyLevels = SmallLoad(Of Objects.Policy.PolicyLevel)(loadProcessingData, {}, shallowLoad)
@@ -325,12 +325,12 @@ Namespace Global.Diamond.Common.Services.Proxies.PolicyServices
             End If
         End Function
 
-        Public Function LoadOperator(image As Objects.Policy.Image, diamondValidation As DiamondValidation, Optional shallowLoad As Boolean = False) As InsCollection(Of Objects.Policy.Operator) Implements Interfaces.IPolicyService.LoadOperator
+        Public Function LoadOperator(image As Objects.Policy.Image, diamondValidation As DiamondValidation, Optional shallowLoad As Boolean = False) As InsCollection(Of Objects.Policy.Operator)
             Dim loadProcessingData As New LoadProcessingData(image, diamondValidation)
             Return SmallLoad(Of Objects.Policy.Operator)(loadProcessingData, {}, shallowLoad)
         End Function
 
-        Public Function LoadApplicant(image As Objects.Policy.Image, diamondValidation As DiamondValidation, Optional shallowLoad As Boolean = False) As InsCollection(Of Objects.Policy.Applicant) Implements Interfaces.IPolicyService.LoadApplicant
+        Public Function LoadApplicant(image As Objects.Policy.Image, diamondValidation As DiamondValidation, Optional shallowLoad As Boolean = False) As InsCollection(Of Objects.Policy.Applicant)
             Dim loadProcessingData As New LoadProcessingData(image, diamondValidation)
             Return SmallLoad(Of Objects.Policy.Applicant)(loadProcessingData, {}, shallowLoad)
         End Function
@@ -339,7 +339,7 @@ Namespace Global.Diamond.Common.Services.Proxies.PolicyServices
         ''' Operators are sent as load context with the image. They are not filled or returned by
         ''' this call.
         ''' </summary>
-        Public Function LoadLocation(image As Objects.Policy.Image, operators As InsCollection(Of Objects.Policy.Operator), diamondValidation As DiamondValidation, Optional shallowLoad As Boolean = False) As InsCollection(Of Objects.Policy.Location) Implements Interfaces.IPolicyService.LoadLocation
+        Public Function LoadLocation(image As Objects.Policy.Image, operators As InsCollection(Of Objects.Policy.Operator), diamondValidation As DiamondValidation, Optional shallowLoad As Boolean = False) As InsCollection(Of Objects.Policy.Location)
             Dim loadProcessingData As New LoadProcessingData(image, diamondValidation)
             loadProcessingData.Operators = operators
             Return SmallLoad(Of Objects.Policy.Location)(loadProcessingData, {}, shallowLoad)
@@ -348,7 +348,7 @@ Namespace Global.Diamond.Common.Services.Proxies.PolicyServices
         ''' <summary>
         ''' locationNum is the sole parent data value, so only that location's coverages come back.
         ''' </summary>
-        Public Function LoadSectionCoverage(image As Objects.Policy.Image, locationNum As Integer, diamondValidation As DiamondValidation, Optional shallowLoad As Boolean = False) As InsCollection(Of Objects.Policy.SectionCoverage) Implements Interfaces.IPolicyService.LoadSectionCoverage
+        Public Function LoadSectionCoverage(image As Objects.Policy.Image, locationNum As Integer, diamondValidation As DiamondValidation, Optional shallowLoad As Boolean = False) As InsCollection(Of Objects.Policy.SectionCoverage)
             Dim loadProcessingData As New LoadProcessingData(image, diamondValidation)
             Return SmallLoad(Of Objects.Policy.SectionCoverage)(loadProcessingData, {locationNum}, shallowLoad)
         End Function

@@ -38,7 +38,7 @@ Namespace Global.Diamond.Common.Services.Proxies.PolicyServices
         ''' This is a convenience form for callers holding just a policy id and image number. It
         ''' wraps them in a Request so they share the single Execute path.
         ''' </summary>
-        Function GetThirdPartyPaymentURL(ByVal policyId As Integer, ByVal policyImageNum As Integer) As String Implements IPolicyService.GetThirdPartyPaymentURL
+        Function GetThirdPartyPaymentURL(ByVal policyId As Integer, ByVal policyImageNum As Integer) As String
             Dim wrapper = New GetThirdPartyPaymentURL.Request
             ' RequestData is written straight after New, so the Request constructor must create
             ' it. A null RequestData would throw here before any call is made.

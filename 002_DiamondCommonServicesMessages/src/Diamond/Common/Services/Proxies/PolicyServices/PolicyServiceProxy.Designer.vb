@@ -30,7 +30,7 @@ Namespace Global.Diamond.Common.Services.Proxies.PolicyServices
 
     End Function
 
-    Public Function GetPolicySummary(ByVal policy_Id As Integer) As InsCollection(Of PolicySummary) Implements Interfaces.IPolicyService.GetPolicySummary
+    Public Function GetPolicySummary(ByVal policy_Id As Integer) As InsCollection(Of PolicySummary)
 
       Dim request As New GetPolicySummary.Request
       request.RequestData.PolicyId = policy_Id
@@ -81,7 +81,7 @@ Namespace Global.Diamond.Common.Services.Proxies.PolicyServices
 
 #Region " Tiering "
 
-    Public Function Tiering(ByVal policyId As Integer, ByVal policyImageNum As Integer, ByVal companyId As Integer, ByVal stateId As Integer, ByVal LobId As Integer, ByVal effectiveDate As Date, ByRef errors As DiamondValidation) As Image Implements Interfaces.IPolicyService.Tiering
+    Public Function Tiering(ByVal policyId As Integer, ByVal policyImageNum As Integer, ByVal companyId As Integer, ByVal stateId As Integer, ByVal LobId As Integer, ByVal effectiveDate As Date, ByRef errors As DiamondValidation) As Image
 
       Dim request As New Tiering.Request
       request.RequestData.PolicyId = policyId

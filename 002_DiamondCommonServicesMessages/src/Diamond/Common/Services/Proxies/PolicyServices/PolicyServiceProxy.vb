@@ -52,7 +52,7 @@ Partial Public Class PolicyServiceProxy
     ''' Convenience overload: it builds the request, calls the request overload and returns only the
     ''' Images collection. No response flags are checked before ResponseData is read.
     ''' </summary>
-    Public Function LoadImagesByPolicyNumber(policyNumber As String) As InsCollection(Of Policy.Image)
+    Public Function LoadImagesByPolicyNumber(policyNumber As String) As InsCollection(Of Global.Diamond.Common.Objects.Policy.Image)
 
 
         Dim request As New LoadImagesByPolicyNumber.Request
@@ -392,11 +392,7 @@ Partial Public Class PolicyServiceProxy
         Return Execute(Of ImportUnderlyingPolicies.Request, ImportUnderlyingPolicies.Response)(request, System.Reflection.MethodInfo.GetCurrentMethod.Name)
     End Function
 
-    ''' <summary>
-    ''' This method is private and reaches callers only through IPolicyService.GetPolicySummary. The
-    ''' name passed to Execute is still GetPolicySummaryImpl, because it is taken from this method.
-    ''' </summary>
-    Private Function GetPolicySummaryImpl(ByVal request As GetPolicySummary.Request) As GetPolicySummary.Response Implements IPolicyService.GetPolicySummary
+    Public Function GetPolicySummary(ByVal request As GetPolicySummary.Request) As GetPolicySummary.Response Implements IPolicyService.GetPolicySummary
         Return Execute(Of GetPolicySummary.Request, GetPolicySummary.Response)(request, System.Reflection.MethodInfo.GetCurrentMethod.Name)
     End Function
 #End Region
