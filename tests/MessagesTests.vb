@@ -62,6 +62,25 @@ Public Class MessagesTests
     End Sub
 
     <Fact>
+    Public Sub PolicyHistoryFilterFiltersASmallHistory()
+        Dim history As New InsCollection(Of Policy.History)
+        Dim row = Function(status As Enums.PolicyStatusCode, transType As Enums.TransType, reason As Enums.BaseTransReason) New Policy.History With {.PolicyStatusCodeId = status, .TransTypeId = transType, .TransactionReasonId = reason}
+        Dim quote = row(Enums.PolicyStatusCode.Quote, Enums.TransType.NewPolicy, 0)
+        Dim archived = row(Enums.PolicyStatusCode.Page2PageArchived, Enums.TransType.NewPolicy, 0)
+        Dim outOfSequence = row(Enums.PolicyStatusCode.PostRenewActivity, Enums.TransType.Endt, 0)
+        Dim correction = row(Enums.PolicyStatusCode.Quote, Enums.TransType.Cancel, Enums.BaseTransReason.CancellationCorrection)
+        Dim audit = row(Enums.PolicyStatusCode.Active, Enums.TransType.AuditBilling, 0)
+        For Each item In {quote, archived, outOfSequence, correction, audit}
+            history.Add(item)
+        Next
+
+        Dim filter As New Msg.PolicyService.PolicyHistoryFilter(history)
+        Assert.Equal({2, 1, 1, 1, 1}, {filter.QuoteCount, filter.ArchivedQuoteCount, filter.OutOfSequenceActivityCount, filter.AuditActivityCount, filter.CancellationCorrectionReinstatementCount})
+        ' Quotes and archived quotes hidden; the cancellation correction shows by its own flag.
+        Assert.Equal({outOfSequence, correction, audit}, filter(False, False, True, True, True, True).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub ContractsDescribeTheirOperations()
         Dim contract = ContractDescription.GetContract(GetType(ISupportService))
         Assert.Contains(contract.Operations, Function(o) o.Name = "PolicyPurgeByPercent" AndAlso o.BeginMethod IsNot Nothing)

@@ -11,6 +11,11 @@ Imports Diamond.Common.Services.Interfaces
 Imports Diamond.Common.Services.Messages
 Imports Diamond.Common.Services.Proxies
 Imports Diamond.Common.Services.Proxies.ConfigurableProxy
+Imports Diamond.Common.Services.Proxies.NotesServices
+Imports Diamond.Common.Services.Proxies.PolicyServices
+Imports Diamond.Common.Services.Proxies.Utility
+Imports CommonObjects = Diamond.Common.Objects
+Imports PolicyObjects = Diamond.Common.Objects.Policy
 
 ''' <summary>
 ''' Starts the stand-in services (stubs/DiamondServices) on a loopback ServiceHost with the security
@@ -147,6 +152,17 @@ Public Class ProxyTests
         Return request
     End Function
 
+    ''' <summary>An image with one vehicle whose coverages carry the given premiums.</summary>
+    Private Shared Function NewImage(policyId As Integer, ParamArray premiums As Decimal()) As PolicyObjects.Image
+        Dim image As New PolicyObjects.Image With {.PolicyId = policyId, .PolicyImageNum = 1, .LOB = New PolicyObjects.LOB()}
+        Dim vehicle As New PolicyObjects.Vehicle()
+        For Each premium In premiums
+            vehicle.Coverages.Add(New CommonObjects.Coverage With {.FullTermPremium = premium})
+        Next
+        image.LOB.RiskLevel.Vehicles.Add(vehicle)
+        Return image
+    End Function
+
 #End Region
 
 #Region " J39-J41 calls through the proxies "
@@ -222,6 +238,61 @@ Public Class ProxyTests
         Dim response = New ConfigurableComposerExternalUpdateServiceProxy(endpoint).LogDeployment(Deployment(7))
 
         Assert.True(response.ResponseData.Success, response.DiamondValidation.ToString())
+    End Sub
+
+#End Region
+
+#Region " J42 convenience overloads "
+
+    <Fact>
+    Public Sub PolicyProxy_RateHandsBackTheRatedImage_IssueNeedsAPremium()
+        Dim proxy As New PolicyServiceProxy()
+        Dim image = NewImage(1, 120D, 30.5D)
+        Assert.True(proxy.Rate(image, False))
+        Assert.Equal(150.5D, image.FullTermPremium)
+
+        Assert.False(proxy.Issue(NewImage(2, 80D), False, False))
+        Assert.True(proxy.Issue(NewImage(2, 80D), True, False))
+    End Sub
+
+    <Fact>
+    Public Sub PolicyProxy_TypedSaveThenLoad_ThroughSmallSaveAndSmallLoad()
+        Dim proxy As New PolicyServiceProxy()
+        Dim validation As New CommonObjects.DiamondValidation()
+        Dim vehicles As New CommonObjects.InsCollection(Of PolicyObjects.Vehicle) From {New PolicyObjects.Vehicle With {.CostNew = 20000D}}
+        Assert.True(proxy.SaveVehicle(vehicles, NewImage(3), validation))
+        Assert.Equal(3, vehicles.Single().PolicyId)
+
+        Assert.Equal(20000D, proxy.LoadVehicle(NewImage(3), validation).Single().CostNew)
+        Assert.Empty(proxy.LoadVehicle(NewImage(4), validation))
+    End Sub
+
+    <Fact>
+    Public Sub UtilityProxy_SystemDateSetFromText_AnEmptyOneRefused()
+        Dim proxy As New UtilityServiceProxy()
+        Dim validation As New CommonObjects.DiamondValidation()
+        proxy.SetSystemDate("2031-03-04", validation)
+        Assert.Equal(New Date(2031, 3, 4), proxy.GetSystemDate())
+
+        proxy.SetSystemDate(Nothing, validation)
+        Assert.Equal("A system date is required.", validation.ValidationItems.Single().Message)
+        Assert.Equal(New Date(2031, 3, 4), proxy.GetSystemDate())
+    End Sub
+
+    <Fact>
+    Public Sub NotesProxy_SavedNoteIsLoaded_AMissingOneRefused()
+        Dim proxy As New NotesServiceProxy()
+        Dim validation As New CommonObjects.DiamondValidation()
+        Dim note As New CommonObjects.Notes.NoteKeyStruct()
+        Assert.True(proxy.SaveNote(note, validation))
+
+        Dim found As Integer
+        Dim notes = proxy.LoadNotes(found, New CommonObjects.Notes.LoadNoteStruct())
+        Assert.Contains(note, notes)
+        Assert.Equal(notes.Count, found)
+
+        Assert.False(proxy.SaveNote(Nothing, validation))
+        Assert.Equal("A note is required.", validation.ValidationItems.Single().Message)
     End Sub
 
 #End Region

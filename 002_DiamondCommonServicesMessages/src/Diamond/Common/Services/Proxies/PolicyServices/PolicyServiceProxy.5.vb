@@ -276,6 +276,7 @@ Namespace Global.Diamond.Common.Services.Proxies.PolicyServices
                 .TypeAssemblyQualifiedName = GetType(insObjectType).AssemblyQualifiedName
                 .ProcessingData = processingData
                 .ParentDataValues = parentDataValues
+                .ShallowLoad = shallowLoad
             End With
 
             response = Me.SmallLoad(request)
