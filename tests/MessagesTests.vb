@@ -74,10 +74,12 @@ Public Class MessagesTests
             history.Add(item)
         Next
 
-        Dim filter As New Msg.PolicyService.PolicyHistoryFilter(history)
+        Dim response As New Msg.PolicyService.GetPolicyHistory.Response()
+        response.ResponseData.Data = New Msg.PolicyService.PolicyHistoryFilter(history)
+        Dim filter = RoundTrip(response).ResponseData.Data
         Assert.Equal({2, 1, 1, 1, 1}, {filter.QuoteCount, filter.ArchivedQuoteCount, filter.OutOfSequenceActivityCount, filter.AuditActivityCount, filter.CancellationCorrectionReinstatementCount})
         ' Quotes and archived quotes hidden; the cancellation correction shows by its own flag.
-        Assert.Equal({outOfSequence, correction, audit}, filter(False, False, True, True, True, True).ToArray())
+        Assert.Equal({outOfSequence.TransTypeId, correction.TransTypeId, audit.TransTypeId}, filter(False, False, True, True, True, True).Select(Function(h) h.TransTypeId).ToArray())
     End Sub
 
     <Fact>
