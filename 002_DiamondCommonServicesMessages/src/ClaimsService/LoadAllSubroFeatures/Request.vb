@@ -29,7 +29,7 @@ Namespace ClaimsService.LoadAllSubroFeatures
     '' -------------------------------------------------------------------------------------------------------
     '' Response
     '' -------------------------------------------------------------------------------------------------------
-    <System.Runtime.Serialization.DataContract(), KnownType(GetType(Personnel))> _
+    <System.Runtime.Serialization.DataContract(), KnownType(GetType(Objects.Claims.Feature.Personnel))> _
     Public Class ResponseData
         Inherits ResponseDataBase
         ''' <summary>

@@ -737,6 +737,21 @@ End Namespace
 #Region "SaveDashboardTemplate"
 Namespace ClaimsService.SaveDashboardTemplate
     <DataContract()>
+    Public Class RequestData
+        Inherits RequestDataBase
+
+        <DataMember(Name:="Template", EmitDefaultValue:=False)> Private m_Template As Objects.Claims.Dashboard.Template
+        Public Property Template As Objects.Claims.Dashboard.Template
+            Get
+                Return m_Template
+            End Get
+            Set(value As Objects.Claims.Dashboard.Template)
+                m_Template = value
+            End Set
+        End Property
+    End Class
+
+    <DataContract()>
     Public Class ResponseData
         Inherits ResponseDataBase
 

@@ -41,7 +41,7 @@ Public Class AttachmentServiceProxy
     ''' only the attachment from the reply. Callers that need other response fields should build the
     ''' request and call the request overload instead.
     ''' </summary>
-    Public Function AttachFile(Keys As AttachKeys, Dscr As String, AttachData() As Byte, fileName As String, attachmentTypeId As Integer, AttachmentTypeCategoryId As Integer, Optional isPrivate As Boolean = False) As AttachListItem Implements Interfaces.IAttachmentService.AttachFile
+    Public Function AttachFile(Keys As AttachKeys, Dscr As String, AttachData() As Byte, fileName As String, attachmentTypeId As Integer, AttachmentTypeCategoryId As Integer, Optional isPrivate As Boolean = False) As AttachListItem
         Dim request As New Messages.AttachmentService.AttachFile.Request
         request.RequestData.Keys = Keys
         request.RequestData.Dscr = Dscr
@@ -112,7 +112,7 @@ Public Class AttachmentServiceProxy
     ''' Success flag of the reply rather than returning the response, so other response fields are
     ''' not visible to the caller.
     ''' </summary>
-    Public Function DeleteAttachment(Attachment_id As Integer) As Boolean Implements Interfaces.IAttachmentService.DeleteAttachment
+    Public Function DeleteAttachment(Attachment_id As Integer) As Boolean
         Dim request As New Messages.AttachmentService.DeleteAttachment.Request
         request.RequestData.Attachment_id = Attachment_id
         ' Goes through the request overload so both DeleteAttachment paths share one call to
@@ -142,7 +142,7 @@ Public Class AttachmentServiceProxy
     ''' <summary>
     ''' Convenience overload that sets only AttachmentId and returns just AttachItem from the reply.
     ''' </summary>
-    Public Function LoadInfo(attachmentId As Integer) As AttachListItem Implements Interfaces.IAttachmentService.LoadInfo
+    Public Function LoadInfo(attachmentId As Integer) As AttachListItem
         Dim request As New Messages.AttachmentService.LoadInfo.Request
         request.RequestData.AttachmentId = attachmentId
         Dim response = Me.LoadInfo(request)
@@ -188,7 +188,7 @@ Public Class AttachmentServiceProxy
     ''' Sets only Keys. UserId is left at whatever the new request holds by default, so any per-user
     ''' filtering is decided by that default and not by the caller.
     ''' </summary>
-    Function LoadForList(keys As AttachKeys) As InsCollection(Of AttachListItem) Implements Interfaces.IAttachmentService.LoadForList
+    Function LoadForList(keys As AttachKeys) As InsCollection(Of AttachListItem)
         Dim request As New Messages.AttachmentService.LoadForList.Request
         request.RequestData.Keys = keys
         Dim response = Me.LoadForList(request)
@@ -199,7 +199,7 @@ Public Class AttachmentServiceProxy
     ''' Same as the keys-only overload, but also sends UserId. This is the only LoadForList path
     ''' here that sets it.
     ''' </summary>
-    Public Function LoadForList(keys As AttachKeys, userId As Integer) As Diamond.Common.Objects.InsCollection(Of Diamond.Common.Objects.Attachments.AttachListItem) Implements Interfaces.IAttachmentService.LoadForList
+    Public Function LoadForList(keys As AttachKeys, userId As Integer) As Diamond.Common.Objects.InsCollection(Of Diamond.Common.Objects.Attachments.AttachListItem)
         Dim request As New Messages.AttachmentService.LoadForList.Request
         ' With targets RequestData once, so both fields land on the same request object.
         With request.RequestData
