@@ -23,5 +23,11 @@ Namespace Enums.Claims
         Discarded = 6
         <EnumMember(Value:="7")>
         Reinstated = 7
+        <EnumMember(Value:="8")>
+        Approved = 8
+        <EnumMember(Value:="9")>
+        Unknown = 9
+        <EnumMember(Value:="10")>
+        NotSet = 10
     End Enum
 End Namespace

@@ -375,6 +375,10 @@ Namespace Enums.Claims
         <EnumMember(Value:="-1")> NA = -1
         <EnumMember(Value:="1")> First = 1
         <EnumMember(Value:="2")> Last = 2
+        <EnumMember(Value:="3")> Save = 3
+        <EnumMember(Value:="4")> Regular = 4
+        <EnumMember(Value:="5")> Final = 5
+        <EnumMember(Value:="6")> FirstAttempt = 6
     End Enum
 
     <DataContract(Name:="SequenceResetType")>
@@ -445,6 +449,8 @@ Namespace Enums.Claims
         ''' </summary>
         <EnumMember(Value:="0")> Save = 0
         <EnumMember(Value:="1")> Pend = 1
+        <EnumMember(Value:="2")> ClaimTransaction = 2
+        <EnumMember(Value:="3")> Edit = 3
     End Enum
 
     <DataContract(Name:="TransactionTab")>

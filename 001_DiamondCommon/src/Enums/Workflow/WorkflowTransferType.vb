@@ -15,5 +15,6 @@ Namespace Enums.Workflow
 		<EnumMember(Value:="1")> <Description("Manual")> Manual = 1
 		<EnumMember(Value:="2")> <Description("Automatic")> Automatic = 2
 		<EnumMember(Value:="3")> <Description("Bulk Claim Assignment")> BulkClaimAssignment = 3
+		<EnumMember(Value:="4")> Standard = 4
 	End Enum
 End Namespace

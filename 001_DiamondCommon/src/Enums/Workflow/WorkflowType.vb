@@ -122,6 +122,7 @@ Namespace Enums.Workflow
 		''' default Integer base, so values above 255 are allowed.
 		''' </summary>
 		<EnumMember(Value:="62")> <Description("Claims Custom Type 2")> ClaimsCustomType2 = 62
+		<EnumMember(Value:="63")> Claim = 63
 
 	End Enum
 End Namespace
