@@ -4,6 +4,8 @@ Imports Diamond.Common.Enums
 Imports Diamond.Common.Objects
 Imports Diamond.Common.Objects.Claims
 Imports Diamond.Common.Objects.Claims.DC.Talrenix
+Imports Diamond.Common.Services.Proxies
+Imports Diamond.Common.Services.Proxies.AttachmentServices
 Imports Diamond.Common.Tests.Stubs.PolicySearchService
 
 Public Class ClaimsTests
@@ -132,5 +134,23 @@ Public Class ClaimsTests
         filled.Fill(copy, True)
         Assert.Equal(41, filled.ClaimControlId)
         Assert.Equal(2, filled.Claimants.Single().Feature.Count)
+    End Sub
+
+    ' J42: the attachment proxy's plain-argument AttachFile fills the request and hands back the
+    ' attachment from the in-process stand-in.
+    <Fact>
+    Public Sub AttachFileWithPlainArgumentsInProcess()
+        ProxyTests.SetAppSetting("UseWCF", "false")
+        ' The proxy signs its token; the machine store has no signing certificate, so one is made.
+        Dim signing = GetType(ProxyUtility).GetField("digitalSigningCertificate", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic)
+        If signing.GetValue(Nothing) Is Nothing Then signing.SetValue(Nothing, ProxyTests.MakeCertificate())
+        Dim keys As New Attachments.AttachKeys With {.ClaimControlId = 41, .UsersId = 7}
+        Dim item = New AttachmentServiceProxy().AttachFile(keys, "Police report", {1, 2, 3}, "report.pdf", 4, 2, True)
+        Assert.Equal("report.pdf", item.Name)
+        Assert.Equal("Police report", item.Description)
+        Assert.Equal(New Byte() {1, 2, 3}, item.FileBytes)
+        Assert.Equal(7, item.UsersId)
+        Assert.Equal(CShort(2), item.AttachmentTypeCategoryId)
+        Assert.True(item.IsPrivate)
     End Sub
 End Class
