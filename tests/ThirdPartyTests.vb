@@ -177,6 +177,26 @@ Public Class ThirdPartyTests
         Assert.Equal(0, generic.Year)
     End Sub
 
+    ' J42: the plain-argument ReplaceVehicle goes through the proxy to the service in process and
+    ' hands back the service's vehicles and validation.
+    <Fact>
+    Public Sub AutoServiceProxy_ReplaceVehicle_InProcess()
+        ProxyTests.SetAppSetting("UseWCF", "false")
+        Global.Diamond.Common.Services.Proxies.ProxyBase.SetDiamondTokens(New Global.Diamond.Common.Services.DiamondSecurityToken("t", 5, 1, 2, Date.Now.AddHours(-1), Date.Now.AddHours(1)), "signed")
+        Dim kept As New Vehicle With {.UnitNum = New IdValue(1)}
+        Dim vehicles As New InsCollection(Of Vehicle) From {kept, New Vehicle With {.UnitNum = New IdValue(2)}}
+        Dim errors As DiamondValidation = Nothing
+        Dim proxy As New Global.Diamond.Common.Services.Proxies.AutoServices.AutoServiceProxy()
+
+        Assert.True(proxy.ReplaceVehicle(vehicles, 40, 3, New InsCollection(Of Driver), New IdValue(2), errors))
+        Assert.Same(kept, vehicles(0))
+        Assert.True(vehicles(1).UnitNum = 2 AndAlso vehicles(1).PolicyId = 40 AndAlso vehicles(1).PolicyImageNum = 3)
+
+        Assert.False(proxy.ReplaceVehicle(vehicles, 40, 3, New InsCollection(Of Driver), New IdValue(9), errors))
+        Assert.True(errors.HasAnyItems())
+        Global.Diamond.Common.Services.Proxies.ProxyBase.SetDiamondTokens(Nothing, Nothing)
+    End Sub
+
     ''' <summary>
     ''' Under Mono the first SOAP client puts the web configuration system in place, which hides
     ''' this process's appSettings from every later test; the one in use before is put back.
