@@ -14,5 +14,6 @@ Namespace Enums.Claims
 		''' </summary>
 		<ComponentModel.Description("NCCI Indemnity Data Call")>
 		<EnumMember(Value:="3")> NCCI = 3
+		<EnumMember(Value:="4")> XactwareClaimSearch = 4
 	End Enum
 End Namespace

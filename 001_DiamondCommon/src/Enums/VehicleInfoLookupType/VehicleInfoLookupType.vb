@@ -53,5 +53,13 @@ Public Enum VehicleInfoLookupType
 	
     <EnumMember(Value:="15")> ModelIsoRapaApi
 
+    <EnumMember(Value:="16")> Unknown = 16
+
+    <EnumMember(Value:="17")> Generic = 17
+
+    <EnumMember(Value:="18")> MidPoint = 18
+
+    <EnumMember(Value:="19")> DataSource = 19
+
 End Enum
 End Namespace

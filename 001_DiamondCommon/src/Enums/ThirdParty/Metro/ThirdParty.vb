@@ -354,6 +354,7 @@ Namespace Enums.ThirdParty.SambaSafety
         <EnumMember(Value:="0")> Standard = 0
         <EnumMember(Value:="3")> ThreeYear = 3
         <EnumMember(Value:="1")> OneYear = 1
+        <EnumMember(Value:="6")> LastSix = 6
     End Enum
 #End Region
 

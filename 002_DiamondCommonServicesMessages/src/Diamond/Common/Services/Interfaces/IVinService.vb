@@ -160,18 +160,17 @@ Namespace Global.Diamond.Common.Services.Interfaces
         ''' Description: This operation is responsible for loading a combo list of make and models
         ''' </summary>
         <OperationContract()>
-        Function LoadMakeModelLookUpCombo(request As LoadMakeModelLookUpCombo.Request) As LoadMakeModelLookUpCombo.Response
+        Function LoadMakeModelLookUpCombo(request As Messages.VinService.LoadMakeModelLookUpCombo.Request) As Messages.VinService.LoadMakeModelLookUpCombo.Response
 
 
         ''' <summary>
-        ''' The import spells LoadMakeModelLookupCombo while these members spell LookUp. Both
-        ''' resolve to the same namespace because Visual Basic identifiers ignore case. The wire
-        ''' operation name still follows the method spelling, LoadMakeModelLookUpCombo.
+        ''' The messages are named by their full namespace: the import of that namespace also brings
+        ''' in its class LoadMakeModelLookUpCombo, which would hide it.
         ''' </summary>
         <OperationContract(AsyncPattern:=True)>
-        Function BeginLoadMakeModelLookUpCombo(request As LoadMakeModelLookUpCombo.Request, callback As System.AsyncCallback, [object] As Object) As IAsyncResult
+        Function BeginLoadMakeModelLookUpCombo(request As Messages.VinService.LoadMakeModelLookUpCombo.Request, callback As System.AsyncCallback, [object] As Object) As IAsyncResult
 
-        Function EndLoadMakeModelLookUpCombo(e As System.IAsyncResult) As LoadMakeModelLookUpCombo.Response
+        Function EndLoadMakeModelLookUpCombo(e As System.IAsyncResult) As Messages.VinService.LoadMakeModelLookUpCombo.Response
 
         ''' <summary>
         ''' Description: This operation will load vehicle information given certain data points that resulted in match(es)

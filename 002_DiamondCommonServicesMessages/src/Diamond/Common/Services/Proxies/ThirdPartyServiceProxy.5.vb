@@ -23,11 +23,31 @@ Namespace Global.Diamond.Common.Services.Proxies
             Return Execute(Of Diamond.Common.Services.Messages.ThirdPartyService.MitchellAppraisalEvent.Request, Diamond.Common.Services.Messages.ThirdPartyService.MitchellAppraisalEvent.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
         End Function
 
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginMitchellAppraisalEvent(ByVal request As Diamond.Common.Services.Messages.ThirdPartyService.MitchellAppraisalEvent.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IThirdPartyService.BeginMitchellAppraisalEvent
+            Throw New NotImplementedException()
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndMitchellAppraisalEvent(ByVal e As IAsyncResult) As Diamond.Common.Services.Messages.ThirdPartyService.MitchellAppraisalEvent.Response Implements Interfaces.IThirdPartyService.EndMitchellAppraisalEvent
+            Throw New NotImplementedException()
+        End Function
+
         Public Function MitchellAppraisalLoad(request As Diamond.Common.Services.Messages.ThirdPartyService.MitchellAppraisalLoad.Request) As Diamond.Common.Services.Messages.ThirdPartyService.MitchellAppraisalLoad.Response Implements IThirdPartyService.MitchellAppraisalLoad
             ' To add an operation by copying a member, change the method name, both type
             ' arguments, the parameter and return types, and the Implements clause. The body needs
             ' no string edit, because the name comes from the method itself.
             Return Execute(Of Diamond.Common.Services.Messages.ThirdPartyService.MitchellAppraisalLoad.Request, Diamond.Common.Services.Messages.ThirdPartyService.MitchellAppraisalLoad.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginMitchellAppraisalLoad(ByVal request As Diamond.Common.Services.Messages.ThirdPartyService.MitchellAppraisalLoad.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IThirdPartyService.BeginMitchellAppraisalLoad
+            Throw New NotImplementedException()
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndMitchellAppraisalLoad(ByVal e As IAsyncResult) As Diamond.Common.Services.Messages.ThirdPartyService.MitchellAppraisalLoad.Response Implements Interfaces.IThirdPartyService.EndMitchellAppraisalLoad
+            Throw New NotImplementedException()
         End Function
 
         Public Function NetsuiteAddJournalEntries(request As Diamond.Common.Services.Messages.ThirdPartyService.NetsuiteAddJournalEntries.Request) As Diamond.Common.Services.Messages.ThirdPartyService.NetsuiteAddJournalEntries.Response Implements IThirdPartyService.NetsuiteAddJournalEntries
@@ -37,8 +57,28 @@ Namespace Global.Diamond.Common.Services.Proxies
             Return Execute(Of Diamond.Common.Services.Messages.ThirdPartyService.NetsuiteAddJournalEntries.Request, Diamond.Common.Services.Messages.ThirdPartyService.NetsuiteAddJournalEntries.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
         End Function
 
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginNetsuiteAddJournalEntries(ByVal request As Diamond.Common.Services.Messages.ThirdPartyService.NetsuiteAddJournalEntries.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IThirdPartyService.BeginNetsuiteAddJournalEntries
+            Throw New NotImplementedException()
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndNetsuiteAddJournalEntries(ByVal e As IAsyncResult) As Diamond.Common.Services.Messages.ThirdPartyService.NetsuiteAddJournalEntries.Response Implements Interfaces.IThirdPartyService.EndNetsuiteAddJournalEntries
+            Throw New NotImplementedException()
+        End Function
+
         Public Function GetWeatherAnalyticsReport(request As Diamond.Common.Services.Messages.ThirdPartyService.GetWeatherAnalyticsReport.Request) As Diamond.Common.Services.Messages.ThirdPartyService.GetWeatherAnalyticsReport.Response Implements IThirdPartyService.GetWeatherAnalyticsReport
             Return Execute(Of Diamond.Common.Services.Messages.ThirdPartyService.GetWeatherAnalyticsReport.Request, Diamond.Common.Services.Messages.ThirdPartyService.GetWeatherAnalyticsReport.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginGetWeatherAnalyticsReport(ByVal request As Diamond.Common.Services.Messages.ThirdPartyService.GetWeatherAnalyticsReport.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IThirdPartyService.BeginGetWeatherAnalyticsReport
+            Throw New NotImplementedException()
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndGetWeatherAnalyticsReport(ByVal e As IAsyncResult) As Diamond.Common.Services.Messages.ThirdPartyService.GetWeatherAnalyticsReport.Response Implements Interfaces.IThirdPartyService.EndGetWeatherAnalyticsReport
+            Throw New NotImplementedException()
         End Function
 
         Public Function DownloadWeatherAnalyticsPdfReport(request As Diamond.Common.Services.Messages.ThirdPartyService.DownloadWeatherAnalyticsPdfReport.Request) As Diamond.Common.Services.Messages.ThirdPartyService.DownloadWeatherAnalyticsPdfReport.Response Implements IThirdPartyService.DownloadWeatherAnalyticsPdfReport
@@ -48,22 +88,72 @@ Namespace Global.Diamond.Common.Services.Proxies
             Return Execute(Of Diamond.Common.Services.Messages.ThirdPartyService.DownloadWeatherAnalyticsPdfReport.Request, Diamond.Common.Services.Messages.ThirdPartyService.DownloadWeatherAnalyticsPdfReport.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
         End Function
 
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginDownloadWeatherAnalyticsPdfReport(ByVal request As Diamond.Common.Services.Messages.ThirdPartyService.DownloadWeatherAnalyticsPdfReport.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IThirdPartyService.BeginDownloadWeatherAnalyticsPdfReport
+            Throw New NotImplementedException()
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndDownloadWeatherAnalyticsPdfReport(ByVal e As IAsyncResult) As Diamond.Common.Services.Messages.ThirdPartyService.DownloadWeatherAnalyticsPdfReport.Response Implements Interfaces.IThirdPartyService.EndDownloadWeatherAnalyticsPdfReport
+            Throw New NotImplementedException()
+        End Function
+
         Public Function IntegrationServicesLookupDCPolicy(request As Diamond.Common.Services.Messages.ThirdPartyService.IntegrationServicesLookupDCPolicy.Request) As Diamond.Common.Services.Messages.ThirdPartyService.IntegrationServicesLookupDCPolicy.Response Implements IThirdPartyService.IntegrationServicesLookupDCPolicy
             ' The two DCPolicy methods use separate message namespaces. A lookup request cannot be
             ' passed to the load method, and the reverse also fails to compile.
             Return Execute(Of Diamond.Common.Services.Messages.ThirdPartyService.IntegrationServicesLookupDCPolicy.Request, Diamond.Common.Services.Messages.ThirdPartyService.IntegrationServicesLookupDCPolicy.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
         End Function
 
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginIntegrationServicesLookupDCPolicy(ByVal request As Diamond.Common.Services.Messages.ThirdPartyService.IntegrationServicesLookupDCPolicy.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IThirdPartyService.BeginIntegrationServicesLookupDCPolicy
+            Throw New NotImplementedException()
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndIntegrationServicesLookupDCPolicy(ByVal e As IAsyncResult) As Diamond.Common.Services.Messages.ThirdPartyService.IntegrationServicesLookupDCPolicy.Response Implements Interfaces.IThirdPartyService.EndIntegrationServicesLookupDCPolicy
+            Throw New NotImplementedException()
+        End Function
+
         Public Function IntegrationServicesLoadDCPolicy(request As Diamond.Common.Services.Messages.ThirdPartyService.IntegrationServicesLoadDCPolicy.Request) As Diamond.Common.Services.Messages.ThirdPartyService.IntegrationServicesLoadDCPolicy.Response Implements IThirdPartyService.IntegrationServicesLoadDCPolicy
             Return Execute(Of Diamond.Common.Services.Messages.ThirdPartyService.IntegrationServicesLoadDCPolicy.Request, Diamond.Common.Services.Messages.ThirdPartyService.IntegrationServicesLoadDCPolicy.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginIntegrationServicesLoadDCPolicy(ByVal request As Diamond.Common.Services.Messages.ThirdPartyService.IntegrationServicesLoadDCPolicy.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IThirdPartyService.BeginIntegrationServicesLoadDCPolicy
+            Throw New NotImplementedException()
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndIntegrationServicesLoadDCPolicy(ByVal e As IAsyncResult) As Diamond.Common.Services.Messages.ThirdPartyService.IntegrationServicesLoadDCPolicy.Response Implements Interfaces.IThirdPartyService.EndIntegrationServicesLoadDCPolicy
+            Throw New NotImplementedException()
         End Function
 
         Public Function IntegrationServicesCreateWorkflowForPolicy(request As Diamond.Common.Services.Messages.ThirdPartyService.IntegrationServicesCreateWorkflowForPolicy.Request) As Diamond.Common.Services.Messages.ThirdPartyService.IntegrationServicesCreateWorkflowForPolicy.Response Implements IThirdPartyService.IntegrationServicesCreateWorkflowForPolicy
             Return Execute(Of Diamond.Common.Services.Messages.ThirdPartyService.IntegrationServicesCreateWorkflowForPolicy.Request, Diamond.Common.Services.Messages.ThirdPartyService.IntegrationServicesCreateWorkflowForPolicy.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
         End Function
 
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginIntegrationServicesCreateWorkflowForPolicy(ByVal request As Diamond.Common.Services.Messages.ThirdPartyService.IntegrationServicesCreateWorkflowForPolicy.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IThirdPartyService.BeginIntegrationServicesCreateWorkflowForPolicy
+            Throw New NotImplementedException()
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndIntegrationServicesCreateWorkflowForPolicy(ByVal e As IAsyncResult) As Diamond.Common.Services.Messages.ThirdPartyService.IntegrationServicesCreateWorkflowForPolicy.Response Implements Interfaces.IThirdPartyService.EndIntegrationServicesCreateWorkflowForPolicy
+            Throw New NotImplementedException()
+        End Function
+
         Public Function IntegrationServicesPolicySearch(request As Diamond.Common.Services.Messages.ThirdPartyService.IntegrationServicesPolicySearch.Request) As Diamond.Common.Services.Messages.ThirdPartyService.IntegrationServicesPolicySearch.Response Implements IThirdPartyService.IntegrationServicesPolicySearch
             Return Execute(Of Diamond.Common.Services.Messages.ThirdPartyService.IntegrationServicesPolicySearch.Request, Diamond.Common.Services.Messages.ThirdPartyService.IntegrationServicesPolicySearch.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginIntegrationServicesPolicySearch(ByVal request As Diamond.Common.Services.Messages.ThirdPartyService.IntegrationServicesPolicySearch.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IThirdPartyService.BeginIntegrationServicesPolicySearch
+            Throw New NotImplementedException()
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndIntegrationServicesPolicySearch(ByVal e As IAsyncResult) As Diamond.Common.Services.Messages.ThirdPartyService.IntegrationServicesPolicySearch.Response Implements Interfaces.IThirdPartyService.EndIntegrationServicesPolicySearch
+            Throw New NotImplementedException()
         End Function
 
         Public Function LoadESign(request As Diamond.Common.Services.Messages.ThirdPartyService.ESign.Load.Request) As Diamond.Common.Services.Messages.ThirdPartyService.ESign.Load.Response Implements IThirdPartyService.LoadESign
@@ -146,22 +236,72 @@ Namespace Global.Diamond.Common.Services.Proxies
             Return Execute(Of Diamond.Common.Services.Messages.ThirdPartyService.ProcessISOAplusAuto.Request, Diamond.Common.Services.Messages.ThirdPartyService.ProcessISOAplusAuto.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
         End Function
 
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginProcessISOAplusAuto(ByVal request As Diamond.Common.Services.Messages.ThirdPartyService.ProcessISOAplusAuto.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IThirdPartyService.BeginProcessISOAplusAuto
+            Throw New NotImplementedException()
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndProcessISOAplusAuto(ByVal e As IAsyncResult) As Diamond.Common.Services.Messages.ThirdPartyService.ProcessISOAplusAuto.Response Implements Interfaces.IThirdPartyService.EndProcessISOAplusAuto
+            Throw New NotImplementedException()
+        End Function
+
         Public Function ISOClaimSearchProcessResponse(request As Diamond.Common.Services.Messages.ThirdPartyService.ISOClaimSearchProcessResponse.Request) As Diamond.Common.Services.Messages.ThirdPartyService.ISOClaimSearchProcessResponse.Response Implements IThirdPartyService.ISOClaimSearchProcessResponse
             ' The method name states that a response is processed, but a Request is still sent
             ' through Execute, as in every other member.
             Return Execute(Of Diamond.Common.Services.Messages.ThirdPartyService.ISOClaimSearchProcessResponse.Request, Diamond.Common.Services.Messages.ThirdPartyService.ISOClaimSearchProcessResponse.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
         End Function
 
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginISOClaimSearchProcessResponse(ByVal request As Diamond.Common.Services.Messages.ThirdPartyService.ISOClaimSearchProcessResponse.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IThirdPartyService.BeginISOClaimSearchProcessResponse
+            Throw New NotImplementedException()
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndISOClaimSearchProcessResponse(ByVal e As IAsyncResult) As Diamond.Common.Services.Messages.ThirdPartyService.ISOClaimSearchProcessResponse.Response Implements Interfaces.IThirdPartyService.EndISOClaimSearchProcessResponse
+            Throw New NotImplementedException()
+        End Function
+
         Public Function ISOPassportCoverageVerifierLookup(request As Diamond.Common.Services.Messages.ThirdPartyService.ISOPassportCoverageVerifierLookup.Request) As Diamond.Common.Services.Messages.ThirdPartyService.ISOPassportCoverageVerifierLookup.Response Implements IThirdPartyService.ISOPassportCoverageVerifierLookup
             Return Execute(Of Diamond.Common.Services.Messages.ThirdPartyService.ISOPassportCoverageVerifierLookup.Request, Diamond.Common.Services.Messages.ThirdPartyService.ISOPassportCoverageVerifierLookup.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginISOPassportCoverageVerifierLookup(ByVal request As Diamond.Common.Services.Messages.ThirdPartyService.ISOPassportCoverageVerifierLookup.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IThirdPartyService.BeginISOPassportCoverageVerifierLookup
+            Throw New NotImplementedException()
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndISOPassportCoverageVerifierLookup(ByVal e As IAsyncResult) As Diamond.Common.Services.Messages.ThirdPartyService.ISOPassportCoverageVerifierLookup.Response Implements Interfaces.IThirdPartyService.EndISOPassportCoverageVerifierLookup
+            Throw New NotImplementedException()
         End Function
 
         Public Function ProcessISOCoverageVerifierAuto(request As Diamond.Common.Services.Messages.ThirdPartyService.ProcessISOCoverageVerifierAuto.Request) As Diamond.Common.Services.Messages.ThirdPartyService.ProcessISOCoverageVerifierAuto.Response Implements IThirdPartyService.ProcessISOCoverageVerifierAuto
             Return Execute(Of Diamond.Common.Services.Messages.ThirdPartyService.ProcessISOCoverageVerifierAuto.Request, Diamond.Common.Services.Messages.ThirdPartyService.ProcessISOCoverageVerifierAuto.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
         End Function
 
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginProcessISOCoverageVerifierAuto(ByVal request As Diamond.Common.Services.Messages.ThirdPartyService.ProcessISOCoverageVerifierAuto.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IThirdPartyService.BeginProcessISOCoverageVerifierAuto
+            Throw New NotImplementedException()
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndProcessISOCoverageVerifierAuto(ByVal e As IAsyncResult) As Diamond.Common.Services.Messages.ThirdPartyService.ProcessISOCoverageVerifierAuto.Response Implements Interfaces.IThirdPartyService.EndProcessISOCoverageVerifierAuto
+            Throw New NotImplementedException()
+        End Function
+
         Public Function ISOPassportUndisclosedDriverReport(request As Diamond.Common.Services.Messages.ThirdPartyService.ISOPassportUndisclosedDriverReport.Request) As Diamond.Common.Services.Messages.ThirdPartyService.ISOPassportUndisclosedDriverReport.Response Implements IThirdPartyService.ISOPassportUndisclosedDriverReport
             Return Execute(Of Diamond.Common.Services.Messages.ThirdPartyService.ISOPassportUndisclosedDriverReport.Request, Diamond.Common.Services.Messages.ThirdPartyService.ISOPassportUndisclosedDriverReport.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginISOPassportUndisclosedDriverReport(ByVal request As Diamond.Common.Services.Messages.ThirdPartyService.ISOPassportUndisclosedDriverReport.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IThirdPartyService.BeginISOPassportUndisclosedDriverReport
+            Throw New NotImplementedException()
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndISOPassportUndisclosedDriverReport(ByVal e As IAsyncResult) As Diamond.Common.Services.Messages.ThirdPartyService.ISOPassportUndisclosedDriverReport.Response Implements Interfaces.IThirdPartyService.EndISOPassportUndisclosedDriverReport
+            Throw New NotImplementedException()
         End Function
 
         Public Function OrderAutoCheckVHR(request As Diamond.Common.Services.Messages.ThirdPartyService.OrderAutoCheckVHR.Request) As Diamond.Common.Services.Messages.ThirdPartyService.OrderAutoCheckVHR.Response Implements IThirdPartyService.OrderAutoCheckVHR
@@ -194,6 +334,16 @@ Namespace Global.Diamond.Common.Services.Proxies
             ' This is the last member of this part of the partial class. Other parts may add
             ' further members, and those are not bound by the pattern above.
             Return Execute(Of Diamond.Common.Services.Messages.ThirdPartyService.LoadISOTransmissions.Request, Diamond.Common.Services.Messages.ThirdPartyService.LoadISOTransmissions.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginLoadISOTransmissions(ByVal request As Diamond.Common.Services.Messages.ThirdPartyService.LoadISOTransmissions.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IThirdPartyService.BeginLoadISOTransmissions
+            Throw New NotImplementedException()
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndLoadISOTransmissions(ByVal e As IAsyncResult) As Diamond.Common.Services.Messages.ThirdPartyService.LoadISOTransmissions.Response Implements Interfaces.IThirdPartyService.EndLoadISOTransmissions
+            Throw New NotImplementedException()
         End Function
 
     End Class

@@ -54,6 +54,16 @@ Namespace Global.Diamond.Common.Services.Proxies
             Return Execute(Of Messages.ThirdPartyService.LoadISORiskCheckPointOfSaleScreenData.Request, Messages.ThirdPartyService.LoadISORiskCheckPointOfSaleScreenData.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
         End Function
 
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginLoadISORiskCheckPointOfSaleScreenData(ByVal request As Messages.ThirdPartyService.LoadISORiskCheckPointOfSaleScreenData.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IThirdPartyService.BeginLoadISORiskCheckPointOfSaleScreenData
+            Throw New NotImplementedException()
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndLoadISORiskCheckPointOfSaleScreenData(ByVal e As IAsyncResult) As Messages.ThirdPartyService.LoadISORiskCheckPointOfSaleScreenData.Response Implements Interfaces.IThirdPartyService.EndLoadISORiskCheckPointOfSaleScreenData
+            Throw New NotImplementedException()
+        End Function
+
         ''' <summary>
         ''' Update ISO Risk Check point of sale screen data
         ''' </summary>
@@ -61,6 +71,16 @@ Namespace Global.Diamond.Common.Services.Proxies
             ' The summary speaks of an update, but the operation name sent is
             ' "UpdateAndProduceRCPOSImports", taken from the method name.
             Return Execute(Of Messages.ThirdPartyService.UpdateAndProduceRCPOSImports.Request, Messages.ThirdPartyService.UpdateAndProduceRCPOSImports.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginUpdateAndProduceRCPOSImports(ByVal request As Messages.ThirdPartyService.UpdateAndProduceRCPOSImports.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IThirdPartyService.BeginUpdateAndProduceRCPOSImports
+            Throw New NotImplementedException()
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndUpdateAndProduceRCPOSImports(ByVal e As IAsyncResult) As Messages.ThirdPartyService.UpdateAndProduceRCPOSImports.Response Implements Interfaces.IThirdPartyService.EndUpdateAndProduceRCPOSImports
+            Throw New NotImplementedException()
         End Function
 
         ''' <summary>
@@ -92,6 +112,16 @@ Namespace Global.Diamond.Common.Services.Proxies
                        System.Reflection.MethodBase.GetCurrentMethod.Name)
         End Function
 
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginKYTaxHistoricalImport(ByVal request As Messages.ThirdPartyService.KYTaxHistoricalImport.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IThirdPartyService.BeginKYTaxHistoricalImport
+            Throw New NotImplementedException()
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndKYTaxHistoricalImport(ByVal e As IAsyncResult) As Messages.ThirdPartyService.KYTaxHistoricalImport.Response Implements Interfaces.IThirdPartyService.EndKYTaxHistoricalImport
+            Throw New NotImplementedException()
+        End Function
+
         ''' <summary>
         ''' Create LexisNexis comprehensive ADL request
         ''' </summary>
@@ -100,6 +130,16 @@ Namespace Global.Diamond.Common.Services.Proxies
             ' The name sent is "OrderLexisNexisComprehensiveADL", which must equal the remote
             ' operation name.
             Return Execute(Of Messages.ThirdPartyService.OrderLexisNexisComprehensiveADL.Request, Messages.ThirdPartyService.OrderLexisNexisComprehensiveADL.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginOrderLexisNexisComprehensiveADL(ByVal request As Messages.ThirdPartyService.OrderLexisNexisComprehensiveADL.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IThirdPartyService.BeginOrderLexisNexisComprehensiveADL
+            Throw New NotImplementedException()
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndOrderLexisNexisComprehensiveADL(ByVal e As IAsyncResult) As Messages.ThirdPartyService.OrderLexisNexisComprehensiveADL.Response Implements Interfaces.IThirdPartyService.EndOrderLexisNexisComprehensiveADL
+            Throw New NotImplementedException()
         End Function
 
         ''' <summary>
@@ -118,8 +158,18 @@ Namespace Global.Diamond.Common.Services.Proxies
         ''' The message types come from the AppraisalAssignment namespace, but the name sent is this
         ''' method's name. That name is "ACDAutoLinkAppraisalAssignment", not "AppraisalAssignment".
         ''' </summary>
-        Public Function ACDAutoLinkAppraisalAssignment(ByVal request As AppraisalAssignment.Request) As AppraisalAssignment.Response Implements Interfaces.IThirdPartyService.ACDAutoLinkAppraisalAssignment
-            Return Execute(Of AppraisalAssignment.Request, AppraisalAssignment.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
+        Public Function ACDAutoLinkAppraisalAssignment(ByVal request As Messages.ThirdPartyService.ACD.AutoLink.AppraisalAssignment.Request) As Messages.ThirdPartyService.ACD.AutoLink.AppraisalAssignment.Response Implements Interfaces.IThirdPartyService.ACDAutoLinkAppraisalAssignment
+            Return Execute(Of Messages.ThirdPartyService.ACD.AutoLink.AppraisalAssignment.Request, Messages.ThirdPartyService.ACD.AutoLink.AppraisalAssignment.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginACDAutoLinkAppraisalAssignment(ByVal request As Messages.ThirdPartyService.ACD.AutoLink.AppraisalAssignment.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IThirdPartyService.BeginACDAutoLinkAppraisalAssignment
+            Throw New NotImplementedException()
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndACDAutoLinkAppraisalAssignment(ByVal e As IAsyncResult) As Messages.ThirdPartyService.ACD.AutoLink.AppraisalAssignment.Response Implements Interfaces.IThirdPartyService.EndACDAutoLinkAppraisalAssignment
+            Throw New NotImplementedException()
         End Function
 
         Public Function ProcessACDEcho(ByVal request As Messages.ThirdPartyService.ACD.AutoLink.ProcessACDEcho.Request) As Messages.ThirdPartyService.ACD.AutoLink.ProcessACDEcho.Response Implements Interfaces.IThirdPartyService.ProcessACDEcho
@@ -144,8 +194,18 @@ Namespace Global.Diamond.Common.Services.Proxies
         ''' The name sent is "SambaSafetyADRConnectOrderInteractive", the method name, not the
         ''' shorter OrderInteractive namespace name used for the message types.
         ''' </summary>
-        Public Function SambaSafetyADRConnectOrderInteractive(ByVal request As OrderInteractive.Request) As OrderInteractive.Response Implements Interfaces.IThirdPartyService.SambaSafetyADRConnectOrderInteractive
-            Return Execute(Of OrderInteractive.Request, OrderInteractive.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
+        Public Function SambaSafetyADRConnectOrderInteractive(ByVal request As Messages.ThirdPartyService.SambaSafety.ADRConnect.OrderInteractive.Request) As Messages.ThirdPartyService.SambaSafety.ADRConnect.OrderInteractive.Response Implements Interfaces.IThirdPartyService.SambaSafetyADRConnectOrderInteractive
+            Return Execute(Of Messages.ThirdPartyService.SambaSafety.ADRConnect.OrderInteractive.Request, Messages.ThirdPartyService.SambaSafety.ADRConnect.OrderInteractive.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginSambaSafetyADRConnectOrderInteractive(ByVal request As Messages.ThirdPartyService.SambaSafety.ADRConnect.OrderInteractive.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IThirdPartyService.BeginSambaSafetyADRConnectOrderInteractive
+            Throw New NotImplementedException()
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndSambaSafetyADRConnectOrderInteractive(ByVal e As IAsyncResult) As Messages.ThirdPartyService.SambaSafety.ADRConnect.OrderInteractive.Response Implements Interfaces.IThirdPartyService.EndSambaSafetyADRConnectOrderInteractive
+            Throw New NotImplementedException()
         End Function
 
         ''' <summary>
@@ -167,16 +227,26 @@ Namespace Global.Diamond.Common.Services.Proxies
         ''' <summary>
         ''' The name sent is "SambaSafetyADRConnectChangePassword", not "ChangePassword".
         ''' </summary>
-        Public Function SambaSafetyADRConnectChangePassword(ByVal request As ChangePassword.Request) As ChangePassword.Response Implements Interfaces.IThirdPartyService.SambaSafetyADRConnectChangePassword
-            Return Execute(Of ChangePassword.Request, ChangePassword.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
+        Public Function SambaSafetyADRConnectChangePassword(ByVal request As Messages.ThirdPartyService.SambaSafety.ADRConnect.ChangePassword.Request) As Messages.ThirdPartyService.SambaSafety.ADRConnect.ChangePassword.Response Implements Interfaces.IThirdPartyService.SambaSafetyADRConnectChangePassword
+            Return Execute(Of Messages.ThirdPartyService.SambaSafety.ADRConnect.ChangePassword.Request, Messages.ThirdPartyService.SambaSafety.ADRConnect.ChangePassword.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
         End Function
 
         ''' <summary>
         ''' The name sent is "SambaSafetyADRConnectOrderLicenseDiscovery", not
         ''' "OrderLicenseDiscovery".
         ''' </summary>
-        Public Function SambaSafetyADRConnectOrderLicenseDiscovery(ByVal request As OrderLicenseDiscovery.Request) As OrderLicenseDiscovery.Response Implements Interfaces.IThirdPartyService.SambaSafetyADRConnectOrderLicenseDiscovery
-            Return Execute(Of OrderLicenseDiscovery.Request, OrderLicenseDiscovery.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
+        Public Function SambaSafetyADRConnectOrderLicenseDiscovery(ByVal request As Messages.ThirdPartyService.SambaSafety.ADRConnect.OrderLicenseDiscovery.Request) As Messages.ThirdPartyService.SambaSafety.ADRConnect.OrderLicenseDiscovery.Response Implements Interfaces.IThirdPartyService.SambaSafetyADRConnectOrderLicenseDiscovery
+            Return Execute(Of Messages.ThirdPartyService.SambaSafety.ADRConnect.OrderLicenseDiscovery.Request, Messages.ThirdPartyService.SambaSafety.ADRConnect.OrderLicenseDiscovery.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginSambaSafetyADRConnectOrderLicenseDiscovery(ByVal request As Messages.ThirdPartyService.SambaSafety.ADRConnect.OrderLicenseDiscovery.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IThirdPartyService.BeginSambaSafetyADRConnectOrderLicenseDiscovery
+            Throw New NotImplementedException()
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndSambaSafetyADRConnectOrderLicenseDiscovery(ByVal e As IAsyncResult) As Messages.ThirdPartyService.SambaSafety.ADRConnect.OrderLicenseDiscovery.Response Implements Interfaces.IThirdPartyService.EndSambaSafetyADRConnectOrderLicenseDiscovery
+            Throw New NotImplementedException()
         End Function
 
         ''' <summary>
@@ -191,12 +261,32 @@ Namespace Global.Diamond.Common.Services.Proxies
                        System.Reflection.MethodBase.GetCurrentMethod.Name)
         End Function
 
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginBuildSEPURL(ByVal request As Messages.ThirdPartyService.BuildSEPURL.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IThirdPartyService.BeginBuildSEPURL
+            Throw New NotImplementedException()
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndBuildSEPURL(ByVal e As IAsyncResult) As Messages.ThirdPartyService.BuildSEPURL.Response Implements Interfaces.IThirdPartyService.EndBuildSEPURL
+            Throw New NotImplementedException()
+        End Function
+
         Public Function OrderE2Value(ByVal request As Messages.ThirdPartyService.OrderE2Value.Request) As Messages.ThirdPartyService.OrderE2Value.Response Implements Interfaces.IThirdPartyService.OrderE2Value
             Return Execute(Of Messages.ThirdPartyService.OrderE2Value.Request, Messages.ThirdPartyService.OrderE2Value.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
         End Function
 
         Public Function TigerRiskCatQuote(ByVal request As Messages.ThirdPartyService.TigerRiskCatQuote.Request) As Messages.ThirdPartyService.TigerRiskCatQuote.Response Implements Interfaces.IThirdPartyService.TigerRiskCatQuote
             Return Execute(Of Messages.ThirdPartyService.TigerRiskCatQuote.Request, Messages.ThirdPartyService.TigerRiskCatQuote.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginTigerRiskCatQuote(ByVal request As Messages.ThirdPartyService.TigerRiskCatQuote.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IThirdPartyService.BeginTigerRiskCatQuote
+            Throw New NotImplementedException()
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndTigerRiskCatQuote(ByVal e As IAsyncResult) As Messages.ThirdPartyService.TigerRiskCatQuote.Response Implements Interfaces.IThirdPartyService.EndTigerRiskCatQuote
+            Throw New NotImplementedException()
         End Function
 
         ''' <summary>
@@ -206,6 +296,16 @@ Namespace Global.Diamond.Common.Services.Proxies
         Public Function OrderCarfaxTBC(ByVal request As Messages.ThirdPartyService.OrderCarfaxTBC.Request) As Messages.ThirdPartyService.OrderCarfaxTBC.Response Implements Interfaces.IThirdPartyService.OrderCarfaxTBC
             ' The name sent is "OrderCarfaxTBC", which must equal the remote operation name.
             Return Execute(Of Messages.ThirdPartyService.OrderCarfaxTBC.Request, Messages.ThirdPartyService.OrderCarfaxTBC.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginOrderCarfaxTBC(ByVal request As Messages.ThirdPartyService.OrderCarfaxTBC.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IThirdPartyService.BeginOrderCarfaxTBC
+            Throw New NotImplementedException()
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndOrderCarfaxTBC(ByVal e As IAsyncResult) As Messages.ThirdPartyService.OrderCarfaxTBC.Response Implements Interfaces.IThirdPartyService.EndOrderCarfaxTBC
+            Throw New NotImplementedException()
         End Function
 
         Public Function LoadCarfaxTransmissions(ByVal request As Messages.ThirdPartyService.LoadCarfaxTransmissions.Request) As Messages.ThirdPartyService.LoadCarfaxTransmissions.Response Implements Interfaces.IThirdPartyService.LoadCarfaxTransmissions
@@ -236,6 +336,16 @@ Namespace Global.Diamond.Common.Services.Proxies
             Return Execute(Of Messages.ThirdPartyService.XactwareImportAssignment.Request, Messages.ThirdPartyService.XactwareImportAssignment.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
         End Function
 
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginXactwareImportAssignment(ByVal request As Messages.ThirdPartyService.XactwareImportAssignment.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IThirdPartyService.BeginXactwareImportAssignment
+            Throw New NotImplementedException()
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndXactwareImportAssignment(ByVal e As IAsyncResult) As Messages.ThirdPartyService.XactwareImportAssignment.Response Implements Interfaces.IThirdPartyService.EndXactwareImportAssignment
+            Throw New NotImplementedException()
+        End Function
+
         Public Function ProcessXactwareCustomDocumentExport(ByVal request As Messages.ThirdPartyService.ProcessXactwareCustomDocumentExport.Request) As Messages.ThirdPartyService.ProcessXactwareCustomDocumentExport.Response Implements Interfaces.IThirdPartyService.ProcessXactwareCustomDocumentExport
             ' The operation name here is a fixed string rather than the running method's own name.
             ' Renaming this method leaves the name sent unchanged, so this literal has to be kept
@@ -257,16 +367,56 @@ Namespace Global.Diamond.Common.Services.Proxies
             Return Execute(Of Messages.ThirdPartyService.XactwareAdjusterUpdate.Request, Messages.ThirdPartyService.XactwareAdjusterUpdate.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
         End Function
 
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginXactwareAdjusterUpdate(ByVal request As Messages.ThirdPartyService.XactwareAdjusterUpdate.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IThirdPartyService.BeginXactwareAdjusterUpdate
+            Throw New NotImplementedException()
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndXactwareAdjusterUpdate(ByVal e As IAsyncResult) As Messages.ThirdPartyService.XactwareAdjusterUpdate.Response Implements Interfaces.IThirdPartyService.EndXactwareAdjusterUpdate
+            Throw New NotImplementedException()
+        End Function
+
         Public Function XactwareCancelAssignment(ByVal request As Messages.ThirdPartyService.XactwareCancelAssignment.Request) As Messages.ThirdPartyService.XactwareCancelAssignment.Response Implements Interfaces.IThirdPartyService.XactwareCancelAssignment
             Return Execute(Of Messages.ThirdPartyService.XactwareCancelAssignment.Request, Messages.ThirdPartyService.XactwareCancelAssignment.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginXactwareCancelAssignment(ByVal request As Messages.ThirdPartyService.XactwareCancelAssignment.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IThirdPartyService.BeginXactwareCancelAssignment
+            Throw New NotImplementedException()
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndXactwareCancelAssignment(ByVal e As IAsyncResult) As Messages.ThirdPartyService.XactwareCancelAssignment.Response Implements Interfaces.IThirdPartyService.EndXactwareCancelAssignment
+            Throw New NotImplementedException()
         End Function
 
         Public Function XactwareScreenDataLoad(ByVal request As Messages.ThirdPartyService.XactwareScreenDataLoad.Request) As Messages.ThirdPartyService.XactwareScreenDataLoad.Response Implements Interfaces.IThirdPartyService.XactwareScreenDataLoad
             Return Execute(Of Messages.ThirdPartyService.XactwareScreenDataLoad.Request, Messages.ThirdPartyService.XactwareScreenDataLoad.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
         End Function
 
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginXactwareScreenDataLoad(ByVal request As Messages.ThirdPartyService.XactwareScreenDataLoad.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IThirdPartyService.BeginXactwareScreenDataLoad
+            Throw New NotImplementedException()
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndXactwareScreenDataLoad(ByVal e As IAsyncResult) As Messages.ThirdPartyService.XactwareScreenDataLoad.Response Implements Interfaces.IThirdPartyService.EndXactwareScreenDataLoad
+            Throw New NotImplementedException()
+        End Function
+
         Public Function XactwareSaveAssignment(ByVal request As Messages.ThirdPartyService.XactwareSaveAssignment.Request) As Messages.ThirdPartyService.XactwareSaveAssignment.Response Implements Interfaces.IThirdPartyService.XactwareSaveAssignment
             Return Execute(Of Messages.ThirdPartyService.XactwareSaveAssignment.Request, Messages.ThirdPartyService.XactwareSaveAssignment.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function BeginXactwareSaveAssignment(ByVal request As Messages.ThirdPartyService.XactwareSaveAssignment.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IThirdPartyService.BeginXactwareSaveAssignment
+            Throw New NotImplementedException()
+        End Function
+
+        <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)>
+        Public Function EndXactwareSaveAssignment(ByVal e As IAsyncResult) As Messages.ThirdPartyService.XactwareSaveAssignment.Response Implements Interfaces.IThirdPartyService.EndXactwareSaveAssignment
+            Throw New NotImplementedException()
         End Function
 
         Public Function XactwareSaveClaimDetail(ByVal request As Messages.ThirdPartyService.XactwareSaveClaimDetail.Request) As Messages.ThirdPartyService.XactwareSaveClaimDetail.Response Implements Interfaces.IThirdPartyService.XactwareSaveClaimDetail

@@ -71,7 +71,7 @@ Namespace ThirdPartyService.ESign.API.GetEnvelopeStatus
         Public Property AgencyEmail As String
 
         <DataMember(Name:="RecipientStatuses", EmitDefaultValue:=False)>
-        Public Property RecipientStatuses As InsCollection(Of RecipientStatus)
+        Public Property RecipientStatuses As InsCollection(Of Objects.ESignInterface.RecipientStatus)
 
     End Class
 

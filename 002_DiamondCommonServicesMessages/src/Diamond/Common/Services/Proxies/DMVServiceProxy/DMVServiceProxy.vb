@@ -38,14 +38,14 @@ Namespace Global.Diamond.Common.Services.Proxies.DMVServiceProxy
         ''' same name. It always throws, so callers must use the synchronous LoadConfigurationList.
         ''' </summary>
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function BeginLoadConfigurationList(request As LoadConfigurationList.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult
+        Public Shadows Function BeginLoadConfigurationList(request As LoadConfigurationList.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IDMVService.BeginLoadConfigurationList
 
             Throw New NotImplementedException()
 
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function EndLoadConfigurationList(e As IAsyncResult) As LoadConfigurationList.Response
+        Public Shadows Function EndLoadConfigurationList(e As IAsyncResult) As LoadConfigurationList.Response Implements IDMVService.EndLoadConfigurationList
 
             Throw New NotImplementedException()
 
@@ -59,14 +59,14 @@ Namespace Global.Diamond.Common.Services.Proxies.DMVServiceProxy
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function BeginProcessReport(request As ProcessReport.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult
+        Public Shadows Function BeginProcessReport(request As ProcessReport.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IDMVService.BeginProcessReport
 
             Throw New NotImplementedException()
 
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function EndProcessReport(e As IAsyncResult) As ProcessReport.Response
+        Public Shadows Function EndProcessReport(e As IAsyncResult) As ProcessReport.Response Implements IDMVService.EndProcessReport
 
             Throw New NotImplementedException()
 
@@ -84,14 +84,14 @@ Namespace Global.Diamond.Common.Services.Proxies.DMVServiceProxy
         ''' synchronous form of each operation does any work.
         ''' </summary>
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function BeginResubmitToDMVLoad(request As ResubmitToDMVLoad.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult
+        Public Shadows Function BeginResubmitToDMVLoad(request As ResubmitToDMVLoad.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IDMVService.BeginResubmitToDMVLoad
 
             Throw New NotImplementedException()
 
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function EndResubmitToDMVLoad(e As IAsyncResult) As ResubmitToDMVLoad.Response
+        Public Shadows Function EndResubmitToDMVLoad(e As IAsyncResult) As ResubmitToDMVLoad.Response Implements IDMVService.EndResubmitToDMVLoad
 
             Throw New NotImplementedException()
 
@@ -106,14 +106,14 @@ Namespace Global.Diamond.Common.Services.Proxies.DMVServiceProxy
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function BeginResubmitToDMVSave(request As ResubmitToDMVSave.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult
+        Public Shadows Function BeginResubmitToDMVSave(request As ResubmitToDMVSave.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IDMVService.BeginResubmitToDMVSave
 
             Throw New NotImplementedException()
 
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function EndResubmitToDMVSave(e As IAsyncResult) As ResubmitToDMVSave.Response
+        Public Shadows Function EndResubmitToDMVSave(e As IAsyncResult) As ResubmitToDMVSave.Response Implements IDMVService.EndResubmitToDMVSave
 
             Throw New NotImplementedException()
 
@@ -127,14 +127,14 @@ Namespace Global.Diamond.Common.Services.Proxies.DMVServiceProxy
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function BeginValidateVehicleForDMV(request As ValidateVehicleForDMV.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult
+        Public Shadows Function BeginValidateVehicleForDMV(request As ValidateVehicleForDMV.Request, callback As AsyncCallback, [object] As Object) As IAsyncResult Implements IDMVService.BeginValidateVehicleForDMV
 
             Throw New NotImplementedException()
 
         End Function
 
         <EditorBrowsable(EditorBrowsableState.Never)>
-        Public Shadows Function EndValidateVehicleForDMV(e As IAsyncResult) As ValidateVehicleForDMV.Response
+        Public Shadows Function EndValidateVehicleForDMV(e As IAsyncResult) As ValidateVehicleForDMV.Response Implements IDMVService.EndValidateVehicleForDMV
 
             Throw New NotImplementedException()
 
