@@ -5,11 +5,11 @@ Namespace WebUsersService
 
     Namespace GetWebUserFromLogin
         ''' <summary>
-        ''' Website is declared so the serializer accepts it wherever a member's declared type is a
+        ''' Site is declared so the serializer accepts it wherever a member's declared type is a
         ''' base type or Object.
         ''' </summary>
         <DataContract>
-        <KnownType(GetType(Website))>
+        <KnownType(GetType(Site))>
         Public Class ResponseData
             Inherits ResponseDataBase
 
@@ -35,7 +35,7 @@ Namespace WebUsersService
 
     Namespace GetWebUserFromEmail
         <DataContract>
-        <KnownType(GetType(Website))>
+        <KnownType(GetType(Site))>
         Public Class ResponseData
             Inherits ResponseDataBase
 

@@ -34,16 +34,16 @@ Namespace AdministrationService.AddCompaniesToSecurityGroup
     ''' list nobody touched stays Nothing and is omitted.
     ''' </summary>
     <DataMember(Name:="Companies", EmitDefaultValue:=False)> _
-    Private m_Companies As InsCollection(Of Company)
-    Public Property Companies() As InsCollection(Of Company)
+    Private m_Companies As InsCollection(Of Global.Diamond.Common.StaticDataManager.Objects.SystemData.Company)
+    Public Property Companies() As InsCollection(Of Global.Diamond.Common.StaticDataManager.Objects.SystemData.Company)
       Get
         ' Deserialization skips constructors, so a missing element leaves the field Nothing, and
         ' the getter returns an empty list instead. Reading this on the sender also creates the
         ' list, which is then sent as an empty element.
-        If Me.m_Companies Is Nothing Then m_Companies = New InsCollection(Of Company)()
+        If Me.m_Companies Is Nothing Then m_Companies = New InsCollection(Of Global.Diamond.Common.StaticDataManager.Objects.SystemData.Company)()
         Return Me.m_Companies
       End Get
-      Set(ByVal value As InsCollection(Of Company))
+      Set(ByVal value As InsCollection(Of Global.Diamond.Common.StaticDataManager.Objects.SystemData.Company))
         m_Companies = value
       End Set
     End Property

@@ -35,7 +35,7 @@ Namespace AdministrationService.LoadAllCompanyStateLob
     End Class
 
     <DataContract()>
-    <KnownType(GetType(CompanyStateLob))>
+    <KnownType(GetType(Global.Diamond.Common.Objects.Accounting.CompanyStateLob))>
     Public Class ResponseData
         Inherits ResponseDataBase
 
@@ -44,12 +44,12 @@ Namespace AdministrationService.LoadAllCompanyStateLob
         ''' is Nothing if the sender's list was Nothing.
         ''' </summary>
         <DataMember(Name:="AllCompanyStateLob", EmitDefaultValue:=False)>
-        Private m_AllCompanyStateLob As New InsCollection(Of CompanyStateLob)
-        Public Property AllCompanyStateLob() As InsCollection(Of CompanyStateLob)
+        Private m_AllCompanyStateLob As New InsCollection(Of Global.Diamond.Common.Objects.Accounting.CompanyStateLob)
+        Public Property AllCompanyStateLob() As InsCollection(Of Global.Diamond.Common.Objects.Accounting.CompanyStateLob)
             Get
                 Return m_AllCompanyStateLob
             End Get
-            Set(ByVal value As InsCollection(Of CompanyStateLob))
+            Set(ByVal value As InsCollection(Of Global.Diamond.Common.Objects.Accounting.CompanyStateLob))
                 m_AllCompanyStateLob = value
             End Set
         End Property

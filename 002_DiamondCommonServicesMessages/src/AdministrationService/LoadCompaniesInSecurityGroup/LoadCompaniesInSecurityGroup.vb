@@ -28,7 +28,7 @@ Namespace AdministrationService.LoadCompaniesInSecurityGroup
   End Class
 
   <DataContract(), _
-   KnownType(GetType(Company))> _
+   KnownType(GetType(Global.Diamond.Common.StaticDataManager.Objects.SystemData.Company))> _
   Public Class ResponseData
     Inherits ResponseDataBase
 
@@ -37,15 +37,15 @@ Namespace AdministrationService.LoadCompaniesInSecurityGroup
     ''' list nobody set or read stays Nothing and is omitted.
     ''' </summary>
     <DataMember(Name:="Companies", EmitDefaultValue:=False)> _
-    Private m_Companies As InsCollection(Of Company)
-    Public Property Companies() As InsCollection(Of Company)
+    Private m_Companies As InsCollection(Of Global.Diamond.Common.StaticDataManager.Objects.SystemData.Company)
+    Public Property Companies() As InsCollection(Of Global.Diamond.Common.StaticDataManager.Objects.SystemData.Company)
       Get
         ' A missing element leaves the field Nothing after deserialization, and the getter turns
         ' that into an empty list for readers.
-        If Me.m_Companies Is Nothing Then m_Companies = New InsCollection(Of Company)()
+        If Me.m_Companies Is Nothing Then m_Companies = New InsCollection(Of Global.Diamond.Common.StaticDataManager.Objects.SystemData.Company)()
         Return Me.m_Companies
       End Get
-      Set(ByVal value As InsCollection(Of Company))
+      Set(ByVal value As InsCollection(Of Global.Diamond.Common.StaticDataManager.Objects.SystemData.Company))
         m_Companies = value
       End Set
     End Property

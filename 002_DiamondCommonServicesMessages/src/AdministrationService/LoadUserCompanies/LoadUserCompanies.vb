@@ -44,7 +44,7 @@ Namespace AdministrationService.LoadUserCompanies
     ''' </summary>
     ''' <remarks></remarks>
     <DataContract()>
-    <KnownType(GetType(Company))>
+    <KnownType(GetType(Global.Diamond.Common.StaticDataManager.Objects.SystemData.Company))>
     Public Class ResponseData
         Inherits ResponseDataBase
 
@@ -53,15 +53,15 @@ Namespace AdministrationService.LoadUserCompanies
         ''' and the getter does not create a collection.
         ''' </summary>
         <DataMember(Name:="Companies", EmitDefaultValue:=False)>
-        Private m_Companies As InsCollection(Of Company)
+        Private m_Companies As InsCollection(Of Global.Diamond.Common.StaticDataManager.Objects.SystemData.Company)
 
 #Region "Properties"
 
-        Public Property Companies() As InsCollection(Of Company)
+        Public Property Companies() As InsCollection(Of Global.Diamond.Common.StaticDataManager.Objects.SystemData.Company)
             Get
                 Return m_Companies
             End Get
-            Set(ByVal value As InsCollection(Of Company))
+            Set(ByVal value As InsCollection(Of Global.Diamond.Common.StaticDataManager.Objects.SystemData.Company))
                 m_Companies = value
             End Set
         End Property

@@ -8,7 +8,7 @@ Imports Diamond.Common.Services.Objects
 Namespace AdministrationService.RemoveCompaniesFromSecurityGroup
 #Region " Request Data "
 
-	<DataContract()> <KnownType(GetType(Company))>
+	<DataContract()> <KnownType(GetType(Global.Diamond.Common.StaticDataManager.Objects.SystemData.Company))>
 	Public Class RequestData
 		Inherits RequestDataBase
 #Region " Private Member Variables "
@@ -19,7 +19,7 @@ Namespace AdministrationService.RemoveCompaniesFromSecurityGroup
 		<DataMember(Name:="SecurityGroupId", EmitDefaultValue:=False)> _
 		Private m_SecurityGroupId As Integer
 		<DataMember(Name:="Companies", EmitDefaultValue:=False)> _
-		Private m_Companies As InsCollection(Of Company)
+		Private m_Companies As InsCollection(Of Global.Diamond.Common.StaticDataManager.Objects.SystemData.Company)
 #End Region
 
 #Region " Public Properties "
@@ -31,17 +31,17 @@ Namespace AdministrationService.RemoveCompaniesFromSecurityGroup
 				m_SecurityGroupId = value
 			End Set
 		End Property
-		Public Property Companies() As InsCollection(Of Company)
+		Public Property Companies() As InsCollection(Of Global.Diamond.Common.StaticDataManager.Objects.SystemData.Company)
 			Get
 				' The serializer writes the field, not this property, so a received request with
 				' no companies holds Nothing until this getter first runs and substitutes an empty
 				' collection.
 				If m_Companies Is Nothing Then
-					m_Companies = New InsCollection(Of Company)
+					m_Companies = New InsCollection(Of Global.Diamond.Common.StaticDataManager.Objects.SystemData.Company)
 				End If
 				Return m_Companies
 			End Get
-			Set(ByVal value As InsCollection(Of Company))
+			Set(ByVal value As InsCollection(Of Global.Diamond.Common.StaticDataManager.Objects.SystemData.Company))
 				m_Companies = value
 			End Set
 		End Property

@@ -10,7 +10,7 @@ Namespace AdministrationService.SaveLOB
     ''' The RequestData for SaveLOB request
     ''' </summary>
     <DataContract()>
-    <KnownType(GetType(CompanyStateLob))>
+    <KnownType(GetType(Global.Diamond.Common.Objects.Accounting.CompanyStateLob))>
     Public Class RequestData
 
         Inherits RequestDataBase
@@ -22,7 +22,7 @@ Namespace AdministrationService.SaveLOB
         ''' leaves the message unchanged, but changing Name breaks existing callers. A Nothing value
         ''' is left out of the message.
         ''' </summary>
-        <DataMember(Name:="Company", EmitDefaultValue:=False)> Private m_LOB As CompanyStateLob
+        <DataMember(Name:="Company", EmitDefaultValue:=False)> Private m_LOB As Global.Diamond.Common.Objects.Accounting.CompanyStateLob
 #End Region
 
 
@@ -30,11 +30,11 @@ Namespace AdministrationService.SaveLOB
         ''' The serializer reads and writes m_LOB directly, so code added to this setter does not
         ''' run when a request is deserialized.
         ''' </summary>
-        Public Property LOB() As CompanyStateLob
+        Public Property LOB() As Global.Diamond.Common.Objects.Accounting.CompanyStateLob
             Get
                 Return m_LOB
             End Get
-            Set(ByVal Value As CompanyStateLob)
+            Set(ByVal Value As Global.Diamond.Common.Objects.Accounting.CompanyStateLob)
                 m_LOB = Value
 
             End Set
