@@ -84,9 +84,15 @@ Public Class MessagesTests
 
     <Fact>
     Public Sub ContractsDescribeTheirOperations()
-        Dim contract = ContractDescription.GetContract(GetType(ISupportService))
-        Assert.Contains(contract.Operations, Function(o) o.Name = "PolicyPurgeByPercent" AndAlso o.BeginMethod IsNot Nothing)
-        Assert.DoesNotContain(contract.Operations, Function(o) o.Name = "Dispose")
+        For Each contract In GetType(ISupportService).Assembly.GetTypes().Where(Function(t) t.IsInterface AndAlso t.IsDefined(GetType(ServiceContractAttribute), False))
+            Dim description = ContractDescription.GetContract(contract)
+            Assert.DoesNotContain(description.Operations, Function(o) o.Name = "Dispose")
+            Dim factory = CType(Activator.CreateInstance(GetType(ChannelFactory(Of )).MakeGenericType(contract), New BasicHttpBinding(), New EndpointAddress("http://127.0.0.1:1/" & contract.Name)), ChannelFactory)
+            Assert.IsAssignableFrom(contract, factory.GetType().GetMethod("CreateChannel", Type.EmptyTypes).Invoke(factory, Nothing))
+            factory.Abort()
+        Next
+        Dim support = ContractDescription.GetContract(GetType(ISupportService))
+        Assert.Contains(support.Operations, Function(o) o.Name = "PolicyPurgeByPercent" AndAlso o.BeginMethod IsNot Nothing)
     End Sub
 
 End Class
