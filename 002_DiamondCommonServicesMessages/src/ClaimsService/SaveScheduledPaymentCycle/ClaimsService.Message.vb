@@ -740,15 +740,6 @@ Namespace ClaimsService.SaveDashboardTemplate
     Public Class RequestData
         Inherits RequestDataBase
 
-        <DataMember(Name:="Template", EmitDefaultValue:=False)> Private m_Template As Objects.Claims.Dashboard.Template
-        Public Property Template As Objects.Claims.Dashboard.Template
-            Get
-                Return m_Template
-            End Get
-            Set(value As Objects.Claims.Dashboard.Template)
-                m_Template = value
-            End Set
-        End Property
     End Class
 
     <DataContract()>
