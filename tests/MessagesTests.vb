@@ -48,6 +48,26 @@ Public Class MessagesTests
     End Sub
 
     <Fact>
+    Public Sub SystemDataTable_RowOf003ComesBackAsItsOwnClass()
+        Dim response As New Msg.StaticDataManager.GetSystemDataTable.Response()
+        response.ResponseData.StaticDataTable = New InsCollection(Of Diamond.Common.StaticDataManager.Objects.StaticDataObjectBase) From {New Diamond.Common.StaticDataManager.Objects.SystemData.Company With {.CompanyId = 3, .Naic = "12345"}}
+        Dim company = Assert.IsType(Of Diamond.Common.StaticDataManager.Objects.SystemData.Company)(RoundTrip(response).ResponseData.StaticDataTable.Single())
+        Assert.Equal("12345", company.Naic)
+    End Sub
+
+    <Fact>
+    Public Sub LoadDeployment_ChangeSetsGatedByVersion()
+        Dim data As New Msg.ComposerUpdateService.LoadDeployment.ResponseData With {.MajorVersionForFeatureCheck = 529, .MinorVersionForFeatureCheck = 499}
+        Assert.False(data.ShouldSerializeTypeDataChanges())
+        data.MinorVersionForFeatureCheck = 500
+        Assert.True(data.ShouldSerializeTypeDataChanges())
+        Assert.False(data.ShouldSerializeGenericDataChanges())
+        data.MajorVersionForFeatureCheck = 530
+        data.MinorVersionForFeatureCheck = 12
+        Assert.True(data.ShouldSerializeGenericDataChanges())
+    End Sub
+
+    <Fact>
     Public Sub PolicyPurgeByPercentRefusesZeroAndAcceptsFifty()
         Dim request As New Msg.SupportService.PolicyPurgeByPercent.Request()
         request.RequestData.ActionTypeId = Msg.SupportService.PolicyPurge.ActionType.Evaluate
