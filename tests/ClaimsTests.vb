@@ -4,7 +4,6 @@ Imports Diamond.Common.Enums
 Imports Diamond.Common.Objects
 Imports Diamond.Common.Objects.Claims
 Imports Diamond.Common.Objects.Claims.DC.Talrenix
-Imports Diamond.Common.Services.Proxies
 Imports Diamond.Common.Services.Proxies.AttachmentServices
 Imports Diamond.Common.Tests.Stubs.PolicySearchService
 
@@ -140,10 +139,7 @@ Public Class ClaimsTests
     ' attachment from the in-process stand-in.
     <Fact>
     Public Sub AttachFileWithPlainArgumentsInProcess()
-        ProxyTests.SetAppSetting("UseWCF", "false")
-        ' The proxy signs its token; the machine store has no signing certificate, so one is made.
-        Dim signing = GetType(ProxyUtility).GetField("digitalSigningCertificate", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic)
-        If signing.GetValue(Nothing) Is Nothing Then signing.SetValue(Nothing, ProxyTests.MakeCertificate())
+        ProxyTests.UseServicesInProcess()
         Dim keys As New Attachments.AttachKeys With {.ClaimControlId = 41, .UsersId = 7}
         Dim item = New AttachmentServiceProxy().AttachFile(keys, "Police report", {1, 2, 3}, "report.pdf", 4, 2, True)
         Assert.Equal("report.pdf", item.Name)

@@ -36,10 +36,7 @@ Public Class ProxyHostFixture
         If configSystem IsNot Nothing AndAlso configSystem.GetValue(Nothing).GetType().Name = "HttpConfigurationSystem" Then
             configSystem.SetValue(Nothing, Activator.CreateInstance(GetType(ConfigurationManager).Assembly.GetType("System.Configuration.ClientConfigurationSystem"), True))
         End If
-        Certificate = ProxyTests.MakeCertificate()
-        ' The proxies keep the signing certificate they found; Mono's machine store keeps no private
-        ' key, so the certificate goes straight where ProxyUtility holds it.
-        GetType(ProxyUtility).GetField("digitalSigningCertificate", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, Certificate)
+        Certificate = ProxyTests.UseServicesInProcess()
         ProxyTests.SetAppSetting("EnvironmentDigitalSignatureValidationPublicKey", Convert.ToBase64String(Certificate.Export(X509ContentType.Cert)))
         ' The host warms up after its first reply: one policy version and one rating book to load.
         For Each setting In {"WarmUpSDMOnInitialize", "WarmUpRatingOnInitialize", "PreCompileAllAssemblies"}
@@ -99,6 +96,18 @@ Public Class ProxyTests
         section.Settings.Remove(key)
         If value IsNot Nothing Then section.Settings.Add(key, value)
     End Sub
+
+    ''' <summary>
+    ''' Sends the proxies' calls to the stand-in services in process and returns the certificate they
+    ''' sign with. The proxies keep the signing certificate they found; Mono's machine store keeps no
+    ''' private key, so when they hold none, one made here goes straight where ProxyUtility keeps it.
+    ''' </summary>
+    Friend Shared Function UseServicesInProcess() As X509Certificate2
+        SetAppSetting("UseWCF", "false")
+        Dim signing = GetType(ProxyUtility).GetField("digitalSigningCertificate", BindingFlags.Static Or BindingFlags.NonPublic)
+        If signing.GetValue(Nothing) Is Nothing Then signing.SetValue(Nothing, MakeCertificate())
+        Return CType(signing.GetValue(Nothing), X509Certificate2)
+    End Function
 
     ''' <summary>A self-signed RSA certificate for CN=tokensigning.example with its private key.</summary>
     Friend Shared Function MakeCertificate() As X509Certificate2

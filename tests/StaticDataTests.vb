@@ -346,7 +346,7 @@ Public Class StaticDataTests
 
     <Fact>
     Public Sub Resolver_NamesUserAndAdjusterThroughTheServicesSupport()
-        ProxyTests.SetAppSetting("UseWCF", "false")
+        ProxyTests.UseServicesInProcess()
         Dim signOn As New Diamond.Common.Services.Messages.LoginService.GetDiamTokenForUsernamePassword.Request
         signOn.RequestData.LoginName = "resolver.user"
         signOn.RequestData.Password = "secret"

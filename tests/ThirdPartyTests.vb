@@ -181,8 +181,7 @@ Public Class ThirdPartyTests
     ' hands back the service's vehicles and validation.
     <Fact>
     Public Sub AutoServiceProxy_ReplaceVehicle_InProcess()
-        ProxyTests.SetAppSetting("UseWCF", "false")
-        Global.Diamond.Common.Services.Proxies.ProxyBase.SetDiamondTokens(New Global.Diamond.Common.Services.DiamondSecurityToken("t", 5, 1, 2, Date.Now.AddHours(-1), Date.Now.AddHours(1)), "signed")
+        ProxyTests.UseServicesInProcess()
         Dim kept As New Vehicle With {.UnitNum = New IdValue(1)}
         Dim vehicles As New InsCollection(Of Vehicle) From {kept, New Vehicle With {.UnitNum = New IdValue(2)}}
         Dim errors As DiamondValidation = Nothing
@@ -194,7 +193,6 @@ Public Class ThirdPartyTests
 
         Assert.False(proxy.ReplaceVehicle(vehicles, 40, 3, New InsCollection(Of Driver), New IdValue(9), errors))
         Assert.True(errors.HasAnyItems())
-        Global.Diamond.Common.Services.Proxies.ProxyBase.SetDiamondTokens(Nothing, Nothing)
     End Sub
 
     ''' <summary>

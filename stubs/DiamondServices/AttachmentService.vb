@@ -9,6 +9,7 @@ Public Class AttachmentService
     ''' <summary>The attachment the request describes, for the user named in its keys.</summary>
     Public Function AttachFile(ByVal request As AttachFile.Request) As AttachFile.Response
         Dim response As New AttachFile.Response
+        If Not ServiceCall.IsAuthorized(response.DiamondValidation) Then Return response
         Dim data = request.RequestData
         response.ResponseData.Attachment = New AttachListItem With {.Name = data.FileName, .Description = data.Dscr, .FileBytes = data.AttachData, .UsersId = data.Keys.UsersId,
             .AttachmentTypeId = CShort(data.AttachmentTypeId), .AttachmentTypeCategoryId = CShort(data.AttachmentTypeCategoryId), .IsPrivate = data.IsPrivate}

@@ -1,19 +1,18 @@
 ' Part of the stand-in for the business services assembly Diamond.Services (the larger program's
 ' server, not rebuilt here): the auto line's vehicle replacement, worked on the vehicles the request
 ' carries.
-Imports System.ServiceModel
 Imports Diamond.Common.Objects
 Imports Diamond.Common.Objects.Policy
 Imports Diamond.Common.Services.Messages.AutoService
 
 Public Class AutoService
-    Implements IDisposable, IAutoServiceHost
+    Implements IDisposable
 
     ''' <summary>
     ''' Puts a new vehicle, under the same unit number and on the request's policy image, in the place
     ''' of the vehicle whose unit number is the request's VehicleNum; an unknown number is refused.
     ''' </summary>
-    Public Function ReplaceVehicle(ByVal request As ReplaceVehicle.Request) As ReplaceVehicle.Response Implements IAutoServiceHost.ReplaceVehicle
+    Public Function ReplaceVehicle(ByVal request As ReplaceVehicle.Request) As ReplaceVehicle.Response
         Dim response As New ReplaceVehicle.Response
         If Not ServiceCall.IsAuthorized(response.DiamondValidation) Then Return response
         Dim data = request.RequestData
@@ -35,9 +34,3 @@ Public Class AutoService
     End Sub
 
 End Class
-
-''' <summary>The wire name of the real contract, with the operation this stand-in implements.</summary>
-<ServiceContract(Name:="IAutoService")>
-Public Interface IAutoServiceHost
-    <OperationContract()> Function ReplaceVehicle(ByVal request As Global.Diamond.Common.Services.Messages.AutoService.ReplaceVehicle.Request) As Global.Diamond.Common.Services.Messages.AutoService.ReplaceVehicle.Response
-End Interface
