@@ -1,18 +1,17 @@
 ' Part of the stand-in for the business services assembly Diamond.Services (the larger program's
 ' server, not rebuilt here): the user look-up.
-Imports System.ServiceModel
 Imports Diamond.Common.Objects
 Imports Diamond.Common.Services.Messages.SecurityService
 Imports Diamond.Common.Utility
 
 Public Class SecurityService
-    Implements IDisposable, ISecurityServiceHost
+    Implements IDisposable
 
     ''' <summary>
     ''' The user the id was handed out to. A call that came over WCF must carry a token the host
     ''' accepted; without one it is refused with the message inspector's error.
     ''' </summary>
-    Public Function GetUserById(ByVal request As GetUserById.Request) As GetUserById.Response Implements ISecurityServiceHost.GetUserById
+    Public Function GetUserById(ByVal request As GetUserById.Request) As GetUserById.Response
         Dim response As New GetUserById.Response
         If Not ServiceCall.IsAuthorized(response.DiamondValidation) Then Return response
 
@@ -30,10 +29,3 @@ Public Class SecurityService
     End Sub
 
 End Class
-
-
-''' <summary>The wire name of the real contract, with the operations this stand-in implements.</summary>
-<ServiceContract(Name:="ISecurityService")>
-Public Interface ISecurityServiceHost
-    <OperationContract()> Function GetUserById(ByVal request As Global.Diamond.Common.Services.Messages.SecurityService.GetUserById.Request) As Global.Diamond.Common.Services.Messages.SecurityService.GetUserById.Response
-End Interface

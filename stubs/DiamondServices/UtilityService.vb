@@ -1,22 +1,21 @@
 ' Part of the stand-in for the business services assembly Diamond.Services (the larger program's
 ' server, not rebuilt here): the system date, kept in memory for the process.
-Imports System.ServiceModel
 Imports Diamond.Common.Services.Messages.UtilityService
 
 Public Class UtilityService
-    Implements IDisposable, IUtilityServiceHost
+    Implements IDisposable
 
     ''' <summary>Today until a date is set.</summary>
     Private Shared m_SystemDate As Date = Date.Today
 
-    Public Function GetSystemDate(ByVal request As GetSystemDate.Request) As GetSystemDate.Response Implements IUtilityServiceHost.GetSystemDate
+    Public Function GetSystemDate(ByVal request As GetSystemDate.Request) As GetSystemDate.Response
         Dim response As New GetSystemDate.Response
         If ServiceCall.IsAuthorized(response.DiamondValidation) Then response.ResponseData.SystemDate = m_SystemDate
         Return response
     End Function
 
     ''' <summary>Stores the date part of the given date; an empty date is refused.</summary>
-    Public Function SetSystemDate(ByVal request As SetSystemDate.Request) As SetSystemDate.Response Implements IUtilityServiceHost.SetSystemDate
+    Public Function SetSystemDate(ByVal request As SetSystemDate.Request) As SetSystemDate.Response
         Dim response As New SetSystemDate.Response
         If Not ServiceCall.IsAuthorized(response.DiamondValidation) Then Return response
         If request.RequestData.SystemDate = Date.MinValue Then
@@ -31,10 +30,3 @@ Public Class UtilityService
     End Sub
 
 End Class
-
-''' <summary>The wire name of the real contract, with the operations this stand-in implements.</summary>
-<ServiceContract(Name:="IUtilityService")>
-Public Interface IUtilityServiceHost
-    <OperationContract()> Function GetSystemDate(ByVal request As Global.Diamond.Common.Services.Messages.UtilityService.GetSystemDate.Request) As Global.Diamond.Common.Services.Messages.UtilityService.GetSystemDate.Response
-    <OperationContract()> Function SetSystemDate(ByVal request As Global.Diamond.Common.Services.Messages.UtilityService.SetSystemDate.Request) As Global.Diamond.Common.Services.Messages.UtilityService.SetSystemDate.Response
-End Interface

@@ -12,7 +12,6 @@ Partial Public Class SystemData
     ''' Each list below is created empty on first read, as the other SystemData lists are, so the
     ''' loaders can fill it and a lookup made before loading searches an empty list.
     ''' </summary>
-    <System.Runtime.Serialization.DataMember(Name:="PrintFormTypes")> Private m_PrintFormTypes As InsCollection(Of Objects.SystemData.PrintFormType)
 
     Public ReadOnly Property ACDAppraiserTypes As InsCollection(Of Objects.SystemData.ACDAppraiserType)
         Get
@@ -963,8 +962,8 @@ Partial Public Class SystemData
 
     Public ReadOnly Property PrintFormTypes As InsCollection(Of Objects.SystemData.PrintFormType)
         Get
-            If m_PrintFormTypes Is Nothing Then m_PrintFormTypes = New InsCollection(Of Objects.SystemData.PrintFormType)
-            Return m_PrintFormTypes
+            If m_PrintFormType Is Nothing Then m_PrintFormType = New InsCollection(Of Objects.SystemData.PrintFormType)
+            Return m_PrintFormType
         End Get
     End Property
 
@@ -1390,16 +1389,6 @@ Partial Public Class SystemData
         End Get
     End Property
 
-    ''' <summary>
-    ''' The excluded-coverage links for a program type, form type and company-state-LOB on a date,
-    ''' with the rules of GetProgramTypeExcludedCoverageCodeLinksForPolicy: a program or form type
-    ''' of -1 matches any, and both dates count.
-    ''' </summary>
-    Public ReadOnly Property ProgramTypeExcludedCoverageCodeLinks(ByVal programTypeId As Integer, ByVal formTypeId As Integer, ByVal companyStateLobId As Integer, ByVal effectiveDate As Date) As InsCollection(Of Objects.SystemData.ProgramTypeExcludedCoverageCodeLink)
-        Get
-            Return ProgramTypeExcludedCoverageCodeLinks.Filter(Function(x) (x.ProgramTypeId = programTypeId OrElse x.ProgramTypeId = -1) AndAlso (x.FormTypeId = formTypeId OrElse x.FormTypeId = -1) AndAlso x.CompanyStateLobId = companyStateLobId AndAlso x.StartDate <= effectiveDate AndAlso x.EndDate >= effectiveDate)
-        End Get
-    End Property
 
 #End Region
 

@@ -307,7 +307,7 @@ Namespace Global.Diamond.Common.StaticDataManager
                 ' The excluded-code links are looked up per program type, form type, this
                 ' version's CompanyStateLobId and the effective date. The same exposure query can
                 ' therefore return different codes on different dates.
-                Dim lnkImmuneCvgcds As Diamond.Common.Objects.InsCollection(Of Diamond.Common.StaticDataManager.Objects.SystemData.ProgramTypeExcludedCoverageCodeLink) = SystemData.ProgramTypeExcludedCoverageCodeLinks(programTypeId, formTypeId, Version.CompanyStateLobId, tEffDate)
+                Dim lnkImmuneCvgcds As List(Of Diamond.Common.StaticDataManager.Objects.SystemData.ProgramTypeExcludedCoverageCodeLink) = SystemData.GetProgramTypeExcludedCoverageCodeLinksForPolicy(programTypeId, formTypeId, Version.CompanyStateLobId, tEffDate)
                 If lnkImmuneCvgcds.Count > 0 Then
                     For Each lnk As Diamond.Common.StaticDataManager.Objects.SystemData.ProgramTypeExcludedCoverageCodeLink In lnkImmuneCvgcds
                         ' Each exclusion link removes at most the one entry that ItemByKey finds
