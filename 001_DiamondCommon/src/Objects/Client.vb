@@ -137,8 +137,7 @@ Namespace Objects
         Protected m_Contacts As InsCollection(Of Contact)
 
         ''' <summary>
-        ''' m_Contacts is not declared in this class, so it is an inherited field. The getter never
-        ''' returns Nothing; it creates an empty collection on first read.
+        ''' The getter never returns Nothing; it creates an empty collection on first read.
         ''' </summary>
         Public Overloads Property Contacts() As InsCollection(Of Contact)
             Get

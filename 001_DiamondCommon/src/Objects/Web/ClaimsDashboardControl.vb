@@ -47,7 +47,7 @@ Namespace Objects.Web
                 Return m_ClaimsDashboardColumnTypeId
             End Get
             Set(value As Int32)
-                SetFieldValue(m_ClaimsDashboardColumnTypeId, value)
+                SetFieldValue2(m_ClaimsDashboardColumnTypeId, value)
             End Set
         End Property
 
@@ -56,7 +56,7 @@ Namespace Objects.Web
                 Return m_ColumnOrder
             End Get
             Set(value As Int32)
-                SetFieldValue(m_ColumnOrder, value)
+                SetFieldValue2(m_ColumnOrder, value)
             End Set
         End Property
 
@@ -74,7 +74,7 @@ Namespace Objects.Web
                 Return m_Description
             End Get
             Set(value As String)
-                SetFieldValue(m_Description, value)
+                SetFieldValue2(m_Description, value)
             End Set
         End Property
 
@@ -83,7 +83,7 @@ Namespace Objects.Web
                 Return m_DescriptionOverride
             End Get
             Set(value As String)
-                SetFieldValue(m_DescriptionOverride, value)
+                SetFieldValue2(m_DescriptionOverride, value)
             End Set
         End Property
 

@@ -1,6 +1,5 @@
 Imports System.IO
 Imports System.Reflection
-Imports System.Runtime.CompilerServices
 Imports System.Runtime.Serialization
 Imports System.Text.RegularExpressions
 Imports Diamond.Common.Composer.Objects
@@ -410,13 +409,6 @@ Namespace Objects.Web
             SetFieldValue(m_Layout, If(layoutXElement IsNot Nothing, layoutXElement.ToString(), Nothing), "Layout", True)
         End Sub
 
-        ''' <summary>
-        ''' Sets a field with the calling property's name, for the classes built on this one.
-        ''' </summary>
-        Protected Overloads Sub SetFieldValue(Of T)(ByRef field As T, value As T, <CallerMemberName> Optional propertyName As String = Nothing)
-            MyBase.SetFieldValue(field, value, propertyName, True)
-        End Sub
-
         Public Overrides Function GetDescription() As String
             Return If(HasConfigName, m_ConfigName, m_Title)
         End Function
@@ -444,8 +436,7 @@ Namespace Objects.Web
             If HasAssemblyNamespace() Then element.SetAttributeValue("AssemblyNamespace", m_AssemblyNamespace)
             If m_UseDefaultConstructor Then element.SetAttributeValue("UseDefaultConstructor", True)
 
-            Dim written As IEnumerable(Of String) = element.Attributes().Select(Function(a) a.Name.LocalName).ToList()
-            Dim skipped As New List(Of String)(written)
+            Dim skipped As List(Of String) = element.Attributes().Select(Function(a) a.Name.LocalName).ToList()
             If ignoredAttributes IsNot Nothing Then skipped.AddRange(ignoredAttributes)
             Dim attributes As WebAttributeDictionary = If(fromComposer, Me.NonInternalAttributes(), Me.SavableAttributes())
             element.AddAttributes(attributes, skipped)
