@@ -25,10 +25,6 @@ Namespace Objects.Administration
         <DataMember(Name:="LastName", EmitDefaultValue:=False), DataField("last_name", True)> Protected m_LastName As String
         <DataMember(Name:="DisplayAddress", EmitDefaultValue:=False), DataField("display_address", True)> Protected m_DisplayAddress As String
         <DataMember(Name:="HireDate", EmitDefaultValue:=False), DataField("hire_date")> Protected m_HireDate As Date
-        <DataMember(Name:="Address", EmitDefaultValue:=False)>
-        Private m_Address As Address
-        <DataMember(Name:="Name", EmitDefaultValue:=False)>
-        Private m_Name As Name
 
         Public Property EmployeeId() As Int32
             Get
