@@ -1,5 +1,3 @@
-Imports System.IO
-Imports System.Runtime.Serialization
 Imports Diamond.Common.Enums
 Imports Diamond.Common.Objects
 Imports Diamond.Common.Objects.Claims
@@ -50,7 +48,7 @@ Public Class ClaimsTests
         Dim validation As New DiamondValidation
         Dim valid = BaseDigitalPayment.Valid(OptedIn(True, True), Nothing, New Payee.Payee, 1, New InsCollection(Of Phone), New InsCollection(Of Email), 1, False, True, validation)
         Assert.False(valid)
-        Dim messages = validation.ValidationItems.Select(Function(x) x.Message).ToList()
+        Dim messages = PolicyTests.Messages(validation)
         Assert.Contains("Digital Payment - Phone Number required for notifications.", messages)
         Assert.Contains("Digital Payment - Cellular Phone Number required for text notifications.", messages)
         ' An existing record whose cell number is unchanged and that already texted sends nothing.
@@ -107,21 +105,11 @@ Public Class ClaimsTests
         Next
         claim.Claimants.Add(claimant)
 
-        Dim serializer As New DataContractSerializer(GetType(Claim))
-        Dim xml As String
-        Using writer As New StringWriter
-            Using xw = System.Xml.XmlWriter.Create(writer)
-                serializer.WriteObject(xw, claim)
-            End Using
-            xml = writer.ToString()
-        End Using
+        Dim xml = claim.ToDataContractXML()
         Assert.DoesNotContain("vTreeDescription", xml)
         Assert.Equal(String.Empty, claim.vTreeDescription)
 
-        Dim copy As Claim
-        Using reader = System.Xml.XmlReader.Create(New StringReader(xml))
-            copy = CType(serializer.ReadObject(reader), Claim)
-        End Using
+        Dim copy = InsObject.FromDataContract(Of Claim)(xml)
         Assert.Equal(41, copy.ClaimControlId)
         Assert.Equal(String.Empty, copy.vTreeDescription)
         Dim copied = copy.Claimants.Single()

@@ -15,15 +15,6 @@ Imports CompletionStatus = Diamond.Common.Enums.Workflow.WorkflowCompletionStatu
 ''' </summary>
 Public Class DomainTests
 
-    Private Shared Function RoundTrip(Of T)(ByVal value As T) As T
-        Dim serializer As New DataContractSerializer(GetType(T))
-        Using stream As New MemoryStream()
-            serializer.WriteObject(stream, value)
-            stream.Position = 0
-            Return DirectCast(serializer.ReadObject(stream), T)
-        End Using
-    End Function
-
     ' J17: parameters stored by name; the EOP job keeps and clears its associated job ids.
     <Fact>
     Public Sub J17_EopJobAssociatedJobIdsLiveInItsParameters()
@@ -215,7 +206,7 @@ Public Class DomainTests
     Public Sub J28_ContractRoundTripTurnsBlankStringsIntoEmpty()
         Dim parameter As New ScheduleRunner.ServiceProcessJobParameter("Job Name", Diamond.Common.Enums.DataType.VariableLengthCharacter, "   ")
 
-        Dim copy = RoundTrip(parameter)
+        Dim copy = MessagesTests.RoundTrip(parameter)
 
         Assert.Equal("Job Name", copy.Name)
         Assert.Equal("", copy.Value)

@@ -15,7 +15,7 @@ Public Class MessagesTests
     ''' <summary>
     ''' Writes a message to XML with the DataContractSerializer and reads it back.
     ''' </summary>
-    Private Shared Function RoundTrip(Of T)(value As T) As T
+    Friend Shared Function RoundTrip(Of T)(value As T) As T
         Dim serializer As New DataContractSerializer(GetType(T))
         Using stream As New MemoryStream()
             serializer.WriteObject(stream, value)

@@ -12,7 +12,7 @@ Imports SRRules = Diamond.Common.Objects.Policy.SR2226.Extensions
 
 Public Class PolicyTests
 
-    Private Shared Function Messages(validation As DiamondValidation) As List(Of String)
+    Friend Shared Function Messages(validation As DiamondValidation) As List(Of String)
         Return validation.ValidationItems.Select(Function(x) x.Message).ToList()
     End Function
 

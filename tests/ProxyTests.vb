@@ -31,11 +31,7 @@ Public Class ProxyHostFixture
     Public Sub New()
         ' Mono's System.Web puts in its web configuration system the first time it is used; with no
         ' web application here that one fails, so the process keeps its own.
-        ProxyTests.NewHttpContext()
-        Dim configSystem = GetType(ConfigurationManager).GetField("configSystem", BindingFlags.Static Or BindingFlags.NonPublic)
-        If configSystem IsNot Nothing AndAlso configSystem.GetValue(Nothing).GetType().Name = "HttpConfigurationSystem" Then
-            configSystem.SetValue(Nothing, Activator.CreateInstance(GetType(ConfigurationManager).Assembly.GetType("System.Configuration.ClientConfigurationSystem"), True))
-        End If
+        ThirdPartyTests.KeepingAppSettings(Sub() ProxyTests.NewHttpContext())
         Certificate = ProxyTests.UseServicesInProcess()
         ProxyTests.SetAppSetting("EnvironmentDigitalSignatureValidationPublicKey", Convert.ToBase64String(Certificate.Export(X509ContentType.Cert)))
         ' The host warms up after its first reply: one policy version and one rating book to load.
@@ -133,18 +129,22 @@ Public Class ProxyTests
         Return New DiamondSecurityToken("t" & userId, userId, 1, 2, Date.Now.AddHours(-1), Date.Now.AddHours(1))
     End Function
 
-    Private Shared Function PasswordLogin(name As String) As LoginService.GetDiamTokenForUsernamePassword.Request
+    Friend Shared Function PasswordLogin(name As String) As LoginService.GetDiamTokenForUsernamePassword.Request
         Dim request As New LoginService.GetDiamTokenForUsernamePassword.Request
         request.RequestData.LoginName = name
         request.RequestData.Password = "secret"
         Return request
     End Function
 
-    Private Shared Function DomainLogin(domain As String, name As String) As Integer
+    Private Shared Function DomainRequest(domain As String, name As String) As LoginService.GetDiamTokenForDomainUsername.Request
         Dim request As New LoginService.GetDiamTokenForDomainUsername.Request
         request.RequestData.LoginDomain = domain
         request.RequestData.LoginName = name
-        Return New LoginServiceProxy().GetDiamTokenForDomainUsername(request).ResponseData.diamondSecurityToken.DiamUserId
+        Return request
+    End Function
+
+    Private Shared Function DomainLogin(domain As String, name As String) As Integer
+        Return New LoginServiceProxy().GetDiamTokenForDomainUsername(DomainRequest(domain, name)).ResponseData.diamondSecurityToken.DiamUserId
     End Function
 
     Friend Shared Function NewHttpContext() As HttpContext
@@ -231,9 +231,7 @@ Public Class ProxyTests
     Public Sub ProxyWrapper_OverWcf_ReachesTheHost()
         Dim expected = DomainLogin("CORP", "erin")
         SetAppSetting("UseWCF", "true")
-        Dim request As New LoginService.GetDiamTokenForDomainUsername.Request
-        request.RequestData.LoginDomain = "corp"
-        request.RequestData.LoginName = "ERIN"
+        Dim request = DomainRequest("corp", "ERIN")
         Using wrapper As New ProxyWrapper(Of ILoginService)()
             Assert.Equal(expected, wrapper.Service.GetDiamTokenForDomainUsername(request).ResponseData.diamondSecurityToken.DiamUserId)
         End Using

@@ -347,10 +347,7 @@ Public Class StaticDataTests
     <Fact>
     Public Sub Resolver_NamesUserAndAdjusterThroughTheServicesSupport()
         ProxyTests.UseServicesInProcess()
-        Dim signOn As New Diamond.Common.Services.Messages.LoginService.GetDiamTokenForUsernamePassword.Request
-        signOn.RequestData.LoginName = "resolver.user"
-        signOn.RequestData.Password = "secret"
-        Dim token = New Diamond.Common.Services.Proxies.LoginServiceProxy().GetDiamTokenForUsernamePassword(signOn).ResponseData.DiamondSecurityToken
+        Dim token = New Diamond.Common.Services.Proxies.LoginServiceProxy().GetDiamTokenForUsernamePassword(ProxyTests.PasswordLogin("resolver.user")).ResponseData.DiamondSecurityToken
         ' The session keeps the signed-on tokens; the in-process stand-in checks no signature.
         Diamond.Common.Services.Proxies.ProxyBase.SetDiamondTokens(token, "session")
         Try

@@ -147,11 +147,7 @@ Public Class ThirdPartyTests
         Dim report As New ClueAuto.ClueAutoReportData()
         report.PossibleAdditionalDrivers.Add(New ClueAuto.AdditionalDriver("ADD 1 SMITH, JOHN   DOB 01/02/1980"))
         report.PossibleAdditionalDrivers.Add(New ClueAuto.AdditionalDriver("   "))
-        Dim serializer As New Runtime.Serialization.DataContractSerializer(GetType(ClueAuto.ClueAutoReportData))
-        Dim stream As New IO.MemoryStream()
-        serializer.WriteObject(stream, report)
-        stream.Position = 0
-        Dim back = CType(serializer.ReadObject(stream), ClueAuto.ClueAutoReportData)
+        Dim back = MessagesTests.RoundTrip(report)
         Assert.Equal("ADD 1 SMITH, JOHN   DOB 01/02/1980", back.PossibleAdditionalDrivers(0).DataLine)
         Assert.Equal("", back.PossibleAdditionalDrivers(1).DataLine)
     End Sub
@@ -199,7 +195,7 @@ Public Class ThirdPartyTests
     ''' Under Mono the first SOAP client puts the web configuration system in place, which hides
     ''' this process's appSettings from every later test; the one in use before is put back.
     ''' </summary>
-    Private Shared Sub KeepingAppSettings(test As Action)
+    Friend Shared Sub KeepingAppSettings(test As Action)
         Dim field = GetType(System.Configuration.ConfigurationManager).GetField("configSystem", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic)
         Dim configSystem = field?.GetValue(Nothing)
         Try
