@@ -5,58 +5,16 @@
 ' ResponseEx/Response carries back the TransactionDetails of the Request it received, stamped
 ' with the time it was received and completed. A request without a Request element gets a SOAP
 ' fault.
-Imports System.IO
-Imports System.Net
-Imports System.Text
 Imports System.Xml.Linq
 
 Public Class RiskXmlServiceStandIn
-    Implements IDisposable
+    Inherits LoopbackSoapServer
 
-    Private Shared ReadOnly SoapNs As XNamespace = "http://schemas.xmlsoap.org/soap/envelope/"
     Private Shared ReadOnly HandlerNs As XNamespace = "urn:lnrisk:ws:wsinsmultiproduct:wsinsmultiproduct"
     Private Shared ReadOnly PlanNs As XNamespace = "urn:lnrisk:ws:wsinsurancerules:ruleplan@ver=1"
 
-    Private ReadOnly m_Listener As HttpListener
-
-    Public ReadOnly Property Url As String
-
     Public Sub New()
-        Dim probe As New Sockets.TcpListener(IPAddress.Loopback, 0)
-        probe.Start()
-        Dim port = CType(probe.LocalEndpoint, IPEndPoint).Port
-        probe.Stop()
-        Url = String.Format("http://127.0.0.1:{0}/RiskXMLOrderHandler", port)
-        m_Listener = New HttpListener()
-        m_Listener.Prefixes.Add(String.Format("http://127.0.0.1:{0}/", port))
-        m_Listener.Start()
-        m_Listener.BeginGetContext(AddressOf OnContext, Nothing)
-    End Sub
-
-    Private Sub OnContext(ar As IAsyncResult)
-        Dim context As HttpListenerContext
-        Try
-            context = m_Listener.EndGetContext(ar)
-        Catch ex As Exception
-            Return
-        End Try
-        m_Listener.BeginGetContext(AddressOf OnContext, Nothing)
-        Try
-            Dim request As XDocument
-            Using reader As New StreamReader(context.Request.InputStream, Encoding.UTF8)
-                request = XDocument.Load(reader)
-            End Using
-            Dim answer = AnswerTo(request, DateTime.Now)
-            Dim bytes = Encoding.UTF8.GetBytes(answer.ToString(SaveOptions.DisableFormatting))
-            context.Response.StatusCode = If(answer.Descendants(SoapNs + "Fault").Any(), 500, 200)
-            context.Response.ContentType = "text/xml; charset=utf-8"
-            context.Response.ContentLength64 = bytes.Length
-            context.Response.OutputStream.Write(bytes, 0, bytes.Length)
-            context.Response.Close()
-        Catch ex As Exception
-            context.Response.StatusCode = 500
-            context.Response.Close()
-        End Try
+        MyBase.New("RiskXMLOrderHandler")
     End Sub
 
     Private Shared Function Stamp(name As String, at As DateTime) As XElement
@@ -65,7 +23,8 @@ Public Class RiskXmlServiceStandIn
             New XElement(PlanNs + "Hour24", at.Hour), New XElement(PlanNs + "Minute", at.Minute), New XElement(PlanNs + "Second", at.Second))
     End Function
 
-    Private Shared Function AnswerTo(request As XDocument, at As DateTime) As XDocument
+    Protected Overrides Function AnswerTo(request As XDocument) As XDocument
+        Dim at = DateTime.Now
         Dim body As XElement
         ' The Request element is found by its name alone: clients differ in whether they qualify it
         ' with the rule plan namespace or leave it in the wrapper's. The answer's ResponseEx takes
@@ -93,7 +52,4 @@ Public Class RiskXmlServiceStandIn
                 New XElement(SoapNs + "Body", body)))
     End Function
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        m_Listener.Close()
-    End Sub
 End Class
