@@ -1,0 +1,5 @@
+''' <summary>
+''' This class has no members of its own, so it adds nothing beyond Object.
+''' </summary>
+Public Class MineSubsidenceStructure
+End Class
