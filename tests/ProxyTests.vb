@@ -181,9 +181,12 @@ Public Class ProxyTests
         Dim inProcess = New LoginServiceProxy().GetDiamTokenForUsernamePassword(PasswordLogin("dave"))
         SetAppSetting("UseWCF", "true")
         Dim overWcf = New LoginServiceProxy().GetDiamTokenForUsernamePassword(PasswordLogin("Dave"))
+        Dim noPassword = PasswordLogin("Dave")
+        noPassword.RequestData.Password = ""
 
         Assert.True(inProcess.ResponseData.DiamondSecurityToken.DiamUserId > 0)
         Assert.Equal(inProcess.ResponseData.DiamondSecurityToken.DiamUserId, overWcf.ResponseData.DiamondSecurityToken.DiamUserId)
+        Assert.Equal("Invalid login name or password.", New LoginServiceProxy().GetDiamTokenForUsernamePassword(noPassword).DiamondValidation.ValidationItems.Single().Message)
     End Sub
 
     <Fact>
@@ -422,6 +425,7 @@ Public Class ProxyTests
         ProxyBase.SetDiamondTokens(NewToken(8), "not-a-signed-token")
         Dim refused = New ComposerExternalUpdateServiceProxy().LogDeployment(Deployment(9))
         Assert.False(refused.ResponseData.Success)
+        Assert.StartsWith("Could not obtain a security principal from the trusted security token", refused.DiamondValidation.ValidationItems.Single().Message)
     End Sub
 
     <Fact>

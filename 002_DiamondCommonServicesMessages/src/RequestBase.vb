@@ -24,11 +24,12 @@ Public Class RequestBase
 #Region "Public Properties"
 
     ''' <summary>
-    ''' The body member is the private field. The read-only property creates an empty
+    ''' The body member is the field, Protected because Mono's message-contract reader sees no
+    ''' private member of a base class. The read-only property creates an empty
     ''' DiamondValidation on first read, so callers never receive Nothing and can change it only
     ''' through its members.
     ''' </summary>
-    <MessageBodyMember(Name:="DiamondValidation")> Private m_DiamondValidation As DiamondValidation
+    <MessageBodyMember(Name:="DiamondValidation")> Protected m_DiamondValidation As DiamondValidation
     Public ReadOnly Property DiamondValidation As DiamondValidation
         Get
             If m_DiamondValidation Is Nothing Then

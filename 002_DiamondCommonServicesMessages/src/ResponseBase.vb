@@ -24,7 +24,7 @@ Public Class ResponseBase
     ''' Created lazily like the request side, so callers never receive Nothing. With no setter,
     ''' it can only be changed through its members.
     ''' </summary>
-    <MessageBodyMember(Name:="DiamondValidation")> Private m_DiamondValidation As DiamondValidation
+    <MessageBodyMember(Name:="DiamondValidation")> Protected m_DiamondValidation As DiamondValidation
     Public ReadOnly Property DiamondValidation As DiamondValidation
         Get
             If m_DiamondValidation Is Nothing Then
