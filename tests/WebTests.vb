@@ -50,6 +50,16 @@ Public Class WebTests
         Assert.Contains("<div class=""row"">", markup)
         Assert.Contains("<span id=""name"">", markup)
         Assert.DoesNotContain("gone", markup)
+
+        ' The register puts Site.Controls in the test assembly, which embeds ClientInfo's markup
+        ' and layouts (tests/WebControls).
+        control.WebRegisters.Add(New WebRegister("Diamond.Common.Tests", "Site.Controls", "uc"))
+        Dim baseLayout As XDocument = Nothing, languageLayouts As List(Of XElement) = Nothing
+        Assert.True(control.HasMarkup())
+        Assert.Equal("<div id=""client"">Client</div>", control.GetMarkup(baseLayout, languageLayouts).Trim())
+        Assert.Equal("client", baseLayout.Root.<div>.Single().@class)
+        Assert.Equal("fr", languageLayouts.Single().@Language)
+        Assert.False(New WebControl("Diamond.Common.Tests", "Missing").HasMarkup())
     End Sub
 
     <Fact>

@@ -557,7 +557,7 @@ Namespace Objects.Web
         ''' <summary>
         ''' The embedded resource of that name, matched ignoring case, or Nothing.
         ''' </summary>
-        Public Shared Function GetWebControlStream(controlAssembly As Assembly, resourceName As String) As Stream
+        Public Shared Function GetWebControlStream(controlAssembly As Assembly, resourceName As String) As IO.Stream
             If controlAssembly Is Nothing OrElse controlAssembly.IsDynamic OrElse String.IsNullOrWhiteSpace(resourceName) Then Return Nothing
             Dim name As String = controlAssembly.GetManifestResourceNames().FirstOrDefault(Function(n) String.Equals(n, resourceName, StringComparison.OrdinalIgnoreCase))
             Return If(name IsNot Nothing, controlAssembly.GetManifestResourceStream(name), Nothing)
@@ -567,9 +567,9 @@ Namespace Objects.Web
         ''' The markup of the control in its own language when the assembly has it (e.g.
         ''' "X.Address.fr.ascx"), else the default markup.
         ''' </summary>
-        Public Shared Function GetWebControlStream(controlAssembly As Assembly, webControl As WebControl) As Stream
+        Public Shared Function GetWebControlStream(controlAssembly As Assembly, webControl As WebControl) As IO.Stream
             If webControl Is Nothing Then Return Nothing
-            Dim stream As Stream = Nothing
+            Dim stream As IO.Stream = Nothing
             If Not String.IsNullOrWhiteSpace(webControl.Language) Then
                 stream = GetWebControlStream(controlAssembly, Path.ChangeExtension(webControl.ResourceName, webControl.Language & ".ascx"))
             End If
@@ -582,7 +582,7 @@ Namespace Objects.Web
         ''' Nothing.
         ''' </summary>
         Public Shared Function GetBaseWebControlLayout(controlAssembly As Assembly, resourceName As String) As XDocument
-            Using stream As Stream = GetWebControlStream(controlAssembly, resourceName & ".xml")
+            Using stream As IO.Stream = GetWebControlStream(controlAssembly, resourceName & ".xml")
                 If stream Is Nothing Then Return Nothing
                 Return XDocument.Load(stream)
             End Using
@@ -599,7 +599,7 @@ Namespace Objects.Web
             Const suffix As String = ".ascx.xml"
             For Each name As String In controlAssembly.GetManifestResourceNames()
                 If name.StartsWith(prefix, StringComparison.OrdinalIgnoreCase) AndAlso name.EndsWith(suffix, StringComparison.OrdinalIgnoreCase) AndAlso name.Length > prefix.Length + suffix.Length Then
-                    Using stream As Stream = controlAssembly.GetManifestResourceStream(name)
+                    Using stream As IO.Stream = controlAssembly.GetManifestResourceStream(name)
                         Dim layout As XElement = XElement.Load(stream)
                         layout.SetAttributeValue("Language", name.Substring(prefix.Length, name.Length - prefix.Length - suffix.Length))
                         layouts.Add(layout)

@@ -1,0 +1,2 @@
+<%@ Control Language="VB" ClassName="ClientInfo" %>
+<div id="client">Client</div>
