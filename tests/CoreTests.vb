@@ -95,6 +95,19 @@ Public Class CoreTests
             entity.DumpToFile(file)
             Dim loaded = InsObject.LoadFromFile(Of Entity)(file)
             Assert.True(entity.IsEqualTo(loaded))
+
+            Dim image As New Objects.Policy.Image With {.PolicyNumber = "Q-1"}
+            image.DumpToFile(file)
+            Dim loadedImage As New Objects.Policy.Image
+            loadedImage.LoadFromFile(file)
+            Assert.Equal("Q-1", loadedImage.PolicyNumber)
+
+            Dim vehicles As New InsCollection(Of Objects.Policy.Vehicle)
+            vehicles.Add(New Objects.Policy.Vehicle With {.Vin = "V1"})
+            vehicles.DumpToFile(file)
+            Dim loadedVehicles As New InsCollection(Of Objects.Policy.Vehicle)
+            loadedVehicles.LoadFromFile(file)
+            Assert.Equal("V1", loadedVehicles.Single().Vin)
         Finally
             IO.File.Delete(file)
         End Try
@@ -166,6 +179,7 @@ Public Class CoreTests
         phones.Add(NewPhone("a")) : phones(1).Extension = 2
         phones.Add(NewPhone("c")) : phones(2).Extension = 1
         Assert.Equal(2, phones.Filter(Function(p) p.Extension = 2).Count)
+        Assert.Equal(2, phones.Filter(Function(p) True, Function(x, y) x.Extension = y.Extension, Function(p) p.Extension).Count)
         Assert.Equal("c", phones.Find(Function(p) p.Extension = 1).Number)
         Assert.Equal("a", phones.ItemByKey(Function(p) p.Number = "a").Number)
 

@@ -621,7 +621,7 @@ Namespace Objects
         Public Function Filter(ByVal conditionFunction As Func(Of T, Boolean), _
                                ByVal distinctComparer As Func(Of T, T, Boolean), _
                                ByVal comparerhash As Func(Of T, Integer)) As InsCollection(Of T) Implements IInsCollection(Of T).Filter
-            Dim comparer As InsEqualityComparer(Of T) = New InsEqualityComparer(Of T)(distinctComparer)
+            Dim comparer As InsEqualityComparer(Of T) = New InsEqualityComparer(Of T)(distinctComparer, comparerhash)
             Return (From i In Me Where conditionFunction(i) Select i).Distinct(comparer).ToInsCollection()
         End Function
 
@@ -1207,7 +1207,7 @@ Namespace Objects
 
             Dim myDoc As New XmlDocument
             myDoc.Load(fileName)
-            Me.FromDataContract(myDoc.OuterXml)
+            Me.FillKeepDeepMemoryLocation(Me.FromDataContract(myDoc.OuterXml), True)
 
         End Sub
 

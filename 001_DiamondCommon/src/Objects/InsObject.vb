@@ -573,7 +573,7 @@ Namespace Objects
         Public Sub LoadFromFile(ByVal fileName As String)
             Dim doc As New XmlDocument
             doc.Load(fileName)
-            Me.FromDataContract(doc.OuterXml)
+            Me.FillKeepDeepMemoryLocation(Me.FromDataContract(doc.OuterXml), True)
         End Sub
 
         ''' <summary>
