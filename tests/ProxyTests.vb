@@ -188,7 +188,7 @@ Public Class ProxyTests
 
     <Fact>
     Public Sub TypedProxy_UnknownOperation_ReturnsNothing()
-        ' The stand-in service has no GetDiamTokenForUsersId.
+        ' The stand-in service does not answer GetDiamTokenForUsersId.
         Assert.Null(New LoginServiceProxy().GetDiamTokenForUsersId(New LoginService.GetDiamTokenForUsersId.Request))
     End Sub
 
@@ -228,13 +228,14 @@ Public Class ProxyTests
     End Sub
 
     <Fact>
-    Public Sub ProxyWrapper_OverWcf_ReachesTheHost()
+    Public Sub ProxyWrapper_InProcessAndOverWcf_ReachesTheService()
         Dim expected = DomainLogin("CORP", "erin")
-        SetAppSetting("UseWCF", "true")
-        Dim request = DomainRequest("corp", "ERIN")
-        Using wrapper As New ProxyWrapper(Of ILoginService)()
-            Assert.Equal(expected, wrapper.Service.GetDiamTokenForDomainUsername(request).ResponseData.diamondSecurityToken.DiamUserId)
-        End Using
+        For Each useWcf In {"false", "true"}
+            SetAppSetting("UseWCF", useWcf)
+            Using wrapper As New ProxyWrapper(Of ILoginService)()
+                Assert.Equal(expected, wrapper.Service.GetDiamTokenForDomainUsername(DomainRequest("corp", "ERIN")).ResponseData.diamondSecurityToken.DiamUserId)
+            End Using
+        Next
     End Sub
 
     <Fact>

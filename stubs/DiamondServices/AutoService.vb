@@ -3,16 +3,17 @@
 ' carries.
 Imports Diamond.Common.Objects
 Imports Diamond.Common.Objects.Policy
+Imports Diamond.Common.Services.Interfaces
 Imports Diamond.Common.Services.Messages.AutoService
 
 Public Class AutoService
-    Implements IDisposable
+    Implements IAutoService
 
     ''' <summary>
     ''' Puts a new vehicle, under the same unit number and on the request's policy image, in the place
     ''' of the vehicle whose unit number is the request's VehicleNum; an unknown number is refused.
     ''' </summary>
-    Public Function ReplaceVehicle(ByVal request As ReplaceVehicle.Request) As ReplaceVehicle.Response
+    Public Function ReplaceVehicle(ByVal request As ReplaceVehicle.Request) As ReplaceVehicle.Response Implements IAutoService.ReplaceVehicle
         Dim response As New ReplaceVehicle.Response
         If Not ServiceCall.IsAuthorized(response.DiamondValidation) Then Return response
         Dim data = request.RequestData
@@ -28,6 +29,14 @@ Public Class AutoService
         response.ResponseData.Vehicles = vehicles
         response.ResponseData.Success = True
         Return response
+    End Function
+
+    ' The contract's other members: this stand-in does not answer them.
+    Private Function BeginReplaceVehicle(ByVal request As ReplaceVehicle.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements IAutoService.BeginReplaceVehicle
+        Throw New NotImplementedException()
+    End Function
+    Private Function EndReplaceVehicle(ByVal e As IAsyncResult) As ReplaceVehicle.Response Implements IAutoService.EndReplaceVehicle
+        Throw New NotImplementedException()
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
