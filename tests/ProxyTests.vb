@@ -19,7 +19,7 @@ Imports PolicyObjects = Diamond.Common.Objects.Policy
 
 ''' <summary>
 ''' Starts the stand-in services (stubs/DiamondServices) on a loopback ServiceHost with the security
-''' inspector, and gives the proxies a signing certificate made here at run time (no key is kept).
+''' inspector; the proxies sign with the certificate that Diamond.Common.Services embeds.
 ''' </summary>
 Public Class ProxyHostFixture
     Implements IDisposable
@@ -95,14 +95,11 @@ Public Class ProxyTests
 
     ''' <summary>
     ''' Sends the proxies' calls to the stand-in services in process and returns the certificate they
-    ''' sign with. The proxies keep the signing certificate they found; Mono's machine store keeps no
-    ''' private key, so when they hold none, one made here goes straight where ProxyUtility keeps it.
+    ''' sign with: with an empty machine store, the one embedded in Diamond.Common.Services.
     ''' </summary>
     Friend Shared Function UseServicesInProcess() As X509Certificate2
         SetAppSetting("UseWCF", "false")
-        Dim signing = GetType(ProxyUtility).GetField("digitalSigningCertificate", BindingFlags.Static Or BindingFlags.NonPublic)
-        If signing.GetValue(Nothing) Is Nothing Then signing.SetValue(Nothing, MakeCertificate())
-        Return CType(signing.GetValue(Nothing), X509Certificate2)
+        Return New X509Certificate2(ProxyUtility.GetDiamondCertificate(), "CERTIFICATE_PASSWORD_PLACEHOLDER")
     End Function
 
     ''' <summary>A self-signed RSA certificate for CN=tokensigning.example with its private key.</summary>

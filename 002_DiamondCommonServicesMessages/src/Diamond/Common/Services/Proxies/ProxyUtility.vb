@@ -189,7 +189,7 @@ Namespace Global.Diamond.Common.Services.Proxies
             If assembly IsNot Nothing Then
                 Dim certificateFile As System.IO.Stream = assembly.GetManifestResourceStream(DiamondCommonServices & ".DiamondDTST.pfx")
                 If certificateFile IsNot Nothing Then
-                    ReDim certificateFileContents(certificateFile.Length)
+                    ReDim certificateFileContents(certificateFile.Length - 1)
                     certificateFile.Read(certificateFileContents, 0, certificateFile.Length)
                 End If
             End If
