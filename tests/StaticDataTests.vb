@@ -180,6 +180,7 @@ Public Class StaticDataTests
     Public Sub SystemData_LanguageLoadFillsTheLanguageLists()
         Dim ds As New DataSet
         AddRow(ds, "State_fr", "state_id", 16, "state", "OH", "statename", "Ohio")
+        AddRow(ds, "Country_fr", "country_id", 1, "countryname", "Etats-Unis")
 
         Dim sd = Build(ds, Function(d)
                                Dim data As New SystemData
@@ -188,6 +189,7 @@ Public Class StaticDataTests
                            End Function)
 
         Assert.Equal("Ohio", sd.States("fr").Single().StateName)
+        Assert.Equal("Etats-Unis", sd.Countries("fr").Single().CountryName)
         Assert.Empty(sd.States())
     End Sub
 
@@ -224,12 +226,16 @@ Public Class StaticDataTests
         AddRow(ds, "PackagePartType", "packageparttype_id", 20, "companystatelob_id", 7, "parent_packageparttype_id", 0)
         AddRow(ds, "PackagePartType", "packageparttype_id", 21, "companystatelob_id", 8, "parent_packageparttype_id", 20)
         AddRow(ds, "PackagePartType", "packageparttype_id", 22, "companystatelob_id", 8, "parent_packageparttype_id", 0)
+        AddRow(ds, "FormVersion", "formversion_id", 30, "companystatelob_id", 7, "claimformlevel_id", 3, "new_effective_date", #1/1/2020#,
+               "new_expiration_date", #1/1/2021#)
         Dim sd = NewSystemData(ds)
 
         Assert.Null(sd.Version(6))
         Assert.Equal(1, sd.TierLevelsFilteredByNewDate(7, #6/1/2020#).Count)
         Assert.Equal(0, sd.TierLevelsFilteredByNewDate(7, #1/1/2021#).Count)
         Assert.Equal({20, 21}, sd.GetPackagePartType(7).Select(Function(p) p.PackagePartTypeId).OrderBy(Function(i) i).ToArray())
+        Assert.Equal({21, 22}, sd.PackagePartTypes(8).Select(Function(p) p.PackagePartTypeId).OrderBy(Function(i) i).ToArray())
+        Assert.Equal(30, sd.FormVersion(Diamond.Common.Enums.TransType.NewPolicy, 7, #6/1/2020#).Single().FormVersionId)
     End Sub
 
     <Fact>

@@ -104,7 +104,7 @@ Namespace SystemData
             ' enum's underlying type or it throws InvalidCastException even for a valid number.
             ' There is no range check, so a number with no matching ClaimFormLevel member is
             ' stored as it is.
-            Me.ClaimFormLevelId = DirectCast(dr("claimformlevel_id"), ClaimFormLevel)
+            Me.ClaimFormLevelId = DirectCast(dr("claimformlevel_id"), Diamond.Common.Enums.Claims.ClaimFormLevel)
             Me.PrintAdditionalPolicyholderCopy = Convert.ToBoolean(dr("print_additionalpolicyholder_copy"))
             Me.IsCreateBill = Convert.ToBoolean(dr("is_create_bill"))
             ' CType to Byte is range-checked, so a form_order below 0 or above 255 throws
@@ -663,13 +663,13 @@ Namespace SystemData
         ''' matching member cannot be serialized.
         ''' </summary>
         <DataMember(Name:="ClaimFormLevelId")>
-        Private m_ClaimFormLevelId As ClaimFormLevel
+        Private m_ClaimFormLevelId As Diamond.Common.Enums.Claims.ClaimFormLevel
 
-        Public Property ClaimFormLevelId() As ClaimFormLevel
+        Public Property ClaimFormLevelId() As Diamond.Common.Enums.Claims.ClaimFormLevel
             Get
                 Return Me.m_ClaimFormLevelId
             End Get
-            Set(value As ClaimFormLevel)
+            Set(value As Diamond.Common.Enums.Claims.ClaimFormLevel)
                 Me.m_ClaimFormLevelId = value
             End Set
         End Property

@@ -171,6 +171,7 @@ Partial Public Class SystemData
         LoadData(Of MailingInstructionType)(sourceData, "MailingInstructionType", MailingInstructionTypes, Nothing)
         LoadData(Of MajorPeril)(sourceData, "MajorPeril", MajorPerils, Nothing)
         LoadData(Of ManualTierReason)(sourceData, "ManualTierReason", ManualTierReasons, Nothing)
+        LoadData(Of Objects.SystemData.ManuscriptEndorsementType)(sourceData, "ManuscriptEndorsementType", ManuscriptEndorsementTypes, Nothing)
         ' Marital statuses load into the unfiltered list. MaritalStatuses has no backing field of
         ' its own and is computed from this list.
         LoadData(Of MaritalStatus)(sourceData, "MaritalStatus", UnfilteredMaritalStatuses, Nothing)
@@ -213,6 +214,7 @@ Partial Public Class SystemData
         LoadData(Of PerilType)(sourceData, "PerilType", PerilTypes, Nothing)
         LoadData(Of PhoneType)(sourceData, "PhoneType", PhoneTypes, Nothing)
         LoadData(Of PolicyFormStatusCode)(sourceData, "PolicyFormStatusCode", PolicyFormStatusCodes, Nothing)
+        LoadData(Of Objects.SystemData.PolicyPromoCategory)(sourceData, "PolicyPromoCategory", PolicyPromoCategories, Nothing)
         LoadData(Of PolicyPromoCategoryStatic)(sourceData, "PolicyPromoCategoryStatic", PolicyPromoCategoriesStatic, Nothing)
         LoadData(Of PolicyPromoType)(sourceData, "PolicyPromoType", PolicyPromoTypes, Nothing)
         LoadData(Of PolicyStatusCode)(sourceData, "PolicyStatusCode", PolicyStatusCodes, Nothing)

@@ -206,19 +206,19 @@ Partial Public Class SystemData
             ' consulted.
             If displayForClaimsAdd Then
                 'get all attachLevels that have a displayForClaimsAddValue of true, regardless of the filter value
-                Return NotesAttachLevels.Filter(Function(item) DirectCast(item, Objects.SystemData.NotesAttachLevel).DisplayForClaimsAdd = True)
+                Return Me.NotesAttachLevels.Filter(Function(item) DirectCast(item, Objects.SystemData.NotesAttachLevel).DisplayForClaimsAdd = True)
             ElseIf displayForClaimsFilter Then
                 'get all attachLevels that have a displayForClaimsFilter value in the filter.
                 'CHANGE(2012G-49579): 3/15/2012 - added more precise criteria to the filter
                 '(if there is already a rule a displayForClaimsAdd value of true it means their value should be filtered out since claims only supports the Name/Claimant account level)
                 'CHANGE(2012G-50937): 4/12/2012 - returned restrictions to changes made in 2012G-49579.
                 'After a discussion between the requirements engineers it was decided that the restriction isn't necessary.
-                Return NotesAttachLevels.Filter(Function(item) DirectCast(item, Objects.SystemData.NotesAttachLevel).DisplayForClaimsFilter = True)
+                Return Me.NotesAttachLevels.Filter(Function(item) DirectCast(item, Objects.SystemData.NotesAttachLevel).DisplayForClaimsFilter = True)
             End If
             ' With both flags false, the shared list itself is returned rather than a Filter
             ' result. Changes a caller makes to it therefore reach every other reader of this
             ' SystemData.
-            Return NotesAttachLevels
+            Return Me.NotesAttachLevels
         End Get
     End Property
     ''' <summary>
@@ -244,7 +244,7 @@ Partial Public Class SystemData
         Get
             ' This returns a collection, unlike NotesType below, so every note type carrying this
             ' id comes back.
-            Return NotesTypes.Filter(Function(item) item.NotesTypeId = noteTypeId)
+            Return Me.NotesTypes.Filter(Function(item) item.NotesTypeId = noteTypeId)
         End Get
     End Property
     ''' <summary>
@@ -366,7 +366,7 @@ Partial Public Class SystemData
     Public ReadOnly Property PackagePartTypes(ByVal parentCompanyStateLobId As Integer) As InsCollection(Of Objects.SystemData.PackagePartType)
         Get
             ' A part type is kept when its CompanyStateLobId is this id.
-            Return PackagePartTypes.Filter(Function(item) item.CompanyStateLobId = parentCompanyStateLobId)
+            Return Me.PackagePartTypes.Filter(Function(item) item.CompanyStateLobId = parentCompanyStateLobId)
         End Get
     End Property
     ''' <summary>
@@ -398,7 +398,7 @@ Partial Public Class SystemData
         Get
             ' This returns a collection, unlike PayrollDeductionType, so every entry carrying this
             ' id comes back.
-            Return PayrollDeductionTypes.Filter(Function(item) item.PayrollDeductionTypeId = PayRollDeductionTypeID)
+            Return Me.PayrollDeductionTypes.Filter(Function(item) item.PayrollDeductionTypeId = PayRollDeductionTypeID)
         End Get
     End Property
     ''' <summary>
@@ -429,7 +429,7 @@ Partial Public Class SystemData
         Get
             ' Several entries may share one field name. The whole match is returned, in list
             ' order.
-            Return PDetailFieldsType.Filter(Function(item) item.FieldName = fieldName)
+            Return Me.PDetailFieldsType.Filter(Function(item) item.FieldName = fieldName)
         End Get
     End Property
 
@@ -447,7 +447,7 @@ Partial Public Class SystemData
     Public ReadOnly Property PDetailTablesType(ByVal tableName As String) As InsCollection(Of Objects.SystemData.PDetailTablesType)
         Get
             ' Several entries may share one table name. The whole match is returned.
-            Return PDetailTablesType.Filter(Function(item) item.TableName = tableName)
+            Return Me.PDetailTablesType.Filter(Function(item) item.TableName = tableName)
         End Get
     End Property
 

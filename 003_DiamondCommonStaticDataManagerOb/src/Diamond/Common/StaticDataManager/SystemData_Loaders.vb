@@ -128,6 +128,7 @@ Partial Public Class SystemData
         LoadData(Of Objects.SystemData.TaxType)(sourceData, "TaxType", TaxTypes, Nothing)
         LoadData(Of Objects.SystemData.TemporaryDisabilityBenefitExtinguishmentCode)(sourceData, "TemporaryDisabilityBenefitExtinguishmentCode", TemporaryDisabilityBenefitExtinguishmentCodes, Nothing)
         LoadData(Of Objects.SystemData.ThirdPartyInterfaceTypeConfig)(sourceData, "ThirdPartyInterfaceTypeConfig", ThirdPartyInterfaceTypeConfigs, Nothing)
+        LoadData(Of Objects.SystemData.ThirdPartyInterfaceTypeConfigOption)(sourceData, "ThirdPartyInterfaceTypeConfigOptions", ThirdPartyInterfaceTypeConfigOptions, Nothing)
         LoadData(Of Objects.SystemData.TierAdjustmentType)(sourceData, "TierAdjustmentType", TierAdjustmentTypes, Nothing)
         LoadData(Of Objects.SystemData.TierLevel)(sourceData, "TierLevel", TierLevels, Nothing)
         LoadData(Of Objects.SystemData.TimeZone)(sourceData, "TimeZone", TimeZones, Nothing)
@@ -150,7 +151,9 @@ Partial Public Class SystemData
         LoadData(Of Objects.SystemData.W9ClassificationType)(sourceData, "W9ClassificationType", W9ClassificationTypes, Nothing)
         LoadData(Of Objects.SystemData.WorkersCompNatureOfInjuryType)(sourceData, "WorkersCompNatureOfInjuryType", WorkersCompNatureOfInjuryTypes, Nothing)
         LoadData(Of Objects.SystemData.WorkersCompNatureOfInjuryCategory)(sourceData, "WorkersCompNatureOfInjuryCategory", WorkersCompNatureOfInjuryCategories, Nothing)
+        LoadData(Of Objects.SystemData.WorkflowColumn)(sourceData, "WorkflowTaskListColumn", WorkflowColumns, Nothing)
         LoadData(Of Objects.SystemData.WorkflowGroup)(sourceData, "WorkflowGroup", WorkflowGroups, Nothing)
+        LoadData(Of Objects.SystemData.WorkflowMilestoneWorkPlanColumn)(sourceData, "WorkflowWorkPlanColumn", WorkflowMilestoneWorkPlanColumns, Nothing)
         LoadData(Of Objects.SystemData.WorkflowQueueType)(sourceData, "WorkflowQueueType", WorkflowQueueTypes, Nothing)
         LoadData(Of Objects.SystemData.WorkflowSubType)(sourceData, "WorkflowSubType", WorkflowsubTypes, Nothing)
         LoadData(Of Objects.SystemData.WorkflowType)(sourceData, "WorkflowType", WorkflowTypes, Nothing)
@@ -170,9 +173,11 @@ Partial Public Class SystemData
     End Sub
 
     ''' <summary>
-    ''' No table from A to C or D to L has a language version.
+    ''' Country (Country_fr, Country_es, ...) is the one table from A to C with a language
+    ''' version; no table from D to L has one.
     ''' </summary>
     Protected Sub LoadData_A_C(ByVal sourceData As DataSet, ByVal language As String)
+        LoadData(Of Objects.SystemData.Country)(sourceData, "Country", Countries(language), language)
     End Sub
 
     Protected Sub LoadData_D_L(ByVal sourceData As DataSet, ByVal language As String)

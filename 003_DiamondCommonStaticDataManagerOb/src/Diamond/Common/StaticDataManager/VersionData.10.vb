@@ -87,7 +87,7 @@ Partial Public Class VersionData
         Get
             ' This builds on the user-filtered list, so the hide rules above still apply to the
             ' per-code result.
-            Return CoverageLimits.Filter(Function(bo) bo.CoverageCodeId = coverageCodeId)
+            Return Me.CoverageLimits.Filter(Function(bo) bo.CoverageCodeId = coverageCodeId)
         End Get
     End Property
 

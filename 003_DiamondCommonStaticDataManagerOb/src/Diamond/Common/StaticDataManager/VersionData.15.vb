@@ -51,7 +51,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' Only entries whose InclusionExclusionCategoryTypeId equals the given category
                 ' are returned.
-                Return InclusionExclusionLiabilityCoverageTypes.Filter(Function(y) y.InclusionExclusionCategoryTypeId = inclusionExclusionCategoryTypeId)
+                Return Me.InclusionExclusionLiabilityCoverageTypes.Filter(Function(y) y.InclusionExclusionCategoryTypeId = inclusionExclusionCategoryTypeId)
             End Get
         End Property
         Public ReadOnly Property InclusionExclusionLiabilityCoverageType(ByVal inclusionExclusionCategoryTypeId As Integer, _
@@ -96,7 +96,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' Only entries whose InclusionExclusionCategoryTypeId equals the given category
                 ' are returned.
-                Return InclusionExclusionScheduledItemPositionTitleTypes.Filter(Function(y) y.InclusionExclusionCategoryTypeId = inclusionExclusionCategoryTypeId)
+                Return Me.InclusionExclusionScheduledItemPositionTitleTypes.Filter(Function(y) y.InclusionExclusionCategoryTypeId = inclusionExclusionCategoryTypeId)
             End Get
         End Property
         Public ReadOnly Property InclusionExclusionScheduledItemPositionTitleType(ByVal inclusionExclusionCategoryTypeId As Integer, _
@@ -139,7 +139,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' Only entries whose InclusionExclusionCategoryTypeId equals the given category
                 ' are returned. The overload with formId narrows this further.
-                Return InclusionExclusionScheduledItemTypes.Filter(Function(y) y.InclusionExclusionCategoryTypeId = inclusionExclusionCategoryTypeId)
+                Return Me.InclusionExclusionScheduledItemTypes.Filter(Function(y) y.InclusionExclusionCategoryTypeId = inclusionExclusionCategoryTypeId)
             End Get
         End Property
         Public ReadOnly Property InclusionExclusionScheduledItemTypes(ByVal inclusionExclusionCategoryTypeId As Integer,
@@ -147,7 +147,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' Narrows the category filter to entries for a single form. Both conditions must
                 ' hold.
-                Return InclusionExclusionScheduledItemTypes.Filter(Function(y) y.InclusionExclusionCategoryTypeId = inclusionExclusionCategoryTypeId AndAlso y.FormId = formId)
+                Return Me.InclusionExclusionScheduledItemTypes.Filter(Function(y) y.InclusionExclusionCategoryTypeId = inclusionExclusionCategoryTypeId AndAlso y.FormId = formId)
             End Get
         End Property
         Public ReadOnly Property InclusionExclusionScheduledItemType(ByVal inclusionExclusionCategoryTypeId As Integer, ByVal inclusionExclusionScheduledItemTypeId As Integer) As Objects.VersionData.InclusionExclusionScheduledItemType
@@ -177,7 +177,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' Only entries whose InclusionExclusionCategoryTypeId equals the given category
                 ' are returned.
-                Return InclusionExclusionScheduledItemWaiverOfSubrogationAmountTypes.Filter(Function(y) y.InclusionExclusionCategoryTypeId = inclusionExclusionCategoryTypeId)
+                Return Me.InclusionExclusionScheduledItemWaiverOfSubrogationAmountTypes.Filter(Function(y) y.InclusionExclusionCategoryTypeId = inclusionExclusionCategoryTypeId)
             End Get
         End Property
         Public ReadOnly Property InclusionExclusionScheduledItemWaiverOfSubrogationAmountType(ByVal inclusionExclusionCategoryTypeId As Integer, _

@@ -149,7 +149,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' With no argument, this call resolves to the editMode overload, so the filter
                 ' runs over the full list.
-                Return LiabilityDetailGroupTypes.Filter(Function(x As Objects.VersionData.LiabilityDetailGroupType) x.LiabilityDetailCategoryTypeId = liabilityDetailCategoryTypeId)
+                Return Me.LiabilityDetailGroupTypes.Filter(Function(x As Objects.VersionData.LiabilityDetailGroupType) x.LiabilityDetailCategoryTypeId = liabilityDetailCategoryTypeId)
             End Get
         End Property
 
@@ -162,7 +162,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' Both conditions must hold. A group id that exists under a different category is
                 ' not returned.
-                Return LiabilityDetailGroupTypes.Filter(Function(x As Objects.VersionData.LiabilityDetailGroupType) x.LiabilityDetailCategoryTypeId = liabilityDetailCategoryTypeId AndAlso
+                Return Me.LiabilityDetailGroupTypes.Filter(Function(x As Objects.VersionData.LiabilityDetailGroupType) x.LiabilityDetailCategoryTypeId = liabilityDetailCategoryTypeId AndAlso
                                                                                 x.LiabilityDetailGroupTypeId = liabilityDetailGroupTypeId)
             End Get
         End Property
@@ -188,7 +188,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' </summary>
         Public ReadOnly Property LiabilityDetailOptionTypes(ByVal liabilityDetailCategoryTypeId As Int32) As InsCollection(Of LiabilityDetailOptionType)
             Get
-                Return LiabilityDetailOptionTypes.Filter(Function(x As LiabilityDetailOptionType) x.LiabilityDetailCategoryTypeId = liabilityDetailCategoryTypeId)
+                Return Me.LiabilityDetailOptionTypes.Filter(Function(x As LiabilityDetailOptionType) x.LiabilityDetailCategoryTypeId = liabilityDetailCategoryTypeId)
             End Get
         End Property
 
@@ -198,7 +198,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         ''' </summary>
         Public ReadOnly Property LiabilityDetailOptionTypes(ByVal liabilityDetailCategoryTypeId As Int32, ByVal liabilityDetailGroupTypeId As Int32) As InsCollection(Of LiabilityDetailOptionType)
             Get
-                Return LiabilityDetailOptionTypes.Filter(Function(x As LiabilityDetailOptionType) x.LiabilityDetailCategoryTypeId = liabilityDetailCategoryTypeId AndAlso
+                Return Me.LiabilityDetailOptionTypes.Filter(Function(x As LiabilityDetailOptionType) x.LiabilityDetailCategoryTypeId = liabilityDetailCategoryTypeId AndAlso
                                                                                     x.LiabilityDetailGroupTypeId = liabilityDetailGroupTypeId)
             End Get
         End Property
@@ -211,7 +211,7 @@ Namespace Global.Diamond.Common.StaticDataManager
             Get
                 ' All three ids must match the same row. Matching the option id alone is not
                 ' enough.
-                Return LiabilityDetailOptionTypes.Filter(Function(x As LiabilityDetailOptionType) x.LiabilityDetailCategoryTypeId = liabilityDetailCategoryTypeId AndAlso
+                Return Me.LiabilityDetailOptionTypes.Filter(Function(x As LiabilityDetailOptionType) x.LiabilityDetailCategoryTypeId = liabilityDetailCategoryTypeId AndAlso
                                                                                     x.LiabilityDetailGroupTypeId = liabilityDetailGroupTypeId AndAlso
                                                                                     x.LiabilityDetailOptionTypeId = liabilityDetailOptionTypeId)
             End Get
