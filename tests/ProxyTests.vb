@@ -239,6 +239,10 @@ Public Class ProxyTests
                 Assert.Equal(expected, wrapper.Service.GetDiamTokenForDomainUsername(DomainRequest("corp", "ERIN")).ResponseData.diamondSecurityToken.DiamUserId)
             End Using
         Next
+        SetAppSetting("UseWCF", "false")
+        Using wrapper As New ProxyWrapper(Of IPolicyService)()
+            Assert.IsType(Of Global.Diamond.Services.PolicyService)(wrapper.Service)
+        End Using
     End Sub
 
     <Fact>
