@@ -225,6 +225,11 @@ Public Class ProxyTests
 
         Assert.True(direct.ResponseData.DiamondSecurityToken.DiamUserId > 0)
         Assert.Equal(direct.ResponseData.DiamondSecurityToken.DiamUserId, ended.ResponseData.DiamondSecurityToken.DiamUserId)
+
+        ' The external update service, under the names the typed proxy and the factory give it.
+        Assert.True(New ComposerExternalUpdateServiceProxy().LogDeployment(Deployment(10)).ResponseData.Success)
+        Assert.Equal("A deployment id is required.", New ComposerExternalUpdateServiceProxy().LogDeployment(Deployment(0)).DiamondValidation.ValidationItems.Single().Message)
+        Assert.True(Proxy(Of IComposerExternalUpdateService).Create().LogDeployment(Deployment(11)).ResponseData.Success)
     End Sub
 
     <Fact>
