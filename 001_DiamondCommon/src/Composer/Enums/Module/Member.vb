@@ -54,7 +54,7 @@ Namespace Composer.Enums.Module
     <EnumMember(Value:="0")> CurrentOrWorkspace = 0
     <EnumMember(Value:="1")> Current = 1
     <EnumMember(Value:="2")> Workspace = 2
-    <EnumMember(Value:="3")> CurrentAndWorkspace = 0
+    <EnumMember(Value:="3")> CurrentAndWorkspace = 3
     <EnumMember(Value:="4")> History = 4
   End Enum
 
