@@ -13,13 +13,16 @@ Namespace Composer.Objects
 
         ''' <summary>
         ''' The class is a DataContract, so DataContractSerializer writes only members marked
-        ''' DataMember. These three fields carry none, so only serializers driven by Serializable
-        ''' include them.
+        ''' DataMember. These three fields carry it, so DataContractSerializer and serializers
+        ''' driven by Serializable both include them.
         ''' </summary>
+        <DataMember(Name:="AutomaticComment")>
         Protected m_AutomaticComment As String
 
+        <DataMember(Name:="UserComment")>
         Protected m_UserComment As String
 
+        <DataMember(Name:="ProductTypeVersionsToMergeUp")>
         Protected m_ProductTypeVersionsToMergeUp As List(Of Objects.ComponentCanMergeToVersion)
 
         Public Property AutomaticComment As String
