@@ -12,7 +12,7 @@ Namespace Composer.Objects
     ''' </summary>
     <Serializable()>
     <DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0")>
-    <DataTable("Connection_Composer", "ComposerUsersComposerAuthorityLink", "", "composerusers_id", "composerauthoritygroup_id", "authority_id")>
+    <DataTable("Connection_Composer", "ComposerUsersComposerAuthorityLink", "", "composerusers_id", "composerauthoritygroup_id", "composerauthority_id")>
     Public Class ComposerUsersAuthority
         Inherits InsObject
 
