@@ -8,6 +8,7 @@ Namespace Composer.Objects
     ''' A web Menu that also carries check-in and version details. Every IVersionControl property
     ''' reads and writes a single VersionControl object, which is created lazily.
     ''' </summary>
+    <DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0")>
     Public Class CustomerMenu : Inherits Menu : Implements IVersionControl
 
 #Region "Contructors"

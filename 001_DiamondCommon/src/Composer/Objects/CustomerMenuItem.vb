@@ -8,6 +8,7 @@ Namespace Composer.Objects
     ''' A web MenuItem that also carries check-in and version details. All IVersionControl
     ''' properties delegate to a lazily created VersionControl.
     ''' </summary>
+    <DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0")>
     Public Class CustomerMenuItem : Inherits MenuItem : Implements IVersionControl
 
 #Region "Contructors"
