@@ -1259,9 +1259,9 @@ Namespace Composer.Objects
                 For x As Integer = 1 To stringList.Count - 2
                     stringList(x) = stringList(x) & ", "
                 Next
-                ' The last change is prefixed with " and ", so it follows the comma appended to
-                ' the item before it.
-                stringList(stringList.Count - 1) = " and " & stringList(stringList.Count - 1)
+                ' The last change is prefixed with "and ", so it follows the comma and space
+                ' appended to the item before it.
+                stringList(stringList.Count - 1) = "and " & stringList(stringList.Count - 1)
             ElseIf stringList.Count = 3 Then
                 ' Two changes only, so they are joined by "and" alone. For example, lead-in, "A",
                 ' "B" ends as "A and B".
