@@ -24,7 +24,7 @@ Namespace Composer.Objects
 
 		<DataField("RulesIgnore")>
 		<DataMember(Name:="Rules", EmitDefaultValue:=False)>
-		Protected m_Rules As List(Of RuleForUpdate)
+		Protected m_Rules As New List(Of RuleForUpdate)
 
 #End Region
 
@@ -35,7 +35,14 @@ Namespace Composer.Objects
 		''' </summary>
 		Public Shadows Property RatingVersions() As New InsCollection(Of Rating.RatingVersion)
 
-		Public Property Rules() As New List(Of RuleForUpdate)
+		Public Property Rules() As List(Of RuleForUpdate)
+			Get
+				Return m_Rules
+			End Get
+			Set(value As List(Of RuleForUpdate))
+				m_Rules = value
+			End Set
+		End Property
 
 		Public Shadows Property FormVersions As New InsCollection(Of Form.FormVersionNoChildren)
 
