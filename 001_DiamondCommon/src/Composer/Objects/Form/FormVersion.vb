@@ -41,7 +41,7 @@ Namespace Composer.Objects.Form
         ''' </summary>
         Public Overrides ReadOnly Property AttachRulesId() As Integer
             Get
-                If AttachRule IsNot Nothing Then m_AttachRulesId = CInt(AttachRule.RuleId)
+                If AttachRule IsNot Nothing AndAlso Not String.IsNullOrEmpty(AttachRule.RuleId) Then m_AttachRulesId = CInt(AttachRule.RuleId)
                 Return MyBase.AttachRulesId
             End Get
         End Property
@@ -61,11 +61,11 @@ Namespace Composer.Objects.Form
 
         ''' <summary>
         ''' This mirrors AttachRulesId. Reading it overwrites m_SuppressRulesId with the suppress
-        ''' rule's id whenever a rule is set.
+        ''' rule's id whenever a rule with a non-empty id is set.
         ''' </summary>
         Public Overrides ReadOnly Property SuppressRulesId() As Integer
             Get
-                If SuppressRule IsNot Nothing Then m_SuppressRulesId = CInt(SuppressRule.RuleId)
+                If SuppressRule IsNot Nothing AndAlso Not String.IsNullOrEmpty(SuppressRule.RuleId) Then m_SuppressRulesId = CInt(SuppressRule.RuleId)
                 Return MyBase.SuppressRulesId
             End Get
         End Property
