@@ -382,6 +382,8 @@ Namespace Composer.Objects.StaticData
                 ' SQL tinyint holds only 0 to 255 and cannot store -5, so 255 is used as the
                 ' placeholder for that type.
                 newRow.Item(Me.TypeIdColumnName) = Me.GetPrimaryKeyValueBasedOnDataType(MetadataDataTypeLookup(Me.SystemTypeSchema, Me.TableName, Me.TypeIdColumnName))
+            ElseIf Not defaultTypeKey Then
+                Me.SetColumnValue(newRow, Me.TypeIdColumnName, typeId)
             End If
 
             Me.SetColumnValue(newRow, "base_producttypeversion_id", -1)
@@ -402,8 +404,8 @@ Namespace Composer.Objects.StaticData
 
                     Dim colName As String = dr("column_name").ToString
                     Dim value As Object = newRow.Item(colName)
-                    If TypeOf value Is String OrElse TypeOf value Is DateTime Then
-                        ' If we have a String or DateTime, we need to enclose it in single quotes.
+                    If TypeOf value Is String OrElse TypeOf value Is Guid OrElse TypeOf value Is DateTime Then
+                        ' If we have a String, Guid or DateTime, we need to enclose it in single quotes.
                         whereClause.AppendFormat("{0}='{1}'", colName, value)
                     Else
                         whereClause.AppendFormat("{0}={1}", colName, value)
