@@ -12,6 +12,6 @@ Public Enum VerificationItemType
     <EnumMember(Value:="2"), Description("Vehicle")> Vehicle = 2
     <EnumMember(Value:="3"), Description("Location")> Location = 3
     <EnumMember(Value:="4"), Description("VehicleAI")> VehicleAI = 4
-    <EnumMember(Value:="5"), Description("VehicleAI")> LocationAI = 5
+    <EnumMember(Value:="5"), Description("LocationAI")> LocationAI = 5
 End Enum
 End Namespace
