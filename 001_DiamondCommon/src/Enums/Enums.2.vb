@@ -74,8 +74,8 @@ Namespace Enums
         <Serializable, DataContract(Namespace:="http://www.ralrolor.com/common/objects/1.0")> Public Enum UserMFASecurityCodeDeliveryType
             <EnumMember(Value:="0"), Description("N/A")> NA = 0
             <EnumMember(Value:="1")> Email = 1
-            <EnumMember(Value:="1")> Text = 2
-            <EnumMember(Value:="2"), Description("Authenticator App")> AuthenticatorApp = 3
+            <EnumMember(Value:="2")> Text = 2
+            <EnumMember(Value:="3"), Description("Authenticator App")> AuthenticatorApp = 3
         End Enum
         ''' <summary>
         ''' Unlike the other enums here, each EnumMember string equals the member's number, 0 to 3.
