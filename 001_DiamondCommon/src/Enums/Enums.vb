@@ -106,6 +106,7 @@ Namespace Enums
         ''' </summary>
         <EnumMember(Value:="10057")>
         Audio_Visual_Equipment = 10057
+        <EnumMember(Value:="289")>
         Medical_Expense = 289
 
         ''' <summary>
