@@ -8,17 +8,17 @@ Namespace Enums.Inspection
 <DataContract(Name:="MIBOrderStatus")>
 Public Enum MIBOrderStatus
 
-    NA = 0
+    <EnumMember()> NA = 0
 
-    Queued = 1
+    <EnumMember()> Queued = 1
 
-    Ordered = 2
+    <EnumMember()> Ordered = 2
 
-    Errored = 3
+    <EnumMember()> Errored = 3
 
-    CopiedForward = 4
+    <EnumMember()> CopiedForward = 4
 
-    Cancelled = 5
+    <EnumMember()> Cancelled = 5
 
 End Enum
 End Namespace
