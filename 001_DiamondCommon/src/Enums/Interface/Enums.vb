@@ -72,13 +72,13 @@ Namespace Enums.Interface
 		DMVDataIndicator_NA = 82
 		<EnumMember(Value:="Production")>
 		DMVDataIndicator_Production = 83
-		<EnumMember(Value:="Normal")>
+		<EnumMember(Value:="Test")>
 		DMVDataIndicator_Test = 84
 
 		' Mid-Term DMV Data Mode
 		<EnumMember(Value:="Initial Load")>
 		DMVDataMode_Initial = 85
-		<EnumMember(Value:="NA")>
+		<EnumMember(Value:="Data Mode NA")>
 		DMVDataMode_NA = 86
 		<EnumMember(Value:="Normal")>
 		DMVDataMode_Normal = 87
@@ -94,7 +94,7 @@ Namespace Enums.Interface
 		' SR2226FormatType
 		<EnumMember(Value:="AAMVA")>
 		SR2226Format_AAMVA = 106
-		<EnumMember(Value:="N/A")>
+		<EnumMember(Value:="SR2226 Format N/A")>
 		SR2226Format_NA = 107
 		<EnumMember(Value:="State Specific")>
 		SR2226Format_StateSpecific = 108
