@@ -33,9 +33,9 @@ Namespace Enums
         TenDollars = 5
         <EnumMember(Value:="6")>
         <Description("Hundred Dollars")>
-        HundredDollars = 5
+        HundredDollars = 6
         <EnumMember(Value:="7")>
         <Description("Thousand Dollars")>
-        ThousandDollars = 6
+        ThousandDollars = 7
     End Enum
 End Namespace
