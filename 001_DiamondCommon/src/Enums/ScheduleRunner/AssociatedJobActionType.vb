@@ -11,16 +11,16 @@ Namespace Enums.ScheduleRunner
         ''' <summary>
         ''' Represents the type has not been assigned to the process.
         ''' </summary>
-        NotAssigned = 0
+        <EnumMember> NotAssigned = 0
         ''' <summary>
         ''' Represents the Pre-Process Process (1)
         ''' </summary>
-        <Description("Pre-Process")> PreProcess = 1
+        <EnumMember, Description("Pre-Process")> PreProcess = 1
 
         ''' <summary>
         ''' Represents the Post-Process Process (2)
         ''' </summary>
-        <Description("Post-Process")> PostProcess = 2
+        <EnumMember, Description("Post-Process")> PostProcess = 2
 
     End Enum
 End Namespace
