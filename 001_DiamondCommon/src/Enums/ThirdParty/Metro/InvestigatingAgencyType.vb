@@ -19,21 +19,21 @@ Namespace Enums.ThirdParty.Metro
     <DataContract(Name:="InvestigatingAgencyType")>
     Public Enum InvestigatingAgencyType
 
-        <Description("Police Department")> PD
-        <Description("County Police")> CO_PD
-        <Description("Fire Department")> FD
-        <Description("County Fire")> CO_FD
-        <Description("County Sheriff")> CO_SO
-        <Description("Private Security")> SEC
-        <Description("Department of Motor Vehicles")> DMV
-        <Description("Highway Patrol")> HP
-        <Description("Township Fire Department")> TWP_FD
-        <Description("Township Police Department")> TWP_PD
-        <Description("Bureau of Vital Statistics")> BVS
-        <Description("Military Police")> MP
-        <Description("Coroner")> CORON
-        <Description("Emergency Medical Service")> EMS
-        <Description("Department of Public Safety")> DPS
+        <EnumMember(), Description("Police Department")> PD
+        <EnumMember(), Description("County Police")> CO_PD
+        <EnumMember(), Description("Fire Department")> FD
+        <EnumMember(), Description("County Fire")> CO_FD
+        <EnumMember(), Description("County Sheriff")> CO_SO
+        <EnumMember(), Description("Private Security")> SEC
+        <EnumMember(), Description("Department of Motor Vehicles")> DMV
+        <EnumMember(), Description("Highway Patrol")> HP
+        <EnumMember(), Description("Township Fire Department")> TWP_FD
+        <EnumMember(), Description("Township Police Department")> TWP_PD
+        <EnumMember(), Description("Bureau of Vital Statistics")> BVS
+        <EnumMember(), Description("Military Police")> MP
+        <EnumMember(), Description("Coroner")> CORON
+        <EnumMember(), Description("Emergency Medical Service")> EMS
+        <EnumMember(), Description("Department of Public Safety")> DPS
 
     End Enum
 
