@@ -145,7 +145,7 @@ Namespace Enums.UIConfig
         <System.Runtime.Serialization.EnumMember(Value:="120")> LocationInformation8 = 120
         <System.Runtime.Serialization.EnumMember(Value:="121")> BarnAndBuilding4 = 121
         <System.Runtime.Serialization.EnumMember(Value:="122")> BarnAndBuilding5 = 122
-        <System.Runtime.Serialization.EnumMember(Value:="123")> LocationInformation9 = 122
+        <System.Runtime.Serialization.EnumMember(Value:="123")> LocationInformation9 = 123
         <System.Runtime.Serialization.EnumMember(Value:="124")> CoverageSummary4 = 124
         <System.Runtime.Serialization.EnumMember(Value:="125")> PolicyInfo3 = 125
         <System.Runtime.Serialization.EnumMember(Value:="126")> BarnAndBuilding6 = 126
