@@ -43,7 +43,7 @@ Namespace Enums.Web
         <EnumMember(Value:="20")> HouseholdMember = 20
         <EnumMember(Value:="21")> HomeBasedBusiness = 21
         <EnumMember(Value:="22")> Coverage = 22
-        <EnumMember(Value:="23")> AdditionalInsured = 22
+        <EnumMember(Value:="23")> AdditionalInsured = 23
         <EnumMember(Value:="24")> BarnBuilding = 24
         <EnumMember(Value:="25")> Modifier = 25
         <EnumMember(Value:="26")> SectionICoverage = 26
