@@ -14,7 +14,7 @@ Namespace Enums.Workflow
         ''' name.
         ''' </summary>
         <EnumMember(Value:="0")> <Description("Any Queue")> AnyQueue = 0
-        <EnumMember(Value:="-1")> <Description("No Queue")> NoQueue = -3
+        <EnumMember(Value:="-1")> <Description("No Queue")> NoQueue = -1
         <EnumMember(Value:="-2")> <Description("My Queues")> MyQueues = -2
     End Enum
 End Namespace
