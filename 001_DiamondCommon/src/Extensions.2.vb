@@ -608,9 +608,13 @@ Partial Public Module Extensions
 					  ByVal policyId As Integer,
 					  ByVal imageNumber As Integer,
 					  ByVal destinationNameAddressSourceId As Enums.NameAddressSource)
-		' Only a Nothing source is tolerated. The destination and its Name, Phones and Emails are
+		' Only a Nothing source is tolerated. The destination and its Phones and Emails are
 		' used without checks.
 		If source Is Nothing Then Exit Sub
+
+		If destination.Name Is Nothing Then
+			destination.Name = New Name()
+		End If
 
 		CopyName(source.Name, destination.Name, policyId, imageNumber, destinationNameAddressSourceId)
 
