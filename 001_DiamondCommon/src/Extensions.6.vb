@@ -137,7 +137,7 @@ Partial Public Module Extensions
             If (parentXElement.Name = "WebVersion") Then
                 ' WebVersion: <WebVersion Id="1" Version="1" ActivationTime="" />
                 isWebVersion = True
-            ElseIf (webWorkflows.SafeCount() > 1) Then
+            ElseIf (parentXElement.Elements(XName.Get("WebWorkflow")).Count() > 1) Then
                 ' Web Workflow section.  Will always be one WebWorkflow object underneath a single root WebWorkflow object.
                 Dim xPath As String = Objects._Shared.GetWebHierarchyXPathFromXElement(parentXElement, "")
                 ' The error is recorded, but loading continues and the workflows are still added.
