@@ -427,8 +427,8 @@ Namespace Objects.Accounting
                 SetFieldValue(Of Name)(m_Name, value, "Name")
                 ' NameId is read from the field after SetFieldValue runs, so it mirrors the Name
                 ' object the field now holds. This keeps the stored id in step with the child.
-                ' Assigning Nothing here reaches m_Name.NameId.
-                m_NameId = m_Name.NameId
+                ' Assigning Nothing here sets NameId back to 0.
+                m_NameId = If(m_Name Is Nothing, 0, m_Name.NameId)
 
             End Set
         End Property
@@ -440,7 +440,7 @@ Namespace Objects.Accounting
                 ' The extra False argument is the only difference from the Name setter. AddressId
                 ' is copied from the field afterwards, the same way NameId is.
                 SetFieldValue(Of Address)(m_Address, value, "Address", False)
-                m_AddressId = m_Address.AddressId
+                m_AddressId = If(m_Address Is Nothing, 0, m_Address.AddressId)
             End Set
         End Property
         Public Property PaymentType As String
