@@ -298,6 +298,7 @@ Namespace Objects.Administration
             If String.IsNullOrWhiteSpace(m_ExternalAgencyNumber1) Then m_ExternalAgencyNumber1 = Nothing
             If String.IsNullOrWhiteSpace(m_ExternalAgencyNumber2) Then m_ExternalAgencyNumber2 = Nothing
             If String.IsNullOrWhiteSpace(m_ExternalAgencyNumber3) Then m_ExternalAgencyNumber3 = Nothing
+            If String.IsNullOrWhiteSpace(m_StatusDescription) Then m_StatusDescription = Nothing
         End Sub
 
         ''' <summary>
@@ -307,6 +308,7 @@ Namespace Objects.Administration
         ''' </summary>
         <System.Runtime.Serialization.OnSerialized()> _
         Friend Sub OnSerializedMethod(ByVal context As StreamingContext)
+            If m_StatusDescription Is Nothing Then m_StatusDescription = String.Empty
             If m_AgencyName Is Nothing Then m_AgencyName = String.Empty
             If m_CommercialName2 Is Nothing Then m_CommercialName2 = String.Empty
             If m_AgencyGroup Is Nothing Then m_AgencyGroup = String.Empty
@@ -325,6 +327,7 @@ Namespace Objects.Administration
         ''' </summary>
         <System.Runtime.Serialization.OnDeserialized()> _
         Friend Sub OnDeserializedMethod(ByVal context As StreamingContext)
+            If m_StatusDescription Is Nothing Then m_StatusDescription = String.Empty
             If m_AgencyName Is Nothing Then m_AgencyName = String.Empty
             If m_CommercialName2 Is Nothing Then m_CommercialName2 = String.Empty
             If m_AgencyGroup Is Nothing Then m_AgencyGroup = String.Empty
