@@ -8,7 +8,7 @@ Namespace Objects.Administration
     ''' </summary>
     <Serializable(), _
      DataContract(Namespace:="http://www.ralrolor.com/common/objects/1.0"), _
-     DataTable("Connection_Company", "ClaimCarrierAdjusterPhoneLink", "", {"claimcarrieradjuster_id,address_id,nameaddresssource_id"})> _
+     DataTable("Connection_Company", "ClaimCarrierAdjusterPhoneLink", "", {"claimcarrieradjuster_id,phone_id,nameaddresssource_id"})> _
     Public Class ClaimCarrierAdjusterPhoneLink
         Inherits InsObject
 #Region " Private Members "
