@@ -7,6 +7,7 @@ Namespace Objects.Administration
     ''' vntText.
     ''' </summary>
     <Serializable()> _
+    <DataContract()> _
     Public Class ClaimFeature
         Inherits InsObject
 
