@@ -136,10 +136,10 @@ Namespace Objects.Administration
 	End Class
 
 	''' <summary>
-	''' One policy in a negotiation group, with its premiums. Unlike NegotiationGroup, it has no
-	''' DataContract or DataTable attribute.
+	''' One policy in a negotiation group, with its premiums. Like NegotiationGroup, it is a data
+	''' contract, but it has no DataTable attribute.
 	''' </summary>
-	<Serializable()>
+	<Serializable(), Runtime.Serialization.DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0", Name:="NegotiationGroupPolicy")>
 	Public Class NegotiationGroupPolicy
 		Inherits InsTableObject
 
