@@ -6,7 +6,7 @@ Namespace Objects.Administration
 ''' Report level record, mapped through the Connection_Company_Static connection.
 ''' </summary>
 <Serializable, DataContract(Namespace:="http://www.ralrolor.com/common/objects/1.0")>
-<DataTable("Connection_Company_Static", "ReportLevel", "", {"ReportLevelId"})>
+<DataTable("Connection_Company_Static", "ReportLevel", "", {"reportlevel_id"})>
 <DataFieldMissing("added_date")> Public Class ReportLevel
   Inherits InsTableObject
 
