@@ -165,7 +165,7 @@ Namespace Objects.Administration
   ' SearchTypeFieldConfiguration
 
   <Serializable, DataContract(Namespace:="http://www.ralrolor.com/common/objects/1.0")>
-  <DataTable("Connection_Diamond", "SearchTypeFieldConfiguration", "", "searchtype_id", "searchtypefield_id", "usercategory_id", "is_override"),
+  <DataTable("Connection_Diamond", "SearchTypeFieldConfiguration", "", "searchtype_id", "searchtypefield_num", "usercategory_id", "is_override"),
   DataFieldMissing("added_date"),
   DebuggerDisplay("{Description} (Number {SearchTypeFieldNum})")>
   Public Class SearchTypeFieldConfiguration
