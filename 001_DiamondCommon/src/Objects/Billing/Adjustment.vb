@@ -99,7 +99,7 @@ Namespace Objects.Billing
         Return m_ShowPolicyControl
       End Get
       Set(ByVal value As Boolean)
-        SetFieldValue(Of Boolean)(m_ShowPolicyControl, value, NameOf(Status), True)
+        SetFieldValue(Of Boolean)(m_ShowPolicyControl, value, NameOf(ShowPolicyControl), True)
       End Set
     End Property
 
