@@ -825,7 +825,7 @@ Namespace Objects.Billing
 				Return m_GeneratePrenote
 			End Get
 			Set(Value As Boolean)
-				SetFieldValue(m_GeneratePrenote, Value, "IsECheck")
+				SetFieldValue(m_GeneratePrenote, Value, "GeneratePrenote")
 			End Set
 		End Property
 
