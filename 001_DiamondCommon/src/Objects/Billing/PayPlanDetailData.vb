@@ -1180,7 +1180,7 @@ Namespace Objects.Billing
                 Return m_InvoiceReminderNoticeOption
             End Get
             Set(value As Boolean)
-                SetFieldValue(m_InvoiceReminderNoticeOption, value, "InvoiceReminderNoticeOption ", True)
+                SetFieldValue(m_InvoiceReminderNoticeOption, value, "InvoiceReminderNoticeOption", True)
             End Set
         End Property
 
