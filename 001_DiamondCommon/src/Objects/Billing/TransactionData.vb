@@ -509,7 +509,7 @@ Namespace Objects.Billing
                 Return m_AccountReceivables
             End Get
             Set(ByVal Value As InsCollection(Of AccountReceivable))
-                SetFieldValue(m_AccountReceivables, Value, NameOf([Future]), False)
+                SetFieldValue(m_AccountReceivables, Value, NameOf(AccountReceivables), False)
             End Set
 
         End Property
