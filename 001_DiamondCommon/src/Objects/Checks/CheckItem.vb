@@ -482,8 +482,8 @@ Namespace Objects.Checks
 #Region " LoanNumber "
 
         ''' <summary>
-        ''' LoanNumber is a text field with an empty-string initializer, but it does not appear in
-        ''' the serialization event methods below.
+        ''' LoanNumber is a text field with an empty-string initializer. Of the serialization event
+        ''' methods below, only OnDeserializedMethod handles it.
         ''' </summary>
         <DataField("loan_number")> _
         <DataMember(Name:="LoanNumber", EmitDefaultValue:=False)> _
@@ -654,6 +654,7 @@ Namespace Objects.Checks
             ' An omitted text member and one sent as blank both end up as String.Empty. Code that
             ' receives the object cannot tell the two apart.
             If (m_PayTo Is Nothing) Then m_PayTo = String.Empty
+            If (m_LoanNumber Is Nothing) Then m_LoanNumber = String.Empty
             If (m_CheckDescription Is Nothing) Then m_CheckDescription = String.Empty
             If (m_Remark Is Nothing) Then m_Remark = String.Empty
             If (m_TaxCode Is Nothing) Then m_TaxCode = String.Empty
