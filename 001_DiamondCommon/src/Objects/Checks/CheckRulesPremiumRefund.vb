@@ -165,6 +165,7 @@ Namespace Objects.Checks
 			' Deserialization does not run the "= String.Empty" initializer, so an omitted element
 			' would otherwise leave Nothing here.
 			If m_CompanyDescription Is Nothing Then Me.m_CompanyDescription = String.Empty
+			If m_RuleTypeDescription Is Nothing Then Me.m_RuleTypeDescription = String.Empty
 
 		End Sub
 
