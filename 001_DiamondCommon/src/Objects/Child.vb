@@ -305,7 +305,7 @@ Namespace Objects
             ' If conversion is succesful.
             If castObj IsNot Nothing Then
 
-                If value Is Nothing OrElse value.GetType.IsAssignableFrom(GetType(childType)) Then
+                If value Is Nothing OrElse GetType(childType).IsAssignableFrom(value.GetType) Then
 
                     ' A Nothing value passes the check and clears the property through the setter.
                     Setter.Invoke(castObj, TryCast(value, childType))
