@@ -6,11 +6,11 @@ Namespace Objects.Claims.Appraisal
     ''' <summary>
     ''' Holds one event from the outside appraisal service for a claim vehicle. The DataTable key
     ''' lists claimcontrol_id, claimcontrolvehicle_num, claimappraisalccc_num and
-    ''' claimappraisalcccevent_num, so a row is identified by all four values together.
+    ''' claimappraisalcccevents_num, so a row is identified by all four values together.
     ''' </summary>
     <Serializable()>
     <DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0", Name:="ClaimAppraisalCCCEvents")>
-    <DataTable("Connection_Company", "ClaimAppraisalCCCEvents", "", New String() {"claimcontrol_id", "claimcontrolvehicle_num", "claimappraisalccc_num", "claimappraisalcccevent_num"})>
+    <DataTable("Connection_Company", "ClaimAppraisalCCCEvents", "", New String() {"claimcontrol_id", "claimcontrolvehicle_num", "claimappraisalccc_num", "claimappraisalcccevents_num"})>
     Public Class CCCEvent
         Inherits InsObject
 
