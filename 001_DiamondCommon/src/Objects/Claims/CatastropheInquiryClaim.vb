@@ -180,7 +180,7 @@ Namespace Objects.Claims
                 Return m_CatDescription
             End Get
             Set(ByVal value As String)
-                SetFieldValue(m_CatDescription, value, "CatCode", True)
+                SetFieldValue(m_CatDescription, value, "CatDescription", True)
             End Set
         End Property
 
