@@ -101,8 +101,8 @@ Namespace Objects.Claims.ClaimControl
         End Property
 
         ''' <summary>
-        ''' The New initializer runs only on construction. Deserialization does not run it, so after
-        ''' a round trip this can be Nothing. No DataMember is declared on it here, and ClaimAIs is
+        ''' The New initializer runs only on construction. Deserialization does not run it, so
+        ''' OnDeserializedMethod creates the collection if it is Nothing. No DataMember is declared on it here, and ClaimAIs is
         ''' listed in DataFieldMissing on the class.
         ''' </summary>
         Public Overloads Property ClaimAIs As New InsCollection(Of ClaimControlAirportAI)
@@ -115,7 +115,7 @@ Namespace Objects.Claims.ClaimControl
 #Region " Methods "
 
         ''' <summary>
-        ''' These hooks are empty. The serializer calls hooks on each class in the hierarchy, so
+        ''' The serializing hooks are empty. The serializer calls hooks on each class in the hierarchy, so
         ''' hooks declared on Airport still run.
         ''' </summary>
         <OnSerializing()> Friend Sub OnSerializingMethod(context As StreamingContext)
@@ -126,6 +126,8 @@ Namespace Objects.Claims.ClaimControl
         End Sub
 
         <OnDeserialized()> Friend Sub OnDeserializedMethod(context As StreamingContext)
+            If ClaimAIs Is Nothing Then ClaimAIs = New InsCollection(Of ClaimControlAirportAI)
+            If XactwareAppraisalEstimates Is Nothing Then XactwareAppraisalEstimates = New InsCollection(Of ThirdParty.XactwareAppraisalEstimate)
         End Sub
 
 #End Region
