@@ -53,7 +53,7 @@ Namespace Objects.Claims.ClaimControl
                 Return claimcontrolaircraft_num
             End Get
             Set(ByVal value As Integer)
-                claimcontrolaircraft_num = value
+                Me.SetFieldValue(claimcontrolaircraft_num, value, "ClaimControlAircraftNum", True)
             End Set
         End Property
 
