@@ -9,7 +9,7 @@ Namespace Objects.Claims.ClaimControl
     ''' </summary>
     <Serializable()>
     <DataContract(Name:="ClaimControlFireDepartment", [Namespace]:="http://www.ralrolor.com/common/objects/1.0")>
-    <DataTable("connection_company", "ClaimFeaturePersonnel", "", "claimcontrol_id", "claimant_num", "claimfeature_num", "claimpersonnel_id", "claimpersonneltype_id", "claimadjustertype_id")>
+    <DataTable("connection_company", "ClaimFireDept", "", "claimfiredept_id")>
     Public Class FireDepartment
         Inherits InsObject
 
