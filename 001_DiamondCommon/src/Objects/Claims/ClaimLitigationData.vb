@@ -119,6 +119,8 @@ Namespace Objects.Claims
                     m_Children.Add(NameOf(DefenseAttorney), Function(x) x.DefenseAttorney, Sub(x, y) x.DefenseAttorney = y)
                     m_Children.Add(NameOf(PlaintiffFirm), Function(x) x.PlaintiffFirm, Sub(x, y) x.PlaintiffFirm = y)
                     m_Children.Add(NameOf(PlaintiffAttorney), Function(x) x.PlaintiffAttorney, Sub(x, y) x.PlaintiffAttorney = y)
+                    m_Children.Add(NameOf(OtherFirm), Function(x) x.OtherFirm, Sub(x, y) x.OtherFirm = y)
+                    m_Children.Add(NameOf(OtherAttorney), Function(x) x.OtherAttorney, Sub(x, y) x.OtherAttorney = y)
                 End If
                 Return m_Children
             End Get
