@@ -412,8 +412,10 @@ Namespace Objects.Claims
             End Set
         End Property
 
+        <DataMember(Name:="ClaimStopPaymentUsers", EmitDefaultValue:=False)>
         Public Property ClaimStopPaymentUsers As InsCollection(Of ComboData2)
 
+        <DataMember(Name:="ClaimStopPaymentWorkflowQueues", EmitDefaultValue:=False)>
         Public Property ClaimStopPaymentWorkflowQueues As InsCollection(Of ComboData2)
 
         ''' <summary>
