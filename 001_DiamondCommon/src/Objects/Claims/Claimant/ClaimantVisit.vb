@@ -8,7 +8,7 @@ Namespace Objects.Claims.Claimant
     ''' </summary>
     <Serializable()> _
     <DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0", Name:="ClaimantVisit")> _
-    <Attributes.DataTable("connection_company", "ClaimantVisit", "", New String() {"claimcontrol_id", "claimant_num", "claimvisit_num"})> _
+    <Attributes.DataTable("connection_company", "ClaimantVisit", "", New String() {"claimcontrol_id", "claimant_num", "claimantvisit_num"})> _
     Public Class ClaimantVisit
         Inherits InsObject
 
