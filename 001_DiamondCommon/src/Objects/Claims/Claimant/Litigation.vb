@@ -154,7 +154,7 @@ Namespace Objects.Claims.Claimant
                 Return m_ReceivedDate
             End Get
             Set(ByVal Value As Date)
-                m_ReceivedDate = New InsDateTime(Value)
+                SetFieldValue(Of InsDateTime)(m_ReceivedDate, New InsDateTime(Value), "ReceivedDate", True)
             End Set
         End Property
 
