@@ -43,10 +43,10 @@ Namespace Objects.Claims
         Protected m_ReconciledDate As Date
 
         ''' <summary>
-        ''' This field has no DataMember, so the data contract serializer does not carry Reconciled
-        ''' and a receiver reads False, while ReconciledDate does travel. Binary serialization under
-        ''' Serializable still includes it.
+        ''' The data contract serializer carries Reconciled alongside ReconciledDate. Binary
+        ''' serialization under Serializable also includes it.
         ''' </summary>
+        <DataMember(Name:="Reconciled", EmitDefaultValue:=False)> _
         Protected m_Reconciled As Boolean
 
         <DataMember(Name:="ClearedBankDate", EmitDefaultValue:=False)> _
