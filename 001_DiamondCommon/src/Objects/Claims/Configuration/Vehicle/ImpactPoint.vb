@@ -118,7 +118,7 @@ Namespace Objects.Claims.Configuration.Vehicle
 	''' </summary>
 	<Serializable()> _
 	<DataContract([Namespace]:="http://www.claimsobjects.example/common/objects/1.0/Claims/Configuration/Vehicle/")> _
-	<DataTable("Connection_Diamond", "ClaimVehicleImpactPointConfigItem", "", New String() {"claimvehicleimpactpointconfig_id", "claimimpactpointtype_id"})> _
+	<DataTable("Connection_Diamond", "ClaimVehicleImpactPointConfigItem", "", New String() {"claimvehicleimpactpointconfig_id", "claimvehicleimpactpointtype_id"})> _
 	<DataFieldMissing("added_date")> _
 	Public Class ImpactPointItem
 
