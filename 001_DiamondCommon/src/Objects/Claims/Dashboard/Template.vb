@@ -47,10 +47,11 @@ Namespace Objects.Claims.Dashboard
             End Set
         End Property
         ''' <summary>
-        ''' This field carries no DataMember attribute, so under this DataContract the serializer
-        ''' leaves the links out. After deserialization the getter therefore returns a new empty
-        ''' list, not the links that were sent.
+        ''' This field carries a DataMember attribute, so under this DataContract the serializer
+        ''' sends the links with the template. After deserialization the getter returns the links
+        ''' that were sent.
         ''' </summary>
+        <Runtime.Serialization.DataMember(Name:="TemplateControlLinks", EmitDefaultValue:=False)> _
         Private m_TemplateControlLinks As InsCollection(Of TemplateControlLink)
 
 
