@@ -379,7 +379,7 @@ Namespace Objects.Claims.DigitalPayment
                 Return m_ThirdPartyTypeId
             End Get
             Set(ByVal value As Integer)
-                m_ThirdPartyTypeId = value
+                Me.SetFieldValue(m_ThirdPartyTypeId, value, "ThirdPartyTypeId", True)
             End Set
         End Property
 
