@@ -14,7 +14,7 @@ Namespace Objects.Claims.Feature
     Public Class FormActivity
         Inherits InsObject
 
-        <DataField("")>
+        <DataField("claimcontrol_id")>
         <DataMember(Name:="ClaimControlId", EmitDefaultValue:=False)>
         Protected m_ClaimControlId As Integer
 
