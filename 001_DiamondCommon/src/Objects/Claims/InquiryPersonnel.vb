@@ -135,7 +135,7 @@ Namespace Objects.Claims
 				Return m_AdjusterTypeId
 			End Get
 			Set(value As Enums.Claims.ClaimsAdjusterType)
-				Me.SetFieldValue(m_AdjusterTypeId, value, "AdjusterType", True)
+				Me.SetFieldValue(m_AdjusterTypeId, value, "AdjusterTypeId", True)
 			End Set
 		End Property
 
