@@ -10,7 +10,7 @@ Namespace Objects.Claims.LossNotice
     ''' </summary>
     <Serializable>
     <DataContract(Name:="LnVehicleLossAnswer", Namespace:="http://www.ralrolor.com/common/objects/1.0")>
-    <DataTable("connection_company", "ClaimLnVehicleLossAnswer", "", "claimlnmaster_id", "lnvehicle_num", "claimlosstypequestion_id", "claimlnimage_num")>
+    <DataTable("connection_company", "ClaimLnVehicleLossAnswer", "", "claimlnmaster_id", "claimlnvehicle_num", "claimlosstypequestion_id", "claimlnimage_num")>
     Public Class LnVehicleLossAnswer
         Inherits InsObject
 
