@@ -526,7 +526,7 @@ Namespace Objects.Claims.LossNotice
     <Serializable()>
     <DataContract(Name:="LnFeaturePhoneLink", [Namespace]:="http://www.ralrolor.com/common/objects/1.0")>
     <DataTable("connection_company", "ClaimLnFeaturePhoneLink", "",
-    "claimlnmaster_id", "claimlnimage_num", "claimln3rdparty_num", "claimlnfeature_num", "nameaddresssource_id, phone_id")>
+    "claimlnmaster_id", "claimlnimage_num", "claimln3rdparty_num", "claimlnfeature_num", "nameaddresssource_id", "phone_id")>
     Public Class LnFeaturePhoneLink
         Inherits InsObject
 
