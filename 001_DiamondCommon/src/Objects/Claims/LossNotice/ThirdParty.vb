@@ -1162,13 +1162,25 @@ Namespace Objects.Claims.LossNotice
         ''' </summary>
         Public Property DetailStatusCode As Integer Implements Interfaces.IPDetObjWithUnitNum.DetailStatusCode
         ''' <summary>
-        ''' These private auto-properties back the interface's PolicyId and PolicyImageNum. They are
-        ''' kept apart from m_PolicyId and m_PolicyImageNum, so a value set through the interface is
-        ''' not seen by the public properties, and the reverse also holds. They carry no DataMember
-        ''' either.
+        ''' These private properties back the interface's PolicyId and PolicyImageNum. They read and
+        ''' write m_PolicyId and m_PolicyImageNum, the same fields as the public properties.
         ''' </summary>
         Private Property PolicyId1 As Integer Implements Interfaces.IInsPolicyObject.PolicyId
+            Get
+                Return m_PolicyId
+            End Get
+            Set(value As Integer)
+                SetFieldValue(m_PolicyId, value, "PolicyId")
+            End Set
+        End Property
         Private Property PolicyImageNum1 As Integer Implements Interfaces.IInsPolicyObject.PolicyImageNum
+            Get
+                Return m_PolicyImageNum
+            End Get
+            Set(value As Integer)
+                SetFieldValue(m_PolicyImageNum, value, "PolicyImageNum")
+            End Set
+        End Property
 
         ''' <summary>
         ''' Both this method and ParentUnitNumPropertyName return String.Empty, so this record
