@@ -565,6 +565,10 @@ Namespace Objects.Claims.Payee
         ''' </summary>
         <OnSerializing()>
         Friend Sub OnSerializingMethod(ByVal context As StreamingContext)
+            ' Required collections are written as empty elements when they were never read.
+            If m_Levies Is Nothing Then m_Levies = New InsCollection(Of Levy)
+            If m_W9Notices Is Nothing Then m_W9Notices = New InsCollection(Of W9Notice)
+            If m_DigitalPayments Is Nothing Then m_DigitalPayments = New InsCollection(Of DigitalPayment)
             If m_UpdatedDate.IsEmpty() Then
                 m_UpdatedDate.SetToNothing()
             End If
