@@ -381,11 +381,13 @@ Namespace Objects.Claims.Salvage
 
         ''' <summary>
         ''' Members left out of the stream stay Nothing because initializers were skipped. This
-        ''' restores String.Empty for the same five strings that OnSerializingMethod clears.
+        ''' restores String.Empty for the five strings that OnSerializingMethod clears and for
+        ''' the lot stage description.
         ''' </summary>
         <OnDeserialized()> _
         Friend Sub OnDeserializedMethod(ByVal context As StreamingContext)
 
+            If m_LotStageDscr Is Nothing Then m_LotStageDscr = String.Empty
             If m_EventCode Is Nothing Then m_EventCode = String.Empty
             If m_EventDscr Is Nothing Then m_EventDscr = String.Empty
             If m_StatusCode Is Nothing Then m_StatusCode = String.Empty
