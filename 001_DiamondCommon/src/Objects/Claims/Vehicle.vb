@@ -538,9 +538,7 @@ Namespace Objects.Claims
                 Return m_RefusedToProvideGarageAddress
             End Get
             Set(ByVal value As Boolean)
-                ' Assigns the field directly. Unlike the other setters, it does not go through
-                ' SetFieldValue.
-                m_RefusedToProvideGarageAddress = value
+                SetFieldValue(m_RefusedToProvideGarageAddress, value, NameOf(RefusedToProvideGarageAddress), True)
             End Set
         End Property
 
