@@ -88,7 +88,7 @@ Namespace Objects.ClientInformation
             Get
                 If Payments.SafeCount() > 0 Then
                     Dim payment = Payments.First()
-                    Return $"{payment.Amount.ToString("C2")} due on {payment.CheckDate.ToShortDateString()}"
+                    Return $"{payment.Amount.ToString("C2")} paid on {payment.CheckDate.ToShortDateString()}"
                 Else
                     Return "No recent payment"
                 End If
@@ -129,7 +129,7 @@ Namespace Objects.ClientInformation
                 ' followed by the short date. An amount of 0 drops the "for" part.
                 If Not (Not NextActivityDate.IsValid() AndAlso (NextActivityDescription.SafeLength() <= 0 OrElse
                    NextActivityDescription.ToUpperInvariant() = "NONE")) OrElse NextActivityAmount > 0 Then
-                    Return $"{NextActivityDescription.Trim()}{CStr(If(CDbl(NextActivityAmount) > 0, $" for {NextActivityAmount.ToString("N2")}", String.Empty))} on {NextActivityDate.ToShortDateString()}"
+                    Return $"{NextActivityDescription?.Trim()}{CStr(If(CDbl(NextActivityAmount) > 0, $" for {NextActivityAmount.ToString("N2")}", String.Empty))} on {NextActivityDate.ToShortDateString()}"
                 Else
                     Return "No activity"
                 End If
