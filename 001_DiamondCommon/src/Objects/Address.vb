@@ -1809,8 +1809,9 @@ Namespace Objects
 		End Sub
 
 		''' <summary>
-		''' Returns True for Nothing, empty, DefaultZip or DefaultCanadianZip. Any other value falls
-		''' through to the Function's default return value, False.
+		''' Returns True for Nothing, empty, DefaultZip or DefaultCanadianZip, the latter also in
+		''' the dashed form "A0A-0A0" that the setter stores. Any other value falls through to the
+		''' Function's default return value, False.
 		''' </summary>
 		Private Function IsZipEmpty() As Boolean
 			If (String.IsNullOrEmpty(Zip)) Then
@@ -1819,7 +1820,7 @@ Namespace Objects
 
 			If ((Not (String.IsNullOrEmpty(Zip))) AndAlso _
 				((Zip = DefaultZip) OrElse _
-				 (Zip = DefaultCanadianZip))) Then
+				 (Zip.Replace("-", " ") = DefaultCanadianZip))) Then
 
 				Return True
 			End If

@@ -381,7 +381,7 @@ Public MustInherit Class AddressCore
         If String.IsNullOrEmpty(sZip) Then
             Return True
         ElseIf Not String.IsNullOrEmpty(sZip) Then
-            If sZip = DefaultZip OrElse sZip = DefaultCanadianZip Then
+            If sZip = DefaultZip OrElse sZip.Replace("-", " ") = DefaultCanadianZip Then
                 Return True
             End If
         End If
