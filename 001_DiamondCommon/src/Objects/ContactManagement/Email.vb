@@ -79,7 +79,7 @@ Public Class Email
     Public Overrides ReadOnly Property IsEmpty() As Boolean
         Get
             ' Whitespace-only addresses count as empty.
-            If Address.Trim().Length = 0 Then
+            If String.IsNullOrWhiteSpace(Address) Then
                 Return True
             Else
                 Return False
