@@ -116,12 +116,12 @@ Namespace Objects.ContactManagement
 				If value Is Nothing Then
 					value = String.Empty
 				End If
-				' The text before "Ext." goes to Number untrimmed. The text after it must parse as
+				' The text before "Ext." goes to Number without trailing spaces. The text after it must parse as
 				' an integer, or Convert.ToInt32 throws, including when nothing follows. Number is
 				' already set by the time that throws.
 				Dim m As Integer = value.IndexOf("Ext.")
 				If m > -1 Then
-					Me.Number = value.Substring(0, m)
+					Me.Number = value.Substring(0, m).TrimEnd()
 					Me.Extension = Convert.ToInt32(value.Substring(m + 4).Trim)
 				Else
 					Me.Number = value
