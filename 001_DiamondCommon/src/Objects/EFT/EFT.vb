@@ -205,7 +205,7 @@ Namespace Objects.EFT
                 Return m_GeneratePrenote
             End Get
             Set(value As Boolean)
-                SetFieldValue(Of Boolean)(m_GeneratePrenote, value, "IsECheck", True)
+                SetFieldValue(Of Boolean)(m_GeneratePrenote, value, "GeneratePrenote", True)
             End Set
         End Property
 
