@@ -218,7 +218,7 @@ Namespace Objects.EFT
 		Protected m_GeneratePrenote As Boolean
 		Public Property GeneratePrenote() As Boolean
 			Set(ByVal Value As Boolean)
-				MyBase.SetFieldValue(Me.m_GeneratePrenote, Value, "IsECheck", True)
+				MyBase.SetFieldValue(Me.m_GeneratePrenote, Value, "GeneratePrenote", True)
 			End Set
 			Get
 				Return Me.m_GeneratePrenote
