@@ -35,6 +35,9 @@ Public Class EftAccountPolicyHolder
     End Property
     Public Property EftAccountId As Integer
         Get
+            If m_EftAccount Is Nothing Then
+                Return m_EftAccountId
+            End If
             Return CInt(m_EftAccount.AccountId)
         End Get
         Set(ByVal value As Integer)
