@@ -373,7 +373,7 @@ Namespace Objects.EFT
 				Return Me.m_EFTGroupTypeDescription
 			End Get
 			Set(ByVal value As String)
-				SetFieldValue(Of String)(Me.m_EFTGroupTypeDescription, value, "Description")
+				SetFieldValue(Of String)(Me.m_EFTGroupTypeDescription, value, "EFTGroupTypeDescription")
 			End Set
 		End Property
 
@@ -474,7 +474,7 @@ Namespace Objects.EFT
 				Return Me.m_AppendFileCountToFilenameDelimiter
 			End Get
 			Set(ByVal value As String)
-				SetFieldValue(Of String)(Me.m_AppendFileCountToFilenameDelimiter, value, "m_AppendFileCountToFilenameDelimiter")
+				SetFieldValue(Of String)(Me.m_AppendFileCountToFilenameDelimiter, value, "AppendFileCountToFilenameDelimiter")
 			End Set
 		End Property
 
@@ -609,14 +609,14 @@ Namespace Objects.EFT
 			If String.IsNullOrWhiteSpace(m_CompanyIdentifier) Then m_CompanyIdentifier = Nothing
 			If String.IsNullOrWhiteSpace(m_ReferenceCode) Then m_ReferenceCode = Nothing
 			If String.IsNullOrWhiteSpace(m_CompanyName) Then m_CompanyName = Nothing
-            ' IsNullOrWhiteSpace treats the default single-space delimiter as blank, so it is
-            ' dropped from the output the same way an empty one is.
-            If String.IsNullOrWhiteSpace(m_AppendSystemDateToFilenameDelimiter) Then m_AppendSystemDateToFilenameDelimiter = Nothing
+            ' IsNullOrEmpty keeps the default single-space delimiter, so only an empty one is
+            ' dropped from the output.
+            If String.IsNullOrEmpty(m_AppendSystemDateToFilenameDelimiter) Then m_AppendSystemDateToFilenameDelimiter = Nothing
             If String.IsNullOrWhiteSpace(m_AppendFileCountToFilenameDelimiter) Then m_AppendFileCountToFilenameDelimiter = Nothing
 		End Sub
 		''' <summary>
 		''' Puts String.Empty back once writing ends, so callers do not see the Nothing left by
-		''' OnSerializingMethod. A whitespace-only value is not restored: a " " delimiter reads back
+		''' OnSerializingMethod. A whitespace-only value is not restored: a " " file-count delimiter reads back
 		''' as an empty string after the object has been serialized. If serialization throws
 		''' partway, this hook does not run and those fields stay Nothing.
 		''' </summary>
