@@ -58,6 +58,7 @@ Namespace Objects.EFT
 
         Public Property EftAccountId() As Integer
             Get
+                If m_EftAccount Is Nothing Then Return m_EftAccountId
                 Return CType(m_EftAccount.AccountId, Integer)
             End Get
             Set(ByVal value As Integer)
