@@ -213,7 +213,7 @@ Namespace Objects
             Get
                 ' The text is computed once and cached. If ErrorCategory changes after this is
                 ' first read, the old text stays. Only Nothing triggers the lookup, so a field
-                ' already set to String.Empty, as after serialization, stays empty.
+                ' already set to String.Empty stays empty.
                 If m_ErrorCategoryDescription Is Nothing Then m_ErrorCategoryDescription = GetEnumName(GetType(Enums.ErrorLog.ErrorCategory), ErrorCategory)
                 Return m_ErrorCategoryDescription
             End Get
@@ -515,37 +515,37 @@ Namespace Objects
         End Sub
 
         ''' <summary>
-        ''' Runs after writing. It only replaces Nothing with String.Empty, so fields blanked for
-        ''' the message read as empty again. Description members that were never read also become
-        ''' String.Empty here. From then on their properties return empty instead of looking the
-        ''' name up.
+        ''' Runs after writing. It decodes each text field back to plain text and replaces Nothing
+        ''' with String.Empty, so fields blanked for the message read as empty again. Description
+        ''' members that were never read stay Nothing, so their properties still look the name up.
         ''' </summary>
         <OnSerialized()> _
         Friend Sub OnSerializedMethod(ByVal context As StreamingContext)
-            '' Reset strings to String.Empty if they are null
-            If m_ModuleName Is Nothing Then m_ModuleName = String.Empty
-            If m_FunctionName Is Nothing Then m_FunctionName = String.Empty
-            If m_Description Is Nothing Then m_Description = String.Empty
-            If m_MachineName Is Nothing Then m_MachineName = String.Empty
-            If m_Source Is Nothing Then m_Source = String.Empty
-            If m_ComponentName Is Nothing Then m_ComponentName = String.Empty
-            If m_DebugInfo Is Nothing Then m_DebugInfo = String.Empty
-            If m_ErrorCategoryDescription Is Nothing Then m_ErrorCategoryDescription = String.Empty
-            If m_ErrorSeverityDescription Is Nothing Then m_ErrorSeverityDescription = String.Empty
-            If m_ErrorTypeDescription Is Nothing Then m_ErrorTypeDescription = String.Empty
-            If m_SubsystemName Is Nothing Then m_SubsystemName = String.Empty
-            If m_UserName Is Nothing Then m_UserName = String.Empty
-            If m_Version Is Nothing Then m_Version = String.Empty
-            If m_CurrentSelectedWorkflowTabPath Is Nothing Then m_CurrentSelectedWorkflowTabPath = String.Empty
-            If m_CurrentControlName Is Nothing Then m_CurrentControlName = String.Empty
-            If m_LastAccessedUserControlForViewState Is Nothing Then m_LastAccessedUserControlForViewState = String.Empty
-            If m_WorkflowValidations Is Nothing Then m_WorkflowValidations = String.Empty
+            '' Reset strings to String.Empty if they are null, otherwise decode them from base64
+            If m_ModuleName Is Nothing Then m_ModuleName = String.Empty Else m_ModuleName = Encoding.UTF8.GetString(Convert.FromBase64String(m_ModuleName))
+            If m_FunctionName Is Nothing Then m_FunctionName = String.Empty Else m_FunctionName = Encoding.UTF8.GetString(Convert.FromBase64String(m_FunctionName))
+            If m_Description Is Nothing Then m_Description = String.Empty Else m_Description = Encoding.UTF8.GetString(Convert.FromBase64String(m_Description))
+            If m_MachineName Is Nothing Then m_MachineName = String.Empty Else m_MachineName = Encoding.UTF8.GetString(Convert.FromBase64String(m_MachineName))
+            If m_Source Is Nothing Then m_Source = String.Empty Else m_Source = Encoding.UTF8.GetString(Convert.FromBase64String(m_Source))
+            If m_ComponentName Is Nothing Then m_ComponentName = String.Empty Else m_ComponentName = Encoding.UTF8.GetString(Convert.FromBase64String(m_ComponentName))
+            If m_DebugInfo Is Nothing Then m_DebugInfo = String.Empty Else m_DebugInfo = Encoding.UTF8.GetString(Convert.FromBase64String(m_DebugInfo))
+            If m_ErrorCategoryDescription IsNot Nothing Then m_ErrorCategoryDescription = Encoding.UTF8.GetString(Convert.FromBase64String(m_ErrorCategoryDescription))
+            If m_ErrorSeverityDescription IsNot Nothing Then m_ErrorSeverityDescription = Encoding.UTF8.GetString(Convert.FromBase64String(m_ErrorSeverityDescription))
+            If m_ErrorTypeDescription IsNot Nothing Then m_ErrorTypeDescription = Encoding.UTF8.GetString(Convert.FromBase64String(m_ErrorTypeDescription))
+            If m_SubsystemName Is Nothing Then m_SubsystemName = String.Empty Else m_SubsystemName = Encoding.UTF8.GetString(Convert.FromBase64String(m_SubsystemName))
+            If m_UserName Is Nothing Then m_UserName = String.Empty Else m_UserName = Encoding.UTF8.GetString(Convert.FromBase64String(m_UserName))
+            If m_Version Is Nothing Then m_Version = String.Empty Else m_Version = Encoding.UTF8.GetString(Convert.FromBase64String(m_Version))
+            If m_CurrentSelectedWorkflowTabPath Is Nothing Then m_CurrentSelectedWorkflowTabPath = String.Empty Else m_CurrentSelectedWorkflowTabPath = Encoding.UTF8.GetString(Convert.FromBase64String(m_CurrentSelectedWorkflowTabPath))
+            If m_CurrentControlName Is Nothing Then m_CurrentControlName = String.Empty Else m_CurrentControlName = Encoding.UTF8.GetString(Convert.FromBase64String(m_CurrentControlName))
+            If m_LastAccessedUserControlForViewState Is Nothing Then m_LastAccessedUserControlForViewState = String.Empty Else m_LastAccessedUserControlForViewState = Encoding.UTF8.GetString(Convert.FromBase64String(m_LastAccessedUserControlForViewState))
+            If m_WorkflowValidations Is Nothing Then m_WorkflowValidations = String.Empty Else m_WorkflowValidations = Encoding.UTF8.GetString(Convert.FromBase64String(m_WorkflowValidations))
 
         End Sub
 
         ''' <summary>
         ''' Runs after the members are read. An absent member arrives as Nothing and becomes
-        ''' String.Empty. Any member that is present must be valid base64 of UTF-8 text, because
+        ''' String.Empty, except the description members, which stay Nothing so their properties
+        ''' look the name up. Any member that is present must be valid base64 of UTF-8 text, because
         ''' Convert.FromBase64String throws FormatException otherwise and the whole record fails to
         ''' deserialize. Plain text in these members is therefore never accepted from a sender.
         ''' </summary>
@@ -588,20 +588,14 @@ Namespace Objects
                 m_DebugInfo = Encoding.UTF8.GetString(Convert.FromBase64String(m_DebugInfo))
             End If
             ' A description arrives only if the sender read the property before serializing.
-            ' Otherwise it is String.Empty here and the property keeps returning empty.
-            If m_ErrorCategoryDescription Is Nothing Then
-                m_ErrorCategoryDescription = String.Empty
-            Else
+            ' Otherwise it stays Nothing here and the property looks the name up when first read.
+            If m_ErrorCategoryDescription IsNot Nothing Then
                 m_ErrorCategoryDescription = Encoding.UTF8.GetString(Convert.FromBase64String(m_ErrorCategoryDescription))
             End If
-            If m_ErrorSeverityDescription Is Nothing Then
-                m_ErrorSeverityDescription = String.Empty
-            Else
+            If m_ErrorSeverityDescription IsNot Nothing Then
                 m_ErrorSeverityDescription = Encoding.UTF8.GetString(Convert.FromBase64String(m_ErrorSeverityDescription))
             End If
-            If m_ErrorTypeDescription Is Nothing Then
-                m_ErrorTypeDescription = String.Empty
-            Else
+            If m_ErrorTypeDescription IsNot Nothing Then
                 m_ErrorTypeDescription = Encoding.UTF8.GetString(Convert.FromBase64String(m_ErrorTypeDescription))
             End If
             If m_SubsystemName Is Nothing Then
