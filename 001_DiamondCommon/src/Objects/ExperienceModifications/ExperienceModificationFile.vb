@@ -194,7 +194,7 @@ Namespace Objects.ExperienceModifications
             Dim ret As Boolean = False
             Dim line As String = stream.ReadLine
             If Not line Is Nothing AndAlso line.Trim.Length > 0 Then
-                If line.Substring(0, 2) = "00" Then
+                If line.StartsWith("00", System.StringComparison.Ordinal) Then
                     ret = True
                 End If
             End If
@@ -527,7 +527,7 @@ Namespace Objects.ExperienceModifications
                         .RatingIssueDate = New InsDateTime(ParseDate(rawData.Substring(52, 8)))
                         ' The factor has two integer digits followed by three implied decimals.
                         ' For example, "00950" becomes "00.950", which is 0.95.
-                        If (Not Decimal.TryParse(rawData.Substring(150, 2) & "." & rawData.Substring(152, 3), .Factor)) Then
+                        If (Not Decimal.TryParse(rawData.Substring(150, 2) & "." & rawData.Substring(152, 3), System.Globalization.NumberStyles.Number, System.Globalization.CultureInfo.InvariantCulture, .Factor)) Then
                             .Factor = Decimal.Zero
                         End If
                         .StatusIndicator = rawData.Substring(158, 1)
