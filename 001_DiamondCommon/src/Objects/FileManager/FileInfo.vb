@@ -67,7 +67,7 @@ Namespace Objects.FileManager
 				Else
 					' Removes "\Name" from the relative path. For example, "a\b\report.pdf" with
 					' the name "report.pdf" gives "a\b".
-					Return Me.RelativePath.Replace(String.Format("\{0}", Me.Name), String.Empty)
+					Return If(Me.RelativePath.EndsWith(String.Format("\{0}", Me.Name), StringComparison.Ordinal), Me.RelativePath.Substring(0, Me.RelativePath.Length - String.Format("\{0}", Me.Name).Length), Me.RelativePath)
 				End If
 			End Get
 		End Property
@@ -76,7 +76,7 @@ Namespace Objects.FileManager
 			Get
 				' For example, "C:\Files\a\report.pdf" with the name "report.pdf" gives
 				' "C:\Files\a".
-				Return Me.FullName.Replace(String.Format("\{0}", Me.Name), String.Empty)
+				Return If(Me.FullName.EndsWith(String.Format("\{0}", Me.Name), StringComparison.Ordinal), Me.FullName.Substring(0, Me.FullName.Length - String.Format("\{0}", Me.Name).Length), Me.FullName)
 			End Get
 		End Property
 
