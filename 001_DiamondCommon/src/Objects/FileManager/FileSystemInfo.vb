@@ -62,7 +62,7 @@ Namespace Objects.FileManager
             Me.m_Name = name
             Me.m_FullName = fullName
             ' Only the full name is normalised to backslashes. A root path given with "/" keeps
-            ' it, so comparisons against the full name will not match.
+            ' it, so comparisons against the full name normalise the root first.
             Me.m_FullName = Me.m_FullName.Replace("/"c, "\"c)
         End Sub
 
@@ -89,12 +89,12 @@ Namespace Objects.FileManager
 
         Public ReadOnly Property RelativePath As String
             Get
-                If Me.RootDirectoryPath = Me.FullName Then
+                If Me.RootDirectoryPath?.Replace("/"c, "\"c) = Me.FullName Then
                     Return RootDirectoryRelativePath
                 Else
                     ' Case-sensitive removal of the root prefix. For example, root "C:\Files\" and
                     ' full name "C:\Files\a\b.txt" give "a\b.txt".
-                    Return Me.FullName.Replace(Me.RootDirectoryPath, String.Empty)
+                    Return Me.FullName.Replace(Me.RootDirectoryPath.Replace("/"c, "\"c), String.Empty)
                 End If
             End Get
         End Property
