@@ -1658,6 +1658,10 @@ Namespace Objects.GeoCode
                 m_FloodType = Nothing
             End If
 
+            If String.IsNullOrWhiteSpace(m_FloodZone) Then
+                m_FloodZone = Nothing
+            End If
+
             If String.IsNullOrWhiteSpace(m_FloodPrimZone) Then
                 m_FloodPrimZone = Nothing
             End If
@@ -1867,6 +1871,10 @@ Namespace Objects.GeoCode
                 m_FloodFIPSCode = String.Empty
             End If
 
+            If m_FloodZone Is Nothing Then
+                m_FloodZone = String.Empty
+            End If
+
             ' Reverses the date step in OnSerializingMethod, moving the dates from nothing back to
             ' empty.
             If m_FloodLoadDate.IsNothing() Then m_FloodLoadDate.SetToEmpty()
@@ -2005,6 +2013,10 @@ Namespace Objects.GeoCode
 
             If m_FloodFIPSCode Is Nothing Then
                 m_FloodFIPSCode = String.Empty
+            End If
+
+            If m_FloodZone Is Nothing Then
+                m_FloodZone = String.Empty
             End If
 
             ' Dates missing from the payload are set to their empty state, which matches the state
