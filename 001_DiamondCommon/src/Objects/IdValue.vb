@@ -349,8 +349,14 @@ Namespace Objects
 
         Public Function Clone() As Object Implements System.ICloneable.Clone
             Dim iv As IdValue
-            ' The copy is rebuilt by parsing the stored text through the String constructor.
-            iv = New IdValue(Me.InternalValue)
+            ' The copy is rebuilt by parsing the stored text through the String constructor;
+            ' empty text is copied as it stands.
+            If String.IsNullOrEmpty(Me.InternalValue) Then
+                iv = New IdValue()
+                iv.InternalValue = Me.InternalValue
+            Else
+                iv = New IdValue(Me.InternalValue)
+            End If
 
             Return iv
         End Function
