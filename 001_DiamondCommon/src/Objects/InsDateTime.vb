@@ -216,7 +216,7 @@ Namespace Objects
 			Return temp
 		End Operator
 		Public Shared Function IsValid(ByVal d As Date?) As Boolean
-			Return IsValid(d.Value)
+			Return d.HasValue AndAlso IsValid(d.Value)
 		End Function
 
 		Public Shared Widening Operator CType(o As InsDateTime) As String
@@ -474,8 +474,8 @@ Namespace Objects
 				If d = Date.MinValue Then
 					validatedDate = False
 				Else
-					If d.ToString("MM/dd/yyyy") = "01/01/1800" OrElse
-						d.ToString("MM/dd/yyyy") = "12/31/1899" Then
+					If d.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) = "01/01/1800" OrElse
+						d.ToString("MM/dd/yyyy", System.Globalization.CultureInfo.InvariantCulture) = "12/31/1899" Then
 						validatedDate = False
 					End If
 				End If
