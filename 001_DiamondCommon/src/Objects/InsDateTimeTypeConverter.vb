@@ -32,8 +32,9 @@ Namespace Objects
 					Return Nothing
 				End If
 			Else
-				' Other values go through their text and Date.TryParse in the current culture, so
-				' a Date taken this way loses fractions of a second.
+				' A Date is taken as it is; other values go through their text and Date.TryParse
+				' in the current culture.
+				If TypeOf value Is Date Then Return New InsDateTime(DirectCast(value, Date))
 				If Date.TryParse(value.ToString(), dateValue) Then
 					Return New InsDateTime(dateValue)
 				Else
