@@ -524,11 +524,12 @@ Namespace Objects
             For Each field As ExtendedMemberInfo In fields
                ' When the type carries IgnoreDuringClearKeys, no key is cleared at this level, but
                ' child IInsObject values are still cleared. Key fields get a new default instance
-               ' of their type; for example, 0 for an Integer key.
+               ' of their type, or an empty string for a String key; for example, 0 for an
+               ' Integer key.
                If ignoreAttribute Is Nothing _
                      AndAlso IsKeyField(tableAttribute, field) Then
                   ' If the value is a key, then set it to default
-                  field.Setter.Invoke(sourceObject, Activator.CreateInstance(field.FieldType))
+                  field.Setter.Invoke(sourceObject, If(field.FieldType Is GetType(String), String.Empty, Activator.CreateInstance(field.FieldType)))
                Else
                   ' If the value is sub-InsObject, then recursively clear key for it
                   If Not instanceType.IsPrimitive Then
@@ -1663,14 +1664,20 @@ Namespace Objects
 
                         ' Set on an IList member does not use the new
                         ' value converting to the native type
-                        DirectCast(foundMember, PropertyInfo).SetValue(oBase, newValue, arrParms)
+                        If isIList Then
+                           DirectCast(DirectCast(foundMember, PropertyInfo).GetValue(oBase, Nothing), IList)(CInt(arrParms(0))) = newValue
+                        Else
+                           DirectCast(foundMember, PropertyInfo).SetValue(oBase, newValue, arrParms)
+                        End If
 
                      Else
 
                         ' Other properties get newValue through its string form, converted to the
                         ' property type. Any value whose ToString gives a convertible text is
                         ' accepted.
-                        newValue = _Shared.ConvertStringToNativeValue(newValue.ToString(), DirectCast(foundMember, PropertyInfo).PropertyType)
+                        If newValue IsNot Nothing Then
+                           newValue = _Shared.ConvertStringToNativeValue(newValue.ToString(), DirectCast(foundMember, PropertyInfo).PropertyType)
+                        End If
 
                         DirectCast(foundMember, PropertyInfo).SetValue(oBase, newValue, arrParms)
 
