@@ -13,9 +13,10 @@ Namespace Objects
         ''' <summary>
         ''' Maps an original type's full name to its generated type. It is only written inside
         ''' DoGetOrCreateEmitDefaultValueTrueTypes, whose callers all hold
-        ''' emitDefaultValueTrueTypes_SyncLock.
+        ''' emitDefaultValueTrueTypes_SyncLock. Reads take no lock, so the dictionary is a
+        ''' concurrent one.
         ''' </summary>
-        Private Shared ReadOnly emitDefaultValueTrueTypes As New Dictionary(Of String, Type)()
+        Private Shared ReadOnly emitDefaultValueTrueTypes As New System.Collections.Concurrent.ConcurrentDictionary(Of String, Type)()
         Private Shared ReadOnly emitDefaultValueTrueAssemblyBuilder As AssemblyBuilder
         Private Shared ReadOnly emitDefaultValueTrueAssemblyBuilder_SyncLock As New Object()
         Private Shared ReadOnly emitDefaultValueTrueModuleBuilder As ModuleBuilder
@@ -317,7 +318,7 @@ Namespace Objects
             Dim sourceType = obj.GetType()
 
             If targetType Is GetType(InsObjectFlags) Then
-                Return Convert.ToInt32(DirectCast(obj, InsObjectFlags))
+                Return [Enum].ToObject(targetType, obj)
             ElseIf GetType(Interfaces.IInsObject).IsAssignableFrom(targetType) Then
                 ' Only types with a generated counterpart are copied field by field. Anything else
                 ' passes through as it is.
@@ -328,16 +329,14 @@ Namespace Objects
                         Dim sameField = Cache.Field(targetType, info.Name)
 
                         'Nested objects are serialized even though they do not have data contracts
-                        If emitDefaultValueTrueTypes.ContainsKey(Cache.FullName(info.FieldType)) Then
-                            Try
-                                Dim obj2 = GetDeserializedObject(obj, emitDefaultValueTrueTypes(Cache.FullName(info.FieldType)))
-                            Catch ex As Exception
-                                'Not a more derived type
-                            End Try
+                        If emitDefaultValueTrueTypes.ContainsKey(Cache.FullName(sameField.FieldType)) Then
+                            Dim fieldValue = info.Getter.Invoke(obj)
+                            Dim obj2 = If(fieldValue Is Nothing, Nothing, GetDeserializedObject(fieldValue, sameField.FieldType))
+                            sameField.Setter.Invoke(newObj, obj2)
+                        Else
+                            ' Each source field is copied into the target field of the same name.
+                            sameField.Setter.Invoke(newObj, info.Getter.Invoke(obj))
                         End If
-
-                        ' Each source field is copied into the target field of the same name.
-                        sameField.Setter.Invoke(newObj, info.Getter.Invoke(obj))
                     Next
 
                     Return newObj
