@@ -48,7 +48,7 @@ Namespace Objects.Modifiers
         ''' </summary>
         Public Overrides ReadOnly Property IsNew As Boolean
             Get
-                Return m_ModifierGroup_id.IsNew
+                Return ModifierGroup_id.IsNew
             End Get
         End Property
 
