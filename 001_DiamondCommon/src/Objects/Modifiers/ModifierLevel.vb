@@ -48,7 +48,7 @@ Namespace Objects.Modifiers
         ''' </summary>
         Public Overrides ReadOnly Property IsNew As Boolean
             Get
-                Return m_ModifierLevel_id.IsNew
+                Return m_ModifierLevel_id Is Nothing OrElse m_ModifierLevel_id.IsNew
             End Get
         End Property
 
