@@ -96,7 +96,7 @@ Namespace Objects.Modifiers
         ''' </summary>
         Public Overrides ReadOnly Property IsNew As Boolean
             Get
-                Return m_ModifierOption_id.IsNew Or m_ModifierType_id.IsNew
+                Return ModifierOption_id.IsNew Or ModifierType_id.IsNew
             End Get
         End Property
 #End Region
