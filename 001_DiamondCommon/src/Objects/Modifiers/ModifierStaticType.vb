@@ -21,7 +21,7 @@ Namespace Objects.Modifiers
 
 #Region " Propeties "
 
-      Protected m_ModifierTypes As InsCollection(Of ModifierType)
+      <Runtime.Serialization.DataMember(Name:="ModifierTypes", EmitDefaultValue:=False)> Protected m_ModifierTypes As InsCollection(Of ModifierType)
       Public Property ModifierTypes As InsCollection(Of ModifierType)
          Get
             ' The getter never returns Nothing. The first read creates an empty collection and
@@ -37,7 +37,7 @@ Namespace Objects.Modifiers
          End Set
       End Property
 
-      Protected m_ModifierLevels As InsCollection(Of ModifierLevel)
+      <Runtime.Serialization.DataMember(Name:="ModifierLevels", EmitDefaultValue:=False)> Protected m_ModifierLevels As InsCollection(Of ModifierLevel)
       Public Property ModifierLevels As InsCollection(Of ModifierLevel)
          Get
             If m_ModifierLevels Is Nothing Then m_ModifierLevels = New InsCollection(Of ModifierLevel)
@@ -48,7 +48,7 @@ Namespace Objects.Modifiers
          End Set
       End Property
 
-      Protected m_ModifierOptions As InsCollection(Of ModifierOption)
+      <Runtime.Serialization.DataMember(Name:="ModifierOptions", EmitDefaultValue:=False)> Protected m_ModifierOptions As InsCollection(Of ModifierOption)
       Public Property ModifierOptions As InsCollection(Of ModifierOption)
          Get
             If m_ModifierOptions Is Nothing Then m_ModifierOptions = New InsCollection(Of ModifierOption)
@@ -59,7 +59,7 @@ Namespace Objects.Modifiers
          End Set
       End Property
 
-      Protected m_ModifierGroups As InsCollection(Of ModifierGroup)
+      <Runtime.Serialization.DataMember(Name:="ModifierGroups", EmitDefaultValue:=False)> Protected m_ModifierGroups As InsCollection(Of ModifierGroup)
       Public Property ModifierGroups As InsCollection(Of ModifierGroup)
          Get
             If m_ModifierGroups Is Nothing Then m_ModifierGroups = New InsCollection(Of ModifierGroup)
@@ -70,7 +70,7 @@ Namespace Objects.Modifiers
          End Set
       End Property
 
-      Protected m_ModifierTypeVersions As InsCollection(Of ModifierTypeVersion)
+      <Runtime.Serialization.DataMember(Name:="ModifierTypeVersions", EmitDefaultValue:=False)> Protected m_ModifierTypeVersions As InsCollection(Of ModifierTypeVersion)
       Public Property ModifierTypeVersions As InsCollection(Of ModifierTypeVersion)
          Get
             If m_ModifierTypeVersions Is Nothing Then m_ModifierTypeVersions = New InsCollection(Of ModifierTypeVersion)
@@ -81,7 +81,7 @@ Namespace Objects.Modifiers
          End Set
       End Property
 
-      Protected m_ModifierOptionTypeVersionLinks As InsCollection(Of ModifierOptionModifierTypeVersionLink)
+      <Runtime.Serialization.DataMember(Name:="ModifierOptionModifierTypeVersionLinks", EmitDefaultValue:=False)> Protected m_ModifierOptionTypeVersionLinks As InsCollection(Of ModifierOptionModifierTypeVersionLink)
       Public Property ModifierOptionModifierTypeVersionLinks As InsCollection(Of ModifierOptionModifierTypeVersionLink)
          Get
             If m_ModifierOptionTypeVersionLinks Is Nothing Then m_ModifierOptionTypeVersionLinks = New InsCollection(Of ModifierOptionModifierTypeVersionLink)
@@ -203,9 +203,8 @@ Namespace Objects.Modifiers
 
       Public Overrides ReadOnly Property IsNew As Boolean
          Get
-            ' This reads the field, not the property. ModifierType_id must therefore have been
-            ' set, read or filled by deserialization before IsNew is called.
-            Return m_ModifierType_id.IsNew
+            ' This reads the property, which creates the id on first read if none is held.
+            Return ModifierType_id.IsNew
          End Get
       End Property
 
@@ -368,9 +367,9 @@ Namespace Objects.Modifiers
 
       Public Overrides ReadOnly Property IsNew As Boolean
          Get
-            ' True when either key part is new. Or evaluates both sides, so both fields must be
-            ' non-Nothing here, the same precondition as ModifierType.IsNew.
-            Return m_ModifierType_id.IsNew Or m_Version_id.IsNew
+            ' True when either key part is new. Or evaluates both sides, and each property
+            ' creates its id on first read if none is held.
+            Return ModifierType_id.IsNew Or Version_id.IsNew
          End Get
       End Property
 
