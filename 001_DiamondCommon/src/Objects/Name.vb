@@ -703,7 +703,7 @@ Namespace Objects
                 Return m_SIC
             End Get
             Set(ByVal Value As String)
-                SetFieldValue(m_SIC, Value, "NAICS", True)
+                SetFieldValue(m_SIC, Value, "SIC", True)
             End Set
         End Property
 
