@@ -154,13 +154,13 @@ Namespace Objects
 				End If
 			End Get
 			Set(ByVal value As String)
-				' Text before "Ext.", including any space, goes to Number, and the rest must
+				' Text before "Ext.", without trailing spaces, goes to Number, and the rest must
 				' convert with CInt or the setter throws. Number is set before Extension, so up to
 				' two events are raised. Without the marker, Extension is reset to 0.
 				If value Is Nothing Then value = String.Empty
 				Dim index = value.IndexOf("Ext.")
 				If index > -1 Then
-					Me.Number = value.Substring(0, index)
+					Me.Number = value.Substring(0, index).TrimEnd()
 					Me.Extension = CInt(value.Substring(index + 4).Trim())
 				Else
 					Me.Number = value
