@@ -15,6 +15,7 @@ Namespace Objects.Policy.Agency
 ''' form and come back as empty strings.
 ''' </summary>
 <Serializable(),
+DataContract(),
 XmlType(Namespace:="http://www.ralrolor.com/common/objects/policy/agency"),
 XmlRoot(Namespace:="http://www.ralrolor.com/common/objects/policy/agency"),
 SoapType(Namespace:="http://www.ralrolor.com/common/objects/policy/agency"),

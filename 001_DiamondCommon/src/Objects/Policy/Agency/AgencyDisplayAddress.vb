@@ -8,6 +8,7 @@ Namespace Objects.Policy.Agency
   '''   Represents a <see cref="AgencyDisplayAddress"/>
   ''' </summary>
   <Serializable(), _
+    DataContract(), _
     DebuggerStepThrough()> _
   Public Class AgencyDisplayAddress
     Inherits InsObject
