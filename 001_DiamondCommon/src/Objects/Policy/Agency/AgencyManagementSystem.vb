@@ -7,6 +7,7 @@ Namespace Objects.Policy.Agency
     ''' DebuggerStepThrough makes the debugger step over these members.
     ''' </summary>
     <Serializable()>
+    <System.Runtime.Serialization.DataContract()>
     <DebuggerStepThrough()>
     Public Class AgencyManagementSystem
         Inherits InsObject
