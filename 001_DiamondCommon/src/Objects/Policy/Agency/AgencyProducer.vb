@@ -105,7 +105,9 @@ Partial Public Class AgencyProducer
             SetFieldValue(m_Spouse, value, "Spouse", False)
             ' The source id is set after the assignment, so every assigned spouse is tagged as an
             ' AgencyProducerSpouse source.
-            m_Spouse.NameAddressSourceId = Diamond.Common.Enums.NameAddressSource.AgencyProducerSpouse
+            If m_Spouse IsNot Nothing Then
+                m_Spouse.NameAddressSourceId = Diamond.Common.Enums.NameAddressSource.AgencyProducerSpouse
+            End If
         End Set
     End Property
     ''' <summary>
