@@ -259,7 +259,7 @@ Namespace Objects.Policy.Agency
                     While children.Any
                         index += 1
                         ' These are the ids found on this level. The next level is every group
-                        ' whose parent is one of them.
+                        ' whose parent is one of them, other than this group or a self-parented one.
                         Dim parentIds As New List(Of Integer)
                         For Each child In children
                             ' 1 Then 2 (deeper) Then 3 (even deeper) Then ...
@@ -268,7 +268,7 @@ Namespace Objects.Policy.Agency
                         Next
                         ' children is a deferred query, so it runs again for Any and again for the
                         ' For Each on the next pass. The loop ends when a level finds no group.
-                        children = groups.Where(Function(ag) parentIds.Contains(ag.ParentAgencyGroupId))
+                        children = groups.Where(Function(ag) ag.AgencyGroupId <> Me.AgencyGroupId AndAlso ag.AgencyGroupId <> ag.ParentAgencyGroupId AndAlso parentIds.Contains(ag.ParentAgencyGroupId))
                     End While
                 End If
             End If
