@@ -4,7 +4,7 @@ Namespace Objects.Policy.Agency
 
 #Region " RatingDisk Class "
 
-<Serializable()> Public Class RatingDisk
+<Serializable()> <DataContract()> Public Class RatingDisk
     Inherits InsObject
 #Region " Class Member Declarations "
 
