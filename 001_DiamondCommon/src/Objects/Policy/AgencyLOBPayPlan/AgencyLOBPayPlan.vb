@@ -21,6 +21,7 @@ Namespace Objects.Policy.AgencyLOBPayPlan
 		''' <summary>
 		''' Int32 and Integer are the same type, so an unset id reads 0.
 		''' </summary>
+		<DataMember(Name:="PayPlanId")> _
 		Protected m_PayPlanId As Int32
 		''' <summary>Property to store the pay plan id.</summary>
 		Public Property PayPlanId() As Int32
@@ -34,6 +35,7 @@ Namespace Objects.Policy.AgencyLOBPayPlan
 			End Set
 		End Property
 
+		<DataMember(Name:="PayPlanDescription")> _
 		Protected m_PayPlanDescription As String
 		''' <summary>Property to store the pay plan description.</summary>
 		Public Property PayPlanDescription() As String
