@@ -606,7 +606,7 @@ Namespace Objects.Policy
                 Return m_AircraftUses
             End Get
             Set(ByVal value As InsCollection(Of AircraftUse))
-                SetFieldValue(m_AircraftUses, value, "AircraftAircraftUseTypeLink", True)
+                SetFieldValue(m_AircraftUses, value, "AircraftUses", True)
             End Set
         End Property
 
