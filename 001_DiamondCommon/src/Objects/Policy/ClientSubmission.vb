@@ -1070,7 +1070,7 @@ Public Class ClientSubmission
         End Set
     End Property
 
-    Private m_Client1PhysicalAddressOtherInfo As New ConfigurationFields() With {.Show = False, .Required = False, .Message = "Enter Client POBox Other Info", .ValidationItemType = ValidationItemType.None}
+    Private m_Client1PhysicalAddressOtherInfo As New ConfigurationFields() With {.Show = False, .Required = False, .Message = "Enter Client Physical Address Other Info", .ValidationItemType = ValidationItemType.None}
 
     Public Property Client1PhysicalAddressOtherInfo() As ConfigurationFields
         Get
