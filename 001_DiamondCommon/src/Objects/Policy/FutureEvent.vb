@@ -275,7 +275,7 @@ Namespace Objects.Policy
 
         ' Joined Fields
         <DataField("futureeventstype", True), DataMember(Name:="FutureEventsType", EmitDefaultValue:=False)> _
-        Protected m_FutureEventsType As String
+        Protected m_FutureEventsType As String = String.Empty
 
         <DataField("transreason", True), DataMember(Name:="TransReason", EmitDefaultValue:=False)> _
         Protected m_TransReason As String = String.Empty
