@@ -5,6 +5,7 @@ Namespace Objects.Policy
 ''' IdValue, and they read back as that same default.
 ''' </summary>
 <Serializable()>
+<System.Runtime.Serialization.DataContract()>
 Public Class LocationBuilding
     Inherits InsObject
     <System.Runtime.Serialization.DataMember(Name:="LocationNum", EmitDefaultValue:=False)>
@@ -19,12 +20,11 @@ Public Class LocationBuilding
     <System.Runtime.Serialization.DataMember(Name:="BuildingDisplayNum", EmitDefaultValue:=False)>
     Protected m_BuildingDisplayNum As Integer
 
-    ''' <summary>
-    ''' Address, Limit and HasCoverage carry no DataMember attribute, unlike the four numbering
-    ''' fields above.
-    ''' </summary>
+    <System.Runtime.Serialization.DataMember(Name:="Address", EmitDefaultValue:=False)>
     Protected m_Address As String = String.Empty
+    <System.Runtime.Serialization.DataMember(Name:="Limit", EmitDefaultValue:=False)>
     Protected m_Limit As Integer = 0
+    <System.Runtime.Serialization.DataMember(Name:="HasCoverage", EmitDefaultValue:=False)>
     Protected m_HasCoverage As Boolean = False
 
     Public Property LocationNum As IdValue
