@@ -791,6 +791,11 @@ Namespace Objects.Policy
             If m_ImportedClaimAssociationIndicator Is Nothing Then m_ImportedClaimAssociationIndicator = String.Empty
             If m_ImportedVehicleOperatorIndicator Is Nothing Then m_ImportedVehicleOperatorIndicator = String.Empty
             If m_ClueReferenceNumber Is Nothing Then m_ClueReferenceNumber = String.Empty
+            If m_ImportedLocationAddress1 Is Nothing Then m_ImportedLocationAddress1 = String.Empty
+            If m_ImportedLocationCity Is Nothing Then m_ImportedLocationCity = String.Empty
+            If m_ImportedLocationStateCode Is Nothing Then m_ImportedLocationStateCode = String.Empty
+            If m_ImportedLocationZip Is Nothing Then m_ImportedLocationZip = String.Empty
+            If m_ImportedLocationZipExt Is Nothing Then m_ImportedLocationZipExt = String.Empty
 
             ' Dates that arrive in their nothing state are set to empty, the same state
             ' OnSerializedMethod leaves on the sending side.
