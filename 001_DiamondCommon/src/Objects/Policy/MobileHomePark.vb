@@ -26,11 +26,11 @@ Namespace Objects.Policy
         Public Sub New()
             MyBase.New()
             ' Text members start as "" rather than Nothing so callers can read them without a null
-            ' check. City is not set here and stays Nothing until one of the serialization
-            ' callbacks runs.
+            ' check.
             m_ParkName = String.Empty
             m_AddressLine1 = String.Empty
             m_AddressLine2 = String.Empty
+            m_City = String.Empty
             m_State = String.Empty
             m_County = String.Empty
             m_Zip = String.Empty
