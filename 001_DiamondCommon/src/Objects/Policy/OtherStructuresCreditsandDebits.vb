@@ -5,7 +5,7 @@ Namespace Objects.Policy
 DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0"),
 KnownType(GetType(AdditionalInterest)),
 Attributes.DataLoader("Connection_Company", "OtherStructuresCreditsAndDebits"),
-Attributes.DataTable("Connection_Company", "OtherStructuresCreditsAndDebits", "", New String() {"policy_id", "policyimage_num", "otherstructures_num", "location_num", "otherstructuresprotectivedevices_num"})>
+Attributes.DataTable("Connection_Company", "OtherStructuresCreditsAndDebits", "", New String() {"policy_id", "policyimage_num", "otherstructures_num", "location_num", "otherstructurescreditsanddebits_num"})>
 Partial Public Class OtherStructuresCreditsAndDebits
     Inherits Diamond.Common.Objects.InsPolicyDetailTableObject
     Implements IPDetObjWithPackagePartNum,
