@@ -5,14 +5,14 @@ Imports Diamond.Common.Objects
 
 Namespace Objects.Policy
     ''' <summary>
-    ''' Rows are keyed by policy_id, policyimage_num, location_num and
-    ''' locationpersonalliability_num, so one location's liability entry can hold several name
+    ''' Rows are keyed by policy_id, policyimage_num, location_num,
+    ''' locationpersonalliability_num and name_id, so one location's liability entry can hold several name
     ''' links.
     ''' </summary>
     <Serializable()> _
     <DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0")> _
     <DataLoader("Connection_Company", "LocationPersonalLiabilityNameLink")> _
-    <DataTable("Connection_Company", "LocationPersonalLiabilityNameLink", "", New String() {"policy_id", "policyimage_num", "location_num", "locationpersonalliability_num"})> _
+    <DataTable("Connection_Company", "LocationPersonalLiabilityNameLink", "", New String() {"policy_id", "policyimage_num", "location_num", "locationpersonalliability_num", "name_id"})> _
     Public Class PersonalLiabilityName
         Inherits InsPolicyDetailTableObject
         Implements IPDetObjWithPackagePartNum
