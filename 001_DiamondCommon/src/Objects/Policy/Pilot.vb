@@ -608,7 +608,7 @@ Namespace Objects.Policy
                     m_Children.Add(Of InsCollection(Of AccidentViolation))("AccidentViolations", Function(x) x.AccidentViolations, Sub(x, y) x.AccidentViolations = y)
                     m_Children.Add(Of InsCollection(Of PilotHistory))("PilotHistories", Function(x) x.PilotHistories, Sub(x, y) x.PilotHistories = y)
                     m_Children.Add(Of InsCollection(Of Coverage))("Coverages", Function(x) x.Coverages, Sub(x, y) x.Coverages = y)
-                    m_Children.Add(Of InsCollection(Of Condition))("Condition", Function(x) x.Conditions, Sub(x, y) x.Conditions = y)
+                    m_Children.Add(Of InsCollection(Of Condition))("Conditions", Function(x) x.Conditions, Sub(x, y) x.Conditions = y)
                 End If
                 Return m_Children
             End Get
