@@ -617,7 +617,7 @@ Namespace Objects.Policy
                 Return m_PolicyLockedReasonId
             End Get
             Set(value As Integer)
-                SetFieldValue(m_PolicyLockedReasonId, value, "Locked")
+                SetFieldValue(m_PolicyLockedReasonId, value, "PolicyLockedReasonId")
             End Set
         End Property
 
