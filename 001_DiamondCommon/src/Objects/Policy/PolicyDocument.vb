@@ -56,7 +56,7 @@ Namespace Objects.Policy
                 Return Me.m_DocumentReceived
             End Get
             Set(value As Boolean)
-                Me.m_DocumentReceived = False
+                SetFieldValue(Me.m_DocumentReceived, value, "DocumentReceived", True)
             End Set
         End Property
 
