@@ -74,7 +74,7 @@ Namespace Objects.Policy
         <DataMember(Name:="TransactionUsersId", EmitDefaultValue:=False)> _
         Protected m_TransactionUsersId As Integer
 
-        <DataField("trans_users_id", True)> _
+        <DataField("trans_users_name", True)> _
         <DataMember(Name:="TransactionUsersName", EmitDefaultValue:=False)> _
         Protected m_TransactionUsersName As String
 
