@@ -70,10 +70,10 @@ Namespace Objects.Policy
             Set(ByVal value As String)
                 ' The value must not be Nothing, because Length is read before any check.
                 Dim newValue As String
-                ' Any value over 1024 characters keeps only its first 1023. A 1024-character value
-                ' is stored whole, and a 1025-character one becomes 1023.
+                ' Any value over 1024 characters keeps only its first 1024. A 1024-character value
+                ' is stored whole, and a 1025-character one becomes 1024.
                 If (value.Length > 1024) Then
-                    newValue = value.Remove(1023)
+                    newValue = value.Remove(1024)
                 Else
                     newValue = value
                 End If
