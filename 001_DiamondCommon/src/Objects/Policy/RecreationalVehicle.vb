@@ -318,7 +318,7 @@ Namespace Objects.Policy
                 Return m_Vin
             End Get
             Set(value As String)
-                SetFieldValue(m_Vin, value, "VIN")
+                SetFieldValue(m_Vin, value, "Vin")
             End Set
         End Property
 
