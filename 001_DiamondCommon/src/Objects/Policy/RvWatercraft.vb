@@ -169,7 +169,7 @@ Namespace Objects.Policy
 
         <DataField("motor_model")> _
         <DataMember(Name:="MotorModel", EmitDefaultValue:=False)> _
-        Protected m_MotorModel As String
+        Protected m_MotorModel As String = String.Empty
 
         <DataField("motor_serial_number")> _
         <DataMember(Name:="MotorSerialNumber", EmitDefaultValue:=False)> _
