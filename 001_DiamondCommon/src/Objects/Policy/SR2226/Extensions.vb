@@ -167,7 +167,7 @@ Namespace Objects.Policy.SR2226
                 ' A path starting with "\\" is a network share and skips the drive check.
                 ' Otherwise the first three characters are taken as the drive root, so
                 ' "D:\Exports\" is checked as "D:\".
-                Dim driveLetter As String = If(directory.StartsWith("\\"), "Override", directory.Substring(0, 3))
+                Dim driveLetter As String = If(directory.StartsWith("\\"), "Override", directory.Substring(0, Math.Min(3, directory.Length)))
 
                 If Not driveLetter = "Override" AndAlso Not fileMananger.DriveExists(driveLetter) Then
                     diamondValidation.AddError(String.Format("{0} - Invalid drive letter '{1}' specified in the {2} directory value '{3}'", messagePrefix, driveLetter, directoryType, directory))
