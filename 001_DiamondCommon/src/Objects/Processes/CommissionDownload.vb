@@ -425,7 +425,7 @@ Namespace Objects.Processes
                 Return m_TransDetails
             End Get
             Set(value As InsCollection(Of TransDetail))
-                SetFieldValue(m_TransDetails, value, "TransDetail", False)
+                SetFieldValue(m_TransDetails, value, NameOf(TransDetails), False)
             End Set
         End Property
 
