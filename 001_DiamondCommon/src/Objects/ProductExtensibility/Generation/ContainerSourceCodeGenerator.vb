@@ -12,11 +12,13 @@ Namespace Objects.ProductExtensibility.Generation
 
         Private ExtensionContainer As ProductExtensionContainer
         Private ReadOnly Assembly As ProductExtensionAssembly
+        Private ReadOnly ForSubContainer As Boolean
 
         Private CurrentIndention As Integer = 0
 
         Public Sub New(ByVal assembly As ProductExtensionAssembly, Optional ByVal isSubContainer As Boolean = False)
             Me.Assembly = assembly
+            Me.ForSubContainer = isSubContainer
 
             ' Only the top-level generator carries the assembly's imports. Nested types get none,
             ' so imports are never written inside a type body.
@@ -253,16 +255,18 @@ Namespace Objects.ProductExtensibility.Generation
             Dim arguments As String = String.Empty
             Dim statement As String = keyword
             Dim closure As String = If(IsCSharp, "}", "End " & keyword)
+            Dim openedBlock As Boolean = False
 
             ' The keyword is stripped ignoring case, so "get" and "GET" are removed just like
-            ' "Get".
-            If rawMethod.StartsWith(statement, StringComparison.OrdinalIgnoreCase) Then
+            ' "Get", but only as a whole word: "Setting = value" keeps its first word.
+            If rawMethod.StartsWith(statement, StringComparison.OrdinalIgnoreCase) AndAlso (rawMethod.Length = statement.Length OrElse Not (Char.IsLetterOrDigit(rawMethod(statement.Length)) OrElse rawMethod(statement.Length) = "_"c)) Then
                 'Remove first occurance of the statement in the start.
                 rawMethod = rawMethod.Substring(statement.Length).Trim
             End If
 
             If IsCSharp Then
-                If rawMethod.StartsWith("{") Then rawMethod = rawMethod.Substring(1).Trim
+                openedBlock = rawMethod.StartsWith("{")
+                If openedBlock Then rawMethod = rawMethod.Substring(1).Trim
                 ' In C# the statement becomes "get" or "set" followed by a line with "{".
                 ' Arguments stay empty here because only the VB branch extracts them.
                 statement = $"{statement.ToLowerInvariant}{Environment.NewLine}{{"
@@ -302,8 +306,8 @@ Namespace Objects.ProductExtensibility.Generation
             End If
 
             ' A closing "End Get", "End Set" or "}" already in the stored content is removed so it
-            ' is not written twice.
-            If rawMethod.EndsWith(closure, StringComparison.OrdinalIgnoreCase) Then
+            ' is not written twice. In C# the "}" goes only when the content also opened with "{".
+            If (Not IsCSharp OrElse openedBlock) AndAlso rawMethod.EndsWith(closure, StringComparison.OrdinalIgnoreCase) Then
                 rawMethod = rawMethod.Substring(0, rawMethod.Length - closure.Length).Trim
             End If
 
@@ -427,7 +431,7 @@ Namespace Objects.ProductExtensibility.Generation
 
                 CurrentIndention -= 1
 
-                .AppendLine("}".Indent(CurrentIndention))
+                If ContainerType.Description <> "Delegate" Then .AppendLine("}".Indent(CurrentIndention))
 
                 'Add namespace if applicable.
                 If InNamespace Then
@@ -496,8 +500,23 @@ Namespace Objects.ProductExtensibility.Generation
         End Sub
 
         Private Sub BuildImports(ByVal sb As StringBuilder)
+            If ForSubContainer Then Exit Sub
             BuildImports(sb, GlobalImportStatements, "Global")
-            BuildImports(sb, LocalImports, "Local")
+            Dim localImps As New List(Of ProductExtensionImport)
+            CollectImports(ExtensionContainer, localImps)
+            BuildImports(sb, localImps, "Local")
+        End Sub
+
+        Private Sub CollectImports(ByVal container As ProductExtensionContainer, ByVal target As List(Of ProductExtensionImport))
+            If container.ImportStatements IsNot Nothing Then
+                For Each imp In container.ImportStatements
+                    If Not target.Contains(imp) AndAlso Not GlobalImportStatements.Contains(imp) Then target.Add(imp)
+                Next imp
+            End If
+
+            For Each child In container.Containers
+                CollectImports(child, target)
+            Next child
         End Sub
 
         Private Function BuildCSharpHeader() As String
