@@ -138,7 +138,7 @@ Namespace Objects.ProductExtensibility.Generation
 			' minute, so two writes in the same minute share a folder.
 			Dim p As String = Me.Directory.FullName
 			If Me.CreateSubDirectory Then
-				Dim v As String = Date.Now.ToString("d-M-yyyy Hm")
+				Dim v As String = Date.Now.ToString("d-M-yyyy HHmm")
 				p = IO.Path.Combine(p, $"{Assembly.AssemblyName} {v}")
 			End If
 			IO.Directory.CreateDirectory(p)
@@ -299,13 +299,13 @@ Namespace Objects.ProductExtensibility.Generation
 			Dim tf As String = attr?.FrameworkName
 			If tf Is Nothing Then tf = String.Empty
 
-			' Only the third-from-last character of the framework name is read, so this handles
-			' single-digit major versions. ".NETFramework,Version=v4.8" gives '4' and "net48";
-			' ".NETCoreApp,Version=v6.0" gives '6' and "net6.0". A missing attribute or a
-			' non-digit falls back to net48.
-			Dim n As Char = If(tf.Length >= 3, tf(tf.Length - 3), "4"c)
-			If Not Char.IsDigit(n) Then n = "4"c
-			Return $"net{n}{If(n = "4"c, "8", ".0")}"
+			' The version after "Version=v" is read whole. ".NETFramework,Version=v4.7.2" gives
+			' "net472"; ".NETCoreApp,Version=v6.0" gives "net6.0" and ".NETCoreApp,Version=v3.1"
+			' gives "netcoreapp3.1". A missing attribute or a non-digit falls back to net48.
+			Dim v As String = If(tf.Contains("Version=v"), tf.Substring(tf.IndexOf("Version=v") + 9), String.Empty)
+			If v.Length = 0 OrElse Not Char.IsDigit(v(0)) Then Return "net48"
+			If tf.StartsWith(".NETCoreApp") Then Return If(Val(v) < 5, "netcoreapp", "net") & v
+			Return $"net{v.Replace(".", "")}"
 		End Function
 		Private Function GenerateProjectDocument() As XDocument
 			Return New XDocument(BuildProjectContent)
