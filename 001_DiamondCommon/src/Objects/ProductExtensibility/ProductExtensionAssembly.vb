@@ -675,7 +675,7 @@ Namespace Objects.ProductExtensibility
                 Return m_IsBaseOverride
             End Get
             Set(value As Boolean)
-                m_IsBaseOverride = False
+                m_IsBaseOverride = value
             End Set
         End Property
 
