@@ -13,6 +13,7 @@ Namespace Objects
     ' ************************************************************************************************
     <System.Diagnostics.DebuggerStepThrough()>
     <Serializable()>
+    <DataContract(Namespace:="http://www.ralrolor.com/common/objects/1.0")>
     Public Class QuickLookup
         Inherits InsObject
 
