@@ -184,7 +184,7 @@ Namespace Objects.Reinsurance
         <DataMember(Name:="IsPaymentRequest", EmitDefaultValue:=False)> _
         Protected m_IsPaymentRequest As Boolean
 
-        <DataField("is_payment_request")> _
+        <DataField("is_final_report")> _
         <DataMember(Name:="IsFinalReport", EmitDefaultValue:=False)> _
         Protected m_IsFinalReport As Boolean
 
