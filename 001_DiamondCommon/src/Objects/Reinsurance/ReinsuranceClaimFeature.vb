@@ -185,7 +185,7 @@ Namespace Objects.Reinsurance
         <DataMember(Name:="IsPaymentRequest", EmitDefaultValue:=False)>
         Protected m_IsPaymentRequest As Boolean
 
-        <DataField("is_payment_request")>
+        <DataField("is_final_report")>
         <DataMember(Name:="IsFinalReport", EmitDefaultValue:=False)>
         Protected m_IsFinalReport As Boolean
 
