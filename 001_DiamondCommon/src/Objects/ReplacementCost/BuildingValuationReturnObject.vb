@@ -157,11 +157,11 @@ Namespace Objects.ReplacementCost
         ''' </summary>
         Public Sub FillAddress(ByRef address As Address)
             With address
-                If m_StreetName.Trim().Length > 0 Then
+                If m_StreetName IsNot Nothing AndAlso m_StreetName.Trim().Length > 0 Then
                     .StreetName = m_StreetName
                 End If
 
-                If m_StreetNum.Trim().Length > 0 Then
+                If m_StreetNum IsNot Nothing AndAlso m_StreetNum.Trim().Length > 0 Then
                     .HouseNumber = m_StreetNum
                 End If
 
