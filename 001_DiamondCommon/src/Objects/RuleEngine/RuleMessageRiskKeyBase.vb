@@ -106,7 +106,7 @@ Public MustInherit Class RuleMessageRiskKeyBase
     ''' For example, RuleId 5, TypeName "Vehicle" and UnitNumber "2" give "005 [Vehicle 2]".
     ''' </summary>
     Public Overrides Function ToString() As String
-        Return String.Format("{0} [{1} {2}]", MyBase.ToString, Me.TypeName, Me.UnitNumber.ToString)
+        Return String.Format("{0} [{1} {2}]", MyBase.ToString, Me.TypeName, Me.UnitNumber)
     End Function
 
 
