@@ -74,7 +74,7 @@ Namespace Objects
             Return m_RulesEngineClientLogId
          End Get
          Set(value As Integer)
-            Me.SetFieldValue(m_RulesEngineClientLogId, value, "RulesEngineLogId", True)
+            Me.SetFieldValue(m_RulesEngineClientLogId, value, "RulesEngineClientLogId", True)
          End Set
       End Property
 
