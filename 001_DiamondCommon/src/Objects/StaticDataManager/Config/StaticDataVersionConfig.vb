@@ -35,7 +35,7 @@ Namespace Objects.StaticDataManager.Config
         <DataMember(Name:="VersionTableName", EmitDefaultValue:=False)>
         Private m_VersionTableName As String
 
-        <DataField("version_table_name")>
+        <DataField("version_table_alternate_keys")>
         <DataMember(Name:="VersionTableAlternateKeys", EmitDefaultValue:=False)>
         Private m_VersionTableAlternateKeys As String
 
