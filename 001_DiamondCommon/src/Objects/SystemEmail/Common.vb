@@ -350,7 +350,7 @@ Namespace Objects.SystemEmail
                 Return Me.m_AddressListNumber
             End Get
             Set(value As Integer)
-                SetFieldValue(Of Integer)(Me.m_AddressListNumber, value, "AddressListItem")
+                SetFieldValue(Of Integer)(Me.m_AddressListNumber, value, "AddressListNumber")
             End Set
         End Property
 
