@@ -272,6 +272,7 @@ Namespace Objects.ThirdParty
                     m_Children.Add(Of InsCollection(Of AutoDiscoveryTransmissionUDIDriverInformation))("AutoDiscoveryTransmissionUDIDriverInformation", Function(x) x.AutoDiscoveryTransmissionUDIDriverInformation, Sub(x, y) x.AutoDiscoveryTransmissionUDIDriverInformation = y)
                     m_Children.Add(Of InsCollection(Of SAQImportedDriver))("SAQImportedDriver", Function(x) x.SAQImportedDriver, Sub(x, y) x.SAQImportedDriver = y)
                     m_Children.Add(Of InsCollection(Of SAQImportedVehicle))("SAQImportedVehicle", Function(x) x.SAQImportedVehicle, Sub(x, y) x.SAQImportedVehicle = y)
+                    m_Children.Add(Of SAQImportedPolicy)("SAQImportedPolicy", Function(x) x.SAQImportedPolicy, Sub(x, y) x.SAQImportedPolicy = y)
                 End If
                 Return m_Children
             End Get
