@@ -1624,6 +1624,14 @@ Namespace Objects.ThirdParty
                 m_LastPotentialDamageDate.SetToEmpty()
             End If
 
+            If m_ModeledAnnualMileage Is Nothing Then
+                m_ModeledAnnualMileage = String.Empty
+            End If
+
+            If m_HistoryBased1Retail Is Nothing Then
+                m_HistoryBased1Retail = String.Empty
+            End If
+
 
         End Sub
 
@@ -1827,6 +1835,14 @@ Namespace Objects.ThirdParty
 
             If m_LastPotentialDamageDate.IsNothing Then
                 m_LastPotentialDamageDate.SetToEmpty()
+            End If
+
+            If m_ModeledAnnualMileage Is Nothing Then
+                m_ModeledAnnualMileage = String.Empty
+            End If
+
+            If m_HistoryBased1Retail Is Nothing Then
+                m_HistoryBased1Retail = String.Empty
             End If
 
         End Sub
