@@ -113,6 +113,7 @@ Namespace Objects.ThirdParty
             If String.IsNullOrWhiteSpace(m_Field68) Then m_Field68 = Nothing
             If String.IsNullOrWhiteSpace(m_Field69) Then m_Field69 = Nothing
             If String.IsNullOrWhiteSpace(m_Field70) Then m_Field70 = Nothing
+            If String.IsNullOrWhiteSpace(m_Field71) Then m_Field71 = Nothing
         End Sub
 
         ''' <summary>
@@ -196,6 +197,7 @@ Namespace Objects.ThirdParty
             If m_Field68 Is Nothing Then m_Field68 = String.Empty
             If m_Field69 Is Nothing Then m_Field69 = String.Empty
             If m_Field70 Is Nothing Then m_Field70 = String.Empty
+            If m_Field71 Is Nothing Then m_Field71 = String.Empty
         End Sub
 
         ''' <summary>
@@ -279,6 +281,7 @@ Namespace Objects.ThirdParty
             If m_Field68 Is Nothing Then m_Field68 = String.Empty
             If m_Field69 Is Nothing Then m_Field69 = String.Empty
             If m_Field70 Is Nothing Then m_Field70 = String.Empty
+            If m_Field71 Is Nothing Then m_Field71 = String.Empty
         End Sub
 
 #End Region
