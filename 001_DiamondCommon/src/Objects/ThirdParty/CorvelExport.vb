@@ -30,8 +30,8 @@ Namespace Objects.ThirdParty
         End Property
 
         ''' <summary>
-        ''' None of the segment collections carries DataMember, so the data contract serializer
-        ''' skips them; after deserialization each getter returns a new empty collection.
+        ''' Each segment collection carries DataMember, so the data contract serializer writes its
+        ''' records; a collection that was never created is Nothing and is left out of the payload.
         ''' </summary>
         Public Property ClaimSegment() As InsCollection(Of CorvelExportFileClaimRecord)
             Get
@@ -44,6 +44,7 @@ Namespace Objects.ThirdParty
                 SetFieldValue2(m_ClaimSegment, value)
             End Set
         End Property
+        <DataMember(Name:="ClaimSegment", EmitDefaultValue:=False)>
         Protected m_ClaimSegment As InsCollection(Of CorvelExportFileClaimRecord)
 
         Public Property ClaimSegment2() As InsCollection(Of CorvelExportFileClaimRecord2)
@@ -55,6 +56,7 @@ Namespace Objects.ThirdParty
                 SetFieldValue2(m_ClaimSegment2, value)
             End Set
         End Property
+        <DataMember(Name:="ClaimSegment2", EmitDefaultValue:=False)>
         Protected m_ClaimSegment2 As InsCollection(Of CorvelExportFileClaimRecord2)
 
         Public Property PatientSegment() As InsCollection(Of CorvelExportFilePatientRecord)
@@ -66,6 +68,7 @@ Namespace Objects.ThirdParty
                 SetFieldValue2(m_PatientSegment, value)
             End Set
         End Property
+        <DataMember(Name:="PatientSegment", EmitDefaultValue:=False)>
         Protected m_PatientSegment As InsCollection(Of CorvelExportFilePatientRecord)
 
         Public Property EmployerSegment() As InsCollection(Of CorvelExportFileEmployerRecord)
@@ -77,6 +80,7 @@ Namespace Objects.ThirdParty
                 SetFieldValue2(m_EmployerSegment, value)
             End Set
         End Property
+        <DataMember(Name:="EmployerSegment", EmitDefaultValue:=False)>
         Protected m_EmployerSegment As InsCollection(Of CorvelExportFileEmployerRecord)
 
         Public Property MSPSegment() As InsCollection(Of CorvelExportFileMSPRecord)
@@ -88,6 +92,7 @@ Namespace Objects.ThirdParty
                 SetFieldValue2(m_MSPSegment, value)
             End Set
         End Property
+        <DataMember(Name:="MSPSegment", EmitDefaultValue:=False)>
         Protected m_MSPSegment As InsCollection(Of CorvelExportFileMSPRecord)
 
         Public Property PatientDiagnosisSegment() As InsCollection(Of CorvelExportFilePatientDiagnosisRecord)
@@ -99,6 +104,7 @@ Namespace Objects.ThirdParty
                 SetFieldValue2(m_PatientDiagnosisSegment, value)
             End Set
         End Property
+        <DataMember(Name:="PatientDiagnosisSegment", EmitDefaultValue:=False)>
         Protected m_PatientDiagnosisSegment As InsCollection(Of CorvelExportFilePatientDiagnosisRecord)
 
         <DataMember(Name:="FileTrailerSegment", EmitDefaultValue:=False)>
