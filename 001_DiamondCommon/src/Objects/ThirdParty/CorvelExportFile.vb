@@ -25,19 +25,18 @@ Namespace Objects.ThirdParty
 #Region "Serialization"
 
         ''' <summary>
-        ''' Blank or whitespace-only Buffer is set to Nothing so that EmitDefaultValue:=False leaves
+        ''' Empty Buffer is set to Nothing so that EmitDefaultValue:=False leaves
         ''' it out of the payload.
         ''' </summary>
         <OnSerializing()>
         Friend Sub OnSerializingMethod(ByVal context As StreamingContext)
-            If String.IsNullOrWhiteSpace(m_Buffer) Then
+            If String.IsNullOrEmpty(m_Buffer) Then
                 m_Buffer = Nothing
             End If
         End Sub
 
         ''' <summary>
-        ''' Restores String.Empty on the sender's copy after writing, so whitespace-only text is
-        ''' lost there too.
+        ''' Restores String.Empty on the sender's copy after writing.
         ''' </summary>
         <OnSerialized()>
         Friend Sub OnSerializedMethod(ByVal context As StreamingContext)
