@@ -141,6 +141,8 @@ Namespace Objects.ThirdParty
                 returnValue.Append(Left(common.SafeValue(oLimit.DeductibleAmount).Trim().Replace(",", ""), 5).PadLeft(5, "0"c))
             Next
 
+            returnValue.Append(Space(10))      '311-320
+
             ' Cut to 4 characters and space-filled on the right.
             returnValue.Append(Left(common.SafeValue(FormNumber).Trim(), 4).PadRight(4, " "c))      '321-324
             returnValue.Append(Left(common.SafeValue(OtherSerialNumber).Trim(), 25).PadRight(25, " "c))      '325-349
