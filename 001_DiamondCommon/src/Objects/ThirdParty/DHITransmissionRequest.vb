@@ -203,7 +203,7 @@ Namespace Objects.ThirdParty
                 Return m_DLStateId
             End Get
             Set(ByVal value As Integer)
-                SetFieldValue(m_DLStateId, value, "DLState", True)
+                SetFieldValue(m_DLStateId, value, "DLStateId", True)
             End Set
         End Property
 
