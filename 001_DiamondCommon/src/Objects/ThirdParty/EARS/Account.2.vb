@@ -232,6 +232,7 @@ Namespace Objects.ThirdParty.EARS
 			item.OnlyExportRatedRisks = True
 			' Strings start empty so callers never see Nothing. The serialization hooks below keep
 			' that rule.
+			item.ExploreAccountNumber = String.Empty
 			item.ProductFlags = String.Empty
 
 			item.ApplyViolationMethodTypeId = 1
