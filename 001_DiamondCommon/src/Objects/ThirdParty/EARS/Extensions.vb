@@ -119,6 +119,8 @@ Namespace Objects.ThirdParty.EARS
 				Else
 					diamondValidation.AddError(String.Format("{0}At least one Export Process Configuration is required.", messageBuilder.ToString))
 				End If
+			Else
+				diamondValidation.AddError(String.Format("{0}At least one Export Process Configuration is required.", messageBuilder.ToString))
 			End If
 
 			Return False
@@ -205,7 +207,7 @@ Namespace Objects.ThirdParty.EARS
 					' Example: "d:\Exports\" gives "d:\", matching the form of DriveInfo names
 					' such as "D:\". The upper-case comparison below lets a lower-case letter
 					' match.
-					driveLetter = directory.Substring(0, 3)
+					driveLetter = directory.Substring(0, Math.Min(3, directory.Length))
 				End If
 
 				Dim found As Boolean
@@ -244,6 +246,7 @@ Namespace Objects.ThirdParty.EARS
 					Try
 
 						If Not fileManager.CreateDirectory(directory) Then
+							diamondValidation.AddError(String.Format("{0} - Unable to create the {1} directory '{2}'", messagePrefix, directoryType, directory))
 							Return False
 						End If
 
