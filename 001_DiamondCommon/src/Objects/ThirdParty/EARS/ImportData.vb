@@ -289,17 +289,19 @@ Namespace Objects.ThirdParty.EARS
 		''' <returns>The Display Name.</returns>
 		Public ReadOnly Property DisplayName() As String
 			Get
-				' Parts are appended trimmed and with no separator between them, so "Ann", "B" and
-				' "Lee" give "AnnBLee".
+				' Parts are appended trimmed and separated by a single space, so "Ann", "B" and
+				' "Lee" give "Ann B Lee".
 				Dim builder As New Text.StringBuilder
 				' A whitespace-only part passes the SafeLength test but adds nothing after Trim.
 				If FirstName.SafeLength > 0 Then
 					builder.Append(FirstName.Trim())
 				End If
 				If MiddleName.SafeLength > 0 Then
+					If builder.Length > 0 AndAlso MiddleName.Trim().Length > 0 Then builder.Append(" ")
 					builder.Append(MiddleName.Trim())
 				End If
 				If LastName.SafeLength > 0 Then
+					If builder.Length > 0 AndAlso LastName.Trim().Length > 0 Then builder.Append(" ")
 					builder.Append(LastName.Trim())
 				End If
 				' When no part contributes, the result is an empty string, never Nothing.
