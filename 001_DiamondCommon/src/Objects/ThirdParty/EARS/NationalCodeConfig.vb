@@ -136,7 +136,7 @@ Namespace Objects.ThirdParty.EARS
                 Return Me.m_ApplyPoints
             End Get
             Set(ByVal value As Boolean)
-                SetFieldValue(Of Boolean)(m_ApplyPoints, value, "ApplyPoint")
+                SetFieldValue(Of Boolean)(m_ApplyPoints, value, "ApplyPoints")
             End Set
         End Property
 
