@@ -184,13 +184,18 @@ Public Class EagleEyeTransmissionReason
   End Sub
 
   ''' <summary>
-  ''' Omitted members arrive as Nothing. Only the three handled fields are reset to empty here.
+  ''' Omitted members arrive as Nothing. All string fields are reset to empty here.
   ''' </summary>
   <OnDeserialized()>
   Friend Sub OnDeserializedMethod(ByVal context As StreamingContext)
     If (m_CodeType Is Nothing) Then m_CodeType = String.Empty
     If (m_Code Is Nothing) Then m_Code = String.Empty
     If (m_Relativity Is Nothing) Then m_Relativity = String.Empty
+    If (m_RawScore Is Nothing) Then m_RawScore = String.Empty
+    If (m_ScoreInfluence Is Nothing) Then m_ScoreInfluence = String.Empty
+    If (m_ReasonRank Is Nothing) Then m_ReasonRank = String.Empty
+    If (m_ElementValue Is Nothing) Then m_ElementValue = String.Empty
+    If (m_ElementName Is Nothing) Then m_ElementName = String.Empty
   End Sub
 #End Region
 
