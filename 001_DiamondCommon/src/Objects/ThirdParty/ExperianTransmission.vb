@@ -71,7 +71,7 @@ Namespace Objects.ThirdParty
                 Return m_ExperianTransmissionId
             End Get
             Set(value As IdValue)
-                SetFieldValue(Of IdValue)(m_ExperianTransmissionId, value, "ExperianTranmissionId", True)
+                SetFieldValue(Of IdValue)(m_ExperianTransmissionId, value, "ExperianTransmissionId", True)
             End Set
         End Property
 
