@@ -137,4 +137,42 @@ Public Class ClaimsTests
         Assert.Equal(CShort(2), item.AttachmentTypeCategoryId)
         Assert.True(item.IsPrivate)
     End Sub
+
+    ' A payee whose levies, W9 notices and digital payments were never read still writes and reads back.
+    <Fact>
+    Public Sub NewPayeeRoundTripsWithoutReadingItsLists()
+        Dim payee As New Payee.Payee With {.ClaimPayeeSubTypeId = 3}
+        Dim copy = InsObject.FromDataContract(Of Payee.Payee)(payee.ToDataContractXML())
+        Assert.Equal(3, copy.ClaimPayeeSubTypeId)
+        Assert.Empty(copy.Levies)
+    End Sub
+
+    ' A reconciled check keeps its flag next to its reconciled date.
+    <Fact>
+    Public Sub CheckInfoKeepsReconciledFlag()
+        Dim check As New LegacyCheckInfo With {.Reconciled = True, .ReconciledDate = #2024-03-01#}
+        Dim copy = MessagesTests.RoundTrip(check)
+        Assert.True(copy.Reconciled)
+        Assert.Equal(#2024-03-01#, copy.ReconciledDate)
+    End Sub
+
+    ' A dashboard template keeps its control links on the wire.
+    <Fact>
+    Public Sub DashboardTemplateKeepsControlLinks()
+        Dim template As New Dashboard.Template With {.ClaimsDashboardTemplateId = 4, .Description = "Desk"}
+        template.TemplateControlLinks.Add(New Dashboard.TemplateControlLink With {.ClaimsDashboardTemplateId = 4, .ReportId = 9})
+        Dim copy = InsObject.FromDataContract(Of Dashboard.Template)(template.ToDataContractXML())
+        Assert.Equal(9, copy.TemplateControlLinks.Single().ReportId)
+    End Sub
+
+    ' A loss notice third party gives the same policy keys through the policy-object interface.
+    <Fact>
+    Public Sub LossNoticeThirdPartyPolicyKeysThroughInterface()
+        Dim party As New LossNotice.ThirdParty With {.PolicyId = 12, .PolicyImageNum = 2}
+        Dim policyObject = DirectCast(party, Interfaces.IInsPolicyObject)
+        Assert.Equal(12, policyObject.PolicyId)
+        Assert.Equal(2, policyObject.PolicyImageNum)
+        policyObject.PolicyImageNum = 3
+        Assert.Equal(3, party.PolicyImageNum)
+    End Sub
 End Class
