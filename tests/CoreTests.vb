@@ -279,4 +279,42 @@ Public Class CoreTests
         Assert.Equal(2, Address.GetCountryIdFromStateId(CType(70, Enums.State)))
     End Sub
 
+    ' Mends: an error log keeps its text plain once serialized, and a receiver looks up the
+    ' description that the sender never read.
+    <Fact>
+    Public Sub ErrorLogTextSurvivesSerialization()
+        Dim log As New ErrorLog With {.Description = "Disk full", .ErrorCategory = Enums.ErrorLog.ErrorCategory.Rating}
+        Dim back = InsObject.FromDataContract(Of ErrorLog)(log.ToDataContractXML())
+        Assert.Equal("Disk full", log.Description)
+        Assert.Equal("Disk full", InsObject.FromDataContract(Of ErrorLog)(log.ToDataContractXML()).Description)
+        Assert.Equal("Disk full", back.Description)
+        Assert.NotEqual(String.Empty, back.ErrorCategoryDescription)
+        Assert.Equal(back.ErrorCategoryDescription, log.ErrorCategoryDescription)
+    End Sub
+
+    ' Mend: DisplayNumber's own text sets the number back without a trailing space.
+    <Fact>
+    Public Sub PhoneDisplayNumberRoundTrips()
+        Dim phone As New Phone
+        phone.DisplayNumber = "3175551234 Ext. 22"
+        Assert.Equal("(317)555-1234", phone.Number)
+        phone.DisplayNumber = phone.DisplayNumber
+        Assert.Equal("(317)555-1234 Ext. 22", phone.DisplayNumber)
+    End Sub
+
+    ' Mends: the modifier tables travel in the data contract, and an EFT group keeps its
+    ' single-space date delimiter on both sides.
+    <Fact>
+    Public Sub ModifierTablesAndEftDelimiterRoundTrip()
+        Dim tables As New Objects.Modifiers.ModifierStaticType
+        tables.ModifierGroups.Add(New Objects.Modifiers.ModifierGroup With {.Dscr = "Group A"})
+        Dim backTables = InsObject.FromDataContract(Of Objects.Modifiers.ModifierStaticType)(tables.ToDataContractXML())
+        Assert.Equal("Group A", backTables.ModifierGroups.Single().Dscr)
+
+        Dim group As New Objects.EFT.EftGroup
+        Dim backGroup = InsObject.FromDataContract(Of Objects.EFT.EftGroup)(group.ToDataContractXML())
+        Assert.Equal(" ", group.AppendSystemDateToFilenameDelimiter)
+        Assert.Equal(" ", backGroup.AppendSystemDateToFilenameDelimiter)
+    End Sub
+
 End Class
