@@ -201,6 +201,54 @@ Public Class PolicyTests
         Assert.Single(validation.ValidationItems)
     End Sub
 
+    ' Rule: clearing a producer's spouse leaves no spouse behind and does not throw.
+    <Fact>
+    Public Sub ClearingAgencyProducerSpouseLeavesAnEmptySpouse()
+        Dim producer As New AgencyProducer()
+        producer.Spouse = New AgencyProducerSpouse()
+        Assert.Equal(NameAddressSource.AgencyProducerSpouse, producer.Spouse.NameAddressSourceId)
+
+        producer.Spouse = Nothing
+
+        Assert.NotNull(producer.Spouse)
+        Assert.False(producer.Spouse.IsChanged)
+    End Sub
+
+    ' Rule: a document marked received reads as received.
+    <Fact>
+    Public Sub PolicyDocumentKeepsTheReceivedFlag()
+        Dim document As New PolicyDocument With {.DocumentReceived = True}
+        Assert.True(document.DocumentReceived)
+        Assert.True(document.IsChanged)
+    End Sub
+
+    ' Rule: a building's address, limit and coverage flag travel under their member names.
+    <Fact>
+    Public Sub LocationBuildingRoundTripsThroughDataContract()
+        Dim building As New LocationBuilding With {.BuildingDisplayNum = 2, .Address = "1 Main St", .Limit = 5000, .HasCoverage = True}
+        Dim xml As String = building.ToDataContractXML()
+
+        Assert.Contains("<Address", xml)
+        Assert.DoesNotContain("m_Address", xml)
+        Dim back As LocationBuilding = InsObject.FromDataContract(Of LocationBuilding)(xml)
+        Assert.Equal(2, back.BuildingDisplayNum)
+        Assert.Equal("1 Main St", back.Address)
+        Assert.Equal(5000, back.Limit)
+        Assert.True(back.HasCoverage)
+    End Sub
+
+    ' Rule: one-letter directories are checked as drives, reported, and do not throw.
+    <Fact>
+    Public Sub SR2226OneLetterDirectoryIsReportedAsAnInvalidDrive()
+        Dim configuration As New SRAccount.AccountConfiguration With {.ExportDirectory = "Q", .ImportDirectory = "R",
+            .ImportFileName = "in.txt", .RejectedFileName = "out.txt", .ImportFormatTypeId = 1}
+        Dim validation As New DiamondValidation
+
+        Assert.False(SRRules.Validate(configuration, PolicyAction.Submit, validation))
+        Assert.Contains(Messages(validation), Function(m) m.Contains("Invalid drive letter") AndAlso m.Contains("export directory"))
+        Assert.Contains(Messages(validation), Function(m) m.Contains("Invalid drive letter") AndAlso m.Contains("import directory"))
+    End Sub
+
     ' Rule: a group that names itself as parent is a root and is nobody's child.
     <Fact>
     Public Sub SelfParentedAgencyGroupIsARoot()
