@@ -213,4 +213,57 @@ Public Class DomainTests
         Assert.Equal("", parameter.Value)
     End Sub
 
+    ' Clearing the payer of a queued payment clears its id too.
+    <Fact>
+    Public Sub PayQueueNameAndAddressCanBeCleared()
+        Dim queue As New Accounting.PayQueue()
+        queue.Name = New Name()
+        queue.Address = New Address()
+
+        queue.Name = Nothing
+        queue.Address = Nothing
+
+        Assert.Null(queue.Name)
+        Assert.Equal(0, queue.NameId)
+        Assert.Null(queue.Address)
+        Assert.Equal(0, queue.AddressId)
+    End Sub
+
+    ' A child descriptor takes a value of a type derived from the child's type.
+    <Fact>
+    Public Sub ChildSetValueTakesADerivedChild()
+        Dim queue As New Accounting.PayQueue()
+        Dim entity As New ThirdParty.IIX.MVR.Entity()
+
+        queue.Children.Single(Function(c) c.PropertyName = "Name").SetValue(queue, entity)
+
+        Assert.Same(entity, queue.Name)
+    End Sub
+
+    ' An e-mail whose address was cleared reads as empty.
+    <Fact>
+    Public Sub EmailWithClearedAddressIsEmpty()
+        Dim email As New ContactManagement.Email()
+        email.Address = "someone@example.com"
+        Assert.False(email.IsEmpty)
+
+        email.Address = Nothing
+
+        Assert.True(email.IsEmpty)
+    End Sub
+
+    ' The text DisplayNumber shows can be assigned back without changing the number.
+    <Fact>
+    Public Sub PhoneDisplayNumberWithExtensionRoundTrips()
+        Dim phone As New ContactManagement.Phone()
+        phone.Number = "5551234567"
+        phone.Extension = 12
+        Assert.Equal("(555)123-4567 Ext. 12", phone.DisplayNumber)
+
+        phone.DisplayNumber = phone.DisplayNumber
+
+        Assert.Equal("(555)123-4567", phone.Number)
+        Assert.Equal(12, phone.Extension)
+    End Sub
+
 End Class
