@@ -43,6 +43,20 @@ Public Class ProductExtensibilityTests
         Assert.Contains("-> @(5): 'Return Undefined.Value'", ex.Message)
     End Sub
 
+    ' A property body whose first word starts with the letters of its Get or Set keyword keeps that word.
+    <Fact>
+    Public Sub APropertyBodyStartingWithItsKeywordLettersCompiles()
+        Dim pe = Definition("SettingExtension", GreetMethod)
+        pe.Containers(0).Members.Add(New ProductExtensionMember With {.Name = "Setting", .Modifiers = "Private", .DataType = "String"})
+        pe.Containers(0).Members.Add(New ProductExtensionMember With {
+            .Name = "Value", .Modifiers = "Public Property", .DataType = "String",
+            .GetMethodContent = "Return Setting", .SetMethodContent = "Setting = value"})
+        Dim t As Type = pe.Compile().Assembly.GetTypes().Single(Function(x) x.Name = "Greeter")
+        Dim greeter = Activator.CreateInstance(t)
+        t.GetProperty("Value").SetValue(greeter, "kept")
+        Assert.Equal("kept", t.GetProperty("Value").GetValue(greeter))
+    End Sub
+
     <Fact>
     Public Sub LoadByNameCompilesTheDefinitionTheUtilityAssemblyHandsOn()
         ' The stand-in reads "<name>.xml" from the folder in the test configuration's appSettings.

@@ -113,6 +113,33 @@ Public Class ThirdPartyTests
         Assert.Equal(999, lines(2).Length)
     End Sub
 
+    ' J21: a PR01 record without coverages is 469 characters wide, with the form number at 321-324.
+    <Fact>
+    Public Sub CurrentCarrierPR01_KeepsTheFormNumberInItsColumns()
+        Dim line = New CurrentCarrierPR01 With {.PolicyNumber = "HO-1", .FormNumber = "HO3"}.ToString()
+        Assert.Equal(469, line.TrimEnd(ChrW(13), ChrW(10)).Length)
+        Assert.Equal("HO3 ", line.Substring(320, 4))
+    End Sub
+
+    ' J21: a Corvel export keeps its segment records through the data contract.
+    <Fact>
+    Public Sub CorvelExport_SegmentRecordsSurviveDataContractRoundTrip()
+        Dim export As New CorvelExport()
+        export.ClaimSegment.Add(New CorvelExportFileClaimRecord With {.Field01 = "C1"})
+        export.PatientSegment.Add(New CorvelExportFilePatientRecord With {.Field01 = "P1"})
+        Dim back = MessagesTests.RoundTrip(export)
+        Assert.Equal("C1", back.ClaimSegment.Single().Field01)
+        Assert.Equal("P1", back.PatientSegment.Single().Field01)
+    End Sub
+
+    ' J21: a Corvel export file buffer of blanks is sent as it is and kept on the sender.
+    <Fact>
+    Public Sub CorvelExportFile_BlankBufferSurvivesDataContractRoundTrip()
+        Dim file As New CorvelExportFile With {.Buffer = "    "}
+        Assert.Equal("    ", MessagesTests.RoundTrip(file).Buffer)
+        Assert.Equal("    ", file.Buffer)
+    End Sub
+
     ' J21: an experience modification file is recognised by its header and its rating records parsed.
     <Fact>
     Public Sub ExperienceModificationFile_ReadsRatingRecordFromFile()
