@@ -45,7 +45,7 @@ Public Class ProductExtensibilityTests
 
     ' A property body whose first word starts with the letters of its Get or Set keyword keeps that word.
     <Fact>
-    Public Sub APropertyBodyStartingWithItsKeywordLettersCompiles()
+    Public Sub APropertyBodyStartingWithItsKeywordLettersKeepsThatWord()
         Dim pe = Definition("SettingExtension", GreetMethod)
         pe.Containers(0).Members.Add(New ProductExtensionMember With {.Name = "Setting", .Modifiers = "Private", .DataType = "String"})
         pe.Containers(0).Members.Add(New ProductExtensionMember With {
