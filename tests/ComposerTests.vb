@@ -171,6 +171,22 @@ Public Class ComposerTests
         Assert.Equal(CInt(Diamond.Common.Enums.StatusCode.Deleted), CInt(row("statuscode_id")))
     End Sub
 
+    <Fact>
+    Public Sub AddNewRowWithTypeIdWritesTheTypeId()
+        Dim types As New CodeTypes()
+        Dim row As DataRow = types.AddNewRow(2, 9, False, 12)
+        Assert.Equal("12", row("type_code"))
+    End Sub
+
+    <Fact>
+    Public Sub CheckInKeepsItsCommentsOverTheWire()
+        Dim sent As New CheckIn("Merged", "Fixed the rates", New List(Of ComponentCanMergeToVersion))
+        Dim received As CheckIn = MessagesTests.RoundTrip(sent)
+        Assert.Equal("Merged", received.AutomaticComment)
+        Assert.Equal("Fixed the rates", received.UserComment)
+        Assert.NotNull(received.ProductTypeVersionsToMergeUp)
+    End Sub
+
     Private Shared Function LevelThreeLog() As PolicyRuleLog
         Dim message As New RuleLogMessage() With {.Message = "Too many drivers", .RiskKeys = New List(Of RuleLogMessageRiskKey)}
         message.RiskKeys.Add(New RuleLogMessageRiskKey() With {.RuleLogMessageRiskKeyNumber = 1, .TypeName = "Driver", .UnitNumber = "1", .Message = "first"})

@@ -317,4 +317,28 @@ Public Class CoreTests
         Assert.Equal(" ", backGroup.AppendSystemDateToFilenameDelimiter)
     End Sub
 
+#Region "Contract enums and entity copies"
+
+    <Fact>
+    Public Sub ContractEnumsRoundTripTheirOwnMember()
+        Assert.Equal(Enums.Interface.InterfaceSettingOption.DMVDataIndicator_Test, MessagesTests.RoundTrip(Enums.Interface.InterfaceSettingOption.DMVDataIndicator_Test))
+        Assert.Equal(Enums.Security.UserMFASecurityCodeDeliveryType.Text, MessagesTests.RoundTrip(Enums.Security.UserMFASecurityCodeDeliveryType.Text))
+        Assert.Equal(Enums.Inspection.MIBOrderStatus.Ordered, MessagesTests.RoundTrip(Enums.Inspection.MIBOrderStatus.Ordered))
+    End Sub
+
+    <Fact>
+    Public Sub CopyToFillsTheNameOfAnEntityThatHasNone()
+        Dim source As New Entity()
+        source.Name.FirstName = "Ann"
+        source.Name.LastName = "Lee"
+        Dim destination As New Administration.Employee()
+
+        source.CopyTo(destination, 4, 2, Enums.NameAddressSource.Policyholder2)
+
+        Assert.Equal("Ann", destination.Name.FirstName)
+        Assert.Equal("Lee", destination.Name.LastName)
+    End Sub
+
+#End Region
+
 End Class
