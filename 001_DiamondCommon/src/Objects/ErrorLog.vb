@@ -521,25 +521,9 @@ Namespace Objects
         ''' </summary>
         <OnSerialized()> _
         Friend Sub OnSerializedMethod(ByVal context As StreamingContext)
-            '' Reset strings to String.Empty if they are null, otherwise decode them from base64
-            If m_ModuleName Is Nothing Then m_ModuleName = String.Empty Else m_ModuleName = Encoding.UTF8.GetString(Convert.FromBase64String(m_ModuleName))
-            If m_FunctionName Is Nothing Then m_FunctionName = String.Empty Else m_FunctionName = Encoding.UTF8.GetString(Convert.FromBase64String(m_FunctionName))
-            If m_Description Is Nothing Then m_Description = String.Empty Else m_Description = Encoding.UTF8.GetString(Convert.FromBase64String(m_Description))
-            If m_MachineName Is Nothing Then m_MachineName = String.Empty Else m_MachineName = Encoding.UTF8.GetString(Convert.FromBase64String(m_MachineName))
-            If m_Source Is Nothing Then m_Source = String.Empty Else m_Source = Encoding.UTF8.GetString(Convert.FromBase64String(m_Source))
-            If m_ComponentName Is Nothing Then m_ComponentName = String.Empty Else m_ComponentName = Encoding.UTF8.GetString(Convert.FromBase64String(m_ComponentName))
-            If m_DebugInfo Is Nothing Then m_DebugInfo = String.Empty Else m_DebugInfo = Encoding.UTF8.GetString(Convert.FromBase64String(m_DebugInfo))
-            If m_ErrorCategoryDescription IsNot Nothing Then m_ErrorCategoryDescription = Encoding.UTF8.GetString(Convert.FromBase64String(m_ErrorCategoryDescription))
-            If m_ErrorSeverityDescription IsNot Nothing Then m_ErrorSeverityDescription = Encoding.UTF8.GetString(Convert.FromBase64String(m_ErrorSeverityDescription))
-            If m_ErrorTypeDescription IsNot Nothing Then m_ErrorTypeDescription = Encoding.UTF8.GetString(Convert.FromBase64String(m_ErrorTypeDescription))
-            If m_SubsystemName Is Nothing Then m_SubsystemName = String.Empty Else m_SubsystemName = Encoding.UTF8.GetString(Convert.FromBase64String(m_SubsystemName))
-            If m_UserName Is Nothing Then m_UserName = String.Empty Else m_UserName = Encoding.UTF8.GetString(Convert.FromBase64String(m_UserName))
-            If m_Version Is Nothing Then m_Version = String.Empty Else m_Version = Encoding.UTF8.GetString(Convert.FromBase64String(m_Version))
-            If m_CurrentSelectedWorkflowTabPath Is Nothing Then m_CurrentSelectedWorkflowTabPath = String.Empty Else m_CurrentSelectedWorkflowTabPath = Encoding.UTF8.GetString(Convert.FromBase64String(m_CurrentSelectedWorkflowTabPath))
-            If m_CurrentControlName Is Nothing Then m_CurrentControlName = String.Empty Else m_CurrentControlName = Encoding.UTF8.GetString(Convert.FromBase64String(m_CurrentControlName))
-            If m_LastAccessedUserControlForViewState Is Nothing Then m_LastAccessedUserControlForViewState = String.Empty Else m_LastAccessedUserControlForViewState = Encoding.UTF8.GetString(Convert.FromBase64String(m_LastAccessedUserControlForViewState))
-            If m_WorkflowValidations Is Nothing Then m_WorkflowValidations = String.Empty Else m_WorkflowValidations = Encoding.UTF8.GetString(Convert.FromBase64String(m_WorkflowValidations))
-
+            ' The sender's copy is put back the way the receiver reads it, so both sides see
+            ' the same plain text.
+            OnDeserializedMethod(context)
         End Sub
 
         ''' <summary>
