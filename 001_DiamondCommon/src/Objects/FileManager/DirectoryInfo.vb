@@ -44,7 +44,7 @@ Namespace Objects.FileManager
 				' Plain, case-sensitive string comparison. The base constructor ends the root path
 				' with a separator, so a full name must carry the same trailing separator to count
 				' as the root.
-				Return Me.RootDirectoryPath?.Replace("/"c, "\"c) = Me.FullName
+				Return Me.ComparableRootDirectoryPath = Me.FullName
 			End Get
 		End Property
 

@@ -67,7 +67,7 @@ Namespace Objects.FileManager
 				Else
 					' Removes "\Name" from the relative path. For example, "a\b\report.pdf" with
 					' the name "report.pdf" gives "a\b".
-					Return If(Me.RelativePath.EndsWith(String.Format("\{0}", Me.Name), StringComparison.Ordinal), Me.RelativePath.Substring(0, Me.RelativePath.Length - String.Format("\{0}", Me.Name).Length), Me.RelativePath)
+					Return WithoutName(Me.RelativePath)
 				End If
 			End Get
 		End Property
@@ -76,9 +76,18 @@ Namespace Objects.FileManager
 			Get
 				' For example, "C:\Files\a\report.pdf" with the name "report.pdf" gives
 				' "C:\Files\a".
-				Return If(Me.FullName.EndsWith(String.Format("\{0}", Me.Name), StringComparison.Ordinal), Me.FullName.Substring(0, Me.FullName.Length - String.Format("\{0}", Me.Name).Length), Me.FullName)
+				Return WithoutName(Me.FullName)
 			End Get
 		End Property
+
+		''' <summary>
+		''' Cuts a trailing "\Name" off the path; a path that does not end with it is returned as
+		''' it is.
+		''' </summary>
+		Private Function WithoutName(path As String) As String
+			Dim suffix As String = String.Format("\{0}", Me.Name)
+			Return If(path.EndsWith(suffix, StringComparison.Ordinal), path.Substring(0, path.Length - suffix.Length), path)
+		End Function
 
         ''' <value> value of type System.Int32. </value>
         Public Property FileInfoId() As Integer

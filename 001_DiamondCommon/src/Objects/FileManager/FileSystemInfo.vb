@@ -29,6 +29,16 @@ Namespace Objects.FileManager
         Protected Property RootDirectoryPath As String
 
         ''' <summary>
+        ''' The root with "/" turned into "\", as the constructor does for the full name, so it
+        ''' can be compared with FullName. The root itself keeps the form it was given in.
+        ''' </summary>
+        Protected ReadOnly Property ComparableRootDirectoryPath As String
+            Get
+                Return Me.RootDirectoryPath?.Replace("/"c, "\"c)
+            End Get
+        End Property
+
+        ''' <summary>
         ''' Returned by RelativePath for the root itself, and accepted by the indexer to mean the
         ''' root.
         ''' </summary>
@@ -89,12 +99,12 @@ Namespace Objects.FileManager
 
         Public ReadOnly Property RelativePath As String
             Get
-                If Me.RootDirectoryPath?.Replace("/"c, "\"c) = Me.FullName Then
+                If Me.ComparableRootDirectoryPath = Me.FullName Then
                     Return RootDirectoryRelativePath
                 Else
                     ' Case-sensitive removal of the root prefix. For example, root "C:\Files\" and
                     ' full name "C:\Files\a\b.txt" give "a\b.txt".
-                    Return Me.FullName.Replace(Me.RootDirectoryPath.Replace("/"c, "\"c), String.Empty)
+                    Return Me.FullName.Replace(Me.ComparableRootDirectoryPath, String.Empty)
                 End If
             End Get
         End Property
