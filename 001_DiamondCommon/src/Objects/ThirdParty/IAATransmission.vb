@@ -101,7 +101,7 @@ Namespace Objects.ThirdParty
                 Return m_SalvageAuctionNum
             End Get
             Set(value As Byte)
-                m_SalvageAuctionNum = value
+                SetFieldValue(Of Byte)(m_SalvageAuctionNum, value, "SalvageAuctionNum", True)
             End Set
         End Property
 

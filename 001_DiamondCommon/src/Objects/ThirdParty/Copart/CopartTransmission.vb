@@ -74,7 +74,7 @@ Namespace Objects.ThirdParty.Copart
                 Return m_SalvageAuctionNum
             End Get
             Set(ByVal value As Byte)
-                m_SalvageAuctionNum = value
+                SetFieldValue2(m_SalvageAuctionNum, value)
             End Set
         End Property
 
