@@ -124,7 +124,7 @@ Namespace Objects.ThirdParty.IIX
 				Return m_ApplyPoints
 			End Get
 			Set(value As Boolean)
-				SetFieldValue(Of Boolean)(m_ApplyPoints, value, "ApplyPoint", True)
+				SetFieldValue(Of Boolean)(m_ApplyPoints, value, "ApplyPoints", True)
 			End Set
 		End Property
 
@@ -196,7 +196,7 @@ Namespace Objects.ThirdParty.IIX
 				Return m_ViolationCodeConfigId
 			End Get
 			Set(value As Int32)
-				SetFieldValue(Of Int32)(m_ViolationCodeConfigId, value, "NationalCodeConfigId", True)
+				SetFieldValue(Of Int32)(m_ViolationCodeConfigId, value, "ViolationCodeConfigId", True)
 			End Set
 		End Property
 
