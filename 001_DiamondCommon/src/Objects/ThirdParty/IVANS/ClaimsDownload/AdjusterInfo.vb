@@ -13,22 +13,31 @@ Public Class AdjusterInfo
     ''' ClaimControlId and ClaimAdjusterTypeId are Int32 and take no part in the blank-text handling
     ''' below; only the seven String fields do.
     ''' </summary>
+    <DataMember()>
     <DataField("claimcontrol_id", True)>
     Dim m_ClaimControlId As Int32
+    <DataMember()>
     <DataField("claimadjustertype_id", True)>
     Dim m_ClaimAdjusterTypeId As Int32
+    <DataMember()>
     <DataField("display_name", True)>
     Dim m_AdjusterName As String
+    <DataMember()>
     <DataField("street_name", True)>
     Dim m_AdjusterStreet As String
+    <DataMember()>
     <DataField("city", True)>
     Dim m_AdjusterCity As String
+    <DataMember()>
     <DataField("state", True)>
     Dim m_AdjusterState As String
+    <DataMember()>
     <DataField("zip", True)>
     Dim m_AdjusterZip As String
+    <DataMember()>
     <DataField("business_phone", True)>
     Dim m_AdjusterPhone As String
+    <DataMember()>
     <DataField("fax", True)>
     Dim m_AdjusterFax As String
 

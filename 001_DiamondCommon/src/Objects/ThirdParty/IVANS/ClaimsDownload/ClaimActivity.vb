@@ -11,8 +11,10 @@ Public Class ClaimActivity
     ''' <summary>
     ''' AdjusterInfo and PaymentInfo map this same claimcontrol_id column.
     ''' </summary>
+    <DataMember()>
     <DataField("claimcontrol_id", True)>
     Dim m_ClaimControlId As Int32
+    <DataMember()>
     <DataField("claimactivitycode_id", True)>
     Dim m_ClaimActivityCodeId As Int32
 

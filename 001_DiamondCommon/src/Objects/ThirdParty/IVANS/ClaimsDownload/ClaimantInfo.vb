@@ -12,6 +12,7 @@ Namespace Objects.ThirdParty.IVANS.ClaimsDownload
         ''' Fields here are Private, not Protected as in the other classes, so subclasses must go
         ''' through the properties.
         ''' </summary>
+        <DataMember()>
         <DataField("claimcontrol_id", True)>
         Private m_ClaimControlId As Integer
         Public Property ClaimControlId() As Integer
@@ -24,6 +25,7 @@ Namespace Objects.ThirdParty.IVANS.ClaimsDownload
             End Set
         End Property
 
+        <DataMember()>
         <DataField("claimant_num", True)>
         Private m_ClaimantNum As Integer
         Public Property ClaimantNum() As Integer
@@ -36,6 +38,7 @@ Namespace Objects.ThirdParty.IVANS.ClaimsDownload
             End Set
         End Property
 
+        <DataMember()>
         <DataField("claimanttype_id", True)>
         Private m_ClaimantTypeId As Integer
         Public Property ClaimantTypeId() As Integer
@@ -48,6 +51,7 @@ Namespace Objects.ThirdParty.IVANS.ClaimsDownload
             End Set
         End Property
 
+        <DataMember()>
         <DataField("display_name", True)>
         Private m_ClaimantName As String
         Public Property ClaimantName() As String
@@ -63,6 +67,7 @@ Namespace Objects.ThirdParty.IVANS.ClaimsDownload
 		''' <summary>
 		''' The hooks below do not touch m_ReportedDate; only the name is normalized.
 		''' </summary>
+		<DataMember()>
 		<DataField("reported_date", True)>
 		Private m_ReportedDate As InsDateTime
 		Public Property ReportedDate() As InsDateTime

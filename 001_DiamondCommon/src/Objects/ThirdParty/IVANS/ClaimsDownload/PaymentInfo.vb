@@ -8,19 +8,25 @@ Namespace Objects.ThirdParty.IVANS.ClaimsDownload
 Public Class PaymentInfo
     Inherits InsObject
 
+    <DataMember()>
     <DataField("claimcontrol_id", True)>
     Dim m_ClaimControlId As Int32
+    <DataMember()>
     <DataField("claimant_num", True)>
     Dim m_ClaimantNum As Int32
+    <DataMember()>
     <DataField("claimtransactioncategory_id", True)>
     Dim m_ClaimTransactionCategoryId As Int32
     ''' <summary>
     ''' Decimal, so an amount such as 1250.75 is held exactly; an absent amount is 0, not Nothing.
     ''' </summary>
+    <DataMember()>
     <DataField("amount", True)>
     Dim m_Amount As Decimal
+    <DataMember()>
     <DataField("check_number", True)>
     Dim m_CheckNumber As String
+    <DataMember()>
     <DataField("payment_date", True)>
     Dim m_PaymentDate As InsDateTime
 
