@@ -80,10 +80,11 @@ Namespace Objects.ThirdParty.Metro
     Public Sub New(claimant As Claims.Claimant.Claimant)
       ' The last match is used so that a street containing the city name stays whole. For example,
       ' "12 Oak St Springfield" with City "Springfield" gives 10, and Address1 becomes "12 Oak
-      ' St". If City is not found, -1 makes Remove throw.
-      Dim Loc As Integer = claimant.Address.DisplayAddress.LastIndexOf(claimant.Address.City)
+      ' St". The city is matched without regard to case; if it is not found, the whole display
+      ' address is used, trimmed.
+      Dim Loc As Integer = claimant.Address.DisplayAddress.LastIndexOf(claimant.Address.City, StringComparison.OrdinalIgnoreCase)
 
-      Me.Address1 = claimant.Address.DisplayAddress.Remove(Loc).Trim
+      Me.Address1 = If(Loc >= 0, claimant.Address.DisplayAddress.Remove(Loc), claimant.Address.DisplayAddress).Trim
       Me.City = claimant.Address.City
       Me.DOB = claimant.Name.BirthDate.DateTime
       Me.First = claimant.Name.FirstName

@@ -66,13 +66,13 @@ Namespace Objects.ThirdParty.Metro
     ''' <summary>
     ''' Name and Address must be present. Address1 is DisplayAddress cut before the last match of
     ''' City, so a street sharing the city name survives. For example, "9 Elm Ave Lakeside" with
-    ''' City "Lakeside" cuts at 10 and gives "9 Elm Ave". A City that is not found gives -1 and
-    ''' Remove throws.
+    ''' City "Lakeside" cuts at 10 and gives "9 Elm Ave". The city is matched without regard to
+    ''' case; a City that is not found leaves the whole DisplayAddress, trimmed.
     ''' </summary>
     Public Sub New(claimant As Claims.Claimant.Claimant)
-      Dim Loc As Integer = claimant.Address.DisplayAddress.LastIndexOf(claimant.Address.City)
+      Dim Loc As Integer = claimant.Address.DisplayAddress.LastIndexOf(claimant.Address.City, StringComparison.OrdinalIgnoreCase)
 
-      Me.Address1 = claimant.Address.DisplayAddress.Remove(Loc).Trim
+      Me.Address1 = If(Loc >= 0, claimant.Address.DisplayAddress.Remove(Loc), claimant.Address.DisplayAddress).Trim
       Me.City = claimant.Address.City
       Me.DOB = claimant.Name.BirthDate.DateTime
       Me.First = claimant.Name.FirstName

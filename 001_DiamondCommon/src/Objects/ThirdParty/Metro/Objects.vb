@@ -267,6 +267,7 @@ Namespace Objects.ThirdParty.Metro
             If entity.Address IsNot Nothing Then
                 Me.Address1 = entity.Address.StreetName
                 Me.City = entity.Address.City
+                Me.State = entity.Address.StateAbbreviation
                 Me.Zip = entity.Address.Zip
             End If
             ' Only the first phone is sent. Any others are ignored.
@@ -290,11 +291,11 @@ Namespace Objects.ThirdParty.Metro
             Me.DOB = CDate(claimant.Name.BirthDate)
             ' Address1 is the display address cut off just before the last place the city name
             ' appears, then trimmed. For example, "12 Main St Springfield IL 62701" with City
-            ' "Springfield" gives an index of 11 and Address1 "12 Main St". The display address
-            ' must contain the city text. If it does not, LastIndexOf returns -1 and Remove(-1)
-            ' throws ArgumentOutOfRangeException.
-            Dim CityIndex As Integer = claimant.Address.DisplayAddress.LastIndexOf(claimant.Address.City)
-            Me.Address1 = claimant.Address.DisplayAddress.Remove(CityIndex).Trim()
+            ' "Springfield" gives an index of 11 and Address1 "12 Main St". The city is matched
+            ' without regard to case. If the display address does not contain the city text, the
+            ' whole display address is used, trimmed.
+            Dim CityIndex As Integer = claimant.Address.DisplayAddress.LastIndexOf(claimant.Address.City, StringComparison.OrdinalIgnoreCase)
+            Me.Address1 = If(CityIndex >= 0, claimant.Address.DisplayAddress.Remove(CityIndex), claimant.Address.DisplayAddress).Trim()
             ' Address2 is forced empty, so it is always left out when serializing.
             Me.Address2 = String.Empty
 

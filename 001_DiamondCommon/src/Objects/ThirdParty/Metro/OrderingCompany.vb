@@ -45,8 +45,8 @@ Namespace Objects.ThirdParty.Metro
         End Sub
 
         ''' <summary>
-        ''' Fills name, NAIC, street, city and zip from the entity. State and Address2 are never set
-        ''' here and stay empty. The entity must not be Nothing, since its Name is read straight
+        ''' Fills name, NAIC, street, city, state and zip from the entity. Address2 is never set here
+        ''' and stays empty. The entity must not be Nothing, since its Name is read straight
         ''' away. A Nothing Name or Address just skips that group.
         ''' </summary>
         Sub New(entity As Diamond.Common.Objects.Entity)
@@ -62,6 +62,7 @@ Namespace Objects.ThirdParty.Metro
             If entity.Address IsNot Nothing Then
                 Me.Address1 = entity.Address.StreetName
                 Me.City = entity.Address.City
+                Me.State = entity.Address.StateAbbreviation
                 Me.Zip = entity.Address.Zip
             End If
         End Sub
