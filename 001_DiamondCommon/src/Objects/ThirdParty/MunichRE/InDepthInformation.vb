@@ -10,7 +10,7 @@ Namespace Objects.ThirdParty.MunichRE
     ''' or restored. An empty string is written as-is, and a member missing from the stream comes
     ''' back as Nothing, or as 0 or False for value types.
     ''' </summary>
-    <Serializable(), KnownType(GetType(Image)), KnownType(GetType(DiamondValidation)), KnownType(GetType(Location))>
+    <Serializable(), DataContract(), KnownType(GetType(Image)), KnownType(GetType(DiamondValidation)), KnownType(GetType(Location))>
     Public Class InDepthInformation
         Inherits InsObject
 
