@@ -56,7 +56,7 @@ Namespace Objects.ThirdParty.NRSInspections
                 Return m_LocationInspectionRequests
             End Get
             Set(value As InsCollection(Of LocationInspectionRequest))
-                Me.SetFieldValue(m_LocationInspectionRequests, value, "InspectionLocationRequests", False)
+                Me.SetFieldValue(m_LocationInspectionRequests, value, "LocationInspectionRequests", False)
             End Set
         End Property
 #End Region
