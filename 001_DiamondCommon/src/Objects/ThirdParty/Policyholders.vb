@@ -7,6 +7,7 @@ Namespace Objects.ThirdParty
     ''' DisplayNum needs no handling, because 0 is already the omitted default.
     ''' </summary>
     <Serializable()> _
+    <DataContract()> _
     Public Class Policyholders
         Inherits Entity
 #Region "Constructor"
