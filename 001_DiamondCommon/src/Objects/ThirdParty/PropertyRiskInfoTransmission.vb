@@ -402,7 +402,7 @@ Namespace Objects.ThirdParty
                 Return m_PropertyRiskInfoTransmissionFloodRatingScore
             End Get
             Set(value As InsCollection(Of PropertyRiskInfoTransmissionFloodRatingScore))
-                SetFieldValue(m_PropertyRiskInfoTransmissionFloodRatingScore, value, "m_PropertyRiskInfoTransmissionFloodRatingScore", False)
+                SetFieldValue(m_PropertyRiskInfoTransmissionFloodRatingScore, value, "PropertyRiskInfoTransmissionFloodRatingScore", False)
             End Set
         End Property
 
@@ -438,6 +438,8 @@ Namespace Objects.ThirdParty
                     m_Children.Add(Of PropertyRiskInfoTransmissionFireProtection)("PropertyRiskInfoTransmissionFireProtection", Function(x) x.PropertyRiskInfoTransmissionFireProtection, Sub(x, y) x.PropertyRiskInfoTransmissionFireProtection = y)
                     m_Children.Add(Of InsCollection(Of PropertyRiskInfoTransmissionScore))("PropertyRiskInfoTransmissionScore", Function(x) x.PropertyRiskInfoTransmissionScore, Sub(x, y) x.PropertyRiskInfoTransmissionScore = y)
                     m_Children.Add(Of PropertyRiskInfoTransmissionFloodRequest)("PropertyRiskInfoTransmissionFloodRequest", Function(x) x.PropertyRiskInfoTransmissionFloodRequest, Sub(x, y) x.PropertyRiskInfoTransmissionFloodRequest = y)
+                    m_Children.Add(Of InsCollection(Of PropertyRiskInfoTransmissionFloodRatingScore))("PropertyRiskInfoTransmissionFloodRatingScore", Function(x) x.PropertyRiskInfoTransmissionFloodRatingScore, Sub(x, y) x.PropertyRiskInfoTransmissionFloodRatingScore = y)
+                    m_Children.Add(Of InsCollection(Of PropertyRiskInfoTransmissionMessage))("PropertyRiskInfoTransmissionMessage", Function(x) x.PropertyRiskInfoTransmissionMessage, Sub(x, y) x.PropertyRiskInfoTransmissionMessage = y)
 
                 End If
                 Return m_Children
