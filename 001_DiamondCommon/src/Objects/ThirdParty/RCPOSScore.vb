@@ -332,7 +332,7 @@ Namespace Objects.ThirdParty
         <OnDeserialized>
         Friend Sub OnDeserializedMethod(context As StreamingContext)
             ' The data contract serializer does not run field initializers, so members missing
-            ' from the payload arrive as Nothing. These six are reset to String.Empty.
+            ' from the payload arrive as Nothing. These seven are reset to String.Empty.
             If DirectCast(m_RiskGroup, Object) Is Nothing Then
                 m_RiskGroup = String.Empty
             End If
@@ -355,6 +355,10 @@ Namespace Objects.ThirdParty
 
             If DirectCast(m_ScoreDecileColor, Object) Is Nothing Then
                 m_ScoreDecileColor = String.Empty
+            End If
+
+            If DirectCast(m_RiskGroupMessage, Object) Is Nothing Then
+                m_RiskGroupMessage = String.Empty
             End If
         End Sub
 #End Region
