@@ -170,6 +170,7 @@ Namespace Objects.ThirdParty.ReportObjects.ISOAplusAuto
       If String.IsNullOrWhiteSpace(m_ResponseTime) Then m_ResponseTime = Nothing
       If String.IsNullOrWhiteSpace(m_InsuredName) Then m_InsuredName = Nothing
       If String.IsNullOrWhiteSpace(m_CurrentAddress) Then m_CurrentAddress = Nothing
+      If String.IsNullOrWhiteSpace(m_PossibleMatchesFound) Then m_PossibleMatchesFound = Nothing
     End Sub
 
     ''' <summary>
@@ -187,6 +188,7 @@ Namespace Objects.ThirdParty.ReportObjects.ISOAplusAuto
       If m_ResponseTime Is Nothing Then m_ResponseTime = String.Empty
       If m_InsuredName Is Nothing Then m_InsuredName = String.Empty
       If m_CurrentAddress Is Nothing Then m_CurrentAddress = String.Empty
+      If m_PossibleMatchesFound Is Nothing Then m_PossibleMatchesFound = String.Empty
     End Sub
 
     ''' <summary>
@@ -204,6 +206,7 @@ Namespace Objects.ThirdParty.ReportObjects.ISOAplusAuto
       If m_ResponseTime Is Nothing Then m_ResponseTime = String.Empty
       If m_InsuredName Is Nothing Then m_InsuredName = String.Empty
       If m_CurrentAddress Is Nothing Then m_CurrentAddress = String.Empty
+      If m_PossibleMatchesFound Is Nothing Then m_PossibleMatchesFound = String.Empty
     End Sub
 
 #End Region
