@@ -205,7 +205,7 @@ Namespace Objects.ThirdParty.ReportObjects.VeriskIIXMVR
         End Sub
 
         ''' <summary>
-        ''' Fills the same five fields with String.Empty when the payload omitted them.
+        ''' Fills these fields with String.Empty when the payload omitted them.
         ''' </summary>
         <OnDeserialized()>
         Friend Sub OnDeserializedMethod(ByVal context As StreamingContext)
@@ -213,6 +213,8 @@ Namespace Objects.ThirdParty.ReportObjects.VeriskIIXMVR
             If m_Type Is Nothing Then m_Type = String.Empty
             If m_ViolationDate Is Nothing Then m_ViolationDate = String.Empty
             If m_ConvictionDate Is Nothing Then m_ConvictionDate = String.Empty
+            If m_StateAssignedCode Is Nothing Then m_StateAssignedCode = String.Empty
+            If m_CustomCode Is Nothing Then m_CustomCode = String.Empty
             If m_Detail Is Nothing Then m_Detail = String.Empty
             If m_Points Is Nothing Then m_Points = String.Empty
         End Sub
@@ -368,6 +370,7 @@ Namespace Objects.ThirdParty.ReportObjects.VeriskIIXMVR
         Friend Sub OnDeserializedMethod(ByVal context As StreamingContext)
 
             If m_PolicyNumber Is Nothing Then m_PolicyNumber = String.Empty
+            If m_StateName Is Nothing Then m_StateName = String.Empty
 
         End Sub
 

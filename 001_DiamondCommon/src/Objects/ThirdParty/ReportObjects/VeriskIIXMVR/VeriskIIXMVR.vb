@@ -459,6 +459,18 @@ Namespace Objects.ThirdParty.ReportObjects.VeriskIIXMVR
             If m_Requestor Is Nothing Then
                 m_Requestor = String.Empty
             End If
+            If m_OrderNumber Is Nothing Then
+                m_OrderNumber = String.Empty
+            End If
+            If m_Detail Is Nothing Then
+                m_Detail = String.Empty
+            End If
+            If m_DriverDescription Is Nothing Then
+                m_DriverDescription = String.Empty
+            End If
+            If m_ReportPreparedFor Is Nothing Then
+                m_ReportPreparedFor = String.Empty
+            End If
         End Sub
 
 
