@@ -615,6 +615,7 @@ Namespace Objects.ThirdParty
 			If String.IsNullOrWhiteSpace(m_ReturnedDLN) Then m_ReturnedDLN = Nothing
 			If String.IsNullOrWhiteSpace(m_ReturnedStateCode) Then m_ReturnedStateCode = Nothing
 			If String.IsNullOrWhiteSpace(m_DLStatusCode) Then m_DLStatusCode = Nothing
+			If String.IsNullOrWhiteSpace(m_ResultValidCode) Then m_ResultValidCode = Nothing
 			If String.IsNullOrWhiteSpace(m_ProductIdentifier) Then m_ProductIdentifier = Nothing
 			If String.IsNullOrWhiteSpace(m_OrderedFirstName) Then m_OrderedFirstName = Nothing
 			If String.IsNullOrWhiteSpace(m_OrderedMiddleName) Then m_OrderedMiddleName = Nothing
@@ -640,6 +641,7 @@ Namespace Objects.ThirdParty
 		<OnSerialized()>
 		Friend Sub OnSerializedMethod(ByVal context As StreamingContext)
 			If m_ExportXML Is Nothing Then m_ExportXML = String.Empty
+			If m_ResultValidCode Is Nothing Then m_ResultValidCode = String.Empty
 			If m_ImportXML Is Nothing Then m_ImportXML = String.Empty
 			If m_ReportHtml Is Nothing Then m_ReportHtml = String.Empty
 			If m_IsClearCode Is Nothing Then m_IsClearCode = String.Empty
@@ -678,6 +680,7 @@ Namespace Objects.ThirdParty
 		<OnDeserialized()>
 		Friend Sub OnDeserializedMethod(ByVal context As StreamingContext)
 			If m_ExportXML Is Nothing Then m_ExportXML = String.Empty
+			If m_ResultValidCode Is Nothing Then m_ResultValidCode = String.Empty
 			If m_ImportXML Is Nothing Then m_ImportXML = String.Empty
 			If m_ReportHtml Is Nothing Then m_ReportHtml = String.Empty
 			If m_IsClearCode Is Nothing Then m_IsClearCode = String.Empty
