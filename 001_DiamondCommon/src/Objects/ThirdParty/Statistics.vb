@@ -8,6 +8,7 @@ Namespace Objects.ThirdParty
     ' </summary>
 
     <Serializable()>
+    <DataContract()>
     Public Class Statistics
         Inherits InsObject
 
