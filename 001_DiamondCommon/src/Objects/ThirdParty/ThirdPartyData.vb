@@ -229,7 +229,7 @@ Namespace Objects.ThirdParty
                 Return m_SAQImportedPolicy
             End Get
             Set(ByVal value As SAQImportedPolicy)
-                SetFieldValue(m_SAQImportedPolicy, value, "SAQImportedPolicies", False)
+                SetFieldValue(m_SAQImportedPolicy, value, "SAQImportedPolicy", False)
             End Set
         End Property
         <System.Runtime.Serialization.DataMember(Name:="DHITransmissions", EmitDefaultValue:=False)>
