@@ -208,6 +208,7 @@ Namespace Objects.ThirdParty
         <OnDeserialized()> _
         Friend Sub OnDeserializedMethod(ByVal context As StreamingContext)
             If m_ExportXML Is Nothing Then m_ExportXML = String.Empty
+            If m_ErrorDescription Is Nothing Then m_ErrorDescription = String.Empty
             If m_ImportXML Is Nothing Then m_ImportXML = String.Empty
             If (m_SentDate.IsNothing()) Then m_SentDate.SetToEmpty()
             If (m_ReceivedDate.IsNothing()) Then m_ReceivedDate.SetToEmpty()
