@@ -30,7 +30,7 @@ Public Class TransUnionMismatchLookup
   End Property
 
   <DataField("mismatchalerttype"), DataMember(Name:="MisMatchAlertType", EmitDefaultValue:=False)> _
-  Protected m_MisMatchAlertType As String
+  Protected m_MisMatchAlertType As String = String.Empty
   Public Property MisMatchAlertType As String
     Get
       Return m_MisMatchAlertType
