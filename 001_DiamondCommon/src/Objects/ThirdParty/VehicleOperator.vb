@@ -2,6 +2,7 @@ Imports System.Runtime.Serialization
 
 Namespace Objects.ThirdParty
     <Serializable>
+    <DataContract>
     Public Class VehicleOperator
         Inherits Entity
 
