@@ -610,6 +610,13 @@ Namespace Objects.ThirdParty
 		''' </summary>
 		<OnSerializing()> _
 		Friend Sub OnSerializingMethod(ByVal context As StreamingContext)
+			If m_FinalRevisionsRequestedDate.IsEmpty() Then
+				m_FinalRevisionsRequestedDate.SetToNothing()
+			End If
+
+			If m_FinalRevisionsReceivedDate.IsEmpty() Then
+				m_FinalRevisionsReceivedDate.SetToNothing()
+			End If
 			If m_FinalReportDate.IsEmpty() Then
 				m_FinalReportDate.SetToNothing()
 			End If
@@ -664,6 +671,13 @@ Namespace Objects.ThirdParty
 		''' </summary>
 		<OnSerialized()> _
 		Friend Sub OnSerializedMethod(ByVal context As StreamingContext)
+			If m_FinalRevisionsRequestedDate.IsEmpty() Then
+				m_FinalRevisionsRequestedDate.SetToNothing()
+			End If
+
+			If m_FinalRevisionsReceivedDate.IsEmpty() Then
+				m_FinalRevisionsReceivedDate.SetToNothing()
+			End If
 			If m_FinalReportDate.IsEmpty() Then
 				m_FinalReportDate.SetToNothing()
 			End If
@@ -716,6 +730,13 @@ Namespace Objects.ThirdParty
 		''' </summary>
 		<OnDeserialized()> _
 		Friend Sub OnDeserializedMethod(ByVal context As StreamingContext)
+			If m_FinalRevisionsRequestedDate.IsEmpty() Then
+				m_FinalRevisionsRequestedDate.SetToNothing()
+			End If
+
+			If m_FinalRevisionsReceivedDate.IsEmpty() Then
+				m_FinalRevisionsReceivedDate.SetToNothing()
+			End If
 			If m_FinalReportDate.IsEmpty() Then
 				m_FinalReportDate.SetToNothing()
 			End If
