@@ -71,8 +71,8 @@ Namespace Objects.ThirdParty
 				Return m_TransactionIdentifier
 			End Get
 
-			Set
-				m_TransactionIdentifier = Value
+			Set(value As String)
+				SetFieldValue(m_TransactionIdentifier, value, "TransactionIdentifier", True)
 			End Set
 		End Property
 
