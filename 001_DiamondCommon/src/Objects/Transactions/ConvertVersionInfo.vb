@@ -163,6 +163,7 @@ Namespace Objects.Transactions
 			m_NewVersionId = newVersionId
 			m_VersionType = versionType
 			m_UnitNum = unitNum
+			m_NewVersionUsedRenewalDates = Convert.ToInt32(newVersionUsedRenewalDates)
 		End Sub
 
 		Public Property OldVersionId() As Integer
