@@ -10,7 +10,7 @@ Namespace Objects
         ''' <summary>
         ''' Represents the conncurrent dictionary that the values are stored in.
         ''' </summary>
-        Private Shared ReadOnly Cache As New ConcurrentDictionary(Of T, V)
+        Private ReadOnly Cache As New ConcurrentDictionary(Of T, V)
 
         ''' <summary>
         ''' Represents the function that can be used to get the value based on the thread safe dictionary.
@@ -22,9 +22,8 @@ Namespace Objects
         ''' </summary>
         ''' <param name="valueFactory">The value factory used to build values based on keys.</param>
         Public Sub New(valueFactory As Func(Of T, V))
-            ' Cache is Shared per closed generic type, so every TypeCache with the same T and V
-            ' shares one dictionary. An entry made by one instance's factory is returned to all of
-            ' them, and entries are never removed.
+            ' Cache belongs to each instance, so an entry made by one instance's factory is
+            ' returned only by that instance. Entries are never removed.
             Me.ValueFactory = valueFactory
         End Sub
 
