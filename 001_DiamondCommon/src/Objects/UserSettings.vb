@@ -6,7 +6,7 @@ Namespace Objects
    ''' Saved-search settings for a user. DebuggerStepThrough makes the debugger step over these
    ''' members.
    ''' </summary>
-   <Serializable(), DebuggerStepThrough()> _
+   <Serializable(), DataContract(), DebuggerStepThrough()> _
    Public Class UserSettings
 
       ''' <summary>
