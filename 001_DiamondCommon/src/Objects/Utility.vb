@@ -342,11 +342,12 @@ Namespace Objects
         End Function
 
         Public Sub SetCountries(countryData As System.Data.DataTable)
-            ' Any exception from CountryData is discarded, so a caller cannot tell whether the
-            ' data was taken. SetStates does the same.
+            ' Any exception from CountryData is passed on to the caller. SetStates does the
+            ' same.
             Try
                 Global.Diamond.Common.Objects.CountryData.SetCountries(countryData)
             Catch ex As Exception
+                Throw
             End Try
         End Sub
 
@@ -354,6 +355,7 @@ Namespace Objects
             Try
                 CountryData.SetStates(stateData)
             Catch ex As Exception
+                Throw
             End Try
         End Sub
 
