@@ -285,7 +285,6 @@ Namespace Objects.VehicleInfoLookup
             destination.BodyTypeId = source.BodyTypeId
             ' A Byte of 6 becomes "6", and zero becomes "0" rather than an empty string.
             destination.Cylinders = Convert.ToString(source.Cylinders)
-            destination.CostNew = source.BasePrice
             destination.CurbWeight = source.CurbWeight
             destination.DriveTypeId = source.DriveTypeId
 
