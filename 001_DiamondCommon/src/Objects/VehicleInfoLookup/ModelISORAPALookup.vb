@@ -358,7 +358,7 @@ Namespace Objects.VehicleInfoLookup
         <Attributes.DataField("iso_bi_indicated_symbol_relativity", True)> _
         <System.Runtime.Serialization.DataMember(Name:="IsoBIIndicatedSymbolRelativity", EmitDefaultValue:=False)> _
         Protected m_IsoBIIndicatedSymbolRelativity As Decimal
-        <Attributes.DataField("iso_pd_symbol", True)> _
+        <Attributes.DataField("iso_pd_indicated_symbol", True)> _
         <System.Runtime.Serialization.DataMember(Name:="IsoPDIndicatedSymbol", EmitDefaultValue:=False)> _
         Protected m_IsoPDIndicatedSymbol As String = String.Empty
         <Attributes.DataField("iso_pd_indicated_symbol_relativity", True)> _
