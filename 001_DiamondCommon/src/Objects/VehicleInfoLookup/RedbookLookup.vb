@@ -722,8 +722,8 @@ Public Class RedbookLookup
         destination.CabDesignation = source.CabDesignation
         destination.Description = source.Description
         destination.DriveTrain = source.DriveTrain
-        ' Overwritten further down by EngineTypeDescription. Only the last assignment to Engine
-        ' takes effect.
+        ' Overwritten further down by EngineTypeDescription when that is not empty. Only the last
+        ' assignment to Engine takes effect.
         destination.Engine = source.EngineInfo
         destination.EngineCubicInch = source.EngineCubicInch
         destination.EngineSize = source.EngineSize
@@ -773,12 +773,17 @@ Public Class RedbookLookup
         destination.TransmissionManufacturer = source.TransmissionInfo
         destination.FrontAxleModel = source.FrontAxleModel
         destination.FrontAxleManufacturer = source.FrontAxleManufacturer
-        destination.EngineManufacturer = source.EngineInfo
-        ' This runs after the Engine assignment from EngineInfo near the top of the method, so
-        ' Engine always ends up holding EngineTypeDescription, and EngineInfo is kept only in
-        ' EngineManufacturer. Keep the two Engine assignments in this order, because only the
-        ' later one survives.
-        destination.Engine = source.EngineTypeDescription
+        ' This runs after the Engine assignment from EngineInfo near the top of the method. A
+        ' zero-length EngineTypeDescription keeps EngineInfo in Engine and clears
+        ' EngineManufacturer. Otherwise Engine ends up holding EngineTypeDescription, and
+        ' EngineInfo is kept only in EngineManufacturer. Keep the two Engine assignments in this
+        ' order, because only the later one survives.
+        If (Extensions.SafeLength(source.EngineTypeDescription) = 0) Then
+            destination.EngineManufacturer = String.Empty
+        Else
+            destination.EngineManufacturer = source.EngineInfo
+            destination.Engine = source.EngineTypeDescription
+        End If
         destination.SetIsNewValue(source.IsNew)
     End Sub
 
