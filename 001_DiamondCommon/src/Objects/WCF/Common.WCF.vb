@@ -308,6 +308,7 @@ Namespace Objects.WCF
 			If ValueExists("max_depth", row) Then MaxDepth = DirectCast(row.Item("max_depth"), Integer)
 			If ValueExists("max_name_table_char_count", row) Then MaxNameTableCharCount = DirectCast(row.Item("max_name_table_char_count"), Integer)
 			If ValueExists("max_string_content_length", row) Then MaxStringContentLength = DirectCast(row.Item("max_string_content_length"), Integer)
+			If ValueExists("max_bytes_per_read", row) Then MaxBytesPerRead = DirectCast(row.Item("max_bytes_per_read"), Integer)
 		End Sub
 
 		Private Function ValueExists(name As String, row As DataRow) As Boolean
