@@ -462,7 +462,7 @@ Public Class AgencyViewConfig
         End Set
     End Property
 
-    <System.ComponentModel.DefaultValue(True)>
+    <System.ComponentModel.DefaultValue(False)>
     Public Property ShowTransactionDates As Boolean
         Get
             Return m_ShowTransactionDates
@@ -829,8 +829,10 @@ Public Class AgencyViewConfig
 
                 componentChanges.AddRange(headerChanges)
             End If
+        End If
 
-            ' Footer
+        ' Footer
+        If Not Me.AgencyViewBottomConfig Is Nothing Then
             Dim footerChanges As List(Of ComponentChanges) = Me.AgencyViewBottomConfig.Compare(otherAgencyViewConfig.AgencyViewBottomConfig)
             If footerChanges.SafeCount > 0 Then
                 Ralrolor.RuleEngine.Common.Common.AddComponentChangesToList(componentChanges, "Agency view bottom config changes:", "Header", "Changed", 0, Nothing, 0)
