@@ -226,6 +226,7 @@ Namespace Objects.Web.LoginControl
                 Next
                 changes(changes.Count - 1) = "and " & changes(changes.Count - 1) & "."
             ElseIf changes.Count = 3 Then
+                changes(1) = changes(1) & " "
                 changes(2) = "and " & changes(2) & "."
             ElseIf changes.Count = 2 Then
                 changes(1) = changes(1) & "."
