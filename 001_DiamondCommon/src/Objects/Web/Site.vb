@@ -443,7 +443,7 @@ Namespace Objects.Web
                 Next
                 changes(changes.Count - 1) = "and " + changes(changes.Count - 1) + "."
             ElseIf changes.Count = 3 Then
-                changes(2) = "and " + changes(2) + "."
+                changes(2) = " and " + changes(2) + "."
             ElseIf changes.Count = 2 Then
                 changes(1) = changes(1) + "."
             End If
