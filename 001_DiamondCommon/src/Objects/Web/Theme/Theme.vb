@@ -176,7 +176,7 @@ Namespace Objects.Web.Theme
                 If Not newTheme.ButtonStyle = Me.ButtonStyle Then
                     changes.Add("the buttons now look like the buttons from the " + newTheme.ButtonStyle + " family of buttons.")
                 End If
-                If Not newTheme.Logo Is Me.Logo Then
+                If Not (newTheme.Logo Is Me.Logo OrElse (newTheme.Logo IsNot Nothing AndAlso Me.Logo IsNot Nothing AndAlso newTheme.Logo.SequenceEqual(Me.Logo))) Then
                     changes.Add("the logo has changed")
                 End If
                 If Not newTheme.SpecialControl = Me.SpecialControl Then
@@ -209,7 +209,7 @@ Namespace Objects.Web.Theme
                 Next
                 changes(changes.Count - 1) = "and " + changes(changes.Count - 1) + "."
             ElseIf changes.Count = 3 Then
-                changes(2) = "and " + changes(2) + "."
+                changes(2) = " and " + changes(2) + "."
             ElseIf changes.Count = 2 Then
                 changes(1) = changes(1) + "."
             End If
