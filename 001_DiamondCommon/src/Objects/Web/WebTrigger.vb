@@ -179,6 +179,7 @@ Namespace Objects.Web
 
             Me.ExcludeForAgencyGroups = Convert.ToString(xElement.@ExcludeForAgencyGroups)
 
+            Me.Attributes = New WebAttributeDictionary
             Me.Attributes.Load(xElement, Nothing)
 
             ' The field alias is whichever loaded attribute is not in ExcludedWebAttributes. If
@@ -841,17 +842,17 @@ Namespace Objects.Web
             Me.Attributes.SetAttributeValue("TotalAveragePolicyPoints", Me.TotalAveragePolicyPoints.ToString, False, False, 1)
             Me.Attributes.SetAttributeValue("NameAddressSourceIds", Me.NameAddressSourceIds, False, False, 1)
             Me.Attributes.SetAttributeValue("SambaSafetyViolationHistoryPeriodTypeId", Me.SambaSafetyViolationHistoryPeriodTypeId.ToString, False, False, 1)
-            ' These ToString calls need SystemSettingParentPath, SystemSettingValueName,
+            ' The XElement constructor leaves SystemSettingParentPath, SystemSettingValueName,
             ' AuthorityGroup, AuthorityName, ExcludeForAgencyGroups, InterfaceTypeName and
-            ' WebTabName to be non-Nothing. The XElement constructor leaves them Nothing when
-            ' their attributes are missing.
-            Me.Attributes.SetAttributeValue("SystemSettingParentPath", Me.SystemSettingParentPath.ToString, False, False, 1)
-            Me.Attributes.SetAttributeValue("SystemSettingValueName", Me.SystemSettingValueName.ToString, False, False, 1)
-            Me.Attributes.SetAttributeValue("AuthorityGroup", Me.AuthorityGroup.ToString, False, False, 1)
-            Me.Attributes.SetAttributeValue("AuthorityName", Me.AuthorityName.ToString, False, False, 1)
-            Me.Attributes.SetAttributeValue("ExcludeForAgencyGroups", Me.ExcludeForAgencyGroups.ToString, False, False, 1)
-            Me.Attributes.SetAttributeValue("InterfaceTypeName", Me.InterfaceTypeName.ToString, False, False, 1)
-            Me.Attributes.SetAttributeValue("WebTabName", Me.WebTabName.ToString, False, False, 1)
+            ' WebTabName Nothing when their attributes are missing, so Nothing is written as an
+            ' empty string.
+            Me.Attributes.SetAttributeValue("SystemSettingParentPath", If(Me.SystemSettingParentPath, String.Empty), False, False, 1)
+            Me.Attributes.SetAttributeValue("SystemSettingValueName", If(Me.SystemSettingValueName, String.Empty), False, False, 1)
+            Me.Attributes.SetAttributeValue("AuthorityGroup", If(Me.AuthorityGroup, String.Empty), False, False, 1)
+            Me.Attributes.SetAttributeValue("AuthorityName", If(Me.AuthorityName, String.Empty), False, False, 1)
+            Me.Attributes.SetAttributeValue("ExcludeForAgencyGroups", If(Me.ExcludeForAgencyGroups, String.Empty), False, False, 1)
+            Me.Attributes.SetAttributeValue("InterfaceTypeName", If(Me.InterfaceTypeName, String.Empty), False, False, 1)
+            Me.Attributes.SetAttributeValue("WebTabName", If(Me.WebTabName, String.Empty), False, False, 1)
 
         End Sub
         ''' <summary>
@@ -926,7 +927,8 @@ Namespace Objects.Web
             Return {"Title", "WebTriggerType", "AccessRule", "WebTriggerId", "FieldAliasName", "FieldAliasValue", "DataModelObjectId", "ThirdPartyTypeId",
                     "BatchOrder", "RelationshipTypeIds", "DriverExcludeTypeIds", "OperatorExcludeTypeIds", "MinSubjectAge", "MaxSubjectAge",
                     "AdditionalDriverDiscoverySearch", "ADDOnlySearch", "LicenseStatusIds", "IncludeCurrentCarrier", "IncludeCarFax", "DisplayMessages", "IgnoreErrorsAndWarnings",
-                    "StopNavigationOnError", "TotalDriverPoints", "TotalAveragePolicyPoints", "NameAddressSourceIds", "SambaSafetyViolationHistoryPeriodTypeId"}
+                    "StopNavigationOnError", "TotalDriverPoints", "TotalAveragePolicyPoints", "NameAddressSourceIds", "SambaSafetyViolationHistoryPeriodTypeId",
+                    "RulesId", "SystemSettingParentPath", "SystemSettingValueName", "AuthorityGroup", "AuthorityName", "ExcludeForAgencyGroups", "InterfaceTypeName", "WebTabName"}
         End Function
 
         ''' <summary>
@@ -951,7 +953,7 @@ Namespace Objects.Web
         End Function
 
         Public Overrides Function ToString() As String
-            Return String.Format("{0} / Type {1} / AccessRule {2} / ActivationEvents {3} / DeactivationEvents {4}", m_Title, m_WebTriggerType, m_AccessRule, m_ActivationEvents, m_DeactivationEvents)
+            Return String.Format("{0} / Type {1} / AccessRule {2} / ActivationEvents {3} / DeactivationEvents {4}", m_Title, m_WebTriggerType, m_AccessRule, String.Join(", ", If(m_ActivationEvents, New List(Of String))), String.Join(", ", If(m_DeactivationEvents, New List(Of String))))
         End Function
 
         ''' <summary>
@@ -1171,12 +1173,15 @@ Namespace Objects.Web
         ''' <summary>
         ''' Compares in order. The same events in a different order, or a different count, count as
         ''' a change. On a change it returns the new list joined with ", ". For example, new {A, B}
-        ''' against old {A, C} returns "A, B". With no change it returns "". An empty new list never
-        ''' enters the loop, so it returns "" whatever the old list held.
+        ''' against old {A, C} returns "A, B". With no change it returns "". An empty new list
+        ''' returns "no events" when the old list held any, and "" otherwise.
         ''' </summary>
         Private Function CheckChangesInStringList(ByVal newStringList As List(Of String), ByVal oldStringList As List(Of String)) As String
             Dim listValueDisplay As String = ""
             Dim changeFound As Boolean = False
+            If newStringList.Count = 0 AndAlso oldStringList.Count > 0 Then
+                Return "no events"
+            End If
             For iEvent As Integer = 0 To newStringList.Count - 1
                 If iEvent > 0 Then
                     listValueDisplay &= ", " & newStringList(iEvent)
@@ -1257,6 +1262,12 @@ Namespace Objects.Web
                 _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.TotalAveragePolicyPoints, attributeDictionary)
                 _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.NameAddressSourceIds, attributeDictionary)
                 _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.SambaSafetyViolationHistoryPeriodTypeId, attributeDictionary)
+                _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.SystemSettingParentPath, attributeDictionary)
+                _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.SystemSettingValueName, attributeDictionary)
+                _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.InterfaceTypeName, attributeDictionary)
+                _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.AuthorityGroup, attributeDictionary)
+                _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.AuthorityName, attributeDictionary)
+                _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.ExcludeForAgencyGroups, attributeDictionary)
                 _Shared.AddAttributeIfPropertyIsNotDefault(Me, Function(x) x.WebTabName, attributeDictionary)
                 webTriggerElement.AddAttributes(attributeDictionary, Nothing)
             Else
