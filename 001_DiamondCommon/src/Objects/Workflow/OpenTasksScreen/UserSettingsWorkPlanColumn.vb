@@ -9,7 +9,7 @@ Namespace Objects.Workflow.OpenTasksScreen
     ''' </summary>
     <Serializable()> _
     <DataContract(Namespace:="http://www.ralrolor.com/common/objects/1.0")> _
-    <DataTable("Connection_Company", "WorkflowTaskListColumnSettingByUser", "", New String() {"users_id", "usercategory_id", "workflowtasklistcolumn_id"})> _
+    <DataTable("Connection_Company", "WorkflowWorkPlanColumnSettingByUser", "", New String() {"users_id", "usercategory_id", "workflowworkplancolumn_id"})> _
     Public Class UserSettingsWorkPlanColumn
         Inherits InsObject
 
