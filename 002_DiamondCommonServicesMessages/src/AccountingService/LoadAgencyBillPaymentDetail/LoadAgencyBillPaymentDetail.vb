@@ -13,6 +13,7 @@ Imports Diamond.Common.Objects.Accounting
 
 Namespace AccountingService.LoadAgencyBillPaymentDetail
 
+    <DataContract()>
     Public Class RequestData
         Inherits RequestDataBase
 
