@@ -24,11 +24,15 @@ Namespace AdministrationService.DeleteHurricaneBlackoutDates
         ''' </summary>
         Public Property HurricaneBlackoutId As Integer
             Get
-                ' Returns 0 when the list is empty.
+                ' Returns 0 when the list is empty or was not sent.
+                If Me.BlackoutIdentifiers Is Nothing Then Return 0
                 Return Me.BlackoutIdentifiers.FirstOrDefault
             End Get
             Set(ByVal value As Integer)
                 ' Ids of 0 or less and repeats are ignored, so setting 5 twice gives {5}.
+                If (value > 0 AndAlso Me.BlackoutIdentifiers Is Nothing) Then
+                    Me.BlackoutIdentifiers = New Collection(Of Integer)
+                End If
                 If (value > 0 AndAlso Not (Me.BlackoutIdentifiers.Contains(value))) Then
                     Me.BlackoutIdentifiers.Add(value)
                 End If
