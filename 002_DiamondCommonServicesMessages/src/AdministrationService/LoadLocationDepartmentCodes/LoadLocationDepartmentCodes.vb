@@ -10,6 +10,7 @@ Namespace AdministrationService.LoadLocationDepartmentCodes
     ''' to be processed during a given message requested in the AdministrationService.
     ''' </summary>
     ''' <remarks></remarks>
+    <DataContract()>
     Public Class RequestData
         Inherits RequestDataBase
 
@@ -83,6 +84,7 @@ Namespace AdministrationService.LoadLocationDepartmentCodes
     ''' to be returned during a given message requested in the AdministrationService.
     ''' </summary>
     ''' <remarks></remarks>
+    <DataContract()>
     Public Class ResponseData
         Inherits ResponseDataBase
 
