@@ -115,9 +115,10 @@ Namespace BillingService.AmountToReinstate
         <DataMember(Name:="AutomaticallyReinstate", EmitDefaultValue:=False)> _
         Private m_AutomaticallyReinstate As Boolean
         ''' <summary>
-        ''' This field has no DataMember, so DataContractSerializer leaves it out of the message. A
-        ''' value set on one side is not carried to the other.
+        ''' Like the other members, a zero percentage is left out of the message and the receiver
+        ''' reads the default.
         ''' </summary>
+        <DataMember(Name:="PercentageRequiredForReinstate", EmitDefaultValue:=False)> _
         Private m_PercentageRequiredForReinstate As Decimal
         <DataMember(Name:="WithinReinstateWindow", EmitDefaultValue:=False)> _
         Private m_WithinReinstateWindow As Boolean
