@@ -6,6 +6,7 @@ Namespace ClaimsService.ClaimNegotiationGenerateDiary
     ''' <summary>
     ''' Carries a feature's data together with one claim negotiation, both as object references.
     ''' </summary>
+    <DataContract()> _
     Public Class RequestData
         Inherits RequestDataBase
 

@@ -13,13 +13,15 @@ Namespace ClaimsService.SaveInitialFeature
         End Sub
 
         ''' <summary>
-        ''' No setter; the value comes only from deserializing the private field, and False is not
-        ''' sent.
+        ''' False is not sent, so a client reads the default False.
         ''' </summary>
-        Public ReadOnly Property Successful() As Boolean
+        Public Property Successful() As Boolean
             Get
                 Return m_Successful
             End Get
+            Set(ByVal value As Boolean)
+                m_Successful = value
+            End Set
         End Property
 
     End Class

@@ -29,12 +29,15 @@ Namespace ClaimsService.SaveInitialTransactions
         End Property
 
         ''' <summary>
-        ''' Read-only here and filled only by deserialization; False is omitted on the wire.
+        ''' False is omitted on the wire, so a client reads the default False.
         ''' </summary>
-        Public ReadOnly Property Successful() As Boolean
+        Public Property Successful() As Boolean
             Get
                 Return m_Successful
             End Get
+            Set(ByVal value As Boolean)
+                m_Successful = value
+            End Set
         End Property
 
         Public Property FeatureData() As Objects.Claims.Feature.FeatureData

@@ -71,8 +71,7 @@ Namespace PolicyService.LogClientRulesActivity
         #Region " Private Member Vars "
 
         ''' <summary>
-        ''' DataContractSerializer writes private fields directly, so m_Success is filled on
-        ''' deserialization even though Success has no setter.
+        ''' False is not emitted and reads back as False.
         ''' </summary>
         <DataMember(Name:="Success", EmitDefaultValue:=False)>
         Private m_Success As Boolean
@@ -88,14 +87,13 @@ Namespace PolicyService.LogClientRulesActivity
 
         #Region " Properties "
 
-        ''' <summary>
-        ''' Success has no setter, so its value can come only from the serialized field or from code
-        ''' inside this class.
-        ''' </summary>
-        Public ReadOnly Property Success() As Boolean
+        Public Property Success() As Boolean
             Get
                 Return m_Success
             End Get
+            Set(ByVal value As Boolean)
+                m_Success = value
+            End Set
         End Property
 
         Public Property ClientRulesActivityId() As Integer
