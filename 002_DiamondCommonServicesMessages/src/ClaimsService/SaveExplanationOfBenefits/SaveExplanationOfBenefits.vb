@@ -44,6 +44,7 @@ Namespace ClaimsService.SaveExplanationOfBenefits
 
 	End Class
 
+	<DataContract()>
 	Public Class ResponseData
 		Inherits ResponseDataBase
 
