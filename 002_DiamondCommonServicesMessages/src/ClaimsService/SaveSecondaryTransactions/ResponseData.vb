@@ -20,12 +20,15 @@ Namespace ClaimsService.SaveSecondaryTransactions
         End Sub
 
         ''' <summary>
-        ''' No setter; only deserialization fills this, and False is never written to the reply.
+        ''' False is never written to the reply, so a client reads the default False.
         ''' </summary>
-        Public ReadOnly Property Successful() As Boolean
+        Public Property Successful() As Boolean
             Get
                 Return m_Successful
             End Get
+            Set(ByVal value As Boolean)
+                m_Successful = value
+            End Set
         End Property
 
         Public Property FeatureData() As Objects.Claims.Feature.FeatureData
