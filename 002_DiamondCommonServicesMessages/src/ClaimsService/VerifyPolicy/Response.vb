@@ -235,7 +235,7 @@ Namespace ClaimsService.VerifyPolicy
         ''' response with no NewClaimNumber element holds Nothing.
         ''' </summary>
         <DataMember(Name:="NewClaimNumber", EmitDefaultValue:=False)>
-        Private m_NewClaimNumber As String = CStr(False)
+        Private m_NewClaimNumber As String = Nothing
 
         Public Property NewClaimNumber() As String
             Get
