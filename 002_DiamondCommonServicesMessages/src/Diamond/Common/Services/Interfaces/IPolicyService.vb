@@ -1255,6 +1255,7 @@ Namespace Global.Diamond.Common.Services.Interfaces
 		<System.ServiceModel.OperationContract()> _
 		Function LoadMIBInspections(ByVal request As PolicyService.LoadMIBInspections.Request) As PolicyService.LoadMIBInspections.Response
 
+		<System.ServiceModel.OperationContract(AsyncPattern:=True)> _
 		Function BeginLoadMIBInspections(ByVal request As PolicyService.LoadMIBInspections.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult
 
 		Function EndLoadMIBInspections(ByVal e As IAsyncResult) As PolicyService.LoadMIBInspections.Response
@@ -1263,6 +1264,7 @@ Namespace Global.Diamond.Common.Services.Interfaces
 		<System.ServiceModel.OperationContract()> _
 		Function SaveMIBInspection(ByVal request As PolicyService.SaveMIBInspection.Request) As PolicyService.SaveMIBInspection.Response
 
+		<System.ServiceModel.OperationContract(AsyncPattern:=True, Name:="SaveMIBInspection")> _
 		Function BeginSaveMIBInspections(ByVal request As PolicyService.SaveMIBInspection.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult
 
 		Function EndSaveMIBInspections(ByVal e As IAsyncResult) As PolicyService.SaveMIBInspection.Response

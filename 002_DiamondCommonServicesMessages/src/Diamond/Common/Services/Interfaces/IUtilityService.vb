@@ -41,18 +41,10 @@ Namespace Global.Diamond.Common.Services.Interfaces
 #End Region
 
 #Region " Filtering Tax Codes "
-        ''' <summary>
-        ''' Clients see only this synchronous form. The Begin/End methods below carry no
-        ''' OperationContract, so WCF leaves them out of the contract.
-        ''' </summary>
         <OperationContract()> _
         Function TaxCodeFilterLookup(ByVal request As TaxCodeFilterLookup.Request) As TaxCodeFilterLookup.Response
 
-        ''' <summary>
-        ''' Without AsyncPattern this is an ordinary interface member and is not exposed as an
-        ''' operation. Every implementing class must still provide it, together with
-        ''' EndTaxCodeFilterLookup.
-        ''' </summary>
+        <OperationContract(AsyncPattern:=True)> _
         Function BeginTaxCodeFilterLookup(ByVal request As TaxCodeFilterLookup.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult
 
         Function EndTaxCodeFilterLookup(ByVal e As System.IAsyncResult) As TaxCodeFilterLookup.Response
