@@ -100,7 +100,7 @@ Namespace Global.Diamond.Common.Services
 
                 'capture any creds before replacing...
                 Dim creds As New localCreds
-                Dim diamToken As New DiamondSecurityToken
+                Dim diamToken As DiamondSecurityToken = Nothing
                 creds.FillFromJSON(sret)
 
                 If Not String.IsNullOrEmpty(creds.SecurityToken) Then
