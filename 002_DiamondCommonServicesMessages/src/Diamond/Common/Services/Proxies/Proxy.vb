@@ -163,7 +163,15 @@ Namespace Global.Diamond.Common.Services.Proxies
             If ProxyUtility.UseWCF Then
                 ' The cast needs a WCF client channel. That is why this only runs when UseWCF is
                 ' on; in-process proxies are never closed here.
-                CType(channel, IClientChannel).Close()
+                Dim clientChannel As IClientChannel = CType(channel, IClientChannel)
+                ' A channel never opened is left: under Mono closing or disposing it aborts it,
+                ' which also disposes the cached factory's inner factory.
+                If clientChannel.State = CommunicationState.Created Then Return
+                If clientChannel.State = CommunicationState.Faulted Then
+                    clientChannel.Abort()
+                Else
+                    clientChannel.Close()
+                End If
                 Dim service As IDisposable = TryCast(channel, IDisposable)
                 If service IsNot Nothing Then
                     service.Dispose()
@@ -359,8 +367,12 @@ Namespace Global.Diamond.Common.Services.Proxies
                     Dim resultLocal As LocalBuilder = EmitDeclareResultLocal(ilGen, interfaceMethod.ReturnType)
 
                     EmitServiceCreation(ilGen, baseType, interfaceMethod, serviceLocal)
+                    ilGen.BeginExceptionBlock()
                     EmitManageSecurityToken(ilGen, baseType, parameters)
                     EmitInvokeService(ilGen, serviceLocal, proxyMethod, parameters, resultLocal)
+                    ilGen.BeginFaultBlock()
+                    EmitCloseChannel(ilGen, serviceLocal, baseType)
+                    ilGen.EndExceptionBlock()
                     EmitStoreChannel(ilGen, baseType, resultLocal, serviceLocal)
                     EmitReturn(ilGen, resultLocal)
                 ElseIf ProxyUtility.IsEndAsyncPatternMethod(interfaceMethod.Name, interfaceMethod.GetParameters.FirstOrDefault) Then
@@ -368,18 +380,24 @@ Namespace Global.Diamond.Common.Services.Proxies
                     Dim resultLocal As LocalBuilder = EmitDeclareResultLocal(ilGen, interfaceMethod.ReturnType)
 
                     EmitRetrieveChannel(ilGen, baseType, serviceLocal)
+                    ilGen.BeginExceptionBlock()
                     EmitInvokeService(ilGen, serviceLocal, proxyMethod, parameters, resultLocal)
+                    ilGen.BeginFinallyBlock()
                     EmitCloseChannel(ilGen, serviceLocal, baseType)
                     EmitRemoveChannel(ilGen, baseType, resultLocal)
+                    ilGen.EndExceptionBlock()
                     EmitReturn(ilGen, resultLocal)
                 Else
                     Dim serviceLocal As LocalBuilder = EmitDeclareServiceLocal(ilGen, interfaceType)
                     Dim resultLocal As LocalBuilder = EmitDeclareResultLocal(ilGen, interfaceMethod.ReturnType)
 
                     EmitServiceCreation(ilGen, baseType, interfaceMethod, serviceLocal)
+                    ilGen.BeginExceptionBlock()
                     EmitManageSecurityToken(ilGen, baseType, parameters)
                     EmitInvokeService(ilGen, serviceLocal, proxyMethod, parameters, resultLocal)
+                    ilGen.BeginFinallyBlock()
                     EmitCloseChannel(ilGen, serviceLocal, baseType)
+                    ilGen.EndExceptionBlock()
                     EmitReturn(ilGen, resultLocal)
                 End If
 
@@ -454,7 +472,8 @@ Namespace Global.Diamond.Common.Services.Proxies
 
         Private Shared Sub EmitRemoveChannel(ByVal il As ILGenerator, ByVal baseType As Type, ByVal asyncResult As LocalBuilder)
             il.Emit(OpCodes.Ldarg_0)
-            il.Emit(OpCodes.Ldloc, asyncResult)
+            ' Argument 1 is the End method's IAsyncResult, the key the channel was stored under.
+            il.Emit(OpCodes.Ldarg_1)
             il.Emit(OpCodes.Call, baseType.GetMethod("RemoveChannel", BindingFlags.Instance Or BindingFlags.NonPublic))
         End Sub
 
