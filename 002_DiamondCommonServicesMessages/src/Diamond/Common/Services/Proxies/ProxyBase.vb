@@ -98,10 +98,11 @@ Namespace Global.Diamond.Common.Services.Proxies
 			<CallerMemberName> Optional ByVal methodName As String = Nothing) As Y
 			'---------------------------------------------------------------------
 			Dim result As Y = Nothing
+			Dim obj As Object = Nothing
 
 			Using x As New Benchmark(ClassName, "Execute", "", True, methodName)
 				Try
-					Dim obj As Object = GetBusinessObject(methodName)
+					obj = GetBusinessObject(methodName)
 
 					' GetMethod returns Nothing when the name is not found and throws if the name
 					' is overloaded.
@@ -184,6 +185,15 @@ Namespace Global.Diamond.Common.Services.Proxies
 					End If
 
 				Catch ex As Exception
+					' A faulted channel can only be aborted. Under Mono aborting a channel, or closing one
+					' never opened, also disposes the cached factory's inner factory, so only an opened
+					' channel is closed and a new one is left.
+					Dim channel As IClientChannel = TryCast(obj, IClientChannel)
+					If channel IsNot Nothing AndAlso channel.State = CommunicationState.Faulted Then
+						channel.Abort()
+					ElseIf channel IsNot Nothing AndAlso channel.State = CommunicationState.Opened Then
+						channel.Close()
+					End If
 					' When the policy returns True the error is rethrown with the original as
 					' InnerException; otherwise it is swallowed and Nothing is returned.
 					If ExceptionManagement.Utility.HandleException(ex, DiamondCommonExceptionPolicy) Then
@@ -275,7 +285,7 @@ Namespace Global.Diamond.Common.Services.Proxies
 						End Try
 
 						Dim context As IContextChannel = CType(result, IContextChannel)
-						If context.State = CommunicationState.Opened AndAlso Me.OperationTimeout > 0 Then
+						If Me.OperationTimeout > 0 Then
 							' OperationTimeout is in minutes: a value of 5 gives a five-minute
 							' timeout; zero leaves the configured timeout.
 							context.OperationTimeout = New TimeSpan(0, OperationTimeout, 0)
