@@ -110,6 +110,7 @@ Public NotInheritable Class ProxyWrapper( _
       ' _channelFactories is Shared in a generic class, so each TServiceInterface gets its own
       ' dictionary. Because Name comes from the type, that dictionary holds one cached factory per
       ' interface.
+      SyncLock _lock
       If Not _channelFactories.TryGetValue(Name, channelFactory) Then
 
         SyncLock _lock
@@ -150,6 +151,7 @@ Public NotInheritable Class ProxyWrapper( _
         End If
 
       End If
+      End SyncLock
 
       'Get the proxy to the service.
 
@@ -162,6 +164,13 @@ Public NotInheritable Class ProxyWrapper( _
       ' The cast holds because every factory in this type's dictionary was created as
       ' ChannelFactory(Of TServiceInterface). Each call opens a new channel and reuses the
       ' factory.
+      If additionalAddressInfo.Length > 0 Then
+        Dim address As EndpointAddress = channelFactory.Endpoint.Address
+        Dim builder As New System.UriBuilder(address.Uri)
+        builder.Query = If(builder.Query.Length > 1, builder.Query.Substring(1) & "&", String.Empty) & additionalAddressInfo
+        Return (CType(channelFactory, ChannelFactory(Of TServiceInterface))).CreateChannel(
+            New EndpointAddress(builder.Uri, address.Identity, address.Headers))
+      End If
       Return (CType(channelFactory, ChannelFactory(Of TServiceInterface))).CreateChannel()
 
 
@@ -279,6 +288,7 @@ Public NotInheritable Class ProxyWrapper( _
             'Simply log the exception and move on.  This exception is thrown when we
             'Try to close the proxy channel and find that it is already closed.
             DebugUtils.TraceException(ex)
+            TryCast(_proxy, ICommunicationObject)?.Abort()
 
           End Try
 
