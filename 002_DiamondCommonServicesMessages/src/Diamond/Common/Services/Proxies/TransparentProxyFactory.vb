@@ -363,6 +363,8 @@ Namespace Global.Diamond.Common.Services.Proxies
           GetReducedMethodName(methodName), methodName))
       End If
 
+      AsyncDelegateDictionary.Remove(ar)
+
       ' Wait for the operation to complete if it hasn't
       ' End the async delegate.
       ret = del.EndInvoke(ar)
