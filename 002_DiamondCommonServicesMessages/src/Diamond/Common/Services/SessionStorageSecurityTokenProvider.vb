@@ -57,7 +57,7 @@ Namespace Global.Diamond.Common.Services
                     ' Only names are traced; values are not written to the trace.
                     DebugUtils.Trace(String.Format("CookieName:{0}", Cookie.Name))
                 Next
-                ReDim CredentialArray(CookieList.Count)
+                ReDim CredentialArray(CookieList.Count - 1)
                 CookieList.CopyTo(CredentialArray)
             Else
                 Dim Headers As NameValueCollection = HttpContext.Current.Request.Headers
@@ -71,7 +71,7 @@ Namespace Global.Diamond.Common.Services
                     HeaderList.Add(HeaderValue)
                     DebugUtils.Trace(String.Format("TokenName:{0}", HeaderName))
                 Next
-                ReDim CredentialArray(HeaderList.Count)
+                ReDim CredentialArray(HeaderList.Count - 1)
                 HeaderList.CopyTo(CredentialArray)
             End If
             ' Nothing when NetworkOrigin is not configured.
@@ -125,6 +125,7 @@ Namespace Global.Diamond.Common.Services
                 Else
 
                     'For Diamond
+                    If System.Web.HttpContext.Current.Session Is Nothing Then Return Nothing
                     Return DirectCast(System.Web.HttpContext.Current.Session("diamondSecurityToken"), DiamondSecurityToken)
                 End If
             End Get
@@ -196,6 +197,7 @@ Namespace Global.Diamond.Common.Services
                 Else
 
                     'for Diamond
+                    If System.Web.HttpContext.Current.Session Is Nothing Then Return Nothing
                     Return CStr(System.Web.HttpContext.Current.Session("diamondTrustedSecurityToken"))
                 End If
             End Get
