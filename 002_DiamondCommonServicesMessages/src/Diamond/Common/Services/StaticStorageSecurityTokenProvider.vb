@@ -28,7 +28,7 @@ Namespace Global.Diamond.Common.Services
             Dim bypassList As String() = {""}
             Dim strProxyHost As String
             strProxyHost = ConfigurationManager.AppSettings.Get("ProxyHost")
-            If Not strProxyHost.Trim() = "" Then
+            If Not String.IsNullOrWhiteSpace(strProxyHost) Then
                 ' Replaces the process-wide default proxy, so every later WebRequest in the
                 ' process uses it too.
                 WebRequest.DefaultWebProxy = New WebProxy(strProxyHost, True, bypassList, CredentialCache.DefaultNetworkCredentials)
@@ -48,7 +48,8 @@ Namespace Global.Diamond.Common.Services
                 lst.Add(cookie.Value)
                 DebugUtils.Trace(String.Format("CookieName:{0}", cookie.Name))
             Next
-            ReDim CredentialArray(lst.Count)
+            response.Close()
+            ReDim CredentialArray(lst.Count - 1)
             lst.CopyTo(CredentialArray)
             NetworkOrigin = ConfigurationManager.AppSettings.Get("NetworkOrigin")
 
