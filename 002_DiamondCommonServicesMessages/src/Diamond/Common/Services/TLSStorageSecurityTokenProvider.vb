@@ -33,8 +33,8 @@ Namespace Global.Diamond.Common.Services
             DebugUtils.Trace($"CookieName:{cookieItem.Name}")
          Next
 
-         ' VB takes the upper bound, so two cookies give five slots and the last stays Nothing.
-         ReDim cookies(cookieList.Count)
+         ' VB takes the upper bound, so one is taken from the count to get exactly one slot per item.
+         ReDim cookies(cookieList.Count - 1)
          cookieList.CopyTo(cookies)
 
          ' Always this fixed network, even when no cookies arrive.
