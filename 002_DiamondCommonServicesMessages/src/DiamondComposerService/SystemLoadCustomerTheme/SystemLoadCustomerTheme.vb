@@ -52,6 +52,7 @@ Namespace DiamondComposerService.SystemLoadCustomerTheme
     Public Class ResponseData
         Inherits ResponseDataBase
 
+        <Runtime.Serialization.DataMember(EmitDefaultValue:=False, Name:="CustomerTheme")> _
         Public Property CustomerTheme As Composer.Objects.CustomerTheme
 
     End Class
