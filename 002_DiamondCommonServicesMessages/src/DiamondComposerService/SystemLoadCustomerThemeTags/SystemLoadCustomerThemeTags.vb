@@ -55,6 +55,7 @@ Namespace DiamondComposerService.SystemLoadCustomerThemeTags
     Public Class ResponseData
         Inherits ResponseDataBase
 
+        <Runtime.Serialization.DataMember()> _
         Public Property CustomerThemeTags As Objects.InsCollection(Of Objects.Web.Theme.ThemeTag)
 
     End Class
