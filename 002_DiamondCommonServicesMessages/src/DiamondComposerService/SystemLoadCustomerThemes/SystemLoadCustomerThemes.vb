@@ -43,6 +43,7 @@ Namespace DiamondComposerService.SystemLoadCustomerThemes
     Public Class ResponseData
         Inherits ResponseDataBase
 
+        <Runtime.Serialization.DataMember()> _
         Public Property CustomerThemes As Objects.InsCollection(Of Diamond.Common.Composer.Objects.CustomerTheme)
 
     End Class
