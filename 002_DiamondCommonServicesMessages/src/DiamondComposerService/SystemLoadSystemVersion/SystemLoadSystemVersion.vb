@@ -82,6 +82,7 @@ Namespace DiamondComposerService.SystemLoadSystemVersion
         Inherits ResponseDataBase
 
 
+        <Runtime.Serialization.DataMember(EmitDefaultValue:=False, Name:="SystemVersion")> _
         Public Property SystemVersion As Composer.Objects.SystemVersionBase
 
     End Class
