@@ -3,6 +3,7 @@ Imports Diamond.Common.Utility
 #End Region
 
 Namespace PolicyService.DataFill
+<Runtime.Serialization.DataContract()>
 Public Class ChoicePointDataFillCriteria
 
 #Region " Public Properties "
