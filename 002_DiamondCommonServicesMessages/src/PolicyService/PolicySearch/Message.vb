@@ -199,7 +199,7 @@ Namespace PolicyService.PolicySearch
     ''' </summary>
     <MessageContract()>
     Public Class ResponseBase(Of T As {ResponseDataBase, New})
-        Inherits Messages.ResponseBase(Of ResponseDataBase)
+        Inherits Messages.ResponseBase(Of T)
 
     End Class
 
