@@ -52,6 +52,13 @@ Namespace PrintingService.ReprintAgencyJob
         Protected m_FileName As String
 
         Public Property FileName() As String
+            Get
+                Return Me.m_FileName
+            End Get
+            Set(ByVal FileName As String)
+                Me.m_FileName = FileName
+            End Set
+        End Property
 
     End Class
 
