@@ -45,6 +45,7 @@ Namespace SecurityService.InitializePhoneConfiguration
 
 #Region " Properties "
 
+        <System.Runtime.Serialization.DataMember(EmitDefaultValue:=False)>
         Public Property Result As Boolean
 
 #End Region
