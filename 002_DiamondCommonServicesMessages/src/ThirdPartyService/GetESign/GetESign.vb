@@ -144,6 +144,7 @@ Namespace ThirdPartyService.GetESign
 
     End Class
 
+    <DataContract()>
     Public Class ResponseData
         Inherits ResponseDataBase
 
