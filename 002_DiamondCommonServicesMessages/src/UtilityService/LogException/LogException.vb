@@ -17,6 +17,7 @@ Namespace UtilityService.LogException
                 If m_ExceptionData IsNot Nothing AndAlso m_ExceptionData.Length > 0 Then
                     Using oMemorySteam As New MemoryStream(m_ExceptionData)
                         Dim oSerializer As New NetDataContractSerializer
+                        oSerializer.Binder = New ExceptionTypeBinder()
                         oException = DirectCast(oSerializer.Deserialize(oMemorySteam), Exception)
                     End Using
                 End If
@@ -33,6 +34,22 @@ Namespace UtilityService.LogException
                 End If
             End Set
         End Property
+
+        Private NotInheritable Class ExceptionTypeBinder
+            Inherits SerializationBinder
+
+            Public Overrides Function BindToType(assemblyName As String, typeName As String) As Type
+                Dim oType As Type = If(assemblyName = "0", GetType(Object).Assembly.GetType(typeName, False), Type.GetType(typeName & ", " & assemblyName, False))
+                Dim oElementType As Type = oType
+                While oElementType IsNot Nothing AndAlso oElementType.IsArray
+                    oElementType = oElementType.GetElementType()
+                End While
+                If oElementType Is Nothing OrElse Not (GetType(Exception).IsAssignableFrom(oElementType) OrElse (oElementType.IsValueType AndAlso Not oElementType.IsGenericType AndAlso oElementType.Assembly Is GetType(Object).Assembly) OrElse oElementType Is GetType(String) OrElse (oElementType.Assembly Is GetType(Object).Assembly AndAlso oElementType.FullName.StartsWith("System.Collections.ListDictionaryInternal", StringComparison.Ordinal))) Then
+                    Throw New SerializationException("Type not permitted: " & typeName)
+                End If
+                Return oType
+            End Function
+        End Class
     End Class
     ''' <summary>Response data for LogException.</summary>
 
