@@ -179,6 +179,7 @@ Namespace VinService.LoadMakes
     ''' Renaming the .NET members does not change them.
     ''' </summary>
     <Serializable()>
+    <DataContract()>
     Public Class Make
         Inherits InsObject
         <DataFieldAttribute("make_id", True)>
