@@ -65,12 +65,13 @@ Namespace Global.Diamond.Common.StaticDataManager
       If tableName Is Nothing Then
         Throw New Exception("No table name specified.")
       End If
-      If MyDataSet Is Nothing Then
+      Dim ds As DataSet = MyDataSet
+      If ds Is Nothing Then
         Throw New Exception("Unable to retrieve dataset in CacheManager '" & CacheManagerName & "' key '" & DataCacheKey & "'")
       End If
       ' DataSet.Tables matches names ignoring case when only one table fits, and returns Nothing
       ' when none does.
-      Dim dt As DataTable = MyDataSet.Tables(tableName)
+      Dim dt As DataTable = ds.Tables(tableName)
       If dt Is Nothing Then
         Throw New Exception("Unable to retrieve DataTable '" & tableName & "' from dataset in CacheManager '" & CacheManagerName & "' key '" & DataCacheKey & "'")
       End If
