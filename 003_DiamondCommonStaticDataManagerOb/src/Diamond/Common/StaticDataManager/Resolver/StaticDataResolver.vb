@@ -193,9 +193,9 @@ Namespace Global.Diamond.Common.StaticDataManager.Resolver
             ' one entry.
             Dim current As New Dictionary(Of String, IEnumerable(Of Object))(StringComparer.OrdinalIgnoreCase)
 
-            ' The filter runs per item while the dictionary grows, so a name already loaded with a
-            ' collection is not loaded again.
-            For Each lookupItem In config.LookupItems(manager).Where(Function(x) GetStaticDataCollection(x.StaticDataCollectionName, current) Is Nothing)
+            ' The filter runs per item while the dictionary grows, so a name already loaded is not
+            ' loaded again.
+            For Each lookupItem In config.LookupItems(manager).Where(Function(x) Not current.ContainsKey(x.StaticDataCollectionName))
                 current.Add(lookupItem.StaticDataCollectionName, FindStaticDataCollection(lookupItem, dataManager))
             Next
 
@@ -326,7 +326,7 @@ Namespace Global.Diamond.Common.StaticDataManager.Resolver
                 Dim p = GetPropertyInfo(If(staticDataCollection IsNot Nothing, staticDataCollection.FirstOrDefault(), Nothing), item.FieldName)
 
                 If p Is Nothing Then Return
-                Dim filterCache As New Dictionary(Of String, IEnumerable(Of Object))(StringComparer.OrdinalIgnoreCase)
+                Dim filterCache As New Dictionary(Of String, IEnumerable(Of Object))(StringComparer.Ordinal)
                 'For each node in claim xml with name spacified in config object
                 For Each n In rootNode.Descendants(ns + item.XMLFieldName)
                     Dim strValue = n?.Value
