@@ -19,6 +19,7 @@ Friend Module _Shared
     Private Function LoadAssembly(ByVal assemblyName As String) As Assembly
 
         ' Assemblies are cached by name, so each is loaded at most once.
+        SyncLock m_SyncLockAssembly
         If Not AssemblyList.ContainsKey(assemblyName) Then
             SyncLock m_SyncLockAssembly
                 ' Checked again inside the lock so that a second thread does not Add the same key,
@@ -30,6 +31,7 @@ Friend Module _Shared
         End If
 
         Return AssemblyList.Item(assemblyName)
+        End SyncLock
     End Function
 
     Public Function CreateClassDynamically(ByVal assemblyName As String, ByVal className As String) As Object
