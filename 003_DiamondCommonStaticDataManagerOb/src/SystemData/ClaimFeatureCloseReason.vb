@@ -49,6 +49,9 @@ Namespace SystemData
             Enabled = Convert.ToBoolean(dr("is_enabled"))
             CLUEDispCode = Convert.ToString(dr("clue_disp_code"))
             AutofillORMInformation = Convert.ToBoolean(dr("autofill_orm_information"))
+            If dr.Table.Columns.Contains("claimfeaturecloseaction_id") AndAlso Not IsDBNull(dr("claimfeaturecloseaction_id")) Then
+                ClaimFeatureCloseActionId = Convert.ToInt32(dr("claimfeaturecloseaction_id"))
+            End If
         End Sub
 
         Public Property ClaimFeatureCloseReasonId() As Integer
