@@ -38,6 +38,7 @@ Namespace SystemData
         Protected Overrides Sub LoadObjectSpecificFromDataRow(ByVal dr As DataRow)
             ' CInt throws on DBNull or a missing column.
             Me.ClaimPayeeLevyTypeId = CInt(dr("claimpayeelevytype_id"))
+            Me.Dscr = Me.Description
         End Sub
 
 #End Region

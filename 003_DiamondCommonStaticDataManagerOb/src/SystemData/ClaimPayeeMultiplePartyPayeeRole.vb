@@ -45,6 +45,7 @@ Namespace SystemData
             Me.ClaimPayeeMultiplePartyPayeeRoleId = CInt(dr("claimpayeemultiplepartypayeerole_id"))
             ' ToString turns a DBNull dscr into an empty string instead of throwing.
             Me.Description = dr("dscr").ToString
+            Me.Dscr = Me.Description
             ' enabled must be non-null, since Convert.ToBoolean throws InvalidCastException on
             ' DBNull.
             Me.Enabled = Convert.ToBoolean(dr("enabled"))

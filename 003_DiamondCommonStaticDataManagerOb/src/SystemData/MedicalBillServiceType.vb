@@ -33,11 +33,12 @@ Namespace SystemData
         End Sub
 
         ''' <summary>
-        ''' Only the id is read from the row. Dscr is not filled by this override, and a DBNull id
+        ''' Only the id is read from the row. Dscr takes the base description, and a DBNull id
         ''' throws InvalidCastException.
         ''' </summary>
         Protected Overrides Sub LoadObjectSpecificFromDataRow(ByVal dr As DataRow)
             MedicalBillServiceTypeId = CType(dr("medicalbillservicetype_id"), Integer)
+            Dscr = Description
 
         End Sub
 

@@ -44,14 +44,15 @@ Namespace SystemData
 
         ''' <summary>
         ''' The colour columns use ToString, so DBNull gives an empty string rather than an
-        ''' exception. The id still throws InvalidCastException on DBNull, and Dscr is not read
-        ''' here.
+        ''' exception. The id still throws InvalidCastException on DBNull, and Dscr takes the base
+        ''' description.
         ''' </summary>
         Protected Overrides Sub LoadObjectSpecificFromDataRow(ByVal dr As DataRow)
 
             MedicalProviderTypeId = CType(dr("medicalprovidertype_id"), Integer)
             Backcolor = CType(dr("backcolor").ToString, String)
             Forecolor = CType(dr("forecolor").ToString, String)
+            Dscr = Description
 
         End Sub
 
