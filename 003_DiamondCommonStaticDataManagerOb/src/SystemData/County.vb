@@ -85,9 +85,9 @@ Namespace SystemData
         Protected Overrides Sub LoadObjectSpecificFromDataRow(ByVal dr As System.Data.DataRow)
             CountyId = dr("county_id")
             StateId = dr("state_id")
-            ' This column is assigned without ToString. A null sr2226_county_code therefore throws
-            ' InvalidCastException instead of loading as an empty string.
-            SR2226CountyCode = dr("sr2226_county_code")
+            ' This column is assigned with ToString. A null sr2226_county_code therefore loads
+            ' as an empty string.
+            SR2226CountyCode = dr("sr2226_county_code").ToString
         End Sub
 
 
