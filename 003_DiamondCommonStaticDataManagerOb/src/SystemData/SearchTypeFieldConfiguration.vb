@@ -275,8 +275,9 @@ Public Class SearchTypeFieldConfiguration
                         End If
                 End Select
             Case 3 ' Integer
-                ' Zero and negative numbers count as blank. The text must parse as an Int32.
-                If Int32.Parse(value) <= 0 Then Return True
+                ' Zero and negative numbers count as blank, and so does text that does not parse as an Int32.
+                Dim parsedInteger As Integer
+                If Not Int32.TryParse(value, parsedInteger) OrElse parsedInteger <= 0 Then Return True
             Case 7 ' DateTime
                 Dim parsedDate As DateTime
                 ' Unparseable text counts as blank, and so does any date not later than the
