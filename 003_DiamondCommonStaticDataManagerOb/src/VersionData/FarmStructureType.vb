@@ -39,6 +39,9 @@ Namespace VersionData
         ''' </summary>
         Protected Overrides Sub LoadObjectSpecificFromDataRow(ByVal dr As System.Data.DataRow)
             FarmStructureTypeId = CInt(dr("farmstructuretype_id"))
+            If Not IsDBNull(dr("farmbarnbuildingcategory_id")) Then
+                FarmBarnBuildingCategoryId = CShort(dr("farmbarnbuildingcategory_id"))
+            End If
         End Sub
 
 #Region "Public Properties"
