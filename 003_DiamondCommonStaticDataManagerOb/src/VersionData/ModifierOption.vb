@@ -68,8 +68,8 @@ Namespace VersionData
             ModifierTypeId = CInt(dr("modifiertype_id"))
             ModifierGroupId = CInt(dr("modifiergroup_id"))
             ModifierLevelId = CInt(dr("modifierlevel_id"))
-            ' CStr throws on DBNull, so a null image_url fails the whole load.
-            ImageURL = CStr(dr("image_url"))
+            ' A null image_url leaves ImageURL as Nothing, meaning no image.
+            ImageURL = If(IsDBNull(dr("image_url")), Nothing, CStr(dr("image_url")))
 
             ' DirectCast requires the boxed value to be exactly Integer, so DBNull, Long or Short
             ' throws instead of converting. An absent column leaves the field unchanged, which is
