@@ -3,6 +3,8 @@ Imports System.Data
 Imports Diamond.Common.StaticDataManager.Objects.VersionData
 
 Namespace VersionData
+<Serializable()> _
+<DataContract(Namespace:="http://www.ralrolor.com/common/objects/1.0")> _
 Public Class WallMaterialType
     Inherits GenericVersionObject
 
