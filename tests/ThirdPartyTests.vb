@@ -218,6 +218,62 @@ Public Class ThirdPartyTests
         Assert.True(errors.HasAnyItems())
     End Sub
 
+    ' Mends: changing only the salvage auction number of a loaded record marks it for saving.
+    <Fact>
+    Public Sub IaaTransmission_SalvageAuctionNumberChangeMarksRecordChanged()
+        Dim record As New IAATransmission()
+        record.ResetIsChangedAfterLoadRecursive()
+        record.SalvageAuctionNum = 2
+        Assert.True(record.IsChanged)
+    End Sub
+
+    ' Mend: a flood rating score changed on a loaded record is found when saving.
+    <Fact>
+    Public Sub PropertyRiskInfo_ChangedFloodRatingScoreIsSaved()
+        Dim record As New PropertyRiskInfoTransmission()
+        record.PropertyRiskInfoTransmissionFloodRatingScore.Add(New PropertyRiskInfoTransmissionFloodRatingScore With {.Score = 3})
+        record.ResetIsChangedAfterLoadRecursive()
+        Assert.False(record.ShouldSaveRecursive())
+        record.PropertyRiskInfoTransmissionFloodRatingScore(0).Score = 7
+        Assert.True(record.ShouldSaveRecursive())
+    End Sub
+
+    ' Mend: an IVANS payment record keeps its values through the data contract.
+    <Fact>
+    Public Sub IvansPaymentInfo_SurvivesDataContractRoundTrip()
+        Dim back = MessagesTests.RoundTrip(New IVANS.ClaimsDownload.PaymentInfo With {.ClaimControlId = 12, .Amount = 1250.75D, .CheckNumber = "1001"})
+        Assert.Equal(12, back.ClaimControlId)
+        Assert.Equal(1250.75D, back.Amount)
+        Assert.Equal("1001", back.CheckNumber)
+    End Sub
+
+    ' Mend: a score read from a payload without a risk group message gives empty text.
+    <Fact>
+    Public Sub RcposScore_MissingRiskGroupMessageReadsAsEmpty()
+        Assert.Equal("", MessagesTests.RoundTrip(New RCPOSScore With {.RiskGroupMessage = Nothing}).RiskGroupMessage)
+    End Sub
+
+    ' Mends: an insured and an ordering company built from an entity carry its address's state.
+    <Fact>
+    Public Sub MetroInsured_FromEntityCarriesTheState()
+        Dim states As New DataTable
+        states.Columns.Add("state_id", GetType(Integer)) : states.Columns.Add("state") : states.Columns.Add("statename") : states.Columns.Add("country_id", GetType(Integer))
+        states.Rows.Add(70, "ON", "Ontario", 2)
+        Objects.Utility.SetStates(states)
+        Dim entity As New Entity
+        entity.Address.City = "Toronto"
+        entity.Address.StateId = 70
+        Assert.Equal("ON", New Metro.Insured(entity).State)
+        Assert.Equal("ON", New Metro.OrderingCompany(entity).State)
+    End Sub
+
+    ' Mends: a policyholder and a flood answer are written under their data member names.
+    <Fact>
+    Public Sub Policyholders_WrittenUnderDataMemberNames()
+        Assert.Contains(">PH1</Code>", New Policyholders With {.Code = "PH1"}.ToDataContractXML())
+        Assert.Contains(">9.5</FloodPrice>", New MunichRE.InDepthInformation With {.FloodPrice = 9.5D}.ToDataContractXML())
+    End Sub
+
     ''' <summary>
     ''' Under Mono the first SOAP client puts the web configuration system in place, which hides
     ''' this process's appSettings from every later test; the one in use before is put back.
