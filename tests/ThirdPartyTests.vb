@@ -11,6 +11,7 @@ Imports Diamond.Common.Objects.VehicleInfoLookup
 Imports Diamond.Common.Enums.ThirdParty.IIX
 Imports IIXMvr = Diamond.Common.Objects.ThirdParty.IIX.MVR
 Imports ClueAuto = Diamond.Common.Objects.ThirdParty.ReportObjects.CLUEPersonalAuto
+Imports VeriskMvr = Diamond.Common.Objects.ThirdParty.ReportObjects.VeriskIIXMVR
 Imports Stubs
 
 Public Class ThirdPartyTests
@@ -198,6 +199,25 @@ Public Class ThirdPartyTests
         Dim generic As New VehicleInfoLookupResults()
         ModelISOLookup.ConvertToGeneric(New ModelISOLookup With {.Year = "19A"}, generic)
         Assert.Equal(0, generic.Year)
+    End Sub
+
+    ' An MVR report whose sender left the order number and state name unset reads them back as "".
+    <Fact>
+    Public Sub VeriskMvrReport_MembersLeftOutReadBackEmpty()
+        Dim report As New VeriskMvr.MVRReportData With {.StateName = Nothing}
+        report.GeneralReport.OrderNumber = Nothing
+        Dim back = MessagesTests.RoundTrip(report)
+        Assert.Equal("", back.GeneralReport.OrderNumber)
+        Assert.Equal("", back.StateName)
+    End Sub
+
+    ' A changed transaction identifier on a loaded transmission marks it for saving.
+    <Fact>
+    Public Sub XactwareTransmission_TransactionIdentifierEditMarksChanged()
+        Dim transmission As New XactwareTransmission()
+        transmission.ResetIsChangedAfterLoadRecursive()
+        transmission.TransactionIdentifier = "TX-9"
+        Assert.True(transmission.IsChanged)
     End Sub
 
     ' J42: the plain-argument ReplaceVehicle goes through the proxy to the service in process and
