@@ -339,6 +339,14 @@ Public Class CoreTests
         Assert.Equal("Lee", destination.Name.LastName)
     End Sub
 
+    ' Mend: two caches of one key and value type keep their own entries.
+    <Fact>
+    Public Sub NestedTypesAndGenericArgumentsOfOneTypeStayApart()
+        Dim t As Type = GetType(KeyValuePair(Of Byte, SByte))
+        Assert.Empty(Objects.Cache.NestedTypes(t))
+        Assert.Equal({GetType(Byte), GetType(SByte)}, Objects.Cache.GenericArguments(t))
+    End Sub
+
 #End Region
 
 End Class

@@ -220,6 +220,25 @@ Public Class ThirdPartyTests
         Assert.True(transmission.IsChanged)
     End Sub
 
+    ' Mends: a custom row keeps its cost new, and a Redbook engine with no manufacturer comes back
+    ' from the generic result as it went in.
+    <Fact>
+    Public Sub CustomLookup_KeepsItsCostNew()
+        Dim generic As New VehicleInfoLookupResults()
+        CustomLookup.ConvertToGeneric(New CustomLookup With {.CostNew = 25000.5D, .BasePrice = 20000}, generic)
+        Assert.Equal(25000.5D, generic.CostNew)
+    End Sub
+
+    <Fact>
+    Public Sub RedbookLookup_EngineWithoutManufacturerRoundTrips()
+        Dim generic As New VehicleInfoLookupResults()
+        RedbookLookup.ConvertToGeneric(New RedbookLookup With {.Engine = "V8"}, generic, "")
+        Dim back As New RedbookLookup()
+        RedbookLookup.ConvertFromGeneric(generic, back)
+        Assert.Equal("V8", back.Engine)
+        Assert.Equal("", back.EngineManufacturer)
+    End Sub
+
     ' J42: the plain-argument ReplaceVehicle goes through the proxy to the service in process and
     ' hands back the service's vehicles and validation.
     <Fact>

@@ -112,4 +112,23 @@ Public Class WebTests
         Assert.Single(validation.ValidationItems)
     End Sub
 
+    ' Mends: a trigger loads from its element and keeps its field alias once its properties are
+    ' written into its attributes.
+    <Fact>
+    Public Sub WebTriggerLoadsAndKeepsItsFieldAlias()
+        Dim trigger As New WebTrigger(<WebTrigger Title="CheckSameCustomer" WebTriggerType="AccountsChangeTrigger" State="IN"/>)
+        trigger.UpdateWebAttributesForObjectProperties()
+
+        Assert.Equal("State", trigger.FieldAliasName)
+        Assert.True(trigger.ValidNumberOfFieldAliasAttribute())
+        Assert.Equal("State", trigger.GetFieldAliasWebAttribute().Name)
+    End Sub
+
+    ' Mend: a set ShowTransactionDates is written for the composer, the initial False is not.
+    <Fact>
+    Public Sub ComposerXmlKeepsShowTransactionDates()
+        Assert.NotNull(New AgencyViewConfig With {.ShowTransactionDates = True}.ToXElement(True).@ShowTransactionDates)
+        Assert.Null(New AgencyViewConfig().ToXElement(True).@ShowTransactionDates)
+    End Sub
+
 End Class
