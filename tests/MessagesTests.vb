@@ -103,6 +103,28 @@ Public Class MessagesTests
     End Sub
 
     <Fact>
+    Public Sub AmountToReinstateResponseCarriesThePercentage()
+        Dim response As New Msg.BillingService.AmountToReinstate.Response()
+        response.ResponseData.PercentageRequiredForReinstate = 25D
+        Assert.Equal(25D, RoundTrip(response).ResponseData.PercentageRequiredForReinstate)
+    End Sub
+
+    <Fact>
+    Public Sub DeleteHurricaneBlackoutDatesReadsARequestSentWithoutIds()
+        Dim request As New Msg.AdministrationService.DeleteHurricaneBlackoutDates.Request()
+        request.RequestData.BlackoutIdentifiers = Nothing
+        Dim received = RoundTrip(request).RequestData
+        Assert.Equal(0, received.HurricaneBlackoutId)
+        received.HurricaneBlackoutId = 5
+        Assert.Equal({5}, received.BlackoutIdentifiers.ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub VerifyPolicyResponseWithoutNewClaimNumberSendsNone()
+        Assert.Null(RoundTrip(New Msg.ClaimsService.VerifyPolicy.Response()).ResponseData.NewClaimNumber)
+    End Sub
+
+    <Fact>
     Public Sub ContractsDescribeTheirOperations()
         For Each contract In GetType(ISupportService).Assembly.GetTypes().Where(Function(t) t.IsInterface AndAlso t.IsDefined(GetType(ServiceContractAttribute), False))
             Dim description = ContractDescription.GetContract(contract)
