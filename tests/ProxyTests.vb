@@ -257,6 +257,16 @@ Public Class ProxyTests
         Assert.True(response.ResponseData.Success, response.DiamondValidation.ToString())
     End Sub
 
+    <Fact>
+    Public Sub GenericProxy_BeginEnd_LeavesNoEntryBehind()
+        Dim service = Proxy(Of ILoginService).Create()
+        service.EndGetDiamTokenForUsernamePassword(service.BeginGetDiamTokenForUsernamePassword(PasswordLogin("hank"), Nothing, Nothing))
+        Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
+        Assert.Empty(CType(GetType(Proxy(Of ILoginService)).GetField("m_Channels", flags).GetValue(service), Collections.IDictionary))
+        Dim factories = CType(GetType(Proxy(Of ILoginService)).GetField("m_TransparentProxyFactoryCache", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing), Collections.IDictionary)
+        Assert.Empty(CType(GetType(TransparentProxyFactory(Of ILoginService)).GetField("m_AsyncDelegateDictionary", flags).GetValue(factories("LoginService")), Collections.IDictionary))
+    End Sub
+
 #End Region
 
 #Region " J42 convenience overloads "
@@ -422,6 +432,64 @@ Public Class ProxyTests
             End Try
         End Using
     End Sub
+
+    <Fact>
+    Public Sub Providers_GiveCookiesAsNameValuePairs_NoSessionNoToken()
+        Dim context = NewHttpContext()
+        context.Request.Cookies.Add(New HttpCookie("LoginName", "gina"))
+        HttpContext.Current = context
+        Assert.Equal({"LoginName", "gina"}, New TLSStorageSecurityTokenProvider().GetThirdPartyCredentials(Nothing))
+        Assert.Equal({"LoginName", "gina"}, New SessionStorageSecurityTokenProvider().GetThirdPartyCredentials(Nothing))
+        HttpContext.Current = New HttpContext(New HttpRequest("", "http://localhost/", ""), New HttpResponse(New IO.StringWriter()))
+        Assert.Null(New SessionStorageSecurityTokenProvider().DiamondSecurityToken)
+        HttpContext.Current = Nothing
+
+        Using listener As New HttpListener()
+            listener.Prefixes.Add("http://127.0.0.1:48732/signon/")
+            listener.Start()
+            listener.BeginGetContext(Sub(ar)
+                                         Dim ctx = listener.EndGetContext(ar)
+                                         ctx.Response.AppendHeader("Set-Cookie", "LoginName=gina; Path=/")
+                                         ctx.Response.Close()
+                                     End Sub, Nothing)
+            SetAppSetting("SignOnURL", "http://127.0.0.1:48732/signon/")
+            SetAppSetting("ProxyHost", Nothing)
+            Assert.Equal({"LoginName", "gina"}, New StaticStorageSecurityTokenProvider().GetThirdPartyCredentials(Nothing))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Inspector_JsonRequestWithoutCredentials_LeavesNoToken()
+        Dim request = Channels.Message.CreateMessage(Channels.MessageVersion.None, "", Runtime.Serialization.Json.JsonReaderWriterFactory.CreateJsonReader(Text.Encoding.UTF8.GetBytes("{""PolicyId"":1}"), Xml.XmlDictionaryReaderQuotas.Max))
+        Dim format = Type.GetType("System.ServiceModel.Channels.WebBodyFormatMessageProperty, System.ServiceModel.Web, Version=4.0.0.0, Culture=neutral, PublicKeyToken=31bf3856ad364e35")
+        request.Properties.Add(format.Name, Activator.CreateInstance(format, [Enum].Parse(format.GetProperty("Format").PropertyType, "Json")))
+        request.Properties.Encoder = New JsonEncoder()
+
+        Call New MessageSecurityInspector().AfterReceiveRequest(request, Nothing, Nothing)
+
+        Assert.Null(New Global.Diamond.Common.Utility.DevelopUtils().DiamondSecurityToken)
+        Assert.Null(ProxyBase.DiamondSecurityToken)
+    End Sub
+
+    ''' <summary>The encoder of a JSON endpoint as the inspector sees it: only its media type is read.</summary>
+    Private Class JsonEncoder
+        Inherits Channels.MessageEncoder
+        Public Overrides ReadOnly Property ContentType As String = "application/json"
+        Public Overrides ReadOnly Property MediaType As String = "application/json"
+        Public Overrides ReadOnly Property MessageVersion As Channels.MessageVersion = Channels.MessageVersion.None
+        Public Overrides Function ReadMessage(buffer As ArraySegment(Of Byte), bufferManager As Channels.BufferManager, contentType As String) As Channels.Message
+            Throw New NotSupportedException()
+        End Function
+        Public Overrides Function ReadMessage(stream As IO.Stream, maxSizeOfHeaders As Integer, contentType As String) As Channels.Message
+            Throw New NotSupportedException()
+        End Function
+        Public Overrides Function WriteMessage(message As Channels.Message, maxMessageSize As Integer, bufferManager As Channels.BufferManager, messageOffset As Integer) As ArraySegment(Of Byte)
+            Throw New NotSupportedException()
+        End Function
+        Public Overrides Sub WriteMessage(message As Channels.Message, stream As IO.Stream)
+            Throw New NotSupportedException()
+        End Sub
+    End Class
 
     <Fact>
     Public Sub Host_AcceptsASignedToken_RefusesABadOne()
