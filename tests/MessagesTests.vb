@@ -125,6 +125,17 @@ Public Class MessagesTests
     End Sub
 
     <Fact>
+    Public Sub LoadedThemeAndPhoneResultReachTheCaller()
+        Dim theme As New Msg.DiamondComposerService.SystemLoadCustomerTheme.Response()
+        theme.ResponseData.CustomerTheme = New Diamond.Common.Composer.Objects.CustomerTheme With {.ThemeName = "Blue"}
+        Assert.Equal("Blue", RoundTrip(theme).ResponseData.CustomerTheme?.ThemeName)
+
+        Dim phone As New Msg.SecurityService.InitializePhoneConfiguration.Response()
+        phone.ResponseData.Result = True
+        Assert.True(RoundTrip(phone).ResponseData.Result)
+    End Sub
+
+    <Fact>
     Public Sub ContractsDescribeTheirOperations()
         For Each contract In GetType(ISupportService).Assembly.GetTypes().Where(Function(t) t.IsInterface AndAlso t.IsDefined(GetType(ServiceContractAttribute), False))
             Dim description = ContractDescription.GetContract(contract)
