@@ -200,6 +200,24 @@ Public Class StaticDataTests
     End Sub
 
     <Fact>
+    Public Sub SystemData_LoadsCountyWithoutSR2226Code()
+        Dim ds = SystemDataSet()
+        AddRow(ds, "County", "county_id", 3, "state_id", 16, "sr2226_county_code", "")
+        ds.Tables("County").Rows(0)("sr2226_county_code") = DBNull.Value
+
+        Assert.Equal("", NewSystemData(ds).Counties.Single().SR2226CountyCode)
+    End Sub
+
+    <Fact>
+    Public Sub VersionData_LoadsModifierOptionWithoutImage()
+        Dim vds = EmptyTables(Function(d) New VersionData(d, 5, 0, 1))
+        AddRow(vds, "ModifierOption", "modifieroption_id", 4, "modifiertype_id", 1, "modifiergroup_id", 1, "modifierlevel_id", 1, "image_url", "")
+        vds.Tables("ModifierOption").Rows(0)("image_url") = DBNull.Value
+
+        Assert.Null(Build(vds, Function(d) New VersionData(d, 5, 0, 1)).ModifierOptions().Single().ImageURL)
+    End Sub
+
+    <Fact>
     Public Sub DesignerRequest_LeavesListsEditable()
         ProxyTests.SetAppSetting("ProductDescription", "Composer")
         Try
@@ -277,6 +295,32 @@ Public Class StaticDataTests
         Assert.Equal(5, data.Settings.SystemSettingInteger("Policy", "MinDays", 5))
     End Sub
 
+    <Fact>
+    Public Sub VersionData_ListsFarmStructureTypesOfABuildingCategory()
+        Dim vds = EmptyTables(Function(d) New VersionData(d, 5, 0, 1))
+        AddRow(vds, "FarmStructureType", "farmstructuretype_id", 1, "farmbarnbuildingcategory_id", 2S)
+        AddRow(vds, "FarmStructureType", "farmstructuretype_id", 2, "farmbarnbuildingcategory_id", 3S)
+        Dim vd = Build(vds, Function(d) New VersionData(d, 5, 0, 1))
+
+        Assert.Equal({2}, vd.FarmStructureTypes(3S).Select(Function(f) f.FarmStructureTypeId).ToArray())
+    End Sub
+
+    Private NotInheritable Class RequiredIntegerField
+        Inherits SDO.SystemData.SearchTypeFieldConfiguration
+        Public Sub New()
+            m_DataTypeId = 3
+            m_IsRequired = True
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub SearchField_BlankRequiredIntegerIsReported()
+        Dim validation As New Diamond.Common.Objects.DiamondValidation
+
+        Assert.Equal(SDO.SystemData.SearchTypeFieldConfiguration.EvaluationResult.Invalid, New RequiredIntegerField().Evaluate("", validation))
+        Assert.True(validation.HasAnyItems())
+    End Sub
+
 #End Region
 
 #Region " J32 configuration filter "
@@ -344,6 +388,27 @@ Public Class StaticDataTests
         Dim stateIds = resolved.Descendants(XName.Get("StateId", Ns)).ToList()
         Assert.Equal("Ohio", CStr(stateIds(0).Attribute("StateDescription")))
         Assert.Null(stateIds(1).Attribute("StateDescription"))
+    End Sub
+
+    <Fact>
+    Public Sub Resolver_TwoItemsOfAListThatLoadsNothingAreSkipped()
+        Dim ds = SystemDataSet()
+        AddRow(ds, "State", "state_id", 16, "state", "OH", "statename", "Ohio")
+        Dim state As New LookupItem With {.ManagerType = ManagerType.System, .XMLFieldName = "StateId",
+                                          .StaticDataCollectionName = "States", .FieldName = "StateId"}
+        state.Subitems.Add(New LookupSubItem("StateName", "StateDescription"))
+        ' Two fields name one list that the system data does not hold.
+        Dim config As New ResolverConfig
+        config.LookupItems(ManagerType.NotAssigned) = New List(Of LookupItem)
+        config.LookupItems(ManagerType.System) = New List(Of LookupItem) From {
+            New LookupItem With {.ManagerType = ManagerType.System, .XMLFieldName = "AgencyId", .StaticDataCollectionName = "Agencies", .FieldName = "AgencyId"},
+            New LookupItem With {.ManagerType = ManagerType.System, .XMLFieldName = "ProducerId", .StaticDataCollectionName = "Agencies", .FieldName = "ProducerId"},
+            state}
+        Dim doc = XDocument.Parse("<Image xmlns=""" & Ns & """><AgencyId>1</AgencyId><StateId>16</StateId></Image>")
+
+        Dim resolved = New StaticDataResolver().Resolve(doc, config, NewSystemData(ds), Nothing)
+
+        Assert.Equal("Ohio", CStr(resolved.Root.Element(XName.Get("StateId", Ns)).Attribute("StateDescription")))
     End Sub
 
 #End Region
