@@ -11,6 +11,7 @@ Imports Diamond.Common.Objects.VehicleInfoLookup
 Imports Diamond.Common.Enums.ThirdParty.IIX
 Imports IIXMvr = Diamond.Common.Objects.ThirdParty.IIX.MVR
 Imports ClueAuto = Diamond.Common.Objects.ThirdParty.ReportObjects.CLUEPersonalAuto
+Imports VeriskMvr = Diamond.Common.Objects.ThirdParty.ReportObjects.VeriskIIXMVR
 Imports Stubs
 
 Public Class ThirdPartyTests
@@ -200,6 +201,44 @@ Public Class ThirdPartyTests
         Assert.Equal(0, generic.Year)
     End Sub
 
+    ' An MVR report whose sender left the order number and state name unset reads them back as "".
+    <Fact>
+    Public Sub VeriskMvrReport_MembersLeftOutReadBackEmpty()
+        Dim report As New VeriskMvr.MVRReportData With {.StateName = Nothing}
+        report.GeneralReport.OrderNumber = Nothing
+        Dim back = MessagesTests.RoundTrip(report)
+        Assert.Equal("", back.GeneralReport.OrderNumber)
+        Assert.Equal("", back.StateName)
+    End Sub
+
+    ' A changed transaction identifier on a loaded transmission marks it for saving.
+    <Fact>
+    Public Sub XactwareTransmission_TransactionIdentifierEditMarksChanged()
+        Dim transmission As New XactwareTransmission()
+        transmission.ResetIsChangedAfterLoadRecursive()
+        transmission.TransactionIdentifier = "TX-9"
+        Assert.True(transmission.IsChanged)
+    End Sub
+
+    ' Mends: a custom row keeps its cost new, and a Redbook engine with no manufacturer comes back
+    ' from the generic result as it went in.
+    <Fact>
+    Public Sub CustomLookup_KeepsItsCostNew()
+        Dim generic As New VehicleInfoLookupResults()
+        CustomLookup.ConvertToGeneric(New CustomLookup With {.CostNew = 25000.5D, .BasePrice = 20000}, generic)
+        Assert.Equal(25000.5D, generic.CostNew)
+    End Sub
+
+    <Fact>
+    Public Sub RedbookLookup_EngineWithoutManufacturerRoundTrips()
+        Dim generic As New VehicleInfoLookupResults()
+        RedbookLookup.ConvertToGeneric(New RedbookLookup With {.Engine = "V8"}, generic, "")
+        Dim back As New RedbookLookup()
+        RedbookLookup.ConvertFromGeneric(generic, back)
+        Assert.Equal("V8", back.Engine)
+        Assert.Equal("", back.EngineManufacturer)
+    End Sub
+
     ' J42: the plain-argument ReplaceVehicle goes through the proxy to the service in process and
     ' hands back the service's vehicles and validation.
     <Fact>
@@ -216,6 +255,62 @@ Public Class ThirdPartyTests
 
         Assert.False(proxy.ReplaceVehicle(vehicles, 40, 3, New InsCollection(Of Driver), New IdValue(9), errors))
         Assert.True(errors.HasAnyItems())
+    End Sub
+
+    ' Mends: changing only the salvage auction number of a loaded record marks it for saving.
+    <Fact>
+    Public Sub IaaTransmission_SalvageAuctionNumberChangeMarksRecordChanged()
+        Dim record As New IAATransmission()
+        record.ResetIsChangedAfterLoadRecursive()
+        record.SalvageAuctionNum = 2
+        Assert.True(record.IsChanged)
+    End Sub
+
+    ' Mend: a flood rating score changed on a loaded record is found when saving.
+    <Fact>
+    Public Sub PropertyRiskInfo_ChangedFloodRatingScoreIsSaved()
+        Dim record As New PropertyRiskInfoTransmission()
+        record.PropertyRiskInfoTransmissionFloodRatingScore.Add(New PropertyRiskInfoTransmissionFloodRatingScore With {.Score = 3})
+        record.ResetIsChangedAfterLoadRecursive()
+        Assert.False(record.ShouldSaveRecursive())
+        record.PropertyRiskInfoTransmissionFloodRatingScore(0).Score = 7
+        Assert.True(record.ShouldSaveRecursive())
+    End Sub
+
+    ' Mend: an IVANS payment record keeps its values through the data contract.
+    <Fact>
+    Public Sub IvansPaymentInfo_SurvivesDataContractRoundTrip()
+        Dim back = MessagesTests.RoundTrip(New IVANS.ClaimsDownload.PaymentInfo With {.ClaimControlId = 12, .Amount = 1250.75D, .CheckNumber = "1001"})
+        Assert.Equal(12, back.ClaimControlId)
+        Assert.Equal(1250.75D, back.Amount)
+        Assert.Equal("1001", back.CheckNumber)
+    End Sub
+
+    ' Mend: a score read from a payload without a risk group message gives empty text.
+    <Fact>
+    Public Sub RcposScore_MissingRiskGroupMessageReadsAsEmpty()
+        Assert.Equal("", MessagesTests.RoundTrip(New RCPOSScore With {.RiskGroupMessage = Nothing}).RiskGroupMessage)
+    End Sub
+
+    ' Mends: an insured and an ordering company built from an entity carry its address's state.
+    <Fact>
+    Public Sub MetroInsured_FromEntityCarriesTheState()
+        Dim states As New DataTable
+        states.Columns.Add("state_id", GetType(Integer)) : states.Columns.Add("state") : states.Columns.Add("statename") : states.Columns.Add("country_id", GetType(Integer))
+        states.Rows.Add(70, "ON", "Ontario", 2)
+        Objects.Utility.SetStates(states)
+        Dim entity As New Entity
+        entity.Address.City = "Toronto"
+        entity.Address.StateId = 70
+        Assert.Equal("ON", New Metro.Insured(entity).State)
+        Assert.Equal("ON", New Metro.OrderingCompany(entity).State)
+    End Sub
+
+    ' Mends: a policyholder and a flood answer are written under their data member names.
+    <Fact>
+    Public Sub Policyholders_WrittenUnderDataMemberNames()
+        Assert.Contains(">PH1</Code>", New Policyholders With {.Code = "PH1"}.ToDataContractXML())
+        Assert.Contains(">9.5</FloodPrice>", New MunichRE.InDepthInformation With {.FloodPrice = 9.5D}.ToDataContractXML())
     End Sub
 
     ''' <summary>
