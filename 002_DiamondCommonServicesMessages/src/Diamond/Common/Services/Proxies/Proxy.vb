@@ -164,14 +164,10 @@ Namespace Global.Diamond.Common.Services.Proxies
                 ' The cast needs a WCF client channel. That is why this only runs when UseWCF is
                 ' on; in-process proxies are never closed here.
                 Dim clientChannel As IClientChannel = CType(channel, IClientChannel)
-                ' A channel never opened is left: under Mono closing or disposing it aborts it,
-                ' which also disposes the cached factory's inner factory.
+                ' A channel never opened is left: under Mono disposing it aborts it, which also
+                ' disposes the cached factory's inner factory.
                 If clientChannel.State = CommunicationState.Created Then Return
-                If clientChannel.State = CommunicationState.Faulted Then
-                    clientChannel.Abort()
-                Else
-                    clientChannel.Close()
-                End If
+                ProxyBase.CloseOrAbort(clientChannel)
                 Dim service As IDisposable = TryCast(channel, IDisposable)
                 If service IsNot Nothing Then
                     service.Dispose()
@@ -384,7 +380,7 @@ Namespace Global.Diamond.Common.Services.Proxies
                     EmitInvokeService(ilGen, serviceLocal, proxyMethod, parameters, resultLocal)
                     ilGen.BeginFinallyBlock()
                     EmitCloseChannel(ilGen, serviceLocal, baseType)
-                    EmitRemoveChannel(ilGen, baseType, resultLocal)
+                    EmitRemoveChannel(ilGen, baseType)
                     ilGen.EndExceptionBlock()
                     EmitReturn(ilGen, resultLocal)
                 Else
@@ -470,7 +466,7 @@ Namespace Global.Diamond.Common.Services.Proxies
             il.Emit(OpCodes.Stloc, service)
         End Sub
 
-        Private Shared Sub EmitRemoveChannel(ByVal il As ILGenerator, ByVal baseType As Type, ByVal asyncResult As LocalBuilder)
+        Private Shared Sub EmitRemoveChannel(ByVal il As ILGenerator, ByVal baseType As Type)
             il.Emit(OpCodes.Ldarg_0)
             ' Argument 1 is the End method's IAsyncResult, the key the channel was stored under.
             il.Emit(OpCodes.Ldarg_1)

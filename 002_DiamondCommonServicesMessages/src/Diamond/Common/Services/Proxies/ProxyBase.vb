@@ -185,15 +185,7 @@ Namespace Global.Diamond.Common.Services.Proxies
 					End If
 
 				Catch ex As Exception
-					' A faulted channel can only be aborted. Under Mono aborting a channel, or closing one
-					' never opened, also disposes the cached factory's inner factory, so only an opened
-					' channel is closed and a new one is left.
-					Dim channel As IClientChannel = TryCast(obj, IClientChannel)
-					If channel IsNot Nothing AndAlso channel.State = CommunicationState.Faulted Then
-						channel.Abort()
-					ElseIf channel IsNot Nothing AndAlso channel.State = CommunicationState.Opened Then
-						channel.Close()
-					End If
+					CloseOrAbort(TryCast(obj, IClientChannel))
 					' When the policy returns True the error is rethrown with the original as
 					' InnerException; otherwise it is swallowed and Nothing is returned.
 					If ExceptionManagement.Utility.HandleException(ex, DiamondCommonExceptionPolicy) Then
@@ -205,6 +197,19 @@ Namespace Global.Diamond.Common.Services.Proxies
 			End Using
 			Return result
 		End Function
+
+		''' <summary>
+		''' Ends a call's channel. A faulted channel can only be aborted. Under Mono aborting a
+		''' channel, or closing one never opened, also disposes the cached factory's inner factory, so
+		''' only an opened channel is closed and a new one is left.
+		''' </summary>
+		Friend Shared Sub CloseOrAbort(ByVal channel As IClientChannel)
+			If channel IsNot Nothing AndAlso channel.State = CommunicationState.Faulted Then
+				channel.Abort()
+			ElseIf channel IsNot Nothing AndAlso channel.State = CommunicationState.Opened Then
+				channel.Close()
+			End If
+		End Sub
 
 		Private Function SignedOnUserLogin() As String
 			Dim user As String = String.Empty
