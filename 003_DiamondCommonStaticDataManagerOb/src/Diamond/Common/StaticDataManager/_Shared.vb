@@ -18,19 +18,14 @@ Friend Module _Shared
 
     Private Function LoadAssembly(ByVal assemblyName As String) As Assembly
 
-        ' Assemblies are cached by name, so each is loaded at most once.
+        ' Assemblies are cached by name, so each is loaded at most once. The whole lookup holds
+        ' the lock, so no thread reads the list while another adds to it.
         SyncLock m_SyncLockAssembly
-        If Not AssemblyList.ContainsKey(assemblyName) Then
-            SyncLock m_SyncLockAssembly
-                ' Checked again inside the lock so that a second thread does not Add the same key,
-                ' which would throw.
-                If Not AssemblyList.ContainsKey(assemblyName) Then
-                    AssemblyList.Add(assemblyName, Assembly.Load(assemblyName))
-                End If
-            End SyncLock
-        End If
+            If Not AssemblyList.ContainsKey(assemblyName) Then
+                AssemblyList.Add(assemblyName, Assembly.Load(assemblyName))
+            End If
 
-        Return AssemblyList.Item(assemblyName)
+            Return AssemblyList.Item(assemblyName)
         End SyncLock
     End Function
 

@@ -110,47 +110,29 @@ Public NotInheritable Class ProxyWrapper( _
       ' _channelFactories is Shared in a generic class, so each TServiceInterface gets its own
       ' dictionary. Because Name comes from the type, that dictionary holds one cached factory per
       ' interface.
+      ' The whole lookup holds the lock, so no thread reads the dictionary while another writes.
       SyncLock _lock
-      If Not _channelFactories.TryGetValue(Name, channelFactory) Then
+        If Not _channelFactories.TryGetValue(Name, channelFactory) Then
 
-        SyncLock _lock
+          'Its not added to the channel factory list, create it now.
 
-          'Check for the channel factory again.
-          If Not _channelFactories.TryGetValue(Name, channelFactory) Then
+          channelFactory = New ChannelFactory(Of TServiceInterface)(Name)
 
-            'Its not added to the channel factory list, create it now.
+          'Add the factory to the list.
+          _channelFactories.Add(Name, channelFactory)
 
-            channelFactory = New ChannelFactory(Of TServiceInterface)(Name)
+        ElseIf FactoryStateIsInvalid(channelFactory) Then
 
-            'Add the factory to the list.
-            _channelFactories.Add(Name, channelFactory)
-          End If
-
-        End SyncLock
-
-      Else
-
-        'Check the state of the channel factory, its value may be
-        'faulted or closed if the service failed last time.
-
-        If FactoryStateIsInvalid(channelFactory) Then
-
-          SyncLock _lock
-
-            'Its a closed or broken factory, create it again.
-            If FactoryStateIsInvalid(channelFactory) Then
-              ' Name is also the endpoint configuration name, so the config file needs a client
-              ' endpoint named after the service, e.g. PolicyService for IPolicyService.
-              channelFactory = New ChannelFactory(Of TServiceInterface)(
-                  Name)
-              _channelFactories(Name) = channelFactory
-            End If
-
-          End SyncLock
+          'Check the state of the channel factory, its value may be
+          'faulted or closed if the service failed last time.
+          'Its a closed or broken factory, create it again.
+          ' Name is also the endpoint configuration name, so the config file needs a client
+          ' endpoint named after the service, e.g. PolicyService for IPolicyService.
+          channelFactory = New ChannelFactory(Of TServiceInterface)(
+              Name)
+          _channelFactories(Name) = channelFactory
 
         End If
-
-      End If
       End SyncLock
 
       'Get the proxy to the service.
