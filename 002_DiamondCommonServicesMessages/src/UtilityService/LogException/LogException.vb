@@ -39,12 +39,16 @@ Namespace UtilityService.LogException
             Inherits SerializationBinder
 
             Public Overrides Function BindToType(assemblyName As String, typeName As String) As Type
-                Dim oType As Type = If(assemblyName = "0", GetType(Object).Assembly.GetType(typeName, False), Type.GetType(typeName & ", " & assemblyName, False))
+                ' The serializer names the core library "0".
+                Dim oCoreLibrary As Reflection.Assembly = GetType(Object).Assembly
+                Dim oType As Type = If(assemblyName = "0", oCoreLibrary.GetType(typeName, False), Type.GetType(typeName & ", " & assemblyName, False))
                 Dim oElementType As Type = oType
                 While oElementType IsNot Nothing AndAlso oElementType.IsArray
                     oElementType = oElementType.GetElementType()
                 End While
-                If oElementType Is Nothing OrElse Not (GetType(Exception).IsAssignableFrom(oElementType) OrElse (oElementType.IsValueType AndAlso Not oElementType.IsGenericType AndAlso oElementType.Assembly Is GetType(Object).Assembly) OrElse oElementType Is GetType(String) OrElse (oElementType.Assembly Is GetType(Object).Assembly AndAlso oElementType.FullName.StartsWith("System.Collections.ListDictionaryInternal", StringComparison.Ordinal))) Then
+                If oElementType Is Nothing OrElse Not (GetType(Exception).IsAssignableFrom(oElementType) OrElse oElementType Is GetType(String) OrElse
+                        (oElementType.Assembly Is oCoreLibrary AndAlso ((oElementType.IsValueType AndAlso Not oElementType.IsGenericType) OrElse
+                        oElementType.FullName.StartsWith("System.Collections.ListDictionaryInternal", StringComparison.Ordinal)))) Then
                     Throw New SerializationException("Type not permitted: " & typeName)
                 End If
                 Return oType
