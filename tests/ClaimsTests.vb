@@ -19,7 +19,7 @@ Public Class ClaimsTests
         Return New Payee.DigitalPayment With {.InterfaceConfigId = 7, .OptIn = True, .SendEmailNotification = email, .SendTextNotification = text}
     End Function
 
-    ' J23: a vendor payee is routed to its business contacts; a person with a cell phone and an
+    ' A vendor payee is routed to its business contacts; a person with a cell phone and an
     ' opted-in e-mail is valid and gets the text message.
     <Fact>
     Public Sub DigitalPaymentRoutesVendorAndPerson()
@@ -66,7 +66,7 @@ Public Class ClaimsTests
         Assert.True(BaseDigitalPayment.IsVendor(New Payee.Payee, -1))
     End Sub
 
-    ' J26: summary and detail searches through the client against the loopback stand-in.
+    ' Summary and detail searches through the client against the loopback stand-in.
     <Fact>
     Public Sub PolicySearchThroughClient()
         Dim policy As New DC.Talrenix.Policy With {.PolicyNumber = "CAP 1001", .PolicySource = "PAS", .DateEffective = "2024-01-01", .DateExpire = "2025-01-01",
@@ -91,7 +91,7 @@ Public Class ClaimsTests
         End Using
     End Sub
 
-    ' J28: a claim with a claimant and its features survives DataContract XML; the hooks leave
+    ' A claim with a claimant and its features survives DataContract XML; the hooks leave
     ' blank text out of the message and give back empty strings on both sides.
     <Fact>
     Public Sub ClaimRoundTripsWithFeaturesAndClaimant()
@@ -123,7 +123,7 @@ Public Class ClaimsTests
         Assert.Equal(2, filled.Claimants.Single().Feature.Count)
     End Sub
 
-    ' J42: the attachment proxy's plain-argument AttachFile fills the request and hands back the
+    ' The attachment proxy's plain-argument AttachFile fills the request and hands back the
     ' attachment from the in-process stand-in.
     <Fact>
     Public Sub AttachFileWithPlainArgumentsInProcess()

@@ -13,7 +13,7 @@ Public Class CoreTests
         Return phone
     End Function
 
-    ' J1: change tracking runs through the child registry.
+    ' Change tracking runs through the child registry.
     <Fact>
     Public Sub ChangeTrackingFollowsChildren()
         Dim entity As New Entity
@@ -27,7 +27,7 @@ Public Class CoreTests
         Assert.True(entity.ShouldSaveRecursive())
     End Sub
 
-    ' J2: a deep copy is equal, owns its children, and equality skips [IgnoreForIsEqualTo].
+    ' A deep copy is equal, owns its children, and equality skips [IgnoreForIsEqualTo].
     <Fact>
     Public Sub DeepCopyAndIsEqualTo()
         Dim address As New Address With {.City = "Carmel", .Zip = "46032", .HouseNumber = "10"}
@@ -50,7 +50,7 @@ Public Class CoreTests
         Assert.Equal("(317)555-0102", entityCopy.Phones(0).Number)
     End Sub
 
-    ' J2: ClearKeysAndSetIsNew resets the key named by the DataTable attribute.
+    ' ClearKeysAndSetIsNew resets the key named by the DataTable attribute.
     <Fact>
     Public Sub ClearKeysResetsDataTableKey()
         Dim phone As Phone = NewPhone("(317)555-0103", saved:=True)
@@ -61,7 +61,7 @@ Public Class CoreTests
         Assert.Equal("(317)555-0103", phone.Number)
     End Sub
 
-    ' J2: ForEachChild visits the children and removes on request.
+    ' ForEachChild visits the children and removes on request.
     <Fact>
     Public Sub ForEachChildRemoves()
         Dim entity As New Entity
@@ -76,7 +76,7 @@ Public Class CoreTests
         Assert.Equal("(317)555-0105", entity.Phones(0).Number)
     End Sub
 
-    ' J3: data contract XML and JSON round trips, and file dump/load.
+    ' Data contract XML and JSON round trips, and file dump/load.
     <Fact>
     Public Sub DataContractRoundTrips()
         Dim entity As New Entity
@@ -113,7 +113,7 @@ Public Class CoreTests
         End Try
     End Sub
 
-    ' J3: the surrogate writes default values on request; Stream keeps bytes and position in XML.
+    ' The surrogate writes default values on request; Stream keeps bytes and position in XML.
     <Fact>
     Public Sub DefaultValuesAndStreamXml()
         Dim phone As Phone = NewPhone("(317)555-0113")
@@ -127,7 +127,7 @@ Public Class CoreTests
         Assert.Equal(2, back.Position)
     End Sub
 
-    ' J3: the validation collector travels in the data contract.
+    ' The validation collector travels in the data contract.
     <Fact>
     Public Sub ValidationRoundTripsAndMerges()
         Dim validation As New DiamondValidation
@@ -145,7 +145,7 @@ Public Class CoreTests
         Assert.False(back.HasAnyItems())
     End Sub
 
-    ' J4: members read and written by dotted path, objects made by name.
+    ' Members read and written by dotted path, objects made by name.
     <Fact>
     Public Sub MemberPathAndDynamicCreation()
         Dim entity As New Entity
@@ -159,7 +159,7 @@ Public Class CoreTests
         Assert.IsType(Of Phone)(made)
     End Sub
 
-    ' J5: a saved item is kept marked deleted, a new one is dropped.
+    ' A saved item is kept marked deleted, a new one is dropped.
     <Fact>
     Public Sub CollectionSoftDelete()
         Dim phones As New InsCollection(Of Phone)
@@ -171,7 +171,7 @@ Public Class CoreTests
         Assert.Equal(0, phones.NonDeletedItems().Count)
     End Sub
 
-    ' J5: filter, find, item by key and multi-key sort.
+    ' Filter, find, item by key and multi-key sort.
     <Fact>
     Public Sub CollectionQueriesAndSort()
         Dim phones As New InsCollection(Of Phone)
@@ -188,7 +188,7 @@ Public Class CoreTests
         Assert.Equal({"a", "b", "c"}, phones.Select(Function(p) p.Number).ToArray())
     End Sub
 
-    ' J6: RollBack restores the snapshot, Commit keeps the change.
+    ' RollBack restores the snapshot, Commit keeps the change.
     <Fact>
     Public Sub TransactionRollBackAndCommit()
         Dim phone As Phone = NewPhone("(317)555-0111")
@@ -211,7 +211,7 @@ Public Class CoreTests
         Assert.Equal(5, phone.ExtendedProperties("note"))
     End Sub
 
-    ' J7: InsDateTime through its type converter and JSON converter; IdValue keys.
+    ' InsDateTime through its type converter and JSON converter; IdValue keys.
     <Fact>
     Public Sub DateAndIdConversions()
         Dim converter = TypeDescriptor.GetConverter(GetType(InsDateTime))
@@ -227,7 +227,7 @@ Public Class CoreTests
         Assert.True(New IdValue().IsNew)
     End Sub
 
-    ' J8: O/R attributes build the schema and split schema-qualified table names.
+    ' O/R attributes build the schema and split schema-qualified table names.
     <Fact>
     Public Sub AttributesMakeColumnsAndTables()
         Dim ds As New DataSet
@@ -243,7 +243,7 @@ Public Class CoreTests
         Assert.Equal(String.Empty, table.DeploymentTableSchemaName)
     End Sub
 
-    ' J9: general extensions.
+    ' General extensions.
     <Fact>
     Public Sub GeneralExtensions()
         Dim list As List(Of Integer) = Nothing
@@ -256,7 +256,7 @@ Public Class CoreTests
         Assert.Equal(2, phones.Count)
     End Sub
 
-    ' J11: rounding, approximate comparison, countries and states.
+    ' Rounding, approximate comparison, countries and states.
     <Fact>
     Public Sub RoundingAndCountryData()
         Assert.Equal(1.3D, Objects.Utility.DiamRound(1.25D, 1))
@@ -279,7 +279,7 @@ Public Class CoreTests
         Assert.Equal(2, Address.GetCountryIdFromStateId(CType(70, Enums.State)))
     End Sub
 
-    ' Mends: an error log keeps its text plain once serialized, and a receiver looks up the
+    ' An error log keeps its text plain once serialized, and a receiver looks up the
     ' description that the sender never read.
     <Fact>
     Public Sub ErrorLogTextSurvivesSerialization()
@@ -292,7 +292,7 @@ Public Class CoreTests
         Assert.Equal(back.ErrorCategoryDescription, log.ErrorCategoryDescription)
     End Sub
 
-    ' Mend: DisplayNumber's own text sets the number back without a trailing space.
+    ' DisplayNumber's own text sets the number back without a trailing space.
     <Fact>
     Public Sub PhoneDisplayNumberRoundTrips()
         Dim phone As New Phone
@@ -302,7 +302,7 @@ Public Class CoreTests
         Assert.Equal("(317)555-1234 Ext. 22", phone.DisplayNumber)
     End Sub
 
-    ' Mends: the modifier tables travel in the data contract, and an EFT group keeps its
+    ' The modifier tables travel in the data contract, and an EFT group keeps its
     ' single-space date delimiter on both sides.
     <Fact>
     Public Sub ModifierTablesAndEftDelimiterRoundTrip()
@@ -339,7 +339,7 @@ Public Class CoreTests
         Assert.Equal("Lee", destination.Name.LastName)
     End Sub
 
-    ' Mend: two caches of one key and value type keep their own entries.
+    ' Two caches of one key and value type keep their own entries.
     <Fact>
     Public Sub NestedTypesAndGenericArgumentsOfOneTypeStayApart()
         Dim t As Type = GetType(KeyValuePair(Of Byte, SByte))

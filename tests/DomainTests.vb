@@ -15,9 +15,9 @@ Imports CompletionStatus = Diamond.Common.Enums.Workflow.WorkflowCompletionStatu
 ''' </summary>
 Public Class DomainTests
 
-    ' J17: parameters stored by name; the EOP job keeps and clears its associated job ids.
+    ' Parameters stored by name; the EOP job keeps and clears its associated job ids.
     <Fact>
-    Public Sub J17_EopJobAssociatedJobIdsLiveInItsParameters()
+    Public Sub EopJobAssociatedJobIdsLiveInItsParameters()
         Dim job As New ScheduleRunner.EopJob()
         Assert.Equal(-1, job.GetAssociatedJobId(PeriodType.Month, ActionType.PreProcess))
         job.SetAssociatedJobId(PeriodType.Month, ActionType.PreProcess, 42)
@@ -30,7 +30,7 @@ Public Class DomainTests
     End Sub
 
     <Fact>
-    Public Sub J17_SqlServerJobInitialPollIntervalFallsBackToPollInterval()
+    Public Sub SqlServerJobInitialPollIntervalFallsBackToPollInterval()
         Dim job As New ScheduleRunner.SQLServerJob()
         Assert.Equal(30, job.InitialPollInterval)
         job.PollInterval = 45
@@ -47,9 +47,9 @@ Public Class DomainTests
         Return config
     End Function
 
-    ' J18: a configuration with a To and a From address is valid and reports its addresses.
+    ' A configuration with a To and a From address is valid and reports its addresses.
     <Fact>
-    Public Sub J18_ConfigurationWithToAndFromIsValid()
+    Public Sub ConfigurationWithToAndFromIsValid()
         Dim config = EmailConfiguration()
         Dim fromItem = SystemEmail.Extensions.Add(config.Addresses, "noreply@example.com", EmailAddressType.From)
         fromItem.SystemEmailTypeId = config.SystemEmailTypeId
@@ -71,10 +71,10 @@ Public Class DomainTests
         Assert.Contains(validation.ValidationItems, Function(i) i.Message = "From email address is required.")
     End Sub
 
-    ' J19: an end-of-period configuration needs a name and a period type; IP text that does not
+    ' An end-of-period configuration needs a name and a period type; IP text that does not
     ' parse reads as the empty address.
     <Fact>
-    Public Sub J19_EndOfPeriodConfigurationAndIPAddressRules()
+    Public Sub EndOfPeriodConfigurationAndIPAddressRules()
         Dim config As New EndOfPeriod.Configuration()
         config.PeriodTypeId = PeriodType.Day
         Dim validation As New DiamondValidation()
@@ -94,7 +94,7 @@ Public Class DomainTests
         Return task
     End Function
 
-    ' Rule: an overdue task is marked overdue (J24: status from the dates).
+    ' Rule: an overdue task is marked overdue (status from the dates).
     <Fact>
     Public Sub OverdueTaskIsMarkedOverdue()
         Dim task = TaskDueOn10thEscalatedOn15th()
@@ -103,7 +103,7 @@ Public Class DomainTests
     End Sub
 
     <Fact>
-    Public Sub J24_CompletedAndEscalatedTasks()
+    Public Sub CompletedAndEscalatedTasks()
         Dim task = TaskDueOn10thEscalatedOn15th()
         task.SetWorkflowCompletionStatusId(#3/16/2025#)
         Assert.Equal(CompletionStatus.Escalated, task.WorkflowCompletionStatusId)
@@ -112,9 +112,9 @@ Public Class DomainTests
         Assert.Equal(CompletionStatus.Completed, task.WorkflowCompletionStatusId)
     End Sub
 
-    ' J24: default task-grid columns missing from the user's settings are added hidden.
+    ' Default task-grid columns missing from the user's settings are added hidden.
     <Fact>
-    Public Sub J24_MergeDefaultColumnsAddsMissingColumnsHidden()
+    Public Sub MergeDefaultColumnsAddsMissingColumnsHidden()
         Dim settings As New Workflow.OpenTasksScreen.UserSettings()
         settings.Columns.Add(New Workflow.OpenTasksScreen.UserSettingsColumn() With {.WorkflowColumnId = 1, .Visible = True, .UserId = 5})
         Dim defaults As New InsCollection(Of Workflow.OpenTasksScreen.UserSettingsColumn)
@@ -130,9 +130,9 @@ Public Class DomainTests
         Assert.Equal(5, added.UserId)
     End Sub
 
-    ' J27: WCF settings built from a DataRow; missing columns keep their defaults.
+    ' WCF settings built from a DataRow; missing columns keep their defaults.
     <Fact>
-    Public Sub J27_WcfClientEndpointFromDataRow()
+    Public Sub WcfClientEndpointFromDataRow()
         Dim table As New System.Data.DataTable()
         table.Columns.Add("wcfclientendpoint_id", GetType(Integer))
         table.Columns.Add("name", GetType(String))
@@ -162,9 +162,9 @@ Public Class DomainTests
         End While
     End Function
 
-    ' J28: every data contract of these folders writes and reads back a new instance.
+    ' Every data contract of these folders writes and reads back a new instance.
     <Fact>
-    Public Sub J28_DomainContractsRoundTrip()
+    Public Sub DomainContractsRoundTrip()
         Dim failures As New List(Of String)
         For Each contract In GetType(InsObject).Assembly.GetTypes()
             If contract.IsAbstract OrElse contract.IsGenericTypeDefinition OrElse contract.Namespace Is Nothing Then Continue For
@@ -201,9 +201,9 @@ Public Class DomainTests
         Assert.True(failures.Count = 0, String.Join(Environment.NewLine, failures))
     End Sub
 
-    ' J28: blank strings are sent as Nothing and read back as "", the sender keeps "".
+    ' Blank strings are sent as Nothing and read back as "", the sender keeps "".
     <Fact>
-    Public Sub J28_ContractRoundTripTurnsBlankStringsIntoEmpty()
+    Public Sub ContractRoundTripTurnsBlankStringsIntoEmpty()
         Dim parameter As New ScheduleRunner.ServiceProcessJobParameter("Job Name", Diamond.Common.Enums.DataType.VariableLengthCharacter, "   ")
 
         Dim copy = MessagesTests.RoundTrip(parameter)

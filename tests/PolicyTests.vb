@@ -20,7 +20,7 @@ Public Class PolicyTests
         Return New AgencyGroup With {.AgencyGroupId = id, .ParentAgencyGroupId = parentId}
     End Function
 
-    ' J28: a risk names its own unit number to its children, takes its parent's number, and lists
+    ' A risk names its own unit number to its children, takes its parent's number, and lists
     ' the codes of its coverages.
     <Fact>
     Public Sub RisksLinkToParentsAndListCoverageCodes()
@@ -38,7 +38,7 @@ Public Class PolicyTests
         Assert.Equal(New Integer() {7, 9}, aircraft.GetCoverageCodeIds())
     End Sub
 
-    ' J28: blank text goes over the wire as nothing and reads back as "".
+    ' Blank text goes over the wire as nothing and reads back as "".
     <Fact>
     Public Sub FilingInfoRoundTripsThroughDataContract()
         Dim filing As New FilingInfo With {.CaseNumber = "  ", .StateId = 16, .FilingRequiredTypeId = 1}
@@ -51,7 +51,7 @@ Public Class PolicyTests
         Assert.Equal(16, back.StateId)
     End Sub
 
-    ' J28, rule: every policy data contract (each member named once) writes and reads back.
+    ' Rule: every policy data contract (each member named once) writes and reads back.
     <Fact>
     Public Sub EveryPolicyContractRoundTrips()
         Dim failures As New List(Of String)
@@ -73,7 +73,7 @@ Public Class PolicyTests
         Assert.True(failures.Count = 0, String.Join(Environment.NewLine, failures))
     End Sub
 
-    ' J28: the copy is a new, unprocessed form with its own additional-info rows.
+    ' The copy is a new, unprocessed form with its own additional-info rows.
     <Fact>
     Public Sub CopyToNewFormViewStartsAnUnsavedForm()
         Dim source As New PolicyFormView With {.Description = "Declarations", .PolicyFormNum = 5, .Processed = True,
@@ -93,7 +93,6 @@ Public Class PolicyTests
         Assert.Equal("x", info.AddInfo)
     End Sub
 
-    ' J12
     <Fact>
     Public Sub LocationDisplayTextShowsNumberAndAddress()
         Dim location As New Location()
@@ -105,7 +104,7 @@ Public Class PolicyTests
         Assert.Equal("Location 3 - " & location.Address.DisplayAddress.Replace(Environment.NewLine, ""), location.DisplayText())
     End Sub
 
-    ' J19: every active process configuration is checked and every fault reported.
+    ' Every active process configuration is checked and every fault reported.
     <Fact>
     Public Sub SR2226ProcessConfigurationsAreValidated()
         Dim items As New InsCollection(Of SRAccount.AccountProcessConfiguration)
@@ -120,7 +119,6 @@ Public Class PolicyTests
         Assert.Contains(Messages(validation), Function(m) m.Contains("(Company 3, State 16, Lob 1)") AndAlso m.Contains("account number"))
     End Sub
 
-    ' J19
     <Fact>
     Public Sub ProducerLicenseReportsEachMissingValue()
         Dim license As New ProducerLicense With {.LicenseNumber = "", .EffectiveDate = New Date(2026, 1, 1), .LicenseStateId = 0}
@@ -130,7 +128,6 @@ Public Class PolicyTests
         Assert.Equal({"License 1: License number is required.", "License 1: Expiration date is invalid.", "License 1: License state is required."}, Messages(validation))
     End Sub
 
-    ' J24
     <Fact>
     Public Sub AgencyGroupFindsAncestorsAndDescendants()
         Dim groups As New List(Of AgencyGroup) From {Group(5, 0), Group(7, 5), Group(9, 7), Group(11, 7), Group(13, 13)}
@@ -144,7 +141,7 @@ Public Class PolicyTests
         Assert.Equal({"7:1", "9:2", "11:2"}, top.Descendants.Select(Function(x) x.AgencyGroupId & ":" & x.Depth))
     End Sub
 
-    ' J27: snapshots from a live policy and package part, and the summary read from a row.
+    ' Snapshots from a live policy and package part, and the summary read from a row.
     <Fact>
     Public Sub ReadOnlySnapshotsCopyTheLiveObjects()
         Dim policy As New PolicyObject With {.PolicyId = New IdValue(12), .CurrentPolicy = "PA-1"}
@@ -158,7 +155,6 @@ Public Class PolicyTests
         Assert.Equal(150D, partSnapshot.WrittenPremium)
     End Sub
 
-    ' J27
     <Fact>
     Public Sub PolicyPropertiesReadFromDataRow()
         Dim table As New DataTable()

@@ -171,7 +171,7 @@ Public Class ProxyTests
 
 #End Region
 
-#Region " J39-J41 calls through the proxies "
+#Region " Calls through the proxies "
 
     <Fact>
     Public Sub TypedProxy_InProcessAndOverWcf_GiveTheSameAnswer()
@@ -269,7 +269,7 @@ Public Class ProxyTests
 
 #End Region
 
-#Region " J42 convenience overloads "
+#Region " Convenience overloads "
 
     <Fact>
     Public Sub PolicyProxy_RateHandsBackTheRatedImage_IssueNeedsAPremium()
@@ -324,7 +324,7 @@ Public Class ProxyTests
 
 #End Region
 
-#Region " J44-J47 security tokens "
+#Region " Security tokens "
 
     <Fact>
     Public Sub CreateDiamondSecurityToken_ByLoginCredentialsMode()

@@ -165,7 +165,7 @@ Public Class StaticDataTests
 
 #End Region
 
-#Region " J30 load "
+#Region " Load "
 
     <Fact>
     Public Sub SystemData_LoadsRowsIntoReadOnlyLists()
@@ -234,7 +234,7 @@ Public Class StaticDataTests
 
 #End Region
 
-#Region " J31 lookups "
+#Region " Lookups "
 
     <Fact>
     Public Sub SystemData_LooksUpByIdAndDateWindow()
@@ -323,7 +323,7 @@ Public Class StaticDataTests
 
 #End Region
 
-#Region " J32 configuration filter "
+#Region " Configuration filter "
 
     <Fact>
     Public Sub CoverageCodes_DropsCodesExcludedForThePolicy()
@@ -368,7 +368,7 @@ Public Class StaticDataTests
 
 #End Region
 
-#Region " J33 resolver "
+#Region " Resolver "
 
     <Fact>
     Public Sub Resolver_AddsLookupValuesToPolicyXml()
@@ -413,7 +413,7 @@ Public Class StaticDataTests
 
 #End Region
 
-#Region " J43 resolver support "
+#Region " Resolver support "
 
     <Fact>
     Public Sub Resolver_NamesUserAndAdjusterThroughTheServicesSupport()
@@ -442,7 +442,7 @@ Public Class StaticDataTests
 
 #End Region
 
-#Region " J34 stores and purge "
+#Region " Stores and purge "
 
     Private NotInheritable Class TableStore
         Inherits DataTableStoreBase

@@ -16,7 +16,7 @@ Imports Stubs
 
 Public Class ThirdPartyTests
 
-    ' J25: the WCF order handler client, pointed at the loopback stand-in by its endpoint address.
+    ' The WCF order handler client, pointed at the loopback stand-in by its endpoint address.
     <Fact>
     Public Sub RiskOrderHandlerClient_AnswerCarriesBackTheOrder()
         Using server As New RiskXmlServiceStandIn()
@@ -28,7 +28,7 @@ Public Class ThirdPartyTests
         End Using
     End Sub
 
-    ' J25: the SOAP geocoding client sends its Basic authorization to the stand-in at its Url.
+    ' The SOAP geocoding client sends its Basic authorization to the stand-in at its Url.
     <Fact>
     Public Sub GeocodeClient_SendsBasicAuthorizationAndReadsTheAddress()
         KeepingAppSettings(
@@ -55,7 +55,7 @@ Public Class ThirdPartyTests
             End Sub)
     End Sub
 
-    ' J29: a report contract with the service's Date type survives an XmlSerializer round trip.
+    ' A report contract with the service's Date type survives an XmlSerializer round trip.
     <Fact>
     Public Sub RiskXmlContract_RoundTripsThroughXmlSerializer()
         Dim report As New Risk.MatrixCrimReportEvent With {.ArrestDate = New Risk.Date With {.Year = 2019, .YearSpecified = True, .Month = 7, .MonthSpecified = True}, .EventType = "ARREST"}
@@ -69,7 +69,7 @@ Public Class ThirdPartyTests
         Assert.Equal("ARREST", back.EventType)
     End Sub
 
-    ' J20: one entity per driver goes out; the answer is written back onto the driver by unit number.
+    ' One entity per driver goes out; the answer is written back onto the driver by unit number.
     <Fact>
     Public Sub MvrResponse_WritesStatusDateAndLicenceBackByUnitNumber()
         Dim driver As New Driver With {.UnitNum = New IdValue(2)}
@@ -97,7 +97,7 @@ Public Class ThirdPartyTests
         Assert.Equal(1, driver.LicenseStatusId)
     End Sub
 
-    ' J21: the current carrier file writes its fixed-width records in file order.
+    ' The current carrier file writes its fixed-width records in file order.
     <Fact>
     Public Sub CurrentCarrierFile_WritesFixedWidthRecordsInOrder()
         Dim file As New CurrentCarrierFile()
@@ -114,7 +114,7 @@ Public Class ThirdPartyTests
         Assert.Equal(999, lines(2).Length)
     End Sub
 
-    ' J21: a PR01 record without coverages is 469 characters wide, with the form number at 321-324.
+    ' A PR01 record without coverages is 469 characters wide, with the form number at 321-324.
     <Fact>
     Public Sub CurrentCarrierPR01_KeepsTheFormNumberInItsColumns()
         Dim line = New CurrentCarrierPR01 With {.PolicyNumber = "HO-1", .FormNumber = "HO3"}.ToString()
@@ -122,7 +122,7 @@ Public Class ThirdPartyTests
         Assert.Equal("HO3 ", line.Substring(320, 4))
     End Sub
 
-    ' J21: a Corvel export keeps its segment records through the data contract.
+    ' A Corvel export keeps its segment records through the data contract.
     <Fact>
     Public Sub CorvelExport_SegmentRecordsSurviveDataContractRoundTrip()
         Dim export As New CorvelExport()
@@ -133,7 +133,7 @@ Public Class ThirdPartyTests
         Assert.Equal("P1", back.PatientSegment.Single().Field01)
     End Sub
 
-    ' J21: a Corvel export file buffer of blanks is sent as it is and kept on the sender.
+    ' A Corvel export file buffer of blanks is sent as it is and kept on the sender.
     <Fact>
     Public Sub CorvelExportFile_BlankBufferSurvivesDataContractRoundTrip()
         Dim file As New CorvelExportFile With {.Buffer = "    "}
@@ -141,7 +141,7 @@ Public Class ThirdPartyTests
         Assert.Equal("    ", file.Buffer)
     End Sub
 
-    ' J21: an experience modification file is recognised by its header and its rating records parsed.
+    ' An experience modification file is recognised by its header and its rating records parsed.
     <Fact>
     Public Sub ExperienceModificationFile_ReadsRatingRecordFromFile()
         Dim record = New String(" "c, 279).ToCharArray()
@@ -169,7 +169,7 @@ Public Class ThirdPartyTests
         Assert.Null(ExperienceModificationFileRecord.TryParse("99 not a rating record"))
     End Sub
 
-    ' J21: a C.L.U.E. report line kept as a data item travels through the data contract; a blank one is left out.
+    ' A C.L.U.E. report line kept as a data item travels through the data contract; a blank one is left out.
     <Fact>
     Public Sub ClueAutoReportBuffers_SurviveDataContractRoundTrip()
         Dim report As New ClueAuto.ClueAutoReportData()
@@ -180,7 +180,7 @@ Public Class ThirdPartyTests
         Assert.Equal("", back.PossibleAdditionalDrivers(1).DataLine)
     End Sub
 
-    ' J22: a vendor lookup row goes to the generic result and back; the lookup type marks its source.
+    ' A vendor lookup row goes to the generic result and back; the lookup type marks its source.
     <Fact>
     Public Sub ModelIsoLookup_NormalisesToGenericAndBack()
         Dim row As New ModelISOLookup With {.ModelISOId = 31, .Year = "2019", .Make = "FORD", .Model = "F150"}
@@ -220,7 +220,7 @@ Public Class ThirdPartyTests
         Assert.True(transmission.IsChanged)
     End Sub
 
-    ' Mends: a custom row keeps its cost new, and a Redbook engine with no manufacturer comes back
+    ' A custom row keeps its cost new, and a Redbook engine with no manufacturer comes back
     ' from the generic result as it went in.
     <Fact>
     Public Sub CustomLookup_KeepsItsCostNew()
@@ -239,7 +239,7 @@ Public Class ThirdPartyTests
         Assert.Equal("", back.EngineManufacturer)
     End Sub
 
-    ' J42: the plain-argument ReplaceVehicle goes through the proxy to the service in process and
+    ' The plain-argument ReplaceVehicle goes through the proxy to the service in process and
     ' hands back the service's vehicles and validation.
     <Fact>
     Public Sub AutoServiceProxy_ReplaceVehicle_InProcess()
@@ -257,7 +257,7 @@ Public Class ThirdPartyTests
         Assert.True(errors.HasAnyItems())
     End Sub
 
-    ' Mends: changing only the salvage auction number of a loaded record marks it for saving.
+    ' Changing only the salvage auction number of a loaded record marks it for saving.
     <Fact>
     Public Sub IaaTransmission_SalvageAuctionNumberChangeMarksRecordChanged()
         Dim record As New IAATransmission()
@@ -266,7 +266,7 @@ Public Class ThirdPartyTests
         Assert.True(record.IsChanged)
     End Sub
 
-    ' Mend: a flood rating score changed on a loaded record is found when saving.
+    ' A flood rating score changed on a loaded record is found when saving.
     <Fact>
     Public Sub PropertyRiskInfo_ChangedFloodRatingScoreIsSaved()
         Dim record As New PropertyRiskInfoTransmission()
@@ -277,7 +277,7 @@ Public Class ThirdPartyTests
         Assert.True(record.ShouldSaveRecursive())
     End Sub
 
-    ' Mend: an IVANS payment record keeps its values through the data contract.
+    ' An IVANS payment record keeps its values through the data contract.
     <Fact>
     Public Sub IvansPaymentInfo_SurvivesDataContractRoundTrip()
         Dim back = MessagesTests.RoundTrip(New IVANS.ClaimsDownload.PaymentInfo With {.ClaimControlId = 12, .Amount = 1250.75D, .CheckNumber = "1001"})
@@ -286,13 +286,13 @@ Public Class ThirdPartyTests
         Assert.Equal("1001", back.CheckNumber)
     End Sub
 
-    ' Mend: a score read from a payload without a risk group message gives empty text.
+    ' A score read from a payload without a risk group message gives empty text.
     <Fact>
     Public Sub RcposScore_MissingRiskGroupMessageReadsAsEmpty()
         Assert.Equal("", MessagesTests.RoundTrip(New RCPOSScore With {.RiskGroupMessage = Nothing}).RiskGroupMessage)
     End Sub
 
-    ' Mends: an insured and an ordering company built from an entity carry its address's state.
+    ' An insured and an ordering company built from an entity carry its address's state.
     <Fact>
     Public Sub MetroInsured_FromEntityCarriesTheState()
         Dim states As New DataTable
@@ -306,7 +306,7 @@ Public Class ThirdPartyTests
         Assert.Equal("ON", New Metro.OrderingCompany(entity).State)
     End Sub
 
-    ' Mends: a policyholder and a flood answer are written under their data member names.
+    ' A policyholder and a flood answer are written under their data member names.
     <Fact>
     Public Sub Policyholders_WrittenUnderDataMemberNames()
         Assert.Contains(">PH1</Code>", New Policyholders With {.Code = "PH1"}.ToDataContractXML())

@@ -112,7 +112,7 @@ Public Class WebTests
         Assert.Single(validation.ValidationItems)
     End Sub
 
-    ' Mends: a trigger loads from its element and keeps its field alias once its properties are
+    ' A trigger loads from its element and keeps its field alias once its properties are
     ' written into its attributes.
     <Fact>
     Public Sub WebTriggerLoadsAndKeepsItsFieldAlias()
@@ -124,7 +124,7 @@ Public Class WebTests
         Assert.Equal("State", trigger.GetFieldAliasWebAttribute().Name)
     End Sub
 
-    ' Mend: a set ShowTransactionDates is written for the composer, the initial False is not.
+    ' A set ShowTransactionDates is written for the composer, the initial False is not.
     <Fact>
     Public Sub ComposerXmlKeepsShowTransactionDates()
         Assert.NotNull(New AgencyViewConfig With {.ShowTransactionDates = True}.ToXElement(True).@ShowTransactionDates)
