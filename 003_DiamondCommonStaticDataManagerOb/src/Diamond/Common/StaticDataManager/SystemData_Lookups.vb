@@ -188,7 +188,7 @@ Partial Public Class SystemData
         ' parent belongs to it. A child's own CompanyStateLobId is not checked. Only one level is
         ' followed, so a grandchild is kept only when its direct parent carries this id. Each
         ' child costs another scan of PackagePartTypes through the PackagePartType property (in
-        ' SystemData.7.vb); a part whose parent is not found is left out.
+        ' SystemData.MIBToPolicyPromo.vb); a part whose parent is not found is left out.
         ' Results come back ordered by TableOrder.
         Return (From x As Objects.SystemData.PackagePartType In PackagePartTypes
                 Where (x.CompanyStateLobId = companyStateLobId AndAlso x.ParentPackagePartTypeId = 0) OrElse If(PackagePartType(x.ParentPackagePartTypeId)?.CompanyStateLobId = companyStateLobId, False)
