@@ -5,869 +5,869 @@ Namespace Global.Diamond.Common.StaticDataManager
     Partial Public Class SystemData
         Inherits DataObjectBase
 
-        Partial Friend NotInheritable Class nm
+        Partial Friend NotInheritable Class RatingVersionByVersionIdAndDate
 
             ''' <summary>
             ''' Each class here holds the values one lookup matches on. Set the public fields before
             ''' passing the function as a predicate, because the function reads them each time it is
             ''' called.
             ''' </summary>
-            Public ccp As Int32
-            Public ccq As DateTime
+            Public VersionId As Int32
+            Public EffectiveDate As DateTime
 
             ''' <summary>
             ''' A rating version passes only if its id matches, it is not excluded from new
-            ''' business, and ccq falls inside its start and end dates. Both ends are inclusive and
+            ''' business, and EffectiveDate falls inside its start and end dates. Both ends are inclusive and
             ''' only the date parts are compared, so a version whose EndDate is a given day still
-            ''' matches a ccq of 23:59 on that day.
+            ''' matches an EffectiveDate of 23:59 on that day.
             ''' </summary>
-            Friend Function cct(ByVal i As Objects.SystemData.RatingVersion) As Boolean
-                Return i.VersionId = ccp AndAlso _
+            Friend Function Matches(ByVal i As Objects.SystemData.RatingVersion) As Boolean
+                Return i.VersionId = VersionId AndAlso _
                        Not i.ExcludeFromNewBusiness AndAlso _
-                       i.StartDate.Date <= ccq.Date AndAlso _
-                       i.EndDate.Date >= ccq.Date
+                       i.StartDate.Date <= EffectiveDate.Date AndAlso _
+                       i.EndDate.Date >= EffectiveDate.Date
             End Function
 
 
         End Class
 
-        Friend NotInheritable Class nn
+        Friend NotInheritable Class RecipientTypeById
 
-            Public ccu As Integer
+            Public RecipientTypeId As Integer
 
             ''' <summary>
             ''' Matches on id alone, so callers that expect a single record get whichever comes
             ''' first if the list holds duplicates.
             ''' </summary>
-            Friend Function ccv(ByVal x As Objects.SystemData.RecipientType) As Boolean
-                Return x.RecipientTypeId = ccu
+            Friend Function Matches(ByVal x As Objects.SystemData.RecipientType) As Boolean
+                Return x.RecipientTypeId = RecipientTypeId
             End Function
 
         End Class
 
-        Friend NotInheritable Class no
+        Friend NotInheritable Class RecipientTypeFormVersionLinkByFormVersionId
 
-            Public ccw As Integer
+            Public FormVersionId As Integer
 
             ''' <summary>
             ''' Several recipient types can link to the same form version, so this can match more
             ''' than one link.
             ''' </summary>
-            Friend Function ccx(ByVal x As Objects.SystemData.RecipientTypeFormVersionLink) As Boolean
-                Return x.FormVersionId = ccw
+            Friend Function Matches(ByVal x As Objects.SystemData.RecipientTypeFormVersionLink) As Boolean
+                Return x.FormVersionId = FormVersionId
             End Function
 
         End Class
 
-        Friend NotInheritable Class np
+        Friend NotInheritable Class RecoupmentById
 
-            Public ccy As Integer
+            Public RecoupmentId As Integer
 
-            Friend Function ccz(ByVal x As Objects.SystemData.Recoupment) As Boolean
-                Return x.RecoupmentId = ccy
+            Friend Function Matches(ByVal x As Objects.SystemData.Recoupment) As Boolean
+                Return x.RecoupmentId = RecoupmentId
             End Function
 
         End Class
 
-        Friend NotInheritable Class nq
+        Friend NotInheritable Class RecoupmentTypeById
 
-            Public cda As Integer
+            Public RecoupmentTypeId As Integer
 
-            Friend Function cdb(ByVal x As Objects.SystemData.RecoupmentType) As Boolean
-                Return x.RecoupmentTypeId = cda
+            Friend Function Matches(ByVal x As Objects.SystemData.RecoupmentType) As Boolean
+                Return x.RecoupmentTypeId = RecoupmentTypeId
             End Function
 
         End Class
 
-        Friend NotInheritable Class nr
+        Friend NotInheritable Class ReinstatementRuleById
 
-            Public cdc As Integer
+            Public ReinstatementRulesId As Integer
 
-            Friend Function cdd(ByVal x As Objects.SystemData.ReinstatementRule) As Boolean
-                Return x.ReinstatementRulesId = cdc
+            Friend Function Matches(ByVal x As Objects.SystemData.ReinstatementRule) As Boolean
+                Return x.ReinstatementRulesId = ReinstatementRulesId
             End Function
 
         End Class
 
-        Friend NotInheritable Class nt
+        Friend NotInheritable Class ReinsuranceASLById
 
-            Public cde As Integer
+            Public ReinsuranceASLId As Integer
 
-            Friend Function cdf(ByVal x As Objects.SystemData.ReinsuranceASL) As Boolean
-                Return x.ReinsuranceASLId = cde
+            Friend Function Matches(ByVal x As Objects.SystemData.ReinsuranceASL) As Boolean
+                Return x.ReinsuranceASLId = ReinsuranceASLId
             End Function
 
         End Class
 
-        Friend NotInheritable Class nu
+        Friend NotInheritable Class ReinsuranceCompanyTypeById
 
-            Public cdg As Integer
+            Public ReinsuranceCompanyTypeId As Integer
 
-            Friend Function cdh(ByVal x As Objects.SystemData.ReinsuranceCompanyType) As Boolean
-                Return x.ReinsuranceCompanyTypeId = cdg
+            Friend Function Matches(ByVal x As Objects.SystemData.ReinsuranceCompanyType) As Boolean
+                Return x.ReinsuranceCompanyTypeId = ReinsuranceCompanyTypeId
             End Function
 
         End Class
 
-        Friend NotInheritable Class nv
+        Friend NotInheritable Class ReinsuranceParameterTypeById
 
-            Public cdi As Integer
+            Public ReinsuranceParameterTypeId As Integer
 
-            Friend Function cdj(ByVal x As Objects.SystemData.ReinsuranceParameterType) As Boolean
-                Return x.ReinsuranceParameterTypeId = cdi
+            Friend Function Matches(ByVal x As Objects.SystemData.ReinsuranceParameterType) As Boolean
+                Return x.ReinsuranceParameterTypeId = ReinsuranceParameterTypeId
             End Function
 
         End Class
 
-        Friend NotInheritable Class nw
+        Friend NotInheritable Class ReinsuranceStatusById
 
-            Public cdk As Integer
+            Public ReinsuranceStatusTypeId As Integer
 
-            Friend Function cdl(ByVal x As Objects.SystemData.ReinsuranceStatus) As Boolean
-                Return x.ReinsuranceStatusTypeId = cdk
+            Friend Function Matches(ByVal x As Objects.SystemData.ReinsuranceStatus) As Boolean
+                Return x.ReinsuranceStatusTypeId = ReinsuranceStatusTypeId
             End Function
 
         End Class
 
-        Friend NotInheritable Class nx
+        Friend NotInheritable Class ReinsuranceTerminationMethodById
 
-            Public cdm As Integer
+            Public ReinsuranceTerminationMethodTypeId As Integer
 
-            Friend Function cdn(ByVal x As Objects.SystemData.ReinsuranceTerminationMethod) As Boolean
-                Return x.ReinsuranceTerminationMethodTypeId = cdm
+            Friend Function Matches(ByVal x As Objects.SystemData.ReinsuranceTerminationMethod) As Boolean
+                Return x.ReinsuranceTerminationMethodTypeId = ReinsuranceTerminationMethodTypeId
             End Function
 
         End Class
 
-        Friend NotInheritable Class ny
+        Friend NotInheritable Class ReinsuranceTypeById
 
-            Public cdo As Integer
+            Public ReinsuranceTypeId As Integer
 
-            Friend Function cdp(ByVal x As Objects.SystemData.ReinsuranceType) As Boolean
-                Return x.ReinsuranceTypeId = cdo
+            Friend Function Matches(ByVal x As Objects.SystemData.ReinsuranceType) As Boolean
+                Return x.ReinsuranceTypeId = ReinsuranceTypeId
             End Function
 
         End Class
 
-        Friend NotInheritable Class nz
+        Friend NotInheritable Class RelationshipTypeById
 
-            Public cdq As Integer
+            Public RelationshipTypeId As Integer
 
-            Friend Function cdr(ByVal x As Objects.SystemData.RelationshipType) As Boolean
-                Return x.RelationshipTypeId = cdq
+            Friend Function Matches(ByVal x As Objects.SystemData.RelationshipType) As Boolean
+                Return x.RelationshipTypeId = RelationshipTypeId
             End Function
 
         End Class
 
-        Friend NotInheritable Class oa
+        Friend NotInheritable Class ReportByParentReportLevelId
 
-            Public cds As Integer
+            Public ParentReportLevelId As Integer
 
             ''' <summary>
             ''' Matches on the parent level, not on the report's own id, so it selects every report
             ''' under one report level.
             ''' </summary>
-            Friend Function cdt(ByVal x As Objects.SystemData.Report) As Boolean
-                Return x.ParentReportLevelId = cds
+            Friend Function Matches(ByVal x As Objects.SystemData.Report) As Boolean
+                Return x.ParentReportLevelId = ParentReportLevelId
             End Function
 
         End Class
 
-        Friend NotInheritable Class ob
+        Friend NotInheritable Class ReportById
 
-            Public cdu As Integer
+            Public ReportId As Integer
 
-            Friend Function cdv(ByVal x As Objects.SystemData.Report) As Boolean
-                Return x.ReportId = cdu
+            Friend Function Matches(ByVal x As Objects.SystemData.Report) As Boolean
+                Return x.ReportId = ReportId
             End Function
 
         End Class
 
-        Friend NotInheritable Class oc
+        Friend NotInheritable Class ReportingMediumTypeById
 
-            Public cdw As Integer
+            Public ReportingMediumTypeId As Integer
 
-            Friend Function cdx(ByVal x As Objects.SystemData.ReportingMediumType) As Boolean
-                Return x.ReportingMediumTypeId = cdw
+            Friend Function Matches(ByVal x As Objects.SystemData.ReportingMediumType) As Boolean
+                Return x.ReportingMediumTypeId = ReportingMediumTypeId
             End Function
 
         End Class
 
-        Friend NotInheritable Class od
+        Friend NotInheritable Class ReportingMediumTypeByIdCopy
 
-            Public cdy As Integer
+            Public ReportingMediumTypeId As Integer
 
-            Friend Function cdz(ByVal x As Objects.SystemData.ReportingMediumType) As Boolean
+            Friend Function Matches(ByVal x As Objects.SystemData.ReportingMediumType) As Boolean
 
-                Return x.ReportingMediumTypeId = cdy
+                Return x.ReportingMediumTypeId = ReportingMediumTypeId
             End Function
 
         End Class
 
-        Friend NotInheritable Class oe
+        Friend NotInheritable Class ReportLevelById
 
-            Public cea As Int32
+            Public ReportLevelId As Int32
 
-            Friend Function ceb(ByVal x As Objects.SystemData.ReportLevel) As Boolean
-                Return x.ReportLevelId = cea
+            Friend Function Matches(ByVal x As Objects.SystemData.ReportLevel) As Boolean
+                Return x.ReportLevelId = ReportLevelId
             End Function
 
         End Class
 
-        Friend NotInheritable Class [of]
+        Friend NotInheritable Class ReprintLocationById
 
-            Public cec As Integer
+            Public ReprintLocationId As Integer
 
-            Friend Function ced(ByVal x As Objects.SystemData.ReprintLocation) As Boolean
-                Return x.ReprintLocationId = cec
+            Friend Function Matches(ByVal x As Objects.SystemData.ReprintLocation) As Boolean
+                Return x.ReprintLocationId = ReprintLocationId
             End Function
 
         End Class
 
-        Friend NotInheritable Class og
+        Friend NotInheritable Class RequiredDocumentTypeById
 
-            Public cee As Integer
+            Public RequiredDocumentTypeId As Integer
 
-            Friend Function cef(ByVal x As Objects.SystemData.RequiredDocumentType) As Boolean
-                Return x.RequiredDocumentTypeId = cee
+            Friend Function Matches(ByVal x As Objects.SystemData.RequiredDocumentType) As Boolean
+                Return x.RequiredDocumentTypeId = RequiredDocumentTypeId
             End Function
 
         End Class
 
-        Friend NotInheritable Class oh
+        Friend NotInheritable Class RestrictedPolicyTypeById
 
-            Public ceg As Integer
+            Public RestrictedPolicyTypeId As Integer
 
-            Friend Function ceh(ByVal x As Objects.SystemData.RestrictedPolicyType) As Boolean
-                Return x.RestrictedPolicyTypeId = ceg
+            Friend Function Matches(ByVal x As Objects.SystemData.RestrictedPolicyType) As Boolean
+                Return x.RestrictedPolicyTypeId = RestrictedPolicyTypeId
             End Function
 
         End Class
 
-        Friend NotInheritable Class oi
+        Friend NotInheritable Class RiskGradeDefinitionTypeById
 
-            Public cei As Integer
+            Public RiskGradeDefinitionTypeId As Integer
 
-            Friend Function cej(ByVal x As Objects.SystemData.RiskGradeDefinitionType) As Boolean
-                Return x.RiskGradeDefinitionTypeId = cei
+            Friend Function Matches(ByVal x As Objects.SystemData.RiskGradeDefinitionType) As Boolean
+                Return x.RiskGradeDefinitionTypeId = RiskGradeDefinitionTypeId
             End Function
 
         End Class
 
-        Friend NotInheritable Class oj
+        Friend NotInheritable Class RiskGradeLookupById
 
-            Public cek As Integer
+            Public RiskGradeLookupId As Integer
 
-            Friend Function cel(ByVal x As Objects.SystemData.RiskGradeLookup) As Boolean
-                Return x.RiskGradeLookupId = cek
+            Friend Function Matches(ByVal x As Objects.SystemData.RiskGradeLookup) As Boolean
+                Return x.RiskGradeLookupId = RiskGradeLookupId
             End Function
 
         End Class
 
-        Friend NotInheritable Class ok
+        Friend NotInheritable Class RiskGradeLookupNAICSTypeLinkByRiskGradeLookupId
 
-            Public cem As Int32
+            Public RiskGradeLookupId As Int32
 
             ''' <summary>
             ''' Matches the lookup side of the link table, so one lookup can return many NAICS
             ''' links.
             ''' </summary>
-            Friend Function cen(ByVal x As Objects.SystemData.RiskGradeLookupNAICSTypeLink) As Boolean
-                Return x.RiskGradeLookupId = cem
+            Friend Function Matches(ByVal x As Objects.SystemData.RiskGradeLookupNAICSTypeLink) As Boolean
+                Return x.RiskGradeLookupId = RiskGradeLookupId
             End Function
 
         End Class
 
-        Friend NotInheritable Class ol
+        Friend NotInheritable Class RiskGradeLookupNAICSTypeLinkByNAICSTypeId
 
-            Public ceo As Int32
+            Public NAICSTypeId As Int32
 
             ''' <summary>
             ''' Matches the NAICS side of the same link table, so one NAICS type can return many
             ''' lookup links.
             ''' </summary>
-            Friend Function cep(ByVal x As Objects.SystemData.RiskGradeLookupNAICSTypeLink) As Boolean
-                Return x.NAICSTypeId = ceo
+            Friend Function Matches(ByVal x As Objects.SystemData.RiskGradeLookupNAICSTypeLink) As Boolean
+                Return x.NAICSTypeId = NAICSTypeId
             End Function
 
         End Class
 
-        Friend NotInheritable Class om
+        Friend NotInheritable Class RoundToById
 
-            Public ceq As Integer
+            Public RoundToId As Integer
 
-            Friend Function cer(ByVal x As Objects.SystemData.RoundTo) As Boolean
-                Return x.RoundToId = ceq
+            Friend Function Matches(ByVal x As Objects.SystemData.RoundTo) As Boolean
+                Return x.RoundToId = RoundToId
             End Function
 
         End Class
 
-        Friend NotInheritable Class oo
+        Friend NotInheritable Class SAQStatusTypeById
 
-            Public ces As Integer
+            Public SaqStatusTypeId As Integer
 
-            Friend Function cet(ByVal x As Objects.SystemData.SAQStatusType) As Boolean
-                Return x.SaqStatusTypeId = ces
+            Friend Function Matches(ByVal x As Objects.SystemData.SAQStatusType) As Boolean
+                Return x.SaqStatusTypeId = SaqStatusTypeId
             End Function
 
         End Class
 
-        Friend NotInheritable Class op
+        Friend NotInheritable Class SearchTypeByKeys
 
-            Public ceu As Int32
-            Public cev As Int32
-            Public cew As Boolean
+            Public SearchTypeId As Int32
+            Public UserCategoryId As Int32
+            Public IsOverride As Boolean
 
             ''' <summary>
             ''' Requires an exact match on all three keys: search type, user category and override
             ''' flag.
             ''' </summary>
-            Friend Function cex(ByVal x As Objects.SystemData.SearchType) As Boolean
-                Return x.SearchTypeId = ceu AndAlso x.UserCategoryId = cev AndAlso x.IsOverride = cew
+            Friend Function MatchesUserCategoryAndOverride(ByVal x As Objects.SystemData.SearchType) As Boolean
+                Return x.SearchTypeId = SearchTypeId AndAlso x.UserCategoryId = UserCategoryId AndAlso x.IsOverride = IsOverride
             End Function
 
             ''' <summary>
-            ''' Same as cex but ignores cev and accepts only rows whose UserCategoryId is 0. The
-            ''' override flag must still equal cew.
+            ''' Same as MatchesUserCategoryAndOverride but ignores the UserCategoryId field and accepts only rows whose UserCategoryId is 0. The
+            ''' override flag must still equal IsOverride.
             ''' </summary>
-            Friend Function cey(ByVal x As Objects.SystemData.SearchType) As Boolean
-                Return x.SearchTypeId = ceu AndAlso x.UserCategoryId = 0 AndAlso x.IsOverride = cew
+            Friend Function MatchesNoUserCategoryAndOverride(ByVal x As Objects.SystemData.SearchType) As Boolean
+                Return x.SearchTypeId = SearchTypeId AndAlso x.UserCategoryId = 0 AndAlso x.IsOverride = IsOverride
             End Function
 
             ''' <summary>
-            ''' Ignores both cev and cew and accepts only rows with UserCategoryId 0 that are not
+            ''' Ignores both the UserCategoryId and IsOverride fields and accepts only rows with UserCategoryId 0 that are not
             ''' overrides.
             ''' </summary>
-            Friend Function cez(ByVal x As Objects.SystemData.SearchType) As Boolean
-                Return x.SearchTypeId = ceu AndAlso x.UserCategoryId = 0 AndAlso x.IsOverride = False
+            Friend Function MatchesNoUserCategoryNoOverride(ByVal x As Objects.SystemData.SearchType) As Boolean
+                Return x.SearchTypeId = SearchTypeId AndAlso x.UserCategoryId = 0 AndAlso x.IsOverride = False
             End Function
         End Class
 
-        Friend NotInheritable Class oq
+        Friend NotInheritable Class SearchTypeBySearchCategory
 
             ''' <summary>
-            ''' For an enum, Nothing is the zero value, so leaving cfa at its default turns the
+            ''' For an enum, Nothing is the zero value, so leaving SearchCategoryTypeId at its default turns the
             ''' category filter off and every category passes.
             ''' </summary>
-            Public cfa As CategoryType
-            Public cfb As Int32
-            Public cfc As Boolean
+            Public SearchCategoryTypeId As CategoryType
+            Public UserCategoryId As Int32
+            Public IsOverride As Boolean
 
             ''' <summary>
             ''' Rows with a SearchTypeId of zero or less never pass. The user category and override
-            ''' flag must equal cfb and cfc.
+            ''' flag must equal UserCategoryId and IsOverride.
             ''' </summary>
-            Friend Function cfd(ByVal x As Objects.SystemData.SearchType) As Boolean
-                Return x.SearchTypeId > 0 AndAlso (cfa = Nothing OrElse x.SearchCategoryTypeId = cfa) AndAlso x.UserCategoryId = cfb AndAlso x.IsOverride = cfc
+            Friend Function MatchesUserCategoryAndOverride(ByVal x As Objects.SystemData.SearchType) As Boolean
+                Return x.SearchTypeId > 0 AndAlso (SearchCategoryTypeId = Nothing OrElse x.SearchCategoryTypeId = SearchCategoryTypeId) AndAlso x.UserCategoryId = UserCategoryId AndAlso x.IsOverride = IsOverride
             End Function
 
             ''' <summary>
-            ''' Like cfd, but accepts only rows with UserCategoryId 0, whatever cfb holds.
+            ''' Like MatchesUserCategoryAndOverride, but accepts only rows with UserCategoryId 0, whatever the UserCategoryId field holds.
             ''' </summary>
-            Friend Function cfe(ByVal x As Objects.SystemData.SearchType) As Boolean
-                Return x.SearchTypeId > 0 AndAlso (cfa = Nothing OrElse x.SearchCategoryTypeId = cfa) AndAlso x.UserCategoryId = 0 AndAlso x.IsOverride = cfc
+            Friend Function MatchesNoUserCategoryAndOverride(ByVal x As Objects.SystemData.SearchType) As Boolean
+                Return x.SearchTypeId > 0 AndAlso (SearchCategoryTypeId = Nothing OrElse x.SearchCategoryTypeId = SearchCategoryTypeId) AndAlso x.UserCategoryId = 0 AndAlso x.IsOverride = IsOverride
             End Function
 
             ''' <summary>
-            ''' Like cfe, but also accepts only rows that are not overrides, whatever cfc holds.
+            ''' Like MatchesNoUserCategoryAndOverride, but also accepts only rows that are not overrides, whatever IsOverride holds.
             ''' </summary>
-            Friend Function cff(ByVal x As Objects.SystemData.SearchType) As Boolean
-                Return x.SearchTypeId > 0 AndAlso (cfa = Nothing OrElse x.SearchCategoryTypeId = cfa) AndAlso x.UserCategoryId = 0 AndAlso x.IsOverride = False
-            End Function
-        End Class
-
-        Friend NotInheritable Class os
-
-            Public cfg As Int32
-            Public cfh As Int32
-            Public cfi As Boolean
-
-            ''' <summary>
-            ''' Matches field configurations on the same three keys that cex uses for search types.
-            ''' </summary>
-            Friend Function cfj(ByVal x As Objects.SystemData.SearchTypeFieldConfiguration) As Boolean
-                Return x.SearchTypeId = cfg AndAlso x.UserCategoryId = cfh AndAlso x.IsOverride = cfi
+            Friend Function MatchesNoUserCategoryNoOverride(ByVal x As Objects.SystemData.SearchType) As Boolean
+                Return x.SearchTypeId > 0 AndAlso (SearchCategoryTypeId = Nothing OrElse x.SearchCategoryTypeId = SearchCategoryTypeId) AndAlso x.UserCategoryId = 0 AndAlso x.IsOverride = False
             End Function
         End Class
 
-        Friend NotInheritable Class ot
+        Friend NotInheritable Class SearchTypeFieldConfigurationByKeys
 
-            Public cfk As Objects.SystemData.SearchType
+            Public SearchTypeId As Int32
+            Public UserCategoryId As Int32
+            Public IsOverride As Boolean
 
             ''' <summary>
-            ''' Takes the three keys from the search type in cfk, so cfk must be set before this
+            ''' Matches field configurations on the same three keys that SearchTypeByKeys.MatchesUserCategoryAndOverride uses for search types.
+            ''' </summary>
+            Friend Function Matches(ByVal x As Objects.SystemData.SearchTypeFieldConfiguration) As Boolean
+                Return x.SearchTypeId = SearchTypeId AndAlso x.UserCategoryId = UserCategoryId AndAlso x.IsOverride = IsOverride
+            End Function
+        End Class
+
+        Friend NotInheritable Class SearchTypeFieldConfigurationBySearchType
+
+            Public SearchType As Objects.SystemData.SearchType
+
+            ''' <summary>
+            ''' Takes the three keys from the search type in SearchType, so it must be set before this
             ''' runs or reading it throws NullReferenceException.
             ''' </summary>
-            Friend Function cfl(ByVal x As Objects.SystemData.SearchTypeFieldConfiguration) As Boolean
-                Return x.SearchTypeId = cfk.SearchTypeId AndAlso x.UserCategoryId = cfk.UserCategoryId AndAlso x.IsOverride = cfk.IsOverride
+            Friend Function Matches(ByVal x As Objects.SystemData.SearchTypeFieldConfiguration) As Boolean
+                Return x.SearchTypeId = SearchType.SearchTypeId AndAlso x.UserCategoryId = SearchType.UserCategoryId AndAlso x.IsOverride = SearchType.IsOverride
             End Function
         End Class
 
-        Friend NotInheritable Class ou
+        Friend NotInheritable Class SearchTypeFieldConfigurationBySearchTypeAndFieldNum
 
-            Public cfm As Objects.SystemData.SearchType
-            Public cfn As Int32
+            Public SearchType As Objects.SystemData.SearchType
+            Public SearchTypeFieldNum As Int32
 
             ''' <summary>
-            ''' Narrows cfo's match to one field number. cfm must be set, as with cfk above.
+            ''' Narrows SearchTypeFieldConfigurationBySearchType's match to one field number. SearchType must be set, as there.
             ''' </summary>
-            Friend Function cfo(ByVal x As Objects.SystemData.SearchTypeFieldConfiguration) As Boolean
-                Return x.SearchTypeId = cfm.SearchTypeId AndAlso x.UserCategoryId = cfm.UserCategoryId AndAlso x.IsOverride = cfm.IsOverride AndAlso x.SearchTypeFieldNum = cfn
+            Friend Function Matches(ByVal x As Objects.SystemData.SearchTypeFieldConfiguration) As Boolean
+                Return x.SearchTypeId = SearchType.SearchTypeId AndAlso x.UserCategoryId = SearchType.UserCategoryId AndAlso x.IsOverride = SearchType.IsOverride AndAlso x.SearchTypeFieldNum = SearchTypeFieldNum
             End Function
         End Class
 
-        Friend NotInheritable Class ov
+        Friend NotInheritable Class SequenceResetTypeById
 
-            Public cfp As Int32
+            Public SequenceResetTypeId As Int32
 
-            Friend Function cfq(ByVal x As Objects.SystemData.SequenceResetType) As Boolean
-                Return x.SequenceResetTypeId = cfp
+            Friend Function Matches(ByVal x As Objects.SystemData.SequenceResetType) As Boolean
+                Return x.SequenceResetTypeId = SequenceResetTypeId
             End Function
         End Class
 
-        Friend NotInheritable Class ow
+        Friend NotInheritable Class SexById
 
-            Public cfr As Int32
+            Public SexId As Int32
 
-            Friend Function cfs(ByVal x As Objects.SystemData.Sex) As Boolean
-                Return x.SexId = cfr
+            Friend Function Matches(ByVal x As Objects.SystemData.Sex) As Boolean
+                Return x.SexId = SexId
             End Function
         End Class
 
-        Friend NotInheritable Class ox
+        Friend NotInheritable Class SexCategoryById
 
-            Public cft As Integer
+            Public SexCategoryId As Integer
 
-            Friend Function cfu(ByVal x As Objects.SystemData.SexCategory) As Boolean
-                Return x.SexCategoryId = cft
+            Friend Function Matches(ByVal x As Objects.SystemData.SexCategory) As Boolean
+                Return x.SexCategoryId = SexCategoryId
             End Function
 
         End Class
 
-        Friend NotInheritable Class oy
+        Friend NotInheritable Class ShellVersionByDateRange
 
-            Public cfv As Date
-            Public cfw As Date
+            Public StartDate As Date
+            Public EndDate As Date
 
             ''' <summary>
-            ''' cfv and cfw are separate bounds. With both set to one date, a version passes if that
-            ''' date lies inside its range. If cfv is the earliest date and cfw the latest, the
-            ''' version must cover the whole span. Unlike nm, the full DateTime is compared, so time
-            ''' of day counts. For example, an EndDate at midnight fails a cfw of noon on the same
+            ''' StartDate and EndDate are separate bounds. With both set to one date, a version passes if that
+            ''' date lies inside its range. If StartDate is the earliest date and EndDate the latest, the
+            ''' version must cover the whole span. Unlike RatingVersionByVersionIdAndDate, the full DateTime is compared, so time
+            ''' of day counts. For example, an EndDate at midnight fails an EndDate of noon on the same
             ''' day.
             ''' </summary>
-            Friend Function cfx(ByVal x As Objects.SystemData.ShellVersion) As Boolean
-                Return x.StartDate <= cfv AndAlso x.EndDate >= cfw
+            Friend Function Matches(ByVal x As Objects.SystemData.ShellVersion) As Boolean
+                Return x.StartDate <= StartDate AndAlso x.EndDate >= EndDate
             End Function
 
         End Class
 
-        Friend NotInheritable Class oz
+        Friend NotInheritable Class ShellVersionByVersionId
 
-            Public cfy As Int32
+            Public VersionId As Int32
 
-            Friend Function cfz(ByVal x As Objects.SystemData.ShellVersion) As Boolean
-                Return x.VersionId = cfy
+            Friend Function Matches(ByVal x As Objects.SystemData.ShellVersion) As Boolean
+                Return x.VersionId = VersionId
             End Function
 
         End Class
 
-        Friend NotInheritable Class pa
+        Friend NotInheritable Class SICTypeById
 
-            Public cga As Int32
+            Public SICTypeId As Int32
 
-            Friend Function cgb(ByVal x As Objects.SystemData.SICType) As Boolean
-                Return x.SICTypeId = cga
+            Friend Function Matches(ByVal x As Objects.SystemData.SICType) As Boolean
+                Return x.SICTypeId = SICTypeId
             End Function
 
         End Class
 
-        Friend NotInheritable Class pb
+        Friend NotInheritable Class SICTypeByCodePrefix
 
-            Public cgc As String
+            Public CodePrefix As String
 
-            Friend Function cgd(ByVal x As Objects.SystemData.SICType) As Boolean
+            Friend Function Matches(ByVal x As Objects.SystemData.SICType) As Boolean
                 ' Case-insensitive prefix match after trimming both sides. A null Code or a null
-                ' cgc throws. A cgc that is empty after trimming matches every record, because
+                ' CodePrefix throws. A CodePrefix that is empty after trimming matches every record, because
                 ' StartsWith of an empty string is always true.
-                Return x.Code.Trim.ToLowerInvariant.StartsWith(cgc.Trim.ToLowerInvariant)
+                Return x.Code.Trim.ToLowerInvariant.StartsWith(CodePrefix.Trim.ToLowerInvariant)
             End Function
 
         End Class
 
-        Friend NotInheritable Class pc
+        Friend NotInheritable Class SICTypeByDescriptionPrefix
 
-            Public cge As String
+            Public DescriptionPrefix As String
 
-            Friend Function cgf(ByVal x As Objects.SystemData.SICType) As Boolean
-                ' Same prefix rules as cgd, applied to Description.
-                Return x.Description.Trim.ToLowerInvariant.StartsWith(cge.Trim.ToLowerInvariant)
+            Friend Function Matches(ByVal x As Objects.SystemData.SICType) As Boolean
+                ' Same prefix rules as SICTypeByCodePrefix, applied to Description.
+                Return x.Description.Trim.ToLowerInvariant.StartsWith(DescriptionPrefix.Trim.ToLowerInvariant)
             End Function
 
         End Class
 
-        Friend NotInheritable Class pd
+        Friend NotInheritable Class SICTypeByDescriptionSubstring
 
-            Public cgg As String
+            Public DescriptionSubstring As String
 
-            Friend Function cgh(ByVal x As Objects.SystemData.SICType) As Boolean
-                ' Substring match rather than prefix match. Like cgd, a cgc-style blank search
-                ' value (here cgg) matches every record, and a null Description throws.
-                Return x.Description.Trim.ToLowerInvariant.Contains(cgg.Trim.ToLowerInvariant)
+            Friend Function Matches(ByVal x As Objects.SystemData.SICType) As Boolean
+                ' Substring match rather than prefix match. Like SICTypeByCodePrefix, a CodePrefix-style blank search
+                ' value (here DescriptionSubstring) matches every record, and a null Description throws.
+                Return x.Description.Trim.ToLowerInvariant.Contains(DescriptionSubstring.Trim.ToLowerInvariant)
             End Function
 
         End Class
 
-        Friend NotInheritable Class pe
+        Friend NotInheritable Class StateByCountryId
 
-            Public cgi As Integer
+            Public CountryId As Integer
 
-            Friend Function cgj(ByVal x As Objects.SystemData.State) As Boolean
+            Friend Function Matches(ByVal x As Objects.SystemData.State) As Boolean
                 ' Returns all states of one country, not a single state.
-                Return x.CountryId = cgi
+                Return x.CountryId = CountryId
             End Function
 
         End Class
 
-        Friend NotInheritable Class pf
+        Friend NotInheritable Class StateById
 
-            Public cgk As Integer
+            Public StateId As Integer
 
-            Friend Function cgl(ByVal x As Objects.SystemData.State) As Boolean
-                Return x.StateId = cgk
+            Friend Function Matches(ByVal x As Objects.SystemData.State) As Boolean
+                Return x.StateId = StateId
             End Function
 
         End Class
 
-        Friend NotInheritable Class pg
+        Friend NotInheritable Class StateByCountryIdAndStateId
 
-            Public cgm As Integer
-            Public cgn As Integer
+            Public CountryId As Integer
+            Public StateId As Integer
 
-            Friend Function cgo(ByVal x As Objects.SystemData.State) As Boolean
+            Friend Function Matches(ByVal x As Objects.SystemData.State) As Boolean
                 ' Requires both keys, so a state id paired with the wrong country finds nothing.
-                Return x.CountryId = cgm AndAlso x.StateId = cgn
+                Return x.CountryId = CountryId AndAlso x.StateId = StateId
             End Function
 
         End Class
 
-        Friend NotInheritable Class ph
+        Friend NotInheritable Class StateByCountryIdAndState
 
-            Public cgp As Int32
-            Public cgq As String
+            Public CountryId As Int32
+            Public State As String
 
-            Friend Function cgr(ByVal x As Objects.SystemData.State) As Boolean
-                ' VB string = treats Nothing and an empty string as equal, so a null cgq matches
-                ' rows whose ezr is empty.
-                Return x.CountryId = cgp AndAlso x.State = cgq
+            Friend Function Matches(ByVal x As Objects.SystemData.State) As Boolean
+                ' VB string = treats Nothing and an empty string as equal, so a null State matches
+                ' rows whose State is empty.
+                Return x.CountryId = CountryId AndAlso x.State = State
             End Function
 
         End Class
 
-        Friend NotInheritable Class pi
+        Friend NotInheritable Class StateByIdCopy
 
-            Public cgs As Integer
+            Public StateId As Integer
 
-            Friend Function cgt(ByVal x As Objects.SystemData.State) As Boolean
-                Return x.StateId = cgs
+            Friend Function Matches(ByVal x As Objects.SystemData.State) As Boolean
+                Return x.StateId = StateId
             End Function
 
         End Class
 
-        Friend NotInheritable Class pj
+        Friend NotInheritable Class StaticDataConfigurationTypeExclusionVersionByCompanyStateLobIdAndDate
 
-            Public cgu As Int32
-            Public cgv As Date
+            Public CompanyStateLobId As Int32
+            Public EffectiveDate As Date
 
-            Friend Function cgw(ByVal x As Objects.SystemData.StaticDataConfigurationTypeExclusionVersion) As Boolean
+            Friend Function Matches(ByVal x As Objects.SystemData.StaticDataConfigurationTypeExclusionVersion) As Boolean
                 ' The configuration window is inclusive at both ends, and the full DateTime is
                 ' compared.
-                Return x.CompanyStateLobId = cgu AndAlso x.ConfigurationStartDate <= cgv AndAlso x.ConfigurationEndDate >= cgv
+                Return x.CompanyStateLobId = CompanyStateLobId AndAlso x.ConfigurationStartDate <= EffectiveDate AndAlso x.ConfigurationEndDate >= EffectiveDate
             End Function
 
         End Class
 
-        Friend NotInheritable Class pk
+        Friend NotInheritable Class StaticDataConfigurationTypeExclusionVersionByTypeLevelCompanyStateLobIdAndDate
 
-            Public cgx As Int32
-            Public cgy As Int32
-            Public cgz As Int32
-            Public cha As Date
+            Public StaticDataConfigurationTypeId As Int32
+            Public StaticDataConfigurationLevelId As Int32
+            Public CompanyStateLobId As Int32
+            Public EffectiveDate As Date
 
-            Friend Function chb(ByVal x As Objects.SystemData.StaticDataConfigurationTypeExclusionVersion) As Boolean
-                ' Adds the configuration type and level to pj's match. The date rule is the same:
+            Friend Function Matches(ByVal x As Objects.SystemData.StaticDataConfigurationTypeExclusionVersion) As Boolean
+                ' Adds the configuration type and level to StaticDataConfigurationTypeExclusionVersionByCompanyStateLobIdAndDate's match. The date rule is the same:
                 ' inclusive, with time counted.
-                Return x.StaticDataConfigurationTypeId = cgx AndAlso x.StaticDataConfigurationLevelId = cgy AndAlso x.CompanyStateLobId = cgz AndAlso x.ConfigurationStartDate <= cha AndAlso x.ConfigurationEndDate >= cha
+                Return x.StaticDataConfigurationTypeId = StaticDataConfigurationTypeId AndAlso x.StaticDataConfigurationLevelId = StaticDataConfigurationLevelId AndAlso x.CompanyStateLobId = CompanyStateLobId AndAlso x.ConfigurationStartDate <= EffectiveDate AndAlso x.ConfigurationEndDate >= EffectiveDate
             End Function
 
         End Class
 
-        Friend NotInheritable Class pl
+        Friend NotInheritable Class StaticDataConfigurationTypeExclusionVersionDetailByExclusionVersionId
 
-            Public chc As Int32
+            Public StaticDataConfigurationTypeExclusionVersionId As Int32
 
-            Friend Function chd(ByVal x As Objects.SystemData.StaticDataConfigurationTypeExclusionVersionDetail) As Boolean
+            Friend Function Matches(ByVal x As Objects.SystemData.StaticDataConfigurationTypeExclusionVersionDetail) As Boolean
                 ' Returns every detail row of one exclusion version.
-                Return x.StaticDataConfigurationTypeExclusionVersionId = chc
+                Return x.StaticDataConfigurationTypeExclusionVersionId = StaticDataConfigurationTypeExclusionVersionId
             End Function
 
         End Class
 
-        Friend NotInheritable Class pm
+        Friend NotInheritable Class SuffixById
 
-            Public che As Integer
+            Public SuffixId As Integer
 
-            Friend Function chf(ByVal x As Objects.SystemData.Suffix) As Boolean
-                Return x.SuffixId = che
+            Friend Function Matches(ByVal x As Objects.SystemData.Suffix) As Boolean
+                Return x.SuffixId = SuffixId
             End Function
         End Class
 
-        Friend NotInheritable Class pn
+        Friend NotInheritable Class TaxCodeAddressMatchTypeById
 
-            Public chg As Integer
+            Public TaxCodeAddressMatchTypeId As Integer
 
-            Friend Function chh(ByVal x As Objects.SystemData.TaxCodeAddressMatchType) As Boolean
-                Return x.TaxCodeAddressMatchTypeId = chg
+            Friend Function Matches(ByVal x As Objects.SystemData.TaxCodeAddressMatchType) As Boolean
+                Return x.TaxCodeAddressMatchTypeId = TaxCodeAddressMatchTypeId
             End Function
         End Class
 
-        Friend NotInheritable Class po
+        Friend NotInheritable Class TaxCodeCountyFIPSByCode
 
-            Public chi As Int32
+            Public TaxCodeCountyFIPSCode As Int32
 
-            Friend Function chj(ByVal x As Objects.SystemData.TaxCodeCountyFIPS) As Boolean
+            Friend Function Matches(ByVal x As Objects.SystemData.TaxCodeCountyFIPS) As Boolean
                 ' The FIPS code is compared as an integer, not as text.
-                Return x.TaxCodeCountyFIPSCode = chi
+                Return x.TaxCodeCountyFIPSCode = TaxCodeCountyFIPSCode
             End Function
         End Class
 
-        Friend NotInheritable Class pp
+        Friend NotInheritable Class TaxCodeKYFootnoteTypeById
 
-            Public chk As Integer
+            Public TaxCodeKYFootnoteTypeId As Integer
 
-            Friend Function chl(ByVal x As Objects.SystemData.TaxCodeKYFootnoteType) As Boolean
-                Return x.TaxCodeKYFootnoteTypeId = chk
+            Friend Function Matches(ByVal x As Objects.SystemData.TaxCodeKYFootnoteType) As Boolean
+                Return x.TaxCodeKYFootnoteTypeId = TaxCodeKYFootnoteTypeId
             End Function
         End Class
 
-        Friend NotInheritable Class pq
+        Friend NotInheritable Class TaxCodeKYFootnoteTypeByCode
 
-            Public chm As String
+            Public FootnoteCode As String
 
-            Friend Function chn(ByVal x As Objects.SystemData.TaxCodeKYFootnoteType) As Boolean
+            Friend Function Matches(ByVal x As Objects.SystemData.TaxCodeKYFootnoteType) As Boolean
                 ' Exact string equality. Nothing equals an empty code here.
-                Return x.FootnoteCode = chm
+                Return x.FootnoteCode = FootnoteCode
             End Function
         End Class
 
-        Friend NotInheritable Class pr
+        Friend NotInheritable Class TaxCodeKYProductTypeById
 
-            Public cho As Integer
+            Public TaxCodeKYProductTypeId As Integer
 
-            Friend Function chp(ByVal x As Objects.SystemData.TaxCodeKYProductType) As Boolean
-                Return x.TaxCodeKYProductTypeId = cho
+            Friend Function Matches(ByVal x As Objects.SystemData.TaxCodeKYProductType) As Boolean
+                Return x.TaxCodeKYProductTypeId = TaxCodeKYProductTypeId
             End Function
         End Class
 
-        Friend NotInheritable Class ps
+        Friend NotInheritable Class TaxCodeKYTypeById
 
-            Public chq As Integer
+            Public TaxCodeKYTypeId As Integer
 
-            Friend Function chr(ByVal x As Objects.SystemData.TaxCodeKYType) As Boolean
-                Return x.TaxCodeKYTypeId = chq
+            Friend Function Matches(ByVal x As Objects.SystemData.TaxCodeKYType) As Boolean
+                Return x.TaxCodeKYTypeId = TaxCodeKYTypeId
             End Function
         End Class
 
-        Friend NotInheritable Class pt
+        Friend NotInheritable Class TaxCodeStreetNumberTypeById
 
-            Public chs As Integer
+            Public TaxCodeStreetNumberTypeId As Integer
 
-            Friend Function cht(ByVal x As Objects.SystemData.TaxCodeStreetNumberType) As Boolean
-                Return x.TaxCodeStreetNumberTypeId = chs
+            Friend Function Matches(ByVal x As Objects.SystemData.TaxCodeStreetNumberType) As Boolean
+                Return x.TaxCodeStreetNumberTypeId = TaxCodeStreetNumberTypeId
             End Function
         End Class
 
-        Friend NotInheritable Class pu
+        Friend NotInheritable Class TaxMunicipalityTypeById
 
-            Public chu As Integer
+            Public TaxMunicipalityId As Integer
 
-            Friend Function chv(ByVal x As Objects.SystemData.TaxMunicipalityType) As Boolean
-                Return x.TaxMunicipalityId = chu
+            Friend Function Matches(ByVal x As Objects.SystemData.TaxMunicipalityType) As Boolean
+                Return x.TaxMunicipalityId = TaxMunicipalityId
             End Function
         End Class
 
-        Friend NotInheritable Class pv
+        Friend NotInheritable Class TaxRateCoverageTypeById
 
-            Public chw As Integer
+            Public TaxRateCoverageTypeId As Integer
 
-            Friend Function chx(ByVal x As Objects.SystemData.TaxRateCoverageType) As Boolean
-                Return x.TaxRateCoverageTypeId = chw
+            Friend Function Matches(ByVal x As Objects.SystemData.TaxRateCoverageType) As Boolean
+                Return x.TaxRateCoverageTypeId = TaxRateCoverageTypeId
             End Function
         End Class
 
-        Friend NotInheritable Class pw
+        Friend NotInheritable Class TaxTypeByCountryId
 
-            Public chy As Integer
+            Public CountryId As Integer
 
-            Friend Function chz(ByVal x As Objects.SystemData.TaxType) As Boolean
+            Friend Function Matches(ByVal x As Objects.SystemData.TaxType) As Boolean
                 ' Returns every tax type of one country.
-                Return x.CountryId = chy
+                Return x.CountryId = CountryId
             End Function
         End Class
 
-        Friend NotInheritable Class px
+        Friend NotInheritable Class TaxTypeById
 
-            Public cia As Int32
+            Public TaxTypeId As Int32
 
-            Friend Function cib(ByVal x As Objects.SystemData.TaxType) As Boolean
-                Return x.TaxTypeId = cia
+            Friend Function Matches(ByVal x As Objects.SystemData.TaxType) As Boolean
+                Return x.TaxTypeId = TaxTypeId
             End Function
         End Class
 
-        Friend NotInheritable Class py
+        Friend NotInheritable Class TaxTypeByCountryIdAndTaxTypeId
 
-            Public cic As Integer
-            Public cid As Integer
+            Public CountryId As Integer
+            Public TaxTypeId As Integer
 
-            Friend Function cie(ByVal x As Objects.SystemData.TaxType) As Boolean
+            Friend Function Matches(ByVal x As Objects.SystemData.TaxType) As Boolean
                 ' Requires both country and tax type, so the same TaxTypeId under another country
                 ' does not match.
-                Return x.CountryId = cic AndAlso x.TaxTypeId = cid
+                Return x.CountryId = CountryId AndAlso x.TaxTypeId = TaxTypeId
             End Function
         End Class
 
-        Friend NotInheritable Class pz
+        Friend NotInheritable Class TemporaryDisabilityBenefitExtinguishmentCodeById
 
-            Public cif As Integer
+            Public TemporaryDisabilityBenefitExtinguishmentCodeId As Integer
 
-            Friend Function cig(ByVal x As Objects.SystemData.TemporaryDisabilityBenefitExtinguishmentCode) As Boolean
-                Return x.TemporaryDisabilityBenefitExtinguishmentCodeId = cif
+            Friend Function Matches(ByVal x As Objects.SystemData.TemporaryDisabilityBenefitExtinguishmentCode) As Boolean
+                Return x.TemporaryDisabilityBenefitExtinguishmentCodeId = TemporaryDisabilityBenefitExtinguishmentCodeId
             End Function
         End Class
 
-        Friend NotInheritable Class qa
+        Friend NotInheritable Class ThirdPartyInterfaceTypeConfigByTypeId
 
-            Public cih As Integer
+            Public ThirdPartyInterfaceTypeId As Integer
 
-            Friend Function cii(ByVal x As Objects.SystemData.ThirdPartyInterfaceTypeConfig) As Boolean
-                Return x.ThirdPartyInterfaceTypeId = cih
+            Friend Function Matches(ByVal x As Objects.SystemData.ThirdPartyInterfaceTypeConfig) As Boolean
+                Return x.ThirdPartyInterfaceTypeId = ThirdPartyInterfaceTypeId
             End Function
         End Class
 
-        Friend NotInheritable Class qb
+        Friend NotInheritable Class ThirdPartyInterfaceTypeConfigByTypeIdAndActive
 
-            Public cij As Integer
+            Public ThirdPartyInterfaceTypeId As Integer
 
-            Friend Function cik(ByVal x As Objects.SystemData.ThirdPartyInterfaceTypeConfig) As Boolean
-                ' Unlike qa, this skips configs that are not Active.
-                Return x.ThirdPartyInterfaceTypeId = cij AndAlso x.Active
+            Friend Function Matches(ByVal x As Objects.SystemData.ThirdPartyInterfaceTypeConfig) As Boolean
+                ' Unlike ThirdPartyInterfaceTypeConfigByTypeId, this skips configs that are not Active.
+                Return x.ThirdPartyInterfaceTypeId = ThirdPartyInterfaceTypeId AndAlso x.Active
             End Function
         End Class
 
-        Friend NotInheritable Class qc
+        Friend NotInheritable Class ThirdPartyInterfaceTypeConfigOptionByConfigId
 
-            Public cil As Integer
+            Public ThirdPartyInterfaceTypeConfigId As Integer
 
-            Friend Function cim(ByVal x As Objects.SystemData.ThirdPartyInterfaceTypeConfigOption) As Boolean
+            Friend Function Matches(ByVal x As Objects.SystemData.ThirdPartyInterfaceTypeConfigOption) As Boolean
                 ' Returns every option of one interface config.
-                Return x.ThirdPartyInterfaceTypeConfigId = cil
+                Return x.ThirdPartyInterfaceTypeConfigId = ThirdPartyInterfaceTypeConfigId
             End Function
         End Class
 
-        Friend NotInheritable Class qd
+        Friend NotInheritable Class ThirdPartyInterfaceTypeConfigOptionByConfigIdAndField
 
-            Public cin As Integer
-            Public cio As String
+            Public ThirdPartyInterfaceTypeConfigId As Integer
+            Public Field As String
 
-            Friend Function cip(ByVal x As Objects.SystemData.ThirdPartyInterfaceTypeConfigOption) As Boolean
+            Friend Function Matches(ByVal x As Objects.SystemData.ThirdPartyInterfaceTypeConfigOption) As Boolean
                 ' Narrows to one option by its Field name, using VB string equality.
-                Return x.ThirdPartyInterfaceTypeConfigId = cin AndAlso x.Field = cio
+                Return x.ThirdPartyInterfaceTypeConfigId = ThirdPartyInterfaceTypeConfigId AndAlso x.Field = Field
             End Function
         End Class
 
-        Friend NotInheritable Class qe
+        Friend NotInheritable Class TierAdjustmentTypeByCompanyStateLobIdAndNewBusinessDate
 
-            Public ciq As Int32
-            Public cir As Date
+            Public CompanyStateLobId As Int32
+            Public EffectiveDate As Date
 
-            Friend Function cis(ByVal x As Objects.SystemData.TierAdjustmentType) As Boolean
+            Friend Function Matches(ByVal x As Objects.SystemData.TierAdjustmentType) As Boolean
                 ' Uses the new-business window. Both ends are inclusive and time of day counts.
-                Return x.CompanyStateLobId = ciq AndAlso x.NewEffectiveDate <= cir AndAlso x.NewExpirationDate >= cir
+                Return x.CompanyStateLobId = CompanyStateLobId AndAlso x.NewEffectiveDate <= EffectiveDate AndAlso x.NewExpirationDate >= EffectiveDate
             End Function
 
         End Class
 
-        Friend NotInheritable Class qf
+        Friend NotInheritable Class TierAdjustmentTypeByCompanyStateLobIdAndRenewalDate
 
-            Public cit As Int32
-            Public ciu As Date
+            Public CompanyStateLobId As Int32
+            Public EffectiveDate As Date
 
-            Friend Function civ(ByVal x As Objects.SystemData.TierAdjustmentType) As Boolean
-                ' Same as cis but uses the renewal window, so a tier adjustment valid for new
+            Friend Function Matches(ByVal x As Objects.SystemData.TierAdjustmentType) As Boolean
+                ' Same as TierAdjustmentTypeByCompanyStateLobIdAndNewBusinessDate but uses the renewal window, so a tier adjustment valid for new
                 ' business may not match here.
-                Return x.CompanyStateLobId = cit AndAlso x.RenewalEffectiveDate <= ciu AndAlso x.RenewalExpirationDate >= ciu
+                Return x.CompanyStateLobId = CompanyStateLobId AndAlso x.RenewalEffectiveDate <= EffectiveDate AndAlso x.RenewalExpirationDate >= EffectiveDate
             End Function
 
         End Class
 
-        Friend NotInheritable Class qg
+        Friend NotInheritable Class TierAdjustmentTypeById
 
-            Public ciw As Int32
+            Public TierAdjustmentTypeId As Int32
 
-            Friend Function cix(ByVal x As Objects.SystemData.TierAdjustmentType) As Boolean
-                Return x.TierAdjustmentTypeId = ciw
+            Friend Function Matches(ByVal x As Objects.SystemData.TierAdjustmentType) As Boolean
+                Return x.TierAdjustmentTypeId = TierAdjustmentTypeId
             End Function
 
         End Class
 
-        Friend NotInheritable Class qh
+        Friend NotInheritable Class TierLevelByCompanyStateLobIdAndNewBusinessDate
 
-            Public ciy As Int32
-            Public ciz As Date
+            Public CompanyStateLobId As Int32
+            Public EffectiveDate As Date
 
-            Friend Function cja(ByVal x As Objects.SystemData.TierLevel) As Boolean
-                ' New-business window for tier levels, with the same inclusive rule as qe.
-                Return x.CompanyStateLobId = ciy AndAlso x.NewEffectiveDate <= ciz AndAlso x.NewExpirationDate >= ciz
+            Friend Function Matches(ByVal x As Objects.SystemData.TierLevel) As Boolean
+                ' New-business window for tier levels, with the same inclusive rule as TierAdjustmentTypeByCompanyStateLobIdAndNewBusinessDate.
+                Return x.CompanyStateLobId = CompanyStateLobId AndAlso x.NewEffectiveDate <= EffectiveDate AndAlso x.NewExpirationDate >= EffectiveDate
             End Function
         End Class
 
-        Friend NotInheritable Class qi
+        Friend NotInheritable Class TierLevelByCompanyStateLobIdAndRenewalDate
 
-            Public cjb As Int32
-            Public cjc As Date
+            Public CompanyStateLobId As Int32
+            Public EffectiveDate As Date
 
-            Friend Function cjd(ByVal x As Objects.SystemData.TierLevel) As Boolean
-                ' Renewal window for tier levels, with the same inclusive rule as qf.
-                Return x.CompanyStateLobId = cjb AndAlso x.RenewalEffectiveDate <= cjc AndAlso x.RenewalExpirationDate >= cjc
+            Friend Function Matches(ByVal x As Objects.SystemData.TierLevel) As Boolean
+                ' Renewal window for tier levels, with the same inclusive rule as TierAdjustmentTypeByCompanyStateLobIdAndRenewalDate.
+                Return x.CompanyStateLobId = CompanyStateLobId AndAlso x.RenewalEffectiveDate <= EffectiveDate AndAlso x.RenewalExpirationDate >= EffectiveDate
             End Function
         End Class
 
-        Friend NotInheritable Class qj
+        Friend NotInheritable Class TierLevelById
 
-            Public cje As Int32
+            Public TierLevelId As Int32
 
-            Friend Function cjf(ByVal x As Objects.SystemData.TierLevel) As Boolean
-                Return x.TierLevelId = cje
+            Friend Function Matches(ByVal x As Objects.SystemData.TierLevel) As Boolean
+                Return x.TierLevelId = TierLevelId
             End Function
         End Class
 
-        Friend NotInheritable Class qk
+        Friend NotInheritable Class TimeZoneByStandardName
 
-            Public cjg As String
+            Public StandardTimeZoneName As String
 
-            Friend Function cjh(ByVal x As Objects.SystemData.TimeZone) As Boolean
+            Friend Function Matches(ByVal x As Objects.SystemData.TimeZone) As Boolean
                 ' Matches on the standard name by VB string equality, not on the id.
-                Return x.StandardTimeZoneName = cjg
+                Return x.StandardTimeZoneName = StandardTimeZoneName
             End Function
 
         End Class
 
-        Friend NotInheritable Class ql
+        Friend NotInheritable Class TimeZoneById
 
-            Public cji As Int32
+            Public TimeZoneId As Int32
 
-            Friend Function cjj(ByVal x As Objects.SystemData.TimeZone) As Boolean
-                Return x.TimeZoneId = cji
+            Friend Function Matches(ByVal x As Objects.SystemData.TimeZone) As Boolean
+                Return x.TimeZoneId = TimeZoneId
             End Function
 
         End Class
