@@ -17,9 +17,9 @@ Public Class RoslynMetadata
         If a Is Nothing OrElse metadatas Is Nothing Then Return
         Dim key As String = a.GetFriendlyName()
         If metadatas.ContainsKey(key) Then Return
-        Dim xa As AssemblyMetadata = If(String.IsNullOrWhiteSpace(a.Location), ProductExtensionAssembly.Find(key)?.Metadata, AssemblyMetadata.CreateFromFile(a.Location))
-        If xa IsNot Nothing Then
-            metadatas.TryAdd(key, xa.GetReference())
+        Dim metadata As AssemblyMetadata = If(String.IsNullOrWhiteSpace(a.Location), ProductExtensionAssembly.Find(key)?.Metadata, AssemblyMetadata.CreateFromFile(a.Location))
+        If metadata IsNot Nothing Then
+            metadatas.TryAdd(key, metadata.GetReference())
         End If
     End Sub
 

@@ -156,12 +156,12 @@ Public Class Cache
 		' afterwards, so readers share it without locking.
 		Return Cache.FieldCache.GetOrAdd(t, Function(x)
 			Dim map As New Dictionary(Of String, ExtendedMemberInfo)(StringComparer.OrdinalIgnoreCase)
-			For Each xn In x.GetFields(Cache.AllBindingFlags).Select(Function(y) (New ExtendedMemberInfo(y)))
-				Dim xx As ExtendedMemberInfo = Nothing
+			For Each memberInfo In x.GetFields(Cache.AllBindingFlags).Select(Function(y) (New ExtendedMemberInfo(y)))
+				Dim existing As ExtendedMemberInfo = Nothing
 				' Names are compared case-insensitively, so fields differing only in case collide;
 				' the first one in GetFields order is kept and the rest are dropped.
-				If Not map.TryGetValue(xn.Name, xx) Then
-					map.Add(xn.Name, xn)
+				If Not map.TryGetValue(memberInfo.Name, existing) Then
+					map.Add(memberInfo.Name, memberInfo)
 				End If
 			Next
 			Return map
@@ -177,10 +177,10 @@ Public Class Cache
 			Dim map As New Dictionary(Of String, ExtendedMemberInfo)(StringComparer.OrdinalIgnoreCase)
 			' Indexers need arguments to read and several can share one name, so only
 			' parameterless properties are mapped.
-			For Each xn In x.GetProperties(Cache.AllBindingFlags).Where(Function(y) (y.GetIndexParameters.Count = 0)).Select(Function(y) (New ExtendedMemberInfo(y)))
-				Dim xx As ExtendedMemberInfo = Nothing
-				If Not map.TryGetValue(xn.Name, xx) Then
-					map.Add(xn.Name, xn)
+			For Each memberInfo In x.GetProperties(Cache.AllBindingFlags).Where(Function(y) (y.GetIndexParameters.Count = 0)).Select(Function(y) (New ExtendedMemberInfo(y)))
+				Dim existing As ExtendedMemberInfo = Nothing
+				If Not map.TryGetValue(memberInfo.Name, existing) Then
+					map.Add(memberInfo.Name, memberInfo)
 				End If
 			Next
 			Return map

@@ -1,21 +1,21 @@
 Imports System.Runtime.Serialization
-Imports iPos = Diamond.Common.Objects
-Imports Dia = Diamond.Common.Objects.Accounting
+Imports Objects = Diamond.Common.Objects
+Imports Accounting = Diamond.Common.Objects.Accounting
 
 Namespace BillingService.GetAgencyActivity
 
     ''' <summary>
-    ''' iPos and Dia are import aliases. AgencyActivity is registered as a known type.
+    ''' Objects and Accounting are import aliases. AgencyActivity is registered as a known type.
     ''' </summary>
     <DataContract()> _
-       <KnownType(GetType(Dia.AgencyActivity))> _
+       <KnownType(GetType(Accounting.AgencyActivity))> _
     Public Class ResponseData
         Inherits Diamond.Common.Services.Messages.ResponseDataBase
 
 #Region " Data Members "
 
         <DataMember(Name:="Success", EmitDefaultValue:=False)> Private m_Success As Boolean
-        <DataMember(Name:="AgencyActivities", EmitDefaultValue:=False)> Private m_AgencyActivities As iPos.InsCollection(Of Dia.AgencyActivity) = New iPos.InsCollection(Of Dia.AgencyActivity)
+        <DataMember(Name:="AgencyActivities", EmitDefaultValue:=False)> Private m_AgencyActivities As Objects.InsCollection(Of Accounting.AgencyActivity) = New Objects.InsCollection(Of Accounting.AgencyActivity)
 
 #End Region
 
@@ -33,7 +33,7 @@ Namespace BillingService.GetAgencyActivity
         ''' Read-only, so callers add to the collection in place. The serializer fills the field
         ''' directly and skips the initializer when reading.
         ''' </summary>
-        Public ReadOnly Property AgencyActivities As iPos.InsCollection(Of Dia.AgencyActivity)
+        Public ReadOnly Property AgencyActivities As Objects.InsCollection(Of Accounting.AgencyActivity)
             Get
                 Return Me.m_AgencyActivities
             End Get
