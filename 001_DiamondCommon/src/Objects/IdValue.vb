@@ -391,7 +391,7 @@ Namespace Objects
 
         Public Function ToInt16(ByVal provider As System.IFormatProvider) As Short Implements System.IConvertible.ToInt16
             ' Convert.ToInt16 throws OverflowException for IDs outside the Int16 range.
-            Return CType(Convert.ToInt16(Me.Id), Short)
+            Return Convert.ToInt16(Me.Id)
         End Function
 
         Public Function ToInt32(ByVal provider As System.IFormatProvider) As Integer Implements System.IConvertible.ToInt32
@@ -428,53 +428,53 @@ Namespace Objects
                 Return Me
             End If
             If conversionType Is GetType(Boolean) Then
-                Return CType(Me.ToBoolean(provider), Boolean)
+                Return Me.ToBoolean(provider)
             End If
             If conversionType Is GetType(Char) Then
-                Return CType(Me.ToChar(provider), Char)
+                Return Me.ToChar(provider)
             End If
             If conversionType Is GetType(SByte) Then
-                Return CType(Me.ToSByte(provider), SByte)
+                Return Me.ToSByte(provider)
             End If
             If conversionType Is GetType(Byte) Then
-                Return CType(Me.ToByte(provider), Byte)
+                Return Me.ToByte(provider)
             End If
             If conversionType Is GetType(Int16) Then
-                Return CType(Me.ToInt16(provider), Int16)
+                Return Me.ToInt16(provider)
             End If
             If conversionType Is GetType(UInt16) Then
-                Return CType(Me.ToUInt16(provider), UInt16)
+                Return Me.ToUInt16(provider)
             End If
             If conversionType Is GetType(Int32) Then
-                Return CType(Me.ToInt32(provider), Int32)
+                Return Me.ToInt32(provider)
             End If
             If conversionType Is GetType(UInt32) Then
-                Return CType(Me.ToUInt32(provider), UInt32)
+                Return Me.ToUInt32(provider)
             End If
             If conversionType Is GetType(Int64) Then
-                Return CType(Me.ToInt64(provider), Int64)
+                Return Me.ToInt64(provider)
             End If
             If conversionType Is GetType(UInt64) Then
-                Return CType(Me.ToUInt64(provider), UInt64)
+                Return Me.ToUInt64(provider)
             End If
             If conversionType Is GetType(Single) Then
-                Return CType(Me.ToSingle(provider), Single)
+                Return Me.ToSingle(provider)
             End If
             If conversionType Is GetType(Double) Then
-                Return CType(Me.ToDouble(provider), Double)
+                Return Me.ToDouble(provider)
             End If
             If conversionType Is GetType(Decimal) Then
-                Return CType(Me.ToDecimal(provider), Decimal)
+                Return Me.ToDecimal(provider)
             End If
             If conversionType Is GetType(DateTime) Then
-                Return CType(Me.ToDateTime(provider), DateTime)
+                Return Me.ToDateTime(provider)
             End If
             If conversionType Is GetType(String) Then
-                Return CType(Me.ToString(provider), String)
+                Return Me.ToString(provider)
             End If
 
             If conversionType Is GetType(Object) Then
-                Return DirectCast(Me, Object)
+                Return Me
             End If
 
             If (conversionType Is GetType(DBNull)) Then
@@ -488,17 +488,17 @@ Namespace Objects
         Public Function ToUInt16(ByVal provider As System.IFormatProvider) As UShort Implements System.IConvertible.ToUInt16
             ' A new value has Id -5, so this and the other unsigned conversions throw
             ' OverflowException for it.
-            Return CType(Convert.ToUInt16(Me.Id), UShort)
+            Return Convert.ToUInt16(Me.Id)
         End Function
 
         <System.CLSCompliantAttribute(False)>
         Public Function ToUInt32(ByVal provider As System.IFormatProvider) As UInteger Implements System.IConvertible.ToUInt32
-            Return CType(Convert.ToUInt32(Me.Id), UInteger)
+            Return Convert.ToUInt32(Me.Id)
         End Function
 
         <System.CLSCompliantAttribute(False)>
         Public Function ToUInt64(ByVal provider As System.IFormatProvider) As ULong Implements System.IConvertible.ToUInt64
-            Return CType(Convert.ToUInt64(Me.Id), ULong)
+            Return Convert.ToUInt64(Me.Id)
         End Function
 
 #Region "IComparable"

@@ -253,7 +253,7 @@ Namespace SystemData
         ''' </summary>
         Public Property CompanyId() As Integer
             Get
-                Return CInt(m_CompanyId)
+                Return m_CompanyId
             End Get
             Set(ByVal Value As Integer)
                 m_CompanyId = Value
@@ -261,7 +261,7 @@ Namespace SystemData
         End Property
         Public Property StateId() As Integer
             Get
-                Return CInt(m_StateId)
+                Return m_StateId
             End Get
             Set(ByVal Value As Integer)
                 m_StateId = Value
@@ -269,7 +269,7 @@ Namespace SystemData
         End Property
         Public Property LobId() As Integer
             Get
-                Return CInt(m_LobId)
+                Return m_LobId
             End Get
             Set(ByVal Value As Integer)
                 m_LobId = Value
@@ -277,7 +277,7 @@ Namespace SystemData
         End Property
         Public Property LobCategoryId() As Integer
             Get
-                Return CInt(m_LobCategoryId)
+                Return m_LobCategoryId
             End Get
             Set(ByVal Value As Integer)
                 m_LobCategoryId = Value
@@ -298,7 +298,7 @@ Namespace SystemData
         End Property
         Public Property DefaultAgencyId() As Integer
             Get
-                Return CInt(m_DefaultAgencyId)
+                Return m_DefaultAgencyId
             End Get
             Set(ByVal Value As Integer)
                 m_DefaultAgencyId = Value
@@ -306,7 +306,7 @@ Namespace SystemData
         End Property
         Public Property CompanyStateLobId() As Integer
             Get
-                Return CInt(m_CompanyStateLobId)
+                Return m_CompanyStateLobId
             End Get
             Set(ByVal Value As Integer)
                 m_CompanyStateLobId = Value
@@ -314,7 +314,7 @@ Namespace SystemData
         End Property
         Public Property NonRenewDays() As Integer
             Get
-                Return CInt(m_NonRenewDays)
+                Return m_NonRenewDays
             End Get
             Set(ByVal Value As Integer)
                 m_NonRenewDays = Value
@@ -322,7 +322,7 @@ Namespace SystemData
         End Property
         Public Property RenewalLeadDays() As Integer
             Get
-                Return CInt(m_RenewalLeadDays)
+                Return m_RenewalLeadDays
             End Get
             Set(ByVal Value As Integer)
                 m_RenewalLeadDays = Value
@@ -330,7 +330,7 @@ Namespace SystemData
         End Property
         Public Property BinderDays() As Integer
             Get
-                Return CInt(m_BinderDays)
+                Return m_BinderDays
             End Get
             Set(ByVal Value As Integer)
                 m_BinderDays = Value
@@ -338,7 +338,7 @@ Namespace SystemData
         End Property
         Public Property NonRenewalNoticeDays() As Integer
             Get
-                Return CInt(m_NonRenewalNoticeDays)
+                Return m_NonRenewalNoticeDays
             End Get
             Set(ByVal Value As Integer)
                 m_NonRenewalNoticeDays = Value
@@ -346,7 +346,7 @@ Namespace SystemData
         End Property
         Public Property RenewalOfferLeadDays() As Integer
             Get
-                Return CInt(m_RenewalOfferLeadDays)
+                Return m_RenewalOfferLeadDays
             End Get
             Set(ByVal Value As Integer)
                 m_RenewalOfferLeadDays = Value
@@ -354,7 +354,7 @@ Namespace SystemData
         End Property
         Public Property RenewalOfferUpgradeDays() As Integer
             Get
-                Return CInt(m_RenewalOfferUpgradeDays)
+                Return m_RenewalOfferUpgradeDays
             End Get
             Set(ByVal Value As Integer)
                 m_RenewalOfferUpgradeDays = Value
@@ -362,7 +362,7 @@ Namespace SystemData
         End Property
         Public Property RenewalOfferGracePeriodDays() As Integer
             Get
-                Return CInt(m_RenewalOfferGracePeriodDays)
+                Return m_RenewalOfferGracePeriodDays
             End Get
             Set(ByVal Value As Integer)
                 m_RenewalOfferGracePeriodDays = Value
@@ -370,7 +370,7 @@ Namespace SystemData
         End Property
         Public Property CancelLeadDays() As Integer
             Get
-                Return CInt(m_CancelLeadDays)
+                Return m_CancelLeadDays
             End Get
             Set(ByVal Value As Integer)
                 m_CancelLeadDays = Value
@@ -378,7 +378,7 @@ Namespace SystemData
         End Property
         Public Property AutoManCancelNoticeDays() As Integer
             Get
-                Return CInt(m_AutoManCancelNoticeDays)
+                Return m_AutoManCancelNoticeDays
             End Get
             Set(ByVal Value As Integer)
                 m_AutoManCancelNoticeDays = Value
@@ -386,7 +386,7 @@ Namespace SystemData
         End Property
         Public Property PreProcessRenewalLeadDays() As Integer
             Get
-                Return CInt(m_PreProcessRenewalLeadDays)
+                Return m_PreProcessRenewalLeadDays
             End Get
             Set(ByVal Value As Integer)
                 m_PreProcessRenewalLeadDays = Value
@@ -394,7 +394,7 @@ Namespace SystemData
         End Property
         Public Property ManualRenewalLeadDays() As Integer
             Get
-                Return CInt(m_ManualRenewalLeadDays)
+                Return m_ManualRenewalLeadDays
             End Get
             Set(ByVal Value As Integer)
                 m_ManualRenewalLeadDays = Value
@@ -402,7 +402,7 @@ Namespace SystemData
         End Property
         Public Property MaxMonthsPastForEndorsementTrans() As Integer
             Get
-                Return CInt(m_MaxMonthsPastForEndorsementTrans)
+                Return m_MaxMonthsPastForEndorsementTrans
             End Get
             Set(ByVal Value As Integer)
                 m_MaxMonthsPastForEndorsementTrans = Value
@@ -410,7 +410,7 @@ Namespace SystemData
         End Property
         Public Property MaxMonthsFutureForEndorsementTrans() As Integer
             Get
-                Return CInt(m_MaxMonthsFutureForEndorsementTrans)
+                Return m_MaxMonthsFutureForEndorsementTrans
             End Get
             Set(ByVal Value As Integer)
                 m_MaxMonthsFutureForEndorsementTrans = Value
@@ -418,7 +418,7 @@ Namespace SystemData
         End Property
         Public Property MaxMonthsPastForCancelReinstateTrans() As Integer
             Get
-                Return CInt(m_MaxMonthsPastForCancelReinstateTrans)
+                Return m_MaxMonthsPastForCancelReinstateTrans
             End Get
             Set(ByVal Value As Integer)
                 m_MaxMonthsPastForCancelReinstateTrans = Value
@@ -426,7 +426,7 @@ Namespace SystemData
         End Property
         Public Property MaxMonthsFutureForCancelReinstateTrans() As Integer
             Get
-                Return CInt(m_MaxMonthsFutureForCancelReinstateTrans)
+                Return m_MaxMonthsFutureForCancelReinstateTrans
             End Get
             Set(ByVal Value As Integer)
                 m_MaxMonthsFutureForCancelReinstateTrans = Value
@@ -434,7 +434,7 @@ Namespace SystemData
         End Property
         Public Property ReportCurrentCarrier() As Boolean
             Get
-                Return CBool(m_ReportCurrentCarrier)
+                Return m_ReportCurrentCarrier
             End Get
             Set(ByVal Value As Boolean)
                 m_ReportCurrentCarrier = Value
@@ -474,7 +474,7 @@ Namespace SystemData
         End Property
         Public Property MultiPolicyDiscountGroupId() As Integer
             Get
-                Return CInt(m_MultiPolicyDiscountGroupId)
+                Return m_MultiPolicyDiscountGroupId
             End Get
             Set(ByVal Value As Integer)
                 m_MultiPolicyDiscountGroupId = Value
@@ -482,7 +482,7 @@ Namespace SystemData
         End Property
         Public Property DefaultEffDateSysDatePlusForClient() As Integer
             Get
-                Return CInt(m_DefaultEffDateSysDatePlusForClient)
+                Return m_DefaultEffDateSysDatePlusForClient
             End Get
             Set(ByVal Value As Integer)
                 m_DefaultEffDateSysDatePlusForClient = Value
@@ -490,7 +490,7 @@ Namespace SystemData
         End Property
         Public Property DefaultEffDateSysDatePlusForAgency() As Integer
             Get
-                Return CInt(m_DefaultEffDateSysDatePlusForAgency)
+                Return m_DefaultEffDateSysDatePlusForAgency
             End Get
             Set(ByVal Value As Integer)
                 m_DefaultEffDateSysDatePlusForAgency = Value
@@ -498,7 +498,7 @@ Namespace SystemData
         End Property
         Public Property DefaultEffDateSysDatePlusForEmployee() As Integer
             Get
-                Return CInt(m_DefaultEffDateSysDatePlusForEmployee)
+                Return m_DefaultEffDateSysDatePlusForEmployee
             End Get
             Set(ByVal Value As Integer)
                 m_DefaultEffDateSysDatePlusForEmployee = Value
@@ -514,7 +514,7 @@ Namespace SystemData
         End Property
         Public Property RenewalOfferLapseDays() As Integer
             Get
-                Return CInt(m_RenewalOfferLapseDays)
+                Return m_RenewalOfferLapseDays
             End Get
             Set(ByVal Value As Integer)
                 m_RenewalOfferLapseDays = Value
@@ -522,7 +522,7 @@ Namespace SystemData
         End Property
         Public Property ReinstatementOnInforcePolicyWithLapse() As Boolean
             Get
-                Return CBool(m_ReinstatementOnInforcePolicyWithLapse)
+                Return m_ReinstatementOnInforcePolicyWithLapse
             End Get
             Set(ByVal Value As Boolean)
                 m_ReinstatementOnInforcePolicyWithLapse = Value
@@ -530,7 +530,7 @@ Namespace SystemData
         End Property
         Public Property CreateRenewalUnderwritingOnAllRenewalOffers() As Boolean
             Get
-                Return CBool(m_CreateRenewalUnderwritingOnAllRenewalOffers)
+                Return m_CreateRenewalUnderwritingOnAllRenewalOffers
             End Get
             Set(value As Boolean)
                 m_CreateRenewalUnderwritingOnAllRenewalOffers = value
@@ -539,7 +539,7 @@ Namespace SystemData
 
         Public Property CreateRenewalOfferOnManualRenewalUnderwritings() As Boolean
             Get
-                Return CBool(m_CreateRenewalOfferOnManualRenewalUnderwritings)
+                Return m_CreateRenewalOfferOnManualRenewalUnderwritings
             End Get
             Set(value As Boolean)
                 m_CreateRenewalOfferOnManualRenewalUnderwritings = value
@@ -547,7 +547,7 @@ Namespace SystemData
         End Property
         Public Property CreateRenewalOfferOnManualEndorsement() As Boolean
             Get
-                Return CBool(m_CreateRenewalOfferOnManualEndorsement)
+                Return m_CreateRenewalOfferOnManualEndorsement
             End Get
             Set(value As Boolean)
                 m_CreateRenewalOfferOnManualEndorsement = value
@@ -555,7 +555,7 @@ Namespace SystemData
         End Property
         Public Property RenewalOfferLapseDaysAgencyUser() As Integer
             Get
-                Return CInt(m_RenewalOfferLapseDaysAgencyUser)
+                Return m_RenewalOfferLapseDaysAgencyUser
             End Get
             Set(ByVal Value As Integer)
                 m_RenewalOfferLapseDaysAgencyUser = Value
@@ -563,7 +563,7 @@ Namespace SystemData
         End Property
         Public Property RenewalDelayPrintDays() As Integer
             Get
-                Return CInt(m_RenewalDelayPrintDays)
+                Return m_RenewalDelayPrintDays
             End Get
             Set(ByVal Value As Integer)
                 m_RenewalDelayPrintDays = Value
@@ -571,7 +571,7 @@ Namespace SystemData
         End Property
         Public Property PolicyPurgeRetentionYears() As Integer
             Get
-                Return CInt(m_PolicyPurgeRetentionYears)
+                Return m_PolicyPurgeRetentionYears
             End Get
             Set(ByVal Value As Integer)
                 m_PolicyPurgeRetentionYears = Value
@@ -579,7 +579,7 @@ Namespace SystemData
         End Property
         Public Property IncludeInPurgePolicyProcess() As Boolean
             Get
-                Return CBool(m_IncludeInPurgePolicyProcess)
+                Return m_IncludeInPurgePolicyProcess
             End Get
             Set(ByVal Value As Boolean)
                 m_IncludeInPurgePolicyProcess = Value
@@ -587,7 +587,7 @@ Namespace SystemData
         End Property
         Public Property InceptionToDateLossRatioAtRenewal() As Boolean
             Get
-                Return CBool(m_InceptionToDateLossRatioAtRenewal)
+                Return m_InceptionToDateLossRatioAtRenewal
             End Get
             Set(ByVal Value As Boolean)
                 m_InceptionToDateLossRatioAtRenewal = Value
@@ -595,7 +595,7 @@ Namespace SystemData
         End Property
         Public Property SpecifiedPeriodLossRatioAtRenewal() As Boolean
             Get
-                Return CBool(m_SpecifiedPeriodLossRatioAtRenewal)
+                Return m_SpecifiedPeriodLossRatioAtRenewal
             End Get
             Set(ByVal Value As Boolean)
                 m_SpecifiedPeriodLossRatioAtRenewal = Value
@@ -603,7 +603,7 @@ Namespace SystemData
         End Property
         Public Property SpecifiedPeriodPriorYears() As Integer
             Get
-                Return CInt(m_SpecifiedPeriodPriorYears)
+                Return m_SpecifiedPeriodPriorYears
             End Get
             Set(ByVal Value As Integer)
                 m_SpecifiedPeriodPriorYears = Value
@@ -611,7 +611,7 @@ Namespace SystemData
         End Property
         Public Property BaseLossRatioOnChangeInReserve() As Boolean
             Get
-                Return CBool(m_BaseLossRatioOnChangeInReserve)
+                Return m_BaseLossRatioOnChangeInReserve
             End Get
             Set(ByVal Value As Boolean)
                 m_BaseLossRatioOnChangeInReserve = Value
@@ -623,7 +623,7 @@ Namespace SystemData
         ''' </summary>
         Public Property MaxPaymentAmount() As Decimal
             Get
-                Return CDec(m_MaxPaymentAmount)
+                Return m_MaxPaymentAmount
             End Get
             Set(ByVal Value As Decimal)
                 m_MaxPaymentAmount = Value
@@ -631,7 +631,7 @@ Namespace SystemData
         End Property
         Public Property RenewalOfferUpgradePercentage() As Decimal
             Get
-                Return CDec(m_RenewalOfferUpgradePercentage)
+                Return m_RenewalOfferUpgradePercentage
             End Get
             Set(ByVal Value As Decimal)
                 m_RenewalOfferUpgradePercentage = Value
@@ -639,7 +639,7 @@ Namespace SystemData
         End Property
         Public Property DaysToExtendCancelsWithFridayLegalNotices() As Integer
             Get
-                Return CInt(m_DaysToExtendCancelsWithFridayLegalNotices)
+                Return m_DaysToExtendCancelsWithFridayLegalNotices
             End Get
             Set(ByVal Value As Integer)
                 m_DaysToExtendCancelsWithFridayLegalNotices = Value
@@ -647,7 +647,7 @@ Namespace SystemData
         End Property
         Public Property DaysToExtendCancelsWithSaturdayLegalNotices() As Integer
             Get
-                Return CInt(m_DaysToExtendCancelsWithSaturdayLegalNotices)
+                Return m_DaysToExtendCancelsWithSaturdayLegalNotices
             End Get
             Set(ByVal Value As Integer)
                 m_DaysToExtendCancelsWithSaturdayLegalNotices = Value
@@ -655,7 +655,7 @@ Namespace SystemData
         End Property
         Public Property DaysToExtendCancelsWithSundayLegalNotices() As Integer
             Get
-                Return CInt(m_DaysToExtendCancelsWithSundayLegalNotices)
+                Return m_DaysToExtendCancelsWithSundayLegalNotices
             End Get
             Set(ByVal Value As Integer)
                 m_DaysToExtendCancelsWithSundayLegalNotices = Value
@@ -703,7 +703,7 @@ Namespace SystemData
         End Property
         Public Property UseFutureEventCancelOnABT() As Boolean
             Get
-                Return CBool(m_UseFutureEventCancelOnABT)
+                Return m_UseFutureEventCancelOnABT
             End Get
             Set(ByVal Value As Boolean)
                 m_UseFutureEventCancelOnABT = Value
@@ -711,7 +711,7 @@ Namespace SystemData
         End Property
         Public Property SendDiaryOnLegalCancelWithABT() As Boolean
             Get
-                Return CBool(m_SendDiaryOnLegalCancelWithABT)
+                Return m_SendDiaryOnLegalCancelWithABT
             End Get
             Set(ByVal Value As Boolean)
                 m_SendDiaryOnLegalCancelWithABT = Value
@@ -719,7 +719,7 @@ Namespace SystemData
         End Property
         Public Property SendDiaryOnFinalCancelWithABT() As Boolean
             Get
-                Return CBool(m_SendDiaryOnFinalCancelWithABT)
+                Return m_SendDiaryOnFinalCancelWithABT
             End Get
             Set(ByVal Value As Boolean)
                 m_SendDiaryOnFinalCancelWithABT = Value
@@ -727,7 +727,7 @@ Namespace SystemData
         End Property
         Public Property SendDiaryOnReinstatementWithABT() As Boolean
             Get
-                Return CBool(m_SendDiaryOnReinstatementWithABT)
+                Return m_SendDiaryOnReinstatementWithABT
             End Get
             Set(ByVal Value As Boolean)
                 m_SendDiaryOnReinstatementWithABT = Value
@@ -735,7 +735,7 @@ Namespace SystemData
         End Property
         Public Property IncludeExpenseOnLossRatio() As Boolean
             Get
-                Return CBool(m_IncludeExpenseOnLossRatio)
+                Return m_IncludeExpenseOnLossRatio
             End Get
             Set(ByVal Value As Boolean)
                 m_IncludeExpenseOnLossRatio = Value
@@ -743,7 +743,7 @@ Namespace SystemData
         End Property
         Public Property DaysAfterExpiredSetSR26Required() As Integer
             Get
-                Return CInt(m_DaysAfterExpiredSetSR26Required)
+                Return m_DaysAfterExpiredSetSR26Required
             End Get
             Set(ByVal Value As Integer)
                 m_DaysAfterExpiredSetSR26Required = Value
@@ -751,7 +751,7 @@ Namespace SystemData
         End Property
         Public Property LossRatioRenewalByTerm() As Boolean
             Get
-                Return CBool(m_LossRatioRenewalByTerm)
+                Return m_LossRatioRenewalByTerm
             End Get
             Set(ByVal Value As Boolean)
                 m_LossRatioRenewalByTerm = Value
@@ -784,7 +784,7 @@ Namespace SystemData
 
         Public Property DaysToExtendCancelsWithSameDayLegalNotices() As Integer
             Get
-                Return CInt(m_DaysToExtendCancelsWithSameDayLegalNotices)
+                Return m_DaysToExtendCancelsWithSameDayLegalNotices
             End Get
             Set(ByVal Value As Integer)
                 m_DaysToExtendCancelsWithSameDayLegalNotices = Value

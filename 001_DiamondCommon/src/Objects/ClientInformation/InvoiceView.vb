@@ -129,7 +129,7 @@ Namespace Objects.ClientInformation
                 ' followed by the short date. An amount of 0 drops the "for" part.
                 If Not (Not NextActivityDate.IsValid() AndAlso (NextActivityDescription.SafeLength() <= 0 OrElse
                    NextActivityDescription.ToUpperInvariant() = "NONE")) OrElse NextActivityAmount > 0 Then
-                    Return $"{NextActivityDescription?.Trim()}{CStr(If(CDbl(NextActivityAmount) > 0, $" for {NextActivityAmount.ToString("N2")}", String.Empty))} on {NextActivityDate.ToShortDateString()}"
+                    Return $"{NextActivityDescription?.Trim()}{If(NextActivityAmount > 0, $" for {NextActivityAmount.ToString("N2")}", String.Empty)} on {NextActivityDate.ToShortDateString()}"
                 Else
                     Return "No activity"
                 End If

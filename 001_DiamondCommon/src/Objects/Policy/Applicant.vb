@@ -70,7 +70,7 @@ Namespace Objects.Policy
                 If m_ApplicantNum Is Nothing Then
                     m_ApplicantNum = New IdValue()
                 End If
-                Return CType(m_ApplicantNum, IdValue)
+                Return m_ApplicantNum
             End Get
             Set(value As IdValue)
                 SetFieldValue(m_ApplicantNum, value, "ApplicantNum", True)
@@ -120,7 +120,7 @@ Namespace Objects.Policy
                 If m_PackageUnitNum Is Nothing Then
                     m_PackageUnitNum = New IdValue()
                 End If
-                Return CType(m_PackageUnitNum, IdValue)
+                Return m_PackageUnitNum
             End Get
             Set(ByVal Value As IdValue)
                 SetFieldValue(m_PackageUnitNum, value, "PackageUnitNum", True)

@@ -76,7 +76,7 @@ Namespace Objects.Policy
         ''' </summary>
         Public Overridable Property PolicyId() As Integer
             Get
-                Return CInt(m_PolicyId)
+                Return m_PolicyId
             End Get
             Set(value As Integer)
                 ' Every setter passes its own property name to SetFieldValue; keep that string in
@@ -141,7 +141,7 @@ Namespace Objects.Policy
 
         Public Property EarnedPremium() As Decimal
             Get
-                Return CDec(m_EarnedPremium)
+                Return m_EarnedPremium
             End Get
             Set(value As Decimal)
                 SetFieldValue(Of Decimal)(m_EarnedPremium, value, "EarnedPremium")
@@ -150,7 +150,7 @@ Namespace Objects.Policy
 
         Public Property WrittenPremium() As Decimal
             Get
-                Return CDec(m_WrittenPremium)
+                Return m_WrittenPremium
             End Get
             Set(value As Decimal)
                 SetFieldValue(Of Decimal)(m_WrittenPremium, value, "WrittenPremium")
@@ -159,7 +159,7 @@ Namespace Objects.Policy
        
         Public Property GrossLossIncurred() As Decimal
             Get
-                Return CDec(m_GrossLossIncurred)
+                Return m_GrossLossIncurred
             End Get
             Set(value As Decimal)
                 SetFieldValue(Of Decimal)(m_GrossLossIncurred, value, "GrossLossIncurred")
@@ -168,7 +168,7 @@ Namespace Objects.Policy
 
         Public Property GrossEarnedLossRatio() As Decimal
             Get
-                Return CDec(m_GrossEarnedLossRatio)
+                Return m_GrossEarnedLossRatio
             End Get
             Set(value As Decimal)
                 SetFieldValue(Of Decimal)(m_GrossEarnedLossRatio, value, "GrossEarnedLossRatio")
@@ -177,7 +177,7 @@ Namespace Objects.Policy
 
         Public Property GrossWrittenLossRatio() As Decimal
             Get
-                Return CDec(m_GrossWrittenLossRatio)
+                Return m_GrossWrittenLossRatio
             End Get
             Set(value As Decimal)
                 SetFieldValue(Of Decimal)(m_GrossWrittenLossRatio, value, "GrossWrittenLossRatio")
@@ -186,7 +186,7 @@ Namespace Objects.Policy
 
         Public Property NetLossIncurred() As Decimal
             Get
-                Return CDec(m_NetLossIncurred)
+                Return m_NetLossIncurred
             End Get
             Set(value As Decimal)
                 SetFieldValue(Of Decimal)(m_NetLossIncurred, value, "NetLossIncurred")
@@ -195,7 +195,7 @@ Namespace Objects.Policy
 
         Public Property NetEarnedLossRatio() As Decimal
             Get
-                Return CDec(m_NetEarnedLossRatio)
+                Return m_NetEarnedLossRatio
             End Get
             Set(value As Decimal)
                 SetFieldValue(Of Decimal)(m_NetEarnedLossRatio, value, "NetEarnedLossRatio")
@@ -204,7 +204,7 @@ Namespace Objects.Policy
 
         Public Property NetWrittenLossRatio() As Decimal
             Get
-                Return CDec(m_NetWrittenLossRatio)
+                Return m_NetWrittenLossRatio
             End Get
             Set(value As Decimal)
                 SetFieldValue(Of Decimal)(m_NetWrittenLossRatio, value, "NetWrittenLossRatio")
@@ -231,7 +231,7 @@ Namespace Objects.Policy
 
         Public Overridable Property LinkedPolicyId() As Integer
             Get
-                Return CInt(m_LinkedPolicyId)
+                Return m_LinkedPolicyId
             End Get
             Set(value As Integer)
                 SetFieldValue(Of Integer)(m_LinkedPolicyId, value, "LinkedPolicyId")

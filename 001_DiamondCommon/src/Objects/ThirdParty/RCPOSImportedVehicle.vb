@@ -510,46 +510,46 @@ Namespace Objects.ThirdParty
 
         <OnSerialized>
         Friend Sub OnSerializedMethod(context As StreamingContext)
-            ' This restores the String.Empty the getters hand out once writing ends. The cast to
-            ' Object makes this a plain null-reference test; a VB "= Nothing" comparison would
+            ' This restores the String.Empty the getters hand out once writing ends. "Is Nothing"
+            ' is a plain null-reference test; a VB "= Nothing" comparison would
             ' also match empty strings.
-            If DirectCast(m_Make, Object) Is Nothing Then
+            If m_Make Is Nothing Then
                 m_Make = String.Empty
             End If
 
-            If DirectCast(m_Model, Object) Is Nothing Then
+            If m_Model Is Nothing Then
                 m_Model = String.Empty
             End If
 
-            If DirectCast(m_VIN, Object) Is Nothing Then
+            If m_VIN Is Nothing Then
                 m_VIN = String.Empty
             End If
 
-            If DirectCast(m_RegistrationStateCode, Object) Is Nothing Then
+            If m_RegistrationStateCode Is Nothing Then
                 m_RegistrationStateCode = String.Empty
             End If
 
-            If DirectCast(m_RegisteredOwnerFirstName, Object) Is Nothing Then
+            If m_RegisteredOwnerFirstName Is Nothing Then
                 m_RegisteredOwnerFirstName = String.Empty
             End If
 
-            If DirectCast(m_RegisteredOwnerMiddleName, Object) Is Nothing Then
+            If m_RegisteredOwnerMiddleName Is Nothing Then
                 m_RegisteredOwnerMiddleName = String.Empty
             End If
 
-            If DirectCast(m_RegisteredOwnerLastName, Object) Is Nothing Then
+            If m_RegisteredOwnerLastName Is Nothing Then
                 m_RegisteredOwnerLastName = String.Empty
             End If
 
-            If DirectCast(m_TitleHolderName, Object) Is Nothing Then
+            If m_TitleHolderName Is Nothing Then
                 m_TitleHolderName = String.Empty
             End If
 
-            If DirectCast(m_Remarks, Object) Is Nothing Then
+            If m_Remarks Is Nothing Then
                 m_Remarks = String.Empty
             End If
 
-            If DirectCast(m_VehicleTypeDescription, Object) Is Nothing Then
+            If m_VehicleTypeDescription Is Nothing Then
                 m_VehicleTypeDescription = String.Empty
             End If
         End Sub
@@ -563,43 +563,43 @@ Namespace Objects.ThirdParty
             ' Members left out of the payload arrive as Nothing, because the data contract
             ' serializer does not run field initializers. This resets them to String.Empty so the
             ' getters and the display properties do not return Nothing from a deserialized object.
-            If DirectCast(m_Make, Object) Is Nothing Then
+            If m_Make Is Nothing Then
                 m_Make = String.Empty
             End If
 
-            If DirectCast(m_Model, Object) Is Nothing Then
+            If m_Model Is Nothing Then
                 m_Model = String.Empty
             End If
 
-            If DirectCast(m_VIN, Object) Is Nothing Then
+            If m_VIN Is Nothing Then
                 m_VIN = String.Empty
             End If
 
-            If DirectCast(m_RegistrationStateCode, Object) Is Nothing Then
+            If m_RegistrationStateCode Is Nothing Then
                 m_RegistrationStateCode = String.Empty
             End If
 
-            If DirectCast(m_RegisteredOwnerFirstName, Object) Is Nothing Then
+            If m_RegisteredOwnerFirstName Is Nothing Then
                 m_RegisteredOwnerFirstName = String.Empty
             End If
 
-            If DirectCast(m_RegisteredOwnerMiddleName, Object) Is Nothing Then
+            If m_RegisteredOwnerMiddleName Is Nothing Then
                 m_RegisteredOwnerMiddleName = String.Empty
             End If
 
-            If DirectCast(m_RegisteredOwnerLastName, Object) Is Nothing Then
+            If m_RegisteredOwnerLastName Is Nothing Then
                 m_RegisteredOwnerLastName = String.Empty
             End If
 
-            If DirectCast(m_TitleHolderName, Object) Is Nothing Then
+            If m_TitleHolderName Is Nothing Then
                 m_TitleHolderName = String.Empty
             End If
 
-            If DirectCast(m_Remarks, Object) Is Nothing Then
+            If m_Remarks Is Nothing Then
                 m_Remarks = String.Empty
             End If
 
-            If DirectCast(m_VehicleTypeDescription, Object) Is Nothing Then
+            If m_VehicleTypeDescription Is Nothing Then
                 m_VehicleTypeDescription = String.Empty
             End If
         End Sub

@@ -299,30 +299,30 @@ Namespace Objects.ThirdParty
 #Region "OnSerialized"
         <OnSerialized>
         Friend Sub OnSerializedMethod(context As StreamingContext)
-            ' String.Empty is put back after writing so the getters do not return Nothing. Casting
-            ' to Object keeps this a null-reference test, since a VB "= Nothing" would also match
+            ' String.Empty is put back after writing so the getters do not return Nothing. The test
+            ' is "Is Nothing", a null-reference test, since a VB "= Nothing" would also match
             ' empty strings.
-            If DirectCast(m_RiskGroup, Object) Is Nothing Then
+            If m_RiskGroup Is Nothing Then
                 m_RiskGroup = String.Empty
             End If
 
-            If DirectCast(m_ScoreColor, Object) Is Nothing Then
+            If m_ScoreColor Is Nothing Then
                 m_ScoreColor = String.Empty
             End If
 
-            If DirectCast(m_ScoreDecile, Object) Is Nothing Then
+            If m_ScoreDecile Is Nothing Then
                 m_ScoreDecile = String.Empty
             End If
 
-            If DirectCast(m_ScoreDecileMessage, Object) Is Nothing Then
+            If m_ScoreDecileMessage Is Nothing Then
                 m_ScoreDecileMessage = String.Empty
             End If
 
-            If DirectCast(m_ScoreDecileLabel, Object) Is Nothing Then
+            If m_ScoreDecileLabel Is Nothing Then
                 m_ScoreDecileLabel = String.Empty
             End If
 
-            If DirectCast(m_ScoreDecileColor, Object) Is Nothing Then
+            If m_ScoreDecileColor Is Nothing Then
                 m_ScoreDecileColor = String.Empty
             End If
         End Sub
@@ -333,31 +333,31 @@ Namespace Objects.ThirdParty
         Friend Sub OnDeserializedMethod(context As StreamingContext)
             ' The data contract serializer does not run field initializers, so members missing
             ' from the payload arrive as Nothing. These seven are reset to String.Empty.
-            If DirectCast(m_RiskGroup, Object) Is Nothing Then
+            If m_RiskGroup Is Nothing Then
                 m_RiskGroup = String.Empty
             End If
 
-            If DirectCast(m_ScoreColor, Object) Is Nothing Then
+            If m_ScoreColor Is Nothing Then
                 m_ScoreColor = String.Empty
             End If
 
-            If DirectCast(m_ScoreDecile, Object) Is Nothing Then
+            If m_ScoreDecile Is Nothing Then
                 m_ScoreDecile = String.Empty
             End If
 
-            If DirectCast(m_ScoreDecileMessage, Object) Is Nothing Then
+            If m_ScoreDecileMessage Is Nothing Then
                 m_ScoreDecileMessage = String.Empty
             End If
 
-            If DirectCast(m_ScoreDecileLabel, Object) Is Nothing Then
+            If m_ScoreDecileLabel Is Nothing Then
                 m_ScoreDecileLabel = String.Empty
             End If
 
-            If DirectCast(m_ScoreDecileColor, Object) Is Nothing Then
+            If m_ScoreDecileColor Is Nothing Then
                 m_ScoreDecileColor = String.Empty
             End If
 
-            If DirectCast(m_RiskGroupMessage, Object) Is Nothing Then
+            If m_RiskGroupMessage Is Nothing Then
                 m_RiskGroupMessage = String.Empty
             End If
         End Sub

@@ -33,8 +33,7 @@ Public Class RequestData
 
     Public Property ClaimPersonnelId As Integer
         Get
-            ' CInt on an Integer field returns the value unchanged.
-            Return CInt(m_ClaimPersonnelId)
+            Return m_ClaimPersonnelId
         End Get
         Set(value As Integer)
             m_ClaimPersonnelId = value
@@ -42,7 +41,7 @@ Public Class RequestData
     End Property
     Public Property ClaimOfficeId As Integer
         Get
-            Return CInt(m_ClaimOfficeId)
+            Return m_ClaimOfficeId
         End Get
         Set(value As Integer)
             m_ClaimOfficeId = value
@@ -50,7 +49,7 @@ Public Class RequestData
     End Property
     Public Property ClaimPersonnelTypeId As Integer
         Get
-            Return CInt(m_ClaimPersonnelTypeId)
+            Return m_ClaimPersonnelTypeId
         End Get
         Set(value As Integer)
             m_ClaimPersonnelTypeId = value
@@ -59,7 +58,7 @@ Public Class RequestData
 
     Public Property ClaimAdjusterTypeId As Integer
         Get
-            Return CInt(m_ClaimAdjusterTypeId)
+            Return m_ClaimAdjusterTypeId
         End Get
         Set(value As Integer)
             m_ClaimAdjusterTypeId = value

@@ -35,20 +35,20 @@ Namespace ClaimsService.GetIdsForClaimNumber
 		''' out.
 		''' </summary>
 		<OnSerializing()> Friend Sub OnSerializingMethod(context As StreamingContext)
-			If String.IsNullOrWhiteSpace(CStr(m_ClaimNumber)) Then m_ClaimNumber = Nothing
+			If String.IsNullOrWhiteSpace(m_ClaimNumber) Then m_ClaimNumber = Nothing
 		End Sub
 
 		<OnDeserialized()> Friend Sub OnDeserializedMethod(context As StreamingContext)
 			' A missing element arrives as Nothing, so callers always read an empty string
 			' instead.
-			If CStr(m_ClaimNumber) Is Nothing Then m_ClaimNumber = String.Empty
+			If m_ClaimNumber Is Nothing Then m_ClaimNumber = String.Empty
 		End Sub
 
 		''' <summary>
 		''' This runs after writing and puts an empty string back in place of the Nothing set above.
 		''' </summary>
 		<OnSerialized()> Friend Sub OnSerializedMethod(context As StreamingContext)
-			If CStr(m_ClaimNumber) Is Nothing Then m_ClaimNumber = String.Empty
+			If m_ClaimNumber Is Nothing Then m_ClaimNumber = String.Empty
 		End Sub
 
 		#End Region ' Data Serialization

@@ -33,16 +33,16 @@ Namespace ClaimsService.ProcessISOClaimSearchErrorFile
 
 		<OnSerializing()> Friend Sub OnSerializingMethod(context As StreamingContext)
 			' Blank names become Nothing so that the element is omitted.
-			If String.IsNullOrWhiteSpace(CStr(m_FileName)) Then m_FileName = Nothing
+			If String.IsNullOrWhiteSpace(m_FileName) Then m_FileName = Nothing
 		End Sub
 
 		<OnDeserialized()> Friend Sub OnDeserializedMethod(context As StreamingContext)
-			If CStr(m_FileName) Is Nothing Then m_FileName = String.Empty
+			If m_FileName Is Nothing Then m_FileName = String.Empty
 		End Sub
 
 		<OnSerialized()> Friend Sub OnSerializedMethod(context As StreamingContext)
 			' After writing, the sender's value goes back to an empty string.
-			If CStr(m_FileName) Is Nothing Then m_FileName = String.Empty
+			If m_FileName Is Nothing Then m_FileName = String.Empty
 		End Sub
 
 		#End Region ' Data Serialization

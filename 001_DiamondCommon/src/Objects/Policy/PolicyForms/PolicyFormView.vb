@@ -287,7 +287,7 @@ Namespace Objects.Policy.PolicyForms
         End Property
         Public Property Username As String
             Get
-                Return CStr(m_Username)
+                Return m_Username
             End Get
             Set(value As String)
                 m_Username = value
@@ -299,7 +299,7 @@ Namespace Objects.Policy.PolicyForms
         ''' </summary>
         Public Property AlreadyExported As Boolean
             Get
-                Return CBool(m_alreadyExported)
+                Return m_alreadyExported
             End Get
             Set(value As Boolean)
                 SetFieldValue(Of Boolean)(m_alreadyExported, value, "AlreadyExported")

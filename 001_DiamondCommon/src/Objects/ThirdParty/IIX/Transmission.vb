@@ -238,7 +238,7 @@ Namespace Objects.ThirdParty.IIX
 		''' <value>the driver number of the risk</value>
 		Property DriverNum As IdValue
 			Get
-				Return DirectCast(m_DriverNum, IdValue)
+				Return m_DriverNum
 			End Get
 			Set(value As IdValue)
 				SetFieldValue(Of IdValue)(m_DriverNum, value, "DriverNum", True)
