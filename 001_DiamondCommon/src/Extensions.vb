@@ -81,8 +81,7 @@ Partial Public Module Extensions
     <Extension()>
     Public Function GetLastDayOfMonth(value As Date) As Date
         ' The result is at midnight, so the time of day of value is dropped.
-        Dim returnValue = New Date(value.Year, value.Month, Date.DaysInMonth(value.Year, value.Month))
-        Return returnValue
+        Return New Date(value.Year, value.Month, Date.DaysInMonth(value.Year, value.Month))
     End Function
 
     ''' <summary>

@@ -151,8 +151,7 @@ Namespace Objects
                     If s.Length = 0 Then
                         Return #1800-1-1#
                     ElseIf s.IndexOf("/") > -1 Then
-                        Dim d As Date = Convert.ToDateTime(s)
-                        Return d
+                        Return Convert.ToDateTime(s)
                     Else
                         Return DateTime.Parse(s, Globalization.DateTimeFormatInfo.CurrentInfo)
                     End If

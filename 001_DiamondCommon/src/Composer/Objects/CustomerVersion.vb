@@ -1386,9 +1386,7 @@ Namespace Composer.Objects
 
             ' stringList is not used after this call, so the in-place edits made by formatString
             ' have no further effect here.
-            Dim returnString As String = formatString(stringList)
-
-            Return returnString
+            Return formatString(stringList)
         End Function
 
         ''' <summary>

@@ -16,8 +16,7 @@ Namespace Objects.Policy.SR2226
     Public Module Extensions
         Public Function Validate(ByVal item As Account, ByVal action As PolicyAction, ByVal diamondValidation As DiamondValidation) As Boolean
             ' This always returns True and adds no messages.
-            Dim valid = True
-            Return valid
+            Return True
         End Function
 
         Public Function Validate(ByVal item As AccountConfiguration, ByVal action As PolicyAction, ByVal diamondValidation As DiamondValidation) As Boolean

@@ -188,8 +188,7 @@ Namespace Global.Diamond.Common.StaticDataManager
       Dim fullyQualifiedName As String = assemblyName & "." & className & ", " & assemblyName
       Dim userAssembly = LoadAssembly(assemblyName)
       Dim userType = Type.GetType(fullyQualifiedName, True, True)
-      Dim result = userAssembly.CreateInstance(userType.ToString)
-      Return result
+      Return userAssembly.CreateInstance(userType.ToString)
     End Function
 
     ''' <summary>
@@ -262,9 +261,7 @@ Namespace Global.Diamond.Common.StaticDataManager
     End Property
 
     Public Function GetLanguageFromSession() As String
-      Dim language As String = Nothing
-
-      Return language
+      Return Nothing
 
     End Function
 

@@ -43,17 +43,14 @@ Partial Public Class SystemData
     Public Function GetManualTierReason(ByVal companyStateLobId As Integer, ByVal effectiveDate As Date) As Objects.SystemData.ManualTierReason
         ' Matches on the new-business window, with both ends inclusive; GetManualTierReasonRenewal
         ' uses the renewal window. Where windows overlap, the first entry in list order wins.
-        Dim tempManualTierReason As Objects.SystemData.ManualTierReason = (From x As Objects.SystemData.ManualTierReason In ManualTierReasons Where (x.CompanyStateLobId = companyStateLobId AndAlso x.NewEffectiveDate <= effectiveDate AndAlso x.NewExpirationDate >= effectiveDate)).FirstOrDefault
-        Return tempManualTierReason
+        Return (From x As Objects.SystemData.ManualTierReason In ManualTierReasons Where (x.CompanyStateLobId = companyStateLobId AndAlso x.NewEffectiveDate <= effectiveDate AndAlso x.NewExpirationDate >= effectiveDate)).FirstOrDefault
     End Function
     Public Function GetManualTierReasonRenewal(ByVal companyStateLobId As Integer, ByVal effectiveDate As Date) As Objects.SystemData.ManualTierReason
         ' Same as GetManualTierReason, but against RenewalEffectiveDate and RenewalExpirationDate.
-        Dim tempManualTierReason As Objects.SystemData.ManualTierReason = (From x As Objects.SystemData.ManualTierReason In ManualTierReasons Where (x.CompanyStateLobId = companyStateLobId AndAlso x.RenewalEffectiveDate <= effectiveDate AndAlso x.RenewalExpirationDate >= effectiveDate)).FirstOrDefault
-        Return tempManualTierReason
+        Return (From x As Objects.SystemData.ManualTierReason In ManualTierReasons Where (x.CompanyStateLobId = companyStateLobId AndAlso x.RenewalEffectiveDate <= effectiveDate AndAlso x.RenewalExpirationDate >= effectiveDate)).FirstOrDefault
     End Function
     Public Function GetManualTierReasonById(ByVal manualTierReasonId As Integer) As Objects.SystemData.ManualTierReason
-        Dim tempManualTierReason As Objects.SystemData.ManualTierReason = (From x As Objects.SystemData.ManualTierReason In ManualTierReasons Where (x.ManualTierReasonId = manualTierReasonId)).FirstOrDefault
-        Return tempManualTierReason
+        Return (From x As Objects.SystemData.ManualTierReason In ManualTierReasons Where (x.ManualTierReasonId = manualTierReasonId)).FirstOrDefault
     End Function
     Public Function GetManuscriptEndorsementType(ByVal ManuscriptEndorsementTypeId As Integer) As Objects.SystemData.ManuscriptEndorsementType
         Return (From x As Objects.SystemData.ManuscriptEndorsementType In ManuscriptEndorsementTypes Where x.ManuscriptEndorsementTypeId = ManuscriptEndorsementTypeId).FirstOrDefault

@@ -42,9 +42,7 @@ Friend Module _Shared
         ' This throws if the type is missing; the name match ignores case.
         Dim t As Type = Type.GetType(namespaceAndfullClassName, True, True)
 
-        Dim retval As Object = asm2.CreateInstance(t.ToString)
-
-        Return retval
+        Return asm2.CreateInstance(t.ToString)
 
     End Function
 End Module

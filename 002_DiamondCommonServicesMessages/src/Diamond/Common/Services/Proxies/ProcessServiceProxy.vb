@@ -121,8 +121,7 @@ Namespace Global.Diamond.Common.Services.Proxies
 			Throw New NotImplementedException()
 		End Function
 		Public Function LoadAllXSLMaps() As Messages.ProcessService.LoadAllXSLMaps.Response Implements IProcessService.LoadAllXSLMaps
-			Dim response = New Messages.ProcessService.LoadAllXSLMaps.Response
-			Return response
+			Return New Messages.ProcessService.LoadAllXSLMaps.Response
 		End Function
 
 		<EditorBrowsable(System.ComponentModel.EditorBrowsableState.Never)>

@@ -176,8 +176,7 @@ Namespace Global.Diamond.Common.Services.Proxies
         ''' exactly. Returns Nothing when the assembly is not loaded.
         ''' </summary>
         Public Shared Function GetLoadedAssemblyByName(assemblyName As String) As System.Reflection.Assembly
-            Dim returnAssembly = (From assembly In AppDomain.CurrentDomain.GetAssemblies() Where assembly.GetName().Name = assemblyName).FirstOrDefault
-            Return returnAssembly
+            Return (From assembly In AppDomain.CurrentDomain.GetAssemblies() Where assembly.GetName().Name = assemblyName).FirstOrDefault
         End Function
 
         Public Shared Function GetDiamondCertificate() As Byte()
@@ -286,8 +285,7 @@ Namespace Global.Diamond.Common.Services.Proxies
                 End With
             End If
             Dim securityToken = CType(tokenHandler.CreateToken(securityTokenDescriptor), System.IdentityModel.Tokens.Jwt.JwtSecurityToken)
-            Dim tokenString = tokenHandler.WriteToken(securityToken)
-            Return tokenString
+            Return tokenHandler.WriteToken(securityToken)
         End Function
 
         ''' <summary>
@@ -434,10 +432,7 @@ Namespace Global.Diamond.Common.Services.Proxies
                 Return Nothing
             End If
 
-            Dim environmentDigitalSignatureValidatedDiamondSecurityToken As DiamondSecurityToken = InsObject.FromDataContractJSON(Of DiamondSecurityToken)(diamondSecurityTokenClaim.Value)
-
-
-            Return environmentDigitalSignatureValidatedDiamondSecurityToken
+            Return InsObject.FromDataContractJSON(Of DiamondSecurityToken)(diamondSecurityTokenClaim.Value)
         End Function
 #End Region
 
