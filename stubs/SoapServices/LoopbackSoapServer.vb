@@ -44,7 +44,7 @@ Public MustInherit Class LoopbackSoapServer
         m_Listener.BeginGetContext(AddressOf OnContext, Nothing)
         Try
             If Not Accepts(context.Request) Then
-                context.Response.StatusCode = 401
+                context.Response.StatusCode = HttpStatusCode.Unauthorized
                 context.Response.Close()
                 Return
             End If
@@ -54,13 +54,13 @@ Public MustInherit Class LoopbackSoapServer
             End Using
             Dim answer = AnswerTo(request)
             Dim bytes = Encoding.UTF8.GetBytes(answer.ToString(SaveOptions.DisableFormatting))
-            context.Response.StatusCode = If(answer.Descendants(SoapNs + "Fault").Any(), 500, 200)
+            context.Response.StatusCode = If(answer.Descendants(SoapNs + "Fault").Any(), HttpStatusCode.InternalServerError, HttpStatusCode.OK)
             context.Response.ContentType = "text/xml; charset=utf-8"
             context.Response.ContentLength64 = bytes.Length
             context.Response.OutputStream.Write(bytes, 0, bytes.Length)
             context.Response.Close()
         Catch ex As Exception
-            context.Response.StatusCode = 500
+            context.Response.StatusCode = HttpStatusCode.InternalServerError
             context.Response.Close()
         End Try
     End Sub

@@ -72,7 +72,7 @@ Namespace Objects.Policy
     ''' </summary>
     Public Sub New()
       Me.UnitNum = New IdValue()
-      Me.DetailStatusCode = 1
+      Me.DetailStatusCode = Enums.StatusCode.Active
       Me.AddedDate = System.DateTime.Now.Date
     End Sub
 

@@ -199,7 +199,7 @@ Namespace Objects.SystemEmail
 				item = instance.AddNew()
 				item.Address = address
 				item.AddressTypeId = addressTypeId
-				item.StatusCode = 1
+				item.StatusCode = RowStatusCodes.Normal
 
 			End If
 

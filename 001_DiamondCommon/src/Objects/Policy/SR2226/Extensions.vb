@@ -81,10 +81,10 @@ Namespace Objects.Policy.SR2226
 
             If items IsNot Nothing AndAlso items.Count > 0 Then
                 'only validate the active output process configurations
-                If items.AsEnumerable().Count(Function(x) x.DetailStatusCodeId = 1) > 0 Then
+                If items.AsEnumerable().Count(Function(x) x.DetailStatusCodeId = Enums.StatusCode.Active) > 0 Then
                     Dim valid As Boolean = True
                     For Each item In items
-                        If item.DetailStatusCodeId <> 1 Then
+                        If item.DetailStatusCodeId <> Enums.StatusCode.Active Then
                             Continue For
                         End If
 

@@ -104,12 +104,12 @@ Namespace Objects.ThirdParty.EARS
 			messageBuilder.Append(" - ")
 
 			If items IsNot Nothing AndAlso items.Count > 0 Then
-				' Entries whose DetailStatusCodeId is not 1 are skipped entirely. When none has
+				' Entries whose DetailStatusCodeId is not Active are skipped entirely. When none has
 				' that value, a single error is reported for the whole collection.
-				If items.AsEnumerable.Count(Function(x) x.DetailStatusCodeId = 1) > 0 Then
+				If items.AsEnumerable.Count(Function(x) x.DetailStatusCodeId = Enums.StatusCode.Active) > 0 Then
 					Dim result = True
 					For Each item In items
-						If item.DetailStatusCodeId = 1 Then
+						If item.DetailStatusCodeId = Enums.StatusCode.Active Then
 							If Not item.Validate(account, action, diamondValidation) Then
 								result = False
 							End If
