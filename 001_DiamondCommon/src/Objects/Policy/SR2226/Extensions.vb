@@ -16,8 +16,7 @@ Namespace Objects.Policy.SR2226
     Public Module Extensions
         Public Function Validate(ByVal item As Account, ByVal action As PolicyAction, ByVal diamondValidation As DiamondValidation) As Boolean
             ' This always returns True and adds no messages.
-            Dim valid = True
-            Return valid
+            Return True
         End Function
 
         Public Function Validate(ByVal item As AccountConfiguration, ByVal action As PolicyAction, ByVal diamondValidation As DiamondValidation) As Boolean
@@ -82,10 +81,10 @@ Namespace Objects.Policy.SR2226
 
             If items IsNot Nothing AndAlso items.Count > 0 Then
                 'only validate the active output process configurations
-                If items.AsEnumerable().Count(Function(x) x.DetailStatusCodeId = 1) > 0 Then
+                If items.AsEnumerable().Count(Function(x) x.DetailStatusCodeId = Enums.StatusCode.Active) > 0 Then
                     Dim valid As Boolean = True
                     For Each item In items
-                        If item.DetailStatusCodeId <> 1 Then
+                        If item.DetailStatusCodeId <> Enums.StatusCode.Active Then
                             Continue For
                         End If
 
