@@ -1,2 +1,0 @@
-Namespace Objects.Portal.Contacts
-End Namespace
