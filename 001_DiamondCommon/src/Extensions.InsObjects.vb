@@ -488,8 +488,8 @@ Partial Public Module Extensions
 			'
 			' Get the set of non-deleted phone values set.
 			'
-			Dim sourcePhoneValues As InsCollection(Of Phone) = source.Filter(Function(x) ((x.DetailStatusCode <> 2 AndAlso Not x.IsEmpty)))
-			Dim comparePhoneValues As InsCollection(Of Phone) = compare.Filter(Function(x) ((x.DetailStatusCode <> 2 AndAlso Not x.IsEmpty)))
+			Dim sourcePhoneValues As InsCollection(Of Phone) = source.Filter(Function(x) ((x.DetailStatusCode <> Enums.StatusCode.Deleted AndAlso Not x.IsEmpty)))
+			Dim comparePhoneValues As InsCollection(Of Phone) = compare.Filter(Function(x) ((x.DetailStatusCode <> Enums.StatusCode.Deleted AndAlso Not x.IsEmpty)))
 
 			If sourcePhoneValues.SafeCount = comparePhoneValues.SafeCount Then
 				'
@@ -542,8 +542,8 @@ Partial Public Module Extensions
 			'
 			' Get the set of non-deleted email values set.
 			'
-			Dim sourceEmailValues As InsCollection(Of Email) = source.Filter(Function(x) ((x.DetailStatusCode <> 2 AndAlso Not x.IsEmpty)))
-			Dim compareEmailValues As InsCollection(Of Email) = compare.Filter(Function(x) ((x.DetailStatusCode <> 2 AndAlso Not x.IsEmpty)))
+			Dim sourceEmailValues As InsCollection(Of Email) = source.Filter(Function(x) ((x.DetailStatusCode <> Enums.StatusCode.Deleted AndAlso Not x.IsEmpty)))
+			Dim compareEmailValues As InsCollection(Of Email) = compare.Filter(Function(x) ((x.DetailStatusCode <> Enums.StatusCode.Deleted AndAlso Not x.IsEmpty)))
 
 			If sourceEmailValues.SafeCount = compareEmailValues.SafeCount Then
 				'
@@ -629,17 +629,17 @@ Partial Public Module Extensions
 			CopyAddress(source.Address, destination.Address, policyId, imageNumber, destinationNameAddressSourceId)
 		End If
 
-		' Order matters. Every existing destination phone and e-mail is first marked with status 2
+		' Order matters. Every existing destination phone and e-mail is first marked Deleted
 		' and blanked. The source loops below then reuse the ones whose TypeId has a source entry,
 		' so destination entries with no source counterpart remain marked that way.
 		For Each destPhone As Phone In destination.Phones
-			destPhone.DetailStatusCode = 2
+			destPhone.DetailStatusCode = Enums.StatusCode.Deleted
 			destPhone.Number = "(000)000-0000"
 			destPhone.Extension = 0
 		Next
 
 		For Each destEmail As Email In destination.Emails
-			destEmail.DetailStatusCode = 2
+			destEmail.DetailStatusCode = Enums.StatusCode.Deleted
 			destEmail.Address = String.Empty
 		Next
 

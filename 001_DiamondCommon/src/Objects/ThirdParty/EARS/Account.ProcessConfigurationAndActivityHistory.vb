@@ -226,9 +226,9 @@ Namespace Objects.ThirdParty.EARS
 		Public Shared Function Create() As AccountProcessConfiguration
 			Dim item = New AccountProcessConfiguration()
 			item.EARSAccountProcessConfigurationId = New IdValue()
-			' Validate only examines configurations whose DetailStatusCodeId is 1 and requires at
+			' Validate only examines configurations whose DetailStatusCodeId is Active and requires at
 			' least one of them, so a new item starts out included in validation.
-			item.DetailStatusCodeId = 1
+			item.DetailStatusCodeId = Enums.StatusCode.Active
 			item.OnlyExportRatedRisks = True
 			' Strings start empty so callers never see Nothing. The serialization hooks below keep
 			' that rule.
