@@ -88,7 +88,7 @@ Partial Public Module Extensions
             ' Every PackagePartType member must carry a DescriptionAttribute, or
             ' attributeInfo(0) throws. Two members with the same description make Add throw.
             Dim attributeInfo() As Object = fieldInfo.GetCustomAttributes(GetType(DescriptionAttribute), False)    'Look for a description attribute value
-            packagePartTypeDictionary.Add(CType(CType(attributeInfo(0), DescriptionAttribute).Description, String), CType(packagePartTypeId, Integer))
+            packagePartTypeDictionary.Add(CType(attributeInfo(0), DescriptionAttribute).Description, packagePartTypeId)
         Next
 
         Return packagePartTypeDictionary
