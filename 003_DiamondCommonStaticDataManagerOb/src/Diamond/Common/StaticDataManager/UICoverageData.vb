@@ -1,6 +1,5 @@
 Imports Diamond.Common.StaticDataManager.Objects
 Imports System.Runtime.Serialization
-Imports Systems = System
 Imports Microsoft.Practices.EnterpriseLibrary.Caching
 Imports Diamond.Common.Objects
 Imports Diamond.Common.StaticDataManager.Objects.UICoverageData
@@ -208,7 +207,7 @@ Namespace Global.Diamond.Common.StaticDataManager
         End Property
 
 
-        Protected ReadOnly Property VersionRow() As Systems.Data.DataRow
+        Protected ReadOnly Property VersionRow() As System.Data.DataRow
             Get
                 Return Nothing
             End Get
