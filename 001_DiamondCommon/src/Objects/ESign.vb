@@ -3,7 +3,7 @@ Imports Diamond.Common.Attributes
 
 Namespace Objects
 
-  ' CR3877 Added DataTable for mapping to ESign table
+  ' Added DataTable for mapping to ESign table
   <Serializable(), DataContract(Namespace:="http://www.ralrolor.com/common/objects/1.0")>
   <DataTable("Connection_Company", "ESign", "", New String() {"esign_id"})>
   Public Class ESign

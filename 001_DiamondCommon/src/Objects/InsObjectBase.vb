@@ -489,7 +489,6 @@ Namespace Objects
       End Function
 
       ''' <summary>
-      ''' Document triggered by task [DIAM-959] 
       ''' Clears keys and set isNew to true
       ''' </summary>   
       ''' <param name="sourceObject">The IInsObject instance to be cleared of keys and to be set as IsNew = True.</param>

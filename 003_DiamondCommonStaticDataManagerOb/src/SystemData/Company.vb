@@ -62,7 +62,7 @@ Namespace SystemData
             ' the strings "True" and "False".
             Status = Convert.ToBoolean(dr("status"))
             Reference = dr("reference").ToString
-            ' Bug 6195 All fields from data dictionary should be mapped to web
+            ' All fields from data dictionary should be mapped to web
             AmBestNumber = dr("am_best_number").ToString
             CompanyCode = dr("company_code").ToString
             ' The source column is commercial_name1. No other commercial-name column is read.

@@ -139,7 +139,6 @@ Namespace SystemData
             Me.PackageVersion = Convert.ToBoolean(dr("package_version"))
             ' This flag and PackageVersion load independently. The row can set both or neither.
             Me.IsUnderlyingPolicyVersion = Convert.ToBoolean(dr("is_underlying_policy_version"))
-            'CGEN-3407
             Me.ExcludeFromNewBusiness = Convert.ToBoolean(dr("exclude_from_new_business"))
             Me.ExcludeFromRenewal = Convert.ToBoolean(dr("exclude_from_renewal"))
             ' Loaded from should_coverageratingversion_be_used. The property adds no logic of its
@@ -259,7 +258,6 @@ Namespace SystemData
         <System.Runtime.Serialization.DataMember(Name:="ExcludeFromNewBusiness")> _
         Private m_ExcludeFromNewBusiness As Boolean
 
-        ' CGEN-3407
         Public Property ExcludeFromNewBusiness As Boolean
             Get
                 Return Me.m_ExcludeFromNewBusiness
@@ -272,7 +270,6 @@ Namespace SystemData
         <System.Runtime.Serialization.DataMember(Name:="ExcludeFromRenewal")> _
         Private m_ExcludeFromRenewal As Boolean
 
-        ' CGEN-3407
         Public Property ExcludeFromRenewal As Boolean
             Get
                 Return Me.m_ExcludeFromRenewal
@@ -1029,7 +1026,6 @@ Namespace SystemData
             End Set
         End Property
 
-        ' CGEN-3415- starting
         <System.Runtime.Serialization.DataMember(Name:="ShouldCoverageRatingVersionBeUsed")>
         Private m_ShouldCoverageRatingVersionBeUsed As Boolean
 
@@ -1041,7 +1037,6 @@ Namespace SystemData
                 Me.m_ShouldCoverageRatingVersionBeUsed = value
             End Set
         End Property
-        ' CGEN-3415-ending
 
         <System.Runtime.Serialization.DataMember(Name:="ApplyTaxCode")>
         Protected m_ApplyTaxCode As Boolean
@@ -1084,7 +1079,6 @@ Namespace SystemData
         Public ReadOnly Property IsCommercialLine As Boolean
             Get
                 Select Case Me.LobCategoryId
-                    ' Begin CGEN-5539
                     Case 15
                         Return True
                     Case 27
@@ -1110,7 +1104,6 @@ Namespace SystemData
                     Case 24
                         Return True
                     Case 32
-                        ' End CGEN-5539
                         Return True
                     Case 8
                         Return True
@@ -1138,7 +1131,6 @@ Namespace SystemData
             End Set
         End Property
 
-        ' Begin CGEN-5090
         <System.Runtime.Serialization.DataMember(Name:="AllowImageDefaultingAfterPackagePartsChanged")>
         Private m_AllowImageDefaultingAfterPackagePartsChanged As Boolean
         Public Property AllowImageDefaultingAfterPackagePartsChanged() As Boolean
@@ -1149,9 +1141,7 @@ Namespace SystemData
                 Me.m_AllowImageDefaultingAfterPackagePartsChanged = value
             End Set
         End Property
-        ' End CGEN-5090
 
-        ' Begin CGEN-2075
         <System.Runtime.Serialization.DataMember(Name:="ArchiveRenewalUnderwriting")>
         Private m_ArchiveRenewalUnderwriting As Boolean
         Public Property ArchiveRenewalUnderwriting() As Boolean
@@ -1162,9 +1152,7 @@ Namespace SystemData
                 Me.m_ArchiveRenewalUnderwriting = value
             End Set
         End Property
-        ' End CGEN-2075
 
-        ' Begin CGEN-6791
         <System.Runtime.Serialization.DataMember(Name:="ProcessConvertedRenewal")>
         Private m_ProcessConvertedRenewal As Boolean
         Public Property ProcessConvertedRenewal() As Boolean
@@ -1175,9 +1163,7 @@ Namespace SystemData
                 Me.m_ProcessConvertedRenewal = value
             End Set
         End Property
-        ' End CGEN-6791
 
-        ' Begin CGEN-4045
         <System.Runtime.Serialization.DataMember(Name:="ShowSICLookup")>
         Private m_ShowSICLookup As Boolean
         Public Property ShowSICLookup() As Boolean
@@ -1199,9 +1185,7 @@ Namespace SystemData
                 Me.m_ShowNAICSLookup = value
             End Set
         End Property
-        ' End CGEN-4045
 
-        ' Begin CGEN-7331
         <System.Runtime.Serialization.DataMember(Name:="OrderEagleEyeRTSS")>
         Private m_OrderEagleEyeRTSS As Boolean
         Public Property OrderEagleEyeRTSS() As Boolean
@@ -1212,9 +1196,7 @@ Namespace SystemData
                 Me.m_OrderEagleEyeRTSS = value
             End Set
         End Property
-        ' End CGEN-7331
 
-        ' Begin CGEN-7447
         <System.Runtime.Serialization.DataMember(Name:="OrderLocationInsight")>
         Private m_OrderLocationInsight As Boolean
         Public Property OrderLocationInsight() As Boolean
@@ -1225,9 +1207,7 @@ Namespace SystemData
                 Me.m_OrderLocationInsight = value
             End Set
         End Property
-        ' End CGEN-7447
 
-        ' Begin CGEN-7617
         <System.Runtime.Serialization.DataMember(Name:="EnableAddressVerification")>
         Private m_EnableAddressVerification As Boolean
         Public Property EnableAddressVerification() As Boolean
@@ -1238,9 +1218,8 @@ Namespace SystemData
                 Me.m_EnableAddressVerification = value
             End Set
         End Property
-        ' End CGEN-7617
 
-        ' New column on table - Begin CGEN-7690
+        ' New column on table
         <System.Runtime.Serialization.DataMember(Name:="EnableAddressVerificationRenewal")>
         Private m_EnableAddressVerificationRenewal As Boolean
         ''' <summary>
@@ -1255,9 +1234,7 @@ Namespace SystemData
                 Me.m_EnableAddressVerificationRenewal = value
             End Set
         End Property
-        ' End CGEN-7690
 
-        'Add code Begin Story-191948
         <System.Runtime.Serialization.DataMember(Name:="EnableSambaSafetyMVR")>
         Private m_EnableSambaSafetyMVR As Boolean
         Public Property EnableSambaSafetyMVR() As Boolean
@@ -1268,9 +1245,7 @@ Namespace SystemData
                 Me.m_EnableSambaSafetyMVR = value
             End Set
         End Property
-        'Add code End Story-191948
 
-        ' Begin CGEN-8474
         <System.Runtime.Serialization.DataMember(Name:="OrderTigerCQ")>
         Private m_OrderTigerCQ As Boolean
         Public Property OrderTigerCQ() As Boolean
@@ -1281,7 +1256,6 @@ Namespace SystemData
                 Me.m_OrderTigerCQ = value
             End Set
         End Property
-        ' End CGEN-8474
 
         <System.Runtime.Serialization.DataMember(Name:="TimeZoneId")>
         Private m_TimeZoneId As Integer

@@ -16,7 +16,7 @@ Namespace VersionData
 		<System.Runtime.Serialization.DataMember(Name:="TypeOfLossId")> Private m_TypeOfLossId As Integer
 		<System.Runtime.Serialization.DataMember(Name:="WaterRelated")> Private m_WaterRelated As Boolean
 
-		''LAPD-160: Adding new field for creating loss type items in Coverage block in NB, Audit and Renewal application.
+		' Adding new field for creating loss type items in Coverage block in NB, Audit and Renewal application.
 		<System.Runtime.Serialization.DataMember()> Public Property XactwareCoverageLossTypeId As Short
 
 #End Region

@@ -2,7 +2,7 @@ Imports System.Runtime.Serialization
 
 Namespace Enums.Billing
 
-    '3-22-18 #230 added NotEntered
+    ' Added NotEntered
     <Serializable()> _
     <DataContract(Name:="BillTo")> _
     Public Enum BillTo

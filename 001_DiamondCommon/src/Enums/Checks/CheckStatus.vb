@@ -12,18 +12,18 @@ Namespace Enums.Checks
     <Xml.Serialization.SoapTypeAttribute([Namespace]:="http://www.ralrolor.com/common/enums/checks")>
     Public Enum CheckStatus
         <EnumMember(Value:="3")> Assigned = 3
-        <EnumMember(Value:="12")> Cleared = 12 'DI-1908 Bank Reconciliation
+        <EnumMember(Value:="12")> Cleared = 12 ' Bank Reconciliation
         <EnumMember(Value:="7")> Exported = 7
-        <EnumMember(Value:="11")> Imported = 11 'DI-1736
+        <EnumMember(Value:="11")> Imported = 11
         <EnumMember(Value:="2")> Pending = 2
         <EnumMember(Value:="9")> PendingExport = 9
-        <EnumMember(Value:="10")> PendingImport = 10 'DI-1736
+        <EnumMember(Value:="10")> PendingImport = 10
         <EnumMember(Value:="8")> Posted = 8
         <EnumMember(Value:="5")> Printed = 5
         <EnumMember(Value:="4")> Ready = 4
         <EnumMember(Value:="1")> Reserved = 1
         <EnumMember(Value:="6")> Void = 6
-        <EnumMember(Value:="13")> Unclaimed = 13 'DI-9568
-        <EnumMember(Value:="14")> Escheat = 14 'DI-9568
+        <EnumMember(Value:="13")> Unclaimed = 13
+        <EnumMember(Value:="14")> Escheat = 14
     End Enum
 End Namespace

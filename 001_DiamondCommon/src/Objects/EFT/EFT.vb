@@ -63,10 +63,8 @@ Namespace Objects.EFT
         <DataMember(EmitDefaultValue:=False, Name:="PaymentProfileId")>
         Protected m_PaymentProfileId As String
 
-        'MITS# 35034
         <DataMember(EmitDefaultValue:=False, Name:="BankAccountHolderName")>
         Protected m_BankAccountHolderName As String
-        'MITS# 42657
         <DataMember(EmitDefaultValue:=False, Name:="IsRecurring")>
         Protected m_IsRecurring As Boolean
 
@@ -227,7 +225,6 @@ Namespace Objects.EFT
             End Set
         End Property
 
-        'MITS# 35034
         Public Property BankAccountHolderName As String
             Get
                 Return m_BankAccountHolderName
@@ -236,7 +233,6 @@ Namespace Objects.EFT
                 SetFieldValue(Of String)(m_BankAccountHolderName, value, "BankAccountHolderName", True)
             End Set
         End Property
-        'MITS# 42657
         Public Property IsRecurring As Boolean
             Get
                 Return m_IsRecurring
@@ -324,7 +320,6 @@ Namespace Objects.EFT
 
             End If
 
-            'MITS# 35034
             If String.IsNullOrWhiteSpace(m_BankAccountHolderName) Then
 
                 m_BankAccountHolderName = Nothing
@@ -377,7 +372,6 @@ Namespace Objects.EFT
 
             End If
 
-            'MITS# 35034
             If m_BankAccountHolderName Is Nothing Then
 
                 m_BankAccountHolderName = String.Empty
@@ -430,7 +424,6 @@ Namespace Objects.EFT
 
             End If
 
-            'MITS# 35034
             If m_BankAccountHolderName Is Nothing Then
 
                 m_BankAccountHolderName = String.Empty

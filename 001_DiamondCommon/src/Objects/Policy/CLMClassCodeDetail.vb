@@ -41,8 +41,8 @@ Namespace Objects.Policy
 		''' row is addressed.
 		''' </summary>
 		<DataField("unit_num"), DataMember(Name:="UnitNum", EmitDefaultValue:=False)> Protected m_UnitNum As IdValue
-		<DataField("naics"), DataMember(Name:="NAICS", EmitDefaultValue:=False)> Protected m_NAICS As String    '(JIRA #FD-12945 added NAICS/SIC codes) - 02/16/21
-		<DataField("sic"), DataMember(Name:="SIC", EmitDefaultValue:=False)> Protected m_SIC As String      '(JIRA #FD-12945 added NAICS/SIC codes) - 02/16/21
+		<DataField("naics"), DataMember(Name:="NAICS", EmitDefaultValue:=False)> Protected m_NAICS As String    ' added NAICS/SIC codes
+		<DataField("sic"), DataMember(Name:="SIC", EmitDefaultValue:=False)> Protected m_SIC As String      ' added NAICS/SIC codes
 
 		Public Property CLMClassCodeDetailId() As Integer
 			Get
@@ -168,7 +168,7 @@ Namespace Objects.Policy
 			End Set
 		End Property
 
-		'(JIRA #FD-12945 added NAICS/SIC codes) - 02/16/21
+		' added NAICS/SIC codes
 		Public Property NAICS As String
 			Get
 				Return m_NAICS
@@ -178,7 +178,7 @@ Namespace Objects.Policy
 			End Set
 		End Property
 
-		'(JIRA #FD-12945 added NAICS/SIC codes) - 02/16/21
+		' added NAICS/SIC codes
 		Public Property SIC As String
 			Get
 				Return m_SIC
@@ -206,8 +206,8 @@ Namespace Objects.Policy
 			If String.IsNullOrWhiteSpace(Me.m_RateGroup) Then Me.m_RateGroup = Nothing
 			If String.IsNullOrWhiteSpace(Me.m_Footnote) Then Me.m_Footnote = Nothing
 			If String.IsNullOrWhiteSpace(Me.m_GLClassCode) Then Me.m_GLClassCode = Nothing
-			If String.IsNullOrWhiteSpace(Me.m_NAICS) Then Me.m_NAICS = Nothing '(JIRA #FD-12945 added NAICS/SIC codes) - 02/16/21
-			If String.IsNullOrWhiteSpace(Me.m_SIC) Then Me.m_SIC = Nothing '(JIRA #FD-12945 added NAICS/SIC codes) - 02/16/21
+			If String.IsNullOrWhiteSpace(Me.m_NAICS) Then Me.m_NAICS = Nothing ' added NAICS/SIC codes
+			If String.IsNullOrWhiteSpace(Me.m_SIC) Then Me.m_SIC = Nothing ' added NAICS/SIC codes
 
 		End Sub
 

@@ -25,8 +25,8 @@ Namespace Objects.Policy
 		<DataField("classificationcode_num"), DataMember(Name:="ClassificationCodeNum", EmitDefaultValue:=False)> Protected m_ClassificationCodeNum As IdValue
 		<DataField("class_code"), DataMember(Name:="ClassCode", EmitDefaultValue:=False)> Protected m_ClassCode As String = String.Empty
 		<DataField("dscr"), DataMember(Name:="ClassDescription", EmitDefaultValue:=False)> Protected m_ClassDescription As String = String.Empty
-		<DataField("clmratingbase_id"), DataMember(Name:="CLMRatingBaseId", EmitDefaultValue:=False)> Protected m_CLMRatingBaseId As Integer '(JIRA #FDCOND-276 - Property added to sync with DB2) - 06.23.15
-		<DataField("clmsubsection_id"), DataMember(Name:="CLMSubsectionId", EmitDefaultValue:=False)> Protected m_CLMSubsectionId As Integer '(JIRA #FDCOND-276 - Property added to sync with DB2) - 06.23.15
+		<DataField("clmratingbase_id"), DataMember(Name:="CLMRatingBaseId", EmitDefaultValue:=False)> Protected m_CLMRatingBaseId As Integer ' Property added to sync with DB2
+		<DataField("clmsubsection_id"), DataMember(Name:="CLMSubsectionId", EmitDefaultValue:=False)> Protected m_CLMSubsectionId As Integer ' Property added to sync with DB2
 		<DataField("pma"), DataMember(Name:="PMA", EmitDefaultValue:=False)> Protected m_PMA As String = String.Empty
 		<DataField("noc"), DataMember(Name:="NOC", EmitDefaultValue:=False)> Protected m_NOC As String = String.Empty
 		<DataField("premium_base"), DataMember(Name:="PremiumBase", EmitDefaultValue:=False)> Protected m_PremiumBase As String = String.Empty
@@ -39,7 +39,7 @@ Namespace Objects.Policy
 		''' </summary>
 		<DataField("packagepart_num"), DataMember(Name:="PackagePartNum", EmitDefaultValue:=False)> Protected m_PackagePartNum As Integer
 		<DataField("premium_exposure"), DataMember(Name:="PremiumExposure", EmitDefaultValue:=False)> Protected m_PremiumExposure As Decimal
-		<DataField("comment"), DataMember(Name:="Comment", EmitDefaultValue:=False)> Protected m_Comment As String = String.Empty '(JIRA #FD-4735) - 11.2.17
+		<DataField("comment"), DataMember(Name:="Comment", EmitDefaultValue:=False)> Protected m_Comment As String = String.Empty
 		<DataField("number_of_full_time_employees"), DataMember(Name:="NumberOfFullTimeEmployees", EmitDefaultValue:=False)> Protected m_NumberOfFullTimeEmployees As Integer
 		<DataField("number_of_part_time_employees"), DataMember(Name:="NumberOfPartTimeEmployees", EmitDefaultValue:=False)> Protected m_NumberOfPartTimeEmployees As Integer
 		''' <summary>
@@ -47,11 +47,11 @@ Namespace Objects.Policy
 		''' they stay Nothing until they are set or until a serialization pass turns them into empty
 		''' strings.
 		''' </summary>
-		<DataField("naics"), DataMember(Name:="NAICS", EmitDefaultValue:=False)> Protected m_NAICS As String    '(JIRA #FD-12945 added NAICS/SIC codes) - 02/16/21
-		<DataField("sic"), DataMember(Name:="SIC", EmitDefaultValue:=False)> Protected m_SIC As String      '(JIRA #FD-12945 added NAICS/SIC codes) - 02/16/21
-		<DataField("is_owner"), DataMember(Name:="IsOwner", EmitDefaultValue:=False)> Protected m_IsOwner As Boolean 'START - (JIRA #FD-33827 - is_owner and commodity_price_stabilization_factor) - 11.01.23
-		<DataField("commodity_price_stabilization_factor"), DataMember(Name:="CommodityPriceStabilizationFactor", EmitDefaultValue:=False)> Protected m_CommodityPriceStabilizationFactor As Decimal 'END - (JIRA #FD-33827 - is_owner and commodity_price_stabilization_factor) - 11.01.23
-		<DataField("ownertype_id"), DataMember(Name:="OwnerTypeId", EmitDefaultValue:=False)> Protected m_OwnerTypeId As Integer '(JIRA #FDCOND-168 - Added new Owner Type property changes for WA government book owner logic) - 06.25.15
+		<DataField("naics"), DataMember(Name:="NAICS", EmitDefaultValue:=False)> Protected m_NAICS As String    ' added NAICS/SIC codes
+		<DataField("sic"), DataMember(Name:="SIC", EmitDefaultValue:=False)> Protected m_SIC As String      ' added NAICS/SIC codes
+		<DataField("is_owner"), DataMember(Name:="IsOwner", EmitDefaultValue:=False)> Protected m_IsOwner As Boolean ' START - is_owner and commodity_price_stabilization_factor
+		<DataField("commodity_price_stabilization_factor"), DataMember(Name:="CommodityPriceStabilizationFactor", EmitDefaultValue:=False)> Protected m_CommodityPriceStabilizationFactor As Decimal ' END - is_owner and commodity_price_stabilization_factor
+		<DataField("ownertype_id"), DataMember(Name:="OwnerTypeId", EmitDefaultValue:=False)> Protected m_OwnerTypeId As Integer ' Added new Owner Type property changes for WA government book owner logic
 		''' <summary>
 		''' This is the only member without a DataField, so it goes through the data contract but is
 		''' not mapped to a column the way the others are.
@@ -213,7 +213,6 @@ Namespace Objects.Policy
 			End Set
 		End Property
 
-		'(JIRA #FD-4735) - 11.2.17
 		Public Property Comment As String
 			Get
 				Return m_Comment
@@ -241,7 +240,7 @@ Namespace Objects.Policy
 			End Set
 		End Property
 
-		'(JIRA #FD-12945 added NAICS/SIC codes) - 02/16/21
+		' added NAICS/SIC codes
 		Public Property NAICS As String
 			Get
 				Return m_NAICS
@@ -251,7 +250,7 @@ Namespace Objects.Policy
 			End Set
 		End Property
 
-		'(JIRA #FD-12945 added NAICS/SIC codes) - 02/16/21
+		' added NAICS/SIC codes
 		Public Property SIC As String
 			Get
 				Return m_SIC
@@ -261,7 +260,7 @@ Namespace Objects.Policy
 			End Set
 		End Property
 
-		'START - (JIRA #FD-33827 - is_owner and commodity_price_stabilization_factor) - 11.01.23
+		' START - is_owner and commodity_price_stabilization_factor
 		Public Property IsOwner As Boolean
 			Get
 				Return Me.m_IsOwner
@@ -279,9 +278,9 @@ Namespace Objects.Policy
 				SetFieldValue(m_CommodityPriceStabilizationFactor, value, "CommodityPriceStabilizationFactor", True)
 			End Set
 		End Property
-		'END - (JIRA #FD-33827 - is_owner and commodity_price_stabilization_factor) - 11.01.23
+		' END - is_owner and commodity_price_stabilization_factor
 
-		'(JIRA #FDCOND-168 - Added new Owner Type property changes for WA government book owner logic) - 06.25.15
+		' Added new Owner Type property changes for WA government book owner logic
 		Public Property OwnerTypeId As Integer
 			Get
 				Return m_OwnerTypeId
@@ -320,8 +319,8 @@ Namespace Objects.Policy
 			If String.IsNullOrWhiteSpace(Me.m_RateGroup) Then Me.m_RateGroup = Nothing
 			If String.IsNullOrWhiteSpace(Me.m_ClassLimit) Then Me.m_ClassLimit = Nothing
 			If String.IsNullOrWhiteSpace(Me.m_Comment) Then Me.m_Comment = Nothing
-			If String.IsNullOrWhiteSpace(Me.m_NAICS) Then Me.m_NAICS = Nothing '(JIRA #FD-12945 added NAICS/SIC codes) - 02/16/21
-			If String.IsNullOrWhiteSpace(Me.m_SIC) Then Me.m_SIC = Nothing '(JIRA #FD-12945 added NAICS/SIC codes) - 02/16/21
+			If String.IsNullOrWhiteSpace(Me.m_NAICS) Then Me.m_NAICS = Nothing ' added NAICS/SIC codes
+			If String.IsNullOrWhiteSpace(Me.m_SIC) Then Me.m_SIC = Nothing ' added NAICS/SIC codes
 
 		End Sub
 
@@ -342,8 +341,8 @@ Namespace Objects.Policy
 			If Me.m_RateGroup Is Nothing Then Me.m_RateGroup = String.Empty
 			If Me.m_ClassLimit Is Nothing Then Me.m_ClassLimit = String.Empty
 			If Me.m_Comment Is Nothing Then Me.m_Comment = String.Empty
-			If Me.m_NAICS Is Nothing Then Me.m_NAICS = String.Empty '(JIRA #FD-12945 added NAICS/SIC codes) - 02/16/21
-			If Me.m_SIC Is Nothing Then Me.m_SIC = String.Empty    '(JIRA #FD-12945 added NAICS/SIC codes) - 02/16/21
+			If Me.m_NAICS Is Nothing Then Me.m_NAICS = String.Empty ' added NAICS/SIC codes
+			If Me.m_SIC Is Nothing Then Me.m_SIC = String.Empty    ' added NAICS/SIC codes
 
 		End Sub
 
@@ -365,8 +364,8 @@ Namespace Objects.Policy
 			If Me.m_RateGroup Is Nothing Then Me.m_RateGroup = String.Empty
 			If Me.m_ClassLimit Is Nothing Then Me.m_ClassLimit = String.Empty
 			If Me.m_Comment Is Nothing Then Me.m_Comment = String.Empty
-			If Me.m_NAICS Is Nothing Then Me.m_NAICS = String.Empty '(JIRA #FD-12945 added NAICS/SIC codes) - 02/16/21
-			If Me.m_SIC Is Nothing Then Me.m_SIC = String.Empty    '(JIRA #FD-12945 added NAICS/SIC codes) - 02/16/21
+			If Me.m_NAICS Is Nothing Then Me.m_NAICS = String.Empty ' added NAICS/SIC codes
+			If Me.m_SIC Is Nothing Then Me.m_SIC = String.Empty    ' added NAICS/SIC codes
 
 		End Sub
 	End Class

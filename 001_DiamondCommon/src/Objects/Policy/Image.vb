@@ -257,7 +257,7 @@ Namespace Objects.Policy
         Protected m_TransactionReference As String = String.Empty
 
 #End Region
-        'Task# 2292  (Notes for setting Quote Type done by HO/Non-HO by system.) 
+        ' Notes for setting Quote Type done by HO/Non-HO by system.
         <DataField("quotetype_id")>
         <DataMember(Name:="QuoteTypeId", EmitDefaultValue:=False)>
         Protected m_QuoteTypeId As Integer
@@ -337,7 +337,6 @@ Namespace Objects.Policy
         <DataMember(Name:="TasksCount", EmitDefaultValue:=False)>
         Protected m_TasksCount As Integer
 
-        ' Task 7235.
         ' Fields to support multi-part.
         <DataField("promote_date")>
         <DataMember(Name:="PromoteDate", EmitDefaultValue:=False)>
@@ -346,7 +345,6 @@ Namespace Objects.Policy
         <DataMember(Name:="DemoteDate", EmitDefaultValue:=False)>
         Protected m_DemoteDate As InsDateTime
 
-        ' Task 7729.
         <DataField("premium_annual_fee", True)>
         <DataMember(Name:="AnnualPremiumFee", EmitDefaultValue:=False)>
         Protected m_AnnualPremiumFee As Decimal
@@ -375,32 +373,26 @@ Namespace Objects.Policy
         <DataMember(Name:="PreviousChangeInWrittenPremiumFee", EmitDefaultValue:=False)>
         Protected m_PreviousChangeInWrittenPremiumFee As Decimal
 
-        ' Task 7882.
         <DataField("do_not_reinstate")>
         <DataMember(Name:="DoNotReinstate", EmitDefaultValue:=False)>
         Protected m_DoNotReinstate As Boolean
 
-        ' Task 8013.
         <DataField("delay_print")>
         <DataMember(Name:="DelayPrint", EmitDefaultValue:=False)>
         Protected m_DelayPrint As Boolean
 
-        ' Task 8245.
         <DataField("grandfather_rates")>
         <DataMember(Name:="GrandFatherRates", EmitDefaultValue:=False)>
         Protected m_GrandFatherRates As Boolean
 
-        ' Task 8392.
         <DataField("coveragedefaultplan_id")>
         <DataMember(Name:="CoverageDefaultPlanId", EmitDefaultValue:=False)>
         Protected m_CoverageDefaultPlanId As Integer
 
-        ' Task 8527.
         <DataField("is_4xto5x_converted")>
         <DataMember(Name:="Is4xTo5xConverted", EmitDefaultValue:=False)>
         Protected m_Is4xTo5xConverted As Boolean
 
-        ' Task 8581.
         <DataField("assessment_premium_commissionable")>
         <DataMember(Name:="AssessmentPremiumCommissionable", EmitDefaultValue:=False)>
         Protected m_AssessmentPremiumCommissionable As Decimal
@@ -1122,7 +1114,7 @@ Namespace Objects.Policy
 #End Region
 
 #Region " Rating Management Tool Properties "
-        'Task#2338- 7.5 LA WCP Marketplace Rate Submission
+        ' 7.5 LA WCP Marketplace Rate Submission
         ''' <summary>is this a pure new Business</summary>
         Public Property PureNewBusiness() As Boolean
             Get
@@ -1287,8 +1279,8 @@ Namespace Objects.Policy
             End Set
         End Property
 #End Region
-        '   Task# 2292  (Notes for setting Quote Type done by HO/Non-HO by system.)
-        'Task# 3650  ECS Phase 3 - Book Rollover sends Quote Type
+        ' Notes for setting Quote Type done by HO/Non-HO by system.
+        ' Book Rollover sends Quote Type
         Public Property QuoteTypeId() As Integer
             Get
                 Return Me.m_QuoteTypeId
@@ -1647,7 +1639,7 @@ Namespace Objects.Policy
             End Set
         End Property
 
-        ''' <summary>Task# 8970 - Premium Non Commissionable</summary>
+        ''' <summary>Premium Non Commissionable</summary>
         Public Property PremiumNonCommissionable() As Decimal
             Get
                 Return Me.m_PremiumNonCommissionable
@@ -1657,7 +1649,7 @@ Namespace Objects.Policy
             End Set
         End Property
 
-        '''<summary>Task# 8970 - Premium Commissionable </summary>
+        '''<summary>Premium Commissionable </summary>
         Public Property PremiumCommissionable() As Decimal
             Get
                 Return Me.m_PremiumCommissionable
@@ -1667,7 +1659,7 @@ Namespace Objects.Policy
             End Set
         End Property
 
-        ''' <summary>Task# 9518 - User can select affiliate agency in book transfer.</summary>
+        ''' <summary>User can select affiliate agency in book transfer.</summary>
         Public Property AffiliationAgencyID() As Integer
             Get
                 Return Me.m_AffiliationAgencyID
@@ -1677,7 +1669,7 @@ Namespace Objects.Policy
             End Set
         End Property
 
-        ''' <summary>Task# 9527 - Previous/Current Holder Of The Book Before Book Transfer Being Originated.</summary>
+        ''' <summary>Previous/Current Holder Of The Book Before Book Transfer Being Originated.</summary>
         Public Property ChangedFromAgencyId() As Integer
             Get
                 Return Me.m_ChangedFromAgencyId

@@ -805,7 +805,7 @@ Namespace Objects.Policy
                 Return m_modifiers
             End Get
             Set(ByVal value As InsCollection(Of Modifier))
-                ' DO NOT RESET IS CHANGED HERE. (see Issue 2307 auto-save)
+                ' DO NOT RESET IS CHANGED HERE (auto-save).
                 SetFieldValue(m_modifiers, value, "Modifiers", False)
             End Set
         End Property
@@ -826,7 +826,7 @@ Namespace Objects.Policy
                 Return m_Coverages
             End Get
             Set(ByVal value As InsCollection(Of Coverage))
-                ' DO NOT RESET IS CHANGED HERE. (see Issue 2307 auto-save)
+                ' DO NOT RESET IS CHANGED HERE (auto-save).
                 SetFieldValue(m_Coverages, value, "Coverages", False)
             End Set
         End Property
@@ -838,7 +838,7 @@ Namespace Objects.Policy
                 Return m_optionalLiabilities
             End Get
             Set(ByVal value As InsCollection(Of OptionalLiability))
-                ' DO NOT RESET IS CHANGED HERE. (see Issue 2307 auto-save)
+                ' DO NOT RESET IS CHANGED HERE (auto-save).
                 SetFieldValue(m_optionalLiabilities, value, "OptionalLiabilities", False)
             End Set
         End Property
@@ -850,7 +850,7 @@ Namespace Objects.Policy
                 Return m_optionalProperties
             End Get
             Set(ByVal value As InsCollection(Of OptionalProperty))
-                ' DO NOT RESET IS CHANGED HERE. (see Issue 2307 auto-save)
+                ' DO NOT RESET IS CHANGED HERE (auto-save).
                 SetFieldValue(m_optionalProperties, value, "OptionalProperties", False)
             End Set
         End Property
@@ -866,7 +866,7 @@ Namespace Objects.Policy
                 Return m_SectionCoverages
             End Get
             Set(ByVal value As InsCollection(Of SectionCoverage))
-                ' DO NOT RESET IS CHANGED HERE. (see Issue 2307 auto-save)
+                ' DO NOT RESET IS CHANGED HERE (auto-save).
                 SetFieldValue(m_SectionCoverages, value, "SectionCoverages", False)
             End Set
         End Property
@@ -879,7 +879,7 @@ Namespace Objects.Policy
                 Return m_AdditionalInterests
             End Get
             Set(ByVal value As InsCollection(Of AdditionalInterest))
-                ' DO NOT RESET IS CHANGED HERE. (see Issue 2307 auto-save)
+                ' DO NOT RESET IS CHANGED HERE (auto-save).
                 SetFieldValue(m_AdditionalInterests, value, "AdditionalInterests", False)
             End Set
         End Property
@@ -891,7 +891,7 @@ Namespace Objects.Policy
                 Return m_HomeBasedBusinesses
             End Get
             Set(ByVal value As InsCollection(Of HomeBasedBusiness))
-                ' DO NOT RESET IS CHANGED HERE. (see Issue 2307 auto-save)
+                ' DO NOT RESET IS CHANGED HERE (auto-save).
                 SetFieldValue(m_HomeBasedBusinesses, value, "HomeBasedBusinesses", False)
             End Set
         End Property
@@ -919,7 +919,7 @@ Namespace Objects.Policy
                 Return m_inlandMarines
             End Get
             Set(ByVal value As InsCollection(Of InlandMarine))
-                ' DO NOT RESET IS CHANGED HERE. (see Issue 2307 auto-save)
+                ' DO NOT RESET IS CHANGED HERE (auto-save).
                 SetFieldValue(m_inlandMarines, value, "InlandMarines", False)
             End Set
         End Property
@@ -934,7 +934,7 @@ Namespace Objects.Policy
                 Return m_propertyInspections
             End Get
             Set(ByVal value As InsCollection(Of PropertyInspection))
-                ' DO NOT RESET IS CHANGED HERE. (see Issue 2307 auto-save)
+                ' DO NOT RESET IS CHANGED HERE (auto-save).
                 SetFieldValue(m_propertyInspections, value, "PropertyInspections", False)
             End Set
         End Property
@@ -951,7 +951,7 @@ Namespace Objects.Policy
                 Return m_residentNames
             End Get
             Set(ByVal value As InsCollection(Of ResidentName))
-                ' DO NOT RESET IS CHANGED HERE. (see Issue 2307 auto-save)
+                ' DO NOT RESET IS CHANGED HERE (auto-save).
                 SetFieldValue(m_residentNames, value, "ResidentNames", False)
             End Set
         End Property
@@ -997,7 +997,7 @@ Namespace Objects.Policy
                 Return m_IncidentalDwellings
             End Get
             Set(ByVal value As InsCollection(Of Coverage))
-                ' DO NOT RESET IS CHANGED HERE. (see Issue 2307 auto-save)
+                ' DO NOT RESET IS CHANGED HERE (auto-save).
                 SetFieldValue(m_IncidentalDwellings, value, "IncidentalDwellings", False)
             End Set
         End Property
@@ -1009,7 +1009,7 @@ Namespace Objects.Policy
                 Return m_rvWatercrafts
             End Get
             Set(ByVal value As InsCollection(Of RvWatercraft))
-                ' DO NOT RESET IS CHANGED HERE. (see Issue 2307 auto-save)
+                ' DO NOT RESET IS CHANGED HERE (auto-save).
                 SetFieldValue(m_rvWatercrafts, value, "RvWatercrafts", False)
             End Set
         End Property
@@ -1024,7 +1024,7 @@ Namespace Objects.Policy
                 Return m_IncomeLosses
             End Get
             Set(ByVal value As InsCollection(Of IncomeLoss))
-                ' DO NOT RESET IS CHANGED HERE. (see Issue 2307 auto-save)
+                ' DO NOT RESET IS CHANGED HERE (auto-save).
                 SetFieldValue(m_IncomeLosses, value, "IncomeLosses", False)
             End Set
         End Property

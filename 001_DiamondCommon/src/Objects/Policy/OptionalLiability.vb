@@ -32,7 +32,6 @@ Namespace Objects.Policy
         ''' </summary>
         <DataField("optionalliability_num"), DataMember(Name:="OptionalLiabilityNum", IsRequired:=False, EmitDefaultValue:=False)> Private m_OptionalLiabilityNum As IdValue
 
-        ' TFS 16253
         'This field value is part of primary key. Database defaults *ChangePolicyNewLocationNumber* preference to 99 for 
         '*ChangePolicyNewLocationAtImage* preference after which location numbers are incremented by one.
         <DataField("location_num")>
@@ -600,7 +599,6 @@ Namespace Objects.Policy
 
 #Region " Data Elements "
 
-        ' TFS 16253
         'This field value is part of primary key. Database defaults *ChangePolicyNewLocationNumber* preference to 99 for 
         '*ChangePolicyNewLocationAtImage* preference after which location numbers are incremented by one.
         <DataField("location_num")>

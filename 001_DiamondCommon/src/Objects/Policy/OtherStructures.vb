@@ -255,7 +255,6 @@ Namespace Objects.Policy
         <DataMember(Name:="ECPremium", EmitDefaultValue:=False)> _
         Protected m_ECPremium As Decimal
 
-        ' #3150
         <DataField("ec_premium_annual")> _
         <DataMember(Name:="ECPremiumAnnual", EmitDefaultValue:=False)> _
         Protected m_ECPremiumAnnual As Decimal
@@ -382,14 +381,14 @@ Namespace Objects.Policy
 
         <DataField("hurricaneinternalpressure_id")> _
         <DataMember(Name:="HurricaneInternalPressureId", EmitDefaultValue:=False)> _
-        Protected m_HurricaneInternalPressureId As Integer 'TFS 2385 -- change as per data conversion
+        Protected m_HurricaneInternalPressureId As Integer ' change as per data conversion
 
-        ' 20170822 Windstorm TFS 19274
+        ' Windstorm
         <DataField("windbornedebrisflag")> _
         <DataMember(Name:="WindBorneDebrisFlag", EmitDefaultValue:=False)> _
         Protected m_WindBorneDebrisFlag As Boolean
 
-        ' 20170823 Windstorm TFS 19275
+        ' Windstorm
         <DataField("secondarywaterresistanceflag")> _
         <DataMember(Name:="SecondaryWaterResistanceFlag", EmitDefaultValue:=False)> _
         Protected m_SecondaryWaterResistanceFlag As Boolean
@@ -1371,9 +1370,9 @@ Namespace Objects.Policy
             If String.IsNullOrWhiteSpace(m_VMMCalc) Then m_VMMCalc = Nothing
             If String.IsNullOrWhiteSpace(m_ConsentToRateBExplanation) Then m_ConsentToRateBExplanation = Nothing
             If String.IsNullOrWhiteSpace(m_IndividualRiskFilingBExplanation) Then m_IndividualRiskFilingBExplanation = Nothing
-            If String.IsNullOrWhiteSpace(m_IndividualRiskFilingWindHailOSExplanation) Then m_IndividualRiskFilingWindHailOSExplanation = Nothing ' 20170829 Windstrom TFS 19239
-            If String.IsNullOrWhiteSpace(m_CTRCovInvolvedCovOS) Then m_CTRCovInvolvedCovOS = Nothing ' 20170829 Windstrom TFS 19239
-            If String.IsNullOrWhiteSpace(m_CTRCovEliminatedCovOS) Then m_CTRCovEliminatedCovOS = Nothing ' 20170829 Windstrom TFS 19239
+            If String.IsNullOrWhiteSpace(m_IndividualRiskFilingWindHailOSExplanation) Then m_IndividualRiskFilingWindHailOSExplanation = Nothing ' Windstorm
+            If String.IsNullOrWhiteSpace(m_CTRCovInvolvedCovOS) Then m_CTRCovInvolvedCovOS = Nothing ' Windstorm
+            If String.IsNullOrWhiteSpace(m_CTRCovEliminatedCovOS) Then m_CTRCovEliminatedCovOS = Nothing ' Windstorm
 
         End Sub
 
@@ -1402,9 +1401,9 @@ Namespace Objects.Policy
             If m_VMMCalc Is Nothing Then m_VMMCalc = String.Empty
             If m_ConsentToRateBExplanation Is Nothing Then m_ConsentToRateBExplanation = String.Empty
             If m_IndividualRiskFilingBExplanation Is Nothing Then m_IndividualRiskFilingBExplanation = String.Empty
-            If m_IndividualRiskFilingWindHailOSExplanation Is Nothing Then m_IndividualRiskFilingWindHailOSExplanation = String.Empty ' 20170829 Windstrom TFS 19239
-            If m_CTRCovInvolvedCovOS Is Nothing Then m_CTRCovInvolvedCovOS = String.Empty ' 20170829 Windstrom TFS 19239
-            If m_CTRCovEliminatedCovOS Is Nothing Then m_CTRCovEliminatedCovOS = String.Empty ' 20170829 Windstrom TFS 19239
+            If m_IndividualRiskFilingWindHailOSExplanation Is Nothing Then m_IndividualRiskFilingWindHailOSExplanation = String.Empty ' Windstorm
+            If m_CTRCovInvolvedCovOS Is Nothing Then m_CTRCovInvolvedCovOS = String.Empty ' Windstorm
+            If m_CTRCovEliminatedCovOS Is Nothing Then m_CTRCovEliminatedCovOS = String.Empty ' Windstorm
 
         End Sub
 
@@ -1433,9 +1432,9 @@ Namespace Objects.Policy
             If m_VMMCalc Is Nothing Then m_VMMCalc = String.Empty
             If m_ConsentToRateBExplanation Is Nothing Then m_ConsentToRateBExplanation = String.Empty
             If m_IndividualRiskFilingBExplanation Is Nothing Then m_IndividualRiskFilingBExplanation = String.Empty
-            If m_IndividualRiskFilingWindHailOSExplanation Is Nothing Then m_IndividualRiskFilingWindHailOSExplanation = String.Empty ' 20170829 Windstrom TFS 19239
-            If m_CTRCovInvolvedCovOS Is Nothing Then m_CTRCovInvolvedCovOS = String.Empty ' 20170829 Windstrom TFS 19239
-            If m_CTRCovEliminatedCovOS Is Nothing Then m_CTRCovEliminatedCovOS = String.Empty ' 20170829 Windstrom TFS 19239
+            If m_IndividualRiskFilingWindHailOSExplanation Is Nothing Then m_IndividualRiskFilingWindHailOSExplanation = String.Empty ' Windstorm
+            If m_CTRCovInvolvedCovOS Is Nothing Then m_CTRCovInvolvedCovOS = String.Empty ' Windstorm
+            If m_CTRCovEliminatedCovOS Is Nothing Then m_CTRCovEliminatedCovOS = String.Empty ' Windstorm
 
         End Sub
 

@@ -17,12 +17,12 @@ Partial Public Class PolicyLevel
 
         If String.IsNullOrWhiteSpace(m_AacsCreditScore) Then m_AacsCreditScore = Nothing
         If String.IsNullOrWhiteSpace(m_AacsDisplayName) Then m_AacsDisplayName = Nothing
-        If String.IsNullOrWhiteSpace(m_RiskGrade) Then m_RiskGrade = Nothing ' EVO#5414
+        If String.IsNullOrWhiteSpace(m_RiskGrade) Then m_RiskGrade = Nothing
         If String.IsNullOrWhiteSpace(m_ReferralDscr) Then m_ReferralDscr = Nothing
         If String.IsNullOrWhiteSpace(m_CurrentInsuranceCarrierDscr) Then m_CurrentInsuranceCarrierDscr = Nothing
         If String.IsNullOrWhiteSpace(m_EmployerNameDscr) Then m_EmployerNameDscr = Nothing
 
-        If String.IsNullOrWhiteSpace(m_ManuallyCreatedClientIdentifier) Then m_ManuallyCreatedClientIdentifier = Nothing ' DFCT0011084
+        If String.IsNullOrWhiteSpace(m_ManuallyCreatedClientIdentifier) Then m_ManuallyCreatedClientIdentifier = Nothing
 
         If String.IsNullOrWhiteSpace(m_CargoNumber) Then m_CargoNumber = Nothing
         If String.IsNullOrWhiteSpace(m_LiabilityNumber) Then m_LiabilityNumber = Nothing
@@ -35,12 +35,11 @@ Partial Public Class PolicyLevel
         ' cleared here needs the matching IsNothing/SetToEmpty line in both restore methods.
         If Me.m_AnniversaryCreditDate.IsEmpty() Then m_AnniversaryCreditDate.SetToNothing()
 
-        '#EVO14289
         If Me.m_CurrentPolicyExpDate.IsEmpty() Then m_CurrentPolicyExpDate.SetToNothing()
 
 
-        If Me.m_AnniversaryRatingEffectiveDate.IsEmpty() Then m_AnniversaryRatingEffectiveDate.SetToNothing() 'task#EVO6921
-        If Me.m_AnniversaryRatingExpirationDate.IsEmpty() Then m_AnniversaryRatingExpirationDate.SetToNothing() 'task#EVO6921
+        If Me.m_AnniversaryRatingEffectiveDate.IsEmpty() Then m_AnniversaryRatingEffectiveDate.SetToNothing()
+        If Me.m_AnniversaryRatingExpirationDate.IsEmpty() Then m_AnniversaryRatingExpirationDate.SetToNothing()
 
     End Sub
 
@@ -54,12 +53,12 @@ Partial Public Class PolicyLevel
 
         If m_AacsCreditScore Is Nothing Then m_AacsCreditScore = String.Empty
         If m_AacsDisplayName Is Nothing Then m_AacsDisplayName = String.Empty
-        If m_RiskGrade Is Nothing Then m_RiskGrade = String.Empty ' EVO#5414
+        If m_RiskGrade Is Nothing Then m_RiskGrade = String.Empty
         If m_ReferralDscr Is Nothing Then m_ReferralDscr = String.Empty
         If m_CurrentInsuranceCarrierDscr Is Nothing Then m_CurrentInsuranceCarrierDscr = String.Empty
         If m_EmployerNameDscr Is Nothing Then m_EmployerNameDscr = String.Empty
 
-        If m_ManuallyCreatedClientIdentifier Is Nothing Then m_ManuallyCreatedClientIdentifier = String.Empty ' DFCT0011084
+        If m_ManuallyCreatedClientIdentifier Is Nothing Then m_ManuallyCreatedClientIdentifier = String.Empty
 
         If m_CargoNumber Is Nothing Then m_CargoNumber = String.Empty
         If m_LiabilityNumber Is Nothing Then m_LiabilityNumber = String.Empty
@@ -72,8 +71,8 @@ Partial Public Class PolicyLevel
         ' value.
         If Me.m_AnniversaryCreditDate.IsNothing() Then m_AnniversaryCreditDate.SetToEmpty()
         If Me.m_CurrentPolicyExpDate.IsNothing() Then m_CurrentPolicyExpDate.SetToEmpty()
-        If Me.m_AnniversaryRatingEffectiveDate.IsNothing() Then m_AnniversaryRatingEffectiveDate.SetToEmpty() 'task#EVO6921
-        If Me.m_AnniversaryRatingExpirationDate.IsNothing() Then m_AnniversaryRatingExpirationDate.SetToEmpty() 'task#EVO6921
+        If Me.m_AnniversaryRatingEffectiveDate.IsNothing() Then m_AnniversaryRatingEffectiveDate.SetToEmpty()
+        If Me.m_AnniversaryRatingExpirationDate.IsNothing() Then m_AnniversaryRatingExpirationDate.SetToEmpty()
 
     End Sub
 
@@ -91,12 +90,12 @@ Partial Public Class PolicyLevel
 
         If m_AacsCreditScore Is Nothing Then m_AacsCreditScore = String.Empty
         If m_AacsDisplayName Is Nothing Then m_AacsDisplayName = String.Empty
-        If m_RiskGrade Is Nothing Then m_RiskGrade = String.Empty ' EVO#5414
+        If m_RiskGrade Is Nothing Then m_RiskGrade = String.Empty
         If m_ReferralDscr Is Nothing Then m_ReferralDscr = String.Empty
         If m_CurrentInsuranceCarrierDscr Is Nothing Then m_CurrentInsuranceCarrierDscr = String.Empty
         If m_EmployerNameDscr Is Nothing Then m_EmployerNameDscr = String.Empty
 
-        If m_ManuallyCreatedClientIdentifier Is Nothing Then m_ManuallyCreatedClientIdentifier = String.Empty ' DFCT0011084
+        If m_ManuallyCreatedClientIdentifier Is Nothing Then m_ManuallyCreatedClientIdentifier = String.Empty
 
         If m_CargoNumber Is Nothing Then m_CargoNumber = String.Empty
         If m_LiabilityNumber Is Nothing Then m_LiabilityNumber = String.Empty
@@ -107,8 +106,8 @@ Partial Public Class PolicyLevel
         If m_CompanionPolicyNumber Is Nothing Then m_CompanionPolicyNumber = String.Empty
         If Me.m_AnniversaryCreditDate.IsNothing() Then m_AnniversaryCreditDate.SetToEmpty()
         If Me.m_CurrentPolicyExpDate.IsNothing() Then m_CurrentPolicyExpDate.SetToEmpty()
-        If Me.m_AnniversaryRatingEffectiveDate.IsNothing() Then m_AnniversaryRatingEffectiveDate.SetToEmpty() 'task#EVO6921
-        If Me.m_AnniversaryRatingExpirationDate.IsNothing() Then m_AnniversaryRatingExpirationDate.SetToEmpty() 'task#EVO6921
+        If Me.m_AnniversaryRatingEffectiveDate.IsNothing() Then m_AnniversaryRatingEffectiveDate.SetToEmpty()
+        If Me.m_AnniversaryRatingExpirationDate.IsNothing() Then m_AnniversaryRatingExpirationDate.SetToEmpty()
     End Sub
 
 #End Region

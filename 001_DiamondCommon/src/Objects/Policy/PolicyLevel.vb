@@ -82,7 +82,7 @@ Namespace Objects.Policy
 
 #Region "Variables"
 
-        '#861457 -- Added CoverageDefaultPlanApplied indicator to
+        ' Added CoverageDefaultPlanApplied indicator to
         '           keep track of whether or not Coverage Default
         '           Plan is applied to a Coverage on the Policy.
         <Diamond.Common.Attributes.DataField("coverage_default_plan_applied")> _

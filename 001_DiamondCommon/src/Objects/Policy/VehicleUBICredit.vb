@@ -3,7 +3,7 @@ Imports Diamond.Common.Attributes
 
 Namespace Objects.Policy
 
-    ' Ticket: 94451 - Adding a table to store data for UBI credit for vehicles on a per vehicle basis
+    ' Adding a table to store data for UBI credit for vehicles on a per vehicle basis
 
     <Serializable()> _
     <DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0")> _

@@ -90,19 +90,18 @@ Namespace Objects.Web
                 Me.ThirdPartyTypeId = GetThirdPartyTypeId(webTriggerAccessRule)
             End If
 
-            ' TFS#20030: Added loading of ThirdPartyRulesId 
+            ' Added loading of ThirdPartyRulesId
             Dim strRulesId As String = xElement.@RulesId
             Integer.TryParse(strRulesId, Me.RulesId)
 
-            ' TFS#20587
             Dim strSambaSafetyViolationHistoryPeriodTypeId As String = xElement.@SambaSafetyViolationHistoryPeriodTypeId
             Integer.TryParse(strSambaSafetyViolationHistoryPeriodTypeId, Me.SambaSafetyViolationHistoryPeriodTypeId)
 
-            ' TFS# 5240:  A batch order indicator needs to be set for web triggers
+            ' A batch order indicator needs to be set for web triggers
             Dim strBatchOrder As String = xElement.@BatchOrder
             Boolean.TryParse(strBatchOrder, Me.BatchOrder)
 
-            ' TFS# 5238:  Separate fields are needed for the Relationship Type Id, Exclude Type Id, 
+            ' Separate fields are needed for the Relationship Type Id, Exclude Type Id,
             '			  Exclude Type Id, and Name Address Source Id
             webTriggerAccessRule = xElement.@RelationshipTypeIds
             If Not String.IsNullOrEmpty(webTriggerAccessRule) Then
@@ -373,7 +372,6 @@ Namespace Objects.Web
             End Set
         End Property
 
-        ' TFS#20030
         <DataMember(Name:="RulesId", EmitDefaultValue:=False)>
         <Attributes.DataField("rules_id")>
         Protected m_RulesId As Integer
@@ -386,7 +384,6 @@ Namespace Objects.Web
             End Set
         End Property
 
-        ' TFS#20587
         <DataMember(Name:="SambaSafetyViolationHistoryPeriodTypeId", EmitDefaultValue:=False)>
         <Attributes.DataField("sambasafetyviolationhistoryperiodType_id")>
         Protected m_SambaSafetyViolationHistoryPeriodTypeId As Integer
@@ -399,7 +396,7 @@ Namespace Objects.Web
             End Set
         End Property
 
-        ' TFS# 5240:  A batch order indicator needs to be set for web triggers
+        ' A batch order indicator needs to be set for web triggers
         <DataMember(Name:="BatchOrder", EmitDefaultValue:=False)>
         <Attributes.DataField("batch_order")>
         Protected m_BatchOrder As Boolean
@@ -437,7 +434,6 @@ Namespace Objects.Web
             End Get
         End Property
 
-        ' TFS# 5238
         <DataMember(Name:="RelationshipTypeIds", EmitDefaultValue:=False)>
         <Attributes.DataField("relationshiptype_ids")>
         Protected m_RelationshipTypeIds As String = String.Empty
@@ -467,7 +463,6 @@ Namespace Objects.Web
             End Get
         End Property
 
-        ' TFS# 5238
         <DataMember(Name:="DriverExcludeTypeIds", EmitDefaultValue:=False)>
         <Attributes.DataField("driverexcludetype_ids")>
         Protected m_DriverExcludeTypeIds As String = String.Empty
@@ -497,7 +492,6 @@ Namespace Objects.Web
             End Get
         End Property
 
-        ' TFS# 5238
         <DataMember(Name:="OperatorExcludeTypeIds", EmitDefaultValue:=False)>
         <Attributes.DataField("operatorexcludetype_ids")>
         Protected m_OperatorExcludeTypeIds As String = String.Empty
@@ -527,7 +521,6 @@ Namespace Objects.Web
             End Get
         End Property
 
-        ' TFS# 5238
         <DataMember(Name:="NameAddressSourceIds", EmitDefaultValue:=False)>
         <Attributes.DataField("nameaddresssource_ids")>
         Protected m_NameAddressSourceIds As String = String.Empty
@@ -540,7 +533,7 @@ Namespace Objects.Web
             End Set
         End Property
 
-        ' TFS# 5240:  The following fields are needed for web triggers because they should no longer be accessed cross app
+        ' The following fields are needed for web triggers because they should no longer be accessed cross app
         <DataMember(Name:="MinSubjectAge", EmitDefaultValue:=False)>
         <Attributes.DataField("min_subject_age")>
         Protected m_MinSubjectAge As Integer

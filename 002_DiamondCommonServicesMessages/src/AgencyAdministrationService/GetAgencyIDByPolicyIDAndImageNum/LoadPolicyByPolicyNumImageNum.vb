@@ -14,7 +14,7 @@ Namespace AgencyAdministrationService.GetAgencyIDByPolicyIDAndImageNum
         ''' </summary>
         <DataMember(Name:="PolicyID", EmitDefaultValue:=False)>
         Private m_PolicyID As Integer
-        'Bug #67433, Updating Common Interface Components
+        ' Updating Common Interface Components
         <DataMember(Name:="PolicyImageNumID", EmitDefaultValue:=False)>
         Private m_PolicyImageNumID As Integer
         Public Property PolicyID() As Integer
@@ -26,7 +26,7 @@ Namespace AgencyAdministrationService.GetAgencyIDByPolicyIDAndImageNum
             End Set
         End Property
 
-        'Bug #67433, Updating Common Interface Components
+        ' Updating Common Interface Components
         Public Property PolicyImageNumID() As Integer
             Get
                 Return m_PolicyImageNumID

@@ -25,7 +25,7 @@ Namespace PolicyService.LookupPolicyPromo
 
 #Region "Response"
 
-	' 20170920 Jira CW-1189 Handle NLT - Don't wipe out PolicyPromo in LookupPolicyPromo response.
+	' Handle NLT - Don't wipe out PolicyPromo in LookupPolicyPromo response.
 	<DataContract(), KnownType(GetType(Common.Objects.Policy.PolicyPromo))>
 	Public Class ResponseData
 		Inherits ResponseDataBase

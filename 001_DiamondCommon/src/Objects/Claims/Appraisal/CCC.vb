@@ -240,7 +240,7 @@ Partial Public Class CCC
     ''' </summary>
     <DataField("policy_number", True)>
     <DataMember(EmitDefaultValue:=False, Name:="PolicyNumber")>
-    Private m_PolicyNumber As String = String.Empty  ' TFS 3593
+    Private m_PolicyNumber As String = String.Empty
 
     <DataField("eff_date", True)>
     <DataMember(EmitDefaultValue:=False, Name:="PolicyEffectiveDate")>
@@ -749,7 +749,7 @@ Partial Public Class CCC
         End Set
     End Property
 
-    Public Property PolicyNumber As String  '  TFS 3593
+    Public Property PolicyNumber As String
         Get
             Return m_PolicyNumber
         End Get

@@ -1698,7 +1698,6 @@ Namespace Objects.Claims.ClaimControl
             End Set
         End Property
 
-        '' DIAM-394 START
         <DataField("corvel_business_unit_company_code")>
         <DataMember(Name:="CorvelBusinessUnitCompanyCode")>
         Protected m_CorvelBusinessUnitCompanyCode As String
@@ -1715,7 +1714,6 @@ Namespace Objects.Claims.ClaimControl
                 SetFieldValue(m_CorvelBusinessUnitCompanyCode, value, "CorvelBusinessUnitCompanyCode")
             End Set
         End Property
-        '' DIAM-394 END
         <OnSerializing()>
         Friend Sub OnSerializingMethod(context As StreamingContext)
             'used to replace NULL database values prior to serialization

@@ -289,9 +289,6 @@ Namespace Objects.Claims.Transaction
             End Set
         End Property
 
-        ''' <summary>
-        ''' TT-1029
-        ''' </summary>
         Public Property IsIndemnityPayment() As Boolean
             Get
                 Return m_IsIndemnityPayment

@@ -627,7 +627,7 @@ Partial Public Class SystemData
     End Property
 
     ''' <summary>
-    ''' DIAM-1975 Returns TierAdjustmentType filtered by companyStateLobId and Transaction New Date
+    ''' Returns TierAdjustmentType filtered by companyStateLobId and Transaction New Date
     ''' </summary>
     ''' <param name="companyStateLobId">companyStateLobId for filter</param>
     ''' <param name="newDate">New Date for filter</param>
@@ -643,7 +643,7 @@ Partial Public Class SystemData
     End Property
 
     ''' <summary>
-    ''' DIAM-1975 Returns TierAdjustmentType filtered by companyStateLobId and Transaction Renewal Date
+    ''' Returns TierAdjustmentType filtered by companyStateLobId and Transaction Renewal Date
     ''' </summary>
     ''' <param name="companyStateLobId">companyStateLobId ForFilter</param>
     ''' <param name="renewalDate">Renewal Date For Filter</param>
@@ -686,7 +686,7 @@ Partial Public Class SystemData
     End Property
 
     ''' <summary>
-    ''' DIAM-1975 Returns TierLevel filtered by companyStateLobId and Transaction New Date
+    ''' Returns TierLevel filtered by companyStateLobId and Transaction New Date
     ''' </summary>
     ''' <param name="companyStateLobId">companyStateLobId for filter</param>
     ''' <param name="newDate">New Date for filter</param>
@@ -701,7 +701,7 @@ Partial Public Class SystemData
     End Property
 
     ''' <summary>
-    ''' DIAM-1975 Returns TierLevel filtered by companyStateLobId and Transaction Renewal Date
+    ''' Returns TierLevel filtered by companyStateLobId and Transaction Renewal Date
     ''' </summary>
     ''' <param name="companyStateLobId">companyStateLobId ForFilter</param>
     ''' <param name="renewalDate">Renewal Date For Filter</param>

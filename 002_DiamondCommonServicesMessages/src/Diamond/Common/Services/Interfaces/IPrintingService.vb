@@ -156,7 +156,6 @@ Namespace Global.Diamond.Common.Services.Interfaces
 
         Function EndSaveNoticesAndQuestionnaires(ByVal e As IAsyncResult) As SaveNoticesAndQuestionnaires.Response
 
-        'TASK PM0000041779
         <OperationContract()>
         Function ProcessUnprocessedPrinting(ByVal request As ProcessUnprocessedPrinting.Request) As ProcessUnprocessedPrinting.Response
 
@@ -164,7 +163,6 @@ Namespace Global.Diamond.Common.Services.Interfaces
         Function BeginProcessUnprocessedPrinting(ByVal request As ProcessUnprocessedPrinting.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult
 
         Function EndProcessUnprocessedPrinting(ByVal e As IAsyncResult) As ProcessUnprocessedPrinting.Response
-        'Task # PM0000041779: END
 
         <OperationContract()>
         Function UpdatePrintExportStatus(ByVal request As UpdatePrintExportStatus.Request) As UpdatePrintExportStatus.Response

@@ -200,7 +200,7 @@ Namespace Global.Diamond.Common.Services.Interfaces
         Function BeginGatherAPLUSPropertyRecords(ByVal request As GatherAPlusPropertyRecords.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult
 
         Function EndGatherAPLUSPropertyRecords(ByVal e As IAsyncResult) As GatherAPlusPropertyRecords.Response
-        '###19572 Gather CLUE correctly populates the Special Code for Auto
+        ' Gather CLUE correctly populates the Special Code for Auto
         <OperationContract()>
         Function GatherCLUEAutoRecords(ByVal request As GatherCLUEAutoRecords.Request) As GatherCLUEAutoRecords.Response
 
@@ -214,7 +214,7 @@ Namespace Global.Diamond.Common.Services.Interfaces
         Function EndGatherCLUEAutoRecords(ByVal e As IAsyncResult) As GatherCLUEAutoRecords.Response
 
 
-        '###19612 Create Daily Import for CLUE Proeprty
+        ' Create Daily Import for CLUE Property
         <OperationContract()>
         Function GatherCLUEPropRecords(ByVal request As GatherCLUEPropRecords.Request) As GatherCLUEPropRecords.Response
 
@@ -462,7 +462,7 @@ Namespace Global.Diamond.Common.Services.Interfaces
 
         Function EndNCFBatchSummary(ByVal e As IAsyncResult) As NCFBatchSummary.Response
 
-        '###19576 Create CLUE Auto Order Trigger.
+        ' Create CLUE Auto Order Trigger.
         <OperationContract()>
         Function OrderClueAuto(ByVal request As OrderClueAuto.Request) As OrderClueAuto.Response
 
@@ -585,7 +585,7 @@ Namespace Global.Diamond.Common.Services.Interfaces
 
         Function EndFillPolicyImageData(ByVal e As IAsyncResult) As FillPolicyImageData.Response
 
-        '#######19975 Order Clue Property Report
+        ' Order Clue Property Report
         <OperationContract()>
         Function OrderCluePropertyReport(request As OrderCluePropertyReport.Request) As OrderCluePropertyReport.Response
 
@@ -641,7 +641,7 @@ Namespace Global.Diamond.Common.Services.Interfaces
         Function EndProcessVeriskIIXMVR(ByVal e As IAsyncResult) As ProcessVeriskIIXMVR.Response
 
 
-        '###19572 Handle Special Codes for CLUE Auto
+        ' Handle Special Codes for CLUE Auto
         <OperationContract()>
         Function ProcessCLUEAuto(ByVal request As ProcessCLUEAuto.Request) As ProcessCLUEAuto.Response
 
@@ -651,7 +651,7 @@ Namespace Global.Diamond.Common.Services.Interfaces
         Function EndProcessCLUEAuto(ByVal e As IAsyncResult) As ProcessCLUEAuto.Response
 
 
-        '###19612 Create Daily Import for CLUE Proeprty
+        ' Create Daily Import for CLUE Property
         <OperationContract()>
         Function ProcessCLUEProperty(ByVal request As ProcessCLUEProperty.Request) As ProcessCLUEProperty.Response
 

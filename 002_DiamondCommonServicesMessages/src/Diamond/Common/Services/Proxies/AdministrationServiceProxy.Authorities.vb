@@ -7,7 +7,6 @@ Partial Public Class AdministrationServiceProxy
 
 #Region "IAdministrationService Members"
 
-    'Added for PIR 23165
     Public Function AddAuthorityToAllUsersInUserType(ByVal request As Messages.AdministrationService.AddAuthorityToAllUsersInUserType.Request) As Messages.AdministrationService.AddAuthorityToAllUsersInUserType.Response Implements Interfaces.IAdministrationService.AddAuthorityToAllUsersInUserType
         ' Each synchronous member follows this pattern. The request goes to Execute unchanged, and
         ' the operation name comes from the running method at each call. Renaming this method
@@ -35,7 +34,6 @@ Partial Public Class AdministrationServiceProxy
         Throw New System.NotImplementedException
     End Function
 
-    'Added for PIR 23165
     Public Function RemoveAuthorityFromAllUsersInUserType(ByVal request As Messages.AdministrationService.RemoveAuthorityFromAllUsersInUserType.Request) As Messages.AdministrationService.RemoveAuthorityFromAllUsersInUserType.Response Implements Interfaces.IAdministrationService.RemoveAuthorityFromAllUsersInUserType
         ' There is no Try block, so any exception from Execute reaches the caller as thrown. A
         ' Nothing request is also passed on without a check of its own.
@@ -78,7 +76,6 @@ Partial Public Class AdministrationServiceProxy
         Throw New System.NotImplementedException
     End Function
 
-    'Added for PIR 14280
     Public Function SaveUsersAuthorities(ByVal request As Messages.AdministrationService.SaveUsersAuthorities.Request) As Messages.AdministrationService.SaveUsersAuthorities.Response Implements Interfaces.IAdministrationService.SaveUsersAuthorities
         ' The operation name sent is SaveUsersAuthorities. The name is looked up by reflection on
         ' every call, not cached.
@@ -90,12 +87,12 @@ Partial Public Class AdministrationServiceProxy
     ''' throw.
     ''' </summary>
     <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)> _
-    Public Function BeginSaveUsersAuthorities(ByVal request As Messages.AdministrationService.SaveUsersAuthorities.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IAdministrationService.BeginSaveUsersAuthorities 'Added for PIR 14280
+    Public Function BeginSaveUsersAuthorities(ByVal request As Messages.AdministrationService.SaveUsersAuthorities.Request, ByVal callback As AsyncCallback, ByVal [object] As Object) As IAsyncResult Implements Interfaces.IAdministrationService.BeginSaveUsersAuthorities
         Throw New System.NotImplementedException
     End Function
 
     <ComponentModel.EditorBrowsable(ComponentModel.EditorBrowsableState.Never)> _
-    Public Function EndSaveUsersAuthorities(ByVal e As IAsyncResult) As Messages.AdministrationService.SaveUsersAuthorities.Response Implements Interfaces.IAdministrationService.EndSaveUsersAuthorities 'Added for PIR 14280
+    Public Function EndSaveUsersAuthorities(ByVal e As IAsyncResult) As Messages.AdministrationService.SaveUsersAuthorities.Response Implements Interfaces.IAdministrationService.EndSaveUsersAuthorities
         Throw New System.NotImplementedException
     End Function
 

@@ -512,7 +512,7 @@ Namespace Global.Diamond.Common.Services.Proxies.PolicyServices
 
 #Region " SR2226Import "
 
-    ' SR 2226Import - SR 1874
+    ' SR 2226Import
     Partial Public Class PolicyServiceProxy
         ''' <summary>
         ''' The operation name is a fixed string and must match the remote SR2226Import operation.
