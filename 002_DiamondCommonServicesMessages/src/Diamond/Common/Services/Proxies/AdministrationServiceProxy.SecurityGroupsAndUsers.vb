@@ -18,139 +18,114 @@ Namespace Global.Diamond.Common.Services.Proxies
             ' of the wire contract. The Implements clause binds the interface member by its own
             ' name, so renaming the method still compiles but makes the executor call a different
             ' operation. This holds for every method here that uses GetCurrentMethod().Name.
-            Dim response = Execute(Of LoadSecurityGroups.Request, LoadSecurityGroups.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
-            Return response
+            Return Execute(Of LoadSecurityGroups.Request, LoadSecurityGroups.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
         End Function
 
         Public Function LoadUsersInSecurityGroup(request As LoadUsersInSecurityGroup.Request) As LoadUsersInSecurityGroup.Response Implements IAdministrationService.LoadUsersInSecurityGroup
-            Dim response = Execute(Of LoadUsersInSecurityGroup.Request, LoadUsersInSecurityGroup.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
-            Return response
+            Return Execute(Of LoadUsersInSecurityGroup.Request, LoadUsersInSecurityGroup.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
         End Function
 
         Public Function LoadSecurityGroupsForUser(request As LoadSecurityGroupsForUser.Request) As LoadSecurityGroupsForUser.Response Implements IAdministrationService.LoadSecurityGroupsForUser
-            Dim response = Execute(Of LoadSecurityGroupsForUser.Request, LoadSecurityGroupsForUser.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
-            Return response
+            Return Execute(Of LoadSecurityGroupsForUser.Request, LoadSecurityGroupsForUser.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
         End Function
 
         Public Function RemoveAuthorityTemplatesFromSecurityGroup(request As RemoveAuthorityTemplatesFromSecurityGroup.Request) As RemoveAuthorityTemplatesFromSecurityGroup.Response Implements IAdministrationService.RemoveAuthorityTemplatesFromSecurityGroup
-            Dim response = Execute(Of RemoveAuthorityTemplatesFromSecurityGroup.Request, RemoveAuthorityTemplatesFromSecurityGroup.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
-            Return response
+            Return Execute(Of RemoveAuthorityTemplatesFromSecurityGroup.Request, RemoveAuthorityTemplatesFromSecurityGroup.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
         End Function
 
         Public Function RemoveCompaniesFromSecurityGroup(request As RemoveCompaniesFromSecurityGroup.Request) As RemoveCompaniesFromSecurityGroup.Response Implements IAdministrationService.RemoveCompaniesFromSecurityGroup
-            Dim response = Execute(Of RemoveCompaniesFromSecurityGroup.Request, RemoveCompaniesFromSecurityGroup.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
-            Return response
+            Return Execute(Of RemoveCompaniesFromSecurityGroup.Request, RemoveCompaniesFromSecurityGroup.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
         End Function
 
         Public Function RemoveUserCategorysFromSecurityGroup(request As RemoveUserCategorysFromSecurityGroup.Request) As RemoveUserCategorysFromSecurityGroup.Response Implements IAdministrationService.RemoveUserCategorysFromSecurityGroup
             ' The spelling "Categorys" has to stay exactly as it is, because the operation name is
             ' taken from this method's name.
-            Dim response = Execute(Of RemoveUserCategorysFromSecurityGroup.Request, RemoveUserCategorysFromSecurityGroup.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
-            Return response
+            Return Execute(Of RemoveUserCategorysFromSecurityGroup.Request, RemoveUserCategorysFromSecurityGroup.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
         End Function
 
         Public Function RemoveUsersFromSecurityGroup(request As RemoveUsersFromSecurityGroup.Request) As RemoveUsersFromSecurityGroup.Response Implements IAdministrationService.RemoveUsersFromSecurityGroup
-            Dim response = Execute(Of RemoveUsersFromSecurityGroup.Request, RemoveUsersFromSecurityGroup.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
-            Return response
+            Return Execute(Of RemoveUsersFromSecurityGroup.Request, RemoveUsersFromSecurityGroup.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
         End Function
 
         Public Function SaveSecurityGroup(request As SaveSecurityGroup.Request) As SaveSecurityGroup.Response Implements IAdministrationService.SaveSecurityGroup
-            Dim response = Execute(Of SaveSecurityGroup.Request, SaveSecurityGroup.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
-            Return response
+            Return Execute(Of SaveSecurityGroup.Request, SaveSecurityGroup.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
         End Function
 
         Public Function LoadStateHolidays(request As LoadStateHolidays.Request) As LoadStateHolidays.Response Implements IAdministrationService.LoadStateHolidays
-            Dim response = Execute(Of LoadStateHolidays.Request, LoadStateHolidays.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
-            Return response
+            Return Execute(Of LoadStateHolidays.Request, LoadStateHolidays.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
         End Function
 
         Public Function SaveStateHoliday(request As SaveStateHoliday.Request) As SaveStateHoliday.Response Implements IAdministrationService.SaveStateHoliday
-            Dim response = Execute(Of SaveStateHoliday.Request, SaveStateHoliday.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
-            Return response
+            Return Execute(Of SaveStateHoliday.Request, SaveStateHoliday.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
         End Function
 
         Public Function DeleteStateHoliday(request As DeleteStateHoliday.Request) As DeleteStateHoliday.Response Implements IAdministrationService.DeleteStateHoliday
-            Dim response = Execute(Of DeleteStateHoliday.Request, DeleteStateHoliday.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
-            Return response
+            Return Execute(Of DeleteStateHoliday.Request, DeleteStateHoliday.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
         End Function
 
         Public Function SyncDiamondToComposerLoadData(request As SyncDiamondToComposerLoadData.Request) As SyncDiamondToComposerLoadData.Response Implements IAdministrationService.SyncDiamondToComposerLoadData
             ' The long name is sent as is as the operation name, so it has to match the service
             ' side character for character.
-            Dim response = Execute(Of SyncDiamondToComposerLoadData.Request, SyncDiamondToComposerLoadData.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
-            Return response
+            Return Execute(Of SyncDiamondToComposerLoadData.Request, SyncDiamondToComposerLoadData.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
         End Function
 
         Public Function LoadvUser(request As LoadvUser.Request) As LoadvUser.Response Implements IAdministrationService.LoadvUser
             ' The lowercase "v" in LoadvUser is carried into the operation name. Changing its case
             ' would call a different operation.
-            Dim response = Execute(Of LoadvUser.Request, LoadvUser.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
-            Return response
+            Return Execute(Of LoadvUser.Request, LoadvUser.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
         End Function
 
         Public Function LoadUserLinks(request As LoadUserLinks.Request) As LoadUserLinks.Response Implements IAdministrationService.LoadUserLinks
-            Dim response = Execute(Of LoadUserLinks.Request, LoadUserLinks.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
-            Return response
+            Return Execute(Of LoadUserLinks.Request, LoadUserLinks.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
         End Function
 
         Public Function SaveUserQueues(request As SaveUserQueues.Request) As SaveUserQueues.Response Implements IAdministrationService.SaveUserQueues
-            Dim response = Execute(Of SaveUserQueues.Request, SaveUserQueues.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
-            Return response
+            Return Execute(Of SaveUserQueues.Request, SaveUserQueues.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
         End Function
 
         Public Function DeleteDiamondUser(request As DeleteDiamondUser.Request) As DeleteDiamondUser.Response Implements IAdministrationService.DeleteDiamondUser
-            Dim response = Execute(Of DeleteDiamondUser.Request, DeleteDiamondUser.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
-            Return response
+            Return Execute(Of DeleteDiamondUser.Request, DeleteDiamondUser.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
         End Function
 
         Public Function LoadDiamondUsers(request As LoadDiamondUsers.Request) As LoadDiamondUsers.Response Implements IAdministrationService.LoadDiamondUsers
-            Dim response = Execute(Of LoadDiamondUsers.Request, LoadDiamondUsers.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
-            Return response
+            Return Execute(Of LoadDiamondUsers.Request, LoadDiamondUsers.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
         End Function
 
         Public Function LoadAgencyUserList(request As LoadAgencyUserList.Request) As LoadAgencyUserList.Response Implements IAdministrationService.LoadAgencyUserList
             ' This method passes a fixed operation name instead of reading it by reflection.
             ' Renaming the method leaves the call pointed at "LoadAgencyUserList", and renaming
             ' the service operation means changing this string by hand.
-            Dim response = Execute(Of LoadAgencyUserList.Request, LoadAgencyUserList.Response)(request, "LoadAgencyUserList")
-            Return response
+            Return Execute(Of LoadAgencyUserList.Request, LoadAgencyUserList.Response)(request, "LoadAgencyUserList")
         End Function
 
         Public Function LoadActiveUsers(request As LoadActiveUsers.Request) As LoadActiveUsers.Response Implements IAdministrationService.LoadActiveUsers
-            Dim response = Execute(Of LoadActiveUsers.Request, LoadActiveUsers.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
-            Return response
+            Return Execute(Of LoadActiveUsers.Request, LoadActiveUsers.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
         End Function
 
         Public Function LoadAllOtherUsers(request As LoadAllOtherUsers.Request) As LoadAllOtherUsers.Response Implements IAdministrationService.LoadAllOtherUsers
-            Dim response = Execute(Of LoadAllOtherUsers.Request, LoadAllOtherUsers.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
-            Return response
+            Return Execute(Of LoadAllOtherUsers.Request, LoadAllOtherUsers.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
         End Function
 
         Public Function LoadAllUsers(request As LoadAllUsers.Request) As LoadAllUsers.Response Implements IAdministrationService.LoadAllUsers
-            Dim response = Execute(Of LoadAllUsers.Request, LoadAllUsers.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
-            Return response
+            Return Execute(Of LoadAllUsers.Request, LoadAllUsers.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
         End Function
 
         Public Function UserCodeExists(request As UserCodeExists.Request) As UserCodeExists.Response Implements IAdministrationService.UserCodeExists
             ' The answer comes back inside the response object rather than as a Boolean, so
             ' callers read it from whatever member the response exposes.
-            Dim response = Execute(Of UserCodeExists.Request, UserCodeExists.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
-            Return response
+            Return Execute(Of UserCodeExists.Request, UserCodeExists.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
         End Function
 
         Public Function LoadUserAddress(request As LoadUserAddress.Request) As LoadUserAddress.Response Implements IAdministrationService.LoadUserAddress
-            Dim response = Execute(Of LoadUserAddress.Request, LoadUserAddress.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
-            Return response
+            Return Execute(Of LoadUserAddress.Request, LoadUserAddress.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
         End Function
 
         Public Function LoadUserName(request As LoadUserName.Request) As LoadUserName.Response Implements IAdministrationService.LoadUserName
-            Dim response = Execute(Of LoadUserName.Request, LoadUserName.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
-            Return response
+            Return Execute(Of LoadUserName.Request, LoadUserName.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
         End Function
 
         Public Function LoadUserCompanies(request As LoadUserCompanies.Request) As LoadUserCompanies.Response Implements IAdministrationService.LoadUserCompanies
-            Dim response = Execute(Of LoadUserCompanies.Request, LoadUserCompanies.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
-            Return response
+            Return Execute(Of LoadUserCompanies.Request, LoadUserCompanies.Response)(request, System.Reflection.MethodBase.GetCurrentMethod().Name)
         End Function
 
     End Class

@@ -45,8 +45,7 @@ Namespace Global.Diamond.Common.Services.Proxies.PolicyServices
         Public Function IsExternalPolicy(request As IsExternalPolicy.Request) As IsExternalPolicy.Response Implements IPolicyService.IsExternalPolicy
             ' The operation name sent is the name of this method, so renaming the method changes
             ' which remote operation is called.
-            Dim response = Execute(Of IsExternalPolicy.Request, IsExternalPolicy.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
-            Return response
+            Return Execute(Of IsExternalPolicy.Request, IsExternalPolicy.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
         End Function
 
         ''' <summary>
@@ -81,8 +80,7 @@ Namespace Global.Diamond.Common.Services.Proxies.PolicyServices
         ''' this method, so both depend on it.
         ''' </summary>
         Public Function SmallSave(request As SmallSave.Request) As SmallSave.Response Implements IPolicyService.SmallSave
-            Dim response = Execute(Of SmallSave.Request, SmallSave.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
-            Return response
+            Return Execute(Of SmallSave.Request, SmallSave.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
         End Function
 
         ''' <summary>
@@ -242,8 +240,7 @@ Namespace Global.Diamond.Common.Services.Proxies.PolicyServices
         ''' typed Load method route through it.
         ''' </summary>
         Public Function SmallLoad(request As SmallLoad.Request) As SmallLoad.Response Implements IPolicyService.SmallLoad
-            Dim response = Execute(Of SmallLoad.Request, SmallLoad.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
-            Return response
+            Return Execute(Of SmallLoad.Request, SmallLoad.Response)(request, System.Reflection.MethodBase.GetCurrentMethod.Name)
         End Function
 
         ''' <summary>
