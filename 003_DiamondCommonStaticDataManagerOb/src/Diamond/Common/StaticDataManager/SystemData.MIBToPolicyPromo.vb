@@ -209,9 +209,9 @@ Partial Public Class SystemData
                 Return Me.NotesAttachLevels.Filter(Function(item) DirectCast(item, Objects.SystemData.NotesAttachLevel).DisplayForClaimsAdd = True)
             ElseIf displayForClaimsFilter Then
                 'get all attachLevels that have a displayForClaimsFilter value in the filter.
-                'CHANGE(2012G-49579): 3/15/2012 - added more precise criteria to the filter
+                ' Added more precise criteria to the filter
                 '(if there is already a rule a displayForClaimsAdd value of true it means their value should be filtered out since claims only supports the Name/Claimant account level)
-                'CHANGE(2012G-50937): 4/12/2012 - returned restrictions to changes made in 2012G-49579.
+                ' Later the added criteria were taken out again.
                 'After a discussion between the requirements engineers it was decided that the restriction isn't necessary.
                 Return Me.NotesAttachLevels.Filter(Function(item) DirectCast(item, Objects.SystemData.NotesAttachLevel).DisplayForClaimsFilter = True)
             End If
@@ -348,7 +348,7 @@ Partial Public Class SystemData
         End Get
     End Property
 
-    ' CHANGE: 04-09-2012 - MODIFIED(2012G-50458) - Move package part types to system data and add a filter for this
+    ' Move package part types to system data and add a filter for this
     ' that is by company state lob id.  Also removed the packagePartCount property from the
     ' package part type.  This is only used in the quoting part type code and that code was changed
     ' to have a set of sql queries associated with each package part type that can use the 
