@@ -206,14 +206,14 @@ Partial Public Class SystemData
             ' consulted.
             If displayForClaimsAdd Then
                 'get all attachLevels that have a displayForClaimsAddValue of true, regardless of the filter value
-                Return Me.NotesAttachLevels.Filter(Function(item) DirectCast(item, Objects.SystemData.NotesAttachLevel).DisplayForClaimsAdd = True)
+                Return Me.NotesAttachLevels.Filter(Function(item) item.DisplayForClaimsAdd = True)
             ElseIf displayForClaimsFilter Then
                 'get all attachLevels that have a displayForClaimsFilter value in the filter.
                 ' Added more precise criteria to the filter
                 '(if there is already a rule a displayForClaimsAdd value of true it means their value should be filtered out since claims only supports the Name/Claimant account level)
                 ' Later the added criteria were taken out again.
                 'After a discussion between the requirements engineers it was decided that the restriction isn't necessary.
-                Return Me.NotesAttachLevels.Filter(Function(item) DirectCast(item, Objects.SystemData.NotesAttachLevel).DisplayForClaimsFilter = True)
+                Return Me.NotesAttachLevels.Filter(Function(item) item.DisplayForClaimsFilter = True)
             End If
             ' With both flags false, the shared list itself is returned rather than a Filter
             ' result. Changes a caller makes to it therefore reach every other reader of this
