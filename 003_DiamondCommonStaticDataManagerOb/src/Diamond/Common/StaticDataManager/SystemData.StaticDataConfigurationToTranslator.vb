@@ -461,12 +461,12 @@ Partial Public Class SystemData
         Get
             ' Filter is used here instead of ItemByKey so that the number of matches can be
             ' checked.
-            Dim tmp = TaxTypes.Filter(Function(x) x.TaxTypeId = taxTypeId)
+            Dim matches = TaxTypes.Filter(Function(x) x.TaxTypeId = taxTypeId)
             ' Exactly one match is required. If the same TaxTypeId exists under two countries, the
             ' result is Nothing rather than an arbitrary one of them, and callers then need the
             ' (countryId, taxTypeId) overload.
-            If (tmp IsNot Nothing) AndAlso (tmp.Count = 1) Then
-                Return tmp(0)
+            If (matches IsNot Nothing) AndAlso (matches.Count = 1) Then
+                Return matches(0)
             Else
                 Return Nothing
             End If
