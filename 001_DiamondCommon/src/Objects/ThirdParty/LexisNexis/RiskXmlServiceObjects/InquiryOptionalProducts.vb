@@ -1,7 +1,7 @@
 Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
 
     ''' <summary>
-    ''' The service's InquiryOptionalProducts element, as RiskXmlServiceObjects.10.vb names it. It holds only what its
+    ''' The service's InquiryOptionalProducts element, as ProductChoiceType.vb names it. It holds only what its
     ''' users read and write.
     ''' </summary>
     <System.SerializableAttribute(),

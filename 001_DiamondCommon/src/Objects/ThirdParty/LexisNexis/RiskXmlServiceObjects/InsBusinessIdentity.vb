@@ -1,7 +1,7 @@
 Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
 
     ''' <summary>
-    ''' The service's InsBusinessIdentity element, as RiskXmlServiceObjects.8.vb names it. It holds only what its
+    ''' The service's InsBusinessIdentity element, as InsCDPResults.vb names it. It holds only what its
     ''' users read and write.
     ''' </summary>
     <System.SerializableAttribute(),

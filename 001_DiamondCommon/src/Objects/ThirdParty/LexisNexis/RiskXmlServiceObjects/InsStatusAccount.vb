@@ -1,7 +1,7 @@
 Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
 
     ''' <summary>
-    ''' The service's InsStatusAccount element, as RiskXmlServiceObjects.9.vb names it. It holds only what its
+    ''' The service's InsStatusAccount element, as InsNCFCreditReportSections.vb names it. It holds only what its
     ''' users read and write.
     ''' </summary>
     <System.SerializableAttribute(),

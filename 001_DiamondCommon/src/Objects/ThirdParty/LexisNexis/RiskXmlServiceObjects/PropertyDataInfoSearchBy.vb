@@ -1,7 +1,7 @@
 Namespace Objects.ThirdParty.LexisNexis.RiskXmlServiceObjects
 
     ''' <summary>
-    ''' The service's PropertyDataInfoSearchBy element, as Reference.4.vb names it. It holds only what its
+    ''' The service's PropertyDataInfoSearchBy element, as ClaimsLifeForeclosurePropertyInquiries.vb names it. It holds only what its
     ''' users read and write.
     ''' </summary>
     <System.SerializableAttribute(),
