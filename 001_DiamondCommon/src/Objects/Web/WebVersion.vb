@@ -89,7 +89,7 @@ Namespace Objects.Web
                 Return WebVersionId
             End Get
             Set(value As Integer)
-                WebVersionId = CInt(value)
+                WebVersionId = value
             End Set
         End Property
 
