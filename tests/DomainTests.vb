@@ -37,6 +37,14 @@ Public Class DomainTests
         Assert.Equal(45, job.InitialPollInterval)
     End Sub
 
+    ' An error log job and a SQL Server job travel as jobs side by side, each as itself.
+    <Fact>
+    Public Sub ErrorLogJobTravelsBesideSqlServerJobAsItself()
+        Dim serializer As New DataContractSerializer(GetType(ScheduleRunner.ServiceProcessJob), {GetType(ScheduleRunner.SQLServerJob), GetType(ScheduleRunner.ErrorLogJob)})
+        Dim xml = InsObjectBase.ToDataContractXML(New ScheduleRunner.ErrorLogJob(), serializer)
+        Assert.IsType(Of ScheduleRunner.ErrorLogJob)(InsObjectBase.FromDataContract(xml, serializer))
+    End Sub
+
     Private Shared Function EmailConfiguration() As SystemEmail.Configuration
         Dim config As New SystemEmail.Configuration()
         config.SystemEmailTypeId = Diamond.Common.Enums.SystemEmail.SystemEmailType.EndOfPeriod

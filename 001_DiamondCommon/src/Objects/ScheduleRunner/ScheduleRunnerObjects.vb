@@ -1071,7 +1071,7 @@ Namespace Objects.ScheduleRunner
     ''' <remarks>
     ''' This class represents the json properties for an ErrorLogJob job.
     ''' </remarks>
-    <Serializable, DataContract(Name:="SQLServerJob", [Namespace]:="http://www.ralrolor.com/common/objects/1.0")>
+    <Serializable, DataContract(Name:="ErrorLogJob", [Namespace]:="http://www.ralrolor.com/common/objects/1.0")>
     Public Class ErrorLogJob
         Inherits ServiceProcessJob
 
