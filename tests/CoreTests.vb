@@ -326,6 +326,12 @@ Public Class CoreTests
         Assert.Equal(Enums.Inspection.MIBOrderStatus.Ordered, MessagesTests.RoundTrip(Enums.Inspection.MIBOrderStatus.Ordered))
     End Sub
 
+    ' A prior carrier of commercial auto is written apart from an unknown one.
+    <Fact>
+    Public Sub PriorCarrierCommercialAutoIsNotWrittenAsUnknown()
+        Assert.NotEqual(InsObjectBase.ToDataContractXML(Enums.PriorCarrierPolicyType.Unknown), InsObjectBase.ToDataContractXML(Enums.PriorCarrierPolicyType.CommercialAuto))
+    End Sub
+
     <Fact>
     Public Sub CopyToFillsTheNameOfAnEntityThatHasNone()
         Dim source As New Entity()

@@ -14,8 +14,8 @@ Namespace Enums
         <EditorBrowsable(EditorBrowsableState.Never)>
         None = 0
 
-        <EnumMember(Value:="6")>
-        Unknown = 6
+        <EnumMember(Value:="-1")>
+        Unknown = -1
 
         <EnumMember(Value:="1")>
         Personal = 1
