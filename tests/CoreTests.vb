@@ -332,6 +332,12 @@ Public Class CoreTests
         Assert.NotEqual(InsObjectBase.ToDataContractXML(Enums.PriorCarrierPolicyType.Unknown), InsObjectBase.ToDataContractXML(Enums.PriorCarrierPolicyType.CommercialAuto))
     End Sub
 
+    ' A DreamPayments status travels as its own number, apart from the other vendors' statuses.
+    <Fact>
+    Public Sub DreamPaymentsStatusTravelsAsItsNumber()
+        Assert.Contains(">103<", InsObjectBase.ToDataContractXML(Enums.ThirdParty.DreamPayments.ThirdPartyStatus.Completed))
+    End Sub
+
     <Fact>
     Public Sub CopyToFillsTheNameOfAnEntityThatHasNone()
         Dim source As New Entity()

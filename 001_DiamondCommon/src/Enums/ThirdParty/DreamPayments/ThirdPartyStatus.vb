@@ -8,8 +8,8 @@ Namespace Enums.ThirdParty.DreamPayments
 	''' </summary>
 	<Serializable, DataContract(Name:="ThirdPartyStatus")>
 	Public Enum ThirdPartyStatus
-		<EnumMember(Value:="101")> Completed = 103
-		<EnumMember(Value:="102")> ErrorReceived = 104
+		<EnumMember(Value:="103")> Completed = 103
+		<EnumMember(Value:="104")> ErrorReceived = 104
 	End Enum
 
 End Namespace
