@@ -338,6 +338,12 @@ Public Class CoreTests
         Assert.Contains(">103<", InsObjectBase.ToDataContractXML(Enums.ThirdParty.DreamPayments.ThirdPartyStatus.Completed))
     End Sub
 
+    ' The IAA bid type option travels as its own number, not as the next one's.
+    <Fact>
+    Public Sub IaaAuctionBidTypeTravelsAsItsNumber()
+        Assert.Contains(">166<", InsObjectBase.ToDataContractXML(Enums.Interface.InterfaceSettingOption.IAA_DefaultAuctionBidType_MinimumBid))
+    End Sub
+
     <Fact>
     Public Sub CopyToFillsTheNameOfAnEntityThatHasNone()
         Dim source As New Entity()

@@ -231,10 +231,10 @@ Namespace Enums.Interface
 		SambaSafetyMVR_ProductType_VDetect = 165
 
 		'IAA DefaultAuctionBidType Options Enum
-		<EnumMember(Value:="167")>
+		<EnumMember(Value:="166")>
 		<Description("MinimumBid")>
 		IAA_DefaultAuctionBidType_MinimumBid = 166
-		<EnumMember(Value:="168")>
+		<EnumMember(Value:="167")>
 		<Description("BidApproval")>
 		IAA_DefaultAuctionBidType_BidApproval = 167
 
