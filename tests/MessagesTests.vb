@@ -56,6 +56,12 @@ Public Class MessagesTests
     End Sub
 
     <Fact>
+    Public Sub LanguageType_IdTravelsUnderItsOwnName()
+        Dim language As New Diamond.Common.StaticDataManager.Objects.SystemData.LanguageType With {.LanguageTypeId = 2}
+        Assert.Contains("<LanguageTypeId>2</LanguageTypeId>", InsObjectBase.ToDataContractXML(language))
+    End Sub
+
+    <Fact>
     Public Sub LoadDeployment_ChangeSetsGatedByVersion()
         Dim data As New Msg.ComposerUpdateService.LoadDeployment.ResponseData With {.MajorVersionForFeatureCheck = 529, .MinorVersionForFeatureCheck = 499}
         Assert.False(data.ShouldSerializeTypeDataChanges())

@@ -15,7 +15,7 @@ Namespace SystemData
         ''' This is serialized under the wire name given here, not under the field or property name.
         ''' Changing it breaks existing clients.
         ''' </summary>
-        <DataMember(Name:="KpiTypeId")> Private m_LanguageTypeId As Integer
+        <DataMember(Name:="LanguageTypeId")> Private m_LanguageTypeId As Integer
 #End Region
 
 #Region " Interface "
