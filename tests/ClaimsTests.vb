@@ -147,6 +147,13 @@ Public Class ClaimsTests
         Assert.Empty(copy.Levies)
     End Sub
 
+    ' A witness row is written under its plain contract name.
+    <Fact>
+    Public Sub WitnessRowIsWrittenUnderItsContractName()
+        Dim witness As New Witness.WitnessForLoad With {.ClaimWitnessNum = 2}
+        Assert.Contains("<ClaimWitnessForLoad ", witness.ToDataContractXML())
+    End Sub
+
     ' A reconciled check keeps its flag next to its reconciled date.
     <Fact>
     Public Sub CheckInfoKeepsReconciledFlag()

@@ -5,7 +5,7 @@ Namespace Objects.Claims.Witness
     ''' zero id, a False flag or a Nothing string is left out of the serialized data, and the
     ''' receiver reads it back as that same default.
     ''' </summary>
-    <Serializable(), System.Runtime.Serialization.DataContract(Name:="ClaimWitnessForLoad ", [Namespace]:="http://www.ralrolor.com/common/objects/1.0")> _
+    <Serializable(), System.Runtime.Serialization.DataContract(Name:="ClaimWitnessForLoad", [Namespace]:="http://www.ralrolor.com/common/objects/1.0")> _
     <Diamond.Common.Attributes.DataTableAttribute("connection_company", "ClaimWitness", "", New String() {"claimcontrol_id", "claimwitness_num"})> _
     <Diamond.Common.Attributes.EntityAttribute("ClaimWitnessNameLink", "ClaimWitnessAddressLink", "ClaimWitnessPhoneLink", "ClaimWitnessEmailLink", True, False, False, False, False)> _
     Public Class WitnessForLoad
