@@ -233,6 +233,14 @@ Public Class PolicyTests
         Assert.True(back.HasCoverage)
     End Sub
 
+    ' Rule: a line of business keeps its name as text on the wire.
+    <Fact>
+    Public Sub LineOfBusinessNameRoundTripsAsText()
+        Dim lob As New LoadLOBPerCompanyState With {.LobId = 3, .LobName = "Personal Auto"}
+        Dim back = InsObject.FromDataContract(Of LoadLOBPerCompanyState)(lob.ToDataContractXML())
+        Assert.Equal("Personal Auto", back.LobName)
+    End Sub
+
     ' Rule: one-letter directories are checked as drives, reported, and do not throw.
     <Fact>
     Public Sub SR2226OneLetterDirectoryIsReportedAsAnInvalidDrive()

@@ -25,7 +25,7 @@ Namespace Objects.Policy.Agency
 
         <DataField("lobname")>
         <DataMember(Name:="LobName", EmitDefaultValue:=False)>
-        Private m_LobName As Integer
+        Private m_LobName As String
 
         <DataField("claimcluetype_id")>
         <DataMember(Name:="ClaimClueTypeId", EmitDefaultValue:=False)>
@@ -60,12 +60,12 @@ Namespace Objects.Policy.Agency
             End Set
         End Property
 
-        Public Property LobName As Integer      'B: 07-19-2019
+        Public Property LobName As String      'B: 07-19-2019
             Get
                 Return m_LobName
             End Get
-            Set(ByVal value As Integer)
-                SetFieldValue(Of Integer)(m_LobName, value, "LobName", True)
+            Set(ByVal value As String)
+                SetFieldValue(Of String)(m_LobName, value, "LobName", True)
             End Set
         End Property
 
