@@ -165,6 +165,14 @@ Public Class ClaimsTests
         Assert.Equal(9, copy.TemplateControlLinks.Single().ReportId)
     End Sub
 
+    ' A restricted user keeps its display name on the wire.
+    <Fact>
+    Public Sub RestrictedUserKeepsItsNameOnTheWire()
+        Dim user As New PersonnelUserRestrict With {.UsersId = 7, .UserName = "jsmith"}
+        Dim copy = InsObject.FromDataContract(Of PersonnelUserRestrict)(user.ToDataContractXML())
+        Assert.Equal("jsmith", copy.UserName)
+    End Sub
+
     ' A loss notice third party gives the same policy keys through the policy-object interface.
     <Fact>
     Public Sub LossNoticeThirdPartyPolicyKeysThroughInterface()

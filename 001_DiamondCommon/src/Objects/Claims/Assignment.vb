@@ -919,7 +919,7 @@ Namespace Objects.Claims
         Private m_UsersId As Int32
 
         <DataMember(Name:="UserName", EmitDefaultValue:=False)>
-        Private m_UserName As Int32
+        Private m_UserName As String
 #End Region
 
 #Region " Public Properties "
@@ -960,11 +960,11 @@ Namespace Objects.Claims
             End Set
         End Property
 
-        Public Property UserName As Int32
+        Public Property UserName As String
             Get
                 Return m_UserName
             End Get
-            Set(value As Int32)
+            Set(value As String)
                 SetFieldValue2(m_UserName, value)
             End Set
         End Property
