@@ -51,6 +51,16 @@ Public Class PolicyTests
         Assert.Equal(16, back.StateId)
     End Sub
 
+    ' Rule: a notice keeps its agency name as text on the wire.
+    <Fact>
+    Public Sub ImportantNoticeKeepsItsAgencyName()
+        Dim notice As New ImportantNoticePrimary With {.AgencyCode = "0042", .AgencyName = "Main Street Agency"}
+        notice.SecondaryNotices.Add(New ImportantNoticeSecondary With {.AgencyName = "Main Street Agency"})
+        Dim back = InsObject.FromDataContract(Of ImportantNoticePrimary)(notice.ToDataContractXML())
+        Assert.Equal("Main Street Agency", back.AgencyName)
+        Assert.Equal("Main Street Agency", back.SecondaryNotices.Single().AgencyName)
+    End Sub
+
     ' Rule: every policy data contract (each member named once) writes and reads back.
     <Fact>
     Public Sub EveryPolicyContractRoundTrips()

@@ -32,7 +32,7 @@ Public Class ImportantNoticePrimary
     <DataMember(Name:="SysDate", EmitDefaultValue:=False)> Private m_SysDate As InsDateTime
     <DataMember(Name:="PolicyNumber", EmitDefaultValue:=False)> Private m_PolicyNumber As String
     <DataMember(Name:="AgencyCode", EmitDefaultValue:=False)> Private m_AgencyCode As String
-    <DataMember(Name:="AgencyName", EmitDefaultValue:=False)> Private m_AgencyName As Integer
+    <DataMember(Name:="AgencyName", EmitDefaultValue:=False)> Private m_AgencyName As String
     <DataMember(Name:="TransTypeId", EmitDefaultValue:=False)> Private m_TransTypeId As Integer
     <DataMember(Name:="CompanyStateLobId", EmitDefaultValue:=False)> Private m_CompanyStateLobId As Integer
     <DataMember(Name:="InsuredName", EmitDefaultValue:=False)> Private m_InsuredName As Name
@@ -102,12 +102,12 @@ Public Class ImportantNoticePrimary
         End Set
     End Property
 
-    Public Property AgencyName As Integer
+    Public Property AgencyName As String
         Get
             Return m_AgencyName
         End Get
-        Set(value As Integer)
-            SetFieldValue(Of Integer)(m_AgencyName, value, NameOf(AgencyName), True)
+        Set(value As String)
+            SetFieldValue(Of String)(m_AgencyName, value, NameOf(AgencyName), True)
         End Set
     End Property
 
@@ -191,6 +191,7 @@ Public Class ImportantNoticePrimary
         If String.IsNullOrWhiteSpace(m_Caption) Then m_Caption = Nothing
         If String.IsNullOrWhiteSpace(m_PolicyNumber) Then m_PolicyNumber = Nothing
         If String.IsNullOrWhiteSpace(m_AgencyCode) Then m_AgencyCode = Nothing
+        If String.IsNullOrWhiteSpace(m_AgencyName) Then m_AgencyName = Nothing
         If String.IsNullOrWhiteSpace(m_CommercialName1) Then m_CommercialName1 = Nothing
         If m_SysDate.IsEmpty() Then m_SysDate.SetToNothing()
     End Sub
@@ -203,6 +204,7 @@ Public Class ImportantNoticePrimary
         If m_Caption Is Nothing Then m_Caption = String.Empty
         If m_PolicyNumber Is Nothing Then m_PolicyNumber = String.Empty
         If m_AgencyCode Is Nothing Then m_AgencyCode = String.Empty
+        If m_AgencyName Is Nothing Then m_AgencyName = String.Empty
         If m_CommercialName1 Is Nothing Then m_CommercialName1 = String.Empty
         If m_SysDate.IsNothing() Then m_SysDate.SetToEmpty()
     End Sub
@@ -215,6 +217,7 @@ Public Class ImportantNoticePrimary
         If m_Caption Is Nothing Then m_Caption = String.Empty
         If m_PolicyNumber Is Nothing Then m_PolicyNumber = String.Empty
         If m_AgencyCode Is Nothing Then m_AgencyCode = String.Empty
+        If m_AgencyName Is Nothing Then m_AgencyName = String.Empty
         If m_CommercialName1 Is Nothing Then m_CommercialName1 = String.Empty
         If m_SysDate.IsNothing() Then m_SysDate.SetToEmpty()
     End Sub

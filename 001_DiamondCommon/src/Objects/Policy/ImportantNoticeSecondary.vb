@@ -232,13 +232,13 @@ Public Class ImportantNoticeSecondary
         End Set
     End Property
 
-    <DataMember(Name:="AgencyName", EmitDefaultValue:=False)> Private m_AgencyName As Integer
-    Public Property AgencyName As Integer
+    <DataMember(Name:="AgencyName", EmitDefaultValue:=False)> Private m_AgencyName As String
+    Public Property AgencyName As String
         Get
             Return m_AgencyName
         End Get
-        Set(value As Integer)
-            SetFieldValue(Of Integer)(m_AgencyName, value, NameOf(AgencyName), True)
+        Set(value As String)
+            SetFieldValue(Of String)(m_AgencyName, value, NameOf(AgencyName), True)
         End Set
     End Property
 
@@ -404,6 +404,7 @@ Public Class ImportantNoticeSecondary
         If String.IsNullOrWhiteSpace(m_CreditReportRefNumber) Then m_CreditReportRefNumber = Nothing
         If String.IsNullOrWhiteSpace(m_PolicyNumber) Then m_PolicyNumber = Nothing
         If String.IsNullOrWhiteSpace(m_AgencyCode) Then m_AgencyCode = Nothing
+        If String.IsNullOrWhiteSpace(m_AgencyName) Then m_AgencyName = Nothing
         If String.IsNullOrWhiteSpace(m_CommercialName1) Then m_CommercialName1 = Nothing
         If String.IsNullOrWhiteSpace(m_RemovalOfCreditsRxplanation) Then m_RemovalOfCreditsRxplanation = Nothing
         If String.IsNullOrWhiteSpace(m_IncreaseDeductibleRxplanation) Then m_IncreaseDeductibleRxplanation = Nothing
@@ -431,6 +432,7 @@ Public Class ImportantNoticeSecondary
         If m_CreditReportRefNumber Is Nothing Then m_CreditReportRefNumber = String.Empty
         If m_PolicyNumber Is Nothing Then m_PolicyNumber = String.Empty
         If m_AgencyCode Is Nothing Then m_AgencyCode = String.Empty
+        If m_AgencyName Is Nothing Then m_AgencyName = String.Empty
         If m_CommercialName1 Is Nothing Then m_CommercialName1 = String.Empty
         If m_RemovalOfCreditsRxplanation Is Nothing Then m_RemovalOfCreditsRxplanation = String.Empty
         If m_IncreaseDeductibleRxplanation Is Nothing Then m_IncreaseDeductibleRxplanation = String.Empty
@@ -455,6 +457,7 @@ Public Class ImportantNoticeSecondary
         If m_CreditReportRefNumber Is Nothing Then m_CreditReportRefNumber = String.Empty
         If m_PolicyNumber Is Nothing Then m_PolicyNumber = String.Empty
         If m_AgencyCode Is Nothing Then m_AgencyCode = String.Empty
+        If m_AgencyName Is Nothing Then m_AgencyName = String.Empty
         If m_CommercialName1 Is Nothing Then m_CommercialName1 = String.Empty
         If m_RemovalOfCreditsRxplanation Is Nothing Then m_RemovalOfCreditsRxplanation = String.Empty
         If m_IncreaseDeductibleRxplanation Is Nothing Then m_IncreaseDeductibleRxplanation = String.Empty
