@@ -87,6 +87,13 @@ Public Class DomainTests
         Assert.True(Administration.SecurityGroupIPAddressRestriction.IsAddressEmpty("not an address"))
     End Sub
 
+    ' An execution log is read and saved through the same connection as its detail rows.
+    <Fact>
+    Public Sub ExecutionLogUsesTheConnectionOfItsDetailRows()
+        Dim connection = Function(t As Type) DirectCast(Attribute.GetCustomAttribute(t, GetType(Diamond.Common.Attributes.DataTableAttribute)), Diamond.Common.Attributes.DataTableAttribute).ConnectionName
+        Assert.Equal(connection(GetType(EndOfPeriod.ExecutionLogDetail)), connection(GetType(EndOfPeriod.ExecutionLog)))
+    End Sub
+
     Private Shared Function TaskDueOn10thEscalatedOn15th() As Workflow.Workflow
         Dim task As New Workflow.Workflow()
         task.DueDate = CType(#3/10/2025#, InsDateTime)

@@ -8,7 +8,7 @@ Namespace Objects.EndOfPeriod
     ''' </summary>
     <Serializable()>
     <System.Runtime.Serialization.DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0/EndOfPeriod")>
-    <Diamond.Common.Attributes.DataTable("connectioncompany", "EOPExecutionLog", "eopexecutionlog_id", "eopexecutionlog_id")>
+    <Diamond.Common.Attributes.DataTable("connection_company", "EOPExecutionLog", "eopexecutionlog_id", "eopexecutionlog_id")>
     Public Class ExecutionLog
         Inherits Global.Diamond.Common.Objects.InsTableObject
 

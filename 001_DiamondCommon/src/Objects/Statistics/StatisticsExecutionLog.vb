@@ -10,7 +10,7 @@ Namespace Objects.Statistics
 
     <Serializable(), _
      DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0"), _
-     DataTable("connectioncompany", "StatisticsExecutionLog", "statisticsexecutionlog_id", New String() {"statisticsexecutionlog_id"}), _
+     DataTable("connection_company", "StatisticsExecutionLog", "statisticsexecutionlog_id", New String() {"statisticsexecutionlog_id"}), _
      KnownType(GetType(StatisticsExecutionLogCompanyStateLobLink))>
     Partial Public Class StatisticsExecutionLog
         Inherits InsTableObject
@@ -314,7 +314,7 @@ Namespace Objects.Statistics
     ''' </summary>
     <Serializable(), _
      DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0"), _
-     DataTable("connectioncompany", "StatisticsExecutionLogCompanyStateLobLink", "", New String() {"statisticsexecutionlog_id", "companystatelob_id"})>
+     DataTable("connection_company", "StatisticsExecutionLogCompanyStateLobLink", "", New String() {"statisticsexecutionlog_id", "companystatelob_id"})>
     Public Class StatisticsExecutionLogCompanyStateLobLink
         Inherits InsObject
 
@@ -380,7 +380,7 @@ Namespace Objects.Statistics
     ''' </summary>
     <Serializable(), _
      DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0"), _
-     DataTable("connectioncompany", "StatisticsExecutionLogErrorLogLink", "", New String() {"statisticsexecutionlog_id", "errorlog_id"})>
+     DataTable("connection_company", "StatisticsExecutionLogErrorLogLink", "", New String() {"statisticsexecutionlog_id", "errorlog_id"})>
     Public Class StatisticsExecutionLogErrorLogLink
         Inherits InsObject
 
