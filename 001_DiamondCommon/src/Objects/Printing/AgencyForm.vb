@@ -74,7 +74,7 @@ Namespace Objects.Printing
         Return m_AgencyID
       End Get
       Set(value As Int32)
-        SetFieldValue(Of Int32)(m_AgencyID, value, "AgencyForm", propertySetsIsChanged:=True)
+        SetFieldValue(Of Int32)(m_AgencyID, value, "AgencyID", propertySetsIsChanged:=True)
       End Set
     End Property
 
