@@ -218,6 +218,17 @@ Public Class PolicyTests
         Assert.True(document.IsChanged)
     End Sub
 
+    ' Rule: reading the youthful operator count leaves the entries already held as they are.
+    <Fact>
+    Public Sub ReadingYouthfulOperatorKeepsTheEntries()
+        Dim info As New PolicyInfo With {.YouthfulOperators = New InsCollection(Of YouthfulOperator)}
+        info.YouthfulOperators.Add(New YouthfulOperator With {.YouthfulOperatorCount = 2})
+        info.YouthfulOperators.Add(New YouthfulOperator With {.YouthfulOperatorTypeId = 2, .YouthfulOperatorCount = 1})
+
+        Assert.Equal(2, info.YouthfulOperator)
+        Assert.Equal(2, info.YouthfulOperators.Count)
+    End Sub
+
     ' Rule: a building's address, limit and coverage flag travel under their member names.
     <Fact>
     Public Sub LocationBuildingRoundTripsThroughDataContract()

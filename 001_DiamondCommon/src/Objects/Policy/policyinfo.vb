@@ -808,12 +808,9 @@ Namespace Objects.Policy
                     Me.YouthfulOperators = New InsCollection(Of YouthfulOperator)
                 End If
 
-                ' Any count other than exactly one appends a new entry with type id 1 and count 0.
-                ' On an empty collection that entry becomes item 0, and the property reads 0. When
-                ' two or more entries already exist, the new one goes to the end and item 0 is
-                ' still the one read. So a single read can change the collection and what is saved
-                ' with it.
-                If Me.YouthfulOperators.Count <> 1 Then
+                ' An empty collection gets one entry with type id 1 and count 0, which becomes item 0,
+                ' and the property reads 0. A collection that already holds entries is left as it is.
+                If Me.YouthfulOperators.Count = 0 Then
                     Dim newYouthfulOperator As New YouthfulOperator
                     newYouthfulOperator.YouthfulOperatorTypeId = 1
                     newYouthfulOperator.YouthfulOperatorCount = 0
