@@ -229,6 +229,14 @@ Public Class PolicyTests
         Assert.Equal(2, info.YouthfulOperators.Count)
     End Sub
 
+    ' Rule: the youthful operator count can be set on a policy whose list of entries is empty.
+    <Fact>
+    Public Sub YouthfulOperatorCanBeSetOnAnEmptyList()
+        Dim info As New PolicyInfo With {.YouthfulOperators = New InsCollection(Of YouthfulOperator)}
+        info.YouthfulOperator = 3
+        Assert.Equal(3, info.YouthfulOperator)
+    End Sub
+
     ' Rule: a building's address, limit and coverage flag travel under their member names.
     <Fact>
     Public Sub LocationBuildingRoundTripsThroughDataContract()

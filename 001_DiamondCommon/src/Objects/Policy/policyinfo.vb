@@ -826,14 +826,13 @@ Namespace Objects.Policy
             Set(ByVal value As Integer)
                 ' This setter writes straight into the first entry instead of calling
                 ' SetFieldValue. Whatever SetFieldValue does for the other properties does not
-                ' happen here, and m_YouthfulOperator stays stale until the getter next runs. When
-                ' the collection exists, it must already hold an entry at index 0.
-                If Me.YouthfulOperators IsNot Nothing Then
+                ' happen here, and m_YouthfulOperator stays stale until the getter next runs.
+                If Me.YouthfulOperators IsNot Nothing AndAlso Me.YouthfulOperators.Count > 0 Then
                     Me.YouthfulOperators.Item(0).YouthfulOperatorCount = value
                 Else
-                    ' This first entry is built by hand with the same type id 1 as the getter's
-                    ' default. A later read then finds exactly one entry and returns the value set
-                    ' here.
+                    ' A missing or empty collection is replaced by one whose first entry is built
+                    ' by hand with the same type id 1 as the getter's default. A later read then
+                    ' finds exactly one entry and returns the value set here.
                     Me.YouthfulOperators = New InsCollection(Of YouthfulOperator)
                     Dim newYouthfulOperator As New YouthfulOperator
                     newYouthfulOperator.YouthfulOperatorTypeId = 1
