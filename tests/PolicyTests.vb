@@ -38,6 +38,14 @@ Public Class PolicyTests
         Assert.Equal(New Integer() {7, 9}, aircraft.GetCoverageCodeIds())
     End Sub
 
+    ' A pilot's loss histories link through the pilot's own table, keyed by its own unit number.
+    <Fact>
+    Public Sub PilotLossHistoriesLinkByPilotNumber()
+        Dim link = CType(Attribute.GetCustomAttribute(GetType(Pilot).GetProperty("LossHistories"), GetType(Attributes.LinkTableAttribute)), Attributes.LinkTableAttribute)
+        Assert.Equal("PilotLossHistoryLink", link.TableName)
+        Assert.Contains(New Pilot().ParentUnitNumFieldName(), link.PrimaryKey)
+    End Sub
+
     ' Blank text goes over the wire as nothing and reads back as "".
     <Fact>
     Public Sub FilingInfoRoundTripsThroughDataContract()

@@ -487,7 +487,7 @@ Namespace Objects.Policy
         ''' <value></value>
         ''' <returns></returns>
         ''' <remarks></remarks>
-        <LinkTable("DriverLossHistoryLink", New String() {"policy_id", "policyimage_num", "losshistory_num", "driver_num"},
+        <LinkTable("PilotLossHistoryLink", New String() {"policy_id", "policyimage_num", "losshistory_num", "pilot_num"},
                    New String() {"detailstatuscode_id", "added_date", "pcadded_date", "last_modified_date", "packagepart_num"})>
         Public Overloads Property LossHistories() As InsCollection(Of LossHistory)
             Get
