@@ -188,6 +188,16 @@ Public Class CoreTests
         Assert.Equal({"a", "b", "c"}, phones.Select(Function(p) p.Number).ToArray())
     End Sub
 
+    ' A plural collection name loses its plural ending and nothing else.
+    <Fact>
+    Public Sub RemovePluralKeepsTheStartOfTheName()
+        Dim removePlural = GetType(InsCollection(Of Phone)).GetMethod("RemovePlural", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        Dim phones As New InsCollection(Of Phone)
+        Assert.Equal("Policy", CStr(removePlural.Invoke(phones, {"Policies"})))
+        Assert.Equal("Box", CStr(removePlural.Invoke(phones, {"Boxes"})))
+        Assert.Equal("Driver", CStr(removePlural.Invoke(phones, {"Drivers"})))
+    End Sub
+
     ' RollBack restores the snapshot, Commit keeps the change.
     <Fact>
     Public Sub TransactionRollBackAndCommit()

@@ -221,15 +221,15 @@ Namespace Objects
                 Throw New Exception("Base collection name is an empty string!")
             ElseIf (nLength > 3) Then
                 If (sBase.Substring(nLength - 3) = "ies") Then
-                    Return sBase.Substring(1, nLength - 3) & "y"
+                    Return sBase.Substring(0, nLength - 3) & "y"
                 End If
             End If
             If (nLength > 2) Then
                 If (sBase.Substring(nLength - 2) = "es") Then
-                    Return sBase.Substring(1, nLength - 2)
+                    Return sBase.Substring(0, nLength - 2)
                 End If
             End If
-            Return sBase.Substring(1, nLength - 1)
+            Return sBase.Substring(0, nLength - 1)
         End Function
 
 
