@@ -38,6 +38,14 @@ Public Class PolicyTests
         Assert.Equal(New Integer() {7, 9}, aircraft.GetCoverageCodeIds())
     End Sub
 
+    ' A pilot's loss histories link through the pilot's own table, keyed by its own unit number.
+    <Fact>
+    Public Sub PilotLossHistoriesLinkByPilotNumber()
+        Dim link = CType(Attribute.GetCustomAttribute(GetType(Pilot).GetProperty("LossHistories"), GetType(Attributes.LinkTableAttribute)), Attributes.LinkTableAttribute)
+        Assert.Equal("PilotLossHistoryLink", link.TableName)
+        Assert.Contains(New Pilot().ParentUnitNumFieldName(), link.PrimaryKey)
+    End Sub
+
     ' Blank text goes over the wire as nothing and reads back as "".
     <Fact>
     Public Sub FilingInfoRoundTripsThroughDataContract()
@@ -226,6 +234,25 @@ Public Class PolicyTests
         Dim document As New PolicyDocument With {.DocumentReceived = True}
         Assert.True(document.DocumentReceived)
         Assert.True(document.IsChanged)
+    End Sub
+
+    ' Rule: reading the youthful operator count leaves the entries already held as they are.
+    <Fact>
+    Public Sub ReadingYouthfulOperatorKeepsTheEntries()
+        Dim info As New PolicyInfo With {.YouthfulOperators = New InsCollection(Of YouthfulOperator)}
+        info.YouthfulOperators.Add(New YouthfulOperator With {.YouthfulOperatorCount = 2})
+        info.YouthfulOperators.Add(New YouthfulOperator With {.YouthfulOperatorTypeId = 2, .YouthfulOperatorCount = 1})
+
+        Assert.Equal(2, info.YouthfulOperator)
+        Assert.Equal(2, info.YouthfulOperators.Count)
+    End Sub
+
+    ' Rule: the youthful operator count can be set on a policy whose list of entries is empty.
+    <Fact>
+    Public Sub YouthfulOperatorCanBeSetOnAnEmptyList()
+        Dim info As New PolicyInfo With {.YouthfulOperators = New InsCollection(Of YouthfulOperator)}
+        info.YouthfulOperator = 3
+        Assert.Equal(3, info.YouthfulOperator)
     End Sub
 
     ' Rule: a building's address, limit and coverage flag travel under their member names.

@@ -808,12 +808,9 @@ Namespace Objects.Policy
                     Me.YouthfulOperators = New InsCollection(Of YouthfulOperator)
                 End If
 
-                ' Any count other than exactly one appends a new entry with type id 1 and count 0.
-                ' On an empty collection that entry becomes item 0, and the property reads 0. When
-                ' two or more entries already exist, the new one goes to the end and item 0 is
-                ' still the one read. So a single read can change the collection and what is saved
-                ' with it.
-                If Me.YouthfulOperators.Count <> 1 Then
+                ' An empty collection gets one entry with type id 1 and count 0, which becomes item 0,
+                ' and the property reads 0. A collection that already holds entries is left as it is.
+                If Me.YouthfulOperators.Count = 0 Then
                     Dim newYouthfulOperator As New YouthfulOperator
                     newYouthfulOperator.YouthfulOperatorTypeId = 1
                     newYouthfulOperator.YouthfulOperatorCount = 0
@@ -829,14 +826,13 @@ Namespace Objects.Policy
             Set(ByVal value As Integer)
                 ' This setter writes straight into the first entry instead of calling
                 ' SetFieldValue. Whatever SetFieldValue does for the other properties does not
-                ' happen here, and m_YouthfulOperator stays stale until the getter next runs. When
-                ' the collection exists, it must already hold an entry at index 0.
-                If Me.YouthfulOperators IsNot Nothing Then
+                ' happen here, and m_YouthfulOperator stays stale until the getter next runs.
+                If Me.YouthfulOperators IsNot Nothing AndAlso Me.YouthfulOperators.Count > 0 Then
                     Me.YouthfulOperators.Item(0).YouthfulOperatorCount = value
                 Else
-                    ' This first entry is built by hand with the same type id 1 as the getter's
-                    ' default. A later read then finds exactly one entry and returns the value set
-                    ' here.
+                    ' A missing or empty collection is replaced by one whose first entry is built
+                    ' by hand with the same type id 1 as the getter's default. A later read then
+                    ' finds exactly one entry and returns the value set here.
                     Me.YouthfulOperators = New InsCollection(Of YouthfulOperator)
                     Dim newYouthfulOperator As New YouthfulOperator
                     newYouthfulOperator.YouthfulOperatorTypeId = 1
