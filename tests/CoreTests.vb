@@ -317,6 +317,15 @@ Public Class CoreTests
         Assert.Equal(" ", backGroup.AppendSystemDateToFilenameDelimiter)
     End Sub
 
+    ' A new account number on the EFT account of a loaded billing account link is found when saving.
+    <Fact>
+    Public Sub EftBillingAccountLink_ChangedAccountIsSaved()
+        Dim link As New Objects.EFT.EftAccountBillingAccountLink
+        link.ResetIsChangedAfterLoadRecursive()
+        link.EftAccount.AccountNumber = "123456789"
+        Assert.True(link.ShouldSaveRecursive())
+    End Sub
+
 #Region "Contract enums and entity copies"
 
     <Fact>

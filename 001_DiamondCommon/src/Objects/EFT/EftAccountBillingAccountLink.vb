@@ -18,7 +18,7 @@ Namespace Objects.EFT
 		''' after binary deserialization.
 		''' </summary>
 		<NonSerialized()> _
-		Private m_Children As Children(Of EftAccountPolicy)
+		Private m_Children As Children(Of EftAccountBillingAccountLink)
 
 #End Region
 
@@ -74,7 +74,7 @@ Namespace Objects.EFT
 		Public Overrides ReadOnly Property Children As Children
 			Get
 				If Me.m_Children Is Nothing Then
-					Me.m_Children = New Children(Of EftAccountPolicy)(MyBase.Children)
+					Me.m_Children = New Children(Of EftAccountBillingAccountLink)(MyBase.Children)
 					Me.m_Children.Add(Of EftAccount)("EftAccount", Function(x) x.EftAccount, Sub(x, y) x.EftAccount = y)
 				End If
 				Return Me.m_Children
