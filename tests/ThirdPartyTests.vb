@@ -122,6 +122,16 @@ Public Class ThirdPartyTests
         Assert.Equal("HO3 ", line.Substring(320, 4))
     End Sub
 
+    ' A coverage changed on a loaded SP01 record is found when saving.
+    <Fact>
+    Public Sub CurrentCarrierSP01_ChangedCoverageIsSaved()
+        Dim record As New CurrentCarrierSP01()
+        record.CurrentCarrierCoverages.Add(New CurrentCarrierCoverage With {.CoverageType = "BI"})
+        record.ResetIsChangedAfterLoadRecursive()
+        record.CurrentCarrierCoverages(0).IndividualLimit = "100000"
+        Assert.True(record.ShouldSaveRecursive())
+    End Sub
+
     ' A Corvel export keeps its segment records through the data contract.
     <Fact>
     Public Sub CorvelExport_SegmentRecordsSurviveDataContractRoundTrip()
