@@ -302,6 +302,16 @@ Public Class ThirdPartyTests
         Assert.Equal("", MessagesTests.RoundTrip(New RCPOSScore With {.RiskGroupMessage = Nothing}).RiskGroupMessage)
     End Sub
 
+    ' A score reason changed on a loaded RCPOS driver is found when saving.
+    <Fact>
+    Public Sub RcposImportedDriver_ChangedScoreReasonIsSaved()
+        Dim driver As New RCPOSImportedDriver()
+        driver.RCPOSScoreReason.Add(New RCPOSScoreReason With {.Code = "A1"})
+        driver.ResetIsChangedAfterLoadRecursive()
+        driver.RCPOSScoreReason(0).Code = "B2"
+        Assert.True(driver.ShouldSaveRecursive())
+    End Sub
+
     ' An insured and an ordering company built from an entity carry its address's state.
     <Fact>
     Public Sub MetroInsured_FromEntityCarriesTheState()
