@@ -91,6 +91,16 @@ Public Class WebTests
         Assert.False(config.AgencyViewTopConfig.ShowTabs)
     End Sub
 
+    ' An agency view setting changed between two versions is among the returned changes.
+    <Fact>
+    Public Sub CompareReportsAgencyViewConfigChanges()
+        Dim older As New WebVersion With {.WebVersionId = 4}
+        Dim newer As New WebVersion With {.WebVersionId = 4}
+        newer.AgencyViewConfig.ShowCancelQuoteButton = Not older.AgencyViewConfig.ShowCancelQuoteButton
+        Dim changes = newer.Compare(older, Function(id) "", Function(id) "", Function(id) "", "")
+        Assert.Contains(changes, Function(c) c.PropertyChanged = "ShowCancelQuoteButton")
+    End Sub
+
     <Fact>
     Public Sub InternalAttributeIsLeftOutOfMarkup()
         Assert.Equal(String.Empty, New WebAttribute("ConfigName", "ClientInfo").ToHtml("div"))
