@@ -120,6 +120,13 @@ Public Class MessagesTests
     End Sub
 
     <Fact>
+    Public Sub SubroNotesStreamReaderRequestCarriesTheReadersText()
+        Dim request As New Msg.ClaimsService.ProcessSubroNotesStreamReader.Request()
+        request.RequestData.StreamReader = New StreamReader(New MemoryStream(Text.Encoding.UTF8.GetBytes("call the adjuster")))
+        Assert.Equal("call the adjuster", RoundTrip(request).RequestData.StreamReader.ReadToEnd())
+    End Sub
+
+    <Fact>
     Public Sub VerifyPolicyResponseWithoutNewClaimNumberSendsNone()
         Assert.Null(RoundTrip(New Msg.ClaimsService.VerifyPolicy.Response()).ResponseData.NewClaimNumber)
     End Sub

@@ -7,11 +7,14 @@ Namespace ClaimsService.ProcessSubroNotesStreamReader
 	Public Class RequestData
 		Inherits RequestDataBase
 
+		Private m_StreamReader As StreamReader = IO.StreamReader.Null
+
 		''' <summary>
-		''' Sent under the name "FileName". Renaming either side alone breaks the contract.
+		''' The reader cannot be serialized, so its text is sent in its place, under the name "FileName".
+		''' Renaming either side alone breaks the contract.
 		''' </summary>
 		<DataMember(Name:="FileName", EmitDefaultValue:=False)> _
-		Private m_StreamReader As StreamReader = IO.StreamReader.Null
+		Private m_StreamText As String
 
 		Public Property StreamReader() As StreamReader
 			Get
@@ -28,6 +31,7 @@ Namespace ClaimsService.ProcessSubroNotesStreamReader
 			If m_StreamReader Is Nothing Then
 				m_StreamReader = IO.StreamReader.Null
 			End If
+			m_StreamText = m_StreamReader.ReadToEnd()
 		End Sub
 
 		<OnSerialized()> _
@@ -38,11 +42,14 @@ Namespace ClaimsService.ProcessSubroNotesStreamReader
 		End Sub
 
 		''' <summary>
-		''' Deserialization skips the initializer above, so an absent member is replaced here with
-		''' StreamReader.Null.
+		''' Deserialization skips the initializer above: the text received is read through a new reader,
+		''' and an absent member is replaced here with StreamReader.Null.
 		''' </summary>
 		<OnDeserialized()> _
 		Friend Sub OnDeserializedMethod(ByVal context As StreamingContext)
+			If m_StreamText IsNot Nothing Then
+				m_StreamReader = New StreamReader(New MemoryStream(System.Text.Encoding.UTF8.GetBytes(m_StreamText)))
+			End If
 			If m_StreamReader Is Nothing Then
 				m_StreamReader = IO.StreamReader.Null
 			End If
