@@ -103,6 +103,13 @@ Public Class MessagesTests
     End Sub
 
     <Fact>
+    Public Sub SmallSaveResponseCarriesTheSavedPilots()
+        Dim response As New Msg.PolicyService.SmallSave.Response()
+        response.ResponseData.InsObjects = New InsCollection(Of Policy.Pilot) From {New Policy.Pilot()}
+        Assert.IsType(Of Policy.Pilot)(RoundTrip(response).ResponseData.InsObjects(0))
+    End Sub
+
+    <Fact>
     Public Sub AmountToReinstateResponseCarriesThePercentage()
         Dim response As New Msg.BillingService.AmountToReinstate.Response()
         response.ResponseData.PercentageRequiredForReinstate = 25D

@@ -46,6 +46,7 @@ Namespace PolicyService.SmallSave
     <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.Policy.OtherInsuredLocation)))> _
     <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.Policy.OtherStructures)))> _
     <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.Policy.PersonalLiability)))> _
+    <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.Policy.Pilot)))> _
     <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.Policy.PolicyInfo)))> _
     <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.Policy.PolicyLevel)))> _
     <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.Policy.PolicyModification)))> _
@@ -57,14 +58,21 @@ Namespace PolicyService.SmallSave
     <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.Policy.RvWatercraftTrailer)))> _
     <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.Policy.RvWatercraftEquipment)))> _
     <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.Policy.ScheduledRating)))> _
+    <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.Policy.ScheduledPersonalPropertyCoverage)))> _
     <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.Policy.SecondaryLiability)))> _
     <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.Policy.SectionCoverage)))> _
     <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.Policy.SpecificStructures)))> _
+    <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.Policy.UnscheduledPersonalPropertyCoverage)))> _
     <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.Policy.Vehicle)))> _
     <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.Policy.VehicleDriverExclusion)))> _
     <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.Policy.VehicleNonOwned)))> _
     <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.Policy.VehicleRatingData)))> _
+    <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.Policy.VehicleSymbol)))> _
     <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.Policy.Watercraft)))> _
+    <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.Policy.ThirdPartyDesignee)))> _
+    <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.Policy.StudentAwayAtSchool)))> _
+    <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.Policy.Trust)))> _
+    <KnownType(GetType(Objects.InsCollection(Of Diamond.Common.Objects.Policy.Condition)))> _
     Public Class ResponseData : Inherits ResponseDataBase
 
         ''' <summary>
