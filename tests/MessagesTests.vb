@@ -110,6 +110,13 @@ Public Class MessagesTests
     End Sub
 
     <Fact>
+    Public Sub SmallLoadResponseCarriesTheLoadedDrivers()
+        Dim response As New Msg.PolicyService.SmallLoad.Response()
+        response.ResponseData.InsObjects = New InsCollection(Of Policy.Driver) From {New Policy.Driver()}
+        Assert.IsType(Of Policy.Driver)(RoundTrip(response).ResponseData.InsObjects(0))
+    End Sub
+
+    <Fact>
     Public Sub AmountToReinstateResponseCarriesThePercentage()
         Dim response As New Msg.BillingService.AmountToReinstate.Response()
         response.ResponseData.PercentageRequiredForReinstate = 25D
