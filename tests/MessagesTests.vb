@@ -157,6 +157,13 @@ Public Class MessagesTests
     End Sub
 
     <Fact>
+    Public Sub EftRoutingNumberListHasItsOwnMessageElements()
+        Dim operations = ContractDescription.GetContract(GetType(IAdministrationService)).Operations
+        Dim wrappers = Function(name As String) operations.Find(name).Messages.Select(Function(m) m.Body.WrapperName)
+        Assert.Empty(wrappers("LoadEFTRoutingNumberList").Intersect(wrappers("LoadEFTRoutingNumber")))
+    End Sub
+
+    <Fact>
     Public Sub ContractsDescribeTheirOperations()
         For Each contract In GetType(ISupportService).Assembly.GetTypes().Where(Function(t) t.IsInterface AndAlso t.IsDefined(GetType(ServiceContractAttribute), False))
             Dim description = ContractDescription.GetContract(contract)

@@ -28,13 +28,13 @@ Namespace AdministrationService.LoadEFTRoutingNumberList
 
     End Class
 
-    <MessageContract(WrapperName:="LoadEFTRoutingNumber.Request")>
+    <MessageContract(WrapperName:="LoadEFTRoutingNumberList.Request")>
     Public Class Request
         Inherits RequestBase(Of RequestData)
 
     End Class
 
-    <MessageContract(WrapperName:="LoadEFTRoutingNumber.Response")>
+    <MessageContract(WrapperName:="LoadEFTRoutingNumberList.Response")>
     Public Class Response
         Inherits ResponseBase(Of ResponseData)
 
