@@ -164,6 +164,13 @@ Public Class MessagesTests
     End Sub
 
     <Fact>
+    Public Sub UpdateSelectedVehicleInfoHasItsOwnMessageElements()
+        Dim operations = ContractDescription.GetContract(GetType(IVinService)).Operations
+        Dim wrappers = Function(name As String) operations.Find(name).Messages.Select(Function(m) m.Body.WrapperName)
+        Assert.Empty(wrappers("UpdateSelectedVehicleInfoLookupInformation").Intersect(wrappers("VehicleInfoLookupResultsLoad")))
+    End Sub
+
+    <Fact>
     Public Sub ContractsDescribeTheirOperations()
         For Each contract In GetType(ISupportService).Assembly.GetTypes().Where(Function(t) t.IsInterface AndAlso t.IsDefined(GetType(ServiceContractAttribute), False))
             Dim description = ContractDescription.GetContract(contract)

@@ -10,14 +10,14 @@ Namespace VinService.UpdateSelectedVehicleInfoLookupInformation
     ''' Wrapper names are the element names on the wire and must match what clients expect. Renaming
     ''' one breaks existing callers even when the class name stays the same.
     ''' </summary>
-    <MessageContract(WrapperName:="VehicleInfoLookupResultsLoad.Request")>
+    <MessageContract(WrapperName:="UpdateSelectedVehicleInfoLookupInformation.Request")>
     Public Class Request
         Inherits RequestBase(Of RequestData)
 
     End Class
 
 
-    <MessageContract(WrapperName:="VehicleInfoLookupResultsLoad.Response")>
+    <MessageContract(WrapperName:="UpdateSelectedVehicleInfoLookupInformation.Response")>
     Public Class Response
         Inherits ResponseBase(Of ResponseData)
 
