@@ -109,6 +109,20 @@ Public Class MessagesTests
     End Sub
 
     <Fact>
+    Public Sub SmallSaveResponseCarriesTheSavedPilots()
+        Dim response As New Msg.PolicyService.SmallSave.Response()
+        response.ResponseData.InsObjects = New InsCollection(Of Policy.Pilot) From {New Policy.Pilot()}
+        Assert.IsType(Of Policy.Pilot)(RoundTrip(response).ResponseData.InsObjects(0))
+    End Sub
+
+    <Fact>
+    Public Sub SmallLoadResponseCarriesTheLoadedDrivers()
+        Dim response As New Msg.PolicyService.SmallLoad.Response()
+        response.ResponseData.InsObjects = New InsCollection(Of Policy.Driver) From {New Policy.Driver()}
+        Assert.IsType(Of Policy.Driver)(RoundTrip(response).ResponseData.InsObjects(0))
+    End Sub
+
+    <Fact>
     Public Sub AmountToReinstateResponseCarriesThePercentage()
         Dim response As New Msg.BillingService.AmountToReinstate.Response()
         response.ResponseData.PercentageRequiredForReinstate = 25D
@@ -126,6 +140,13 @@ Public Class MessagesTests
     End Sub
 
     <Fact>
+    Public Sub SubroNotesStreamReaderRequestCarriesTheReadersText()
+        Dim request As New Msg.ClaimsService.ProcessSubroNotesStreamReader.Request()
+        request.RequestData.StreamReader = New StreamReader(New MemoryStream(Text.Encoding.UTF8.GetBytes("call the adjuster")))
+        Assert.Equal("call the adjuster", RoundTrip(request).RequestData.StreamReader.ReadToEnd())
+    End Sub
+
+    <Fact>
     Public Sub VerifyPolicyResponseWithoutNewClaimNumberSendsNone()
         Assert.Null(RoundTrip(New Msg.ClaimsService.VerifyPolicy.Response()).ResponseData.NewClaimNumber)
     End Sub
@@ -139,6 +160,20 @@ Public Class MessagesTests
         Dim phone As New Msg.SecurityService.InitializePhoneConfiguration.Response()
         phone.ResponseData.Result = True
         Assert.True(RoundTrip(phone).ResponseData.Result)
+    End Sub
+
+    <Fact>
+    Public Sub EftRoutingNumberListHasItsOwnMessageElements()
+        Dim operations = ContractDescription.GetContract(GetType(IAdministrationService)).Operations
+        Dim wrappers = Function(name As String) operations.Find(name).Messages.Select(Function(m) m.Body.WrapperName)
+        Assert.Empty(wrappers("LoadEFTRoutingNumberList").Intersect(wrappers("LoadEFTRoutingNumber")))
+    End Sub
+
+    <Fact>
+    Public Sub UpdateSelectedVehicleInfoHasItsOwnMessageElements()
+        Dim operations = ContractDescription.GetContract(GetType(IVinService)).Operations
+        Dim wrappers = Function(name As String) operations.Find(name).Messages.Select(Function(m) m.Body.WrapperName)
+        Assert.Empty(wrappers("UpdateSelectedVehicleInfoLookupInformation").Intersect(wrappers("VehicleInfoLookupResultsLoad")))
     End Sub
 
     <Fact>
