@@ -4,7 +4,7 @@ Imports Diamond.Common.Enums.EndOfPeriod
 Namespace Objects.EndOfPeriod
 ''' <summary>
 ''' One detail row of an end-of-period execution log. It is keyed by the log id plus the detail
-''' number, and it uses connection_company, not the Diamond connection.
+''' number, and it uses connection_company, as the log itself does.
 ''' </summary>
 <Serializable()> _
 <DataContract([Namespace]:="http://www.ralrolor.com/common/objects/1.0/EndOfPeriod")> _
