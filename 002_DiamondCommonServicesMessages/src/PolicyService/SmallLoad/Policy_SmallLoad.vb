@@ -180,70 +180,17 @@ Namespace PolicyService.SmallLoad
     ''' serializer can resolve.
     ''' </summary>
     <DataContract()>
-    <KnownType(GetType(InsObject))>
-    <KnownType(GetType(InsCollection(Of InsObject)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.InsAcreage)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.AdditionalDwelling)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.Aircraft)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.Airport)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.Applicant)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.AutoSymbolDescription)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.BarnBuilding)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.BlanketRating)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.BuildingAdditions)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.BusinessOwnersInformationOtherThanContractors)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.ClassCode)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.CommissionContribution)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.Driver)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.FarmLiability)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.FarmStructure)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.FarmStructuresOtherStructure)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.FarmersPersonalLiability)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.HomeBasedBusiness)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.HouseholdMember)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.IncreasedPersonalProperty)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.InlandMarine)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.LiabilityDetail)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.Location)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.LocationWindstormCoverage)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.MiscellaneousLiability)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.Motorcycle)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.[Operator])))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.OptionalCoverage)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.OptionalLiability)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.OptionalProperty)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.OtherInsuredLocation)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.OtherStructures)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.PersonalLiability)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.Pilot)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.PolicyInfo)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.PolicyLevel)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.PolicyModification)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.ProfessionalLiability)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.RecreationalVehicle)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.ResidentialBusiness)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.RvWatercraft)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.RvWatercraftMotor)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.RvWatercraftTrailer)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.RvWatercraftEquipment)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.ScheduledRating)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.ScheduledPersonalPropertyCoverage)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.SecondaryLiability)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.SectionCoverage)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.SpecificStructures)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.UnscheduledPersonalPropertyCoverage)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.Vehicle)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.VehicleDriverExclusion)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.VehicleNonOwned)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.VehicleRatingData)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.VehicleSymbol)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.Watercraft)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.ThirdPartyDesignee)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.StudentAwayAtSchool)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.Trust)))>
-    <KnownType(GetType(InsCollection(Of PolicyObjects.Condition)))>
+    <KnownType("RequestKnownTypes")>
     Public Class ResponseData
         Inherits ResponseDataBase
+
+        ''' <summary>
+        ''' A load answers with the collections that its request may name, so the response knows the
+        ''' request's known types, and InsObject.
+        ''' </summary>
+        Private Shared Function RequestKnownTypes() As IEnumerable(Of Type)
+            Return GetType(RequestData).GetCustomAttributes(GetType(KnownTypeAttribute), False).Cast(Of KnownTypeAttribute)().Select(Function(known) known.Type).Concat({GetType(InsObject)})
+        End Function
 
         <DataMember(Name:="InsObjects", EmitDefaultValue:=False)>
         Private m_InsObjects As IInsCollection
