@@ -232,6 +232,19 @@ Public Class StaticDataTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub SystemSettings_ComposerFindsNoSettingId()
+        ProxyTests.SetAppSetting("ProductDescription", "Composer")
+        Try
+            Dim settings As New Diamond.Common.StaticDataManager.SupportObjects.SystemSettingsData.SystemSettings(New DataSet)
+
+            Assert.Equal(-1, settings.ParentSettingId("Policy", "MaxDays"))
+            Assert.Equal(-1, settings.SystemSettingId("Policy", "MaxDays"))
+        Finally
+            ProxyTests.SetAppSetting("ProductDescription", Nothing)
+        End Try
+    End Sub
+
 #End Region
 
 #Region " Lookups "

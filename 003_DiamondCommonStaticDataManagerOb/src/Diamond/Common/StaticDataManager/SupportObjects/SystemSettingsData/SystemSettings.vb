@@ -98,7 +98,8 @@ Namespace Global.Diamond.Common.StaticDataManager.SupportObjects.SystemSettingsD
             SetSetting(keyVal, Me.LoadLastPolicyOnDiamondLoad)
 
             ' For Composer the table is never loaded and _SettingsDictionary stays Nothing.
-            ' SystemSettingString returns the default before it searches.
+            ' SystemSettingString returns the default before it searches; DictionarySearch
+            ' reads the missing table as a miss, so ParentSettingId and SystemSettingId give -1.
             If ConfigurationManager.AppSettings.Get("ProductDescription") <> "Composer" Then
                 Me.LoadData(sourceData)
             End If
@@ -255,8 +256,8 @@ Namespace Global.Diamond.Common.StaticDataManager.SupportObjects.SystemSettingsD
         Private Function DictionarySearch(ByVal parentPath As String, ByVal valueName As String) As Diamond.Common.Objects.SystemTables.SystemSettings
             Dim searchResult As Diamond.Common.Objects.SystemTables.SystemSettings = Nothing
 
-            ' A miss is only traced and returns Nothing; callers decide the default.
-            If Not Me._SettingsDictionary.TryGetValue(Me.CreateKey(parentPath, valueName), searchResult) Then
+            ' A miss, or no table loaded, is only traced and returns Nothing; callers decide the default.
+            If Me._SettingsDictionary Is Nothing OrElse Not Me._SettingsDictionary.TryGetValue(Me.CreateKey(parentPath, valueName), searchResult) Then
                 Diamond.Common.Diagnostics.DebugUtils.Trace( _
                     String.Format("Unable to find system setting [{0}\{1}]", parentPath, valueName))
             End If
