@@ -302,6 +302,18 @@ Public Class CoreTests
         Assert.Equal(back.ErrorCategoryDescription, log.ErrorCategoryDescription)
     End Sub
 
+    ' A rules engine log whose descriptions were never read derives them from its numbers
+    ' after a round trip, on the receiver and on the sender alike.
+    <Fact>
+    Public Sub RulesEngineLogDescriptionsDerivedAfterSerialization()
+        Dim log As New RulesEngineLog With {.ErrorCategory = Enums.ErrorLog.ErrorCategory.Rating, .ErrorSeverity = Enums.ErrorLog.ErrorSeverity.High}
+        Dim back = InsObject.FromDataContract(Of RulesEngineLog)(log.ToDataContractXML())
+        Assert.Equal("Rating (3)", back.ErrorCategoryDescription)
+        Assert.Equal("High (3)", back.ErrorSeverityDescription)
+        Assert.Equal("Rating (3)", log.ErrorCategoryDescription)
+        Assert.Equal("High (3)", log.ErrorSeverityDescription)
+    End Sub
+
     ' DisplayNumber's own text sets the number back without a trailing space.
     <Fact>
     Public Sub PhoneDisplayNumberRoundTrips()

@@ -177,13 +177,13 @@ Namespace Objects
         End Property
 
         ''' <summary>
-        ''' The value is computed only while the backing field is Nothing. Any other value,
-        ''' including String.Empty, is returned unchanged, so it reflects ErrorCategory as of the
-        ''' first read.
+        ''' The value is computed while the backing field is Nothing or String.Empty, which the
+        ''' serialization hooks leave in a description never read. Any other value is returned
+        ''' unchanged, so it reflects ErrorCategory as of the first read.
         ''' </summary>
         Public ReadOnly Property ErrorCategoryDescription() As String
             Get
-                If m_ErrorCategoryDescription Is Nothing Then
+                If String.IsNullOrEmpty(m_ErrorCategoryDescription) Then
                     m_ErrorCategoryDescription = GetEnumName(GetType(Enums.ErrorLog.ErrorCategory), ErrorCategory)
                 End If
                 Return m_ErrorCategoryDescription
@@ -204,7 +204,7 @@ Namespace Objects
         ''' </summary>
         Public ReadOnly Property ErrorSeverityDescription() As String
             Get
-                If m_ErrorSeverityDescription Is Nothing Then
+                If String.IsNullOrEmpty(m_ErrorSeverityDescription) Then
                     m_ErrorSeverityDescription = GetEnumName(GetType(Enums.ErrorLog.ErrorSeverity), ErrorSeverity)
                 End If
                 Return m_ErrorSeverityDescription
@@ -311,7 +311,8 @@ Namespace Objects
 
         ''' <summary>
         ''' Members omitted from the message arrive as Nothing. They are reset here so the
-        ''' properties return String.Empty instead.
+        ''' properties return String.Empty instead; the two description properties derive their
+        ''' text from ErrorCategory and ErrorSeverity when first read.
         ''' </summary>
         <OnDeserialized()> Friend Sub OnDeserializedMethod(context As StreamingContext)
             If m_PolicyNumber Is Nothing Then
