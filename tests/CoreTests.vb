@@ -302,7 +302,7 @@ Public Class CoreTests
         Assert.Equal(back.ErrorCategoryDescription, log.ErrorCategoryDescription)
     End Sub
 
-    ' A rules engine log whose descriptions were never read derives them from its numbers
+    ' A rules engine log (server or client) whose descriptions were never read derives them from its numbers
     ' after a round trip, on the receiver and on the sender alike.
     <Fact>
     Public Sub RulesEngineLogDescriptionsDerivedAfterSerialization()
@@ -312,6 +312,8 @@ Public Class CoreTests
         Assert.Equal("High (3)", back.ErrorSeverityDescription)
         Assert.Equal("Rating (3)", log.ErrorCategoryDescription)
         Assert.Equal("High (3)", log.ErrorSeverityDescription)
+        Dim clientLog As New RulesEngineClientLog With {.ErrorCategory = Enums.ErrorLog.ErrorCategory.Rating}
+        Assert.Equal("Rating (3)", InsObject.FromDataContract(Of RulesEngineClientLog)(clientLog.ToDataContractXML()).ErrorCategoryDescription)
     End Sub
 
     ' DisplayNumber's own text sets the number back without a trailing space.

@@ -152,13 +152,12 @@ Namespace Objects
 
       ''' <summary>
       ''' Built from ErrorCategory on first read and then cached, so a later change to ErrorCategory
-      ''' does not refresh it. The lookup runs only while the field is Nothing. The serialization
-      ''' callbacks turn Nothing into String.Empty, so after a serialize or deserialize without a
-      ''' description this returns String.Empty.
+      ''' does not refresh it. The lookup runs while the field is Nothing or String.Empty, which the
+      ''' serialization callbacks leave in a description never read.
       ''' </summary>
       Public ReadOnly Property ErrorCategoryDescription As String
          Get
-            If m_ErrorCategoryDescription Is Nothing Then
+            If String.IsNullOrEmpty(m_ErrorCategoryDescription) Then
                m_ErrorCategoryDescription = Me.GetEnumName(GetType(Enums.ErrorLog.ErrorCategory), Me.ErrorCategory)
             End If
             Return m_ErrorCategoryDescription
@@ -179,7 +178,7 @@ Namespace Objects
       ''' </summary>
       Public ReadOnly Property ErrorSeverityDescription As String
          Get
-            If m_ErrorSeverityDescription Is Nothing Then
+            If String.IsNullOrEmpty(m_ErrorSeverityDescription) Then
                m_ErrorSeverityDescription = Me.GetEnumName(GetType(Enums.ErrorLog.ErrorSeverity), Me.ErrorSeverity)
             End If
             Return m_ErrorSeverityDescription
