@@ -188,6 +188,17 @@ Public Class CoreTests
         Assert.Equal({"a", "b", "c"}, phones.Select(Function(p) p.Number).ToArray())
     End Sub
 
+    ' Copying a collection by its type copies each item once, as the item's own type.
+    <Fact>
+    Public Sub CollectionCopyObjectByTypeCopiesItems()
+        Dim phones As New InsCollection(Of Phone)
+        phones.Add(NewPhone("(317)555-0113"))
+        Dim copy = CType(phones.CopyObjectByType(GetType(InsCollection(Of Phone))), InsCollection(Of Phone))
+        Assert.Equal(1, copy.Count)
+        Assert.NotSame(phones(0), copy(0))
+        Assert.Equal("(317)555-0113", copy(0).Number)
+    End Sub
+
     ' A plural collection name loses its plural ending and nothing else.
     <Fact>
     Public Sub RemovePluralKeepsTheStartOfTheName()

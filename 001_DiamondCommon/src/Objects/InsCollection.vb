@@ -118,14 +118,14 @@ Namespace Objects
         ''' <remarks></remarks>
         Public Overridable Function CopyObjectByType(ByVal returnType As Type) As Object Implements IInsObject.MakeCopy
 
-            ' Nothing is returned if the base copy is not an InsCollection(Of T). Items are then
-            ' appended to whatever that copy already holds.
+            ' Nothing is returned if the base copy is not an InsCollection(Of T). The base copy
+            ' holds no items, so each item is added once.
             Dim returnObj As InsCollection(Of T) = TryCast(InsObjectBase.MakeCopy(Me, returnType), InsCollection(Of T))
             If returnObj IsNot Nothing Then
                 For Each o As IInsObject In Me
-                    ' Every item is copied to returnType, the same type requested for the
-                    ' collection.
-                    returnObj.Add(CType(o.MakeCopy(returnType), T))
+                    ' returnType is the collection's type, so each item is copied as its own
+                    ' runtime type, as MakeCopy() does.
+                    returnObj.Add(CType(o.MakeCopy(o.GetType()), T))
                 Next
             End If
             Return returnObj
