@@ -199,6 +199,25 @@ Public Class CoreTests
         Assert.Equal("(317)555-0113", copy(0).Number)
     End Sub
 
+    ' Removing a sort keeps what was added and drops what was removed meanwhile.
+    <Fact>
+    Public Sub CollectionRemoveSortKeepsChangesMadeWhileSorted()
+        Dim phones As New InsCollection(Of Phone)
+        phones.Add(NewPhone("b")) : phones.Add(NewPhone("c")) : phones.Add(NewPhone("a"))
+        Dim list As IBindingList = phones
+        Dim number = TypeDescriptor.GetProperties(GetType(Phone))("Number")
+        list.RemoveSort()
+        list.ApplySort(number, ListSortDirection.Ascending)
+        phones.Add(NewPhone("0"))
+        phones.Remove(phones(1))
+        list.RemoveSort()
+        Assert.Equal({"c", "a", "0"}, phones.Select(Function(p) p.Number).ToArray())
+        list.Insert(0, NewPhone("z"))
+        list.ApplySort(number, ListSortDirection.Ascending)
+        list.RemoveSort()
+        Assert.Equal({"z", "c", "a", "0"}, phones.Select(Function(p) p.Number).ToArray())
+    End Sub
+
     ' A plural collection name loses its plural ending and nothing else.
     <Fact>
     Public Sub RemovePluralKeepsTheStartOfTheName()

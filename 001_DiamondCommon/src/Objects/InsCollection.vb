@@ -778,8 +778,14 @@ Namespace Objects
 
         ' remove the current sort
         Protected Overrides Sub RemoveSortCore()
-            'this will be checked first by CanRemoveSort
-            ResetList(m_OriginalList)
+            ' An unsorted list has no order to restore and is left as it is. Items removed while
+            ' sorted are not brought back; items added while sorted follow the others.
+            If m_isSorted Then
+                Dim current As List(Of T) = Me.Items.ToList()
+                Dim restored As List(Of T) = m_OriginalList.Where(Function(o) current.Exists(Function(c) ReferenceEquals(c, o))).ToList()
+                restored.AddRange(current.Where(Function(c) Not m_OriginalList.Exists(Function(o) ReferenceEquals(o, c))))
+                ResetList(restored)
+            End If
             m_isSorted = False
             m_SortDirection = ListSortDirection.Ascending
             m_SortProperty = Nothing
@@ -787,9 +793,9 @@ Namespace Objects
 
         ' save the current list
         Private Sub SaveList()
-            ' The snapshot is only taken on the first sort. Later sorts and RemoveSortCore keep
-            ' restoring that same original order.
-            If (m_OriginalList Is Nothing) Then
+            ' The snapshot is taken when an unsorted list is sorted. Later sorts keep it, so
+            ' RemoveSortCore restores the order from before the first of them.
+            If (Not m_isSorted) Then
                 m_OriginalList = Me.Items.ToList()
             End If
         End Sub
