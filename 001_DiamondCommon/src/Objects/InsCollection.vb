@@ -118,14 +118,14 @@ Namespace Objects
         ''' <remarks></remarks>
         Public Overridable Function CopyObjectByType(ByVal returnType As Type) As Object Implements IInsObject.MakeCopy
 
-            ' Nothing is returned if the base copy is not an InsCollection(Of T). Items are then
-            ' appended to whatever that copy already holds.
+            ' Nothing is returned if the base copy is not an InsCollection(Of T). The base copy
+            ' holds no items, so each item is added once.
             Dim returnObj As InsCollection(Of T) = TryCast(InsObjectBase.MakeCopy(Me, returnType), InsCollection(Of T))
             If returnObj IsNot Nothing Then
                 For Each o As IInsObject In Me
-                    ' Every item is copied to returnType, the same type requested for the
-                    ' collection.
-                    returnObj.Add(CType(o.MakeCopy(returnType), T))
+                    ' returnType is the collection's type, so each item is copied as its own
+                    ' runtime type, as MakeCopy() does.
+                    returnObj.Add(CType(o.MakeCopy(o.GetType()), T))
                 Next
             End If
             Return returnObj
@@ -778,8 +778,14 @@ Namespace Objects
 
         ' remove the current sort
         Protected Overrides Sub RemoveSortCore()
-            'this will be checked first by CanRemoveSort
-            ResetList(m_OriginalList)
+            ' An unsorted list has no order to restore and is left as it is. Items removed while
+            ' sorted are not brought back; items added while sorted follow the others.
+            If m_isSorted Then
+                Dim current As List(Of T) = Me.Items.ToList()
+                Dim restored As List(Of T) = m_OriginalList.Where(Function(o) current.Exists(Function(c) ReferenceEquals(c, o))).ToList()
+                restored.AddRange(current.Where(Function(c) Not m_OriginalList.Exists(Function(o) ReferenceEquals(o, c))))
+                ResetList(restored)
+            End If
             m_isSorted = False
             m_SortDirection = ListSortDirection.Ascending
             m_SortProperty = Nothing
@@ -787,9 +793,9 @@ Namespace Objects
 
         ' save the current list
         Private Sub SaveList()
-            ' The snapshot is only taken on the first sort. Later sorts and RemoveSortCore keep
-            ' restoring that same original order.
-            If (m_OriginalList Is Nothing) Then
+            ' The snapshot is taken when an unsorted list is sorted. Later sorts keep it, so
+            ' RemoveSortCore restores the order from before the first of them.
+            If (Not m_isSorted) Then
                 m_OriginalList = Me.Items.ToList()
             End If
         End Sub
