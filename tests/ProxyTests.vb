@@ -267,6 +267,80 @@ Public Class ProxyTests
         Assert.Empty(CType(GetType(TransparentProxyFactory(Of ILoginService)).GetField("m_AsyncDelegateDictionary", flags).GetValue(factories("LoginService")), Collections.IDictionary))
     End Sub
 
+    <Fact>
+    Public Sub GenericProxy_CallbackEndsBeforeBeginReturns_GetsTheResponse()
+        ' The call runs on a pool thread; a trace listener holds the calling thread inside Begin, at
+        ' the factory's closing trace line, until the callback has called End.
+        Dim service = Proxy(Of ILoginService).Create()
+        Dim ended As New Threading.ManualResetEvent(False)
+        Dim outcome As Object = Nothing
+        Dim listener As New HoldingListener With {.Held = Threading.Thread.CurrentThread, .Release = ended}
+        Dim globalLock = Trace.UseGlobalLock
+        Trace.UseGlobalLock = False
+        Trace.Listeners.Add(listener)
+        Try
+            service.BeginGetDiamTokenForUsernamePassword(PasswordLogin("hank"), Sub(ar)
+                                                                                  Try
+                                                                                      outcome = service.EndGetDiamTokenForUsernamePassword(ar)
+                                                                                  Catch ex As Exception
+                                                                                      outcome = ex
+                                                                                  End Try
+                                                                                  ended.Set()
+                                                                              End Sub, Nothing)
+        Finally
+            Trace.Listeners.Remove(listener)
+            Trace.UseGlobalLock = globalLock
+        End Try
+
+        Assert.True(ended.WaitOne(10000))
+        Assert.True(Assert.IsType(Of LoginService.GetDiamTokenForUsernamePassword.Response)(outcome).ResponseData.DiamondSecurityToken.DiamUserId > 0)
+        Assert.Empty(CType(GetType(Proxy(Of ILoginService)).GetField("m_Channels", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(service), Collections.IDictionary))
+    End Sub
+
+    <Fact>
+    Public Sub GenericProxy_CallbacksThatEndAtOnce_AllGetTheResponse()
+        ' In process the call runs on a pool thread and often ends before the factory behind the
+        ' proxy has returned from Begin; each callback calls End straight away.
+        Dim service = Proxy(Of ILoginService).Create()
+        Dim outcomes As New Concurrent.ConcurrentQueue(Of Object)
+        For i = 1 To 200
+            Dim ended As New Threading.ManualResetEvent(False)
+            service.BeginGetDiamTokenForUsernamePassword(PasswordLogin("hank"), Sub(ar)
+                                                                                  Try
+                                                                                      outcomes.Enqueue(service.EndGetDiamTokenForUsernamePassword(ar))
+                                                                                  Catch ex As Exception
+                                                                                      outcomes.Enqueue(ex)
+                                                                                  End Try
+                                                                                  ended.Set()
+                                                                              End Sub, Nothing)
+            Assert.True(ended.WaitOne(10000))
+        Next
+
+        Assert.All(outcomes, Sub(outcome) Assert.IsType(Of LoginService.GetDiamTokenForUsernamePassword.Response)(outcome))
+        Dim factories = CType(GetType(Proxy(Of ILoginService)).GetField("m_TransparentProxyFactoryCache", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing), Collections.IDictionary)
+        Assert.Empty(CType(GetType(TransparentProxyFactory(Of ILoginService)).GetField("m_AsyncDelegateDictionary", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(factories("LoginService")), Collections.IDictionary))
+    End Sub
+
+    ''' <summary>Holds one thread at the proxy factory's closing trace line until released.</summary>
+    Private Class HoldingListener
+        Inherits TraceListener
+        Public Held As Threading.Thread
+        Public Release As Threading.ManualResetEvent
+
+        Public Overrides ReadOnly Property IsThreadSafe As Boolean
+            Get
+                Return True
+            End Get
+        End Property
+
+        Public Overrides Sub Write(message As String)
+        End Sub
+
+        Public Overrides Sub WriteLine(message As String)
+            If Threading.Thread.CurrentThread Is Held AndAlso message.Contains("Invoke Finally") Then Release.WaitOne(10000)
+        End Sub
+    End Class
+
 #End Region
 
 #Region " Convenience overloads "

@@ -35,6 +35,9 @@ Namespace Global.Diamond.Common.Services.Proxies
         ''' matching End call must run on the same instance.
         ''' </summary>
         Private m_Channels As Dictionary(Of IAsyncResult, serviceType)
+        ' A Begin call's callback stores its channel on another thread, so the map is reached
+        ' under this lock.
+        Private ReadOnly m_ChannelsLock As New Object
         Private ReadOnly Property Channels() As Dictionary(Of IAsyncResult, serviceType)
             Get
                 If m_Channels Is Nothing Then
@@ -176,16 +179,53 @@ Namespace Global.Diamond.Common.Services.Proxies
         End Sub
 
         Protected Sub StoreChannel(ByVal ar As IAsyncResult, ByVal channel As serviceType)
-            Channels(ar) = channel
+            SyncLock m_ChannelsLock
+                Channels(ar) = channel
+            End SyncLock
         End Sub
 
         Protected Function RetrieveChannel(ByVal ar As IAsyncResult) As serviceType
-            Return Channels(ar)
+            SyncLock m_ChannelsLock
+                Return Channels(ar)
+            End SyncLock
         End Function
 
         Protected Sub RemoveChannel(ByVal ar As IAsyncResult)
-            Channels.Remove(ar)
+            SyncLock m_ChannelsLock
+                Channels.Remove(ar)
+            End SyncLock
         End Sub
+
+        ''' <summary>
+        ''' Handed to the service in place of a Begin call's callback: it stores the channel under the
+        ''' IAsyncResult before the caller's callback can call End. The store after the Begin call
+        ''' returns goes through it too, and only the first of the two stores, so an End that has
+        ''' already run leaves no entry behind.
+        ''' </summary>
+        Protected Class BeginCallback
+            Private ReadOnly m_Proxy As Proxy(Of serviceType)
+            Private ReadOnly m_Channel As serviceType
+            Private ReadOnly m_Callback As AsyncCallback
+            Private m_Stored As Boolean
+
+            Public Sub New(ByVal proxy As Proxy(Of serviceType), ByVal channel As serviceType, ByVal callback As AsyncCallback)
+                m_Proxy = proxy
+                m_Channel = channel
+                m_Callback = callback
+            End Sub
+
+            Public Sub Store(ByVal ar As IAsyncResult)
+                SyncLock m_Proxy.m_ChannelsLock
+                    If Not m_Stored Then m_Proxy.StoreChannel(ar, m_Channel)
+                    m_Stored = True
+                End SyncLock
+            End Sub
+
+            Public Sub Complete(ByVal ar As IAsyncResult)
+                Store(ar)
+                If m_Callback IsNot Nothing Then m_Callback(ar)
+            End Sub
+        End Class
 
         Protected Function CreateTransparentProxyFactory() As TransparentProxyFactory(Of serviceType)
             Dim proxyFactory As TransparentProxyFactory(Of serviceType) = Nothing
@@ -357,19 +397,22 @@ Namespace Global.Diamond.Common.Services.Proxies
                 ilGen = proxyMethodBuilder.GetILGenerator
 
                 ' A Begin method opens a channel and leaves it open, storing it under its
-                ' IAsyncResult until the End call.
+                ' IAsyncResult until the End call: through its callback when that comes first,
+                ' else once the service's Begin returns.
                 If ProxyUtility.IsBeginAsyncPatternMethod(interfaceMethod.Name, interfaceMethod) Then
                     Dim serviceLocal As LocalBuilder = EmitDeclareServiceLocal(ilGen, interfaceType)
                     Dim resultLocal As LocalBuilder = EmitDeclareResultLocal(ilGen, interfaceMethod.ReturnType)
+                    Dim callbackLocal As LocalBuilder = ilGen.DeclareLocal(GetType(Proxy(Of T).BeginCallback))
 
                     EmitServiceCreation(ilGen, baseType, interfaceMethod, serviceLocal)
                     ilGen.BeginExceptionBlock()
                     EmitManageSecurityToken(ilGen, baseType, parameters)
+                    EmitWrapCallback(ilGen, parameters, serviceLocal, callbackLocal)
                     EmitInvokeService(ilGen, serviceLocal, proxyMethod, parameters, resultLocal)
                     ilGen.BeginFaultBlock()
                     EmitCloseChannel(ilGen, serviceLocal, baseType)
                     ilGen.EndExceptionBlock()
-                    EmitStoreChannel(ilGen, baseType, resultLocal, serviceLocal)
+                    EmitStoreChannel(ilGen, callbackLocal, resultLocal)
                     EmitReturn(ilGen, resultLocal)
                 ElseIf ProxyUtility.IsEndAsyncPatternMethod(interfaceMethod.Name, interfaceMethod.GetParameters.FirstOrDefault) Then
                     Dim serviceLocal As LocalBuilder = EmitDeclareServiceLocal(ilGen, interfaceType)
@@ -450,11 +493,26 @@ Namespace Global.Diamond.Common.Services.Proxies
             il.Emit(OpCodes.Call, baseType.GetMethod("CloseChannel", BindingFlags.Instance Or BindingFlags.NonPublic))
         End Sub
 
-        Private Shared Sub EmitStoreChannel(ByVal il As ILGenerator, ByVal baseType As Type, ByVal asyncResult As LocalBuilder, ByVal service As LocalBuilder)
+        Private Shared Sub EmitWrapCallback(ByVal il As ILGenerator, ByVal parameters() As ParameterInfo, ByVal service As LocalBuilder, ByVal beginCallback As LocalBuilder)
+            ' Argument 0 is Me, so the AsyncCallback parameter is argument index + 1. It is
+            ' replaced by the BeginCallback's Complete, which holds the caller's callback.
+            Dim callbackArg As Short = CShort(Array.FindIndex(parameters, Function(p) p.ParameterType Is GetType(AsyncCallback)) + 1)
             il.Emit(OpCodes.Ldarg_0)
-            il.Emit(OpCodes.Ldloc, asyncResult)
             il.Emit(OpCodes.Ldloc, service)
-            il.Emit(OpCodes.Call, baseType.GetMethod("StoreChannel", BindingFlags.Instance Or BindingFlags.NonPublic))
+            il.Emit(OpCodes.Ldarg, callbackArg)
+            il.Emit(OpCodes.Newobj, beginCallback.LocalType.GetConstructors()(0))
+            il.Emit(OpCodes.Dup)
+            il.Emit(OpCodes.Stloc, beginCallback)
+            il.Emit(OpCodes.Ldftn, beginCallback.LocalType.GetMethod("Complete"))
+            il.Emit(OpCodes.Newobj, GetType(AsyncCallback).GetConstructors()(0))
+            il.Emit(OpCodes.Starg, callbackArg)
+        End Sub
+
+        Private Shared Sub EmitStoreChannel(ByVal il As ILGenerator, ByVal beginCallback As LocalBuilder, ByVal asyncResult As LocalBuilder)
+            ' Stores nothing when the callback has stored the channel already.
+            il.Emit(OpCodes.Ldloc, beginCallback)
+            il.Emit(OpCodes.Ldloc, asyncResult)
+            il.Emit(OpCodes.Callvirt, beginCallback.LocalType.GetMethod("Store"))
         End Sub
 
         Private Shared Sub EmitRetrieveChannel(ByVal il As ILGenerator, ByVal baseType As Type, ByVal service As LocalBuilder)

@@ -85,6 +85,12 @@ Namespace Global.Diamond.Common.Services.Proxies
   ''' <remarks></remarks>
   Private m_AsyncDelegateDictionary As Dictionary(Of IAsyncResult, AsyncDelegate)
 
+  ''' <summary>
+  ''' Guards the list: the factory is shared, and a Begin call's callback remembers its delegate
+  ''' on a thread-pool thread.
+  ''' </summary>
+  Private ReadOnly m_AsyncDelegateLock As New Object
+
 
   ''' <summary>
   ''' The name of the Diamond services assembly.
@@ -305,24 +311,38 @@ Namespace Global.Diamond.Common.Services.Proxies
 
       'Start the asynchronous method call.
       Dim del As AsyncDelegate = New AsyncDelegate(Function() BackgroundMethod(mi, businessClass, reducedInArgs))
+      Dim remembered As Boolean = False
 
-      ' The plain method runs on a thread-pool thread. If cb is not Nothing, it is called on
-      ' completion, and state is available through the IAsyncResult.
-      result = del.BeginInvoke(cb, state)
+      ' The plain method runs on a thread-pool thread. On completion the call is remembered in the
+      ' list before cb, if not Nothing, is called, so cb may call End; state is available through
+      ' the IAsyncResult.
+      result = del.BeginInvoke(Sub(ar)
+                                 SyncLock m_AsyncDelegateLock
+                                   If Not remembered Then AsyncDelegateDictionary(ar) = del
+                                   remembered = True
+                                 End SyncLock
+                                 If cb IsNot Nothing Then cb(ar)
+                               End Sub, state)
 
-      'Remember this asynchronous call in the list.
+      'Remember this asynchronous call in the list, unless the callback has: its End may have run.
 
-      If AsyncDelegateDictionary.ContainsKey(result) Then
+      SyncLock m_AsyncDelegateLock
 
-        'Add the wonky delegate back to the dictionary.
-        AsyncDelegateDictionary(result) = del
+        If AsyncDelegateDictionary.ContainsKey(result) Then
 
-      Else
+          'Add the wonky delegate back to the dictionary.
+          AsyncDelegateDictionary(result) = del
 
-        'We have no record of this async delegate, add it.
-        AsyncDelegateDictionary.Add(result, del)
+        ElseIf Not remembered Then
 
-      End If
+          'We have no record of this async delegate, add it.
+          AsyncDelegateDictionary.Add(result, del)
+
+        End If
+
+        remembered = True
+
+      End SyncLock
 
     Catch ex As Exception
       If ExceptionManagement.Utility.HandleException(ex, DiamondCommonExceptionPolicy) Then
@@ -357,13 +377,17 @@ Namespace Global.Diamond.Common.Services.Proxies
       Dim del As AsyncDelegate = Nothing
       ' The dictionary belongs to this factory instance, so the IAsyncResult must come from a
       ' Begin call made through the same factory.
-      If Not AsyncDelegateDictionary.TryGetValue(ar, del) Then
-        Throw New Exception(String.Format(
-          "Begin{0} must be called before {1}.",
-          GetReducedMethodName(methodName), methodName))
-      End If
+      SyncLock m_AsyncDelegateLock
 
-      AsyncDelegateDictionary.Remove(ar)
+        If Not AsyncDelegateDictionary.TryGetValue(ar, del) Then
+          Throw New Exception(String.Format(
+            "Begin{0} must be called before {1}.",
+            GetReducedMethodName(methodName), methodName))
+        End If
+
+        AsyncDelegateDictionary.Remove(ar)
+
+      End SyncLock
 
       ' Wait for the operation to complete if it hasn't
       ' End the async delegate.
