@@ -169,6 +169,29 @@ Public Class ProxyTests
         Return image
     End Function
 
+    ' The channels a generic proxy still holds from Begin calls, and the delegates its in-process
+    ' factory still holds.
+    Private Shared Function HeldChannels(service As ILoginService) As Collections.IDictionary
+        Return CType(GetType(Proxy(Of ILoginService)).GetField("m_Channels", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(service), Collections.IDictionary)
+    End Function
+
+    Private Shared Function HeldDelegates() As Collections.IDictionary
+        Dim factories = CType(GetType(Proxy(Of ILoginService)).GetField("m_TransparentProxyFactoryCache", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing), Collections.IDictionary)
+        Return CType(GetType(TransparentProxyFactory(Of ILoginService)).GetField("m_AsyncDelegateDictionary", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(factories("LoginService")), Collections.IDictionary)
+    End Function
+
+    ' A callback that calls End at once, hands on the response or the exception, and then sets ended.
+    Private Shared Function EndAtOnce(service As ILoginService, outcome As Action(Of Object), ended As Threading.ManualResetEvent) As AsyncCallback
+        Return Sub(ar)
+                   Try
+                       outcome(service.EndGetDiamTokenForUsernamePassword(ar))
+                   Catch ex As Exception
+                       outcome(ex)
+                   End Try
+                   ended.Set()
+               End Sub
+    End Function
+
 #End Region
 
 #Region " Calls through the proxies "
@@ -261,10 +284,8 @@ Public Class ProxyTests
     Public Sub GenericProxy_BeginEnd_LeavesNoEntryBehind()
         Dim service = Proxy(Of ILoginService).Create()
         service.EndGetDiamTokenForUsernamePassword(service.BeginGetDiamTokenForUsernamePassword(PasswordLogin("hank"), Nothing, Nothing))
-        Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
-        Assert.Empty(CType(GetType(Proxy(Of ILoginService)).GetField("m_Channels", flags).GetValue(service), Collections.IDictionary))
-        Dim factories = CType(GetType(Proxy(Of ILoginService)).GetField("m_TransparentProxyFactoryCache", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing), Collections.IDictionary)
-        Assert.Empty(CType(GetType(TransparentProxyFactory(Of ILoginService)).GetField("m_AsyncDelegateDictionary", flags).GetValue(factories("LoginService")), Collections.IDictionary))
+        Assert.Empty(HeldChannels(service))
+        Assert.Empty(HeldDelegates())
     End Sub
 
     <Fact>
@@ -279,14 +300,7 @@ Public Class ProxyTests
         Trace.UseGlobalLock = False
         Trace.Listeners.Add(listener)
         Try
-            service.BeginGetDiamTokenForUsernamePassword(PasswordLogin("hank"), Sub(ar)
-                                                                                  Try
-                                                                                      outcome = service.EndGetDiamTokenForUsernamePassword(ar)
-                                                                                  Catch ex As Exception
-                                                                                      outcome = ex
-                                                                                  End Try
-                                                                                  ended.Set()
-                                                                              End Sub, Nothing)
+            service.BeginGetDiamTokenForUsernamePassword(PasswordLogin("hank"), EndAtOnce(service, Sub(o) outcome = o, ended), Nothing)
         Finally
             Trace.Listeners.Remove(listener)
             Trace.UseGlobalLock = globalLock
@@ -294,7 +308,7 @@ Public Class ProxyTests
 
         Assert.True(ended.WaitOne(10000))
         Assert.True(Assert.IsType(Of LoginService.GetDiamTokenForUsernamePassword.Response)(outcome).ResponseData.DiamondSecurityToken.DiamUserId > 0)
-        Assert.Empty(CType(GetType(Proxy(Of ILoginService)).GetField("m_Channels", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(service), Collections.IDictionary))
+        Assert.Empty(HeldChannels(service))
     End Sub
 
     <Fact>
@@ -305,20 +319,12 @@ Public Class ProxyTests
         Dim outcomes As New Concurrent.ConcurrentQueue(Of Object)
         For i = 1 To 200
             Dim ended As New Threading.ManualResetEvent(False)
-            service.BeginGetDiamTokenForUsernamePassword(PasswordLogin("hank"), Sub(ar)
-                                                                                  Try
-                                                                                      outcomes.Enqueue(service.EndGetDiamTokenForUsernamePassword(ar))
-                                                                                  Catch ex As Exception
-                                                                                      outcomes.Enqueue(ex)
-                                                                                  End Try
-                                                                                  ended.Set()
-                                                                              End Sub, Nothing)
+            service.BeginGetDiamTokenForUsernamePassword(PasswordLogin("hank"), EndAtOnce(service, AddressOf outcomes.Enqueue, ended), Nothing)
             Assert.True(ended.WaitOne(10000))
         Next
 
         Assert.All(outcomes, Sub(outcome) Assert.IsType(Of LoginService.GetDiamTokenForUsernamePassword.Response)(outcome))
-        Dim factories = CType(GetType(Proxy(Of ILoginService)).GetField("m_TransparentProxyFactoryCache", BindingFlags.Static Or BindingFlags.NonPublic).GetValue(Nothing), Collections.IDictionary)
-        Assert.Empty(CType(GetType(TransparentProxyFactory(Of ILoginService)).GetField("m_AsyncDelegateDictionary", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(factories("LoginService")), Collections.IDictionary))
+        Assert.Empty(HeldDelegates())
     End Sub
 
     ''' <summary>Holds one thread at the proxy factory's closing trace line until released.</summary>
